@@ -1,0 +1,54 @@
+Partial Class Form_Allgemeines_Nutzungsprofile_Detail
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label44 As Label
+    Friend WithEvents Label45 As Label
+    Friend WithEvents TextBox3 As TextBox
+    Friend WithEvents TextBox4 As TextBox
+    Friend WithEvents TextBox5 As TextBox
+    Friend WithEvents Label46 As Label
+    Friend WithEvents Label47 As Label
+    Friend WithEvents UltraTabControl2 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents Label_hoch As Label
+    Friend WithEvents Label_mittel As Label
+    Friend WithEvents Label_gering As Label
+    Friend WithEvents Label_Person As Label
+    Friend WithEvents Label_maximale_Belegungsdichte As Label
+    Friend WithEvents Label_max_spezifische_Leistung As Label
+    Friend WithEvents Label_Vollnutzungsstunden As Label
+    Friend WithEvents Label_hoch_2 As Label
+    Friend WithEvents Label_mittel_2 As Label
+    Friend WithEvents Label_tief As Label
+    Friend WithEvents Label_Watt_Personen As Label
+    Friend WithEvents Label_Arbeitshilfen As Label
+    Friend WithEvents Label71 As Label
+    Friend WithEvents Label_Waermezufuhr_Personen_je_Tag As Label
+    Friend WithEvents Group_Allgemein As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Group_Nutzungszeiten As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Group_Raumluftkonditionen As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Group_Luftvolumenstrom As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Group_Beleuchtung As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Group_Personenbelegung As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Group_Innere_Waermequellen As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Label_Waermezufuhr_Arbeitshilfen_je_Tag As Label
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Text_jaehrliche_Nutzungsstunden_Tag As NumericUpDown
+    Friend WithEvents Text_jaehrliche_Nutzungstage As NumericUpDown
+    Friend WithEvents Text_jaehrliche_Betriebstage_RLT_Kuehlung_Heizung As NumericUpDown
+    Friend WithEvents Text_jaehrliche_Nutzungsstunden_Nacht As NumericUpDown
+    Friend WithEvents Text_Temperaturabsenkung_reduzierter_Betrieb As NumericUpDown
+    Friend WithEvents Text_Minimaltemperatur_Auslegung_Kuehlung As NumericUpDown
+    Friend WithEvents Text_Minimaltemperatur_Auslegung_Heizung As NumericUpDown
+    Friend WithEvents Text_Raum_Solltemperatur_Kuehlung As NumericUpDown
+    Friend WithEvents Text_Raum_Solltemperatur_Heizung As NumericUpDown
+    Friend WithEvents Text_Luftvolumenstrom_flaechenbezogen As NumericUpDown
+    Friend WithEvents Text_Luftvolumenstrom_personenbezogen As NumericUpDown
+    Friend WithEvents Text_Minderungsfaktor_Betriebszeit As NumericUpDown
+    Friend WithEvents Text_Raumindex As NumericUpDown
+    Friend WithEvents Text_relative_Abwesenheit As NumericUpDown
+    Friend WithEvents Text_Minderungsfaktor As NumericUpDown
+    Friend WithEvents Text_Hoehe_der_Nutzebene As NumericUpDown
+    Friend WithEvents Text_Wartungswert_der_Beleuchtung_erforderlich As NumericUpDown
+    Friend WithEvents Text_Belegungsdichte_hoch As NumericUpDown
+End Class

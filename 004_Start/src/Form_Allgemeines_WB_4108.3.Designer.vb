@@ -1,0 +1,52 @@
+Partial Class Form_Allgemeines_WB_4108
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Text_Waermebrueckenfaktor As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Text_Klimazone_Bezeichnung As System.Windows.Forms.TextBox
+    Friend WithEvents Button_Laden As System.Windows.Forms.Button
+    Friend WithEvents Text_Nettovolumen As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label_Nettovolumen As System.Windows.Forms.Label
+    Friend WithEvents Text_Wohnflaeche As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label_Wohnflaeche As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Text_CWirk_NA_Wert As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label_CWirk_NA As System.Windows.Forms.Label
+    Friend WithEvents Check_CWirk_NA As System.Windows.Forms.CheckBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl6 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Group_Nettovolumen As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Group_Bruttovolumen As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Group_Wohnflaeche As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Group_Nutzflaeche As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Group_Geschosshoehe As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Group_Sohlenumfang As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents FormelControl_Nettovolumen_5 As Steuerelement_Formelberechnung.FormelControl
+    Friend WithEvents FormelControl_Nettovolumen_4 As Steuerelement_Formelberechnung.FormelControl
+    Friend WithEvents FormelControl_Nettovolumen_3 As Steuerelement_Formelberechnung.FormelControl
+    Friend WithEvents FormelControl_Nettovolumen_2 As Steuerelement_Formelberechnung.FormelControl
+    Friend WithEvents FormelControl_Nettovolumen_1 As Steuerelement_Formelberechnung.FormelControl
+    Friend WithEvents Label_Bruttovolumen_Formelberechnung As Label
+    Friend WithEvents Check_Bruttovolumen_Formelberechnung As CheckBox
+    Friend WithEvents FormelControl_Bruttovolumen_5 As Steuerelement_Formelberechnung.FormelControl
+    Friend WithEvents FormelControl_Bruttovolumen_4 As Steuerelement_Formelberechnung.FormelControl
+    Friend WithEvents FormelControl_Bruttovolumen_3 As Steuerelement_Formelberechnung.FormelControl
+    Friend WithEvents FormelControl_Bruttovolumen_2 As Steuerelement_Formelberechnung.FormelControl
+    Friend WithEvents FormelControl_Bruttovolumen_1 As Steuerelement_Formelberechnung.FormelControl
+    Friend WithEvents Label_Nettovolumen_Formelberechnung As Label
+    Friend WithEvents Check_Nettovolumen_Formelberechnung As CheckBox
+    Friend WithEvents Label_Wohnflaeche_Formelberechnung As Label
+    Friend WithEvents Check_Wohnflaeche_Formelberechnung As CheckBox
+    Friend WithEvents FormelControl_Wohnflaeche_5 As Steuerelement_Formelberechnung.FormelControl
+    Friend WithEvents FormelControl_Wohnflaeche_4 As Steuerelement_Formelberechnung.FormelControl
+    Friend WithEvents FormelControl_Wohnflaeche_3 As Steuerelement_Formelberechnung.FormelControl
+    Friend WithEvents FormelControl_Wohnflaeche_2 As Steuerelement_Formelberechnung.FormelControl
+    Friend WithEvents FormelControl_Wohnflaeche_1 As Steuerelement_Formelberechnung.FormelControl
+    Friend WithEvents Label_Geschosshoehe_Formelberechnung As Label
+    Friend WithEvents Check_Geschosshoehe_Formelberechnung As CheckBox
+End Class

@@ -1,0 +1,53 @@
+Partial Class Form_Allgemeines_WB_4108
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents FormelControl_Geschosshoehe_1 As Steuerelement_Formelberechnung.FormelControl
+    Friend WithEvents Label_Sohlenumfang_Formelberechnung As System.Windows.Forms.Label
+    Friend WithEvents Check_Sohlenumfang_Formelberechnung As System.Windows.Forms.CheckBox
+    Friend WithEvents FormelControl_Sohlenumfang_1 As Steuerelement_Formelberechnung.FormelControl
+    Friend WithEvents Label_Energieeinsparverordnung As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Energieeinsparverordnung As System.Windows.Forms.ComboBox
+    Friend WithEvents UltraToolTipManager1 As Infragistics.Win.UltraWinToolTip.UltraToolTipManager
+    Friend WithEvents UltraTabPageControl7 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Group_Strom As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Label_Dezember As System.Windows.Forms.Label
+    Friend WithEvents Text_Strom_P5_Dezember As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_November As System.Windows.Forms.Label
+    Friend WithEvents Text_Strom_P5_November As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Oktober As System.Windows.Forms.Label
+    Friend WithEvents Text_Strom_P5_Oktober As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_September As System.Windows.Forms.Label
+    Friend WithEvents Text_Strom_P5_September As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_August As System.Windows.Forms.Label
+    Friend WithEvents Text_Strom_P5_August As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Juli As System.Windows.Forms.Label
+    Friend WithEvents Text_Strom_P5_Juli As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Juni As System.Windows.Forms.Label
+    Friend WithEvents Text_Strom_P5_Juni As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Mai As System.Windows.Forms.Label
+    Friend WithEvents Text_Strom_P5_Mai As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_April As System.Windows.Forms.Label
+    Friend WithEvents Text_Strom_P5_April As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Maerz As System.Windows.Forms.Label
+    Friend WithEvents Text_Strom_P5_Maerz As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Februar As System.Windows.Forms.Label
+    Friend WithEvents Text_Strom_P5_Februar As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Januar As System.Windows.Forms.Label
+    Friend WithEvents Text_Strom_P5_Januar As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Foerderbedingungen As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Foerderbedingungen As System.Windows.Forms.ComboBox
+    Friend WithEvents Button_PV_Anlage As System.Windows.Forms.Button
+    Friend WithEvents Button_Zuruecksetzen As System.Windows.Forms.Button
+    Friend WithEvents Combo_Anlass_Typ As System.Windows.Forms.ComboBox
+    Friend WithEvents Button_Klima_EnEV_2012 As System.Windows.Forms.Button
+    Friend WithEvents Button_Klima_EnEV_2009 As System.Windows.Forms.Button
+    Friend WithEvents Group_Strom_Manuaell As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Label_PV_Manuell_EE_PE As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_PV_Manuell_EE_PE As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Rechtsgrund As System.Windows.Forms.Label
+    Friend WithEvents Combo_Rechtsgrund As System.Windows.Forms.ComboBox
+    Friend WithEvents Check_EE_Klasse As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_NH_Klasse As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_Plus_Klasse As System.Windows.Forms.CheckBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,53 @@
+Partial Class Form_Anlage_4701_10_Heizung_Detail
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Check_Speicherung_Reihenschaltung_Pufferspeicher As System.Windows.Forms.CheckBox
+    Friend WithEvents Meldung_Speicherung_Bestandsberechnung As System.Windows.Forms.Label
+    Friend WithEvents Text_Erzeugung_Deckungsanteil_3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Erzeugung_Deckungsanteil_3 As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Erzeugung_Berechnung_Deckungsanteil_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Erzeugung_Berechnung_Deckungsanteil_2 As System.Windows.Forms.Label
+    Friend WithEvents Text_Erzeugung_Deckungsanteil_2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Erzeugung_Deckungsanteil_2 As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Erzeugung_Bivalenztemperatur_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Erzeugung_Bivalenztemperatur_2 As System.Windows.Forms.Label
+    Friend WithEvents Check_Raumluftunabhaengige_Betriebsweise As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_Raumluftunabhaengige_Betriebsweise As System.Windows.Forms.Label
+    Friend WithEvents Frame_Verteilung_Detailwerte_Zirkulationspumpe As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Text_Detailwert_Verteilung_Horizontal_mittl_Umgebungstemperatur As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label_Detailwert_Verteilung_Horizontal_mittl_Umgebungstemperatur As System.Windows.Forms.Label
+    Friend WithEvents Text_Detailwert_Verteilung_Horizontal_Waermedurchgangskoeffizient As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label_Detailwert_Verteilung_Horizontal_Waermedurchgangskoeffizient As System.Windows.Forms.Label
+    Friend WithEvents Text_Detailwert_Verteilung_Horizontal_Laenge As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label_Detailwert_Verteilung_Horizontal_Laenge As System.Windows.Forms.Label
+    Friend WithEvents Text_Detailwert_Verteilung_Laufzeit As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label_Detailwert_Verteilung_Laufzeit As System.Windows.Forms.Label
+    Friend WithEvents Text_Detailwert_Verteilung_Leistungsaufnahme As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label_Detailwert_Verteilung_Leistungsaufnahme As System.Windows.Forms.Label
+    Friend WithEvents Label_Zirkulationspumpe As System.Windows.Forms.Label
+    Friend WithEvents Text_Detailwert_Verteilung_Horizontal_Waermeverlustfaktor As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label_Detailwert_Verteilung_Horizontal_Waermeverlustfaktor As System.Windows.Forms.Label
+    Friend WithEvents UltraTabControl_Verteilung_Detailwerte_Leitungen As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage16 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabSharedControlsPage17 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabSharedControlsPage18 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl19 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Frame_Verteilung_Detailwerte_Strangleitungen As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraTabPageControl21 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Frame_Verteilung_Detailwerte_Horizontale_Verteilung As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraTabPageControl22 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Frame_Verteilung_Detailwerte_Stichleitungen As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Check_Detailwert_Verteilung_Laufzeit As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_Detailwert_Verteilung_Leistungsaufnahme As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_Detailwert_Verteilung_Horizontal_Waermeverlustfaktor As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_Detailwert_Verteilung_Horizontal_mittl_Umgebungstemperatur As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_Detailwert_Verteilung_Horizontal_Waermedurchgangskoeffizient As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_Detailwert_Verteilung_Horizontal_Laenge As System.Windows.Forms.CheckBox
+    Friend WithEvents Vorgabe_Detailwert_Verteilung_Leistungsaufnahme As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class Form_Anlage_4701_10_Heizung_Detail
+	Inherits System.Windows.Forms.Form
+
+	Friend WithEvents Text_Detailwert_Erzeuger_Nennwaermeleistung_2 As System.Windows.Forms.NumericUpDown
+	Friend WithEvents Label17 As System.Windows.Forms.Label
+	Friend WithEvents Label_Detailwert_Erzeuger_Nennwaermeleistung_2 As System.Windows.Forms.Label
+	Friend WithEvents Frame_Erzeugung_Detailwerte_1_2 As Infragistics.Win.Misc.UltraGroupBox
+	Friend WithEvents Wert_Detailwert_Erzeuger_Jahresarbeitszahl_1 As System.Windows.Forms.Label
+	Friend WithEvents Check_Detailwert_Erzeuger_Jahresarbeitszahl_1 As System.Windows.Forms.CheckBox
+	Friend WithEvents Label38 As System.Windows.Forms.Label
+	Friend WithEvents Label_Detailwert_Erzeuger_Jahresarbeitszahl_1 As System.Windows.Forms.Label
+	Friend WithEvents Text_Detailwert_Erzeuger_Jahresarbeitszahl_1 As System.Windows.Forms.NumericUpDown
+	Friend WithEvents Frame_Erzeugung_Detailwerte_2_2 As Infragistics.Win.Misc.UltraGroupBox
+	Friend WithEvents Wert_Detailwert_Erzeuger_Jahresarbeitszahl_2 As System.Windows.Forms.Label
+	Friend WithEvents Check_Detailwert_Erzeuger_Jahresarbeitszahl_2 As System.Windows.Forms.CheckBox
+	Friend WithEvents Label25 As System.Windows.Forms.Label
+	Friend WithEvents Label_Detailwert_Erzeuger_Jahresarbeitszahl_2 As System.Windows.Forms.Label
+	Friend WithEvents Text_Detailwert_Erzeuger_Jahresarbeitszahl_2 As System.Windows.Forms.NumericUpDown
+	Friend WithEvents Frame_Erzeugerdatenbank As Infragistics.Win.Misc.UltraExpandableGroupBox
+	Friend WithEvents UltraExpandableGroupBoxPanel1 As Infragistics.Win.Misc.UltraExpandableGroupBoxPanel
+	Friend WithEvents TreeView_Erzeuger_Herstellerdatenbank As System.Windows.Forms.TreeView
+	Friend WithEvents Button_Erzeuger_Herstellerdaten_Uebernehmen As System.Windows.Forms.Button
+	Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+	Friend WithEvents TreeView_Erzeuger_Herstellerdatenbank_Detail As System.Windows.Forms.TreeView
+	Friend WithEvents Wert_Detailwert_Erzeuger_WP_Leistungsaufnahme_2 As System.Windows.Forms.Label
+	Friend WithEvents Check_Detailwert_Erzeuger_WP_Leistungsaufnahme_2 As System.Windows.Forms.CheckBox
+	Friend WithEvents Label29 As System.Windows.Forms.Label
+	Friend WithEvents Label_Detailwert_Erzeuger_WP_Leistungsaufnahme_2 As System.Windows.Forms.Label
+	Friend WithEvents Text_Detailwert_Erzeuger_WP_Leistungsaufnahme_2 As System.Windows.Forms.NumericUpDown
+	Friend WithEvents Wert_Detailwert_Erzeuger_WP_Leistungsaufnahme_1 As System.Windows.Forms.Label
+	Friend WithEvents Check_Detailwert_Erzeuger_WP_Leistungsaufnahme_1 As System.Windows.Forms.CheckBox
+	Friend WithEvents Label19 As System.Windows.Forms.Label
+	Friend WithEvents Label_Detailwert_Erzeuger_WP_Leistungsaufnahme_1 As System.Windows.Forms.Label
+	Friend WithEvents Text_Detailwert_Erzeuger_WP_Leistungsaufnahme_1 As System.Windows.Forms.NumericUpDown
+	Friend WithEvents Button_Erzeuger_Herstellerdaten_Internet As System.Windows.Forms.Button
+	Friend WithEvents Text_Detailwert_Erzeuger_Bezeichnung_1 As System.Windows.Forms.TextBox
+	Friend WithEvents Label_Detailwert_Erzeuger_Bezeichnung_1 As System.Windows.Forms.Label
+	Friend WithEvents Text_Detailwert_Erzeuger_Bezeichnung_2 As System.Windows.Forms.TextBox
+	Friend WithEvents Label_Detailwert_Erzeuger_Bezeichnung_2 As System.Windows.Forms.Label
+	Friend WithEvents Frame_Speicherdatenbank As Infragistics.Win.Misc.UltraExpandableGroupBox
+	Friend WithEvents UltraExpandableGroupBoxPanel2 As Infragistics.Win.Misc.UltraExpandableGroupBoxPanel
+	Friend WithEvents Button_Speicher_Herstellerdaten_Internet As System.Windows.Forms.Button
+	Friend WithEvents TreeView_Speicher_Herstellerdatenbank_Detail As System.Windows.Forms.TreeView
+	Friend WithEvents Button_Speicher_Herstellerdaten_Uebernehmen As System.Windows.Forms.Button
+	Friend WithEvents TreeView_Speicher_Herstellerdatenbank As System.Windows.Forms.TreeView
+	Friend WithEvents Text_Detailwert_Speicher_Bezeichnung As System.Windows.Forms.TextBox
+	Friend WithEvents Label_Detailwert_Speicher_Bezeichnung As System.Windows.Forms.Label
+	Friend WithEvents Hersteller_Anzahl_Kollektoren As System.Windows.Forms.NumericUpDown
+	Friend WithEvents Label1_Hersteller_Anzahl_Kollektoren As System.Windows.Forms.Label
+	Friend WithEvents Check_Detailwert_Erzeuger_Ruecklauftemperatur_1 As System.Windows.Forms.CheckBox
+End Class

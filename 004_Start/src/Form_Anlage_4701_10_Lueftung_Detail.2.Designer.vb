@@ -1,0 +1,66 @@
+Partial Class Form_Anlage_4701_10_Lueftung_Detail
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Text_Bezeichnung As System.Windows.Forms.TextBox
+    Friend WithEvents Label_Bezeichnung As System.Windows.Forms.Label
+    Friend WithEvents UltraTabControl As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabSharedControlsPage3 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl6 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Text_Anteil As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label_Anteil As System.Windows.Forms.Label
+    Friend WithEvents Button_OK As System.Windows.Forms.Button
+    Friend WithEvents Button_Abbrechen As System.Windows.Forms.Button
+    Friend WithEvents UltraTabControl_Allgemein As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage10 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabSharedControlsPage11 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabSharedControlsPage12 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl13 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Frame_Allgemein As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Check_Lueftung_HR As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_Lueftung_HR As System.Windows.Forms.Label
+    Friend WithEvents Check_Lueftung_WP As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_Lueftung_WP As System.Windows.Forms.Label
+    Friend WithEvents Check_Lueftung_WRG As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_Lueftung_WRG As System.Windows.Forms.Label
+    Friend WithEvents Check_Lueftung_Abluftanlage As System.Windows.Forms.CheckBox
+    Friend WithEvents Auswahl_Lueftung_Berechnungsverfahren As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Lueftung_Abluftanlage As System.Windows.Forms.Label
+    Friend WithEvents Label_Lueftung_Berechnungsverfahren As System.Windows.Forms.Label
+    Friend WithEvents UltraTabPageControl12 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Auswahl_Lueftung_Versorgung As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Lueftung_Versorgung As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Lueftung_WP_Typ As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Lueftung_WP_Typ As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Lueftung_Regelung As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Lueftung_Regelung As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Lueftung_Anordnung As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Lueftung_Anordnung As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Lueftung_Auslegungstemperatur As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Lueftung_Auslegungstemperatur As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Lueftung_Waermeverlust As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Lueftung_Waermeverlust As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Lueftung_Ventilator As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Lueftung_Ventilator As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Lueftung_Anlagenluftwechsel As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Lueftung_Anlagenluftwechsel As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Lueftung_Waermebereitstellungsgrad As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Lueftung_Waermebereitstellungsgrad As System.Windows.Forms.Label
+    Friend WithEvents Frame_Berechnungsverfahren As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraTabControl_Herstellerwerte As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage4 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabSharedControlsPage5 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabSharedControlsPage6 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Frame_Herstellerwerte_WRG As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Frame_Herstellerwerte_Allgemein As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Text_Lueftung_Herstellerwerte_Luftwechsel_Korrektur As NumericUpDown
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label_Lueftung_Herstellerwerte_Luftwechsel_Korrektur As Label
+    Friend WithEvents Label_Lueftung_Herstellerwerte_Luftwechsel As Label
+
+End Class

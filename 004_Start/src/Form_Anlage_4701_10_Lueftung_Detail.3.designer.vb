@@ -1,0 +1,56 @@
+Partial Class Form_Anlage_4701_10_Lueftung_Detail
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Text_Lueftung_Herstellerwerte_Verteilung_Hilfsenergie As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label_Lueftung_Herstellerwerte_Verteilung_Hilfsenergie As System.Windows.Forms.Label
+    Friend WithEvents Text_Lueftung_Herstellerwerte_Verteilung_Waermeverlust As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label_Lueftung_Herstellerwerte_Verteilung_Waermeverlust As System.Windows.Forms.Label
+    Friend WithEvents Label_Lueftung_Herstellerwerte_Verteilung As System.Windows.Forms.Label
+    Friend WithEvents Text_Lueftung_Herstellerwerte_Uebergabe_Hilfsenergie As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label_Lueftung_Herstellerwerte_Uebergabe_Hilfsenergie As System.Windows.Forms.Label
+    Friend WithEvents Text_Lueftung_Herstellerwerte_Uebergabe_Waermeverlust As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label_Lueftung_Herstellerwerte_Uebergabe_Waermeverlust As System.Windows.Forms.Label
+    Friend WithEvents Label_Lueftung_Herstellerwerte_Uebergabe As System.Windows.Forms.Label
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Text_Lueftung_Herstellerwerte_WRG_Hilfsenergie As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label_Lueftung_Herstellerwerte_WRG_Hilfsenergie As System.Windows.Forms.Label
+    Friend WithEvents Text_Lueftung_Herstellerwerte_WRG_Aufwandszahl As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label_Lueftung_Herstellerwerte_WRG_Aufwandszahl As System.Windows.Forms.Label
+    Friend WithEvents Text_Lueftung_Herstellerwerte_WRG_Heizarbeit As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label_Lueftung_Herstellerwerte_WRG_Heizarbeit As System.Windows.Forms.Label
+    Friend WithEvents Label_Lueftung_Herstellerwerte_WRG As System.Windows.Forms.Label
+    Friend WithEvents Text_Lueftung_Herstellerwerte_Luftwechsel_Anlage As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label_Lueftung_Herstellerwerte_Luftwechsel_Anlage As System.Windows.Forms.Label
+    Friend WithEvents Text_Lueftung_Herstellerwerte_fg As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label_Lueftung_Herstellerwerte_fg As System.Windows.Forms.Label
+    Friend WithEvents Frame_Herstellerwerte_WP As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Text_Lueftung_Herstellerwerte_WP_Hilfsenergie As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label_Lueftung_Herstellerwerte_WP_Hilfsenergie As System.Windows.Forms.Label
+    Friend WithEvents Text_Lueftung_Herstellerwerte_WP_Aufwandszahl As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label_Lueftung_Herstellerwerte_WP_Aufwandszahl As System.Windows.Forms.Label
+    Friend WithEvents Text_Lueftung_Herstellerwerte_WP_Heizarbeit As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label_Lueftung_Herstellerwerte_WP_Heizarbeit As System.Windows.Forms.Label
+    Friend WithEvents Label_Lueftung_Herstellerwerte_WP As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Lueftung_Herstellerwerte_WP_Energietraeger As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Lueftung_Herstellerwerte_WP_Energietraeger As System.Windows.Forms.Label
+    Friend WithEvents Frame_Herstellerwerte_HR As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Text_Lueftung_Herstellerwerte_HR_Hilfsenergie As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label_Lueftung_Herstellerwerte_HR_Hilfsenergie As System.Windows.Forms.Label
+    Friend WithEvents Text_Lueftung_Herstellerwerte_HR_Aufwandszahl As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label_Lueftung_Herstellerwerte_HR_Aufwandszahl As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class Form_Anlage_4701_10_VDI_3805
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label_Waermepumpe_Systemtemperatur As Label
+    Friend WithEvents Auswahl_Waermepumpentyp As ComboBox
+    Friend WithEvents Label_Solar_Anzahl As Label
+    Friend WithEvents Text_Solar_Anzahl As NumericUpDown
+    Friend WithEvents Auswahl_Solartyp As ComboBox
+    Friend WithEvents Auswahl_Waermeerzeuger_Energietraeger As ComboBox
+    Friend WithEvents Label_Waermeerzeuger_Energietraeger As Label
+    Friend WithEvents Auswahl_Waermeerzeuger_Systemtemperatur As ComboBox
+    Friend WithEvents Label_Waermeerzeuger_Systemtemperatur As Label
+    Friend WithEvents Auswahl_Waermeerzeugertyp As ComboBox
+    Friend WithEvents Text_Waermeerzeuger_Leistungsaufnahme_Trinkwasser As NumericUpDown
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label_Waermeerzeuger_Leistungsaufnahme_Trinkwasser As Label
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Frame_WE_Speicher As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Text_WE_Speicher_Nennleistungsaufnahme_Pumpe As NumericUpDown
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Label_WE_Speicher_Nennleistungsaufnahme_Pumpe As Label
+    Friend WithEvents Auswahl_WE_Speichertyp As ComboBox
+    Friend WithEvents Text_WE_Speicher_Speicherinhalt_Solar As NumericUpDown
+    Friend WithEvents Label20 As Label
+    Friend WithEvents Label_WE_Speicher_Speicherinhalt_Solar As Label
+    Friend WithEvents Text_WE_Speicher_Speicherinhalt As NumericUpDown
+    Friend WithEvents Label25 As Label
+    Friend WithEvents Label_WE_Speicher_Speicherinhalt As Label
+    Friend WithEvents Text_WE_Speicher_Bereitschafts_Waermeverlust As NumericUpDown
+    Friend WithEvents Label28 As Label
+    Friend WithEvents Label_WE_Speicher_Bereitschafts_Waermeverlust As Label
+    Friend WithEvents Auswahl_WE_Speicher As ComboBox
+    Friend WithEvents Button_Auswahl_5 As Button
+    Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Frame_Lueftung As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Text_Lueftung_Waermebereitstellungsgrad As NumericUpDown
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Label26 As Label
+    Friend WithEvents Text_Lueftung_Korrekturfaktor_Laufzeit_Ventilator As NumericUpDown
+    Friend WithEvents Label34 As Label
+    Friend WithEvents Label35 As Label
+    Friend WithEvents Text_Lueftung_Volumenbezogene_Ventilatorleistung As NumericUpDown
+    Friend WithEvents Label36 As Label
+    Friend WithEvents Label39 As Label
+    Friend WithEvents Label40 As Label
+    Friend WithEvents Auswahl_Lueftung_Ventilator As ComboBox
+    Friend WithEvents Auswahl_Lueftung_Versorgung As ComboBox
+    Friend WithEvents Label_Lueftung_Versorgung As Label
+    Friend WithEvents Label24 As Label
+    Friend WithEvents Check_Lueftung_Frostbetrieb_beruecksichtigt As CheckBox
+End Class

@@ -1,0 +1,54 @@
+Partial Class Form_Anlage_4701_10_Warmwasser_Detail
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label_Erzeugung_Detail_2_Neigung As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Erzeugung_Detail_2_Kollektortyp As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Erzeugung_Detail_2_Kollektortyp As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Erzeugung_Detail_2_Art As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Erzeugung_Detail_2_Art As System.Windows.Forms.Label
+    Friend WithEvents Check_Erzeugung_Detail_3_Zusatzheizung As System.Windows.Forms.CheckBox
+    Friend WithEvents Frame_Verteilung_Detailwerte_Zirkulationspumpe As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Vorgabe_Detailwert_Verteilung_Leistungsaufnahme As System.Windows.Forms.Label
+    Friend WithEvents Vorgabe_Detailwert_Verteilung_Laufzeit As System.Windows.Forms.Label
+    Friend WithEvents Check_Detailwert_Verteilung_Laufzeit As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_Detailwert_Verteilung_Leistungsaufnahme As System.Windows.Forms.CheckBox
+    Friend WithEvents Text_Detailwert_Verteilung_Laufzeit As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label_Detailwert_Verteilung_Laufzeit As System.Windows.Forms.Label
+    Friend WithEvents Text_Detailwert_Verteilung_Leistungsaufnahme As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label_Detailwert_Verteilung_Leistungsaufnahme As System.Windows.Forms.Label
+    Friend WithEvents Label_Zirkulationspumpe As System.Windows.Forms.Label
+    Friend WithEvents UltraTabControl_Verteilung_Detailwerte_Leitungen As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage16 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabSharedControlsPage17 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabSharedControlsPage18 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl19 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Frame_Verteilung_Detailwerte_Strangleitungen As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Vorgabe_Detailwert_Verteilung_Strangleitung_Laenge As System.Windows.Forms.Label
+    Friend WithEvents Vorgabe_Detailwert_Verteilung_Strangleitung_Waermeverlustfaktor As System.Windows.Forms.Label
+    Friend WithEvents Vorgabe_Detailwert_Verteilung_Strangleitung_Waermedurchgangskoeffizient As System.Windows.Forms.Label
+    Friend WithEvents Vorgabe_Detailwert_Verteilung_Strangleitung_mittl_Umgebungstemperatur As System.Windows.Forms.Label
+    Friend WithEvents Check_Detailwert_Verteilung_Strangleitung_Waermeverlustfaktor As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_Detailwert_Verteilung_Strangleitung_mittl_Umgebungstemperatur As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_Detailwert_Verteilung_Strangleitung_Waermedurchgangskoeffizient As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_Detailwert_Verteilung_Strangleitung_Laenge As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_Detailwert_Verteilung_Strangleitung_Laenge As System.Windows.Forms.Label
+    Friend WithEvents Text_Detailwert_Verteilung_Strangleitung_Waermeverlustfaktor As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Text_Detailwert_Verteilung_Strangleitung_Laenge As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Detailwert_Verteilung_Strangleitung_Waermeverlustfaktor As System.Windows.Forms.Label
+    Friend WithEvents Label_Detailwert_Verteilung_Strangleitung_Waermedurchgangskoeffizient As System.Windows.Forms.Label
+    Friend WithEvents Text_Detailwert_Verteilung_Strangleitung_mittl_Umgebungstemperatur As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Text_Detailwert_Verteilung_Strangleitung_Waermedurchgangskoeffizient As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Detailwert_Verteilung_Strangleitung_mittl_Umgebungstemperatur As System.Windows.Forms.Label
+    Friend WithEvents UltraTabPageControl21 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Frame_Verteilung_Detailwerte_Horizontale_Verteilung As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Vorgabe_Detailwert_Verteilung_Horizontal_Laenge As System.Windows.Forms.Label
+    Friend WithEvents Vorgabe_Detailwert_Verteilung_Horizontal_Waermeverlustfaktor As System.Windows.Forms.Label
+    Friend WithEvents Vorgabe_Detailwert_Verteilung_Horizontal_Waermedurchgangskoeffizient As System.Windows.Forms.Label
+    Friend WithEvents Vorgabe_Detailwert_Verteilung_Horizontal_mittl_Umgebungstemperatur As System.Windows.Forms.Label
+End Class

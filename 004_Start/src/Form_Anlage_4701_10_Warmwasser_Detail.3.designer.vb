@@ -1,0 +1,50 @@
+Partial Class Form_Anlage_4701_10_Warmwasser_Detail
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Vorgabe_Detailwert_Speicherung_Nennleistungsaufnahme_Pumpe As System.Windows.Forms.Label
+    Friend WithEvents Check_Detailwert_Speicherung_Nennleistungsaufnahme_Pumpe As System.Windows.Forms.CheckBox
+    Friend WithEvents Text_Detailwert_Speicherung_Nennleistungsaufnahme_Pumpe As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label_Detailwert_Speicherung_Nennleistungsaufnahme_Pumpe As System.Windows.Forms.Label
+    Friend WithEvents Vorgabe_Detailwert_Speicherung_Bereitschaftswaermeverlust As System.Windows.Forms.Label
+    Friend WithEvents Vorgabe_Detailwert_Speicherung_Speicherinhalt_Hauptteil As System.Windows.Forms.Label
+    Friend WithEvents Check_Detailwert_Speicherung_Speicherinhalt_Hauptteil As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_Detailwert_Speicherung_Bereitschaftswaermeverlust As System.Windows.Forms.CheckBox
+    Friend WithEvents Text_Detailwert_Speicherung_Speicherinhalt_Hauptteil As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label_Detailwert_Speicherung_Speicherinhalt_Hauptteil As System.Windows.Forms.Label
+    Friend WithEvents Text_Detailwert_Speicherung_Bereitschaftswaermeverlust As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label_Detailwert_Speicherung_Bereitschaftswaermeverlust As System.Windows.Forms.Label
+    Friend WithEvents Frame_Erzeugung_Detailwerte_1_2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Check_Detailwert_Erzeuger_1_Erzeugerwirkungsgrad As System.Windows.Forms.CheckBox
+    Friend WithEvents Text_Detailwert_Erzeuger_1_Erzeugerwirkungsgrad As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label_Detailwert_Erzeuger_1_Erzeugerwirkungsgrad As System.Windows.Forms.Label
+    Friend WithEvents Check_Detailwert_Erzeuger_1_Kesselleistungsaufnahme As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_Detailwert_Erzeuger_1_Bereitschaftswaermeverlust As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_Detailwert_Erzeuger_1_Kesselwirkungsgrad As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_Detailwert_Erzeuger_1_Kesselnennwaermeleistung As System.Windows.Forms.CheckBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Frame_Erzeugung_Detailwerte_1_3 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Check_Detailwert_Erzeuger_Jahresarbeitszahl_1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label_Detailwert_Erzeuger_1_Jahresarbeitszahl As System.Windows.Forms.Label
+    Friend WithEvents Text_Detailwert_Erzeuger_Jahresarbeitszahl_1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Frame_Erzeugung_Detailwerte_1_4 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Check_Detailwert_Erzeuger_1_Bezugswassertemperatur As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_Detailwert_Erzeuger_1_Leistungszahl As System.Windows.Forms.CheckBox
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label_Detailwert_Erzeuger_1_Leistungszahl As System.Windows.Forms.Label
+    Friend WithEvents Text_Detailwert_Erzeuger_1_Bezugswassertemperatur As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Text_Detailwert_Erzeuger_1_Leistungszahl As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label_Detailwert_Erzeuger_1_Bezugswassertemperatur As System.Windows.Forms.Label
+    Friend WithEvents Frame_Erzeugung_Detailwerte_2_2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Check_Erzeugung_Detail_2_Einstrahlk_IAM_50 As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_Erzeugung_Detail_2_Waermekapazitaet As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_Erzeugung_Detail_2_Koeffizient_k2 As System.Windows.Forms.CheckBox
+End Class

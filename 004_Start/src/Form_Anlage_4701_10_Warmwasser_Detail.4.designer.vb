@@ -1,0 +1,50 @@
+Partial Class Form_Anlage_4701_10_Warmwasser_Detail
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Check_Erzeugung_Detail_2_Koeffizient_k1 As CheckBox
+    Friend WithEvents Check_Erzeugung_Detail_2_Konversionsfaktor As CheckBox
+    Friend WithEvents Check_Erzeugung_Detail_2_Rohrlaenge As CheckBox
+    Friend WithEvents Check_Erzeugung_Detail_2_Kollektorflaeche As CheckBox
+    Friend WithEvents Text_Erzeugung_Detail_2_Einstrahlk_IAM_50 As NumericUpDown
+    Friend WithEvents Label_Erzeugung_Detail_2_Einstrahlk_IAM_50 As Label
+    Friend WithEvents Text_Erzeugung_Detail_2_Waermekapazitaet As NumericUpDown
+    Friend WithEvents Einheit_Erzeugung_Detail_2_Waermekapazitaet As Label
+    Friend WithEvents Label_Erzeugung_Detail_2_Waermekapazitaet As Label
+    Friend WithEvents Text_Erzeugung_Detail_2_Koeffizient_k2 As NumericUpDown
+    Friend WithEvents Einheit_Erzeugung_Detail_2_Koeffizient_k2 As Label
+    Friend WithEvents Label_Erzeugung_Detail_2_Koeffizient_k2 As Label
+    Friend WithEvents Text_Erzeugung_Detail_2_Koeffizient_k1 As NumericUpDown
+    Friend WithEvents Einheit_Erzeugung_Detail_2_Koeffizient_k1 As Label
+    Friend WithEvents Label_Erzeugung_Detail_2_Koeffizient_k1 As Label
+    Friend WithEvents Text_Erzeugung_Detail_2_Konversionsfaktor As NumericUpDown
+    Friend WithEvents Label_Erzeugung_Detail_2_Konversionsfaktor As Label
+    Friend WithEvents Text_Erzeugung_Detail_2_Rohrlaenge As NumericUpDown
+    Friend WithEvents Einheit_Erzeugung_Detail_2_Rohrlaenge As Label
+    Friend WithEvents Label_Erzeugung_Detail_2_Rohrlaenge As Label
+    Friend WithEvents Text_Erzeugung_Detail_2_Kollektorflaeche As NumericUpDown
+    Friend WithEvents Einheit_Erzeugung_Detail_2_Kollektorflaeche As Label
+    Friend WithEvents Label_Erzeugung_Detail_2_Kollektorflaeche As Label
+    Friend WithEvents Vorgabe_Detailwert_Erzeuger_1_Bezugswassertemperatur As Label
+    Friend WithEvents Vorgabe_Detailwert_Erzeuger_1_Leistungszahl As Label
+    Friend WithEvents Wert_Detailwert_Erzeuger_1_Jahresarbeitszahl As Label
+    Friend WithEvents Wert_Detailwert_Erzeuger_1_Erzeugerwirkungsgrad As Label
+    Friend WithEvents Wert_Detailwert_Erzeuger_1_Kesselnennwaermeleistung As Label
+    Friend WithEvents Wert_Detailwert_Erzeuger_1_Kesselwirkungsgrad As Label
+    Friend WithEvents Wert_Detailwert_Erzeuger_1_Bereitschaftswaermeverlust As Label
+    Friend WithEvents Wert_Detailwert_Erzeuger_1_Kesselleistungsaufnahme As Label
+    Friend WithEvents Vorgabe_Erzeugung_Detail_2_Koeffizient_k1 As Label
+    Friend WithEvents Vorgabe_Erzeugung_Detail_2_Konversionsfaktor As Label
+    Friend WithEvents Vorgabe_Erzeugung_Detail_2_Rohrlaenge As Label
+    Friend WithEvents Vorgabe_Erzeugung_Detail_2_Kollektorflaeche As Label
+    Friend WithEvents Vorgabe_Erzeugung_Detail_2_Einstrahlk_IAM_50 As Label
+    Friend WithEvents Vorgabe_Erzeugung_Detail_2_Waermekapazitaet As Label
+    Friend WithEvents Vorgabe_Erzeugung_Detail_2_Koeffizient_k2 As Label
+    Friend WithEvents Frame_Erzeugerdatenbank As Infragistics.Win.Misc.UltraExpandableGroupBox
+    Friend WithEvents UltraExpandableGroupBoxPanel1 As Infragistics.Win.Misc.UltraExpandableGroupBoxPanel
+    Friend WithEvents TreeView_Erzeuger_Herstellerdatenbank_Detail As TreeView
+    Friend WithEvents Button_Erzeuger_Herstellerdaten_Uebernehmen As Button
+    Friend WithEvents TreeView_Erzeuger_Herstellerdatenbank As TreeView
+    Friend WithEvents Button_Erzeuger_Herstellerdaten_Internet As Button
+    Friend WithEvents ImageList1 As ImageList
+    Friend WithEvents Text_Detailwert_Erzeuger_1_Bezeichnung As TextBox
+End Class

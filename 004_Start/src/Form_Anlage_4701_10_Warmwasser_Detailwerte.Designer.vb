@@ -1,0 +1,57 @@
+Partial Class Form_Anlage_4701_10_Warmwasser_Detail
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Frame_Erzeugung_Detailwerte_2_1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Frame_Erzeugung_Detailwerte_3 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Text_Erzeugung_Detail_3_Zusatzheizung As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label_Erzeugung_Detail_3_Anteil_Zusatzheizung As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Erzeugung_Herstellerwerte_Energietraeger_1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Erzeugung_Herstellerwerte_Energietraeger_1 As System.Windows.Forms.Label
+    Friend WithEvents Text_Erzeugung_Herstellerwerte_Hilfsenergie_1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label_Erzeugung_Herstellerwerte_Hilfsenergie_1 As System.Windows.Forms.Label
+    Friend WithEvents Frame_Erzeugung_Herstellerwerte_3 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Auswahl_Erzeugung_Herstellerwerte_Energietraeger_3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Erzeugung_Herstellerwerte_Energietraeger_3 As System.Windows.Forms.Label
+    Friend WithEvents Text_Erzeugung_Herstellerwerte_Hilfsenergie_3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label_Erzeugung_Herstellerwerte_Hilfsenergie_3 As System.Windows.Forms.Label
+    Friend WithEvents Text_Erzeugung_Herstellerwerte_Aufwandszahl_3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label_Erzeugung_Herstellerwerte_Aufwandszahl_3 As System.Windows.Forms.Label
+    Friend WithEvents Text_Erzeugung_Herstellerwerte_Deckungsgrad_3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label_Erzeugung_Herstellerwerte_Deckungsgrad_3 As System.Windows.Forms.Label
+    Friend WithEvents Frame_Erzeugung_Herstellerwerte_2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Auswahl_Erzeugung_Herstellerwerte_Energietraeger_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Erzeugung_Herstellerwerte_Energietraeger_2 As System.Windows.Forms.Label
+    Friend WithEvents Text_Erzeugung_Herstellerwerte_Hilfsenergie_2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label_Erzeugung_Herstellerwerte_Hilfsenergie_2 As System.Windows.Forms.Label
+    Friend WithEvents Text_Erzeugung_Herstellerwerte_Aufwandszahl_2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label_Erzeugung_Herstellerwerte_Aufwandszahl_2 As System.Windows.Forms.Label
+    Friend WithEvents Text_Erzeugung_Herstellerwerte_Deckungsgrad_2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label_Erzeugung_Herstellerwerte_Deckungsgrad_2 As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Erzeugung_Energietraeger_3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Erzeugung_Energietraeger_3 As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Erzeugung_Energietraeger_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Erzeugung_Energietraeger_2 As System.Windows.Forms.Label
+    Friend WithEvents Text_Detailwert_Erzeuger_1_Kesselleistungsaufnahme As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label_Detailwert_Erzeuger_1_Kesselleistungsaufnahme As System.Windows.Forms.Label
+    Friend WithEvents Text_Detailwert_Erzeuger_1_Bereitschaftswaermeverlust As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Detailwert_Erzeuger_1_Bereitschaftswaermeverlust As System.Windows.Forms.Label
+    Friend WithEvents Text_Detailwert_Erzeuger_1_Kesselwirkungsgrad As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Detailwert_Erzeuger_1_Kesselwirkungsgrad As System.Windows.Forms.Label
+    Friend WithEvents Text_Detailwert_Erzeuger_1_Kesselnennwaermeleistung As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label_Detailwert_Erzeuger_1_Kesselnennwaermeleistung As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Erzeugung_Detail_2_Ausrichtung As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Erzeugung_Detail_2_Ausrichtung As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Erzeugung_Detail_2_Neigung As System.Windows.Forms.ComboBox
+End Class

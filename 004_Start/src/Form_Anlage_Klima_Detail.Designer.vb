@@ -1,0 +1,64 @@
+Partial Class Form_Anlage_Klima_Detail
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckAktiv As System.Windows.Forms.CheckBox
+    Friend WithEvents Text_Bezeichnung As System.Windows.Forms.TextBox
+    Friend WithEvents Label_Bezeichnung As System.Windows.Forms.Label
+    Friend WithEvents Button_OK As System.Windows.Forms.Button
+    Friend WithEvents Button_Abbrechen As System.Windows.Forms.Button
+    Friend WithEvents UltraTabControl As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabSharedControlsPage3 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Frame_Allgemeines As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Text_Flaeche As System.Windows.Forms.TextBox
+    Friend WithEvents Label_Flaeche As System.Windows.Forms.Label
+    Friend WithEvents Einheit_Flaeche As System.Windows.Forms.Label
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Auswahl_Kuehlsystem_Art As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Kuehlsystem_Art As System.Windows.Forms.Label
+    Friend WithEvents Frame_Uebergabe_Verteilung As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Auswahl_Uebergabe_Verteilung_Kaeltesystem As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Uebergabe_Verteilung_Kaeltesystem As System.Windows.Forms.Label
+    Friend WithEvents Frame_Erzeuger_Indirekt As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Auswahl_Kaeltemaschine_Art_Indirekt As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Kaeltemaschine_Art_Indirekt As System.Windows.Forms.Label
+    Friend WithEvents Frame_Erzeuger_Direkt As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Auswahl_Kaeltemaschine_Art_Direkt As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Kaeltemaschine_Art_Direkt As System.Windows.Forms.Label
+    Friend WithEvents Frame_Referenzanlage As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Text_Referenzanlage_Beschreibung As System.Windows.Forms.Label
+    Friend WithEvents Label_Referenzanlage_Beschreibung As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Referenzanlage As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Referenzanlage As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Uebergabe_Art As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Uebergabe_Art As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Teillastregelung_Indirekt As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Teillastregelung_Indirekt As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Teillastregelung_Direkt As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Teillastregelung_Direkt As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Kuehlwassereintritt_Indirekt As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Kuehlwassereintritt_Indirekt As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Kuehlwassereintritt_Direkt As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Kuehlwassereintritt_Direkt As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Kuehlwasser_Ein_Austritt_Indirekt As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Kuehlwasser_Ein_Austritt_Indirekt As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Kaeltemittel_Indirekt As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Kaeltemittel_Indirekt As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Kaeltemittel_Direkt As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Kaeltemittel_Direkt As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Kaltwasseraustrittstemperatur_Indirekt As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Kaltwasseraustrittstemperatur_Indirekt As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Heizmedientemperatur_Indirekt As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Heizmedientemperatur_Indirekt As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Kaltwasseraustrittstemperatur_Direkt As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Kaltwasseraustrittstemperatur_Direkt As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Kuehlwasser_Ein_Austritt_Direkt As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Kuehlwasser_Ein_Austritt_Direkt As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Erzeuger_Zone As System.Windows.Forms.ComboBox
+
+End Class

@@ -1,0 +1,64 @@
+Partial Class Form_Anlage_Klima_WB_Detail
+    Inherits System.Windows.Forms.Form
+
+
+    Friend WithEvents Label_Gekuehlte_Flaeche As System.Windows.Forms.Label
+    Friend WithEvents Einheit_Gekuehlte_Flaeche As System.Windows.Forms.Label
+    Friend WithEvents UltraTabControl As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabSharedControlsPage3 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Frame_Allgemeines As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Auswahl_Baujahr As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Baujahr As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Erzeuger_Zone As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Erzeuger_Zone As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Kuehlsystem_Art As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Kuehlsystem_Art As System.Windows.Forms.Label
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Frame_Uebergabe_Verteilung As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Auswahl_Verteilung_Art As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Verteilung_Art As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Uebergabe_Art As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Uebergabe_Art As System.Windows.Forms.Label
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Frame_Erzeuger_Aktive_Kuehlung As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Auswahl_Kaeltemaschine_Art_Aktive_Kuehlung As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Kaeltemaschine_Art_Aktive_Kuehlung As System.Windows.Forms.Label
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Frame_Erzeuger_Passive_Kuehlung As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Auswahl_Kaeltemaschine_Art_Passive_Kuehlung As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Kaeltemaschine_Art_Passive_Kuehlung As System.Windows.Forms.Label
+    Friend WithEvents Button_OK As System.Windows.Forms.Button
+    Friend WithEvents Button_Abbrechen As System.Windows.Forms.Button
+    Friend WithEvents CheckAktiv As System.Windows.Forms.CheckBox
+    Friend WithEvents Text_Bezeichnung As System.Windows.Forms.TextBox
+    Friend WithEvents Label_Bezeichnung As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Regelung_Aktive_Kuehlung As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Regelung_Aktive_Kuehlung As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Erzeuger_Passiv_Anlagenluftwechsel As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Erzeuger_Passiv_Anlagenluftwechsel As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Gebaeudetyp_Waermeschutz As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Gebaeudetyp_Waermeschutz As System.Windows.Forms.Label
+    Friend WithEvents Text_Gekuehlte_Flaeche As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Check_gesamte_Flaeche_kuehlen As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_gesamte_Flaeche_kuehlen As System.Windows.Forms.Label
+    Friend WithEvents Text_Nennkaelteleistung As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Nennkaelteleistung As System.Windows.Forms.Label
+    Friend WithEvents Einheit_Nennkaelteleistung As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Lage_Verteilung As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Lage_Verteilung As System.Windows.Forms.Label
+    Friend WithEvents Check_Verteilung_Ventilator_vorhanden As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_Verteilung_Ventilator_vorhanden As System.Windows.Forms.Label
+    Friend WithEvents Text_Verteilung_Ventilatorleistung As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Verteilung_Ventilatorleistung As System.Windows.Forms.Label
+    Friend WithEvents Einheit_Verteilung_Ventilatorleistung As System.Windows.Forms.Label
+    Friend WithEvents Check_Verteilung_Pumpe_vorhanden As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_Verteilung_Pumpe_vorhanden As System.Windows.Forms.Label
+    Friend WithEvents Text_Verteilung_Pumpenleistung As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Verteilung_Pumpenleistung As System.Windows.Forms.Label
+    Friend WithEvents Einheit_Verteilung_Pumpenleistung As System.Windows.Forms.Label
+    Friend WithEvents Text_Erzeugung_Aktiv_Regelung_Leistung_Standby As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Erzeugung_Aktiv_Regelung_Leistung_Standby As System.Windows.Forms.Label
+End Class

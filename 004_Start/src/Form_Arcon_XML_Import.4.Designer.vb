@@ -1,0 +1,72 @@
+Partial Class Form_Arcon_XML_Import
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Text_Abseite_Flaeche As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Text_Abseite_Bezeichnung As System.Windows.Forms.TextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+
+    Friend WithEvents Auswahl_Keller_Bauteilaufbau As System.Windows.Forms.ComboBox
+
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Text_Keller_Flaeche As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Text_Keller_Bezeichnung As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Text_Fenster_Flaeche As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Text_Fenster_Bezeichnung As System.Windows.Forms.TextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Text_Fenster_Bruestung As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Text_Fenster_Hoehe As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Text_Fenster_Breite As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Text_Dachfenster_Bruestung As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Text_Dachfenster_Hoehe As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Text_Dachfenster_Breite As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Text_Dachfenster_Flaeche As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Text_Dachfenster_Bezeichnung As System.Windows.Forms.TextBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Button_Wand_Auswahl_zuweisen As System.Windows.Forms.Button
+    Friend WithEvents Auswahl_Wand_Bauteilaufbau_zuweisen As System.Windows.Forms.ComboBox
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Button_Sohle_Auswahl_zuweisen As System.Windows.Forms.Button
+    Friend WithEvents Auswahl_Sohle_Bauteilaufbau_zuweisen As System.Windows.Forms.ComboBox
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Button_Decke_Auswahl_zuweisen As System.Windows.Forms.Button
+    Friend WithEvents Auswahl_Decke_Bauteilaufbau_zuweisen As System.Windows.Forms.ComboBox
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Button_Dach_Auswahl_zuweisen As System.Windows.Forms.Button
+    Friend WithEvents Auswahl_Dach_Bauteilaufbau_zuweisen As System.Windows.Forms.ComboBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Button_Abseite_Auswahl_zuweisen As System.Windows.Forms.Button
+    Friend WithEvents Auswahl_Abseite_Bauteilaufbau_zuweisen As System.Windows.Forms.ComboBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Button_Keller_Auswahl_zuweisen As System.Windows.Forms.Button
+    Friend WithEvents Auswahl_Keller_Bauteilaufbau_zuweisen As System.Windows.Forms.ComboBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Button_Fenster_Auswahl_zuweisen As System.Windows.Forms.Button
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label_Herstellerwerte_GWert As System.Windows.Forms.Label
+    Friend WithEvents Text_Fenster_GWert_zuweisen As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Text_Fenster_UWert_zuweisen As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Text_Fenster_GWert As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Text_Fenster_UWert As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Text_Dachfenster_GWert_zuweisen As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Text_Dachfenster_UWert_zuweisen As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Button_Dachfenster_Auswahl_zuweisen As System.Windows.Forms.Button
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Text_Dachfenster_GWert As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Text_Dachfenster_UWert As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class Form_Bauteil_Bauteilaufbauten_Detail
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Kopie_Schicht_1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Label_Meldung As System.Windows.Forms.Label
+    Friend WithEvents Label_Meldung_UWert As System.Windows.Forms.Label
+    Friend WithEvents Button_OK As System.Windows.Forms.Button
+    Friend WithEvents Button_Abbrechen As System.Windows.Forms.Button
+    Friend WithEvents CheckAktiv As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_Bezeichnung As System.Windows.Forms.Label
+    Friend WithEvents Text_Bezeichnung As System.Windows.Forms.TextBox
+    Friend WithEvents GlaserControl1 As Glaserdiagramm.GlaserControl
+    Friend WithEvents Frame_Materialdatenbank As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents TabMaterialdatenbank As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Panel_Schichtauswahl_Material As System.Windows.Forms.Panel
+    Friend WithEvents Button_Schicht_einfuegen_Abbrechen As System.Windows.Forms.Button
+    Friend WithEvents TextBox_Schichtauswahl_Schraffur As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_Schichtauswahl_MueMax As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Schichtauswahl_MueMin As System.Windows.Forms.TextBox
+    Friend WithEvents Label_Schichtauswahl_Diffussionswiderstand As System.Windows.Forms.Label
+    Friend WithEvents Label_Schichtauswahl_C As System.Windows.Forms.Label
+    Friend WithEvents TextBox_Schichtauswahl_C As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Schichtauswahl_Dicke As System.Windows.Forms.TextBox
+    Friend WithEvents Label_Schichtauswahl_Dicke As System.Windows.Forms.Label
+    Friend WithEvents TextBox_Schichtauswahl_Bezeichnung As System.Windows.Forms.TextBox
+    Friend WithEvents Label_Schichtauswahl_Bezeichnung As System.Windows.Forms.Label
+    Friend WithEvents Label_Schichtauswahl_Dichte As System.Windows.Forms.Label
+    Friend WithEvents TextBox_Schichtauswahl_Dichte As System.Windows.Forms.TextBox
+    Friend WithEvents Label_Schichtauswahl_Lambda As System.Windows.Forms.Label
+    Friend WithEvents TextBox_Schichtauswahl_Lambda As System.Windows.Forms.TextBox
+    Friend WithEvents Button_Schicht_einfuegen As System.Windows.Forms.Button
+    Friend WithEvents Panel_Schichtauswahl_Luftschicht As System.Windows.Forms.Panel
+    Friend WithEvents Button_Luftschicht_einfuegen_Abbrechen As System.Windows.Forms.Button
+    Friend WithEvents Auswahl_Luftschicht_Luftstrom As System.Windows.Forms.ComboBox
+    Friend WithEvents Auswahl_Luftschicht_Typ As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Luftschichtauswahl_Waermestrom As System.Windows.Forms.Label
+    Friend WithEvents Label_Luftschichtauswahl_Typ As System.Windows.Forms.Label
+    Friend WithEvents TextBox_Luftschichtauswahl_Dicke As System.Windows.Forms.TextBox
+    Friend WithEvents Label_Luftschichtauswahl_Dicke As System.Windows.Forms.Label
+    Friend WithEvents TextBox_Luftschichtauswahl_Bezeichnung As System.Windows.Forms.TextBox
+    Friend WithEvents Label_Luftschichtauswahl_Bezeichnung As System.Windows.Forms.Label
+    Friend WithEvents Button_Luftschicht_einfuegen As System.Windows.Forms.Button
+    Friend WithEvents TabSchichtbereiche As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+End Class

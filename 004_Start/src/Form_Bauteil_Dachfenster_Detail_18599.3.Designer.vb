@@ -1,0 +1,54 @@
+Partial Class Form_Bauteil_Dachfenster_Detail_18599
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button_Berechnen As System.Windows.Forms.Button
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents Button_OK As System.Windows.Forms.Button
+    Friend WithEvents Button_Abbrechen As System.Windows.Forms.Button
+    Friend WithEvents Label_Flaeche As System.Windows.Forms.Label
+    Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabSharedControlsPage3 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents CheckAktiv As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_UWert As System.Windows.Forms.Label
+    Friend WithEvents UltraTabControl1 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Frame_Zone As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Label_Auswahl_Zone2 As System.Windows.Forms.Label
+    Friend WithEvents Button_Zone_Bauteillage1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Auswahl_Zone2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Button_Zone_Bauteillage2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label_Auswahl_Zone1 As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Zone1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Frame_Allgemeines As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Auswahl_Berechnungsart As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Berechnungsart As System.Windows.Forms.Label
+    Friend WithEvents Label_Zuordnung As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Himmelsrichtung As System.Windows.Forms.ComboBox
+    Friend WithEvents Auswahl_Nutzungsart As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Nutzungsart As System.Windows.Forms.Label
+    Friend WithEvents Frame_DIN10077 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Text_UWert_Abstandshalter As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Geometrie As System.Windows.Forms.Label
+    Friend WithEvents Text_UWert_Rahmen As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_GWert As System.Windows.Forms.Label
+    Friend WithEvents Text_GWert As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_UWert_Verglasung As System.Windows.Forms.Label
+    Friend WithEvents Text_UWert_Verglasung As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Text_Rahmendicke As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Breite As System.Windows.Forms.Label
+    Friend WithEvents Text_Anzahl As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Hoehe As System.Windows.Forms.Label
+    Friend WithEvents Text_Bruestung As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Bruestungshoehe As System.Windows.Forms.Label
+    Friend WithEvents Text_Hoehe As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_UWert_Rahmen As System.Windows.Forms.Label
+    Friend WithEvents Text_Breite As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label_Anzahl As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label_Verglasung As System.Windows.Forms.Label
+    Friend WithEvents Label_Rahmenbreite As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Verglasung As System.Windows.Forms.ComboBox
+End Class

@@ -1,0 +1,55 @@
+Partial Class Form_Bauteil_Dachfenster_Detail_18599_ALT
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label_UWert_Verglasung As Label
+    Friend WithEvents Label_GWert As Label
+    Friend WithEvents Auswahl_Himmelsrichtung As ComboBox
+    Friend WithEvents Auswahl_Nutzungsart As ComboBox
+    Friend WithEvents Label_Nutzungsart As Label
+    Friend WithEvents Label_Geometrie As Label
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Frame_Abminderungsfaktor As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Text_TD65 As TextBox
+    Friend WithEvents Text_gtot_13 As TextBox
+    Friend WithEvents Label_Te As Label
+    Friend WithEvents Label19 As Label
+    Friend WithEvents Text_Te As TextBox
+    Friend WithEvents Text_gtot_12 As TextBox
+    Friend WithEvents Label_TD65 As Label
+    Friend WithEvents Label_Seitenwinkel_2 As Label
+    Friend WithEvents Label_Verschmutzungsfaktor As Label
+    Friend WithEvents Label_Ueberhangwinkel As Label
+    Friend WithEvents Label_Sonnenschutz_Art As Label
+    Friend WithEvents Auswahl_Seitenwinkel As ComboBox
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Auswahl_Horizontwinkel As ComboBox
+    Friend WithEvents Label_Ueberhangwinkel_2 As Label
+    Friend WithEvents Label_Rahmenanteil As Label
+    Friend WithEvents Label_Horizontwinkel_2 As Label
+    Friend WithEvents Auswahl_Ueberhangwinkel As ComboBox
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Label_UWert As Label
+    Friend WithEvents Text_Bezeichnung As TextBox
+    Friend WithEvents Label_Bezeichnung As Label
+    Friend WithEvents Check_Verschattung_Standard As CheckBox
+    Friend WithEvents Label_Verschattung_Standard As Label
+    Friend WithEvents Label_Tageslichtbereich As Label
+    Friend WithEvents Label23 As Label
+    Friend WithEvents Label_Tageslichtbereich_Breite As Label
+    Friend WithEvents Label12 As Label
+    Friend WithEvents Label_Tageslichtbereich_Tiefe As Label
+    Friend WithEvents Text_UWert_Abstandshalter As NumericUpDown
+    Friend WithEvents Text_UWert_Rahmen As NumericUpDown
+    Friend WithEvents Text_GWert As NumericUpDown
+    Friend WithEvents Text_UWert_Verglasung As NumericUpDown
+    Friend WithEvents Text_Rahmendicke As NumericUpDown
+    Friend WithEvents Text_Anzahl As NumericUpDown
+    Friend WithEvents Text_Bruestung As NumericUpDown
+    Friend WithEvents Text_Hoehe As NumericUpDown
+    Friend WithEvents Text_Breite As NumericUpDown
+    Friend WithEvents Text_Tageslichtbereich_Breite As NumericUpDown
+    Friend WithEvents Text_Tageslichtbereich_Tiefe As NumericUpDown
+End Class

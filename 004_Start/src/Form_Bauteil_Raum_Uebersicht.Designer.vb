@@ -1,0 +1,326 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Form_Bauteil_Raum_Uebersicht
+    Inherits System.Windows.Forms.Form
+
+    'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Wird vom Windows Form-Designer benötigt.
+    Private components As System.ComponentModel.IContainer
+
+    'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
+    'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
+    'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form_Bauteil_Raum_Uebersicht))
+        Dim UltraTab1 As Infragistics.Win.UltraWinTabControl.UltraTab = New Infragistics.Win.UltraWinTabControl.UltraTab
+        Me.UltraTabPageControl1 = New Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+        Me.FlexGrid = New C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
+        Me.MenuBearbeiten = New System.Windows.Forms.ToolStripButton
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
+        Me.MenuLoeschen = New System.Windows.Forms.ToolStripButton
+        Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator
+        Me.MenuHochschieben = New System.Windows.Forms.ToolStripButton
+        Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator
+        Me.MenuRunterschieben = New System.Windows.Forms.ToolStripButton
+        Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator
+        Me.MenuKopieren = New System.Windows.Forms.ToolStripButton
+        Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator
+        Me.MenuEinfuegen = New System.Windows.Forms.ToolStripButton
+        Me.ToolStripSeparator6 = New System.Windows.Forms.ToolStripSeparator
+        Me.UltraTabControl = New Infragistics.Win.UltraWinTabControl.UltraTabControl
+        Me.UltraTabSharedControlsPage1 = New Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.Timer2 = New System.Windows.Forms.Timer(Me.components)
+        Me.CMenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.CMenuBearbeiten = New System.Windows.Forms.ToolStripMenuItem
+        Me.CMenuLoeschen = New System.Windows.Forms.ToolStripMenuItem
+        Me.CMenuHochschieben = New System.Windows.Forms.ToolStripMenuItem
+        Me.CMenuRunterschieben = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator
+        Me.CMenuKopieren = New System.Windows.Forms.ToolStripMenuItem
+        Me.CMenuEinfuegen = New System.Windows.Forms.ToolStripMenuItem
+        Me.UltraTabPageControl1.SuspendLayout()
+        CType(Me.FlexGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.ToolStrip1.SuspendLayout()
+        CType(Me.UltraTabControl, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.UltraTabControl.SuspendLayout()
+        Me.CMenu.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'UltraTabPageControl1
+        '
+        Me.UltraTabPageControl1.Controls.Add(Me.FlexGrid)
+        Me.UltraTabPageControl1.Controls.Add(Me.ToolStrip1)
+        Me.UltraTabPageControl1.Location = New System.Drawing.Point(6, 27)
+        Me.UltraTabPageControl1.Name = "UltraTabPageControl1"
+        Me.UltraTabPageControl1.Size = New System.Drawing.Size(580, 433)
+        '
+        'FlexGrid
+        '
+        Me.FlexGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.FlexGrid.BackColorBkg = System.Drawing.Color.Transparent
+        Me.FlexGrid.BackColorFixed = System.Drawing.Color.AliceBlue
+        Me.FlexGrid.Cols = 4
+        Me.FlexGrid.ColumnInfo = resources.GetString("FlexGrid.ColumnInfo")
+        Me.FlexGrid.FixedCols = 0
+        Me.FlexGrid.FixedRows = 0
+        Me.FlexGrid.FocusRect = C1.Win.C1FlexGrid.FocusRectEnum.None
+        Me.FlexGrid.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
+        Me.FlexGrid.GridColorFixed = System.Drawing.Color.Black
+        Me.FlexGrid.GridLinesFixed = C1.Win.C1FlexGrid.Classic.GridStyleSettings.flexGridSkipHorz
+        Me.FlexGrid.Location = New System.Drawing.Point(0, 24)
+        Me.FlexGrid.Name = "FlexGrid"
+        Me.FlexGrid.NodeClosedPicture = Nothing
+        Me.FlexGrid.NodeOpenPicture = Nothing
+        Me.FlexGrid.OutlineCol = -1
+        Me.FlexGrid.Rows = 51
+        Me.FlexGrid.SelectionMode = C1.Win.C1FlexGrid.Classic.SelModeSettings.flexSelectionByRow
+        Me.FlexGrid.SheetBorder = System.Drawing.SystemColors.WindowText
+        Me.FlexGrid.ShowSortPosition = C1.Win.C1FlexGrid.ShowSortPositionEnum.None
+        Me.FlexGrid.Size = New System.Drawing.Size(580, 407)
+        Me.FlexGrid.StyleInfo = resources.GetString("FlexGrid.StyleInfo")
+        Me.FlexGrid.TabIndex = 0
+        Me.FlexGrid.TreeColor = System.Drawing.Color.DarkGray
+        Me.FlexGrid.Visible = False
+        '
+        'ToolStrip1
+        '
+        Me.ToolStrip1.ImageScalingSize = New System.Drawing.Size(20, 20)
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuBearbeiten, Me.ToolStripSeparator1, Me.MenuLoeschen, Me.ToolStripSeparator2, Me.MenuHochschieben, Me.ToolStripSeparator3, Me.MenuRunterschieben, Me.ToolStripSeparator4, Me.MenuKopieren, Me.ToolStripSeparator5, Me.MenuEinfuegen, Me.ToolStripSeparator6})
+        Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.ToolStrip1.Name = "ToolStrip1"
+        Me.ToolStrip1.Size = New System.Drawing.Size(580, 27)
+        Me.ToolStrip1.TabIndex = 3
+        Me.ToolStrip1.Text = "ToolStrip1"
+        '
+        'MenuBearbeiten
+        '
+        Me.MenuBearbeiten.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.MenuBearbeiten.Image = CType(resources.GetObject("MenuBearbeiten.Image"), System.Drawing.Image)
+        Me.MenuBearbeiten.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.MenuBearbeiten.Name = "MenuBearbeiten"
+        Me.MenuBearbeiten.Size = New System.Drawing.Size(85, 24)
+        Me.MenuBearbeiten.Text = "Bearbeiten"
+        '
+        'ToolStripSeparator1
+        '
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 27)
+        '
+        'MenuLoeschen
+        '
+        Me.MenuLoeschen.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.MenuLoeschen.Image = CType(resources.GetObject("MenuLoeschen.Image"), System.Drawing.Image)
+        Me.MenuLoeschen.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.MenuLoeschen.Name = "MenuLoeschen"
+        Me.MenuLoeschen.Size = New System.Drawing.Size(66, 24)
+        Me.MenuLoeschen.Text = "Löschen"
+        '
+        'ToolStripSeparator2
+        '
+        Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
+        Me.ToolStripSeparator2.Size = New System.Drawing.Size(6, 27)
+        '
+        'MenuHochschieben
+        '
+        Me.MenuHochschieben.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.MenuHochschieben.Image = CType(resources.GetObject("MenuHochschieben.Image"), System.Drawing.Image)
+        Me.MenuHochschieben.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.MenuHochschieben.Name = "MenuHochschieben"
+        Me.MenuHochschieben.Size = New System.Drawing.Size(106, 24)
+        Me.MenuHochschieben.Text = "Hochschieben"
+        '
+        'ToolStripSeparator3
+        '
+        Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
+        Me.ToolStripSeparator3.Size = New System.Drawing.Size(6, 27)
+        '
+        'MenuRunterschieben
+        '
+        Me.MenuRunterschieben.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.MenuRunterschieben.Image = CType(resources.GetObject("MenuRunterschieben.Image"), System.Drawing.Image)
+        Me.MenuRunterschieben.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.MenuRunterschieben.Name = "MenuRunterschieben"
+        Me.MenuRunterschieben.Size = New System.Drawing.Size(114, 24)
+        Me.MenuRunterschieben.Text = "Runterschieben"
+        '
+        'ToolStripSeparator4
+        '
+        Me.ToolStripSeparator4.Name = "ToolStripSeparator4"
+        Me.ToolStripSeparator4.Size = New System.Drawing.Size(6, 27)
+        '
+        'MenuKopieren
+        '
+        Me.MenuKopieren.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.MenuKopieren.Image = CType(resources.GetObject("MenuKopieren.Image"), System.Drawing.Image)
+        Me.MenuKopieren.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.MenuKopieren.Name = "MenuKopieren"
+        Me.MenuKopieren.Size = New System.Drawing.Size(73, 24)
+        Me.MenuKopieren.Text = "Kopieren"
+        '
+        'ToolStripSeparator5
+        '
+        Me.ToolStripSeparator5.Name = "ToolStripSeparator5"
+        Me.ToolStripSeparator5.Size = New System.Drawing.Size(6, 27)
+        '
+        'MenuEinfuegen
+        '
+        Me.MenuEinfuegen.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.MenuEinfuegen.Enabled = False
+        Me.MenuEinfuegen.Image = CType(resources.GetObject("MenuEinfuegen.Image"), System.Drawing.Image)
+        Me.MenuEinfuegen.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.MenuEinfuegen.Name = "MenuEinfuegen"
+        Me.MenuEinfuegen.Size = New System.Drawing.Size(79, 24)
+        Me.MenuEinfuegen.Text = "Einfuegen"
+        '
+        'ToolStripSeparator6
+        '
+        Me.ToolStripSeparator6.Name = "ToolStripSeparator6"
+        Me.ToolStripSeparator6.Size = New System.Drawing.Size(6, 27)
+        '
+        'UltraTabControl
+        '
+        Me.UltraTabControl.Controls.Add(Me.UltraTabSharedControlsPage1)
+        Me.UltraTabControl.Controls.Add(Me.UltraTabPageControl1)
+        Me.UltraTabControl.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.UltraTabControl.Location = New System.Drawing.Point(0, 0)
+        Me.UltraTabControl.Name = "UltraTabControl"
+        Me.UltraTabControl.SharedControlsPage = Me.UltraTabSharedControlsPage1
+        Me.UltraTabControl.Size = New System.Drawing.Size(592, 466)
+        Me.UltraTabControl.TabIndex = 4
+        Me.UltraTabControl.TabPageMargins.Bottom = 5
+        Me.UltraTabControl.TabPageMargins.Left = 5
+        Me.UltraTabControl.TabPageMargins.Right = 5
+        Me.UltraTabControl.TabPageMargins.Top = 5
+        UltraTab1.TabPage = Me.UltraTabPageControl1
+        UltraTab1.Text = "Übersicht"
+        Me.UltraTabControl.Tabs.AddRange(New Infragistics.Win.UltraWinTabControl.UltraTab() {UltraTab1})
+        Me.UltraTabControl.ViewStyle = Infragistics.Win.UltraWinTabControl.ViewStyle.Office2007
+        '
+        'UltraTabSharedControlsPage1
+        '
+        Me.UltraTabSharedControlsPage1.Location = New System.Drawing.Point(-10000, -10000)
+        Me.UltraTabSharedControlsPage1.Name = "UltraTabSharedControlsPage1"
+        Me.UltraTabSharedControlsPage1.Size = New System.Drawing.Size(580, 433)
+        '
+        'Timer1
+        '
+        Me.Timer1.Interval = 50
+        '
+        'Timer2
+        '
+        Me.Timer2.Interval = 200
+        '
+        'CMenu
+        '
+        Me.CMenu.ImageScalingSize = New System.Drawing.Size(20, 20)
+        Me.CMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CMenuBearbeiten, Me.CMenuLoeschen, Me.CMenuHochschieben, Me.CMenuRunterschieben, Me.ToolStripMenuItem1, Me.CMenuKopieren, Me.CMenuEinfuegen})
+        Me.CMenu.Name = "CMenu"
+        Me.CMenu.Size = New System.Drawing.Size(180, 154)
+        Me.CMenu.Text = "Bearbeiten"
+        '
+        'CMenuBearbeiten
+        '
+        Me.CMenuBearbeiten.Name = "CMenuBearbeiten"
+        Me.CMenuBearbeiten.Size = New System.Drawing.Size(179, 24)
+        Me.CMenuBearbeiten.Text = "Bearbeiten"
+        '
+        'CMenuLoeschen
+        '
+        Me.CMenuLoeschen.Name = "CMenuLoeschen"
+        Me.CMenuLoeschen.Size = New System.Drawing.Size(179, 24)
+        Me.CMenuLoeschen.Text = "Loeschen"
+        '
+        'CMenuHochschieben
+        '
+        Me.CMenuHochschieben.Name = "CMenuHochschieben"
+        Me.CMenuHochschieben.Size = New System.Drawing.Size(179, 24)
+        Me.CMenuHochschieben.Text = "Hochschieben"
+        '
+        'CMenuRunterschieben
+        '
+        Me.CMenuRunterschieben.Name = "CMenuRunterschieben"
+        Me.CMenuRunterschieben.Size = New System.Drawing.Size(179, 24)
+        Me.CMenuRunterschieben.Text = "Runterschieben"
+        '
+        'ToolStripMenuItem1
+        '
+        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
+        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(176, 6)
+        '
+        'CMenuKopieren
+        '
+        Me.CMenuKopieren.Name = "CMenuKopieren"
+        Me.CMenuKopieren.Size = New System.Drawing.Size(179, 24)
+        Me.CMenuKopieren.Text = "Kopieren"
+        '
+        'CMenuEinfuegen
+        '
+        Me.CMenuEinfuegen.Enabled = False
+        Me.CMenuEinfuegen.Name = "CMenuEinfuegen"
+        Me.CMenuEinfuegen.Size = New System.Drawing.Size(179, 24)
+        Me.CMenuEinfuegen.Text = "Einfügen"
+        '
+        'Form_Bauteil_Raum_Uebersicht
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.AliceBlue
+        Me.ClientSize = New System.Drawing.Size(592, 466)
+        Me.Controls.Add(Me.UltraTabControl)
+        Me.Name = "Form_Bauteil_Raum_Uebersicht"
+        Me.Text = "Form_Raum_Uebersicht"
+        Me.UltraTabPageControl1.ResumeLayout(False)
+        Me.UltraTabPageControl1.PerformLayout()
+        CType(Me.FlexGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ToolStrip1.ResumeLayout(False)
+        Me.ToolStrip1.PerformLayout()
+        CType(Me.UltraTabControl, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.UltraTabControl.ResumeLayout(False)
+        Me.CMenu.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents UltraTabControl As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents FlexGrid As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents MenuBearbeiten As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuLoeschen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuHochschieben As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuRunterschieben As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents CMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents CMenuBearbeiten As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CMenuLoeschen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CMenuHochschieben As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CMenuRunterschieben As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuKopieren As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuEinfuegen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CMenuKopieren As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CMenuEinfuegen As System.Windows.Forms.ToolStripMenuItem
+End Class

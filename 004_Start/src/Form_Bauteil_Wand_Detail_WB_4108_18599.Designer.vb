@@ -1,0 +1,556 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Form_Bauteil_Wand_Detail_WB_4108_18599
+    Inherits System.Windows.Forms.Form
+
+    'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Wird vom Windows Form-Designer benötigt.
+    Private components As System.ComponentModel.IContainer
+
+    'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
+    'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
+    'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim Appearance1 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim UltraTab1 As Infragistics.Win.UltraWinTabControl.UltraTab = New Infragistics.Win.UltraWinTabControl.UltraTab()
+        Dim UltraTab2 As Infragistics.Win.UltraWinTabControl.UltraTab = New Infragistics.Win.UltraWinTabControl.UltraTab()
+        Dim UltraTab3 As Infragistics.Win.UltraWinTabControl.UltraTab = New Infragistics.Win.UltraWinTabControl.UltraTab()
+        Me.UltraTabPageControl1 = New Infragistics.Win.UltraWinTabControl.UltraTabPageControl()
+        Me.Frame_Allgemeines = New Infragistics.Win.Misc.UltraGroupBox()
+        Me.Label_Bauteiloberflaeche = New System.Windows.Forms.Label()
+        Me.Auswahl_Opak_Material = New System.Windows.Forms.ComboBox()
+        Me.FormelControl_Flaeche = New Steuerelement_Formelberechnung.FormelControl()
+        Me.Text_UWert = New System.Windows.Forms.NumericUpDown()
+        Me.Auswahl_Himmelsrichtung = New System.Windows.Forms.ComboBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label_Opak = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Auswahl_Nutzungsart = New System.Windows.Forms.ComboBox()
+        Me.Auswahl_Referenzbauteil = New System.Windows.Forms.ComboBox()
+        Me.Label_Nutzungsart = New System.Windows.Forms.Label()
+        Me.Label_Flaeche = New System.Windows.Forms.Label()
+        Me.Label_UWert = New System.Windows.Forms.Label()
+        Me.Label_Himmelsrichtung = New System.Windows.Forms.Label()
+        Me.Auswahl_Opak = New System.Windows.Forms.ComboBox()
+        Me.UltraTabPageControl2 = New Infragistics.Win.UltraWinTabControl.UltraTabPageControl()
+        Me.Frame_Wintergarten_Allgemeines = New Infragistics.Win.Misc.UltraGroupBox()
+        Me.Label_Wintergarten_Hinweis_1 = New System.Windows.Forms.Label()
+        Me.Auswahl_Wintergarten = New System.Windows.Forms.ComboBox()
+        Me.Label_Wintergarten = New System.Windows.Forms.Label()
+        Me.UltraTabPageControl3 = New Infragistics.Win.UltraWinTabControl.UltraTabPageControl()
+        Me.Frame_Bauteilnachweis = New Infragistics.Win.Misc.UltraGroupBox()
+        Me.Auswahl_Bauteilnachweis = New System.Windows.Forms.ListBox()
+        Me.Label_Bauteilnachweis = New System.Windows.Forms.Label()
+        Me.Check_Berechnung_Fensterflaechenanteil = New System.Windows.Forms.CheckBox()
+        Me.UltraTabControl = New Infragistics.Win.UltraWinTabControl.UltraTabControl()
+        Me.UltraTabSharedControlsPage2 = New Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage()
+        Me.UltraTabSharedControlsPage3 = New Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage()
+        Me.UltraTabSharedControlsPage4 = New Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage()
+        Me.Button_OK = New System.Windows.Forms.Button()
+        Me.Button_Abbrechen = New System.Windows.Forms.Button()
+        Me.CheckAktiv = New System.Windows.Forms.CheckBox()
+        Me.Text_Bezeichnung = New System.Windows.Forms.TextBox()
+        Me.Label_Bezeichnung = New System.Windows.Forms.Label()
+        Me.UltraTabPageControl1.SuspendLayout()
+        CType(Me.Frame_Allgemeines, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Frame_Allgemeines.SuspendLayout()
+        CType(Me.Text_UWert, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.UltraTabPageControl2.SuspendLayout()
+        CType(Me.Frame_Wintergarten_Allgemeines, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Frame_Wintergarten_Allgemeines.SuspendLayout()
+        Me.UltraTabPageControl3.SuspendLayout()
+        CType(Me.Frame_Bauteilnachweis, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Frame_Bauteilnachweis.SuspendLayout()
+        CType(Me.UltraTabControl, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.UltraTabControl.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'UltraTabPageControl1
+        '
+        Me.UltraTabPageControl1.Controls.Add(Me.Frame_Allgemeines)
+        Me.UltraTabPageControl1.Location = New System.Drawing.Point(12, 31)
+        Me.UltraTabPageControl1.Name = "UltraTabPageControl1"
+        Me.UltraTabPageControl1.Size = New System.Drawing.Size(687, 190)
+        '
+        'Frame_Allgemeines
+        '
+        Me.Frame_Allgemeines.Controls.Add(Me.Label_Bauteiloberflaeche)
+        Me.Frame_Allgemeines.Controls.Add(Me.Auswahl_Opak_Material)
+        Me.Frame_Allgemeines.Controls.Add(Me.FormelControl_Flaeche)
+        Me.Frame_Allgemeines.Controls.Add(Me.Text_UWert)
+        Me.Frame_Allgemeines.Controls.Add(Me.Auswahl_Himmelsrichtung)
+        Me.Frame_Allgemeines.Controls.Add(Me.Label1)
+        Me.Frame_Allgemeines.Controls.Add(Me.Label_Opak)
+        Me.Frame_Allgemeines.Controls.Add(Me.Label2)
+        Me.Frame_Allgemeines.Controls.Add(Me.Auswahl_Nutzungsart)
+        Me.Frame_Allgemeines.Controls.Add(Me.Auswahl_Referenzbauteil)
+        Me.Frame_Allgemeines.Controls.Add(Me.Label_Nutzungsart)
+        Me.Frame_Allgemeines.Controls.Add(Me.Label_Flaeche)
+        Me.Frame_Allgemeines.Controls.Add(Me.Label_UWert)
+        Me.Frame_Allgemeines.Controls.Add(Me.Label_Himmelsrichtung)
+        Me.Frame_Allgemeines.Controls.Add(Me.Auswahl_Opak)
+        Me.Frame_Allgemeines.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Frame_Allgemeines.HeaderPosition = CType(3, Infragistics.Win.Misc.GroupBoxHeaderPosition)
+        Me.Frame_Allgemeines.Location = New System.Drawing.Point(0, 0)
+        Me.Frame_Allgemeines.Name = "Frame_Allgemeines"
+        Me.Frame_Allgemeines.Size = New System.Drawing.Size(687, 190)
+        Me.Frame_Allgemeines.TabIndex = 0
+        Me.Frame_Allgemeines.Text = "Allgemeines"
+        Me.Frame_Allgemeines.ViewStyle = CType(3, Infragistics.Win.Misc.GroupBoxViewStyle)
+        '
+        'Label_Bauteiloberflaeche
+        '
+        Me.Label_Bauteiloberflaeche.BackColor = System.Drawing.Color.Transparent
+        Me.Label_Bauteiloberflaeche.Location = New System.Drawing.Point(15, 162)
+        Me.Label_Bauteiloberflaeche.Name = "Label_Bauteiloberflaeche"
+        Me.Label_Bauteiloberflaeche.Size = New System.Drawing.Size(216, 16)
+        Me.Label_Bauteiloberflaeche.TabIndex = 95
+        Me.Label_Bauteiloberflaeche.Text = "Bauteiloberfläche"
+        Me.Label_Bauteiloberflaeche.TextAlign = System.Drawing.ContentAlignment.BottomLeft
+        '
+        'Auswahl_Opak_Material
+        '
+        Me.Auswahl_Opak_Material.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Auswahl_Opak_Material.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Auswahl_Opak_Material.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Auswahl_Opak_Material.Location = New System.Drawing.Point(231, 162)
+        Me.Auswahl_Opak_Material.Name = "Auswahl_Opak_Material"
+        Me.Auswahl_Opak_Material.Size = New System.Drawing.Size(437, 21)
+        Me.Auswahl_Opak_Material.TabIndex = 94
+        '
+        'FormelControl_Flaeche
+        '
+        Me.FormelControl_Flaeche.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.FormelControl_Flaeche.BackColor = System.Drawing.Color.Transparent
+        Me.FormelControl_Flaeche.Formel = ""
+        Me.FormelControl_Flaeche.Location = New System.Drawing.Point(231, 29)
+        Me.FormelControl_Flaeche.MaximumSize = New System.Drawing.Size(800, 20)
+        Me.FormelControl_Flaeche.MinimumSize = New System.Drawing.Size(300, 20)
+        Me.FormelControl_Flaeche.Nachkommastellen = CType(2.0!, Single)
+        Me.FormelControl_Flaeche.Name = "FormelControl_Flaeche"
+        Me.FormelControl_Flaeche.Size = New System.Drawing.Size(437, 20)
+        Me.FormelControl_Flaeche.TabIndex = 0
+        Me.FormelControl_Flaeche.Wert = CType(0.0!, Single)
+        '
+        'Text_UWert
+        '
+        Me.Text_UWert.DecimalPlaces = 4
+        Me.Text_UWert.Increment = New Decimal(New Integer() {1, 0, 0, 131072})
+        Me.Text_UWert.Location = New System.Drawing.Point(231, 55)
+        Me.Text_UWert.Maximum = New Decimal(New Integer() {10, 0, 0, 0})
+        Me.Text_UWert.Name = "Text_UWert"
+        Me.Text_UWert.Size = New System.Drawing.Size(78, 20)
+        Me.Text_UWert.TabIndex = 1
+        Me.Text_UWert.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Auswahl_Himmelsrichtung
+        '
+        Me.Auswahl_Himmelsrichtung.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Auswahl_Himmelsrichtung.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Auswahl_Himmelsrichtung.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Auswahl_Himmelsrichtung.Location = New System.Drawing.Point(231, 108)
+        Me.Auswahl_Himmelsrichtung.Name = "Auswahl_Himmelsrichtung"
+        Me.Auswahl_Himmelsrichtung.Size = New System.Drawing.Size(438, 21)
+        Me.Auswahl_Himmelsrichtung.TabIndex = 4
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.BackColor = System.Drawing.Color.Transparent
+        Me.Label1.Location = New System.Drawing.Point(169, 58)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(53, 13)
+        Me.Label1.TabIndex = 91
+        Me.Label1.Text = "[W/(m²K)]"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.BottomLeft
+        '
+        'Label_Opak
+        '
+        Me.Label_Opak.BackColor = System.Drawing.Color.Transparent
+        Me.Label_Opak.Location = New System.Drawing.Point(15, 135)
+        Me.Label_Opak.Name = "Label_Opak"
+        Me.Label_Opak.Size = New System.Drawing.Size(216, 16)
+        Me.Label_Opak.TabIndex = 84
+        Me.Label_Opak.Text = "Opake Gewinne"
+        Me.Label_Opak.TextAlign = System.Drawing.ContentAlignment.BottomLeft
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.BackColor = System.Drawing.Color.Transparent
+        Me.Label2.Location = New System.Drawing.Point(169, 32)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(24, 13)
+        Me.Label2.TabIndex = 90
+        Me.Label2.Text = "[m²]"
+        Me.Label2.TextAlign = System.Drawing.ContentAlignment.BottomLeft
+        '
+        'Auswahl_Nutzungsart
+        '
+        Me.Auswahl_Nutzungsart.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Auswahl_Nutzungsart.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Auswahl_Nutzungsart.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Auswahl_Nutzungsart.Location = New System.Drawing.Point(231, 81)
+        Me.Auswahl_Nutzungsart.Name = "Auswahl_Nutzungsart"
+        Me.Auswahl_Nutzungsart.Size = New System.Drawing.Size(438, 21)
+        Me.Auswahl_Nutzungsart.TabIndex = 3
+        '
+        'Auswahl_Referenzbauteil
+        '
+        Me.Auswahl_Referenzbauteil.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Auswahl_Referenzbauteil.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Auswahl_Referenzbauteil.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Auswahl_Referenzbauteil.Location = New System.Drawing.Point(315, 55)
+        Me.Auswahl_Referenzbauteil.Name = "Auswahl_Referenzbauteil"
+        Me.Auswahl_Referenzbauteil.Size = New System.Drawing.Size(354, 21)
+        Me.Auswahl_Referenzbauteil.TabIndex = 2
+        '
+        'Label_Nutzungsart
+        '
+        Me.Label_Nutzungsart.BackColor = System.Drawing.Color.Transparent
+        Me.Label_Nutzungsart.Location = New System.Drawing.Point(15, 81)
+        Me.Label_Nutzungsart.Name = "Label_Nutzungsart"
+        Me.Label_Nutzungsart.Size = New System.Drawing.Size(216, 16)
+        Me.Label_Nutzungsart.TabIndex = 85
+        Me.Label_Nutzungsart.Text = "Nutzungsart"
+        Me.Label_Nutzungsart.TextAlign = System.Drawing.ContentAlignment.BottomLeft
+        '
+        'Label_Flaeche
+        '
+        Me.Label_Flaeche.BackColor = System.Drawing.Color.Transparent
+        Me.Label_Flaeche.Location = New System.Drawing.Point(15, 30)
+        Me.Label_Flaeche.Name = "Label_Flaeche"
+        Me.Label_Flaeche.Size = New System.Drawing.Size(216, 16)
+        Me.Label_Flaeche.TabIndex = 80
+        Me.Label_Flaeche.Text = "Fläche"
+        Me.Label_Flaeche.TextAlign = System.Drawing.ContentAlignment.BottomLeft
+        '
+        'Label_UWert
+        '
+        Me.Label_UWert.BackColor = System.Drawing.Color.Transparent
+        Me.Label_UWert.Location = New System.Drawing.Point(15, 56)
+        Me.Label_UWert.Name = "Label_UWert"
+        Me.Label_UWert.Size = New System.Drawing.Size(216, 16)
+        Me.Label_UWert.TabIndex = 82
+        Me.Label_UWert.Text = "U-Wert"
+        Me.Label_UWert.TextAlign = System.Drawing.ContentAlignment.BottomLeft
+        '
+        'Label_Himmelsrichtung
+        '
+        Me.Label_Himmelsrichtung.BackColor = System.Drawing.Color.Transparent
+        Me.Label_Himmelsrichtung.Location = New System.Drawing.Point(15, 108)
+        Me.Label_Himmelsrichtung.Name = "Label_Himmelsrichtung"
+        Me.Label_Himmelsrichtung.Size = New System.Drawing.Size(216, 16)
+        Me.Label_Himmelsrichtung.TabIndex = 87
+        Me.Label_Himmelsrichtung.Text = "Himmelsrichtung"
+        Me.Label_Himmelsrichtung.TextAlign = System.Drawing.ContentAlignment.BottomLeft
+        '
+        'Auswahl_Opak
+        '
+        Me.Auswahl_Opak.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Auswahl_Opak.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Auswahl_Opak.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Auswahl_Opak.Location = New System.Drawing.Point(231, 135)
+        Me.Auswahl_Opak.Name = "Auswahl_Opak"
+        Me.Auswahl_Opak.Size = New System.Drawing.Size(438, 21)
+        Me.Auswahl_Opak.TabIndex = 5
+        '
+        'UltraTabPageControl2
+        '
+        Me.UltraTabPageControl2.Controls.Add(Me.Frame_Wintergarten_Allgemeines)
+        Me.UltraTabPageControl2.Location = New System.Drawing.Point(-10000, -10000)
+        Me.UltraTabPageControl2.Name = "UltraTabPageControl2"
+        Me.UltraTabPageControl2.Size = New System.Drawing.Size(687, 190)
+        '
+        'Frame_Wintergarten_Allgemeines
+        '
+        Me.Frame_Wintergarten_Allgemeines.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Frame_Wintergarten_Allgemeines.Controls.Add(Me.Label_Wintergarten_Hinweis_1)
+        Me.Frame_Wintergarten_Allgemeines.Controls.Add(Me.Auswahl_Wintergarten)
+        Me.Frame_Wintergarten_Allgemeines.Controls.Add(Me.Label_Wintergarten)
+        Me.Frame_Wintergarten_Allgemeines.HeaderPosition = CType(3, Infragistics.Win.Misc.GroupBoxHeaderPosition)
+        Me.Frame_Wintergarten_Allgemeines.Location = New System.Drawing.Point(0, 0)
+        Me.Frame_Wintergarten_Allgemeines.Name = "Frame_Wintergarten_Allgemeines"
+        Me.Frame_Wintergarten_Allgemeines.Size = New System.Drawing.Size(687, 190)
+        Me.Frame_Wintergarten_Allgemeines.TabIndex = 2
+        Me.Frame_Wintergarten_Allgemeines.Text = "Allgemeines"
+        Me.Frame_Wintergarten_Allgemeines.ViewStyle = CType(3, Infragistics.Win.Misc.GroupBoxViewStyle)
+        '
+        'Label_Wintergarten_Hinweis_1
+        '
+        Me.Label_Wintergarten_Hinweis_1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label_Wintergarten_Hinweis_1.BackColor = System.Drawing.Color.Transparent
+        Me.Label_Wintergarten_Hinweis_1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label_Wintergarten_Hinweis_1.Location = New System.Drawing.Point(23, 29)
+        Me.Label_Wintergarten_Hinweis_1.Name = "Label_Wintergarten_Hinweis_1"
+        Me.Label_Wintergarten_Hinweis_1.Size = New System.Drawing.Size(646, 16)
+        Me.Label_Wintergarten_Hinweis_1.TabIndex = 156
+        Me.Label_Wintergarten_Hinweis_1.Text = "Diese Wand, ist eine Wand zwischen dem beheiztem Bereich und dem Wintergarten."
+        Me.Label_Wintergarten_Hinweis_1.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        '
+        'Auswahl_Wintergarten
+        '
+        Me.Auswahl_Wintergarten.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Auswahl_Wintergarten.DropDownHeight = 250
+        Me.Auswahl_Wintergarten.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Auswahl_Wintergarten.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Auswahl_Wintergarten.IntegralHeight = False
+        Me.Auswahl_Wintergarten.Location = New System.Drawing.Point(231, 56)
+        Me.Auswahl_Wintergarten.Name = "Auswahl_Wintergarten"
+        Me.Auswahl_Wintergarten.Size = New System.Drawing.Size(438, 21)
+        Me.Auswahl_Wintergarten.TabIndex = 0
+        '
+        'Label_Wintergarten
+        '
+        Me.Label_Wintergarten.BackColor = System.Drawing.Color.Transparent
+        Me.Label_Wintergarten.Location = New System.Drawing.Point(23, 58)
+        Me.Label_Wintergarten.Name = "Label_Wintergarten"
+        Me.Label_Wintergarten.Size = New System.Drawing.Size(191, 16)
+        Me.Label_Wintergarten.TabIndex = 116
+        Me.Label_Wintergarten.Text = "Dieses Bauteil gehört zu"
+        Me.Label_Wintergarten.TextAlign = System.Drawing.ContentAlignment.BottomLeft
+        '
+        'UltraTabPageControl3
+        '
+        Me.UltraTabPageControl3.Controls.Add(Me.Frame_Bauteilnachweis)
+        Me.UltraTabPageControl3.Location = New System.Drawing.Point(-10000, -10000)
+        Me.UltraTabPageControl3.Name = "UltraTabPageControl3"
+        Me.UltraTabPageControl3.Size = New System.Drawing.Size(687, 190)
+        '
+        'Frame_Bauteilnachweis
+        '
+        Me.Frame_Bauteilnachweis.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Frame_Bauteilnachweis.Controls.Add(Me.Auswahl_Bauteilnachweis)
+        Me.Frame_Bauteilnachweis.Controls.Add(Me.Label_Bauteilnachweis)
+        Me.Frame_Bauteilnachweis.HeaderPosition = CType(3, Infragistics.Win.Misc.GroupBoxHeaderPosition)
+        Me.Frame_Bauteilnachweis.Location = New System.Drawing.Point(0, 0)
+        Me.Frame_Bauteilnachweis.Name = "Frame_Bauteilnachweis"
+        Me.Frame_Bauteilnachweis.Size = New System.Drawing.Size(687, 190)
+        Me.Frame_Bauteilnachweis.TabIndex = 3
+        Me.Frame_Bauteilnachweis.Text = "Bauteilnachweis"
+        Me.Frame_Bauteilnachweis.ViewStyle = CType(3, Infragistics.Win.Misc.GroupBoxViewStyle)
+        '
+        'Auswahl_Bauteilnachweis
+        '
+        Me.Auswahl_Bauteilnachweis.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Auswahl_Bauteilnachweis.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Auswahl_Bauteilnachweis.FormattingEnabled = True
+        Me.Auswahl_Bauteilnachweis.HorizontalScrollbar = True
+        Me.Auswahl_Bauteilnachweis.ItemHeight = 16
+        Me.Auswahl_Bauteilnachweis.Location = New System.Drawing.Point(26, 47)
+        Me.Auswahl_Bauteilnachweis.Name = "Auswahl_Bauteilnachweis"
+        Me.Auswahl_Bauteilnachweis.Size = New System.Drawing.Size(636, 100)
+        Me.Auswahl_Bauteilnachweis.TabIndex = 119
+        '
+        'Label_Bauteilnachweis
+        '
+        Me.Label_Bauteilnachweis.BackColor = System.Drawing.Color.Transparent
+        Me.Label_Bauteilnachweis.Location = New System.Drawing.Point(27, 23)
+        Me.Label_Bauteilnachweis.Name = "Label_Bauteilnachweis"
+        Me.Label_Bauteilnachweis.Size = New System.Drawing.Size(191, 16)
+        Me.Label_Bauteilnachweis.TabIndex = 118
+        Me.Label_Bauteilnachweis.Text = "Änderung von Außenbauteilen"
+        Me.Label_Bauteilnachweis.TextAlign = System.Drawing.ContentAlignment.BottomLeft
+        '
+        'Check_Berechnung_Fensterflaechenanteil
+        '
+        Me.Check_Berechnung_Fensterflaechenanteil.AutoSize = True
+        Me.Check_Berechnung_Fensterflaechenanteil.Location = New System.Drawing.Point(24, 288)
+        Me.Check_Berechnung_Fensterflaechenanteil.Name = "Check_Berechnung_Fensterflaechenanteil"
+        Me.Check_Berechnung_Fensterflaechenanteil.Size = New System.Drawing.Size(393, 17)
+        Me.Check_Berechnung_Fensterflaechenanteil.TabIndex = 4
+        Me.Check_Berechnung_Fensterflaechenanteil.Text = "Dieses Bauteil bei der Berechnung des Fensterflächenanteils berücksichtigen."
+        Me.Check_Berechnung_Fensterflaechenanteil.UseVisualStyleBackColor = True
+        '
+        'UltraTabControl
+        '
+        Me.UltraTabControl.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.UltraTabControl.Controls.Add(Me.UltraTabSharedControlsPage2)
+        Me.UltraTabControl.Controls.Add(Me.UltraTabSharedControlsPage3)
+        Me.UltraTabControl.Controls.Add(Me.UltraTabSharedControlsPage4)
+        Me.UltraTabControl.Controls.Add(Me.UltraTabPageControl1)
+        Me.UltraTabControl.Controls.Add(Me.UltraTabPageControl2)
+        Me.UltraTabControl.Controls.Add(Me.UltraTabPageControl3)
+        Me.UltraTabControl.Location = New System.Drawing.Point(12, 49)
+        Me.UltraTabControl.Name = "UltraTabControl"
+        Me.UltraTabControl.SharedControlsPage = Me.UltraTabSharedControlsPage2
+        Me.UltraTabControl.Size = New System.Drawing.Size(711, 233)
+        Me.UltraTabControl.Style = CType(4, Infragistics.Win.UltraWinTabControl.UltraTabControlStyle)
+        Appearance1.BackColor = System.Drawing.Color.Transparent
+        Me.UltraTabControl.TabHeaderAreaAppearance = Appearance1
+        Me.UltraTabControl.TabIndex = 3
+        Me.UltraTabControl.TabPageMargins.Bottom = 10
+        Me.UltraTabControl.TabPageMargins.Left = 10
+        Me.UltraTabControl.TabPageMargins.Right = 10
+        Me.UltraTabControl.TabPageMargins.Top = 10
+        UltraTab1.TabPage = Me.UltraTabPageControl1
+        UltraTab1.Text = "Allgemeines"
+        UltraTab2.TabPage = Me.UltraTabPageControl2
+        UltraTab2.Text = "Wintergarten"
+        UltraTab3.Key = "BTN"
+        UltraTab3.TabPage = Me.UltraTabPageControl3
+        UltraTab3.Text = "Bauteilnachweis"
+        Me.UltraTabControl.Tabs.AddRange(New Infragistics.Win.UltraWinTabControl.UltraTab() {UltraTab1, UltraTab2, UltraTab3})
+        Me.UltraTabControl.TabStop = False
+        Me.UltraTabControl.ViewStyle = CType(4, Infragistics.Win.UltraWinTabControl.ViewStyle)
+        '
+        'UltraTabSharedControlsPage2
+        '
+        Me.UltraTabSharedControlsPage2.Location = New System.Drawing.Point(-10000, -10000)
+        Me.UltraTabSharedControlsPage2.Name = "UltraTabSharedControlsPage2"
+        Me.UltraTabSharedControlsPage2.Size = New System.Drawing.Size(687, 190)
+        '
+        'UltraTabSharedControlsPage3
+        '
+        Me.UltraTabSharedControlsPage3.Location = New System.Drawing.Point(-10000, -10000)
+        Me.UltraTabSharedControlsPage3.Name = "UltraTabSharedControlsPage3"
+        Me.UltraTabSharedControlsPage3.Size = New System.Drawing.Size(564, 265)
+        '
+        'UltraTabSharedControlsPage4
+        '
+        Me.UltraTabSharedControlsPage4.Location = New System.Drawing.Point(-10000, -10000)
+        Me.UltraTabSharedControlsPage4.Name = "UltraTabSharedControlsPage4"
+        Me.UltraTabSharedControlsPage4.Size = New System.Drawing.Size(564, 268)
+        '
+        'Button_OK
+        '
+        Me.Button_OK.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Button_OK.Location = New System.Drawing.Point(613, 12)
+        Me.Button_OK.Name = "Button_OK"
+        Me.Button_OK.Size = New System.Drawing.Size(110, 31)
+        Me.Button_OK.TabIndex = 6
+        Me.Button_OK.Text = "OK"
+        Me.Button_OK.UseVisualStyleBackColor = True
+        '
+        'Button_Abbrechen
+        '
+        Me.Button_Abbrechen.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Button_Abbrechen.Location = New System.Drawing.Point(497, 12)
+        Me.Button_Abbrechen.Name = "Button_Abbrechen"
+        Me.Button_Abbrechen.Size = New System.Drawing.Size(110, 31)
+        Me.Button_Abbrechen.TabIndex = 5
+        Me.Button_Abbrechen.Text = "Abbrechen"
+        Me.Button_Abbrechen.UseVisualStyleBackColor = True
+        '
+        'CheckAktiv
+        '
+        Me.CheckAktiv.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.CheckAktiv.AutoSize = True
+        Me.CheckAktiv.Location = New System.Drawing.Point(397, 16)
+        Me.CheckAktiv.Name = "CheckAktiv"
+        Me.CheckAktiv.Size = New System.Drawing.Size(50, 17)
+        Me.CheckAktiv.TabIndex = 2
+        Me.CheckAktiv.Text = "Aktiv"
+        Me.CheckAktiv.UseVisualStyleBackColor = True
+        Me.CheckAktiv.Visible = False
+        '
+        'Text_Bezeichnung
+        '
+        Me.Text_Bezeichnung.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Text_Bezeichnung.Location = New System.Drawing.Point(110, 17)
+        Me.Text_Bezeichnung.Name = "Text_Bezeichnung"
+        Me.Text_Bezeichnung.Size = New System.Drawing.Size(381, 20)
+        Me.Text_Bezeichnung.TabIndex = 1
+        '
+        'Label_Bezeichnung
+        '
+        Me.Label_Bezeichnung.AutoSize = True
+        Me.Label_Bezeichnung.Location = New System.Drawing.Point(17, 20)
+        Me.Label_Bezeichnung.Name = "Label_Bezeichnung"
+        Me.Label_Bezeichnung.Size = New System.Drawing.Size(69, 13)
+        Me.Label_Bezeichnung.TabIndex = 0
+        Me.Label_Bezeichnung.Text = "Bezeichnung"
+        '
+        'Form_Bauteil_Wand_Detail_WB_4108_18599
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.AliceBlue
+        Me.ClientSize = New System.Drawing.Size(735, 466)
+        Me.Controls.Add(Me.Check_Berechnung_Fensterflaechenanteil)
+        Me.Controls.Add(Me.UltraTabControl)
+        Me.Controls.Add(Me.Button_OK)
+        Me.Controls.Add(Me.Button_Abbrechen)
+        Me.Controls.Add(Me.CheckAktiv)
+        Me.Controls.Add(Me.Text_Bezeichnung)
+        Me.Controls.Add(Me.Label_Bezeichnung)
+        Me.Name = "Form_Bauteil_Wand_Detail_WB_4108_18599"
+        Me.Text = "Form_Bauteil_Wand_Detail_4108"
+        Me.UltraTabPageControl1.ResumeLayout(False)
+        CType(Me.Frame_Allgemeines, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Frame_Allgemeines.ResumeLayout(False)
+        Me.Frame_Allgemeines.PerformLayout()
+        CType(Me.Text_UWert, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.UltraTabPageControl2.ResumeLayout(False)
+        CType(Me.Frame_Wintergarten_Allgemeines, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Frame_Wintergarten_Allgemeines.ResumeLayout(False)
+        Me.UltraTabPageControl3.ResumeLayout(False)
+        CType(Me.Frame_Bauteilnachweis, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Frame_Bauteilnachweis.ResumeLayout(False)
+        CType(Me.UltraTabControl, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.UltraTabControl.ResumeLayout(False)
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Check_Berechnung_Fensterflaechenanteil As System.Windows.Forms.CheckBox
+    Friend WithEvents UltraTabControl As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabSharedControlsPage3 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabSharedControlsPage4 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Frame_Allgemeines As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents FormelControl_Flaeche As Steuerelement_Formelberechnung.FormelControl
+    Friend WithEvents Text_UWert As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Auswahl_Himmelsrichtung As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label_Opak As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Nutzungsart As System.Windows.Forms.ComboBox
+    Friend WithEvents Auswahl_Referenzbauteil As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Nutzungsart As System.Windows.Forms.Label
+    Friend WithEvents Label_Flaeche As System.Windows.Forms.Label
+    Friend WithEvents Label_UWert As System.Windows.Forms.Label
+    Friend WithEvents Label_Himmelsrichtung As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Opak As System.Windows.Forms.ComboBox
+    Friend WithEvents Button_OK As System.Windows.Forms.Button
+    Friend WithEvents Button_Abbrechen As System.Windows.Forms.Button
+    Friend WithEvents CheckAktiv As System.Windows.Forms.CheckBox
+    Friend WithEvents Text_Bezeichnung As System.Windows.Forms.TextBox
+    Friend WithEvents Label_Bezeichnung As System.Windows.Forms.Label
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Frame_Wintergarten_Allgemeines As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Label_Wintergarten_Hinweis_1 As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Wintergarten As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Wintergarten As System.Windows.Forms.Label
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Frame_Bauteilnachweis As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Label_Bauteilnachweis As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Bauteilnachweis As System.Windows.Forms.ListBox
+    Friend WithEvents Label_Bauteiloberflaeche As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Opak_Material As System.Windows.Forms.ComboBox
+End Class

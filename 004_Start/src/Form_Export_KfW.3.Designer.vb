@@ -1,0 +1,65 @@
+Partial Class Form_Export_KfW
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Text_Umfassungsflaeche As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Umfassungsflaeche As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Text_Gebaeudenutzflaeche As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Gebaeudenutzflaeche As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Text_PE_Projekt As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_PE_Projekt As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Text_PE_Referenz As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_PE_Referenz As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Text_HT_Referenz As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_HT_Referenz As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Text_HT_Projekt As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_HT_Projekt As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Text_Einsparungen_CO2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Einsparungen_CO2 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Text_Einsparungen_Primaerenergie As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Einsparungen_Primaerenergie As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Text_Einsparungen_Endenergie As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Einsparungen_Endenergie As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Text_Waermebrueckenansatz_Differenzierterwert As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Waermebrueckenansatz_Differenzierterwert As System.Windows.Forms.Label
+    Friend WithEvents Label_Waermebrueckenansatz_Pauschalerwert As System.Windows.Forms.Label
+    Friend WithEvents Combo_Waermebrueckenansatz_Pauschalerwert As System.Windows.Forms.ComboBox
+    Friend WithEvents Einheit_Waermebrueckenansatz_Differenzierterwert As System.Windows.Forms.Label
+    Friend WithEvents Check_Solarthermischeanlage_Trinkwasserbereitung_vorhanden As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_Solarthermischeanlage_Heizungsunterstuetzung_vorhanden As System.Windows.Forms.CheckBox
+    Friend WithEvents Einheit_Solarthermischeanlage_Trinkwasserbereitung_Deckungsanteil As System.Windows.Forms.Label
+    Friend WithEvents Text_Solarthermischeanlage_Trinkwasserbereitung_Deckungsanteil As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Solarthermischeanlage_Trinkwasserbereitung_Deckungsanteil As System.Windows.Forms.Label
+    Friend WithEvents Einheit_Solarthermischeanlage_Heizungsunterstuetzung_Deckungsanteil As System.Windows.Forms.Label
+    Friend WithEvents Text_Solarthermischeanlage_Heizungsunterstuetzung_Deckungsanteil As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Solarthermischeanlage_Heizungsunterstuetzung_Deckungsanteil As System.Windows.Forms.Label
+    Friend WithEvents Check_Solarthermischeanlage_Heizungsunterstuetzung_Simulation As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_Solarthermischeanlage_Kollektoren_Kollektorenart As System.Windows.Forms.Label
+    Friend WithEvents Combo_Solarthermischeanlage_Kollektoren_Kollektorenart As System.Windows.Forms.ComboBox
+    Friend WithEvents Einheit_Solarthermischeanlage_Waermeabgabe As System.Windows.Forms.Label
+    Friend WithEvents Text_Solarthermischeanlage_Waermeabgabe As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Solarthermischeanlage_Waermeabgabe As System.Windows.Forms.Label
+    Friend WithEvents Einheit_Solarthermischeanlage_Kollektoren_Kollektorengroesse As System.Windows.Forms.Label
+    Friend WithEvents Text_Solarthermischeanlage_Kollektoren_Kollektorengroesse As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Solarthermischeanlage_Kollektoren_Kollektorengroesse As System.Windows.Forms.Label
+    Friend WithEvents Label_Solarthermischeanlage_Heizkreistemperatur As System.Windows.Forms.Label
+    Friend WithEvents Combo_Solarthermischeanlage_Heizkreistemperatur As System.Windows.Forms.ComboBox
+    Friend WithEvents Einheit_Anlagenstromerzeugung_Photovoltaikanlage_Jahresertrag As System.Windows.Forms.Label
+    Friend WithEvents Text_Anlagenstromerzeugung_Photovoltaikanlage_Jahresertrag As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Anlagenstromerzeugung_Photovoltaikanlage_Jahresertrag As System.Windows.Forms.Label
+    Friend WithEvents Check_Anlagenstromerzeugung_Photovoltaikanlage_vorhanden As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_Anlagenstromerzeugung_Photovoltaikanlage_Simulation As System.Windows.Forms.CheckBox
+    Friend WithEvents Einheit_Anlagenstromerzeugung_Photovoltaikanlage_Peakleistung As System.Windows.Forms.Label
+    Friend WithEvents Text_Anlagenstromerzeugung_Photovoltaikanlage_Peakleistung As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Anlagenstromerzeugung_Photovoltaikanlage_Peakleistung As System.Windows.Forms.Label
+    Friend WithEvents Einheit_Anlagenstromerzeugung_Photovoltaikanlage_Flaeche As System.Windows.Forms.Label
+
+End Class

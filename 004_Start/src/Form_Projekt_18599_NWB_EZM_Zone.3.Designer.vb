@@ -1,0 +1,64 @@
+Partial Class Form_Projekt_18599_NWB_EZM_Zone
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Text_Einstufung_der_Dichtheit_Wert As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label_Einstufung_der_Dichtheit_Wert As System.Windows.Forms.Label
+    Friend WithEvents Label_Fassaden_Wind As System.Windows.Forms.Label
+    Friend WithEvents Label_Dichtheitspruefung_erfolgt As System.Windows.Forms.Label
+    Friend WithEvents Check_Dichtheitspruefung_erfolgt As System.Windows.Forms.CheckBox
+    Friend WithEvents Auswahl_Windabschirmungsklasse As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Windabschirmungsklasse As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Fensterlueftung_Art As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Fensterlueftung_Art As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Einstufung_der_Dichtheit As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Einstufung_der_Dichtheit As System.Windows.Forms.Label
+    Friend WithEvents Check_Fassaden_Wind As System.Windows.Forms.CheckBox
+    Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl6 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Frame_Warmwasser As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Text_Menge_Nutzungsbezug As NumericUpDown
+    Friend WithEvents Label_Einheit_Nutzungsbezug As System.Windows.Forms.Label
+    Friend WithEvents Label_Menge_Nutzungsbezug As System.Windows.Forms.Label
+    Friend WithEvents UltraTabPageControl7 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Button_OK As System.Windows.Forms.Button
+    Friend WithEvents Button_Abbrechen As System.Windows.Forms.Button
+    Friend WithEvents Label_Bezeichnung As System.Windows.Forms.Label
+    Friend WithEvents CheckAktiv As System.Windows.Forms.CheckBox
+    Friend WithEvents Text_Bezeichnung As System.Windows.Forms.TextBox
+    Friend WithEvents Auswahl_Raum_Solltemperatur As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Raum_Solltemperatur As System.Windows.Forms.Label
+    Friend WithEvents Button_Berechnen_Bruttovolumen As System.Windows.Forms.Button
+    Friend WithEvents Button_Berechnen_Nettovolumen As System.Windows.Forms.Button
+    Friend WithEvents Text_Serverraum_Flaeche As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label_Serverraum_Flaeche As System.Windows.Forms.Label
+    Friend WithEvents Label_Serverraum_vorhanden As System.Windows.Forms.Label
+    Friend WithEvents Check_Serverraum_vorhanden As System.Windows.Forms.CheckBox
+    Friend WithEvents Text_Gewerberaum_Flaeche As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label_Gewerberaum_Flaeche As System.Windows.Forms.Label
+    Friend WithEvents Label_Gewerberaum_vorhanden As System.Windows.Forms.Label
+    Friend WithEvents Check_Gewerberaum_vorhanden As System.Windows.Forms.CheckBox
+    Friend WithEvents Hinweis_Serverraum_vorhanden As System.Windows.Forms.Label
+    Friend WithEvents Hinweis_Gewerberaum_vorhanden As System.Windows.Forms.Label
+    Friend WithEvents Label_WE_Ferien As System.Windows.Forms.Label
+    Friend WithEvents Check_WE_Teil5 As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_WE_Teil8 As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_WE_Teil4 As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_WE_Teil3 As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_Wochenendnutzung As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_Konditonierung As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Konditonierung As System.Windows.Forms.ComboBox
+    Friend WithEvents Text_Nettoflaeche As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label_Nettogrundflaeche As System.Windows.Forms.Label
+    Friend WithEvents Label_Einheit_Personenbezogen As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Wert_Flaechenbezogen_Volumenstrom As System.Windows.Forms.Label
+    Friend WithEvents Wert_Personenbezogen_Volumenstrom As System.Windows.Forms.Label
+    Friend WithEvents Label_Flaechenbezogen_Volumenstrom As System.Windows.Forms.Label
+    Friend WithEvents Label_Personenbezogen_Volumenstrom As System.Windows.Forms.Label
+    Friend WithEvents Label_Bezugsflaeche_Aktiv As System.Windows.Forms.Label
+
+End Class

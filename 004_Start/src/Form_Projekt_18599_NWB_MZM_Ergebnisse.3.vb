@@ -1,0 +1,266 @@
+Imports DLL_Structure.Class_Structure
+Imports System.Drawing
+
+Partial Public Class Form_Projekt_18599_NWB_MZM_Ergebnisse
+    Inherits System.Windows.Forms.Form
+
+#Region "ListView Items"
+    ''' <summary>
+    ''' One-value row: text, an empty second column, the value, then the unit. The empty column
+    ''' keeps the value in the same column as the second value of two-value rows.
+    ''' </summary>
+    Public Function ListViewItem(ByVal Text As String, ByVal Wert As Single, ByVal Einheit As String, ByVal Gruppe As Integer, ByVal Kommastelle As Integer) As ListViewItem
+        Dim i As New ListViewItem
+        i.Text = Text
+        With i.SubItems
+            .Add("")
+            ' FormatNumber uses the current culture. With Kommastelle = 1, 1234.567 shows as
+            ' "1,234.6" in en-US and as "1.234,6" in de-DE. A Single keeps only about 7
+            ' significant digits, so large values may show fewer exact decimals.
+            .Add(FormatNumber(Wert, Kommastelle))
+            .Add(Einheit)
+        End With
+        ' Every row carries the form's Tag.
+        i.Tag = Me.Tag
+        ' Groups are picked by index, so Gruppe must be within the group count of
+        ' ListView_Ergebnisse; an index outside that range throws.
+        i.Group = ListView_Ergebnisse.Groups(Gruppe)
+        ListViewItem = i
+    End Function
+
+
+    ''' <summary>
+    ''' Same as the one-value row, but drawn in Arial 11 regular.
+    ''' </summary>
+    Public Function ListViewItemEINFACH(ByVal Text As String, ByVal Wert As Single, ByVal Einheit As String, ByVal Gruppe As Integer, ByVal Kommastelle As Integer) As ListViewItem
+        Dim F_Arial As New System.Drawing.Font("Arial", 11, FontStyle.Regular)
+        Dim i As New ListViewItem
+        i.Text = Text
+        i.Font = F_Arial
+        With i.SubItems
+            .Add("")
+            .Add(FormatNumber(Wert, Kommastelle))
+            .Add(Einheit)
+        End With
+        i.Tag = Me.Tag
+        i.Group = ListView_Ergebnisse.Groups(Gruppe)
+        ListViewItemEINFACH = i
+    End Function
+
+    ''' <summary>
+    ''' Two-value row, for example two variants side by side, with one shared unit.
+    ''' </summary>
+    Public Function ListViewItem(ByVal Text As String, ByVal Wert1 As Single, ByVal Wert2 As Single, ByVal Einheit As String, ByVal Gruppe As Integer, ByVal Kommastelle As Integer) As ListViewItem
+        Dim i As New ListViewItem
+        i.Text = Text
+        With i.SubItems
+            .Add(FormatNumber(Wert1, Kommastelle))
+            .Add(FormatNumber(Wert2, Kommastelle))
+            .Add(Einheit)
+        End With
+        i.Tag = Me.Tag
+        i.Group = ListView_Ergebnisse.Groups(Gruppe)
+        ListViewItem = i
+    End Function
+
+    ''' <summary>
+    ''' Two-value row in red.
+    ''' </summary>
+    Public Function ListViewItemROT(ByVal Text As String, ByVal Wert1 As Single, ByVal Wert2 As Single, ByVal Einheit As String, ByVal Gruppe As Integer, ByVal Kommastelle As Integer) As ListViewItem
+        Dim i As New ListViewItem
+        i.ForeColor = Color.Red
+        i.Text = Text
+        With i.SubItems
+            .Add(FormatNumber(Wert1, Kommastelle))
+            .Add(FormatNumber(Wert2, Kommastelle))
+            .Add(Einheit)
+        End With
+        i.Tag = Me.Tag
+        i.Group = ListView_Ergebnisse.Groups(Gruppe)
+        ListViewItemROT = i
+    End Function
+
+    ''' <summary>
+    ''' Two-value row in green.
+    ''' </summary>
+    Public Function ListViewItemGRUEN(ByVal Text As String, ByVal Wert1 As Single, ByVal Wert2 As Single, ByVal Einheit As String, ByVal Gruppe As Integer, ByVal Kommastelle As Integer) As ListViewItem
+        Dim i As New ListViewItem
+        i.ForeColor = Color.Green
+        i.Text = Text
+        With i.SubItems
+            .Add(FormatNumber(Wert1, Kommastelle))
+            .Add(FormatNumber(Wert2, Kommastelle))
+            .Add(Einheit)
+        End With
+        i.Tag = Me.Tag
+        i.Group = ListView_Ergebnisse.Groups(Gruppe)
+        ListViewItemGRUEN = i
+    End Function
+
+    ''' <summary>
+    ''' Text version: both values are shown exactly as passed in, already formatted.
+    ''' </summary>
+    Public Function ListViewItem(ByVal Text As String, ByVal Wert1 As String, ByVal Wert2 As String, ByVal Einheit As String, ByVal Gruppe As Integer, ByVal Kommastelle As Integer) As ListViewItem
+
+        Dim i As New ListViewItem
+        i.Text = Text
+        With i.SubItems
+            .Add(Wert1)
+            .Add(Wert2)
+            .Add(Einheit)
+        End With
+        i.Tag = Me.Tag
+        i.Group = ListView_Ergebnisse.Groups(Gruppe)
+        ListViewItem = i
+    End Function
+
+    ''' <summary>
+    ''' Heading row with text only; the other columns stay empty.
+    ''' </summary>
+    Public Function ListViewItemUeberschrift(ByVal Text As String, ByVal Gruppe As Integer) As ListViewItem
+        Dim i As New ListViewItem
+        i.Text = Text
+        i.Tag = Me.Tag
+        i.Group = ListView_Ergebnisse.Groups(Gruppe)
+        ListViewItemUeberschrift = i
+    End Function
+
+    ''' <summary>
+    ''' Heading row in Arial 11 regular.
+    ''' </summary>
+    Public Function ListViewItemUeberschrift2(ByVal Text As String, ByVal Gruppe As Integer) As ListViewItem
+        Dim F_Arial As New System.Drawing.Font("Arial", 11, FontStyle.Regular)
+        Dim i As New ListViewItem
+        i.Font = F_Arial
+        i.Text = Text
+        i.Tag = Me.Tag
+        i.Group = ListView_Ergebnisse.Groups(Gruppe)
+        ListViewItemUeberschrift2 = i
+    End Function
+
+    Public Function ListViewItemUeberschriftROT(ByVal Text As String, ByVal Gruppe As Integer) As ListViewItem
+        Dim i As New ListViewItem
+        i.ForeColor = Color.Red
+        i.Text = Text
+        i.Tag = Me.Tag
+        i.Group = ListView_Ergebnisse.Groups(Gruppe)
+        ListViewItemUeberschriftROT = i
+    End Function
+
+    Public Function ListViewItemUeberschriftGRUEN(ByVal Text As String, ByVal Gruppe As Integer) As ListViewItem
+        Dim i As New ListViewItem
+        i.ForeColor = Color.Green
+        i.Text = Text
+        i.Tag = Me.Tag
+        i.Group = ListView_Ergebnisse.Groups(Gruppe)
+        ListViewItemUeberschriftGRUEN = i
+    End Function
+
+    ''' <summary>
+    ''' Builds one row of the primary energy table: name, formula symbol, annual total, then January
+    ''' to December, 15 columns in all. The ListView needs matching columns in this order. All
+    ''' figures are rounded to whole numbers; in an en-US culture, 1234.6 shows as "1,235".
+    ''' </summary>
+    Public Function ListViewItem_PE(ByVal Text As String, ByVal Formelzeichen As String, ByVal Tag As String, ByVal Werte As VarErgebnisse, ByVal Farbe As Color, ByVal Gruppe As Integer) As ListViewItem
+        Dim i As New ListViewItem
+        i.Text = Text
+        With i.SubItems
+            .Add(Formelzeichen)
+
+            .Add(FormatNumber(Jahressumme(Werte), 0))
+
+            .Add(FormatNumber(Werte.Januar, 0))
+            .Add(FormatNumber(Werte.Februar, 0))
+            .Add(FormatNumber(Werte.Maerz, 0))
+
+            .Add(FormatNumber(Werte.April, 0))
+            .Add(FormatNumber(Werte.Mai, 0))
+            .Add(FormatNumber(Werte.Juni, 0))
+
+            .Add(FormatNumber(Werte.Juli, 0))
+            .Add(FormatNumber(Werte.August, 0))
+            .Add(FormatNumber(Werte.September, 0))
+
+            .Add(FormatNumber(Werte.Oktober, 0))
+            .Add(FormatNumber(Werte.November, 0))
+            .Add(FormatNumber(Werte.Dezember, 0))
+        End With
+        i.ForeColor = Farbe
+        ' This Tag is the parameter, not the form's Tag, so these rows carry the caller's key
+        ' rather than Me.Tag.
+        i.Tag = Tag
+        ' Rows always go into the group keyed "KeyA", whatever Gruppe says. If the list has no
+        ' group with that key, the indexer returns Nothing and the row is shown ungrouped.
+        i.Group = ListView_PE.Groups("KeyA")
+        ListViewItem_PE = i
+    End Function
+
+    ''' <summary>
+    ''' Same layout as the primary energy row, but for the final energy table.
+    ''' </summary>
+    Public Function ListViewItem_EE(ByVal Text As String, ByVal Formelzeichen As String, ByVal Tag As String, ByVal Werte As VarErgebnisse, ByVal Farbe As Color, ByVal Gruppe As Integer) As ListViewItem
+        Dim i As New ListViewItem
+        i.Text = Text
+        With i.SubItems
+            .Add(Formelzeichen)
+
+            .Add(FormatNumber(Jahressumme(Werte), 0))
+
+            .Add(FormatNumber(Werte.Januar, 0))
+            .Add(FormatNumber(Werte.Februar, 0))
+            .Add(FormatNumber(Werte.Maerz, 0))
+
+            .Add(FormatNumber(Werte.April, 0))
+            .Add(FormatNumber(Werte.Mai, 0))
+            .Add(FormatNumber(Werte.Juni, 0))
+
+            .Add(FormatNumber(Werte.Juli, 0))
+            .Add(FormatNumber(Werte.August, 0))
+            .Add(FormatNumber(Werte.September, 0))
+
+            .Add(FormatNumber(Werte.Oktober, 0))
+            .Add(FormatNumber(Werte.November, 0))
+            .Add(FormatNumber(Werte.Dezember, 0))
+        End With
+        i.ForeColor = Farbe
+        i.Tag = Tag
+        i.Group = ListView_EE.Groups("KeyA")
+        ListViewItem_EE = i
+    End Function
+
+    ''' <summary>
+    ''' Same layout as the primary energy row, but for the energy carrier table.
+    ''' </summary>
+    Public Function ListViewItem_ET(ByVal Text As String, ByVal Formelzeichen As String, ByVal Tag As String, ByVal Werte As VarErgebnisse, ByVal Farbe As Color, ByVal Gruppe As Integer) As ListViewItem
+        Dim i As New ListViewItem
+        i.Text = Text
+        With i.SubItems
+            .Add(Formelzeichen)
+
+            .Add(FormatNumber(Jahressumme(Werte), 0))
+
+            .Add(FormatNumber(Werte.Januar, 0))
+            .Add(FormatNumber(Werte.Februar, 0))
+            .Add(FormatNumber(Werte.Maerz, 0))
+
+            .Add(FormatNumber(Werte.April, 0))
+            .Add(FormatNumber(Werte.Mai, 0))
+            .Add(FormatNumber(Werte.Juni, 0))
+
+            .Add(FormatNumber(Werte.Juli, 0))
+            .Add(FormatNumber(Werte.August, 0))
+            .Add(FormatNumber(Werte.September, 0))
+
+            .Add(FormatNumber(Werte.Oktober, 0))
+            .Add(FormatNumber(Werte.November, 0))
+            .Add(FormatNumber(Werte.Dezember, 0))
+        End With
+        i.ForeColor = Farbe
+        i.Tag = Tag
+        i.Group = ListView_ET.Groups("KeyA")
+        ListViewItem_ET = i
+    End Function
+
+#End Region
+
+End Class

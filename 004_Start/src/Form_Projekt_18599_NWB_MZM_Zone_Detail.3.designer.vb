@@ -1,0 +1,66 @@
+Partial Class Form_Projekt_18599_NWB_MZM_Zone_Detail
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label_Nutzungsprofil_WE As System.Windows.Forms.Label
+    Friend WithEvents Text_Menge_Nutzungsbezug As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Einheit_Nutzungsbezug As System.Windows.Forms.Label
+    Friend WithEvents Label_Menge_Nutzungsbezug As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Raum_Solltemperatur As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Raum_Solltemperatur As System.Windows.Forms.Label
+    Friend WithEvents Button_Berechnen_Nettovolumen As System.Windows.Forms.Button
+    Friend WithEvents Button_Berechnen_Bruttovolumen As System.Windows.Forms.Button
+    Friend WithEvents Einheit_Flaechenbezogen As System.Windows.Forms.Label
+    Friend WithEvents Einheit_Nutzungsbezogen As System.Windows.Forms.Label
+    Friend WithEvents Label_Flaechenbezogen As System.Windows.Forms.Label
+    Friend WithEvents Label_Nutzungsbezogen As System.Windows.Forms.Label
+    Friend WithEvents Wert_Flaechenbezogen As System.Windows.Forms.Label
+    Friend WithEvents Wert_Nutzungsbezogen As System.Windows.Forms.Label
+    Friend WithEvents Label_WE_Ferien As System.Windows.Forms.Label
+    Friend WithEvents Check_WE_KWK As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_WE_Heizung As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_WE_Warmwasser As System.Windows.Forms.CheckBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Heizung_Detailwerte As System.Windows.Forms.Button
+    Friend WithEvents Auswahl_Beleuchtung_Detailwerte As System.Windows.Forms.Button
+    Friend WithEvents Auswahl_Luftaufbereitung_Detailwerte As System.Windows.Forms.Button
+    Friend WithEvents Auswahl_Warmwasser_Detailwerte As System.Windows.Forms.Button
+    Friend WithEvents Auswahl_Klima_Detailwerte As System.Windows.Forms.Button
+    Friend WithEvents Auswahl_KWK_Detailwerte As System.Windows.Forms.Button
+    Friend WithEvents Check_Wochenendnutzung As System.Windows.Forms.CheckBox
+    Friend WithEvents Text_Nettoflaeche As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label_Nettogrundflaeche As System.Windows.Forms.Label
+    Friend WithEvents Wert_Flaechenbezogen_Volumenstrom As System.Windows.Forms.Label
+    Friend WithEvents Wert_Personenbezogen_Volumenstrom As System.Windows.Forms.Label
+    Friend WithEvents Label_Flaechenbezogen_Volumenstrom As System.Windows.Forms.Label
+    Friend WithEvents Label_Personenbezogen_Volumenstrom As System.Windows.Forms.Label
+    Friend WithEvents Label_Einheit_Personenbezogen As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label_Bezugsflaeche_Aktiv As System.Windows.Forms.Label
+    Friend WithEvents Check_Bezugsflaeche_Aktiv As System.Windows.Forms.CheckBox
+    Friend WithEvents Text_Bezugsflaeche_Wert As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label_Bezugsflaeche_Wert As System.Windows.Forms.Label
+
+    Friend WithEvents Text_Wert_WQ_Geraete_WE As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Text_Wert_WQ_Stofftransport_WE As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Text_Wert_WQ_Personen_WE As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Check_Aktiv_Mindestaussenluftvolumenstrom_WE As CheckBox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents UltraTabControl2 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl8 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Group_Beleuchtung As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraTabPageControl9 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Group_Warmwasser As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraTabPageControl10 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Group_Heizung As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraTabPageControl11 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Group_Luftaufbereitung As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraTabPageControl12 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Group_Klima As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraTabPageControl13 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Group_KWK As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Text_Anteil_Beleuchtung_1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Text_Anteil_Warmwasser_1 As System.Windows.Forms.NumericUpDown
+End Class

@@ -1,0 +1,55 @@
+Partial Class Form_Projekt_18599_NWB_MZM_Zone_Detail
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Text_Anteil_Heizung_1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Text_Anteil_Luftaufbereitung_1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Text_Anteil_Klima_1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Text_Anteil_KWK_1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Anteil_1 As System.Windows.Forms.Label
+    Friend WithEvents Label_Anteil_2 As System.Windows.Forms.Label
+    Friend WithEvents Label_Anteil_3 As System.Windows.Forms.Label
+    Friend WithEvents Label_Anteil_4 As System.Windows.Forms.Label
+    Friend WithEvents Label_Anteil_5 As System.Windows.Forms.Label
+    Friend WithEvents Label_Anteil_6 As System.Windows.Forms.Label
+    Friend WithEvents Text_Anteil_Warmwasser_5 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Auswahl_Warmwasser_5 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Warmwasser_5 As System.Windows.Forms.Label
+    Friend WithEvents Text_Anteil_Warmwasser_4 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Auswahl_Warmwasser_4 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Warmwasser_4 As System.Windows.Forms.Label
+    Friend WithEvents Text_Anteil_Warmwasser_3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Auswahl_Warmwasser_3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Warmwasser_3 As System.Windows.Forms.Label
+    Friend WithEvents Text_Anteil_Warmwasser_2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Auswahl_Warmwasser_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Warmwasser_2 As System.Windows.Forms.Label
+    Friend WithEvents Text_Anteil_Heizung_5 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Auswahl_Heizung_5 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Heizung_5 As System.Windows.Forms.Label
+    Friend WithEvents Text_Anteil_Heizung_4 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Auswahl_Heizung_4 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Heizung_4 As System.Windows.Forms.Label
+    Friend WithEvents Text_Anteil_Heizung_3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Auswahl_Heizung_3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Heizung_3 As System.Windows.Forms.Label
+    Friend WithEvents Text_Anteil_Heizung_2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Auswahl_Heizung_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Heizung_2 As System.Windows.Forms.Label
+    Friend WithEvents Text_Nutzflaeche As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label_Nutzflaeche As System.Windows.Forms.Label
+    Friend WithEvents Text_Anzahl_Geschosse_San As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label_Anzahl_Geschosse_San As System.Windows.Forms.Label
+    Friend WithEvents Text_Hoehe_San As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label_Hoehe_San As System.Windows.Forms.Label
+    Friend WithEvents Text_Laenge_San As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label_Laenge_San As System.Windows.Forms.Label
+    Friend WithEvents Text_Nettogrundflaeche_San As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label_Nettogrundflaeche_San As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,56 @@
+Partial Class Form_Projekt_4108_18599_WB_Drucken_EPass_2014
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Auswahl_Modernisierung_Bauteil_7 As System.Windows.Forms.ComboBox
+    Friend WithEvents Text_Modernisierung_Amortisation_7 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Text_Modernisierung_Massnahmenbeschreibung_7 As System.Windows.Forms.TextBox
+    Friend WithEvents Auswahl_Modernisierung_Massnahme_6 As System.Windows.Forms.ComboBox
+    Friend WithEvents Text_Modernisierung_Kosten_6 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Modernisierung_Bauteil_6 As System.Windows.Forms.ComboBox
+    Friend WithEvents Text_Modernisierung_Amortisation_6 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Text_Modernisierung_Massnahmenbeschreibung_6 As System.Windows.Forms.TextBox
+    Friend WithEvents Auswahl_Modernisierung_Massnahme_5 As System.Windows.Forms.ComboBox
+    Friend WithEvents Text_Modernisierung_Kosten_5 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Modernisierung_Bauteil_5 As System.Windows.Forms.ComboBox
+    Friend WithEvents Text_Modernisierung_Amortisation_5 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Text_Modernisierung_Massnahmenbeschreibung_5 As System.Windows.Forms.TextBox
+    Friend WithEvents Auswahl_Modernisierung_Massnahme_4 As System.Windows.Forms.ComboBox
+    Friend WithEvents Text_Modernisierung_Kosten_4 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Modernisierung_Bauteil_4 As System.Windows.Forms.ComboBox
+    Friend WithEvents Text_Modernisierung_Amortisation_4 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Text_Modernisierung_Massnahmenbeschreibung_4 As System.Windows.Forms.TextBox
+    Friend WithEvents Auswahl_Modernisierung_Massnahme_3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Text_Modernisierung_Kosten_3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Modernisierung_Bauteil_3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Text_Modernisierung_Amortisation_3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Text_Modernisierung_Massnahmenbeschreibung_3 As System.Windows.Forms.TextBox
+    Friend WithEvents Auswahl_Modernisierung_Massnahme_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Text_Modernisierung_Kosten_2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Auswahl_Modernisierung_Bauteil_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Text_Modernisierung_Amortisation_2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Text_Modernisierung_Massnahmenbeschreibung_2 As System.Windows.Forms.TextBox
+    Friend WithEvents UltraGroupBox2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Picture_Hausfoto As System.Windows.Forms.PictureBox
+    Friend WithEvents Button_Bild_Laden As System.Windows.Forms.Button
+    Friend WithEvents Button_Bild_Loeschen As System.Windows.Forms.Button
+    Friend WithEvents Text_Hausfoto As System.Windows.Forms.TextBox
+    Friend WithEvents Button_LOG_Ordner_oeffnen As System.Windows.Forms.Button
+    Friend WithEvents Button_Energieträger_Vorschlag As System.Windows.Forms.Button
+    Friend WithEvents Text_Wesentliche_Energietraeger As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Text_ProjektNr As System.Windows.Forms.NumericUpDown
+    Friend WithEvents UltraGroupBox3 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Text_Unterschrift As System.Windows.Forms.TextBox
+    Friend WithEvents Button_Unterschrift_Loeschen As System.Windows.Forms.Button
+    Friend WithEvents Button_Unterschrift_Laden As System.Windows.Forms.Button
+    Friend WithEvents Picture_Unterschrift As System.Windows.Forms.PictureBox
+    Friend WithEvents Check_Vereinfachte_Datenaufnahme As System.Windows.Forms.CheckBox
+    Friend WithEvents Button_Vorschau_Druckapplikation As System.Windows.Forms.Button
+    Friend WithEvents Text_Registriernummer As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Text_PLZ As System.Windows.Forms.MaskedTextBox
+End Class

@@ -1,0 +1,50 @@
+Partial Class Form_Projekt_4108_WB_Drucken_LL
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents Button_Aktualisieren As System.Windows.Forms.Button
+    Friend WithEvents ListView_Auswahl As System.Windows.Forms.ListView
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents PreviewControl As combit.Reporting.ListLabelPreviewControl
+    Friend WithEvents Steuerelement_Heizung_4701_Grafik1 As Steuerelement_Grafik_Anlage.Steuerelement_Heizung_4701_Grafik
+    Friend WithEvents Steuerelement_Lueftung_4701_Waerme1 As Steuerelement_Grafik_Anlage.Steuerelement_Lueftung_4701_Waerme
+    Friend WithEvents Steuerelement_Heizung_4701_Hilfsenergie1 As Steuerelement_Grafik_Anlage.Steuerelement_Heizung_4701_Hilfsenergie
+    Friend WithEvents Steuerelement_Heizung_4701_Waerme1 As Steuerelement_Grafik_Anlage.Steuerelement_Heizung_4701_Waerme
+    Friend WithEvents Steuerelement_Warmwasser_4701_Hilfsenergie1 As Steuerelement_Grafik_Anlage.Steuerelement_Warmwasser_4701_Hilfsenergie
+    Friend WithEvents Steuerelement_Warmwasser_4701_Waerme1 As Steuerelement_Grafik_Anlage.Steuerelement_Warmwasser_4701_Waerme
+    Friend WithEvents Steuerelement_Grafik_Anlage_Lueftung As Steuerelement_Grafik_Anlage.Steuerelement_Grafik_Anlage_Lueftung
+    Friend WithEvents Steuerelement_Warmwasser_4701_Grafik1 As Steuerelement_Grafik_Anlage.Steuerelement_Warmwasser_4701_Grafik
+    Friend WithEvents Steuerelement_Lueftung_4701_Hilfsenergie1 As Steuerelement_Grafik_Anlage.Steuerelement_Lueftung_4701_Hilfsenergie
+    Friend WithEvents Steuerelement_Lueftung_4701_Grafik1 As Steuerelement_Grafik_Anlage.Steuerelement_Lueftung_4701_Grafik
+    Friend WithEvents MenuStrip1 As MenuStrip
+    Friend WithEvents Obermenu_Vorlage As ToolStripMenuItem
+    Friend WithEvents Menu_Vorlage_Deckblatt As ToolStripMenuItem
+    Friend WithEvents Menu_Vorlage_Vorbemerkung As ToolStripMenuItem
+    Friend WithEvents Menu_Vorlage_Projektdaten As ToolStripMenuItem
+    Friend WithEvents Menu_Vorlage_Ergebnisse As ToolStripMenuItem
+    Friend WithEvents Menu_Vorlage_Auswertung As ToolStripMenuItem
+    Friend WithEvents Menu_Vorlage_EEWärmG As ToolStripMenuItem
+    Friend WithEvents Menu_Vorlage_Bauteile_Uebersicht As ToolStripMenuItem
+    Friend WithEvents Menu_Vorlage_Warmwasser As ToolStripMenuItem
+    Friend WithEvents Menu_Vorlage_Heizung As ToolStripMenuItem
+    Friend WithEvents Menu_Vorlage_Lueftung As ToolStripMenuItem
+    Friend WithEvents Menu_Vorlage_Klima As ToolStripMenuItem
+    Friend WithEvents Menu_Vorlage_SommerlicherWaermeschutz As ToolStripMenuItem
+    Friend WithEvents Menu_Vorlage_Normen As ToolStripMenuItem
+    Friend WithEvents Menu_Vorlage_Bauteile_Detail As ToolStripMenuItem
+    Friend WithEvents PreviewControl_Zwischenspeicher As combit.Reporting.ListLabelPreviewControl
+    Friend WithEvents Menu_Vorlage_Inhaltsverzeichnis As ToolStripMenuItem
+    Friend WithEvents Obermenu_Export As ToolStripMenuItem
+    Friend WithEvents Menu_Export_Deckblatt As ToolStripMenuItem
+    Friend WithEvents Menu_Export_Vorbemerkung As ToolStripMenuItem
+    Friend WithEvents Menu_Export_Projektdaten As ToolStripMenuItem
+    Friend WithEvents Menu_Export_Ergebnisse As ToolStripMenuItem
+    Friend WithEvents Menu_Export_Auswertung As ToolStripMenuItem
+    Friend WithEvents Menu_Export_EEWaermG As ToolStripMenuItem
+    Friend WithEvents Menu_Export_BauteileUebersicht As ToolStripMenuItem
+    Friend WithEvents Menu_Export_BauteileDetail As ToolStripMenuItem
+    Friend WithEvents Menu_Export_Warmwasser As ToolStripMenuItem
+    Friend WithEvents Menu_Export_Heizung As ToolStripMenuItem
+    Friend WithEvents Menu_Export_Lueftung As ToolStripMenuItem
+    Friend WithEvents Menu_Export_Klima As ToolStripMenuItem
+End Class

@@ -1,0 +1,65 @@
+Partial Class Form_Zentrale_2
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents UltraTabbedMdiManager1 As Infragistics.Win.UltraWinTabbedMdi.UltraTabbedMdiManager
+    Friend WithEvents ImageList As System.Windows.Forms.ImageList
+    Friend WithEvents PanelDemoversion As System.Windows.Forms.Panel
+    Friend WithEvents Label_Hinweis_Starts As System.Windows.Forms.Label
+    Friend WithEvents Label_max_Starts As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Button_Lizenzdatei_laden As System.Windows.Forms.Button
+    Friend WithEvents Button_Demo_starten As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ProgressBar As System.Windows.Forms.ProgressBar
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Chart1 As dotnetCHARTING.WinForms.Chart
+    Friend WithEvents TreeView_Plausibilitaetspruefung As System.Windows.Forms.TreeView
+    Friend WithEvents UltraToolTipManager1 As Infragistics.Win.UltraWinToolTip.UltraToolTipManager
+    Friend WithEvents _Form_Zentrale_2_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents UltraToolbarsManager1 As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents _Form_Zentrale_2_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Form_Zentrale_2_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Form_Zentrale_2_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Form_Zentrale_2AutoHideControl As Infragistics.Win.UltraWinDock.AutoHideControl
+    Friend WithEvents UltraDockManager1 As Infragistics.Win.UltraWinDock.UltraDockManager
+    Friend WithEvents _Form_Zentrale_2UnpinnedTabAreaBottom As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+    Friend WithEvents _Form_Zentrale_2UnpinnedTabAreaTop As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+    Friend WithEvents _Form_Zentrale_2UnpinnedTabAreaRight As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+    Friend WithEvents _Form_Zentrale_2UnpinnedTabAreaLeft As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+    Friend WithEvents Panel_Chart As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents Panel_Reserve As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents DockableWindow1 As Infragistics.Win.UltraWinDock.DockableWindow
+    Friend WithEvents DockableWindow2 As Infragistics.Win.UltraWinDock.DockableWindow
+    Friend WithEvents UltraStatusBar As Infragistics.Win.UltraWinStatusBar.UltraStatusBar
+    Friend WithEvents Panel_Plausibilitaetspruefung As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents WindowDockingArea2 As Infragistics.Win.UltraWinDock.WindowDockingArea
+    Friend WithEvents DockableWindow3 As Infragistics.Win.UltraWinDock.DockableWindow
+    Friend WithEvents Label_Anzeige As System.Windows.Forms.Label
+    Friend WithEvents Label_Iteration As System.Windows.Forms.Label
+    Friend WithEvents Label_Onlineberechnung As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Private WithEvents SwitchButton_EnEV_KfW As DevComponents.DotNetBar.Controls.SwitchButton
+    Private WithEvents SwitchButton_Onlineberechnung As DevComponents.DotNetBar.Controls.SwitchButton
+    Private WithEvents SwitchButton_Iteration As DevComponents.DotNetBar.Controls.SwitchButton
+    Friend WithEvents PanelPBSDemoversion As System.Windows.Forms.Panel
+    Friend WithEvents Button_Demoversion As System.Windows.Forms.Button
+    Private WithEvents listBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents Button_PBS_Lizenz_einlesen As System.Windows.Forms.Button
+    Friend WithEvents Button_PBS_pruefen As System.Windows.Forms.Button
+    Friend WithEvents TextBox_Hardware_ID As System.Windows.Forms.TextBox
+    Friend WithEvents RichTextBoxDongleStatus As System.Windows.Forms.RichTextBox
+    Friend WithEvents Steuerelement_WB_Label As Steuerelement_Grafik_EPass.Steuerelement_WB_Label
+    Friend WithEvents Button_Energieklassen_WB As System.Windows.Forms.Button
+    Friend WithEvents Combo_INI_Jahr_schreiben As System.Windows.Forms.ComboBox
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Check_Debug As System.Windows.Forms.CheckBox
+    Friend WithEvents Button_Beiblatt_3 As System.Windows.Forms.Button
+    Friend WithEvents Button_Wiki_alle As System.Windows.Forms.Button
+    Friend WithEvents WindowDockingArea3 As Infragistics.Win.UltraWinDock.WindowDockingArea
+    Friend WithEvents WindowDockingArea4 As Infragistics.Win.UltraWinDock.WindowDockingArea
+    Friend WithEvents Combo_INI_Typ_schreiben As System.Windows.Forms.ComboBox
+    Friend WithEvents Combo_INI_Aufbau_schreiben As System.Windows.Forms.ComboBox
+    Friend WithEvents Combo_INI_Gebaeude_schreiben As System.Windows.Forms.ComboBox
+
+End Class

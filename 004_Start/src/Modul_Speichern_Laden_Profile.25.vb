@@ -1,0 +1,574 @@
+Partial Module Modul_Speichern_Laden_Profile
+
+  ''' <summary>
+  ''' Reads a sequential text file whose values carry no labels, so meaning comes only from
+  ''' position. The shared Modul_Variablen.VB_Konstante.Klimazone is overwritten in place, field by
+  ''' field. The expected count is 1 header + 1 name + 12 temperatures + 33 solar blocks of 13
+  ''' values = 443 fields.
+  ''' </summary>
+  Public Sub Klima_ALT_Laden(ByVal Datei As String)
+    Dim Version As String = ""
+    Try
+      ' File number 1 is closed first because the Catch block does not close it. After a failed
+      ' read it would still be open, and the FileOpen below would then fail.
+      FileClose(1)
+      FileOpen(1, Datei, OpenMode.Input)
+      ' The header field has to be consumed so that the next Input lands on the zone name.
+      Input(1, Version)
+      With Modul_Variablen.VB_Konstante.Klimazone
+        Input(1, .Name)
+        ' The label is replaced wherever it occurs in the name, and the match is case-sensitive.
+        ' For example, "Referenzklima Deutschland (EnEV 2012) Nord" becomes "Referenzklima
+        ' Deutschland Nord", while text that differs in case is kept unchanged.
+        .Name = Replace(.Name, "Referenzklima Deutschland (EnEV 2012)", "Referenzklima Deutschland")
+
+        With .Aussentemperatur
+          ' The twelve monthly values must be read in calendar order. The file stores no annual
+          ' temperature, so only twelve fields are read here; a thirteenth Input would shift every
+          ' solar value that follows.
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          ' The annual temperature is the plain mean of the months, not a stored value. For
+          ' example, months summing to 108 give 108 / 12 = 9.
+          .Jahr = (.Januar + .Februar + .Maerz + .April + .Mai + .Juni + .Juli + .August + .September + .Oktober + .November + .Dezember) / 12
+        End With
+
+        ' Solar blocks differ from the temperature block: each has 13 fields, and the annual value
+        ' is taken from the file rather than recomputed. It is therefore not guaranteed to match
+        ' the sum of the months.
+        With .Solar_0
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+
+
+        ' The orientation blocks follow in the file order S, SO, SW, O, W, NW, NO, N. Each
+        ' orientation has the tilts 30, 45, 60 and 90 in that order. Reordering, adding or
+        ' dropping any With block misaligns every later field.
+        With .S.Solar_30
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .S.Solar_45
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .S.Solar_60
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .S.Solar_90
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+
+        With .SO.Solar_30
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .SO.Solar_45
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .SO.Solar_60
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .SO.Solar_90
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+
+        With .SW.Solar_30
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .SW.Solar_45
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .SW.Solar_60
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .SW.Solar_90
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+
+
+
+        ' O follows SW here, not SO, so the file order is not compass order. Keep this sequence
+        ' even though it looks irregular.
+        With .O.Solar_30
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .O.Solar_45
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .O.Solar_60
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .O.Solar_90
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+
+        With .W.Solar_30
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .W.Solar_45
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .W.Solar_60
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .W.Solar_90
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+
+        With .NW.Solar_30
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .NW.Solar_45
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .NW.Solar_60
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .NW.Solar_90
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+
+        With .NO.Solar_30
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .NO.Solar_45
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .NO.Solar_60
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .NO.Solar_90
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+
+        With .N.Solar_30
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .N.Solar_45
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .N.Solar_60
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+        With .N.Solar_90
+          Input(1, .Januar)
+          Input(1, .Februar)
+          Input(1, .Maerz)
+          Input(1, .April)
+          Input(1, .Mai)
+          Input(1, .Juni)
+          Input(1, .Juli)
+          Input(1, .August)
+          Input(1, .September)
+          Input(1, .Oktober)
+          Input(1, .November)
+          Input(1, .Dezember)
+          Input(1, .Jahr)
+        End With
+
+      End With
+      ' The file is closed only on the success path. After an exception, file number 1 stays open
+      ' until the FileClose at the start of the next call.
+      FileClose(1)
+    Catch ex As Exception
+      ' The error is only shown to the user; the Sub returns normally, so the caller gets no
+      ' signal that loading failed. Fields read before the failure keep their new values and later
+      ' ones keep their previous values, which can leave Klimazone mixed. A file that ends early
+      ' or holds a field of the wrong type also arrives here.
+      MsgBox("Beim Einlesen der Datei ist es zu einem Fehler gekommen. (" & ex.Message & "-" & ex.StackTrace & ")")
+    End Try
+  End Sub
+
+End Module

@@ -1,0 +1,142 @@
+Public Class Steuerelement_WB2014_Seite_4
+    Public Structure VarSE
+        Dim DatenPfad As String
+
+        ''' <summary>
+        ''' Bildname
+        ''' </summary>
+        Dim EPASS_Bildname As String
+
+        ''' <summary>
+        ''' Ytong, Bimsstein, Xella
+        ''' </summary>
+        Dim EPASS_YTONG As Boolean
+    End Structure
+
+    Dim Steuerelement As VarSE
+
+    ''' <summary>
+    ''' Bildname
+    ''' </summary>
+    Public Property EPASS_Bildname() As String
+        Get
+            Return Steuerelement.EPASS_Bildname
+        End Get
+        Set(ByVal value As String)
+            Steuerelement.EPASS_Bildname = value
+        End Set
+    End Property
+
+
+    ''' <summary>
+    ''' Ytong, Bimsstein, Xella
+    ''' </summary>
+    Public Property EPASS_YTONG() As Boolean
+        Get
+            Return Steuerelement.EPASS_YTONG
+        End Get
+        Set(ByVal value As Boolean)
+            Steuerelement.EPASS_YTONG = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Verzeichnis
+    ''' </summary>
+    Public Property DatenPfad() As String
+        Get
+            Return Steuerelement.DatenPfad
+        End Get
+        Set(ByVal value As String)
+            Steuerelement.DatenPfad = value
+        End Set
+    End Property
+
+    Public Sub New()
+        InitializeComponent()
+        Me.SetStyle(ControlStyles.OptimizedDoubleBuffer Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.ResizeRedraw Or ControlStyles.UserPaint, True)
+        ' Clear runs before the first drawing, so DatenPfad already points to the application
+        ' folder before any save.
+        Clear()
+
+        Call Grafik_Aktualisieren()
+    End Sub
+
+
+    Public Sub Clear()
+        ' Only DatenPfad is reset; the image name and EPASS_YTONG keep their values.
+        Steuerelement.DatenPfad = My.Application.Info.DirectoryPath
+    End Sub
+
+    Public Sub Aktualisieren()
+        Call Grafik_Aktualisieren()
+    End Sub
+
+    ''' <summary>
+    ''' The bitmap size never changes; resizing only rebuilds it, and Zoom rescales it to the
+    ''' control.
+    ''' </summary>
+    Private Sub Bild_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
+        Call Grafik_Aktualisieren()
+    End Sub
+
+    Public Sub Picture()
+        Try
+            If Steuerelement.EPASS_Bildname = "" Then
+                MsgBox("Bitte einen Dateinamen definieren.")
+            End If
+            ' The path is DatenPfad\temp\Name.Png, so DatenPfad "C:\App" and name "Seite4" give
+            ' "C:\App\temp\Seite4.Png". The temp folder is not created here.
+            Me.PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\" + Steuerelement.EPASS_Bildname + ".Png", System.Drawing.Imaging.ImageFormat.Png)
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Public Sub Picture(ByVal Zusatz As Single)
+        Try
+            If Steuerelement.EPASS_Bildname = "" Then
+                MsgBox("Bitte einen Dateinamen definieren.")
+            End If
+            ' Zusatz is formatted with the current culture: name "Seite4" and Zusatz 2 give
+            ' "Seite4_2.Png", while 2.5 under a German culture gives "Seite4_2,5.Png".
+            Me.PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\" + Steuerelement.EPASS_Bildname & "_" & Zusatz & ".Png", System.Drawing.Imaging.ImageFormat.Png)
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub Grafik_Aktualisieren()
+        Try
+
+            Dim Arial_8 As New Font("Arial", 13, FontStyle.Regular)
+            Dim Arial_9 As New Font("Arial", 15, FontStyle.Regular)
+            Dim Arial_10 As New Font("Arial", 17, FontStyle.Regular)
+            Dim Arial_11 As New Font("Arial", 19, FontStyle.Regular)
+            Dim Arial_12 As New Font("Arial", 21, FontStyle.Regular)
+
+            Dim Black As New SolidBrush(Color.Black)
+            Dim Balken As New Pen(Color.Black, 2)
+
+            Dim _bmp As Bitmap
+            ' 1653 x 2339 px is A4 (210 x 297 mm) at about 200 dpi, since 210 / 25.4 * 200 ≈ 1653.
+            _bmp = New Bitmap(1653, 2339, Imaging.PixelFormat.Format32bppArgb) ' A4: 1653 x 2339 px, A3: 2339 x 3307 px
+
+            Dim _g As Graphics = Drawing.Graphics.FromImage(_bmp)
+            _g.Clear(Color.White)
+
+
+            _g.CompositingQuality = System.Drawing.Drawing2D.CompositingQuality.HighQuality
+            _g.TextRenderingHint = System.Drawing.Text.TextRenderingHint.ClearTypeGridFit
+
+            _g.SmoothingMode = System.Drawing.Drawing2D.SmoothingMode.HighQuality
+
+            ' The page resource is stretched onto the full bitmap whatever its own pixel size.
+            _g.DrawImage(My.Resources.WG2014_Seite_4, 0, 0, 1653, 2339)
+
+            PictureBox.Image = _bmp
+            ' Zoom keeps the A4 aspect ratio inside the control.
+            PictureBox.SizeMode = PictureBoxSizeMode.Zoom
+        Catch ex As Exception
+        End Try
+    End Sub
+
+End Class
