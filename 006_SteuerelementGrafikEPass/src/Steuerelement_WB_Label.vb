@@ -135,6 +135,13 @@ Public Class Steuerelement_WB_Label
         Grafik_Aktualisieren()
     End Sub
 
+    ''' <summary>
+    ''' The PictureBox fills the whole control, so its click is passed on as the control's Click.
+    ''' </summary>
+    Private Sub PictureBox_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox.Click
+        OnClick(e)
+    End Sub
+
     'Speichern der Grafik
     Public Sub Picture()
         Try
