@@ -100,7 +100,10 @@ Partial Public Class Class_18599_8_2018
     End Function
     Public Enum VarNutzung As Long
         Nutz = 1
+        Normalnutzung = Nutz
+        Normal = Nutz
         WE = 2
+        Wohnungsnutzung = WE
     End Enum
     Function Math_Min(Wert1 As Single, Wert2 As Single) As Single
 

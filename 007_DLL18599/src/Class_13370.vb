@@ -70,6 +70,7 @@ Public Class Class_13370
         ''' Gekennzeichnet durch einen beheizten Keller, der von einer aufgehenden Wand umschlossen wird. Diese Wand besitzt einen Mindestabstand von 0,5 m zum Fundament.
         ''' </summary>
         Keller_beheizt = 5
+        KG_Bodenplatte = Keller_beheizt
         ''' <summary>
         ''' Gekennzeichnet durch einen unbeheizten Keller, der von einer aufgehenden Wand umschlossen wird. Diese Wand besitzt einen Mindestabstand von 0,5 m zum Fundament.
         ''' </summary>

@@ -6,6 +6,14 @@ Imports System.Math
 Partial Public Class Class_18599_8_2014
 
     Public Konstante As DLL_Structure.Class_Structure.VarKonstante
+    ''' <summary>
+    ''' Days of each month, as Konstante holds them.
+    ''' </summary>
+    Private ReadOnly Property Anzahl_Tage As VarErgebnisse
+        Get
+            Return Konstante.Anzahl_Tage
+        End Get
+    End Property
 
 #Region "Variablen Deklaration"
 
@@ -15,7 +23,9 @@ Partial Public Class Class_18599_8_2014
     ''' </summary>
     Public Enum VarNutzung As Long
         Nutz = 1
+        Normal = Nutz
         WE = 2
+        Wohneinheiten = WE
     End Enum
 
 

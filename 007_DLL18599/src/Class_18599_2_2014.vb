@@ -4,6 +4,14 @@ Option Explicit On
 Imports DLL_Structure.Class_Structure
 Partial Public Class Class_18599_2_2014
 	Public Konstante As VarKonstante
+    ''' <summary>
+    ''' Days of each month, as Konstante holds them.
+    ''' </summary>
+    Private ReadOnly Property Anzahl_Tage As VarErgebnisse
+        Get
+            Return Konstante.Anzahl_Tage
+        End Get
+    End Property
 	''' <summary>
 	''' Used only as a ReDim upper bound in Clear. With Option Strict Off the Single is
 	''' converted to an integer index, so keep it a whole number.

@@ -5,7 +5,6 @@ Imports DLL_Structure.Class_Structure
 Imports VB = Microsoft.VisualBasic
 
 Partial Public Class Class_18599_2_2018
-    Public DLL_Anbau As Boolean
 
     ''' <summary>
     ''' Returns the outdoor-air volume flow for the usage or weekend profile. A Nutzung other than

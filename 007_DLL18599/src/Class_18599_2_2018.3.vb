@@ -4,11 +4,6 @@ Imports DLL_Structure.Class_Structure
 Partial Public Class Class_18599_2_2018
 #Region "Variablen"
 
-    ''' <summary>
-    ''' Selects the residential or non-residential air change rates and the ventilation terms in
-    ''' Berechnung_Q_h_max.
-    ''' </summary>
-    Public DLL_Wohnbau As Boolean
 
 #End Region
 

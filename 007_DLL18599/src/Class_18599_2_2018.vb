@@ -4,6 +4,14 @@ Partial Public Class Class_18599_2_2018
 
     'Globale Deklarationen
     Public Konstante As VarKonstante      'Konstante Variablen für 18599_2_2018
+    ''' <summary>
+    ''' Days of each month, as Konstante holds them.
+    ''' </summary>
+    Private ReadOnly Property Anzahl_Tage As VarErgebnisse
+        Get
+            Return Konstante.Anzahl_Tage
+        End Get
+    End Property
 
     ''' <summary>
     ''' These sizes are upper bounds for ReDim, not counts. The Single is converted to an integer

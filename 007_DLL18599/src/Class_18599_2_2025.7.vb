@@ -379,13 +379,8 @@ Partial Public Class Class_18599_2_2025
 
 #Region "18599-6_2018 Berechnung der thermischen Verluste durch Transmission (ohne 4.2.4 Fensterabdeckungen (Rolladenkästen)"
 
-    Public Enum VarNutzung
-        MechanischeBelueftung
-        Naturlueftung
-    End Enum
-
     ''' <summary>
-    ''' Takes the kind of ventilation, mechanical or natural, as the only input.
+    ''' Takes the usage, Nutz or WE, as the only input.
     ''' </summary>
     Public Function Berechnung_H_V_z_Fx(Nutzung As VarNutzung) As Single
     End Function

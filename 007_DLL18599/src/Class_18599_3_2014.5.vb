@@ -22,7 +22,9 @@ Partial Public Class Class_18599_3_2014
 
     Public Enum VarNutzung As Long
         Nutz = 1
+        Nutzung_Normal = Nutz
         WE = 2
+        Nutzung_WE = WE
     End Enum
 #End Region
 End Class

@@ -268,48 +268,48 @@ Partial Public Class Class_18599_3_2018
                 ' day count of each month, scaled by the zone's balance share for that usage.
                 Select Case Nutzung
                     Case VarNutzung.Nutz
-                        .PV_ZUL_Normal = PV_ZUL
-                        .PV_ABL_Normal = PV_ABL
+                        DLL_Zone_Ergebnisse.PV_ZUL_Normal = PV_ZUL
+                        DLL_Zone_Ergebnisse.PV_ABL_Normal = PV_ABL
 
 
                         ' Auxiliary energy = (supply + exhaust power) × daily hours × days in
                         ' month / 1000 × balance share. Example: 1000 + 500, 12 hours, 31 days and
                         ' share 0.7 give 1500 × 12 × 31 / 1000 × 0.7 = 390.6.
-                        .Q_v_f_BW_aux_Normal.Januar = (.PV_ZUL_Normal.Januar + .PV_ABL_Normal.Januar) * h_t_RLT_a * Konstante.Anzahl_Tage.Januar / 1000 * DLL_Zone.Bilanzanteil_Normal
-                        .Q_v_f_BW_aux_Normal.Februar = (.PV_ZUL_Normal.Februar + .PV_ABL_Normal.Februar) * h_t_RLT_a * Konstante.Anzahl_Tage.Februar / 1000 * DLL_Zone.Bilanzanteil_Normal
-                        .Q_v_f_BW_aux_Normal.Maerz = (.PV_ZUL_Normal.Maerz + .PV_ABL_Normal.Maerz) * h_t_RLT_a * Konstante.Anzahl_Tage.Maerz / 1000 * DLL_Zone.Bilanzanteil_Normal
-                        .Q_v_f_BW_aux_Normal.April = (.PV_ZUL_Normal.April + .PV_ABL_Normal.April) * h_t_RLT_a * Konstante.Anzahl_Tage.April / 1000 * DLL_Zone.Bilanzanteil_Normal
-                        .Q_v_f_BW_aux_Normal.Mai = (.PV_ZUL_Normal.Mai + .PV_ABL_Normal.Mai) * h_t_RLT_a * Konstante.Anzahl_Tage.Mai / 1000 * DLL_Zone.Bilanzanteil_Normal
-                        .Q_v_f_BW_aux_Normal.Juni = (.PV_ZUL_Normal.Juni + .PV_ABL_Normal.Juni) * h_t_RLT_a * Konstante.Anzahl_Tage.Juni / 1000 * DLL_Zone.Bilanzanteil_Normal
-                        .Q_v_f_BW_aux_Normal.Juli = (.PV_ZUL_Normal.Juli + .PV_ABL_Normal.Juli) * h_t_RLT_a * Konstante.Anzahl_Tage.Juli / 1000 * DLL_Zone.Bilanzanteil_Normal
-                        .Q_v_f_BW_aux_Normal.August = (.PV_ZUL_Normal.August + .PV_ABL_Normal.August) * h_t_RLT_a * Konstante.Anzahl_Tage.August / 1000 * DLL_Zone.Bilanzanteil_Normal
-                        .Q_v_f_BW_aux_Normal.September = (.PV_ZUL_Normal.September + .PV_ABL_Normal.September) * h_t_RLT_a * Konstante.Anzahl_Tage.September / 1000 * DLL_Zone.Bilanzanteil_Normal
-                        .Q_v_f_BW_aux_Normal.Oktober = (.PV_ZUL_Normal.Oktober + .PV_ABL_Normal.Oktober) * h_t_RLT_a * Konstante.Anzahl_Tage.Oktober / 1000 * DLL_Zone.Bilanzanteil_Normal
-                        .Q_v_f_BW_aux_Normal.November = (.PV_ZUL_Normal.November + .PV_ABL_Normal.November) * h_t_RLT_a * Konstante.Anzahl_Tage.November / 1000 * DLL_Zone.Bilanzanteil_Normal
-                        .Q_v_f_BW_aux_Normal.Dezember = (.PV_ZUL_Normal.Dezember + .PV_ABL_Normal.Dezember) * h_t_RLT_a * Konstante.Anzahl_Tage.Dezember / 1000 * DLL_Zone.Bilanzanteil_Normal
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.Januar = (DLL_Zone_Ergebnisse.PV_ZUL_Normal.Januar + DLL_Zone_Ergebnisse.PV_ABL_Normal.Januar) * h_t_RLT_a * Konstante.Anzahl_Tage.Januar / 1000 * DLL_Zone.Bilanzanteil_Normal
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.Februar = (DLL_Zone_Ergebnisse.PV_ZUL_Normal.Februar + DLL_Zone_Ergebnisse.PV_ABL_Normal.Februar) * h_t_RLT_a * Konstante.Anzahl_Tage.Februar / 1000 * DLL_Zone.Bilanzanteil_Normal
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.Maerz = (DLL_Zone_Ergebnisse.PV_ZUL_Normal.Maerz + DLL_Zone_Ergebnisse.PV_ABL_Normal.Maerz) * h_t_RLT_a * Konstante.Anzahl_Tage.Maerz / 1000 * DLL_Zone.Bilanzanteil_Normal
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.April = (DLL_Zone_Ergebnisse.PV_ZUL_Normal.April + DLL_Zone_Ergebnisse.PV_ABL_Normal.April) * h_t_RLT_a * Konstante.Anzahl_Tage.April / 1000 * DLL_Zone.Bilanzanteil_Normal
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.Mai = (DLL_Zone_Ergebnisse.PV_ZUL_Normal.Mai + DLL_Zone_Ergebnisse.PV_ABL_Normal.Mai) * h_t_RLT_a * Konstante.Anzahl_Tage.Mai / 1000 * DLL_Zone.Bilanzanteil_Normal
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.Juni = (DLL_Zone_Ergebnisse.PV_ZUL_Normal.Juni + DLL_Zone_Ergebnisse.PV_ABL_Normal.Juni) * h_t_RLT_a * Konstante.Anzahl_Tage.Juni / 1000 * DLL_Zone.Bilanzanteil_Normal
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.Juli = (DLL_Zone_Ergebnisse.PV_ZUL_Normal.Juli + DLL_Zone_Ergebnisse.PV_ABL_Normal.Juli) * h_t_RLT_a * Konstante.Anzahl_Tage.Juli / 1000 * DLL_Zone.Bilanzanteil_Normal
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.August = (DLL_Zone_Ergebnisse.PV_ZUL_Normal.August + DLL_Zone_Ergebnisse.PV_ABL_Normal.August) * h_t_RLT_a * Konstante.Anzahl_Tage.August / 1000 * DLL_Zone.Bilanzanteil_Normal
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.September = (DLL_Zone_Ergebnisse.PV_ZUL_Normal.September + DLL_Zone_Ergebnisse.PV_ABL_Normal.September) * h_t_RLT_a * Konstante.Anzahl_Tage.September / 1000 * DLL_Zone.Bilanzanteil_Normal
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.Oktober = (DLL_Zone_Ergebnisse.PV_ZUL_Normal.Oktober + DLL_Zone_Ergebnisse.PV_ABL_Normal.Oktober) * h_t_RLT_a * Konstante.Anzahl_Tage.Oktober / 1000 * DLL_Zone.Bilanzanteil_Normal
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.November = (DLL_Zone_Ergebnisse.PV_ZUL_Normal.November + DLL_Zone_Ergebnisse.PV_ABL_Normal.November) * h_t_RLT_a * Konstante.Anzahl_Tage.November / 1000 * DLL_Zone.Bilanzanteil_Normal
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.Dezember = (DLL_Zone_Ergebnisse.PV_ZUL_Normal.Dezember + DLL_Zone_Ergebnisse.PV_ABL_Normal.Dezember) * h_t_RLT_a * Konstante.Anzahl_Tage.Dezember / 1000 * DLL_Zone.Bilanzanteil_Normal
                         ' The yearly value is summed from the twelve months. It must stay after
                         ' all monthly assignments.
-                        .Q_v_f_BW_aux_Normal.Jahr = Me.Jahressumme(.Q_v_f_BW_aux_Normal)
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal)
 
                     Case VarNutzung.WE
-                        .PV_ZUL_WE = PV_ZUL
-                        .PV_ABL_WE = PV_ABL
+                        DLL_Zone_Ergebnisse.PV_ZUL_WE = PV_ZUL
+                        DLL_Zone_Ergebnisse.PV_ABL_WE = PV_ABL
 
                         ' Weekend auxiliary energy uses the same calendar day counts as the normal
                         ' case. It differs only through the weekend hours and Bilanzanteil_WE.
-                        .Q_v_f_BW_aux_WE.Januar = (.PV_ZUL_WE.Januar + .PV_ABL_WE.Januar) * h_t_RLT_a * Konstante.Anzahl_Tage.Januar / 1000 * DLL_Zone.Bilanzanteil_WE
-                        .Q_v_f_BW_aux_WE.Februar = (.PV_ZUL_WE.Februar + .PV_ABL_WE.Februar) * h_t_RLT_a * Konstante.Anzahl_Tage.Februar / 1000 * DLL_Zone.Bilanzanteil_WE
-                        .Q_v_f_BW_aux_WE.Maerz = (.PV_ZUL_WE.Maerz + .PV_ABL_WE.Maerz) * h_t_RLT_a * Konstante.Anzahl_Tage.Maerz / 1000 * DLL_Zone.Bilanzanteil_WE
-                        .Q_v_f_BW_aux_WE.April = (.PV_ZUL_WE.April + .PV_ABL_WE.April) * h_t_RLT_a * Konstante.Anzahl_Tage.April / 1000 * DLL_Zone.Bilanzanteil_WE
-                        .Q_v_f_BW_aux_WE.Mai = (.PV_ZUL_WE.Mai + .PV_ABL_WE.Mai) * h_t_RLT_a * Konstante.Anzahl_Tage.Mai / 1000 * DLL_Zone.Bilanzanteil_WE
-                        .Q_v_f_BW_aux_WE.Juni = (.PV_ZUL_WE.Juni + .PV_ABL_WE.Juni) * h_t_RLT_a * Konstante.Anzahl_Tage.Juni / 1000 * DLL_Zone.Bilanzanteil_WE
-                        .Q_v_f_BW_aux_WE.Juli = (.PV_ZUL_WE.Juli + .PV_ABL_WE.Juli) * h_t_RLT_a * Konstante.Anzahl_Tage.Juli / 1000 * DLL_Zone.Bilanzanteil_WE
-                        .Q_v_f_BW_aux_WE.August = (.PV_ZUL_WE.August + .PV_ABL_WE.August) * h_t_RLT_a * Konstante.Anzahl_Tage.August / 1000 * DLL_Zone.Bilanzanteil_WE
-                        .Q_v_f_BW_aux_WE.September = (.PV_ZUL_WE.September + .PV_ABL_WE.September) * h_t_RLT_a * Konstante.Anzahl_Tage.September / 1000 * DLL_Zone.Bilanzanteil_WE
-                        .Q_v_f_BW_aux_WE.Oktober = (.PV_ZUL_WE.Oktober + .PV_ABL_WE.Oktober) * h_t_RLT_a * Konstante.Anzahl_Tage.Oktober / 1000 * DLL_Zone.Bilanzanteil_WE
-                        .Q_v_f_BW_aux_WE.November = (.PV_ZUL_WE.November + .PV_ABL_WE.November) * h_t_RLT_a * Konstante.Anzahl_Tage.November / 1000 * DLL_Zone.Bilanzanteil_WE
-                        .Q_v_f_BW_aux_WE.Dezember = (.PV_ZUL_WE.Dezember + .PV_ABL_WE.Dezember) * h_t_RLT_a * Konstante.Anzahl_Tage.Dezember / 1000 * DLL_Zone.Bilanzanteil_WE
-                        .Q_v_f_BW_aux_WE.Jahr = Me.Jahressumme(.Q_v_f_BW_aux_WE)
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.Januar = (DLL_Zone_Ergebnisse.PV_ZUL_WE.Januar + DLL_Zone_Ergebnisse.PV_ABL_WE.Januar) * h_t_RLT_a * Konstante.Anzahl_Tage.Januar / 1000 * DLL_Zone.Bilanzanteil_WE
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.Februar = (DLL_Zone_Ergebnisse.PV_ZUL_WE.Februar + DLL_Zone_Ergebnisse.PV_ABL_WE.Februar) * h_t_RLT_a * Konstante.Anzahl_Tage.Februar / 1000 * DLL_Zone.Bilanzanteil_WE
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.Maerz = (DLL_Zone_Ergebnisse.PV_ZUL_WE.Maerz + DLL_Zone_Ergebnisse.PV_ABL_WE.Maerz) * h_t_RLT_a * Konstante.Anzahl_Tage.Maerz / 1000 * DLL_Zone.Bilanzanteil_WE
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.April = (DLL_Zone_Ergebnisse.PV_ZUL_WE.April + DLL_Zone_Ergebnisse.PV_ABL_WE.April) * h_t_RLT_a * Konstante.Anzahl_Tage.April / 1000 * DLL_Zone.Bilanzanteil_WE
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.Mai = (DLL_Zone_Ergebnisse.PV_ZUL_WE.Mai + DLL_Zone_Ergebnisse.PV_ABL_WE.Mai) * h_t_RLT_a * Konstante.Anzahl_Tage.Mai / 1000 * DLL_Zone.Bilanzanteil_WE
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.Juni = (DLL_Zone_Ergebnisse.PV_ZUL_WE.Juni + DLL_Zone_Ergebnisse.PV_ABL_WE.Juni) * h_t_RLT_a * Konstante.Anzahl_Tage.Juni / 1000 * DLL_Zone.Bilanzanteil_WE
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.Juli = (DLL_Zone_Ergebnisse.PV_ZUL_WE.Juli + DLL_Zone_Ergebnisse.PV_ABL_WE.Juli) * h_t_RLT_a * Konstante.Anzahl_Tage.Juli / 1000 * DLL_Zone.Bilanzanteil_WE
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.August = (DLL_Zone_Ergebnisse.PV_ZUL_WE.August + DLL_Zone_Ergebnisse.PV_ABL_WE.August) * h_t_RLT_a * Konstante.Anzahl_Tage.August / 1000 * DLL_Zone.Bilanzanteil_WE
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.September = (DLL_Zone_Ergebnisse.PV_ZUL_WE.September + DLL_Zone_Ergebnisse.PV_ABL_WE.September) * h_t_RLT_a * Konstante.Anzahl_Tage.September / 1000 * DLL_Zone.Bilanzanteil_WE
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.Oktober = (DLL_Zone_Ergebnisse.PV_ZUL_WE.Oktober + DLL_Zone_Ergebnisse.PV_ABL_WE.Oktober) * h_t_RLT_a * Konstante.Anzahl_Tage.Oktober / 1000 * DLL_Zone.Bilanzanteil_WE
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.November = (DLL_Zone_Ergebnisse.PV_ZUL_WE.November + DLL_Zone_Ergebnisse.PV_ABL_WE.November) * h_t_RLT_a * Konstante.Anzahl_Tage.November / 1000 * DLL_Zone.Bilanzanteil_WE
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.Dezember = (DLL_Zone_Ergebnisse.PV_ZUL_WE.Dezember + DLL_Zone_Ergebnisse.PV_ABL_WE.Dezember) * h_t_RLT_a * Konstante.Anzahl_Tage.Dezember / 1000 * DLL_Zone.Bilanzanteil_WE
+                        DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE)
 
 
                 End Select
@@ -332,9 +332,9 @@ Partial Public Class Class_18599_3_2018
                         ' The auxiliary final energy is converted with Faktor_fHS_HI into a second
                         ' record, the _HW one. The _BW record stays as it is and is the one used
                         ' for primary energy.
-                        .Q_v_f_HW_aux_Normal = Me.Berechnung_Heizwert(.Q_v_f_BW_aux_Normal, PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_f_HW_aux_Normal = Me.Berechnung_Heizwert(DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal, PEF_f_HS_Hu)
                     Case VarNutzung.WE
-                        .Q_v_f_HW_aux_WE = Me.Berechnung_Heizwert(.Q_v_f_BW_aux_WE, PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_f_HW_aux_WE = Me.Berechnung_Heizwert(DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE, PEF_f_HS_Hu)
                 End Select
                 Select Case Nutzung
                     Case VarNutzung.Nutz
@@ -342,34 +342,34 @@ Partial Public Class Class_18599_3_2018
                         ' Primary energy = final energy × f_PE_nren / PEF_f_HS_Hu. Example: 390.6
                         ' with factors 1.8 and 1.0 gives 703.08. A factor PEF_f_HS_Hu of 0 gives
                         ' Infinity or NaN, not an exception.
-                        .Q_v_p_aux_Normal.Januar = .Q_v_f_BW_aux_Normal.Januar * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_Normal.Februar = .Q_v_f_BW_aux_Normal.Februar * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_Normal.Maerz = .Q_v_f_BW_aux_Normal.Maerz * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_Normal.April = .Q_v_f_BW_aux_Normal.April * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_Normal.Mai = .Q_v_f_BW_aux_Normal.Mai * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_Normal.Juni = .Q_v_f_BW_aux_Normal.Juni * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_Normal.Juli = .Q_v_f_BW_aux_Normal.Juli * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_Normal.August = .Q_v_f_BW_aux_Normal.August * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_Normal.September = .Q_v_f_BW_aux_Normal.September * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_Normal.Oktober = .Q_v_f_BW_aux_Normal.Oktober * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_Normal.November = .Q_v_f_BW_aux_Normal.November * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_Normal.Dezember = .Q_v_f_BW_aux_Normal.Dezember * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_Normal.Jahr = Me.Jahressumme(.Q_v_p_aux_Normal)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_Normal.Januar = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.Januar * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_Normal.Februar = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.Februar * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_Normal.Maerz = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.Maerz * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_Normal.April = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.April * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_Normal.Mai = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.Mai * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_Normal.Juni = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.Juni * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_Normal.Juli = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.Juli * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_Normal.August = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.August * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_Normal.September = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.September * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_Normal.Oktober = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.Oktober * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_Normal.November = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.November * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_Normal.Dezember = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.Dezember * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_Normal.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_v_p_aux_Normal)
                     Case VarNutzung.WE
 
-                        .Q_v_p_aux_WE.Januar = .Q_v_f_BW_aux_WE.Januar * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_WE.Februar = .Q_v_f_BW_aux_WE.Februar * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_WE.Maerz = .Q_v_f_BW_aux_WE.Maerz * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_WE.April = .Q_v_f_BW_aux_WE.April * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_WE.Mai = .Q_v_f_BW_aux_WE.Mai * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_WE.Juni = .Q_v_f_BW_aux_WE.Juni * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_WE.Juli = .Q_v_f_BW_aux_WE.Juli * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_WE.August = .Q_v_f_BW_aux_WE.August * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_WE.September = .Q_v_f_BW_aux_WE.September * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_WE.Oktober = .Q_v_f_BW_aux_WE.Oktober * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_WE.November = .Q_v_f_BW_aux_WE.November * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_WE.Dezember = .Q_v_f_BW_aux_WE.Dezember * (f_PE_nren / PEF_f_HS_Hu)
-                        .Q_v_p_aux_WE.Jahr = Me.Jahressumme(.Q_v_p_aux_WE)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_WE.Januar = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.Januar * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_WE.Februar = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.Februar * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_WE.Maerz = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.Maerz * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_WE.April = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.April * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_WE.Mai = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.Mai * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_WE.Juni = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.Juni * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_WE.Juli = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.Juli * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_WE.August = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.August * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_WE.September = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.September * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_WE.Oktober = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.Oktober * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_WE.November = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.November * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_WE.Dezember = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE.Dezember * (f_PE_nren / PEF_f_HS_Hu)
+                        DLL_Zone_Ergebnisse.Q_v_p_aux_WE.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_v_p_aux_WE)
                 End Select
 
                 ' Both airflows are only read here. V_mech_b and v_V_mech in the usage's
@@ -381,11 +381,11 @@ Partial Public Class Class_18599_3_2018
                 Select Case Nutzung
                     Case VarNutzung.Nutz
                         V_mech_b = .Luftaufbereitung_Normal_Werte.V_mech_b
-                        Q_v_f_BW_aux = .Q_v_f_BW_aux_Normal
+                        Q_v_f_BW_aux = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal
                         v_V_mech_begrenzt = .Luftaufbereitung_Normal_Werte.v_V_mech
                     Case VarNutzung.WE
                         V_mech_b = .Luftaufbereitung_WE_Werte.V_mech_b
-                        Q_v_f_BW_aux = .Q_v_f_BW_aux_WE
+                        Q_v_f_BW_aux = DLL_Zone_Ergebnisse.Q_v_f_BW_aux_WE
                         v_V_mech_begrenzt = .Luftaufbereitung_WE_Werte.v_V_mech
                 End Select
 
@@ -616,134 +616,134 @@ Partial Public Class Class_18599_3_2018
                             ' Specific heating demand = corrected qH × hours / 12 × f_nutz_h ×
                             ' balance share. Example: 20, 16 hours, 1.0215 and share 1 give 20 ×
                             ' 1.3333 × 1.0215 ≈ 27.24.
-                            .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.Januar = Tabelle_A.Waerme_qH.Januar * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.Februar = Tabelle_A.Waerme_qH.Februar * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.Maerz = Tabelle_A.Waerme_qH.Maerz * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.April = Tabelle_A.Waerme_qH.April * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.Mai = Tabelle_A.Waerme_qH.Mai * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.Juni = Tabelle_A.Waerme_qH.Juni * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.Juli = Tabelle_A.Waerme_qH.Juli * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.August = Tabelle_A.Waerme_qH.August * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.September = Tabelle_A.Waerme_qH.September * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.Oktober = Tabelle_A.Waerme_qH.Oktober * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.November = Tabelle_A.Waerme_qH.November * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.Dezember = Tabelle_A.Waerme_qH.Dezember * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_h_Normal.Januar = Tabelle_A.Waerme_qH.Januar * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_h_Normal.Februar = Tabelle_A.Waerme_qH.Februar * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_h_Normal.Maerz = Tabelle_A.Waerme_qH.Maerz * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_h_Normal.April = Tabelle_A.Waerme_qH.April * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_h_Normal.Mai = Tabelle_A.Waerme_qH.Mai * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_h_Normal.Juni = Tabelle_A.Waerme_qH.Juni * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_h_Normal.Juli = Tabelle_A.Waerme_qH.Juli * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_h_Normal.August = Tabelle_A.Waerme_qH.August * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_h_Normal.September = Tabelle_A.Waerme_qH.September * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_h_Normal.Oktober = Tabelle_A.Waerme_qH.Oktober * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_h_Normal.November = Tabelle_A.Waerme_qH.November * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_h_Normal.Dezember = Tabelle_A.Waerme_qH.Dezember * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_Normal
 
 
                             ' Heat supplied by the heating coil = specific demand × airflow /
                             ' 1000. Example: 27.24 × 3600 / 1000 ≈ 98.06.
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Januar = .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.Januar * V_mech_b.Januar / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Februar = .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.Februar * V_mech_b.Februar / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Maerz = .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.Maerz * V_mech_b.Maerz / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.April = .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.April * V_mech_b.April / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Mai = .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.Mai * V_mech_b.Mai / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Juni = .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.Juni * V_mech_b.Juni / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Juli = .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.Juli * V_mech_b.Juli / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.August = .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.August * V_mech_b.August / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.September = .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.September * V_mech_b.September / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Oktober = .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.Oktober * V_mech_b.Oktober / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.November = .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.November * V_mech_b.November / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Dezember = .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal.Dezember * V_mech_b.Dezember / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Jahr = Me.Jahressumme(.Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal)
+                            DLL_Zone_Ergebnisse.Q_vh_b_Normal.Januar = DLL_Zone_Ergebnisse.q_h_Normal.Januar * V_mech_b.Januar / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_Normal.Februar = DLL_Zone_Ergebnisse.q_h_Normal.Februar * V_mech_b.Februar / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_Normal.Maerz = DLL_Zone_Ergebnisse.q_h_Normal.Maerz * V_mech_b.Maerz / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_Normal.April = DLL_Zone_Ergebnisse.q_h_Normal.April * V_mech_b.April / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_Normal.Mai = DLL_Zone_Ergebnisse.q_h_Normal.Mai * V_mech_b.Mai / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_Normal.Juni = DLL_Zone_Ergebnisse.q_h_Normal.Juni * V_mech_b.Juni / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_Normal.Juli = DLL_Zone_Ergebnisse.q_h_Normal.Juli * V_mech_b.Juli / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_Normal.August = DLL_Zone_Ergebnisse.q_h_Normal.August * V_mech_b.August / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_Normal.September = DLL_Zone_Ergebnisse.q_h_Normal.September * V_mech_b.September / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_Normal.Oktober = DLL_Zone_Ergebnisse.q_h_Normal.Oktober * V_mech_b.Oktober / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_Normal.November = DLL_Zone_Ergebnisse.q_h_Normal.November * V_mech_b.November / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_Normal.Dezember = DLL_Zone_Ergebnisse.q_h_Normal.Dezember * V_mech_b.Dezember / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_Normal.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_vh_b_Normal)
 
                             ' Transfer losses are the share of supplied heat not covered by the
                             ' transfer efficiency. Example: 0.95 gives 0.05 × 98.06 ≈ 4.90. An
                             ' efficiency above 1 makes this negative and lowers the final energy.
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.Januar = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Januar
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.Februar = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Februar
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.Maerz = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Maerz
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.April = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.April
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.Mai = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Mai
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.Juni = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Juni
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.Juli = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Juli
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.August = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.August
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.September = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.September
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.Oktober = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Oktober
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.November = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.November
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.Dezember = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Dezember
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.Jahr = Me.Jahressumme(.Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal)
+                            DLL_Zone_Ergebnisse.Q_vh_ce_Normal.Januar = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_Normal.Januar
+                            DLL_Zone_Ergebnisse.Q_vh_ce_Normal.Februar = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_Normal.Februar
+                            DLL_Zone_Ergebnisse.Q_vh_ce_Normal.Maerz = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_Normal.Maerz
+                            DLL_Zone_Ergebnisse.Q_vh_ce_Normal.April = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_Normal.April
+                            DLL_Zone_Ergebnisse.Q_vh_ce_Normal.Mai = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_Normal.Mai
+                            DLL_Zone_Ergebnisse.Q_vh_ce_Normal.Juni = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_Normal.Juni
+                            DLL_Zone_Ergebnisse.Q_vh_ce_Normal.Juli = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_Normal.Juli
+                            DLL_Zone_Ergebnisse.Q_vh_ce_Normal.August = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_Normal.August
+                            DLL_Zone_Ergebnisse.Q_vh_ce_Normal.September = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_Normal.September
+                            DLL_Zone_Ergebnisse.Q_vh_ce_Normal.Oktober = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_Normal.Oktober
+                            DLL_Zone_Ergebnisse.Q_vh_ce_Normal.November = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_Normal.November
+                            DLL_Zone_Ergebnisse.Q_vh_ce_Normal.Dezember = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_Normal.Dezember
+                            DLL_Zone_Ergebnisse.Q_vh_ce_Normal.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_vh_ce_Normal)
 
                             ' Distribution losses are always zero here. They are still added below
                             ' so the final energy keeps the b + ce + d form.
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_d_Normal = Me.Nullnummer(0)
+                            DLL_Zone_Ergebnisse.Q_vh_d_Normal = Me.Nullnummer(0)
                             ' Final energy = supplied heat + transfer losses + distribution
                             ' losses. Example: 98.06 + 4.90 + 0 = 102.96.
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.Januar = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Januar + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.Januar + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_d_Normal.Januar
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.Februar = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Februar + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.Februar + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_d_Normal.Februar
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.Maerz = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Maerz + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.Maerz + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_d_Normal.Maerz
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.April = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.April + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.April + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_d_Normal.April
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.Mai = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Mai + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.Mai + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_d_Normal.Mai
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.Juni = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Juni + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.Juni + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_d_Normal.Juni
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.Juli = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Juli + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.Juli + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_d_Normal.Juli
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.August = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.August + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.August + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_d_Normal.August
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.September = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.September + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.September + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_d_Normal.September
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.Oktober = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Oktober + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.Oktober + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_d_Normal.Oktober
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.November = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.November + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.November + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_d_Normal.November
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.Dezember = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal.Dezember + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal.Dezember + .Luftaufbereitung_Normal_Ergebnisse.Q_vh_d_Normal.Dezember
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.Jahr = Me.Jahressumme(.Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal)
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.Januar = DLL_Zone_Ergebnisse.Q_vh_b_Normal.Januar + DLL_Zone_Ergebnisse.Q_vh_ce_Normal.Januar + DLL_Zone_Ergebnisse.Q_vh_d_Normal.Januar
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.Februar = DLL_Zone_Ergebnisse.Q_vh_b_Normal.Februar + DLL_Zone_Ergebnisse.Q_vh_ce_Normal.Februar + DLL_Zone_Ergebnisse.Q_vh_d_Normal.Februar
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.Maerz = DLL_Zone_Ergebnisse.Q_vh_b_Normal.Maerz + DLL_Zone_Ergebnisse.Q_vh_ce_Normal.Maerz + DLL_Zone_Ergebnisse.Q_vh_d_Normal.Maerz
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.April = DLL_Zone_Ergebnisse.Q_vh_b_Normal.April + DLL_Zone_Ergebnisse.Q_vh_ce_Normal.April + DLL_Zone_Ergebnisse.Q_vh_d_Normal.April
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.Mai = DLL_Zone_Ergebnisse.Q_vh_b_Normal.Mai + DLL_Zone_Ergebnisse.Q_vh_ce_Normal.Mai + DLL_Zone_Ergebnisse.Q_vh_d_Normal.Mai
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.Juni = DLL_Zone_Ergebnisse.Q_vh_b_Normal.Juni + DLL_Zone_Ergebnisse.Q_vh_ce_Normal.Juni + DLL_Zone_Ergebnisse.Q_vh_d_Normal.Juni
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.Juli = DLL_Zone_Ergebnisse.Q_vh_b_Normal.Juli + DLL_Zone_Ergebnisse.Q_vh_ce_Normal.Juli + DLL_Zone_Ergebnisse.Q_vh_d_Normal.Juli
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.August = DLL_Zone_Ergebnisse.Q_vh_b_Normal.August + DLL_Zone_Ergebnisse.Q_vh_ce_Normal.August + DLL_Zone_Ergebnisse.Q_vh_d_Normal.August
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.September = DLL_Zone_Ergebnisse.Q_vh_b_Normal.September + DLL_Zone_Ergebnisse.Q_vh_ce_Normal.September + DLL_Zone_Ergebnisse.Q_vh_d_Normal.September
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.Oktober = DLL_Zone_Ergebnisse.Q_vh_b_Normal.Oktober + DLL_Zone_Ergebnisse.Q_vh_ce_Normal.Oktober + DLL_Zone_Ergebnisse.Q_vh_d_Normal.Oktober
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.November = DLL_Zone_Ergebnisse.Q_vh_b_Normal.November + DLL_Zone_Ergebnisse.Q_vh_ce_Normal.November + DLL_Zone_Ergebnisse.Q_vh_d_Normal.November
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.Dezember = DLL_Zone_Ergebnisse.Q_vh_b_Normal.Dezember + DLL_Zone_Ergebnisse.Q_vh_ce_Normal.Dezember + DLL_Zone_Ergebnisse.Q_vh_d_Normal.Dezember
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal)
 
                         Case VarNutzung.WE
                             ' The weekend heating chain uses the same corrected table values,
                             ' hours and airflow as the normal case. The only difference is
                             ' Bilanzanteil_WE.
-                            .Luftaufbereitung_WE_Ergebnisse.q_h_WE.Januar = Tabelle_A.Waerme_qH.Januar * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_h_WE.Februar = Tabelle_A.Waerme_qH.Februar * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_h_WE.Maerz = Tabelle_A.Waerme_qH.Maerz * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_h_WE.Januar = Tabelle_A.Waerme_qH.Januar * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_h_WE.Februar = Tabelle_A.Waerme_qH.Februar * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_h_WE.Maerz = Tabelle_A.Waerme_qH.Maerz * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_WE
                             ' DLL_zone and DLL_Zone name the same member, because Visual Basic
                             ' identifiers are not case sensitive.
-                            .Luftaufbereitung_WE_Ergebnisse.q_h_WE.April = Tabelle_A.Waerme_qH.April * (h_t_RLT_a / 12) * f_nutz_h * DLL_zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_h_WE.Mai = Tabelle_A.Waerme_qH.Mai * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_h_WE.Juni = Tabelle_A.Waerme_qH.Juni * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_h_WE.Juli = Tabelle_A.Waerme_qH.Juli * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_h_WE.August = Tabelle_A.Waerme_qH.August * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_h_WE.September = Tabelle_A.Waerme_qH.September * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_h_WE.Oktober = Tabelle_A.Waerme_qH.Oktober * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_h_WE.November = Tabelle_A.Waerme_qH.November * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_h_WE.Dezember = Tabelle_A.Waerme_qH.Dezember * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_h_WE.April = Tabelle_A.Waerme_qH.April * (h_t_RLT_a / 12) * f_nutz_h * DLL_zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_h_WE.Mai = Tabelle_A.Waerme_qH.Mai * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_h_WE.Juni = Tabelle_A.Waerme_qH.Juni * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_h_WE.Juli = Tabelle_A.Waerme_qH.Juli * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_h_WE.August = Tabelle_A.Waerme_qH.August * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_h_WE.September = Tabelle_A.Waerme_qH.September * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_h_WE.Oktober = Tabelle_A.Waerme_qH.Oktober * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_h_WE.November = Tabelle_A.Waerme_qH.November * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_h_WE.Dezember = Tabelle_A.Waerme_qH.Dezember * (h_t_RLT_a / 12) * f_nutz_h * DLL_Zone.Bilanzanteil_WE
 
 
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Januar = .Luftaufbereitung_WE_Ergebnisse.q_h_WE.Januar * V_mech_b.Januar / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Februar = .Luftaufbereitung_WE_Ergebnisse.q_h_WE.Februar * V_mech_b.Februar / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Maerz = .Luftaufbereitung_WE_Ergebnisse.q_h_WE.Maerz * V_mech_b.Maerz / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.April = .Luftaufbereitung_WE_Ergebnisse.q_h_WE.April * V_mech_b.April / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Mai = .Luftaufbereitung_WE_Ergebnisse.q_h_WE.Mai * V_mech_b.Mai / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Juni = .Luftaufbereitung_WE_Ergebnisse.q_h_WE.Juni * V_mech_b.Juni / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Juli = .Luftaufbereitung_WE_Ergebnisse.q_h_WE.Juli * V_mech_b.Juli / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.August = .Luftaufbereitung_WE_Ergebnisse.q_h_WE.August * V_mech_b.August / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.September = .Luftaufbereitung_WE_Ergebnisse.q_h_WE.September * V_mech_b.September / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Oktober = .Luftaufbereitung_WE_Ergebnisse.q_h_WE.Oktober * V_mech_b.Oktober / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.November = .Luftaufbereitung_WE_Ergebnisse.q_h_WE.November * V_mech_b.November / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Dezember = .Luftaufbereitung_WE_Ergebnisse.q_h_WE.Dezember * V_mech_b.Dezember / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Jahr = Me.Jahressumme(.Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE)
+                            DLL_Zone_Ergebnisse.Q_vh_b_WE.Januar = DLL_Zone_Ergebnisse.q_h_WE.Januar * V_mech_b.Januar / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_WE.Februar = DLL_Zone_Ergebnisse.q_h_WE.Februar * V_mech_b.Februar / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_WE.Maerz = DLL_Zone_Ergebnisse.q_h_WE.Maerz * V_mech_b.Maerz / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_WE.April = DLL_Zone_Ergebnisse.q_h_WE.April * V_mech_b.April / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_WE.Mai = DLL_Zone_Ergebnisse.q_h_WE.Mai * V_mech_b.Mai / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_WE.Juni = DLL_Zone_Ergebnisse.q_h_WE.Juni * V_mech_b.Juni / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_WE.Juli = DLL_Zone_Ergebnisse.q_h_WE.Juli * V_mech_b.Juli / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_WE.August = DLL_Zone_Ergebnisse.q_h_WE.August * V_mech_b.August / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_WE.September = DLL_Zone_Ergebnisse.q_h_WE.September * V_mech_b.September / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_WE.Oktober = DLL_Zone_Ergebnisse.q_h_WE.Oktober * V_mech_b.Oktober / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_WE.November = DLL_Zone_Ergebnisse.q_h_WE.November * V_mech_b.November / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_WE.Dezember = DLL_Zone_Ergebnisse.q_h_WE.Dezember * V_mech_b.Dezember / 1000
+                            DLL_Zone_Ergebnisse.Q_vh_b_WE.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_vh_b_WE)
 
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.Januar = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Januar
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.Februar = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Februar
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.Maerz = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Maerz
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.April = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.April
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.Mai = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Mai
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.Juni = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Juni
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.Juli = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Juli
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.August = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.August
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.September = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.September
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.Oktober = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Oktober
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.November = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.November
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.Dezember = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Dezember
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.Jahr = Me.Jahressumme(.Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE)
+                            DLL_Zone_Ergebnisse.Q_vh_ce_WE.Januar = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_WE.Januar
+                            DLL_Zone_Ergebnisse.Q_vh_ce_WE.Februar = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_WE.Februar
+                            DLL_Zone_Ergebnisse.Q_vh_ce_WE.Maerz = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_WE.Maerz
+                            DLL_Zone_Ergebnisse.Q_vh_ce_WE.April = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_WE.April
+                            DLL_Zone_Ergebnisse.Q_vh_ce_WE.Mai = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_WE.Mai
+                            DLL_Zone_Ergebnisse.Q_vh_ce_WE.Juni = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_WE.Juni
+                            DLL_Zone_Ergebnisse.Q_vh_ce_WE.Juli = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_WE.Juli
+                            DLL_Zone_Ergebnisse.Q_vh_ce_WE.August = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_WE.August
+                            DLL_Zone_Ergebnisse.Q_vh_ce_WE.September = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_WE.September
+                            DLL_Zone_Ergebnisse.Q_vh_ce_WE.Oktober = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_WE.Oktober
+                            DLL_Zone_Ergebnisse.Q_vh_ce_WE.November = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_WE.November
+                            DLL_Zone_Ergebnisse.Q_vh_ce_WE.Dezember = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Heizen) * DLL_Zone_Ergebnisse.Q_vh_b_WE.Dezember
+                            DLL_Zone_Ergebnisse.Q_vh_ce_WE.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_vh_ce_WE)
 
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_d_WE = Me.Nullnummer(0)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.Januar = .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Januar + .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.Januar + .Luftaufbereitung_WE_Ergebnisse.Q_vh_d_WE.Januar
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.Februar = .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Februar + .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.Februar + .Luftaufbereitung_WE_Ergebnisse.Q_vh_d_WE.Februar
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.Maerz = .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Maerz + .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.Maerz + .Luftaufbereitung_WE_Ergebnisse.Q_vh_d_WE.Maerz
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.April = .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.April + .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.April + .Luftaufbereitung_WE_Ergebnisse.Q_vh_d_WE.April
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.Mai = .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Mai + .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.Mai + .Luftaufbereitung_WE_Ergebnisse.Q_vh_d_WE.Mai
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.Juni = .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Juni + .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.Juni + .Luftaufbereitung_WE_Ergebnisse.Q_vh_d_WE.Juni
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.Juli = .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Juli + .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.Juli + .Luftaufbereitung_WE_Ergebnisse.Q_vh_d_WE.Juli
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.August = .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.August + .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.August + .Luftaufbereitung_WE_Ergebnisse.Q_vh_d_WE.August
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.September = .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.September + .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.September + .Luftaufbereitung_WE_Ergebnisse.Q_vh_d_WE.September
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.Oktober = .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Oktober + .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.Oktober + .Luftaufbereitung_WE_Ergebnisse.Q_vh_d_WE.Oktober
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.November = .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.November + .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.November + .Luftaufbereitung_WE_Ergebnisse.Q_vh_d_WE.November
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.Dezember = .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE.Dezember + .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE.Dezember + .Luftaufbereitung_WE_Ergebnisse.Q_vh_d_WE.Dezember
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.Jahr = Me.Jahressumme(.Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE)
+                            DLL_Zone_Ergebnisse.Q_vh_d_WE = Me.Nullnummer(0)
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.Januar = DLL_Zone_Ergebnisse.Q_vh_b_WE.Januar + DLL_Zone_Ergebnisse.Q_vh_ce_WE.Januar + DLL_Zone_Ergebnisse.Q_vh_d_WE.Januar
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.Februar = DLL_Zone_Ergebnisse.Q_vh_b_WE.Februar + DLL_Zone_Ergebnisse.Q_vh_ce_WE.Februar + DLL_Zone_Ergebnisse.Q_vh_d_WE.Februar
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.Maerz = DLL_Zone_Ergebnisse.Q_vh_b_WE.Maerz + DLL_Zone_Ergebnisse.Q_vh_ce_WE.Maerz + DLL_Zone_Ergebnisse.Q_vh_d_WE.Maerz
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.April = DLL_Zone_Ergebnisse.Q_vh_b_WE.April + DLL_Zone_Ergebnisse.Q_vh_ce_WE.April + DLL_Zone_Ergebnisse.Q_vh_d_WE.April
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.Mai = DLL_Zone_Ergebnisse.Q_vh_b_WE.Mai + DLL_Zone_Ergebnisse.Q_vh_ce_WE.Mai + DLL_Zone_Ergebnisse.Q_vh_d_WE.Mai
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.Juni = DLL_Zone_Ergebnisse.Q_vh_b_WE.Juni + DLL_Zone_Ergebnisse.Q_vh_ce_WE.Juni + DLL_Zone_Ergebnisse.Q_vh_d_WE.Juni
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.Juli = DLL_Zone_Ergebnisse.Q_vh_b_WE.Juli + DLL_Zone_Ergebnisse.Q_vh_ce_WE.Juli + DLL_Zone_Ergebnisse.Q_vh_d_WE.Juli
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.August = DLL_Zone_Ergebnisse.Q_vh_b_WE.August + DLL_Zone_Ergebnisse.Q_vh_ce_WE.August + DLL_Zone_Ergebnisse.Q_vh_d_WE.August
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.September = DLL_Zone_Ergebnisse.Q_vh_b_WE.September + DLL_Zone_Ergebnisse.Q_vh_ce_WE.September + DLL_Zone_Ergebnisse.Q_vh_d_WE.September
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.Oktober = DLL_Zone_Ergebnisse.Q_vh_b_WE.Oktober + DLL_Zone_Ergebnisse.Q_vh_ce_WE.Oktober + DLL_Zone_Ergebnisse.Q_vh_d_WE.Oktober
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.November = DLL_Zone_Ergebnisse.Q_vh_b_WE.November + DLL_Zone_Ergebnisse.Q_vh_ce_WE.November + DLL_Zone_Ergebnisse.Q_vh_d_WE.November
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.Dezember = DLL_Zone_Ergebnisse.Q_vh_b_WE.Dezember + DLL_Zone_Ergebnisse.Q_vh_ce_WE.Dezember + DLL_Zone_Ergebnisse.Q_vh_d_WE.Dezember
+                            DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_vh_f_BW_WE)
 
 
                     End Select
@@ -756,43 +756,43 @@ Partial Public Class Class_18599_3_2018
 
                     Select Case Nutzung
                         Case VarNutzung.Nutz
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_HW_Normal = Me.Berechnung_Heizwert(.Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal, PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_f_HW_Normal = Me.Berechnung_Heizwert(DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal, PEF_f_HS_Hu)
                         Case VarNutzung.WE
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_HW_WE = Me.Berechnung_Heizwert(.Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE, PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_f_HW_WE = Me.Berechnung_Heizwert(DLL_Zone_Ergebnisse.Q_vh_f_BW_WE, PEF_f_HS_Hu)
                     End Select
                     Select Case Nutzung
                         Case VarNutzung.Nutz
 
                             ' Heating primary energy = final energy × f_PE_nren / PEF_f_HS_Hu,
                             ' using the heating carrier's factors.
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_p_Normal.Januar = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.Januar * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_p_Normal.Februar = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.Februar * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_p_Normal.Maerz = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.Maerz * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_p_Normal.April = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.April * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_p_Normal.Mai = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.Mai * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_p_Normal.Juni = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.Juni * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_p_Normal.Juli = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.Juli * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_p_Normal.August = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.August * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_p_Normal.September = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.September * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_p_Normal.Oktober = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.Oktober * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_p_Normal.November = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.November * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_p_Normal.Dezember = .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal.Dezember * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vh_p_Normal.Jahr = Me.Jahressumme(.Luftaufbereitung_Normal_Ergebnisse.Q_vh_p_Normal)
+                            DLL_Zone_Ergebnisse.Q_vh_p_Normal.Januar = DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.Januar * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_Normal.Februar = DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.Februar * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_Normal.Maerz = DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.Maerz * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_Normal.April = DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.April * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_Normal.Mai = DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.Mai * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_Normal.Juni = DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.Juni * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_Normal.Juli = DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.Juli * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_Normal.August = DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.August * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_Normal.September = DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.September * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_Normal.Oktober = DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.Oktober * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_Normal.November = DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.November * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_Normal.Dezember = DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal.Dezember * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_Normal.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_vh_p_Normal)
                         Case VarNutzung.WE
 
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_p_WE.Januar = .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.Januar * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_p_WE.Februar = .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.Februar * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_p_WE.Maerz = .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.Maerz * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_p_WE.April = .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.April * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_p_WE.Mai = .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.Mai * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_p_WE.Juni = .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.Juni * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_p_WE.Juli = .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.Juli * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_p_WE.August = .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.August * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_p_WE.September = .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.September * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_p_WE.Oktober = .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.Oktober * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_p_WE.November = .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.November * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_p_WE.Dezember = .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE.Dezember * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vh_p_WE.Jahr = Me.Jahressumme(.Luftaufbereitung_WE_Ergebnisse.Q_vh_p_WE)
+                            DLL_Zone_Ergebnisse.Q_vh_p_WE.Januar = DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.Januar * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_WE.Februar = DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.Februar * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_WE.Maerz = DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.Maerz * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_WE.April = DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.April * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_WE.Mai = DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.Mai * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_WE.Juni = DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.Juni * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_WE.Juli = DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.Juli * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_WE.August = DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.August * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_WE.September = DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.September * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_WE.Oktober = DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.Oktober * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_WE.November = DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.November * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_WE.Dezember = DLL_Zone_Ergebnisse.Q_vh_f_BW_WE.Dezember * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vh_p_WE.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_vh_p_WE)
                     End Select
 
 
@@ -801,22 +801,22 @@ Partial Public Class Class_18599_3_2018
                     ' Without a heating coil both the normal and the weekend heating records are
                     ' reset to zero, whichever usage this call is for. A later call for the other
                     ' usage therefore does not keep stale heating values.
-                    .Luftaufbereitung_Normal_Ergebnisse.q_h_Normal = Me.Nullnummer(0)
-                    .Luftaufbereitung_Normal_Ergebnisse.Q_vh_b_Normal = Me.Nullnummer(0)
-                    .Luftaufbereitung_Normal_Ergebnisse.Q_vh_ce_Normal = Me.Nullnummer(0)
-                    .Luftaufbereitung_Normal_Ergebnisse.Q_vh_d_Normal = Me.Nullnummer(0)
-                    .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_BW_Normal = Me.Nullnummer(0)
-                    .Luftaufbereitung_Normal_Ergebnisse.Q_vh_f_HW_Normal = Me.Nullnummer(0)
-                    .Luftaufbereitung_Normal_Ergebnisse.Q_vh_p_Normal = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.q_h_Normal = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vh_b_Normal = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vh_ce_Normal = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vh_d_Normal = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vh_f_HW_Normal = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vh_p_Normal = Me.Nullnummer(0)
 
 
-                    .Luftaufbereitung_WE_Ergebnisse.q_h_WE = Me.Nullnummer(0)
-                    .Luftaufbereitung_WE_Ergebnisse.Q_vh_b_WE = Me.Nullnummer(0)
-                    .Luftaufbereitung_WE_Ergebnisse.Q_vh_ce_WE = Me.Nullnummer(0)
-                    .Luftaufbereitung_WE_Ergebnisse.Q_vh_d_WE = Me.Nullnummer(0)
-                    .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_BW_WE = Me.Nullnummer(0)
-                    .Luftaufbereitung_WE_Ergebnisse.Q_vh_f_HW_WE = Me.Nullnummer(0)
-                    .Luftaufbereitung_WE_Ergebnisse.Q_vh_p_WE = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.q_h_WE = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vh_b_WE = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vh_ce_WE = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vh_d_WE = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vh_f_BW_WE = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vh_f_HW_WE = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vh_p_WE = Me.Nullnummer(0)
 
                 End If
 
@@ -830,129 +830,129 @@ Partial Public Class Class_18599_3_2018
                             ' Specific cooling demand = corrected qc × hours / 12 × f_nutz_c ×
                             ' balance share. Example: 10, 16 hours, humidity requirement 1 and
                             ' share 1 give 10 × 1.3333 × 0.9242 ≈ 12.32.
-                            .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.Januar = Tabelle_A.Kaelte_qc.Januar * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.Februar = Tabelle_A.Kaelte_qc.Februar * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.Maerz = Tabelle_A.Kaelte_qc.Maerz * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.April = Tabelle_A.Kaelte_qc.April * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.Mai = Tabelle_A.Kaelte_qc.Mai * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.Juni = Tabelle_A.Kaelte_qc.Juni * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.Juli = Tabelle_A.Kaelte_qc.Juli * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.August = Tabelle_A.Kaelte_qc.August * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.September = Tabelle_A.Kaelte_qc.September * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.Oktober = Tabelle_A.Kaelte_qc.Oktober * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.November = Tabelle_A.Kaelte_qc.November * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.Dezember = Tabelle_A.Kaelte_qc.Dezember * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_c_Normal.Januar = Tabelle_A.Kaelte_qc.Januar * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_c_Normal.Februar = Tabelle_A.Kaelte_qc.Februar * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_c_Normal.Maerz = Tabelle_A.Kaelte_qc.Maerz * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_c_Normal.April = Tabelle_A.Kaelte_qc.April * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_c_Normal.Mai = Tabelle_A.Kaelte_qc.Mai * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_c_Normal.Juni = Tabelle_A.Kaelte_qc.Juni * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_c_Normal.Juli = Tabelle_A.Kaelte_qc.Juli * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_c_Normal.August = Tabelle_A.Kaelte_qc.August * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_c_Normal.September = Tabelle_A.Kaelte_qc.September * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_c_Normal.Oktober = Tabelle_A.Kaelte_qc.Oktober * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_c_Normal.November = Tabelle_A.Kaelte_qc.November * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_c_Normal.Dezember = Tabelle_A.Kaelte_qc.Dezember * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_Normal
 
                             ' Cooling supplied by the cooling coil = specific demand × airflow /
                             ' 1000. Example: 12.32 × 3600 / 1000 ≈ 44.35.
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Januar = .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.Januar * V_mech_b.Januar / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Februar = .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.Februar * V_mech_b.Februar / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Maerz = .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.Maerz * V_mech_b.Maerz / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.April = .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.April * V_mech_b.April / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Mai = .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.Mai * V_mech_b.Mai / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Juni = .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.Juni * V_mech_b.Juni / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Juli = .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.Juli * V_mech_b.Juli / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.August = .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.August * V_mech_b.August / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.September = .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.September * V_mech_b.September / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Oktober = .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.Oktober * V_mech_b.Oktober / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.November = .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.November * V_mech_b.November / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Dezember = .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal.Dezember * V_mech_b.Dezember / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Jahr = Me.Jahressumme(.Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal)
+                            DLL_Zone_Ergebnisse.Q_vc_b_Normal.Januar = DLL_Zone_Ergebnisse.q_c_Normal.Januar * V_mech_b.Januar / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_Normal.Februar = DLL_Zone_Ergebnisse.q_c_Normal.Februar * V_mech_b.Februar / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_Normal.Maerz = DLL_Zone_Ergebnisse.q_c_Normal.Maerz * V_mech_b.Maerz / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_Normal.April = DLL_Zone_Ergebnisse.q_c_Normal.April * V_mech_b.April / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_Normal.Mai = DLL_Zone_Ergebnisse.q_c_Normal.Mai * V_mech_b.Mai / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_Normal.Juni = DLL_Zone_Ergebnisse.q_c_Normal.Juni * V_mech_b.Juni / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_Normal.Juli = DLL_Zone_Ergebnisse.q_c_Normal.Juli * V_mech_b.Juli / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_Normal.August = DLL_Zone_Ergebnisse.q_c_Normal.August * V_mech_b.August / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_Normal.September = DLL_Zone_Ergebnisse.q_c_Normal.September * V_mech_b.September / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_Normal.Oktober = DLL_Zone_Ergebnisse.q_c_Normal.Oktober * V_mech_b.Oktober / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_Normal.November = DLL_Zone_Ergebnisse.q_c_Normal.November * V_mech_b.November / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_Normal.Dezember = DLL_Zone_Ergebnisse.q_c_Normal.Dezember * V_mech_b.Dezember / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_Normal.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_vc_b_Normal)
 
 
                             ' Transfer losses use Nutzungsgrad_Uebergabe_Kuehlen, not the heating
                             ' efficiency. Example: 0.9 gives 0.1 × 44.35 ≈ 4.44.
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.Januar = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Januar
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.Februar = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Februar
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.Maerz = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Maerz
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.April = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.April
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.Mai = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Mai
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.Juni = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Juni
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.Juli = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Juli
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.August = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.August
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.September = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.September
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.Oktober = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Oktober
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.November = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.November
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.Dezember = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Dezember
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.Jahr = Me.Jahressumme(.Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal)
+                            DLL_Zone_Ergebnisse.Q_vc_ce_Normal.Januar = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_Normal.Januar
+                            DLL_Zone_Ergebnisse.Q_vc_ce_Normal.Februar = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_Normal.Februar
+                            DLL_Zone_Ergebnisse.Q_vc_ce_Normal.Maerz = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_Normal.Maerz
+                            DLL_Zone_Ergebnisse.Q_vc_ce_Normal.April = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_Normal.April
+                            DLL_Zone_Ergebnisse.Q_vc_ce_Normal.Mai = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_Normal.Mai
+                            DLL_Zone_Ergebnisse.Q_vc_ce_Normal.Juni = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_Normal.Juni
+                            DLL_Zone_Ergebnisse.Q_vc_ce_Normal.Juli = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_Normal.Juli
+                            DLL_Zone_Ergebnisse.Q_vc_ce_Normal.August = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_Normal.August
+                            DLL_Zone_Ergebnisse.Q_vc_ce_Normal.September = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_Normal.September
+                            DLL_Zone_Ergebnisse.Q_vc_ce_Normal.Oktober = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_Normal.Oktober
+                            DLL_Zone_Ergebnisse.Q_vc_ce_Normal.November = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_Normal.November
+                            DLL_Zone_Ergebnisse.Q_vc_ce_Normal.Dezember = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_Normal.Dezember
+                            DLL_Zone_Ergebnisse.Q_vc_ce_Normal.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_vc_ce_Normal)
 
                             ' Cooling distribution losses are always zero here. Final energy is
                             ' supplied cooling plus transfer losses.
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_d_Normal = Me.Nullnummer(0)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.Januar = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Januar + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.Januar + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_d_Normal.Januar
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.Februar = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Februar + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.Februar + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_d_Normal.Februar
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.Maerz = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Maerz + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.Maerz + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_d_Normal.Maerz
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.April = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.April + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.April + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_d_Normal.April
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.Mai = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Mai + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.Mai + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_d_Normal.Mai
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.Juni = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Juni + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.Juni + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_d_Normal.Juni
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.Juli = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Juli + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.Juli + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_d_Normal.Juli
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.August = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.August + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.August + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_d_Normal.August
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.September = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.September + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.September + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_d_Normal.September
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.Oktober = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Oktober + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.Oktober + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_d_Normal.Oktober
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.November = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.November + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.November + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_d_Normal.November
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.Dezember = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal.Dezember + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal.Dezember + .Luftaufbereitung_Normal_Ergebnisse.Q_vc_d_Normal.Dezember
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.Jahr = Me.Jahressumme(.Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal)
+                            DLL_Zone_Ergebnisse.Q_vc_d_Normal = Me.Nullnummer(0)
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.Januar = DLL_Zone_Ergebnisse.Q_vc_b_Normal.Januar + DLL_Zone_Ergebnisse.Q_vc_ce_Normal.Januar + DLL_Zone_Ergebnisse.Q_vc_d_Normal.Januar
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.Februar = DLL_Zone_Ergebnisse.Q_vc_b_Normal.Februar + DLL_Zone_Ergebnisse.Q_vc_ce_Normal.Februar + DLL_Zone_Ergebnisse.Q_vc_d_Normal.Februar
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.Maerz = DLL_Zone_Ergebnisse.Q_vc_b_Normal.Maerz + DLL_Zone_Ergebnisse.Q_vc_ce_Normal.Maerz + DLL_Zone_Ergebnisse.Q_vc_d_Normal.Maerz
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.April = DLL_Zone_Ergebnisse.Q_vc_b_Normal.April + DLL_Zone_Ergebnisse.Q_vc_ce_Normal.April + DLL_Zone_Ergebnisse.Q_vc_d_Normal.April
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.Mai = DLL_Zone_Ergebnisse.Q_vc_b_Normal.Mai + DLL_Zone_Ergebnisse.Q_vc_ce_Normal.Mai + DLL_Zone_Ergebnisse.Q_vc_d_Normal.Mai
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.Juni = DLL_Zone_Ergebnisse.Q_vc_b_Normal.Juni + DLL_Zone_Ergebnisse.Q_vc_ce_Normal.Juni + DLL_Zone_Ergebnisse.Q_vc_d_Normal.Juni
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.Juli = DLL_Zone_Ergebnisse.Q_vc_b_Normal.Juli + DLL_Zone_Ergebnisse.Q_vc_ce_Normal.Juli + DLL_Zone_Ergebnisse.Q_vc_d_Normal.Juli
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.August = DLL_Zone_Ergebnisse.Q_vc_b_Normal.August + DLL_Zone_Ergebnisse.Q_vc_ce_Normal.August + DLL_Zone_Ergebnisse.Q_vc_d_Normal.August
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.September = DLL_Zone_Ergebnisse.Q_vc_b_Normal.September + DLL_Zone_Ergebnisse.Q_vc_ce_Normal.September + DLL_Zone_Ergebnisse.Q_vc_d_Normal.September
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.Oktober = DLL_Zone_Ergebnisse.Q_vc_b_Normal.Oktober + DLL_Zone_Ergebnisse.Q_vc_ce_Normal.Oktober + DLL_Zone_Ergebnisse.Q_vc_d_Normal.Oktober
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.November = DLL_Zone_Ergebnisse.Q_vc_b_Normal.November + DLL_Zone_Ergebnisse.Q_vc_ce_Normal.November + DLL_Zone_Ergebnisse.Q_vc_d_Normal.November
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.Dezember = DLL_Zone_Ergebnisse.Q_vc_b_Normal.Dezember + DLL_Zone_Ergebnisse.Q_vc_ce_Normal.Dezember + DLL_Zone_Ergebnisse.Q_vc_d_Normal.Dezember
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal)
 
                         Case VarNutzung.WE
 
                             ' The weekend cooling chain uses Bilanzanteil_WE. DLL_zone is the same
                             ' member as DLL_Zone.
-                            .Luftaufbereitung_WE_Ergebnisse.q_c_WE.Januar = Tabelle_A.Kaelte_qc.Januar * (h_t_RLT_a / 12) * f_nutz_c * DLL_zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_c_WE.Februar = Tabelle_A.Kaelte_qc.Februar * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_c_WE.Maerz = Tabelle_A.Kaelte_qc.Maerz * (h_t_RLT_a / 12) * f_nutz_c * DLL_zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_c_WE.April = Tabelle_A.Kaelte_qc.April * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_c_WE.Mai = Tabelle_A.Kaelte_qc.Mai * (h_t_RLT_a / 12) * f_nutz_c * DLL_zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_c_WE.Juni = Tabelle_A.Kaelte_qc.Juni * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_c_WE.Juli = Tabelle_A.Kaelte_qc.Juli * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_c_WE.August = Tabelle_A.Kaelte_qc.August * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_c_WE.September = Tabelle_A.Kaelte_qc.September * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_c_WE.Oktober = Tabelle_A.Kaelte_qc.Oktober * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_c_WE.November = Tabelle_A.Kaelte_qc.November * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_c_WE.Dezember = Tabelle_A.Kaelte_qc.Dezember * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_c_WE.Januar = Tabelle_A.Kaelte_qc.Januar * (h_t_RLT_a / 12) * f_nutz_c * DLL_zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_c_WE.Februar = Tabelle_A.Kaelte_qc.Februar * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_c_WE.Maerz = Tabelle_A.Kaelte_qc.Maerz * (h_t_RLT_a / 12) * f_nutz_c * DLL_zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_c_WE.April = Tabelle_A.Kaelte_qc.April * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_c_WE.Mai = Tabelle_A.Kaelte_qc.Mai * (h_t_RLT_a / 12) * f_nutz_c * DLL_zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_c_WE.Juni = Tabelle_A.Kaelte_qc.Juni * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_c_WE.Juli = Tabelle_A.Kaelte_qc.Juli * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_c_WE.August = Tabelle_A.Kaelte_qc.August * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_c_WE.September = Tabelle_A.Kaelte_qc.September * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_c_WE.Oktober = Tabelle_A.Kaelte_qc.Oktober * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_c_WE.November = Tabelle_A.Kaelte_qc.November * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_c_WE.Dezember = Tabelle_A.Kaelte_qc.Dezember * (h_t_RLT_a / 12) * f_nutz_c * DLL_Zone.Bilanzanteil_WE
 
 
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Januar = .Luftaufbereitung_WE_Ergebnisse.q_c_WE.Januar * V_mech_b.Januar / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Februar = .Luftaufbereitung_WE_Ergebnisse.q_c_WE.Februar * V_mech_b.Februar / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Maerz = .Luftaufbereitung_WE_Ergebnisse.q_c_WE.Maerz * V_mech_b.Maerz / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.April = .Luftaufbereitung_WE_Ergebnisse.q_c_WE.April * V_mech_b.April / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Mai = .Luftaufbereitung_WE_Ergebnisse.q_c_WE.Mai * V_mech_b.Mai / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Juni = .Luftaufbereitung_WE_Ergebnisse.q_c_WE.Juni * V_mech_b.Juni / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Juli = .Luftaufbereitung_WE_Ergebnisse.q_c_WE.Juli * V_mech_b.Juli / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.August = .Luftaufbereitung_WE_Ergebnisse.q_c_WE.August * V_mech_b.August / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.September = .Luftaufbereitung_WE_Ergebnisse.q_c_WE.September * V_mech_b.September / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Oktober = .Luftaufbereitung_WE_Ergebnisse.q_c_WE.Oktober * V_mech_b.Oktober / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.November = .Luftaufbereitung_WE_Ergebnisse.q_c_WE.November * V_mech_b.November / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Dezember = .Luftaufbereitung_WE_Ergebnisse.q_c_WE.Dezember * V_mech_b.Dezember / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Jahr = Me.Jahressumme(.Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE)
+                            DLL_Zone_Ergebnisse.Q_vc_b_WE.Januar = DLL_Zone_Ergebnisse.q_c_WE.Januar * V_mech_b.Januar / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_WE.Februar = DLL_Zone_Ergebnisse.q_c_WE.Februar * V_mech_b.Februar / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_WE.Maerz = DLL_Zone_Ergebnisse.q_c_WE.Maerz * V_mech_b.Maerz / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_WE.April = DLL_Zone_Ergebnisse.q_c_WE.April * V_mech_b.April / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_WE.Mai = DLL_Zone_Ergebnisse.q_c_WE.Mai * V_mech_b.Mai / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_WE.Juni = DLL_Zone_Ergebnisse.q_c_WE.Juni * V_mech_b.Juni / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_WE.Juli = DLL_Zone_Ergebnisse.q_c_WE.Juli * V_mech_b.Juli / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_WE.August = DLL_Zone_Ergebnisse.q_c_WE.August * V_mech_b.August / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_WE.September = DLL_Zone_Ergebnisse.q_c_WE.September * V_mech_b.September / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_WE.Oktober = DLL_Zone_Ergebnisse.q_c_WE.Oktober * V_mech_b.Oktober / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_WE.November = DLL_Zone_Ergebnisse.q_c_WE.November * V_mech_b.November / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_WE.Dezember = DLL_Zone_Ergebnisse.q_c_WE.Dezember * V_mech_b.Dezember / 1000
+                            DLL_Zone_Ergebnisse.Q_vc_b_WE.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_vc_b_WE)
 
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.Januar = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Januar
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.Februar = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Februar
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.Maerz = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Maerz
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.April = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.April
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.Mai = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Mai
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.Juni = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Juni
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.Juli = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Juli
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.August = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.August
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.September = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.September
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.Oktober = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Oktober
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.November = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.November
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.Dezember = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Dezember
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.Jahr = Me.Jahressumme(.Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE)
+                            DLL_Zone_Ergebnisse.Q_vc_ce_WE.Januar = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_WE.Januar
+                            DLL_Zone_Ergebnisse.Q_vc_ce_WE.Februar = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_WE.Februar
+                            DLL_Zone_Ergebnisse.Q_vc_ce_WE.Maerz = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_WE.Maerz
+                            DLL_Zone_Ergebnisse.Q_vc_ce_WE.April = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_WE.April
+                            DLL_Zone_Ergebnisse.Q_vc_ce_WE.Mai = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_WE.Mai
+                            DLL_Zone_Ergebnisse.Q_vc_ce_WE.Juni = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_WE.Juni
+                            DLL_Zone_Ergebnisse.Q_vc_ce_WE.Juli = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_WE.Juli
+                            DLL_Zone_Ergebnisse.Q_vc_ce_WE.August = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_WE.August
+                            DLL_Zone_Ergebnisse.Q_vc_ce_WE.September = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_WE.September
+                            DLL_Zone_Ergebnisse.Q_vc_ce_WE.Oktober = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_WE.Oktober
+                            DLL_Zone_Ergebnisse.Q_vc_ce_WE.November = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_WE.November
+                            DLL_Zone_Ergebnisse.Q_vc_ce_WE.Dezember = (1 - DLL_Zone.Luftaufbereitung.Nutzungsgrad_Uebergabe_Kuehlen) * DLL_Zone_Ergebnisse.Q_vc_b_WE.Dezember
+                            DLL_Zone_Ergebnisse.Q_vc_ce_WE.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_vc_ce_WE)
 
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_d_WE = Me.Nullnummer(0)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.Januar = .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Januar + .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.Januar + .Luftaufbereitung_WE_Ergebnisse.Q_vc_d_WE.Januar
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.Februar = .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Februar + .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.Februar + .Luftaufbereitung_WE_Ergebnisse.Q_vc_d_WE.Februar
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.Maerz = .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Maerz + .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.Maerz + .Luftaufbereitung_WE_Ergebnisse.Q_vc_d_WE.Maerz
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.April = .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.April + .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.April + .Luftaufbereitung_WE_Ergebnisse.Q_vc_d_WE.April
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.Mai = .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Mai + .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.Mai + .Luftaufbereitung_WE_Ergebnisse.Q_vc_d_WE.Mai
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.Juni = .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Juni + .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.Juni + .Luftaufbereitung_WE_Ergebnisse.Q_vc_d_WE.Juni
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.Juli = .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Juli + .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.Juli + .Luftaufbereitung_WE_Ergebnisse.Q_vc_d_WE.Juli
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.August = .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.August + .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.August + .Luftaufbereitung_WE_Ergebnisse.Q_vc_d_WE.August
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.September = .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.September + .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.September + .Luftaufbereitung_WE_Ergebnisse.Q_vc_d_WE.September
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.Oktober = .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Oktober + .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.Oktober + .Luftaufbereitung_WE_Ergebnisse.Q_vc_d_WE.Oktober
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.November = .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.November + .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.November + .Luftaufbereitung_WE_Ergebnisse.Q_vc_d_WE.November
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.Dezember = .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE.Dezember + .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE.Dezember + .Luftaufbereitung_WE_Ergebnisse.Q_vc_d_WE.Dezember
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.Jahr = Me.Jahressumme(.Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE)
+                            DLL_Zone_Ergebnisse.Q_vc_d_WE = Me.Nullnummer(0)
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.Januar = DLL_Zone_Ergebnisse.Q_vc_b_WE.Januar + DLL_Zone_Ergebnisse.Q_vc_ce_WE.Januar + DLL_Zone_Ergebnisse.Q_vc_d_WE.Januar
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.Februar = DLL_Zone_Ergebnisse.Q_vc_b_WE.Februar + DLL_Zone_Ergebnisse.Q_vc_ce_WE.Februar + DLL_Zone_Ergebnisse.Q_vc_d_WE.Februar
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.Maerz = DLL_Zone_Ergebnisse.Q_vc_b_WE.Maerz + DLL_Zone_Ergebnisse.Q_vc_ce_WE.Maerz + DLL_Zone_Ergebnisse.Q_vc_d_WE.Maerz
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.April = DLL_Zone_Ergebnisse.Q_vc_b_WE.April + DLL_Zone_Ergebnisse.Q_vc_ce_WE.April + DLL_Zone_Ergebnisse.Q_vc_d_WE.April
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.Mai = DLL_Zone_Ergebnisse.Q_vc_b_WE.Mai + DLL_Zone_Ergebnisse.Q_vc_ce_WE.Mai + DLL_Zone_Ergebnisse.Q_vc_d_WE.Mai
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.Juni = DLL_Zone_Ergebnisse.Q_vc_b_WE.Juni + DLL_Zone_Ergebnisse.Q_vc_ce_WE.Juni + DLL_Zone_Ergebnisse.Q_vc_d_WE.Juni
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.Juli = DLL_Zone_Ergebnisse.Q_vc_b_WE.Juli + DLL_Zone_Ergebnisse.Q_vc_ce_WE.Juli + DLL_Zone_Ergebnisse.Q_vc_d_WE.Juli
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.August = DLL_Zone_Ergebnisse.Q_vc_b_WE.August + DLL_Zone_Ergebnisse.Q_vc_ce_WE.August + DLL_Zone_Ergebnisse.Q_vc_d_WE.August
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.September = DLL_Zone_Ergebnisse.Q_vc_b_WE.September + DLL_Zone_Ergebnisse.Q_vc_ce_WE.September + DLL_Zone_Ergebnisse.Q_vc_d_WE.September
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.Oktober = DLL_Zone_Ergebnisse.Q_vc_b_WE.Oktober + DLL_Zone_Ergebnisse.Q_vc_ce_WE.Oktober + DLL_Zone_Ergebnisse.Q_vc_d_WE.Oktober
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.November = DLL_Zone_Ergebnisse.Q_vc_b_WE.November + DLL_Zone_Ergebnisse.Q_vc_ce_WE.November + DLL_Zone_Ergebnisse.Q_vc_d_WE.November
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.Dezember = DLL_Zone_Ergebnisse.Q_vc_b_WE.Dezember + DLL_Zone_Ergebnisse.Q_vc_ce_WE.Dezember + DLL_Zone_Ergebnisse.Q_vc_d_WE.Dezember
+                            DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_vc_f_BW_WE)
 
                     End Select
 
@@ -965,26 +965,26 @@ Partial Public Class Class_18599_3_2018
                         Case VarNutzung.Nutz
                             ' The calorific value conversion for cooling uses the cooling
                             ' carrier's Faktor_fHS_HI.
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_HW_Normal = Me.Berechnung_Heizwert(.Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal, PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_f_HW_Normal = Me.Berechnung_Heizwert(DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal, PEF_f_HS_Hu)
                         Case VarNutzung.WE
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_HW_WE = Me.Berechnung_Heizwert(.Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE, PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_f_HW_WE = Me.Berechnung_Heizwert(DLL_Zone_Ergebnisse.Q_vc_f_BW_WE, PEF_f_HS_Hu)
                     End Select
                     Select Case Nutzung
                         Case VarNutzung.Nutz
 
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_p_Normal.Januar = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.Januar * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_p_Normal.Februar = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.Februar * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_p_Normal.Maerz = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.Maerz * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_p_Normal.April = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.April * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_p_Normal.Mai = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.Mai * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_p_Normal.Juni = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.Juni * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_p_Normal.Juli = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.Juli * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_p_Normal.August = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.August * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_p_Normal.September = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.September * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_p_Normal.Oktober = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.Oktober * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_p_Normal.November = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.November * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_p_Normal.Dezember = .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal.Dezember * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vc_p_Normal.Jahr = Me.Jahressumme(.Luftaufbereitung_Normal_Ergebnisse.Q_vc_p_Normal)
+                            DLL_Zone_Ergebnisse.Q_vc_p_Normal.Januar = DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.Januar * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_Normal.Februar = DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.Februar * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_Normal.Maerz = DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.Maerz * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_Normal.April = DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.April * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_Normal.Mai = DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.Mai * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_Normal.Juni = DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.Juni * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_Normal.Juli = DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.Juli * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_Normal.August = DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.August * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_Normal.September = DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.September * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_Normal.Oktober = DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.Oktober * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_Normal.November = DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.November * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_Normal.Dezember = DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal.Dezember * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_Normal.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_vc_p_Normal)
 
                             ' 4.4.16 Pauschale Nachbildung der WRG im Kühlfall (Nutzung -> Absenkung um 50%)
                             If DLL_Referenzgebaeude = True And DLL_Zone.Nutzungsprofil_Normal.keine_Kuehlfunktion_Referenzgebaeude = True Then
@@ -992,31 +992,31 @@ Partial Public Class Class_18599_3_2018
                                 ' has been formed. Final energy and the _HW record stay unhalved.
                                 ' The rule applies only when both the reference building flag and
                                 ' the normal profile flag are set.
-                                .Luftaufbereitung_Normal_Ergebnisse.Q_vc_p_Normal = Me.Prozent(.Luftaufbereitung_Normal_Ergebnisse.Q_vc_p_Normal, 0.5)
+                                DLL_Zone_Ergebnisse.Q_vc_p_Normal = Me.Prozent(DLL_Zone_Ergebnisse.Q_vc_p_Normal, 0.5)
                             End If
 
 
                         Case VarNutzung.WE
 
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_p_WE.Januar = .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.Januar * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_p_WE.Februar = .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.Februar * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_p_WE.Maerz = .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.Maerz * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_p_WE.April = .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.April * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_p_WE.Mai = .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.Mai * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_p_WE.Juni = .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.Juni * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_p_WE.Juli = .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.Juli * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_p_WE.August = .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.August * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_p_WE.September = .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.September * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_p_WE.Oktober = .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.Oktober * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_p_WE.November = .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.November * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_p_WE.Dezember = .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE.Dezember * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vc_p_WE.Jahr = Me.Jahressumme(.Luftaufbereitung_WE_Ergebnisse.Q_vc_p_WE)
+                            DLL_Zone_Ergebnisse.Q_vc_p_WE.Januar = DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.Januar * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_WE.Februar = DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.Februar * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_WE.Maerz = DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.Maerz * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_WE.April = DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.April * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_WE.Mai = DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.Mai * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_WE.Juni = DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.Juni * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_WE.Juli = DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.Juli * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_WE.August = DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.August * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_WE.September = DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.September * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_WE.Oktober = DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.Oktober * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_WE.November = DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.November * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_WE.Dezember = DLL_Zone_Ergebnisse.Q_vc_f_BW_WE.Dezember * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vc_p_WE.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_vc_p_WE)
 
                             ' 4.4.16 Pauschale Nachbildung der WRG im Kühlfall (Nutzung -> Absenkung um 50%)
                             If DLL_Referenzgebaeude = True And DLL_Zone.Nutzungsprofil_WE.keine_Kuehlfunktion_Referenzgebaeude = True Then
                                 ' Weekend halving depends on the weekend profile's own flag, which
                                 ' is independent of the normal profile flag.
-                                .Luftaufbereitung_WE_Ergebnisse.Q_vc_p_WE = Me.Prozent(.Luftaufbereitung_WE_Ergebnisse.Q_vc_p_WE, 0.5)
+                                DLL_Zone_Ergebnisse.Q_vc_p_WE = Me.Prozent(DLL_Zone_Ergebnisse.Q_vc_p_WE, 0.5)
                             End If
 
                     End Select
@@ -1024,21 +1024,21 @@ Partial Public Class Class_18599_3_2018
                 Else
                     ' Without a cooling coil both the normal and the weekend cooling records are
                     ' reset to zero, whichever usage this call is for.
-                    .Luftaufbereitung_Normal_Ergebnisse.q_c_Normal = Me.Nullnummer(0)
-                    .Luftaufbereitung_Normal_Ergebnisse.Q_vc_b_Normal = Me.Nullnummer(0)
-                    .Luftaufbereitung_Normal_Ergebnisse.Q_vc_ce_Normal = Me.Nullnummer(0)
-                    .Luftaufbereitung_Normal_Ergebnisse.Q_vc_d_Normal = Me.Nullnummer(0)
-                    .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_BW_Normal = Me.Nullnummer(0)
-                    .Luftaufbereitung_Normal_Ergebnisse.Q_vc_f_HW_Normal = Me.Nullnummer(0)
-                    .Luftaufbereitung_Normal_Ergebnisse.Q_vc_p_Normal = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.q_c_Normal = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vc_b_Normal = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vc_ce_Normal = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vc_d_Normal = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vc_f_BW_Normal = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vc_f_HW_Normal = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vc_p_Normal = Me.Nullnummer(0)
 
-                    .Luftaufbereitung_WE_Ergebnisse.q_c_WE = Me.Nullnummer(0)
-                    .Luftaufbereitung_WE_Ergebnisse.Q_vc_b_WE = Me.Nullnummer(0)
-                    .Luftaufbereitung_WE_Ergebnisse.Q_vc_ce_WE = Me.Nullnummer(0)
-                    .Luftaufbereitung_WE_Ergebnisse.Q_vc_d_WE = Me.Nullnummer(0)
-                    .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_BW_WE = Me.Nullnummer(0)
-                    .Luftaufbereitung_WE_Ergebnisse.Q_vc_f_HW_WE = Me.Nullnummer(0)
-                    .Luftaufbereitung_WE_Ergebnisse.Q_vc_p_WE = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.q_c_WE = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vc_b_WE = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vc_ce_WE = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vc_d_WE = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vc_f_BW_WE = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vc_f_HW_WE = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vc_p_WE = Me.Nullnummer(0)
 
 
                 End If
@@ -1051,65 +1051,65 @@ Partial Public Class Class_18599_3_2018
                             ' Steam demand = Dampf_q_St × hours / 12 × balance share, since
                             ' f_nutz_m is 1. There is no air change correction for steam. Example:
                             ' 5 at 12 hours and share 1 stays 5.
-                            .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.Januar = Tabelle_A.Dampf_q_St.Januar * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.Februar = Tabelle_A.Dampf_q_St.Februar * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.Maerz = Tabelle_A.Dampf_q_St.Maerz * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.April = Tabelle_A.Dampf_q_St.April * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.Mai = Tabelle_A.Dampf_q_St.Mai * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.Juni = Tabelle_A.Dampf_q_St.Juni * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.Juli = Tabelle_A.Dampf_q_St.Juli * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.August = Tabelle_A.Dampf_q_St.August * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.September = Tabelle_A.Dampf_q_St.September * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.Oktober = Tabelle_A.Dampf_q_St.Oktober * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.November = Tabelle_A.Dampf_q_St.November * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
-                            .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.Dezember = Tabelle_A.Dampf_q_St.Dezember * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_m_Normal.Januar = Tabelle_A.Dampf_q_St.Januar * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_m_Normal.Februar = Tabelle_A.Dampf_q_St.Februar * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_m_Normal.Maerz = Tabelle_A.Dampf_q_St.Maerz * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_m_Normal.April = Tabelle_A.Dampf_q_St.April * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_m_Normal.Mai = Tabelle_A.Dampf_q_St.Mai * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_m_Normal.Juni = Tabelle_A.Dampf_q_St.Juni * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_m_Normal.Juli = Tabelle_A.Dampf_q_St.Juli * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_m_Normal.August = Tabelle_A.Dampf_q_St.August * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_m_Normal.September = Tabelle_A.Dampf_q_St.September * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_m_Normal.Oktober = Tabelle_A.Dampf_q_St.Oktober * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_m_Normal.November = Tabelle_A.Dampf_q_St.November * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
+                            DLL_Zone_Ergebnisse.q_m_Normal.Dezember = Tabelle_A.Dampf_q_St.Dezember * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_Normal
 
                             ' Steam demand times airflow / 1000 goes straight into final energy,
                             ' with no transfer or distribution losses. Example: 5 × 3600 / 1000 =
                             ' 18.
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.Januar = .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.Januar * V_mech_b.Januar / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.Februar = .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.Februar * V_mech_b.Februar / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.Maerz = .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.Maerz * V_mech_b.Maerz / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.April = .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.April * V_mech_b.April / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.Mai = .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.Mai * V_mech_b.Mai / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.Juni = .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.Juni * V_mech_b.Juni / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.Juli = .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.Juli * V_mech_b.Juli / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.August = .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.August * V_mech_b.August / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.September = .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.September * V_mech_b.September / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.Oktober = .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.Oktober * V_mech_b.Oktober / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.November = .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.November * V_mech_b.November / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.Dezember = .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal.Dezember * V_mech_b.Dezember / 1000
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.Jahr = Me.Jahressumme(.Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal)
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.Januar = DLL_Zone_Ergebnisse.q_m_Normal.Januar * V_mech_b.Januar / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.Februar = DLL_Zone_Ergebnisse.q_m_Normal.Februar * V_mech_b.Februar / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.Maerz = DLL_Zone_Ergebnisse.q_m_Normal.Maerz * V_mech_b.Maerz / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.April = DLL_Zone_Ergebnisse.q_m_Normal.April * V_mech_b.April / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.Mai = DLL_Zone_Ergebnisse.q_m_Normal.Mai * V_mech_b.Mai / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.Juni = DLL_Zone_Ergebnisse.q_m_Normal.Juni * V_mech_b.Juni / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.Juli = DLL_Zone_Ergebnisse.q_m_Normal.Juli * V_mech_b.Juli / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.August = DLL_Zone_Ergebnisse.q_m_Normal.August * V_mech_b.August / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.September = DLL_Zone_Ergebnisse.q_m_Normal.September * V_mech_b.September / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.Oktober = DLL_Zone_Ergebnisse.q_m_Normal.Oktober * V_mech_b.Oktober / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.November = DLL_Zone_Ergebnisse.q_m_Normal.November * V_mech_b.November / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.Dezember = DLL_Zone_Ergebnisse.q_m_Normal.Dezember * V_mech_b.Dezember / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal)
 
                         Case VarNutzung.WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_m_WE.Januar = Tabelle_A.Dampf_q_St.Januar * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_m_WE.Februar = Tabelle_A.Dampf_q_St.Februar * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_m_WE.Maerz = Tabelle_A.Dampf_q_St.Maerz * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_m_WE.April = Tabelle_A.Dampf_q_St.April * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_m_WE.Mai = Tabelle_A.Dampf_q_St.Mai * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_m_WE.Juni = Tabelle_A.Dampf_q_St.Juni * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_m_WE.Juli = Tabelle_A.Dampf_q_St.Juli * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_m_WE.August = Tabelle_A.Dampf_q_St.August * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_m_WE.September = Tabelle_A.Dampf_q_St.September * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_m_WE.Oktober = Tabelle_A.Dampf_q_St.Oktober * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_m_WE.November = Tabelle_A.Dampf_q_St.November * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
-                            .Luftaufbereitung_WE_Ergebnisse.q_m_WE.Dezember = Tabelle_A.Dampf_q_St.Dezember * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_m_WE.Januar = Tabelle_A.Dampf_q_St.Januar * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_m_WE.Februar = Tabelle_A.Dampf_q_St.Februar * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_m_WE.Maerz = Tabelle_A.Dampf_q_St.Maerz * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_m_WE.April = Tabelle_A.Dampf_q_St.April * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_m_WE.Mai = Tabelle_A.Dampf_q_St.Mai * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_m_WE.Juni = Tabelle_A.Dampf_q_St.Juni * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_m_WE.Juli = Tabelle_A.Dampf_q_St.Juli * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_m_WE.August = Tabelle_A.Dampf_q_St.August * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_m_WE.September = Tabelle_A.Dampf_q_St.September * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_m_WE.Oktober = Tabelle_A.Dampf_q_St.Oktober * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_m_WE.November = Tabelle_A.Dampf_q_St.November * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
+                            DLL_Zone_Ergebnisse.q_m_WE.Dezember = Tabelle_A.Dampf_q_St.Dezember * (h_t_RLT_a / 12) * f_nutz_m * DLL_Zone.Bilanzanteil_WE
 
                             ' The weekend steam chain differs from the normal case only by
                             ' Bilanzanteil_WE.
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.Januar = .Luftaufbereitung_WE_Ergebnisse.q_m_WE.Januar * V_mech_b.Januar / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.Februar = .Luftaufbereitung_WE_Ergebnisse.q_m_WE.Februar * V_mech_b.Februar / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.Maerz = .Luftaufbereitung_WE_Ergebnisse.q_m_WE.Maerz * V_mech_b.Maerz / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.April = .Luftaufbereitung_WE_Ergebnisse.q_m_WE.April * V_mech_b.April / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.Mai = .Luftaufbereitung_WE_Ergebnisse.q_m_WE.Mai * V_mech_b.Mai / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.Juni = .Luftaufbereitung_WE_Ergebnisse.q_m_WE.Juni * V_mech_b.Juni / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.Juli = .Luftaufbereitung_WE_Ergebnisse.q_m_WE.Juli * V_mech_b.Juli / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.August = .Luftaufbereitung_WE_Ergebnisse.q_m_WE.August * V_mech_b.August / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.September = .Luftaufbereitung_WE_Ergebnisse.q_m_WE.September * V_mech_b.September / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.Oktober = .Luftaufbereitung_WE_Ergebnisse.q_m_WE.Oktober * V_mech_b.Oktober / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.November = .Luftaufbereitung_WE_Ergebnisse.q_m_WE.November * V_mech_b.November / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.Dezember = .Luftaufbereitung_WE_Ergebnisse.q_m_WE.Dezember * V_mech_b.Dezember / 1000
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.Jahr = Me.Jahressumme(.Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE)
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.Januar = DLL_Zone_Ergebnisse.q_m_WE.Januar * V_mech_b.Januar / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.Februar = DLL_Zone_Ergebnisse.q_m_WE.Februar * V_mech_b.Februar / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.Maerz = DLL_Zone_Ergebnisse.q_m_WE.Maerz * V_mech_b.Maerz / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.April = DLL_Zone_Ergebnisse.q_m_WE.April * V_mech_b.April / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.Mai = DLL_Zone_Ergebnisse.q_m_WE.Mai * V_mech_b.Mai / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.Juni = DLL_Zone_Ergebnisse.q_m_WE.Juni * V_mech_b.Juni / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.Juli = DLL_Zone_Ergebnisse.q_m_WE.Juli * V_mech_b.Juli / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.August = DLL_Zone_Ergebnisse.q_m_WE.August * V_mech_b.August / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.September = DLL_Zone_Ergebnisse.q_m_WE.September * V_mech_b.September / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.Oktober = DLL_Zone_Ergebnisse.q_m_WE.Oktober * V_mech_b.Oktober / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.November = DLL_Zone_Ergebnisse.q_m_WE.November * V_mech_b.November / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.Dezember = DLL_Zone_Ergebnisse.q_m_WE.Dezember * V_mech_b.Dezember / 1000
+                            DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_vm_f_BW_WE)
 
                     End Select
 
@@ -1121,9 +1121,9 @@ Partial Public Class Class_18599_3_2018
 
                     Select Case Nutzung
                         Case VarNutzung.Nutz
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_HW_Normal = Me.Berechnung_Heizwert(.Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal, PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_f_HW_Normal = Me.Berechnung_Heizwert(DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal, PEF_f_HS_Hu)
                         Case VarNutzung.WE
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_HW_WE = Me.Berechnung_Heizwert(.Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE, PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_f_HW_WE = Me.Berechnung_Heizwert(DLL_Zone_Ergebnisse.Q_vm_f_BW_WE, PEF_f_HS_Hu)
                     End Select
 
                     Select Case Nutzung
@@ -1132,35 +1132,35 @@ Partial Public Class Class_18599_3_2018
 
                             ' Humidification primary energy = final energy × f_PE_nren /
                             ' PEF_f_HS_Hu, using the humidifier carrier's factors.
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_p_Normal.Januar = .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.Januar * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_p_Normal.Februar = .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.Februar * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_p_Normal.Maerz = .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.Maerz * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_p_Normal.April = .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.April * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_p_Normal.Mai = .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.Mai * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_p_Normal.Juni = .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.Juni * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_p_Normal.Juli = .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.Juli * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_p_Normal.August = .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.August * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_p_Normal.September = .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.September * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_p_Normal.Oktober = .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.Oktober * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_p_Normal.November = .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.November * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_p_Normal.Dezember = .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal.Dezember * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_Normal_Ergebnisse.Q_vm_p_Normal.Jahr = Me.Jahressumme(.Luftaufbereitung_Normal_Ergebnisse.Q_vm_p_Normal)
+                            DLL_Zone_Ergebnisse.Q_vm_p_Normal.Januar = DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.Januar * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_Normal.Februar = DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.Februar * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_Normal.Maerz = DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.Maerz * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_Normal.April = DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.April * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_Normal.Mai = DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.Mai * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_Normal.Juni = DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.Juni * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_Normal.Juli = DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.Juli * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_Normal.August = DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.August * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_Normal.September = DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.September * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_Normal.Oktober = DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.Oktober * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_Normal.November = DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.November * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_Normal.Dezember = DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal.Dezember * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_Normal.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_vm_p_Normal)
 
                         Case VarNutzung.WE
 
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_p_WE.Januar = .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.Januar * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_p_WE.Februar = .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.Februar * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_p_WE.Maerz = .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.Maerz * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_p_WE.April = .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.April * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_p_WE.Mai = .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.Mai * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_p_WE.Juni = .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.Juni * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_p_WE.Juli = .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.Juli * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_p_WE.August = .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.August * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_p_WE.September = .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.September * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_p_WE.Oktober = .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.Oktober * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_p_WE.November = .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.November * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_p_WE.Dezember = .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE.Dezember * (f_PE_nren / PEF_f_HS_Hu)
-                            .Luftaufbereitung_WE_Ergebnisse.Q_vm_p_WE.Jahr = Me.Jahressumme(.Luftaufbereitung_WE_Ergebnisse.Q_vm_p_WE)
+                            DLL_Zone_Ergebnisse.Q_vm_p_WE.Januar = DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.Januar * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_WE.Februar = DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.Februar * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_WE.Maerz = DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.Maerz * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_WE.April = DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.April * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_WE.Mai = DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.Mai * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_WE.Juni = DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.Juni * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_WE.Juli = DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.Juli * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_WE.August = DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.August * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_WE.September = DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.September * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_WE.Oktober = DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.Oktober * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_WE.November = DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.November * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_WE.Dezember = DLL_Zone_Ergebnisse.Q_vm_f_BW_WE.Dezember * (f_PE_nren / PEF_f_HS_Hu)
+                            DLL_Zone_Ergebnisse.Q_vm_p_WE.Jahr = Me.Jahressumme(DLL_Zone_Ergebnisse.Q_vm_p_WE)
 
                     End Select
 
@@ -1168,15 +1168,15 @@ Partial Public Class Class_18599_3_2018
 
                     ' Without a humidifier both the normal and the weekend steam records are reset
                     ' to zero, whichever usage this call is for.
-                    .Luftaufbereitung_Normal_Ergebnisse.q_m_Normal = Me.Nullnummer(0)
-                    .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_BW_Normal = Me.Nullnummer(0)
-                    .Luftaufbereitung_Normal_Ergebnisse.Q_vm_f_HW_Normal = Me.Nullnummer(0)
-                    .Luftaufbereitung_Normal_Ergebnisse.Q_vm_p_Normal = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.q_m_Normal = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vm_f_BW_Normal = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vm_f_HW_Normal = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vm_p_Normal = Me.Nullnummer(0)
 
-                    .Luftaufbereitung_WE_Ergebnisse.q_m_WE = Me.Nullnummer(0)
-                    .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_BW_WE = Me.Nullnummer(0)
-                    .Luftaufbereitung_WE_Ergebnisse.Q_vm_f_HW_WE = Me.Nullnummer(0)
-                    .Luftaufbereitung_WE_Ergebnisse.Q_vm_p_WE = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.q_m_WE = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vm_f_BW_WE = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vm_f_HW_WE = Me.Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vm_p_WE = Me.Nullnummer(0)
 
                 End If
 

@@ -8,6 +8,7 @@ Partial Public Class Class_18599_3_2018
 
     Public Enum VarNutzung As Long
         Nutz = 1
+        Normal = Nutz
         WE = 2
     End Enum
 

@@ -5,7 +5,9 @@ Partial Public Class Class_18599_3_2025
 
     Enum VarNutzung As Long
         Nutz = 1
+        Normal_Wohnen = Nutz
         WE = 2
+        Wohnen = WE
     End Enum
 
 #Region "Berechnung Nutzungsdauer"

@@ -2909,6 +2909,8 @@ Public Class Class_18599_4_2014
     ''' </summary>
     Public Enum VarNutzung As Long
         Nutz = 1
+        Normalnutzung = Nutz
         WE = 2
+        Wohnungsnutzung = WE
     End Enum
 End Class

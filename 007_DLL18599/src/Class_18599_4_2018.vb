@@ -2148,7 +2148,10 @@ Public Class Class_18599_4_2018
     ''' </summary>
     Public Enum VarNutzung As Long
         Nutz = 1
+        Normal = Nutz
+        Normalbetrieb = Nutz
         WE = 2
+        Wohneinheit = WE
     End Enum
 
 End Class

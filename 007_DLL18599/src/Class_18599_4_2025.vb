@@ -42,6 +42,7 @@ Public Class Class_18599_4_2025
     ''' </summary>
     Enum VarNutzung As Long
         Nutz = 1
+        Normal = Nutz
         WE = 2
     End Enum
 

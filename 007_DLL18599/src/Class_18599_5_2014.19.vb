@@ -108,6 +108,10 @@ Partial Public Class Class_18599_5_2014
     ''' </summary>
     Public Enum VarNutzung As Long
         Nutz = 1
+        Normal = Nutz
+        Nutzung_Normal = Nutz
         WE = 2
+        Nutzung_WE = WE
+        Wohneinheiten = WE
     End Enum
 End Class

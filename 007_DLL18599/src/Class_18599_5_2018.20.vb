@@ -436,6 +436,7 @@ Partial Public Class Class_18599_5_2018
 #Region "Addition Anteile"
     Public Enum VarNutzung As Long
         Nutz = 1
+        Normal = Nutz
         WE = 2
     End Enum
 

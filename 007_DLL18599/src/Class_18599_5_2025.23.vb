@@ -27,7 +27,9 @@ Partial Public Class Class_18599_5_2025
     ''' </summary>
     Public Enum VarNutzung As Long
         Nutz = 1
+        Normal_Wohnen = Nutz
         WE = 2
+        Wohnen = WE
     End Enum
 
     ''' <summary>

@@ -29,7 +29,9 @@ Public Class Class_18599_6_2014
     ''' </summary>
     Public Enum VarNutzung As Long
         Nutz = 1
+        Normal = Nutz
         WE = 2
+        Wohneinheiten = WE
     End Enum
 
     ''' <summary>

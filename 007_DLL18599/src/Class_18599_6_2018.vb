@@ -37,6 +37,7 @@ Public Class Class_18599_6_2018
     ''' </summary>
     Enum VarNutzung As Long
         Nutz = 1
+        Normal = Nutz
         WE = 2
     End Enum
 

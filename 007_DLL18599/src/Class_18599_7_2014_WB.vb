@@ -16,7 +16,9 @@ Public Class Class_18599_7_2014_WB
     ''' </summary>
     Enum VarNutzung As Long
         Nutz = 1
+        Normal = Nutz
         WE = 2
+        Wohneinheiten = WE
     End Enum
 
     Public Konstante As VarKonstante

@@ -7,6 +7,7 @@ Partial Public Class Class_18599_7_2018
     ''' </summary>
     Enum VarNutzung As Long
         Nutz = 1
+        Normal = Nutz
         WE = 2
     End Enum
 

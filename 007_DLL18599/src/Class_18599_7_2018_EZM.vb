@@ -15,7 +15,9 @@ Public Class Class_18599_7_2018_EZM
     ''' </summary>
     Public Enum VarNutzung As Long
         Nutz = 1
+        Normalnutzung = Nutz
         WE = 2
+        Wohnungsnutzung = WE
     End Enum
 
     Public DLL_Referenzgebaeude As Boolean = False

@@ -1240,6 +1240,7 @@ Public Class Class_18599_7_2018_WB
     ''' </summary>
     Public Enum VarNutzung As Long
         Nutz = 1
+        Normal = Nutz
         WE = 2
     End Enum
 

@@ -1,6 +1,7 @@
 Option Explicit On
 Imports DLL_Structure
 Partial Public Class Class_18599_7_2025
+    Implements TP_System.DefinitionenTP
 
     ''' <summary>
     ''' Returns the average part-load value for one combination of four codes. All four arrive as

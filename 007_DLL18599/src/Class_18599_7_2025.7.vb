@@ -477,7 +477,11 @@ Partial Public Class Class_18599_7_2025
     ''' </summary>
     Public Enum VarNutzung As Long
         Nutz = 1
+        Normal = Nutz
+        Normal_Wohnen = Nutz
         WE = 2
+        Wohneinheit = WE
+        Wohnen = WE
     End Enum
 
 End Class

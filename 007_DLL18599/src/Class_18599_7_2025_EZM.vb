@@ -13,7 +13,9 @@ Public Class Class_18599_7_2025_EZM
 
     Public Enum VarNutzung As Long
         Nutz = 1
+        Normal = Nutz
         WE = 2
+        Wohneinheit = WE
     End Enum
 
     Public Sub Clear()

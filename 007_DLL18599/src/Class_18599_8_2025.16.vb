@@ -62,7 +62,9 @@ Partial Public Class Class_18599_8_2025
 
     Public Enum VarNutzung As Long
         Nutz = 1
+        Normal = Nutz
         WE = 2
+        Wohneinheit = WE
     End Enum
 
     ''' <summary>

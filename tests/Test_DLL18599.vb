@@ -1,0 +1,119 @@
+Imports DLL_18599
+Imports DLL_Structure.Class_Structure
+
+''' <summary>
+''' DIN V 18599 library: one month of a zone's heating demand (part 2), of a lighting demand
+''' (part 4) and of a heating system's final energy (part 5), each against the code's formula.
+''' </summary>
+Public Class Test_DLL18599
+
+    Private Shared Function Monate(Januar As Single) As VarErgebnisse
+        Dim Wert As VarErgebnisse
+        Wert.Januar = Januar
+        Return Wert
+    End Function
+
+    Private Shared Function Konstante() As VarKonstante
+        Dim K As VarKonstante
+        K.Anzahl_Tage.Januar = 31
+        ReDim K.Primaerenergiefaktor(20)
+        For i = 0 To 20
+            K.Primaerenergiefaktor(i).Faktor_fHS_HI = 1
+            K.Primaerenergiefaktor(i).PE_Faktor_Erneuerbarer_Anteil = 1
+        Next
+        Return K
+    End Function
+
+    <Fact>
+    Public Sub Heizwaermebedarf_Januar_ist_Senke_minus_genutzte_Quellen()
+        Dim Teil2 As New Class_18599_2_2025
+        Teil2.Konstante = Konstante()
+        Teil2.Clear()
+        Teil2.DLL_Zone.Konditonierung = 1
+        Teil2.DLL_Zone.Bauart_Wert = 5
+        Teil2.DLL_Zone.Nettoflaeche = 100
+        Teil2.DLL_Zone.Lueftungsvolumen = 250
+
+        Dim Q_h_b = Teil2.Berechnung_Heizwaermebedarf(Class_18599_2_2025.VarNutzung.Nutz, Monate(1000), Monate(900), Monate(50), Monate(20))
+
+        ' Only window ventilation transfers heat here (0.1 1/h * 250 m3 * 0.34), so the time
+        ' constant is 5 * 100 / 8.5 h and the utilization factor follows from a = 1 + tau / 16.
+        Dim a As Double = 1 + (5 * 100 / (0.1 * 250 * 0.34)) / 16
+        Dim eta As Double = (1 - 0.9 ^ a) / (1 - 0.9 ^ (a + 1))
+        Assert.Equal(1000 - eta * 900 - 50, Q_h_b.Januar, 1)
+        Assert.Equal(Q_h_b.Januar, Q_h_b.Jahr, 2)
+    End Sub
+
+    <Fact>
+    Public Sub Beleuchtung_Januar_aus_Leistung_Flaeche_und_Nutzungsstunden()
+        Dim Teil4 As New Class_18599_4_2025
+        Teil4.Konstante = Konstante()
+        Teil4.Clear()
+        With Teil4.DLL_Zone
+            .Nettoflaeche = 100
+            .Beleuchtung_Nr = 1
+            .Beleuchtung.Berechnungsart = 2
+            .Beleuchtung.Bewertungsleistung = 10
+            .Nutzungsprofil_Normal.Jaehrliche_Nutzungstage = 250
+            .Nutzungsprofil_Normal.Jaehrliche_Nutzungsstunden_Tag = 2500
+            .Nutzungsprofil_Normal.Jaehrliche_Nutzungsstunden_Nacht = 200
+            .Nutzungsprofil_Normal.relative_Abwesenheit = 0.3
+            .Nutzungsprofil_Normal.Minderungsfaktor_Betriebszeit = 1
+        End With
+
+        Teil4.Berechnung(Class_18599_4_2025.VarNutzung.Nutz)
+
+        ' No windows: the whole floor lies outside daylight; presence factor 1 - 0.3 * 0.5.
+        Dim F_Prae As Single = 1 - 0.3 * 0.5
+        Dim E_Jahr As Single = 10 * 100 * (2500 * F_Prae + 200 * F_Prae)
+        Assert.Equal(E_Jahr * (31 / 365) / 1000 * (250 / 365), Teil4.DLL_Zone.Q_l_b_Normal.Januar, 2)
+        Assert.Equal(Teil4.DLL_Zone.Q_l_b_Normal.Januar, Teil4.DLL_Zone_Ergebnisse.Q_l_f_BW_Normal.Januar, 2)
+    End Sub
+
+    <Fact>
+    Public Sub Endenergie_Heizung_Januar_mit_Pumpenmanagement_und_Gutschriften()
+        Dim Teil5 As New Class_18599_5_2025
+        Teil5.Konstante = Konstante()
+        ReDim Teil5.DLL_Zone.Heizung(4)
+        Teil5.DLL_Zone.Heizung(0).Erzeuger_Typ = 1
+        Teil5.DLL_Zone.Heizung(0).Pumpenmanagement = 1
+        With Teil5.DLL_Zone_Ergebnisse
+            .Q_h_b_Anteil_Normal = Monate(1000)
+            .Q_h_ce_Normal = Monate(50)
+            .Q_h_d_Normal = Monate(30)
+            .Q_h_s_Normal = Monate(20)
+            .Q_h_g_Normal = Monate(100)
+            .Q_h_sol_Normal = Monate(40)
+            .Q_h_in_Normal = Monate(10)
+        End With
+
+        Teil5.Berechnung_Endenergie(Class_18599_5_2025.VarNutzung.Nutz)
+
+        ' (Q_h_b + Q_h_ce + Q_h_d + Q_h_s + Q_h_g) * 1.03 - (Q_h_sol + Q_h_in)
+        Assert.Equal((1000 + 50 + 30 + 20 + 100) * 1.03 - (40 + 10), Teil5.DLL_Zone_Ergebnisse.Q_h_f_BW_Normal.Januar, 1)
+    End Sub
+
+    <Fact>
+    Public Sub Luftaufbereitung_2018_Hilfsenergie_steht_in_den_Ergebnissen_der_Zone()
+        Dim Teil3 As New Class_18599_3_2018
+        Teil3.Konstante = Konstante()
+        Teil3.Clear()
+        With Teil3.DLL_Zone
+            .Luftaufbereitung_Nr = 1
+            .Bilanzanteil_Normal = 1
+            .Nutzungsprofil_Normal.Taegliche_Betriebszeit_RLT_von = 8
+            .Nutzungsprofil_Normal.Taegliche_Betriebszeit_RLT_bis = 18
+            .Luftaufbereitung.Zuluftventilator_vorhanden = True
+            .Luftaufbereitung.Leistungsaufnahme_Zuluft_vorhanden = True
+            .Luftaufbereitung.Leistungsaufnahme_Zuluft = 0.36
+            .Luftaufbereitung_Normal_Werte.V_mech_b.Januar = 1000
+        End With
+
+        Teil3.Berechnung(Class_18599_3_2018.VarNutzung.Normal)
+
+        ' Fan power 1000 m3/h * 0.36 * 1000 / 3600 = 100 W, run 10 h a day on 31 days.
+        Assert.Equal(100, Teil3.DLL_Zone_Ergebnisse.PV_ZUL_Normal.Januar, 2)
+        Assert.Equal(100 * 10 * 31 / 1000, Teil3.DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.Januar, 2)
+    End Sub
+
+End Class
