@@ -16,6 +16,8 @@ Partial Public Class GlaserControl
     Dim Berechnung_Druck_Pi As Single
     Dim Berechnung_Druck_Pe As Single
     Dim Ergebnis As VarErgebnis
+    ' Layers 1 to 15, as Add takes them.
+    Private Const Schichten_max As Integer = 15
 
     Private components As System.ComponentModel.IContainer
     Friend WithEvents Frame_Randbedingungen As Infragistics.Win.Misc.UltraGroupBox
@@ -311,5 +313,40 @@ Partial Public Class GlaserControl
 
 #End Region
 #End Region
+
+    ' The temperature diagrams read the build-up and write their results under these short names.
+    Private ReadOnly Property Bezeichnung As String()
+        Get
+            Return Bauteil.Bezeichnung
+        End Get
+    End Property
+    Private ReadOnly Property Dicke As Single()
+        Get
+            Return Bauteil.Dicke
+        End Get
+    End Property
+    Private ReadOnly Property Schraffur As Single()
+        Get
+            Return Bauteil.Schraffur
+        End Get
+    End Property
+    Private Property UWert As Single
+        Get
+            Return Bauteil.UWert
+        End Get
+        Set(ByVal value As Single)
+            Bauteil.UWert = value
+        End Set
+    End Property
+    Private ReadOnly Property Temp As Single()
+        Get
+            Return Bauteilauswertung.Temp
+        End Get
+    End Property
+    Private ReadOnly Property Temperatur As Single()
+        Get
+            Return Bauteilauswertung.Temperatur
+        End Get
+    End Property
 
 End Class
