@@ -138,36 +138,36 @@ Partial Public Class Class_4701_Warmwasser
                                     ' 0.001·0.2·29·37·12.48 ≈ 2.68, plus 0.0005·0.2·29·19·11.52 ≈
                                     ' 0.63. That makes about 3.31 times
                                     ' Dauer_Trinkwasserperiode_4701_10.
-                                    q_tw_d_L_V = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LV * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LV * (50 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LV) * Dauer_Trinkwasserperiode_4701_10 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe + 0.0005 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LV * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LV * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LV) * Dauer_Trinkwasserperiode_4701_10 * (24 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe)
-                                    q_tw_d_L_S = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LS * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LS * (50 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LS) * Dauer_Trinkwasserperiode_4701_10 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe + 0.0005 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LS * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LS * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LS) * Dauer_Trinkwasserperiode_4701_10 * (24 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe)
+                                    q_tw_d_L_V = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LV * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LV * (50 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LV) * Konstante.Dauer_Trinkwasserperiode_4701_10 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe + 0.0005 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LV * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LV * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LV) * Konstante.Dauer_Trinkwasserperiode_4701_10 * (24 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe)
+                                    q_tw_d_L_S = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LS * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LS * (50 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LS) * Konstante.Dauer_Trinkwasserperiode_4701_10 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe + 0.0005 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LS * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LS * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LS) * Konstante.Dauer_Trinkwasserperiode_4701_10 * (24 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe)
                                     ' Branch pipes are always charged at 32 minus ambient over 24
                                     ' hours, even with circulation. Example, 150 m², 11.25 m, U
                                     ' 0.2, ambient 20: 0.001·0.2·11.25·12·24 ≈ 0.648 times
                                     ' Dauer_Trinkwasserperiode_4701_10.
-                                    q_tw_d_L_SL = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LSL * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LSL * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LSL) * Dauer_Trinkwasserperiode_4701_10 * 24
+                                    q_tw_d_L_SL = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LSL * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LSL * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LSL) * Konstante.Dauer_Trinkwasserperiode_4701_10 * 24
 
                                     Ergebnisse.Q_W(Anlagennummer).q_TW_d = (q_tw_d_L_V + q_tw_d_L_S + q_tw_d_L_SL) / Nutzfläche
 
                                     ' Pump energy per area. Example, 150 m²: 28.2·12.48/1000 ≈
                                     ' 0.352 times Dauer_Trinkwasserperiode_4701_10, then divided
                                     ' by 150.
-                                    Ergebnisse.Q_W(Anlagennummer).q_TW_d_HE = Ergebnisse.Q_W(Anlagennummer).q_tw_d_P_Pumpe * Dauer_Trinkwasserperiode_4701_10 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe / (1000 * Nutzfläche)
+                                    Ergebnisse.Q_W(Anlagennummer).q_TW_d_HE = Ergebnisse.Q_W(Anlagennummer).q_tw_d_P_Pumpe * Konstante.Dauer_Trinkwasserperiode_4701_10 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe / (1000 * Nutzfläche)
 
                                 Case 1
                                     ' Without circulation all three pipe groups use 32 minus
                                     ' ambient for the full 24 hours, and no pump energy arises.
-                                    q_tw_d_L_V = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LV * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LV * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LV) * Dauer_Trinkwasserperiode_4701_10 * 24
-                                    q_tw_d_L_S = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LS * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LS * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LS) * Dauer_Trinkwasserperiode_4701_10 * 24
-                                    q_tw_d_L_SL = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LSL * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LSL * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LSL) * Dauer_Trinkwasserperiode_4701_10 * 24
+                                    q_tw_d_L_V = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LV * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LV * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LV) * Konstante.Dauer_Trinkwasserperiode_4701_10 * 24
+                                    q_tw_d_L_S = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LS * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LS * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LS) * Konstante.Dauer_Trinkwasserperiode_4701_10 * 24
+                                    q_tw_d_L_SL = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LSL * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LSL * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LSL) * Konstante.Dauer_Trinkwasserperiode_4701_10 * 24
 
                                     Ergebnisse.Q_W(Anlagennummer).q_TW_d = (q_tw_d_L_V + q_tw_d_L_S + q_tw_d_L_SL) / Nutzfläche
                                     Ergebnisse.Q_W(Anlagennummer).q_TW_d_HE = 0
                             End Select
 
                             '#########################################Wärmeverlust interne Wärmegutschrift
-                            Wärmeverlust_ZLP_monat = (Dauer_Heizperiode_4701_10 / 350) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LV) * q_tw_d_L_V
-                            Wärmeverlust_StLg_Monat = (Dauer_Heizperiode_4701_10 / 350) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LS) * q_tw_d_L_S
-                            Wärmeverlust_StLt_Monat = (Dauer_Heizperiode_4701_10 / 350) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LSL) * q_tw_d_L_SL
+                            Wärmeverlust_ZLP_monat = (Konstante.Dauer_Heizperiode_4701_10 / 350) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LV) * q_tw_d_L_V
+                            Wärmeverlust_StLg_Monat = (Konstante.Dauer_Heizperiode_4701_10 / 350) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LS) * q_tw_d_L_S
+                            Wärmeverlust_StLt_Monat = (Konstante.Dauer_Heizperiode_4701_10 / 350) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LSL) * q_tw_d_L_SL
 
                             Ergebnisse.Q_W(Anlagennummer).q_H_TW_d = (Wärmeverlust_ZLP_monat + Wärmeverlust_StLg_Monat + Wärmeverlust_StLt_Monat) / Nutzfläche
 
@@ -238,7 +238,7 @@ Partial Public Class Class_4701_Warmwasser
                             q_tw_d_L_S = 0
 
 
-                            q_tw_d_L_SL = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LSL * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LSL * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LSL) * Dauer_Trinkwasserperiode_4701_10 * 24
+                            q_tw_d_L_SL = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LSL * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LSL * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LSL) * Konstante.Dauer_Trinkwasserperiode_4701_10 * 24
 
                             ' The 500 m² cut-off of the standard system is not applied in this
                             ' branch.
@@ -254,7 +254,7 @@ Partial Public Class Class_4701_Warmwasser
                             ' Dauer_Heizperiode_4701_10 / Dauer_Trinkwasserperiode_4701_10 instead
                             ' of / 350. Dauer_Trinkwasserperiode_4701_10 must therefore not be
                             ' zero.
-                            Wärmeverlust_StLt_Monat = (Dauer_Heizperiode_4701_10 / Dauer_Trinkwasserperiode_4701_10) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LSL) * q_tw_d_L_SL
+                            Wärmeverlust_StLt_Monat = (Konstante.Dauer_Heizperiode_4701_10 / Konstante.Dauer_Trinkwasserperiode_4701_10) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LSL) * q_tw_d_L_SL
 
                             Ergebnisse.Q_W(Anlagennummer).q_H_TW_d = (Wärmeverlust_ZLP_monat + Wärmeverlust_StLg_Monat + Wärmeverlust_StLt_Monat) / Nutzfläche
 
@@ -360,27 +360,27 @@ Partial Public Class Class_4701_Warmwasser
 
                             Select Case Warmwasser.q_tw_d_Zirkulation
                                 Case 0
-                                    q_tw_d_L_V = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LV * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LV * (50 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LV) * Dauer_Trinkwasserperiode_4701_10 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe + 0.0005 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LV * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LV * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LV) * Dauer_Trinkwasserperiode_4701_10 * (24 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe)
-                                    q_tw_d_L_S = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LS * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LS * (50 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LS) * Dauer_Trinkwasserperiode_4701_10 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe + 0.0005 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LS * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LS * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LS) * Dauer_Trinkwasserperiode_4701_10 * (24 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe) 'PHPP
-                                    q_tw_d_L_SL = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LSL * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LSL * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LSL) * Dauer_Trinkwasserperiode_4701_10 * 24
+                                    q_tw_d_L_V = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LV * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LV * (50 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LV) * Konstante.Dauer_Trinkwasserperiode_4701_10 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe + 0.0005 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LV * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LV * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LV) * Konstante.Dauer_Trinkwasserperiode_4701_10 * (24 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe)
+                                    q_tw_d_L_S = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LS * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LS * (50 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LS) * Konstante.Dauer_Trinkwasserperiode_4701_10 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe + 0.0005 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LS * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LS * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LS) * Konstante.Dauer_Trinkwasserperiode_4701_10 * (24 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe) 'PHPP
+                                    q_tw_d_L_SL = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LSL * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LSL * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LSL) * Konstante.Dauer_Trinkwasserperiode_4701_10 * 24
 
                                     Ergebnisse.Q_W(Anlagennummer).q_TW_d = (q_tw_d_L_V + q_tw_d_L_S + q_tw_d_L_SL) / Nutzfläche
 
-                                    Ergebnisse.Q_W(Anlagennummer).q_TW_d_HE = Ergebnisse.Q_W(Anlagennummer).q_tw_d_P_Pumpe * Dauer_Trinkwasserperiode_4701_10 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe / (1000 * Nutzfläche)
+                                    Ergebnisse.Q_W(Anlagennummer).q_TW_d_HE = Ergebnisse.Q_W(Anlagennummer).q_tw_d_P_Pumpe * Konstante.Dauer_Trinkwasserperiode_4701_10 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe / (1000 * Nutzfläche)
 
                                 Case 1
-                                    q_tw_d_L_V = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LV * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LV * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LV) * Dauer_Trinkwasserperiode_4701_10 * 24
-                                    q_tw_d_L_S = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LS * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LS * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LS) * Dauer_Trinkwasserperiode_4701_10 * 24
-                                    q_tw_d_L_SL = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LSL * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LSL * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LSL) * Dauer_Trinkwasserperiode_4701_10 * 24
+                                    q_tw_d_L_V = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LV * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LV * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LV) * Konstante.Dauer_Trinkwasserperiode_4701_10 * 24
+                                    q_tw_d_L_S = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LS * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LS * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LS) * Konstante.Dauer_Trinkwasserperiode_4701_10 * 24
+                                    q_tw_d_L_SL = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LSL * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LSL * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LSL) * Konstante.Dauer_Trinkwasserperiode_4701_10 * 24
 
                                     Ergebnisse.Q_W(Anlagennummer).q_TW_d = (q_tw_d_L_V + q_tw_d_L_S + q_tw_d_L_SL) / Nutzfläche
                                     Ergebnisse.Q_W(Anlagennummer).q_TW_d_HE = 0
                             End Select
 
                             '#########################################Wärmeverlust interne Wärmegutschrift
-                            Wärmeverlust_ZLP_monat = (Dauer_Heizperiode_4701_10 / 350) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LV) * q_tw_d_L_V
-                            Wärmeverlust_StLg_Monat = (Dauer_Heizperiode_4701_10 / 350) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LS) * q_tw_d_L_S
-                            Wärmeverlust_StLt_Monat = (Dauer_Heizperiode_4701_10 / 350) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LSL) * q_tw_d_L_SL
+                            Wärmeverlust_ZLP_monat = (Konstante.Dauer_Heizperiode_4701_10 / 350) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LV) * q_tw_d_L_V
+                            Wärmeverlust_StLg_Monat = (Konstante.Dauer_Heizperiode_4701_10 / 350) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LS) * q_tw_d_L_S
+                            Wärmeverlust_StLt_Monat = (Konstante.Dauer_Heizperiode_4701_10 / 350) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LSL) * q_tw_d_L_SL
 
                             Ergebnisse.Q_W(Anlagennummer).q_H_TW_d = (Wärmeverlust_ZLP_monat + Wärmeverlust_StLg_Monat + Wärmeverlust_StLt_Monat) / Nutzfläche
 
@@ -449,7 +449,7 @@ Partial Public Class Class_4701_Warmwasser
                             q_tw_d_L_V = 0
                             q_tw_d_L_S = 0
 
-                            q_tw_d_L_SL = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LSL * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LSL * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LSL) * Dauer_Trinkwasserperiode_4701_10 * 24
+                            q_tw_d_L_SL = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LSL * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LSL * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LSL) * Konstante.Dauer_Trinkwasserperiode_4701_10 * 24
 
                             Ergebnisse.Q_W(Anlagennummer).q_TW_d = (q_tw_d_L_V + q_tw_d_L_S + q_tw_d_L_SL) / Nutzfläche
 
@@ -459,7 +459,7 @@ Partial Public Class Class_4701_Warmwasser
                             Wärmeverlust_ZLP_monat = 0
                             Wärmeverlust_StLg_Monat = 0
 
-                            Wärmeverlust_StLt_Monat = (Dauer_Heizperiode_4701_10 / Dauer_Trinkwasserperiode_4701_10) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LSL) * q_tw_d_L_SL
+                            Wärmeverlust_StLt_Monat = (Konstante.Dauer_Heizperiode_4701_10 / Konstante.Dauer_Trinkwasserperiode_4701_10) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LSL) * q_tw_d_L_SL
 
                             Ergebnisse.Q_W(Anlagennummer).q_H_TW_d = (Wärmeverlust_ZLP_monat + Wärmeverlust_StLg_Monat + Wärmeverlust_StLt_Monat) / Nutzfläche
 
@@ -633,27 +633,27 @@ Partial Public Class Class_4701_Warmwasser
 
                                 Select Case Warmwasser.q_tw_d_Zirkulation
                                     Case 0
-                                        q_tw_d_L_V = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LV * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LV * (50 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LV) * Dauer_Trinkwasserperiode_4701_10 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe + 0.0005 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LV * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LV * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LV) * Dauer_Trinkwasserperiode_4701_10 * (24 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe)
-                                        q_tw_d_L_S = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LS * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LS * (50 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LS) * Dauer_Trinkwasserperiode_4701_10 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe + 0.0005 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LS * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LS * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LS) * Dauer_Trinkwasserperiode_4701_10 * (24 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe) 'PHPP
-                                        q_tw_d_L_SL = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LSL * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LSL * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LSL) * Dauer_Trinkwasserperiode_4701_10 * 24
+                                        q_tw_d_L_V = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LV * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LV * (50 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LV) * Konstante.Dauer_Trinkwasserperiode_4701_10 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe + 0.0005 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LV * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LV * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LV) * Konstante.Dauer_Trinkwasserperiode_4701_10 * (24 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe)
+                                        q_tw_d_L_S = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LS * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LS * (50 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LS) * Konstante.Dauer_Trinkwasserperiode_4701_10 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe + 0.0005 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LS * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LS * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LS) * Konstante.Dauer_Trinkwasserperiode_4701_10 * (24 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe) 'PHPP
+                                        q_tw_d_L_SL = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LSL * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LSL * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LSL) * Konstante.Dauer_Trinkwasserperiode_4701_10 * 24
 
                                         Ergebnisse.Q_W(Anlagennummer).q_TW_d = (q_tw_d_L_V + q_tw_d_L_S + q_tw_d_L_SL) / Nutzfläche
 
-                                        Ergebnisse.Q_W(Anlagennummer).q_TW_d_HE = Ergebnisse.Q_W(Anlagennummer).q_tw_d_P_Pumpe * Dauer_Trinkwasserperiode_4701_10 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe / (1000 * Nutzfläche)
+                                        Ergebnisse.Q_W(Anlagennummer).q_TW_d_HE = Ergebnisse.Q_W(Anlagennummer).q_tw_d_P_Pumpe * Konstante.Dauer_Trinkwasserperiode_4701_10 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_z_Pumpe / (1000 * Nutzfläche)
 
                                     Case 1
-                                        q_tw_d_L_V = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LV * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LV * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LV) * Dauer_Trinkwasserperiode_4701_10 * 24
-                                        q_tw_d_L_S = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LS * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LS * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LS) * Dauer_Trinkwasserperiode_4701_10 * 24
-                                        q_tw_d_L_SL = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LSL * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LSL * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LSL) * Dauer_Trinkwasserperiode_4701_10 * 24
+                                        q_tw_d_L_V = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LV * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LV * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LV) * Konstante.Dauer_Trinkwasserperiode_4701_10 * 24
+                                        q_tw_d_L_S = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LS * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LS * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LS) * Konstante.Dauer_Trinkwasserperiode_4701_10 * 24
+                                        q_tw_d_L_SL = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LSL * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LSL * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LSL) * Konstante.Dauer_Trinkwasserperiode_4701_10 * 24
 
                                         Ergebnisse.Q_W(Anlagennummer).q_TW_d = (q_tw_d_L_V + q_tw_d_L_S + q_tw_d_L_SL) / Nutzfläche
                                         Ergebnisse.Q_W(Anlagennummer).q_TW_d_HE = 0
                                 End Select
 
                                 '#########################################Wärmeverlust interne Wärmegutschrift
-                                Wärmeverlust_ZLP_monat = (Dauer_Heizperiode_4701_12 / Dauer_Trinkwasserperiode_4701_10) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LV) * q_tw_d_L_V
-                                Wärmeverlust_StLg_Monat = (Dauer_Heizperiode_4701_12 / Dauer_Trinkwasserperiode_4701_10) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LS) * q_tw_d_L_S
-                                Wärmeverlust_StLt_Monat = (Dauer_Heizperiode_4701_12 / Dauer_Trinkwasserperiode_4701_10) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LSL) * q_tw_d_L_SL
+                                Wärmeverlust_ZLP_monat = (Konstante.Dauer_Heizperiode_4701_12 / Konstante.Dauer_Trinkwasserperiode_4701_10) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LV) * q_tw_d_L_V
+                                Wärmeverlust_StLg_Monat = (Konstante.Dauer_Heizperiode_4701_12 / Konstante.Dauer_Trinkwasserperiode_4701_10) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LS) * q_tw_d_L_S
+                                Wärmeverlust_StLt_Monat = (Konstante.Dauer_Heizperiode_4701_12 / Konstante.Dauer_Trinkwasserperiode_4701_10) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LSL) * q_tw_d_L_SL
 
                                 Ergebnisse.Q_W(Anlagennummer).q_H_TW_d = (Wärmeverlust_ZLP_monat + Wärmeverlust_StLg_Monat + Wärmeverlust_StLt_Monat) / Nutzfläche
 
@@ -716,7 +716,7 @@ Partial Public Class Class_4701_Warmwasser
                                 q_tw_d_L_S = 0
 
 
-                                q_tw_d_L_SL = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LSL * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LSL * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LSL) * Dauer_Trinkwasserperiode_4701_10 * 24
+                                q_tw_d_L_SL = 0.001 * Ergebnisse.Q_W(Anlagennummer).q_tw_d_U_Wert_LSL * Ergebnisse.Q_W(Anlagennummer).q_tw_d_Laenge_Wert_LSL * (32 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Temp_Wert_LSL) * Konstante.Dauer_Trinkwasserperiode_4701_10 * 24
 
                                 Ergebnisse.Q_W(Anlagennummer).q_TW_d = (q_tw_d_L_V + q_tw_d_L_S + q_tw_d_L_SL) / Nutzfläche
 
@@ -726,7 +726,7 @@ Partial Public Class Class_4701_Warmwasser
                                 Wärmeverlust_ZLP_monat = 0
                                 Wärmeverlust_StLg_Monat = 0
 
-                                Wärmeverlust_StLt_Monat = (Dauer_Heizperiode_4701_12 / Dauer_Trinkwasserperiode_4701_10) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LSL) * q_tw_d_L_SL
+                                Wärmeverlust_StLt_Monat = (Konstante.Dauer_Heizperiode_4701_12 / Konstante.Dauer_Trinkwasserperiode_4701_10) * (1 - Ergebnisse.Q_W(Anlagennummer).q_tw_d_Verlust_Wert_LSL) * q_tw_d_L_SL
 
                                 Ergebnisse.Q_W(Anlagennummer).q_H_TW_d = (Wärmeverlust_ZLP_monat + Wärmeverlust_StLg_Monat + Wärmeverlust_StLt_Monat) / Nutzfläche
 

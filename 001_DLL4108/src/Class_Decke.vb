@@ -276,10 +276,10 @@ Public Class Class_Decke
                     Solar_Radiation.Solar_90 = Konstante.Klimazone.W.Solar_90
                 Case Himmelsrichtungen.S
                     Solar_Radiation.Solar_0 = Konstante.Klimazone.Solar_0
-                    Solar_Radiation.Solar_30 = Konstante.Klimazone.SO.Solar_30
-                    Solar_Radiation.Solar_45 = Konstante.Klimazone.SO.Solar_45
-                    Solar_Radiation.Solar_60 = Konstante.Klimazone.SO.Solar_60
-                    Solar_Radiation.Solar_90 = Konstante.Klimazone.SO.Solar_90
+                    Solar_Radiation.Solar_30 = Konstante.Klimazone.S.Solar_30
+                    Solar_Radiation.Solar_45 = Konstante.Klimazone.S.Solar_45
+                    Solar_Radiation.Solar_60 = Konstante.Klimazone.S.Solar_60
+                    Solar_Radiation.Solar_90 = Konstante.Klimazone.S.Solar_90
                 Case Himmelsrichtungen.SW
                     Solar_Radiation.Solar_0 = Konstante.Klimazone.Solar_0
                     Solar_Radiation.Solar_30 = Konstante.Klimazone.SW.Solar_30
@@ -288,10 +288,10 @@ Public Class Class_Decke
                     Solar_Radiation.Solar_90 = Konstante.Klimazone.SW.Solar_90
                 Case Himmelsrichtungen.SO
                     Solar_Radiation.Solar_0 = Konstante.Klimazone.Solar_0
-                    Solar_Radiation.Solar_30 = Konstante.Klimazone.S.Solar_30
-                    Solar_Radiation.Solar_45 = Konstante.Klimazone.S.Solar_45
-                    Solar_Radiation.Solar_60 = Konstante.Klimazone.S.Solar_60
-                    Solar_Radiation.Solar_90 = Konstante.Klimazone.S.Solar_90
+                    Solar_Radiation.Solar_30 = Konstante.Klimazone.SO.Solar_30
+                    Solar_Radiation.Solar_45 = Konstante.Klimazone.SO.Solar_45
+                    Solar_Radiation.Solar_60 = Konstante.Klimazone.SO.Solar_60
+                    Solar_Radiation.Solar_90 = Konstante.Klimazone.SO.Solar_90
             End Select
 
             'Solarradiation anpassen------------------------------------------------------------------------------
