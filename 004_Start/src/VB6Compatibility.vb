@@ -1,4 +1,7 @@
 Imports System.Windows.Forms
+Imports Start
+
+Namespace Global.Microsoft.VisualBasic.Compatibility.VB6
 
 Public Module VB6Compatibility
     ''' <summary>
@@ -33,4 +36,40 @@ Public Module VB6Compatibility
         Return Nothing
     End Function
 
+    ''' <summary>
+    ''' Stores itemData on the entry at index, so GetItemData gives it back. An entry that is not yet
+    ''' a ListItem is replaced by a ListItem with the same text.
+    ''' </summary>
+    Public Sub SetItemData(ctrl As Object, index As Integer, itemData As Object)
+        Dim items As IList
+        If TypeOf ctrl Is ListBox Then
+            items = CType(ctrl, ListBox).Items
+        ElseIf TypeOf ctrl Is ComboBox Then
+            items = CType(ctrl, ComboBox).Items
+        Else
+            Throw New ArgumentException("Nur ListBox oder ComboBox werden unterstützt.")
+        End If
+        Dim li = TryCast(items(index), ListItem)
+        If li IsNot Nothing Then
+            li.ItemData = itemData
+        Else
+            items(index) = New ListItem(items(index).ToString(), itemData)
+        End If
+    End Sub
+
 End Module
+
+''' <summary>
+''' The same routines under the name that calls such as Support.GetItemData use.
+''' </summary>
+Public NotInheritable Class Support
+    Public Shared Function GetItemData(ctrl As Object, index As Integer) As Object
+        Return VB6Compatibility.GetItemData(ctrl, index)
+    End Function
+
+    Public Shared Sub SetItemData(ctrl As Object, index As Integer, itemData As Object)
+        VB6Compatibility.SetItemData(ctrl, index, itemData)
+    End Sub
+End Class
+
+End Namespace

@@ -1,0 +1,62 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports Start
+Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
+
+''' <summary>
+''' The program's infrastructure: combo boxes keep the item data that the screens set, and the INI
+''' class reads back what it wrote to a data file such as Daten.dat.
+''' </summary>
+Public Class Test_Start
+
+    <Fact>
+    Public Sub ComboBox_gibt_die_gesetzten_ItemData_zurueck()
+        Using Combo As New ComboBox
+            Combo.Items.Add("keine")
+            VB6.SetItemData(Combo, 0, 0)
+            Combo.Items.Add("A2")
+            VB6.SetItemData(Combo, 1, 2)
+            ' Setting again on an entry that already is a ListItem replaces its data only.
+            VB6.SetItemData(Combo, 1, 5)
+
+            Assert.Equal(0, VB6.GetItemData(Combo, 0))
+            Assert.Equal(5, VB6.GetItemData(Combo, 1))
+            Assert.Equal(2, Combo.Items.Count)
+            Assert.Equal("A2", Combo.Items(1).ToString())
+            Assert.Throws(Of ArgumentOutOfRangeException)(Function() VB6.GetItemData(Combo, 2))
+        End Using
+        Using Liste As New ListBox
+            Liste.Items.Add("Nord")
+            VB6.SetItemData(Liste, 0, 7)
+            Assert.Equal(7, VB6.GetItemData(Liste, 0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub INI_liest_zurueck_was_geschrieben_wurde()
+        Dim Datei As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".dat")
+        Try
+            Dim INI As New Modul_INI(Datei)
+            Assert.Equal(0.0F, INI.ReadSingle("Daten", "Hersteller", "0"))
+
+            INI.Write("Daten", "Hersteller", 91)
+            INI.Write("Firmendaten", "Name_1", "Planungsbüro")
+            INI.Write("Daten", "Start", 1)
+            INI.Write("Ausdruck", "Deckblatt", False)
+            ' A key that exists is overwritten in its own section, whatever the case of the names.
+            INI.Write("DATEN", "start", 2)
+
+            Dim Neu As New Modul_INI(Datei)
+            Assert.Equal(91.0F, Neu.ReadSingle("Daten", "Hersteller", "0"))
+            Assert.Equal(2.0F, Neu.ReadSingle("Daten", "Start", "0"))
+            Assert.Equal("Planungsbüro", Neu.ReadString("Firmendaten", "Name_1", ""))
+            Assert.False(Neu.ReadBoolean("Ausdruck", "Deckblatt", True))
+            Assert.True(Neu.ReadBoolean("Ausdruck", "Vorbemerkung", True))
+            Assert.Equal("", Neu.ReadString("Firmendaten", "Start", ""))
+            Assert.Single(File.ReadAllLines(Datei), Function(z) z.ToLower().StartsWith("start="))
+        Finally
+            File.Delete(Datei)
+        End Try
+    End Sub
+
+End Class
