@@ -281,5 +281,80 @@ Partial Public Class Form_Allgemeines_Baustoff
         End If
 
     End Sub
+    ''' <summary>
+    ''' The material files are read once the form is shown, so the window appears before the
+    ''' files are parsed.
+    ''' </summary>
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+        Timer1.Stop()
+        Material_Datein_lesen()
+    End Sub
+
+    ''' <summary>
+    ''' Lists the materials of the selected group, entries 1 to its count, in file order.
+    ''' </summary>
+    Private Sub Auswahl_Bereich_fuellen()
+        Auswahl_Gruppe = GetItemData(Auswahl_Bereich, Auswahl_Bereich.SelectedIndex)
+        Auswahl_Bauteil = 0
+        With ListView_Baustoffe
+            .BeginUpdate()
+            If .Columns.Count = 0 Then .Columns.Add("", .ClientSize.Width - 4, HorizontalAlignment.Left)
+            .Items.Clear()
+            For i As Integer = 1 To CInt(VB_BT_Anzahl(CInt(Auswahl_Gruppe)))
+                .Items.Add(VB_BT(CInt(Auswahl_Gruppe), i).BEZEICHNUNG)
+            Next
+            .EndUpdate()
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Shows the selected material in the detail fields. The list position plus one is the
+    ''' material's index in its group.
+    ''' </summary>
+    Private Sub ListView_SelectedIndexChanged(sender As Object, e As EventArgs)
+        If ListView_Baustoffe.SelectedIndices.Count = 0 Then Exit Sub
+        Auswahl_Bauteil = ListView_Baustoffe.SelectedIndices(0) + 1
+        With VB_BT(CInt(Auswahl_Gruppe), CInt(Auswahl_Bauteil))
+            TextBox_Schicht_Bezeichnung.Text = .BEZEICHNUNG
+            TextBox_Schicht_Dichte.Value = CDec(.DICHTE)
+            TextBox_Schicht_C.Value = CDec(.CWIRK)
+            TextBox_Schicht_Lambda.Value = CDec(.Lambda)
+            TextBox_Schicht_MueMin.Value = CDec(.MueMin)
+            TextBox_Schicht_MueMax.Value = CDec(.MueMax)
+            For i As Integer = 0 To Combo_Schicht_Schraffur.Items.Count - 1
+                If GetItemData(Combo_Schicht_Schraffur, i) = .Schraffur Then Combo_Schicht_Schraffur.SelectedIndex = i
+            Next
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Stores the detail fields in the selected material and writes all group files again.
+    ''' </summary>
+    Private Sub Button_OK_Click(sender As Object, e As EventArgs)
+        If Auswahl_Bauteil < 1 Then Exit Sub
+        With VB_BT(CInt(Auswahl_Gruppe), CInt(Auswahl_Bauteil))
+            .BEZEICHNUNG = TextBox_Schicht_Bezeichnung.Text
+            .DICHTE = CSng(TextBox_Schicht_Dichte.Value)
+            .CWIRK = CSng(TextBox_Schicht_C.Value)
+            .Lambda = CSng(TextBox_Schicht_Lambda.Value)
+            .MueMin = CSng(TextBox_Schicht_MueMin.Value)
+            .MueMax = CSng(TextBox_Schicht_MueMax.Value)
+            .Schraffur = GetItemData(Combo_Schicht_Schraffur, Combo_Schicht_Schraffur.SelectedIndex)
+        End With
+        Material_Datein_schreiben()
+        ListView_Baustoffe.Items(CInt(Auswahl_Bauteil) - 1).Text = TextBox_Schicht_Bezeichnung.Text
+    End Sub
+
+    ''' <summary>
+    ''' Appends a material to the selected group and selects it for editing.
+    ''' </summary>
+    Private Sub Menu_Neu_Click(sender As Object, e As EventArgs)
+        Dim Gruppe As Integer = CInt(Auswahl_Gruppe)
+        Dim Anzahl As Integer = CInt(VB_BT_Anzahl(Gruppe)) + 1
+        VB_BT_Anzahl(Gruppe) = CStr(Anzahl)
+        VB_BT(Gruppe, Anzahl) = New VarBaustoff With {.BEZEICHNUNG = Menu_Neu.Text}
+        Auswahl_Bereich_fuellen()
+        ListView_Baustoffe.Items(Anzahl - 1).Selected = True
+    End Sub
 
 End Class

@@ -228,10 +228,10 @@ Partial Public Class Form_Allgemeines_Nutzungsprofile_Detail
     ''' </summary>
     Private Sub Check_Uebergeordnete_Nutzung_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Check_Uebergeordnete_Nutzung.CheckedChanged
         ' The schedule controls depend on the legislation setting first and on the parent-usage
-        ' box second. For the EnEV versions they are always enabled, even when the box is checked.
+        ' box second. For codes 5 to 12 (the 2018 tables) they are always enabled, even when the box is checked.
         ' Any legislation value not listed here leaves their enabled state as it was.
         Select Case VB_Allgemein.Nichtwohnbau_Allgemein.Energiegesetzgebung
-            Case EnumEnergiegesetzgebung.ENEV_Neubau_2016, EnumEnergiegesetzgebung.ENEV_Neubau_2014, EnumEnergiegesetzgebung.ENEV_Neubau_2012, EnumEnergiegesetzgebung.ENEV_Neubau_2009, EnumEnergiegesetzgebung.ENEV_Neubau_2007
+            Case 5, 6, 8, 10, 12
                 Label_Nutzungszeit.Enabled = True
                 Label_Nutzungstage.Enabled = True
                 Label_Nutzungsstunden_Tag.Enabled = True
@@ -249,8 +249,8 @@ Partial Public Class Form_Allgemeines_Nutzungsprofile_Detail
                 Text_jaehrliche_Betriebstage_RLT_Kuehlung_Heizung.Enabled = True
                 Combo_Taegliche_Betriebszeit_Heizung_von.Enabled = True
                 Combo_Taegliche_Betriebszeit_Heizung_bis.Enabled = True
-            Case EnumEnergiegesetzgebung.GEG_Neubau_2020
-                ' Only under GEG_Neubau_2020 does a checked parent-usage box disable the
+            Case 14
+                ' Only under code 14 (the 2023 tables) does a checked parent-usage box disable the
                 ' usage-time and operating-time controls. Unchecking it enables them again.
                 Select Case Check_Uebergeordnete_Nutzung.Checked
                     Case False

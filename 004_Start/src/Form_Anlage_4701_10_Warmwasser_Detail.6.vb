@@ -14,7 +14,7 @@ Partial Class Form_Anlage_4701_10_Warmwasser_Detail
 
             ' Only the first hot-water entry of the dwelling is written. Every other entry in
             ' Wohnbau.Warmwasser is left untouched.
-            With Wohnbau.Warmwasser(0)
+            With VB_Allgemein.Wohnbau.Warmwasser(0)
 
                 'Warmwasser Verteilung
                 .Bezeichnung = Text_Bezeichnung.Text

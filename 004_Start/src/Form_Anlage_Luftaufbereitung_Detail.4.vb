@@ -15,11 +15,11 @@ Partial Public Class Form_Anlage_Luftaufbereitung_Detail
 
 
 
-        ' Only the ArGEtteAT program type sets the description. Other types leave the label as it
+        ' Only the non-residential program type (6) sets the description. Other types leave the label as it
         ' was.
         Select Case VB_Version.Typ
 
-            Case ProgrammTyp.ArGEtteAT
+            Case 6
 
                 Select Case VB_Allgemein.Nichtwohnbau_Allgemein.Energiegesetzgebung
 

@@ -568,4 +568,100 @@ Public Class Form_Anlage_NWB_Warmwasser_Uebersicht
 
 #End Region
 
+    ''' <summary>
+    ''' Shows the results of the system selected in the grid, as the other system overviews do:
+    ''' its totals in group 0, then for every zone and supply area that uses it the values of the
+    ''' usage times and, with weekend use, of the weekend, in the groups built by ListView_Abmessung.
+    ''' The reference list shows the same for the reference building. Errors end the refresh
+    ''' silently, as in the sibling overviews.
+    ''' </summary>
+    Private Sub ListView_Aktualisieren()
+        Try
+            Dim Schrift As Font = New System.Drawing.Font("Arial", If(VB_Version.MDI_Breite <= 1000, 8, 9))
+            ListView.Font = Schrift
+            ListView_Ref.Font = Schrift
+            Call Alles_Berechnen()
+            Dim Nummer As Integer = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+            If VB_Allgemein.Nichtwohnbau.Randbedingung_Berechnungsart <> 0 Then Exit Sub
+
+            ListView.BeginUpdate()
+            ListView.Items.Clear()
+            With VB_Warmwasser(Nummer)
+                ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", "Q_w_f", "a", .Q_w_f_BW, Color.SteelBlue, 0))
+                ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Heizwert) & ")", "Q_w_f", "a", .Q_w_f_HW, Color.SteelBlue, 0))
+                ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Primaerenergie), "Q_w_p", "a", .Q_w_p, Color.SteelBlue, 0))
+                ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Hilfsenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", "Q_w_f_aux", "a", .Q_w_f_BW_aux, Color.SteelBlue, 0))
+                ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Hilfsenergie) & " (" & MySprache(My.Settings.Beschriftung_Heizwert) & ")", "Q_w_f_aux", "a", .Q_w_f_HW_aux, Color.SteelBlue, 0))
+                ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Hilfsenergie), "Q_w_p_aux", "a", .Q_w_p_aux, Color.SteelBlue, 0))
+            End With
+            For Zone As Integer = 1 To CInt(VB_Anzahl_Zonen)
+                For Bereich As Integer = 0 To 4
+                    If VB_Zonen(Zone).Warmwasser_Nr(Bereich) <> Nummer Then Continue For
+                    Dim Grp As Integer = 1 + ((Zone - 1) * 5 + Bereich) * 2
+                    With VB_Zonen_Ergebnisse_Warmwasser(Zone, Bereich)
+                        ListView.Items.Add(ListViewItem2(MySprache(My.Settings.Beschriftung_Nutzenergie), "Q_w_b", "a", .Q_w_b_Normal, Color.Black, Grp))
+                        ListView.Items.Add(ListViewItem2(MySprache(My.Settings.Beschriftung_Erzeugung), "Q_w_outg", "a", .Q_w_outg_mit_Solarabzug_Normal, Color.Black, Grp))
+                        ListView.Items.Add(ListViewItem2(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", "Q_w_f", "a", .Q_w_f_BW_Normal, Color.Black, Grp))
+                        ListView.Items.Add(ListViewItem2(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Heizwert) & ")", "Q_w_f", "a", .Q_w_f_HW_Normal, Color.Black, Grp))
+                        ListView.Items.Add(ListViewItem2(MySprache(My.Settings.Beschriftung_Primaerenergie), "Q_w_p", "a", .Q_w_p_Normal, Color.Black, Grp))
+                        ListView.Items.Add(ListViewItem2(MySprache(My.Settings.Beschriftung_Hilfsenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", "Q_w_f_aux", "a", .Q_w_f_BW_aux_Normal, Color.Black, Grp))
+                        ListView.Items.Add(ListViewItem2(MySprache(My.Settings.Beschriftung_Hilfsenergie) & " (" & MySprache(My.Settings.Beschriftung_Heizwert) & ")", "Q_w_f_aux", "a", .Q_w_f_HW_aux_Normal, Color.Black, Grp))
+                        ListView.Items.Add(ListViewItem2(MySprache(My.Settings.Beschriftung_Hilfsenergie), "Q_w_p_aux", "a", .Q_w_p_aux_Normal, Color.Black, Grp))
+                        If VB_Zonen(Zone).Wochenendnutzung Then
+                            ListView.Items.Add(ListViewItem2(MySprache(My.Settings.Beschriftung_Nutzenergie), "Q_w_b", "a", .Q_w_b_WE, Color.Black, Grp + 1))
+                            ListView.Items.Add(ListViewItem2(MySprache(My.Settings.Beschriftung_Erzeugung), "Q_w_outg", "a", .Q_w_outg_mit_Solarabzug_WE, Color.Black, Grp + 1))
+                            ListView.Items.Add(ListViewItem2(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", "Q_w_f", "a", .Q_w_f_BW_WE, Color.Black, Grp + 1))
+                            ListView.Items.Add(ListViewItem2(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Heizwert) & ")", "Q_w_f", "a", .Q_w_f_HW_WE, Color.Black, Grp + 1))
+                            ListView.Items.Add(ListViewItem2(MySprache(My.Settings.Beschriftung_Primaerenergie), "Q_w_p", "a", .Q_w_p_WE, Color.Black, Grp + 1))
+                            ListView.Items.Add(ListViewItem2(MySprache(My.Settings.Beschriftung_Hilfsenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", "Q_w_f_aux", "a", .Q_w_f_BW_aux_WE, Color.Black, Grp + 1))
+                            ListView.Items.Add(ListViewItem2(MySprache(My.Settings.Beschriftung_Hilfsenergie) & " (" & MySprache(My.Settings.Beschriftung_Heizwert) & ")", "Q_w_f_aux", "a", .Q_w_f_HW_aux_WE, Color.Black, Grp + 1))
+                            ListView.Items.Add(ListViewItem2(MySprache(My.Settings.Beschriftung_Hilfsenergie), "Q_w_p_aux", "a", .Q_w_p_aux_WE, Color.Black, Grp + 1))
+                        End If
+                    End With
+                Next
+            Next
+            ListView.EndUpdate()
+
+            ListView_Ref.BeginUpdate()
+            ListView_Ref.Items.Clear()
+            With VB_Warmwasser(Nummer)
+                ListView_Ref.Items.Add(ListViewItem_Ref(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", "Q_w_f", "a", .Q_w_f_BW_Referenzgebaeude, Color.SteelBlue, 0))
+                ListView_Ref.Items.Add(ListViewItem_Ref(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Heizwert) & ")", "Q_w_f", "a", .Q_w_f_HW_Referenzgebaeude, Color.SteelBlue, 0))
+                ListView_Ref.Items.Add(ListViewItem_Ref(MySprache(My.Settings.Beschriftung_Primaerenergie), "Q_w_p", "a", .Q_w_p_Referenzgebaeude, Color.SteelBlue, 0))
+                ListView_Ref.Items.Add(ListViewItem_Ref(MySprache(My.Settings.Beschriftung_Hilfsenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", "Q_w_f_aux", "a", .Q_w_f_BW_aux_Referenzgebaeude, Color.SteelBlue, 0))
+                ListView_Ref.Items.Add(ListViewItem_Ref(MySprache(My.Settings.Beschriftung_Hilfsenergie) & " (" & MySprache(My.Settings.Beschriftung_Heizwert) & ")", "Q_w_f_aux", "a", .Q_w_f_HW_aux_Referenzgebaeude, Color.SteelBlue, 0))
+                ListView_Ref.Items.Add(ListViewItem_Ref(MySprache(My.Settings.Beschriftung_Hilfsenergie), "Q_w_p_aux", "a", .Q_w_p_aux_Referenzgebaeude, Color.SteelBlue, 0))
+            End With
+            For Zone As Integer = 1 To CInt(VB_Anzahl_Zonen)
+                For Bereich As Integer = 0 To 4
+                    If VB_Zonen(Zone).Warmwasser_Nr(Bereich) <> Nummer Then Continue For
+                    Dim Grp As Integer = 1 + ((Zone - 1) * 5 + Bereich) * 2
+                    With VB_Zonen_Referenzgebaeude_Ergebnisse_Warmwasser(Zone, Bereich)
+                        ListView_Ref.Items.Add(ListViewItem_Ref2(MySprache(My.Settings.Beschriftung_Nutzenergie), "Q_w_b", "a", .Q_w_b_Normal, Color.Black, Grp))
+                        ListView_Ref.Items.Add(ListViewItem_Ref2(MySprache(My.Settings.Beschriftung_Erzeugung), "Q_w_outg", "a", .Q_w_outg_mit_Solarabzug_Normal, Color.Black, Grp))
+                        ListView_Ref.Items.Add(ListViewItem_Ref2(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", "Q_w_f", "a", .Q_w_f_BW_Normal, Color.Black, Grp))
+                        ListView_Ref.Items.Add(ListViewItem_Ref2(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Heizwert) & ")", "Q_w_f", "a", .Q_w_f_HW_Normal, Color.Black, Grp))
+                        ListView_Ref.Items.Add(ListViewItem_Ref2(MySprache(My.Settings.Beschriftung_Primaerenergie), "Q_w_p", "a", .Q_w_p_Normal, Color.Black, Grp))
+                        ListView_Ref.Items.Add(ListViewItem_Ref2(MySprache(My.Settings.Beschriftung_Hilfsenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", "Q_w_f_aux", "a", .Q_w_f_BW_aux_Normal, Color.Black, Grp))
+                        ListView_Ref.Items.Add(ListViewItem_Ref2(MySprache(My.Settings.Beschriftung_Hilfsenergie) & " (" & MySprache(My.Settings.Beschriftung_Heizwert) & ")", "Q_w_f_aux", "a", .Q_w_f_HW_aux_Normal, Color.Black, Grp))
+                        ListView_Ref.Items.Add(ListViewItem_Ref2(MySprache(My.Settings.Beschriftung_Hilfsenergie), "Q_w_p_aux", "a", .Q_w_p_aux_Normal, Color.Black, Grp))
+                        If VB_Zonen(Zone).Wochenendnutzung Then
+                            ListView_Ref.Items.Add(ListViewItem_Ref2(MySprache(My.Settings.Beschriftung_Nutzenergie), "Q_w_b", "a", .Q_w_b_WE, Color.Black, Grp + 1))
+                            ListView_Ref.Items.Add(ListViewItem_Ref2(MySprache(My.Settings.Beschriftung_Erzeugung), "Q_w_outg", "a", .Q_w_outg_mit_Solarabzug_WE, Color.Black, Grp + 1))
+                            ListView_Ref.Items.Add(ListViewItem_Ref2(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", "Q_w_f", "a", .Q_w_f_BW_WE, Color.Black, Grp + 1))
+                            ListView_Ref.Items.Add(ListViewItem_Ref2(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Heizwert) & ")", "Q_w_f", "a", .Q_w_f_HW_WE, Color.Black, Grp + 1))
+                            ListView_Ref.Items.Add(ListViewItem_Ref2(MySprache(My.Settings.Beschriftung_Primaerenergie), "Q_w_p", "a", .Q_w_p_WE, Color.Black, Grp + 1))
+                            ListView_Ref.Items.Add(ListViewItem_Ref2(MySprache(My.Settings.Beschriftung_Hilfsenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", "Q_w_f_aux", "a", .Q_w_f_BW_aux_WE, Color.Black, Grp + 1))
+                            ListView_Ref.Items.Add(ListViewItem_Ref2(MySprache(My.Settings.Beschriftung_Hilfsenergie) & " (" & MySprache(My.Settings.Beschriftung_Heizwert) & ")", "Q_w_f_aux", "a", .Q_w_f_HW_aux_WE, Color.Black, Grp + 1))
+                            ListView_Ref.Items.Add(ListViewItem_Ref2(MySprache(My.Settings.Beschriftung_Hilfsenergie), "Q_w_p_aux", "a", .Q_w_p_aux_WE, Color.Black, Grp + 1))
+                        End If
+                    End With
+                Next
+            Next
+            ListView_Ref.EndUpdate()
+
+        Catch ex As Exception
+        End Try
+    End Sub
+
 End Class

@@ -538,7 +538,7 @@ Public Class Form_Anlage_WB_Warmwasser_Uebersicht
 
                 ' Results are indexed by the same system number as VB_Warmwasser, taken from the
                 ' selected grid row.
-                With VB_Zonen_Ergebnisse_Warmwasser(Anlage)
+                With VB_Zonen_Ergebnisse_Warmwasser(1, Anlage)
 
                     Dim Gruppe As Single
 
@@ -637,7 +637,7 @@ Public Class Form_Anlage_WB_Warmwasser_Uebersicht
 
                 ' Same layout as the project list, but with the reference building's results. Its
                 ' calculation flag and weekend flag are checked separately from the project's.
-                With VB_Zonen_Referenzgebaeude_Ergebnisse_Warmwasser(Anlage)
+                With VB_Zonen_Referenzgebaeude_Ergebnisse_Warmwasser(1, Anlage)
 
                     Dim Gruppe As Single
 

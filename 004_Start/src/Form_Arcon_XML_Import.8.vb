@@ -621,4 +621,71 @@ Partial Public Class Form_Arcon_XML_Import
         ReplaceX = Wert
     End Function
 
+    ''' <summary>
+    ''' Empties every import list, so entries of an earlier file do not mix with the next one, and
+    ''' gives each imported construction its share and layer arrays (four areas, layers 1 to 15).
+    ''' </summary>
+    Private Sub Variablen_Zuruecksetzen()
+        For Each Liste As Array In New Array() {VB_Importbauteil_Wandsegmente, VB_Importbauteil_Bauteil, VB_Importbauteil_Zone, VB_Importbauteil_Raum,
+                                               VB_Importbauteil_Wand, VB_Importbauteil_Fenster, VB_Importbauteil_Sohle, VB_Importbauteil_Decke,
+                                               VB_Importbauteil_Dach, VB_Importbauteil_Dachfenster, VB_Importbauteil_Keller, VB_Importbauteil_Abseite}
+            Array.Clear(Liste, 0, Liste.Length)
+        Next
+        For i As Integer = 0 To CInt(VB_Importbauteil_Anzahl)
+            ReDim VB_Importbauteil_Bauteil(i).Prozent(4)
+            ReDim VB_Importbauteil_Bauteil(i).Schichtaufbau(4, 15)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Stores one layer value of an imported construction, in the field order of the saved
+    ''' constructions (Material, Dichte, Lambda, CWirk, Dicke, Muster, MueMin, MueMax).
+    ''' </summary>
+    Private Sub Datensatz_Lesen_Bauteilaufbauten_Import_Schichtaufbau(ByVal Wert As String, ByVal BauteilNr As Single, ByVal LaufendeNr As Single, ByVal Bereich As Single, ByVal SchichtNr As Single)
+        With VB_Importbauteil_Bauteil(BauteilNr).Schichtaufbau(Bereich, SchichtNr)
+            Select Case LaufendeNr
+                Case 1 : .Material = Wert
+                Case 2 : .Dichte = Wert
+                Case 3 : .Lambda = Wert
+                Case 4 : .CWirk = Wert
+                Case 5 : .Dicke = Wert
+                Case 6 : .Muster = Wert
+                Case 7 : .MueMin = Wert
+                Case 8 : .MueMax = Wert
+            End Select
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Books one record of the CAD file. The group records that ArCon_Import_Laden itself creates
+    ''' open the entry under the running counter and keep the file's id, and a section stores its
+    ''' share. The values inside these groups are not mapped.
+    ''' </summary>
+    Private Sub Datensatz_Bauteil_Import(ByVal Gruppierung As String, ByVal Variable As String, ByVal Wert As String, ByVal Zone_ID As Single, ByVal Raum_ID As Single, ByVal Wand_ID As Single, ByVal Element_ID As Single,
+                                         ByVal Decke_ID As Single, ByVal Dach_ID As Single, ByVal Bauteilaufbau_ID As Single, ByVal Schichtbereich_ID As Single, ByVal Schicht_ID As Single, ByVal Dachfenster_ID As Single, ByVal Sohle_ID As Single)
+        Dim ID As Long = CLng(Val(Wert))
+        Select Case Variable
+            Case "zoneid" : VB_Importbauteil_Zone(Zone_ID).Zone_ID = ID
+            Case "roomid"
+                VB_Importbauteil_Raum(Raum_ID).Raum_ID = ID
+                VB_Importbauteil_Raum(Raum_ID).Zone = Zone_ID
+            Case "wallid"
+                VB_Importbauteil_Wand(Wand_ID).Wand_ID = ID
+                VB_Importbauteil_Wand(Wand_ID).Raum_ID = VB_Importbauteil_Raum(Raum_ID).Raum_ID
+            Case "elementid"
+                VB_Importbauteil_Fenster(Element_ID).Fenster_ID = ID
+                VB_Importbauteil_Fenster(Element_ID).Raum_ID = VB_Importbauteil_Raum(Raum_ID).Raum_ID
+            Case "ceilingid"
+                VB_Importbauteil_Decke(Decke_ID).Decke_ID = ID
+                VB_Importbauteil_Decke(Decke_ID).Raum_ID = VB_Importbauteil_Raum(Raum_ID).Raum_ID
+            Case "roofid" : VB_Importbauteil_Dach(Dach_ID).Dach_ID = ID
+            Case "roofwindowid"
+                VB_Importbauteil_Dachfenster(Dachfenster_ID).Fenster_ID = ID
+                VB_Importbauteil_Dachfenster(Dachfenster_ID).Dach_ID = VB_Importbauteil_Dach(Dach_ID).Dach_ID
+            Case "soleid" : VB_Importbauteil_Sohle(Sohle_ID).Sohle_ID = ID
+            Case "Bauteilid" : VB_Importbauteil_Bauteil(Bauteilaufbau_ID).CAD_ID = Wert
+            Case "SchichtbereichAnteil" : VB_Importbauteil_Bauteil(Bauteilaufbau_ID).Prozent(Schichtbereich_ID) = Val(Wert)
+        End Select
+    End Sub
+
 End Class

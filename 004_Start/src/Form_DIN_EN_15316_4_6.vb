@@ -64,20 +64,20 @@ Public Class Form_DIN_EN_15316_4_6
         With VB_Allgemein.Photovoltaikanlage
             Check_Aktiv.Checked = .Aktiv
             Text_Bezeichnung.Text = .Bezeichnung
-            Text_Anzahl_Module.Text = CStr(.Anzahl_Module)
+            Text_Anzahl_Module.Text = CStr(.Anzahl_Module_1)
             Text_Flaeche_Modul.Text = CStr(.Flaeche_Modul)
             Text_Peakleistung_Modul.Text = CStr(.Peakleistung_Modul)
 
             ' The loop does not stop at a match; since the codes are distinct, at most one item
             ' gets selected. If no code matches, the list keeps no selection.
             For i = 0 To CSng(Auswahl_Himmelsrichtung.Items.Count - 1)
-                If GetItemData(Auswahl_Himmelsrichtung, CInt(i)) = .Himmelsrichtung Then Auswahl_Himmelsrichtung.SelectedIndex = CInt(i)
+                If GetItemData(Auswahl_Himmelsrichtung, CInt(i)) = .Himmelsrichtung_1 Then Auswahl_Himmelsrichtung.SelectedIndex = CInt(i)
             Next
 
-            Text_Neigung.Text = CStr(.Neigung)
+            Text_Neigung.Text = CStr(.Neigung_1)
 
             For i = 0 To CSng(Auswahl_Gebaeudeintegration.Items.Count - 1)
-                If GetItemData(Auswahl_Gebaeudeintegration, CInt(i)) = .Gebaeudeintegration Then Auswahl_Gebaeudeintegration.SelectedIndex = CInt(i)
+                If GetItemData(Auswahl_Gebaeudeintegration, CInt(i)) = .Gebaeudeintegration_1 Then Auswahl_Gebaeudeintegration.SelectedIndex = CInt(i)
             Next
         End With
     End Sub
@@ -101,12 +101,12 @@ Public Class Form_DIN_EN_15316_4_6
         With VB_Allgemein.Photovoltaikanlage
             .Aktiv = Check_Aktiv.Checked
             .Bezeichnung = Text_Bezeichnung.Text
-            .Anzahl_Module = CInt(Text_Anzahl_Module.Text)
+            .Anzahl_Module_1 = CInt(Text_Anzahl_Module.Text)
             .Flaeche_Modul = CSng(Text_Flaeche_Modul.Text)
             .Peakleistung_Modul = CSng(Text_Peakleistung_Modul.Text)
-            .Himmelsrichtung = GetItemData(Auswahl_Himmelsrichtung, Auswahl_Himmelsrichtung.SelectedIndex)
-            .Neigung = CInt(Text_Neigung.Text)
-            .Gebaeudeintegration = GetItemData(Auswahl_Gebaeudeintegration, Auswahl_Gebaeudeintegration.SelectedIndex)
+            .Himmelsrichtung_1 = GetItemData(Auswahl_Himmelsrichtung, Auswahl_Himmelsrichtung.SelectedIndex)
+            .Neigung_1 = CInt(Text_Neigung.Text)
+            .Gebaeudeintegration_1 = GetItemData(Auswahl_Gebaeudeintegration, Auswahl_Gebaeudeintegration.SelectedIndex)
         End With
     End Sub
 

@@ -245,4 +245,42 @@ Partial Public Class Form_Projekt_18599_NWB_EZM_Ergebnisse
         Chart_Ref_ET.YAxis.Maximum = Wert + Wert * 0.05
     End Sub
 
+    ''' <summary>
+    ''' Lists the totals of the building (group 0) and of its reference building (group 1), the
+    ''' primary energy assessment (group 2) and the areas and volumes (group 6), as the results of
+    ''' the residential calculation do.
+    ''' </summary>
+    Private Sub ListView_Ergebnisse_fuellen()
+        If VB_Allgemein.Nichtwohnbau_Einzonengebaeude.Gesamtnettoflaeche <= 0 Then Exit Sub
+        ListView_Ergebnisse.BeginUpdate()
+        ListView_Ergebnisse.Items.Clear()
+        Dim Gebaeude() As VarNichtwohnbau_und_Wohnbau = {VB_Allgemein.Nichtwohnbau_Einzonengebaeude, VB_Allgemein.Nichtwohnbau_Einzonengebaeude_Referenzgebaeude}
+        For Gruppe As Integer = 0 To 1
+            With Gebaeude(Gruppe)
+                ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Primaerenergie), .Q_p.Jahr / .Gesamtnutzflaeche, "kWh/m²a", Gruppe, 2))
+                ListView_Ergebnisse.Items.Add(ListViewItem("", .Q_p.Jahr, "kWh/a", Gruppe, 2))
+                ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", .Q_f_BW.Jahr / .Gesamtnutzflaeche, "kWh/m²a", Gruppe, 2))
+                ListView_Ergebnisse.Items.Add(ListViewItem("", .Q_f_BW.Jahr, "kWh/a", Gruppe, 2))
+                ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Heizwert) & ")", .Q_f_HW.Jahr / .Gesamtnutzflaeche, "kWh/m²a", Gruppe, 2))
+                ListView_Ergebnisse.Items.Add(ListViewItem("", .Q_f_HW.Jahr, "kWh/a", Gruppe, 2))
+                ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_HT_vorh), .HT_vorh, "W/(m²K)", Gruppe, 3))
+                ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_CO2), .CO2 / .Gesamtnutzflaeche, "kg/(m²a)", Gruppe, 2))
+            End With
+        Next
+        ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Primaerenergie_vorh), VB_Allgemein.Bewertung.Q_p_vorh_Jahr, "kWh/m²a", 2, 2))
+        ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Primaerenergie_zul), VB_Allgemein.Bewertung.Q_p_zul_Jahr, "kWh/m²a", 2, 2))
+        With Gebaeude(0)
+            ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Bruttoflaeche), .Gesamtbruttoflaeche, "m²", 6, 2))
+            ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Nettogrundflaeche), .Gesamtnettoflaeche, "m²", 6, 2))
+            ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Nutzflaeche), .Gesamtnutzflaeche, "m²", 6, 2))
+            ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Bruttovolumen), .Gesamtbruttovolumen, "m³", 6, 2))
+            ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Nettovolumen), .Gesamtnettovolumen, "m³", 6, 2))
+            ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Umfassungsflaeche), .Umfassungsflaeche, "m²", 6, 2))
+            ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Aussenwandflaeche), .Aussenwandflaeche, "m²", 6, 2))
+            ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Fensterflaeche), .Fensterflaeche, "m²", 6, 2))
+            ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Fensterflaechenanteil), .Fensterflaechenanteil * 100, "%", 6, 2))
+        End With
+        ListView_Ergebnisse.EndUpdate()
+    End Sub
+
 End Class

@@ -164,13 +164,13 @@ Partial Class Form_Projekt_18599_NWB_MZM_Zone_Detail
             Nummer = 0
             For Index = 1 To VB_Anzahl_RichtwerteWW
                 Select Case VB_Allgemein.Nichtwohnbau_Allgemein.Energiegesetzgebung
-                    Case MODEGS.EStG_.ENEV2014, MODEGS.EStG_.ENEV2016, MODEGS.EStG_.GEG2020, MODEGS.EStG_.GEG2021, MODEGS.EStG_.GEG2022
+                    Case 5, 6, 8, 10, 12
                         If VB_Richtwerte_WW_2018(Index).Aktiv = True Then
                             Auswahl_RichtwerteWW_Nutzung.Items.Add(VB_Richtwerte_WW_2018(Index).Bezeichnung)
                             SetItemData(Auswahl_RichtwerteWW_Nutzung, Nummer, Index)
                             Nummer = Nummer + 1
                         End If
-                    Case MODEGS.EStG_.GEG2023
+                    Case 14
                         If VB_Richtwerte_WW_2023(Index).Aktiv = True Then
                             Auswahl_RichtwerteWW_Nutzung.Items.Add(VB_Richtwerte_WW_2023(Index).Bezeichnung)
                             SetItemData(Auswahl_RichtwerteWW_Nutzung, Nummer, Index)

@@ -59,7 +59,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
             '1 HT 
 
-            With Ergebnisse_Projekt.MBV.HT
+            With VB_Allgemein.Wohnbau.Ergebnisse_Projekt.MBV.HT
                 ' Pattern for every kWh data row: flag False, unit "kWh", the year rounded to
                 ' whole numbers and each month to one decimal. FormatNumber returns text in the
                 ' current regional format, so 4567.89 becomes "4,568" for the year and 1234.56
@@ -72,7 +72,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
 
             '2 HV
-            With Ergebnisse_Projekt.MBV.HV
+            With VB_Allgemein.Wohnbau.Ergebnisse_Projekt.MBV.HV
                 ' Same layout and rounding as the transmission row above. Only the source object
                 ' and the label change.
                 Druck_4108(0).ErgebnisseListMonatsbilanz.Add(New Class_Druck_Ergebnisse_Monatsbilanz(MySprache(My.Settings.Beschriftung_Lueftungswaermeverlust),
@@ -83,7 +83,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
             'Nachtabschaltung
 
-            With Ergebnisse_Projekt.MBV.Verluste_Nachtabschaltung
+            With VB_Allgemein.Wohnbau.Ergebnisse_Projekt.MBV.Verluste_Nachtabschaltung
                 ' The night setback row sits inside the losses block, between ventilation loss and
                 ' the opaque rows.
                 Druck_4108(0).ErgebnisseListMonatsbilanz.Add(New Class_Druck_Ergebnisse_Monatsbilanz(MySprache(My.Settings.Beschriftung_Nachtabschaltung),
@@ -93,7 +93,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
             'opake Gewinne Wand
 
-            With Ergebnisse_Projekt.MBV.Gewinne_Wand_Opak
+            With VB_Allgemein.Wohnbau.Ergebnisse_Projekt.MBV.Gewinne_Wand_Opak
                 ' The three opaque gain rows (wall, ceiling, roof) are placed in the losses block,
                 ' ahead of the total losses row, not in the gains block below.
                 Druck_4108(0).ErgebnisseListMonatsbilanz.Add(New Class_Druck_Ergebnisse_Monatsbilanz(MySprache(My.Settings.Beschriftung_Opake_Gewinne_Wand),
@@ -104,7 +104,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
             'opake Gewinne Decke
 
-            With Ergebnisse_Projekt.MBV.Gewinne_Decke_Opak
+            With VB_Allgemein.Wohnbau.Ergebnisse_Projekt.MBV.Gewinne_Decke_Opak
                 Druck_4108(0).ErgebnisseListMonatsbilanz.Add(New Class_Druck_Ergebnisse_Monatsbilanz(MySprache(My.Settings.Beschriftung_Opake_Gewinne_Decke),
                                                                                                  False, "kWh",
                                                                                                  FormatNumber(.Jahr, 0), FormatNumber(.Januar, 1), FormatNumber(.Februar, 1), FormatNumber(.Maerz, 1), FormatNumber(.April, 1), FormatNumber(.Mai, 1), FormatNumber(.Juni, 1), FormatNumber(.Juli, 1), FormatNumber(.August, 1), FormatNumber(.September, 1), FormatNumber(.Oktober, 1), FormatNumber(.November, 1), FormatNumber(.Dezember, 1)))
@@ -113,7 +113,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
             'Opake Gewinne Dach
 
 
-            With Ergebnisse_Projekt.MBV.Gewinne_Dach_Opak
+            With VB_Allgemein.Wohnbau.Ergebnisse_Projekt.MBV.Gewinne_Dach_Opak
                 Druck_4108(0).ErgebnisseListMonatsbilanz.Add(New Class_Druck_Ergebnisse_Monatsbilanz(MySprache(My.Settings.Beschriftung_Opake_Gewinne_Dach),
                                                                                                  False, "kWh",
                                                                                                  FormatNumber(.Jahr, 0), FormatNumber(.Januar, 1), FormatNumber(.Februar, 1), FormatNumber(.Maerz, 1), FormatNumber(.April, 1), FormatNumber(.Mai, 1), FormatNumber(.Juni, 1), FormatNumber(.Juli, 1), FormatNumber(.August, 1), FormatNumber(.September, 1), FormatNumber(.Oktober, 1), FormatNumber(.November, 1), FormatNumber(.Dezember, 1)))
@@ -121,7 +121,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
             'Gesamtverluste
 
-            With Ergebnisse_Projekt.MBV.Verluste
+            With VB_Allgemein.Wohnbau.Ergebnisse_Projekt.MBV.Verluste
                 ' The total is read from MBV.Verluste, not added up here from the rows above.
                 ' Since each cell is rounded on its own, the printed total need not match the sum
                 ' of the printed parts. For example, two months of 10.04 each print as "10.0" and
@@ -172,7 +172,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
             'interne Gewinne
 
-            With Ergebnisse_Projekt.MBV.QI
+            With VB_Allgemein.Wohnbau.Ergebnisse_Projekt.MBV.QI
                 ' The gains block opens with internal gains. The solar rows for windows, roof
                 ' windows, TWD and conservatory follow, then the total.
                 Druck_4108(0).ErgebnisseListMonatsbilanz.Add(New Class_Druck_Ergebnisse_Monatsbilanz(MySprache(My.Settings.Beschriftung_Interne_Gewinne),
@@ -181,7 +181,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
             End With
 
             'Gewinne Fenster
-            With Ergebnisse_Projekt.MBV.Gewinne_Fenster_Solar
+            With VB_Allgemein.Wohnbau.Ergebnisse_Projekt.MBV.Gewinne_Fenster_Solar
                 ' The label setting is Beschriftung_Fenster while the source is the solar window
                 ' gains. Only the setting decides the printed text.
                 Druck_4108(0).ErgebnisseListMonatsbilanz.Add(New Class_Druck_Ergebnisse_Monatsbilanz(MySprache(My.Settings.Beschriftung_Fenster),
@@ -191,7 +191,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
             'Gewinne Dachfenster
 
-            With Ergebnisse_Projekt.MBV.Gewinne_Dachfenster_Solar
+            With VB_Allgemein.Wohnbau.Ergebnisse_Projekt.MBV.Gewinne_Dachfenster_Solar
                 Druck_4108(0).ErgebnisseListMonatsbilanz.Add(New Class_Druck_Ergebnisse_Monatsbilanz(MySprache(My.Settings.Beschriftung_Dachfenster),
                                                                                                  False, "kWh",
                                                                                                  FormatNumber(.Jahr, 0), FormatNumber(.Januar, 1), FormatNumber(.Februar, 1), FormatNumber(.Maerz, 1), FormatNumber(.April, 1), FormatNumber(.Mai, 1), FormatNumber(.Juni, 1), FormatNumber(.Juli, 1), FormatNumber(.August, 1), FormatNumber(.September, 1), FormatNumber(.Oktober, 1), FormatNumber(.November, 1), FormatNumber(.Dezember, 1)))
@@ -199,7 +199,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
             'Gewinne TWD
 
-            With Ergebnisse_Projekt.MBV.Gewinne_TWD
+            With VB_Allgemein.Wohnbau.Ergebnisse_Projekt.MBV.Gewinne_TWD
                 Druck_4108(0).ErgebnisseListMonatsbilanz.Add(New Class_Druck_Ergebnisse_Monatsbilanz(MySprache(My.Settings.Beschriftung_TWD),
                                                                                                  False, "kWh",
                                                                                                  FormatNumber(.Jahr, 0), FormatNumber(.Januar, 1), FormatNumber(.Februar, 1), FormatNumber(.Maerz, 1), FormatNumber(.April, 1), FormatNumber(.Mai, 1), FormatNumber(.Juni, 1), FormatNumber(.Juli, 1), FormatNumber(.August, 1), FormatNumber(.September, 1), FormatNumber(.Oktober, 1), FormatNumber(.November, 1), FormatNumber(.Dezember, 1)))
@@ -207,7 +207,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
             'Gewinne Wintergarten
 
-            With Ergebnisse_Projekt.MBV.Gewinne_Wintergarten
+            With VB_Allgemein.Wohnbau.Ergebnisse_Projekt.MBV.Gewinne_Wintergarten
                 Druck_4108(0).ErgebnisseListMonatsbilanz.Add(New Class_Druck_Ergebnisse_Monatsbilanz(MySprache(My.Settings.Beschriftung_Wintergarten),
                                                                                                  False, "kWh",
                                                                                                  FormatNumber(.Jahr, 0), FormatNumber(.Januar, 1), FormatNumber(.Februar, 1), FormatNumber(.Maerz, 1), FormatNumber(.April, 1), FormatNumber(.Mai, 1), FormatNumber(.Juni, 1), FormatNumber(.Juli, 1), FormatNumber(.August, 1), FormatNumber(.September, 1), FormatNumber(.Oktober, 1), FormatNumber(.November, 1), FormatNumber(.Dezember, 1)))
@@ -215,7 +215,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
             'Gesamtgewinne
 
-            With Ergebnisse_Projekt.MBV.Gewinne
+            With VB_Allgemein.Wohnbau.Ergebnisse_Projekt.MBV.Gewinne
                 ' As with total losses, the total gains value comes from its own result object. It
                 ' can differ in the last digit from the sum of the rounded rows above.
                 Druck_4108(0).ErgebnisseListMonatsbilanz.Add(New Class_Druck_Ergebnisse_Monatsbilanz(MySprache(My.Settings.Beschriftung_Gesamtgewinne),
@@ -264,7 +264,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                                                                                              "Dez"))
 
             'Gamma
-            With Ergebnisse_Projekt.MBV.Gamma
+            With VB_Allgemein.Wohnbau.Ergebnisse_Projekt.MBV.Gamma
                 ' The gain/loss ratio row has no unit and no year value. It matches the Auswertung
                 ' header just above, whose "Jahr" column is also empty. Monthly values get two
                 ' decimals, so 0.456 prints as "0.46" under en-US settings.
@@ -274,7 +274,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
             End With
 
             'Eta
-            With Ergebnisse_Projekt.MBV.Eta
+            With VB_Allgemein.Wohnbau.Ergebnisse_Projekt.MBV.Eta
                 ' The utilization row uses the same layout as the ratio row: no unit, an empty
                 ' year cell and two decimals per month.
                 Druck_4108(0).ErgebnisseListMonatsbilanz.Add(New Class_Druck_Ergebnisse_Monatsbilanz(MySprache(My.Settings.Beschriftung_Ausnutzungsgrad),
@@ -302,7 +302,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
             ' The header added just before this reuses the Auswertung label but puts "Jahr" back,
             ' because heating demand, unlike the two rows above, has an annual value. Without that
             ' second header the year cell of this row would print under an empty column heading.
-            With Ergebnisse_Projekt.MBV.HWB
+            With VB_Allgemein.Wohnbau.Ergebnisse_Projekt.MBV.HWB
                 ' Heating demand uses the kWh row format: the year with no decimals and the months
                 ' with one.
                 Druck_4108(0).ErgebnisseListMonatsbilanz.Add(New Class_Druck_Ergebnisse_Monatsbilanz(MySprache(My.Settings.Beschriftung_Heizwaermebedarf),

@@ -27,6 +27,20 @@ Public Class Grafik_KfW_WB_4108
     Private Steuerelement As VarSE
 #End Region
 
+    ''' <summary>
+    ''' Values the designers store in Art and EnEV. The drawing does not read either of them.
+    ''' </summary>
+    Public Enum Arten
+        Vorbemerkung = 0
+        Anteilsgrafik = 1
+    End Enum
+    Public Enum EnEV_Werte
+        Ohne = 0
+    End Enum
+    Public Enum EnEV_Ausgabe
+        Ohne = 0
+    End Enum
+
 #Region "Eigenschaften"
     Public Property Bildname() As String
         Get

@@ -190,4 +190,39 @@ Partial Module Modul_Berechnung_Bauteile
         Next Dach
     End Sub
 
+    ''' <summary>
+    ''' Lists for each construction the walls, floor slabs, ceilings, roofs, cellar walls and knee
+    ''' walls that use it, from Zuweisung slot 1 on, for the assignment table of the construction
+    ''' dialog. The lists of the previous run are cleared first.
+    ''' </summary>
+    Public Sub Bauteilaufbauten_Zuordnung()
+        For Nr As Integer = 1 To CInt(VB_Anzahl_Bauteilaufbauten)
+            With VB_Bauteilaufbauten(Nr)
+                If .Zuweisung IsNot Nothing Then Array.Clear(.Zuweisung, 0, .Zuweisung.Length)
+            End With
+        Next
+        Bauteilaufbauten_Zuordnung_Gruppe("Wand", VB_BT_Wand, VB_Anzahl_BT_Wand)
+        Bauteilaufbauten_Zuordnung_Gruppe("Sohle", VB_BT_Sohle, VB_Anzahl_BT_Sohle)
+        Bauteilaufbauten_Zuordnung_Gruppe("Decke", VB_BT_Decke, VB_Anzahl_BT_Decke)
+        Bauteilaufbauten_Zuordnung_Gruppe("Dach", VB_BT_Dach, VB_Anzahl_BT_Dach)
+        Bauteilaufbauten_Zuordnung_Gruppe("Keller", VB_BT_Keller, VB_Anzahl_BT_Keller)
+        Bauteilaufbauten_Zuordnung_Gruppe("Abseite", VB_BT_Abseite, VB_Anzahl_BT_Abseite)
+    End Sub
+
+    Private Sub Bauteilaufbauten_Zuordnung_Gruppe(ByVal Gruppe As String, ByVal Bauteile() As VarBT, ByVal Anzahl As Single)
+        For i As Integer = 1 To CInt(Anzahl)
+            If Bauteile(i).Bezeichnung <> "" And Bauteile(i).Bauteilaufbauten > 0 Then
+                Dim Liste() As VarZuweisung = VB_Bauteilaufbauten(CInt(Bauteile(i).Bauteilaufbauten)).Zuweisung
+                If Liste Is Nothing Then Continue For
+                Dim Frei As Integer = Array.FindIndex(Liste, 1, Function(z) z.Gruppe = "")
+                If Frei < 1 Then Continue For
+                Liste(Frei).Gruppe = Gruppe
+                Liste(Frei).Nummer = i
+                Liste(Frei).Bezeichnung = Bauteile(i).Bezeichnung
+                Liste(Frei).Flaeche = Bauteile(i).Flaeche
+                Liste(Frei).Himmelsrichtung = Bauteile(i).Himmelsrichtung_Lang
+            End If
+        Next
+    End Sub
+
 End Module

@@ -315,7 +315,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
     ''' Jahr gets the same value as each month, not twelve times it: Nullnummer(5) has Jahr 5 while
     ''' Jahressumme of it returns 60.
     ''' </summary>
-    Public Function Nullnummer(Wert As Single) As Class_Structure.VarErgebnisse
+    Public Function Nullnummer(Optional Wert As Single = 0) As Class_Structure.VarErgebnisse
         Nullnummer.Januar = Wert
         Nullnummer.Februar = Wert
         Nullnummer.Maerz = Wert

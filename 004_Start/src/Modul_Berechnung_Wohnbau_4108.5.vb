@@ -219,6 +219,7 @@ Partial Module Modul_Berechnung_Wohnbau_4108
                 'Energiebedarf
                 VB_Allgemein.Bewertung.Strom_Q_p_vorh_EE_Klasse = Nullnummer()
                 VB_Allgemein.Bewertung.Strom_Q_p_vorh_EE_Klasse = Werte_WB_4108_Q_f_zu_Q_p_18599_begrenzen(VB_Allgemein.Photovoltaikanlage.Strom_PV, VB_Allgemein.Bewertung.Strom_EE_max)
+                Dim Werte_Verteilt() As VarErgebnisse
                 Werte_Verteilt = Verteilung_Strom(VB_Allgemein.Photovoltaikanlage.Strom_PV, VB_Allgemein.Bewertung.Strom_PV_max, VB_Allgemein.Bewertung.Strom_EE_max, 0)
             Else
                 'Berechnung wird nicht durchgeführt

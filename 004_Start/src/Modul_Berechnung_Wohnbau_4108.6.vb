@@ -355,6 +355,32 @@ Partial Module Modul_Berechnung_Wohnbau_4108
 
 	End Function
 
+	''' <summary>
+	''' Splits the available electricity month by month: element 0 takes up to Wert_maximal_1,
+	''' element 1 takes what is left up to Wert_maximal_2. Speicher is added to the available
+	''' amount of every month. Jahr is the sum of the months.
+	''' </summary>
+	Public Function Verteilung_Strom(ByVal Wert_vorhanden As VarErgebnisse, ByVal Wert_maximal_1 As VarErgebnisse, ByVal Wert_maximal_2 As VarErgebnisse, ByVal Speicher As Single) As VarErgebnisse()
+		Dim Vorhanden() As Single = {Wert_vorhanden.Januar, Wert_vorhanden.Februar, Wert_vorhanden.Maerz, Wert_vorhanden.April, Wert_vorhanden.Mai, Wert_vorhanden.Juni, Wert_vorhanden.Juli, Wert_vorhanden.August, Wert_vorhanden.September, Wert_vorhanden.Oktober, Wert_vorhanden.November, Wert_vorhanden.Dezember}
+		Dim Max_1() As Single = {Wert_maximal_1.Januar, Wert_maximal_1.Februar, Wert_maximal_1.Maerz, Wert_maximal_1.April, Wert_maximal_1.Mai, Wert_maximal_1.Juni, Wert_maximal_1.Juli, Wert_maximal_1.August, Wert_maximal_1.September, Wert_maximal_1.Oktober, Wert_maximal_1.November, Wert_maximal_1.Dezember}
+		Dim Max_2() As Single = {Wert_maximal_2.Januar, Wert_maximal_2.Februar, Wert_maximal_2.Maerz, Wert_maximal_2.April, Wert_maximal_2.Mai, Wert_maximal_2.Juni, Wert_maximal_2.Juli, Wert_maximal_2.August, Wert_maximal_2.September, Wert_maximal_2.Oktober, Wert_maximal_2.November, Wert_maximal_2.Dezember}
+		Dim Anteil_1(11), Anteil_2(11) As Single
+		For Monat As Integer = 0 To 11
+			Dim Verfuegbar As Single = Vorhanden(Monat) + Speicher
+			Anteil_1(Monat) = System.Math.Max(0, System.Math.Min(Verfuegbar, Max_1(Monat)))
+			Anteil_2(Monat) = System.Math.Max(0, System.Math.Min(Verfuegbar - Anteil_1(Monat), Max_2(Monat)))
+		Next
+		Return {Monatswerte(Anteil_1), Monatswerte(Anteil_2)}
+	End Function
+
+	Private Function Monatswerte(ByVal Werte() As Single) As VarErgebnisse
+		With Monatswerte
+			.Januar = Werte(0) : .Februar = Werte(1) : .Maerz = Werte(2) : .April = Werte(3) : .Mai = Werte(4) : .Juni = Werte(5)
+			.Juli = Werte(6) : .August = Werte(7) : .September = Werte(8) : .Oktober = Werte(9) : .November = Werte(10) : .Dezember = Werte(11)
+			.Jahr = Werte.Sum()
+		End With
+	End Function
+
 #End Region
 
 #Region "Berechnung WB_4108 HT zulässig"

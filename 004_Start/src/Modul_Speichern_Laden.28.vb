@@ -557,5 +557,20 @@ Partial Module Modul_Speichern_Laden
         ' writer is back at the parent level.
         Xw.WriteEndElement()
     End Sub
+
+    ''' <summary>
+    ''' Writes the main results under the EG keys. Loading skips EG, because the results are
+    ''' calculated again from the loaded data.
+    ''' </summary>
+    Private Sub Daten_Speichern_Berechnungsergebnisse(ByVal Xw As System.Xml.XmlTextWriter)
+        Xw.WriteStartElement("Ergebnisse")
+        With VB_Allgemein.Bewertung.KfW
+            XML_Schreiben(Xw, "EG-00-00-00-01-x", .Q_p_vorh_Jahr)
+            XML_Schreiben(Xw, "EG-00-00-00-02-x", .Q_p_zul_Jahr)
+            XML_Schreiben(Xw, "EG-00-00-00-03-x", .HT_vorh)
+            XML_Schreiben(Xw, "EG-00-00-00-04-x", .HT_zul)
+        End With
+        Xw.WriteEndElement()
+    End Sub
 #End Region
 End Module

@@ -124,6 +124,25 @@ Partial Module Modul_Speichern_Laden
     End Sub
 
     ''' <summary>
+    ''' Stores one layer value of construction BauteilNr, in layer area Bereich (1 to 4) and layer
+    ''' SchichtNr. LaufendeNr picks the field in the order Bauteilaufbau_Schreiben writes them.
+    ''' </summary>
+    Public Sub Datensatz_Lesen_Bauteilaufbauten_Schichtaufbau(ByVal Wert As String, ByVal BauteilNr As Single, ByVal LaufendeNr As Single, ByVal Bereich As Single, ByVal SchichtNr As Single)
+        With VB_Bauteilaufbauten(BauteilNr).Schichtaufbau(Bereich, SchichtNr)
+            Select Case LaufendeNr
+                Case 1 : .Material = Wert
+                Case 2 : .Dichte = XML_Laden_Single(Wert)
+                Case 3 : .Lambda = XML_Laden_Single(Wert)
+                Case 4 : .CWirk = XML_Laden_Single(Wert)
+                Case 5 : .Dicke = XML_Laden_Single(Wert)
+                Case 6 : .Muster = XML_Laden_Single(Wert)
+                Case 7 : .MueMin = XML_Laden_Single(Wert)
+                Case 8 : .MueMax = XML_Laden_Single(Wert)
+            End Select
+        End With
+    End Sub
+
+    ''' <summary>
     ''' Stores one saved value in reference window BauteilNr. Only UnterTyp "00" is read, and codes
     ''' 6 to 9 are not assigned, so those values are dropped.
     ''' </summary>

@@ -113,6 +113,96 @@ Partial Module Modul_Speichern_Laden
         End With
     End Sub
 
+    ''' <summary>
+    ''' Reads back the climate keys written by Daten_Speichern_Klima. Group 00 holds outdoor (1 to
+    ''' 13) and indoor (14 to 26) temperatures, group 01 the zone name (0), Solar_0 (1 to 13) and
+    ''' then 13 values per direction and tilt in the order S, SO, SW, O, W, NW, NO, N and 30, 45,
+    ''' 60, 90. Group 02 holds the radiation intensities, three values (Januar, Juli, September)
+    ''' per row.
+    ''' </summary>
+    Private Sub Datensatz_Lesen_Konstanten_Klima(ByVal Wert As String, ByVal LaufendeNr As Single, ByVal SchichtNr As Single, ByVal UnterTyp As String, ByVal BauteilNr As Single)
+        Dim Nr As Integer = CInt(LaufendeNr)
+        With VB_Konstante
+            Select Case UnterTyp
+                Case "00"
+                    If Nr >= 1 And Nr <= 13 Then Monatswert_Setzen(.Klimazone.Aussentemperatur, Nr, XML_Laden_Single(Wert))
+                    If Nr >= 14 And Nr <= 26 Then Monatswert_Setzen(.Klimazone.Innentemperatur, Nr - 13, XML_Laden_Single(Wert))
+                Case "01"
+                    If Nr = 0 Then
+                        .Klimazone.Name = Wert
+                    ElseIf Nr <= 13 Then
+                        Monatswert_Setzen(.Klimazone.Solar_0, Nr, XML_Laden_Single(Wert))
+                    ElseIf Nr <= 429 Then
+                        Dim Gruppe As Integer = (Nr - 14) \ 13
+                        Dim Monat As Integer = (Nr - 14) Mod 13 + 1
+                        Select Case Gruppe \ 4
+                            Case 0 : Solarwert_Setzen(.Klimazone.S, Gruppe Mod 4, Monat, XML_Laden_Single(Wert))
+                            Case 1 : Solarwert_Setzen(.Klimazone.SO, Gruppe Mod 4, Monat, XML_Laden_Single(Wert))
+                            Case 2 : Solarwert_Setzen(.Klimazone.SW, Gruppe Mod 4, Monat, XML_Laden_Single(Wert))
+                            Case 3 : Solarwert_Setzen(.Klimazone.O, Gruppe Mod 4, Monat, XML_Laden_Single(Wert))
+                            Case 4 : Solarwert_Setzen(.Klimazone.W, Gruppe Mod 4, Monat, XML_Laden_Single(Wert))
+                            Case 5 : Solarwert_Setzen(.Klimazone.NW, Gruppe Mod 4, Monat, XML_Laden_Single(Wert))
+                            Case 6 : Solarwert_Setzen(.Klimazone.NO, Gruppe Mod 4, Monat, XML_Laden_Single(Wert))
+                            Case 7 : Solarwert_Setzen(.Klimazone.N, Gruppe Mod 4, Monat, XML_Laden_Single(Wert))
+                        End Select
+                    End If
+                Case "02"
+                    If Nr >= 1 And Nr <= 33 Then
+                        ' Januar, Juli and September are months 1, 7 and 9.
+                        Dim Monat As Integer = Choose((Nr - 1) Mod 3 + 1, 1, 7, 9)
+                        With .Strahlungsintensitaet
+                            Select Case (Nr - 1) \ 3
+                                Case 0 : Monatswert_Setzen(.Horizontal, Monat, XML_Laden_Single(Wert))
+                                Case 1 : Monatswert_Setzen(.S, Monat, XML_Laden_Single(Wert))
+                                Case 2 : Monatswert_Setzen(.SO, Monat, XML_Laden_Single(Wert))
+                                Case 3 : Monatswert_Setzen(.SW, Monat, XML_Laden_Single(Wert))
+                                Case 4 : Monatswert_Setzen(.O, Monat, XML_Laden_Single(Wert))
+                                Case 5 : Monatswert_Setzen(.W, Monat, XML_Laden_Single(Wert))
+                                Case 6 : Monatswert_Setzen(.NW, Monat, XML_Laden_Single(Wert))
+                                Case 7 : Monatswert_Setzen(.NO, Monat, XML_Laden_Single(Wert))
+                                Case 8 : Monatswert_Setzen(.N, Monat, XML_Laden_Single(Wert))
+                                Case 9 : Monatswert_Setzen(.Temperatur, Monat, XML_Laden_Single(Wert))
+                                Case 10 : Monatswert_Setzen(.Diffuse, Monat, XML_Laden_Single(Wert))
+                            End Select
+                        End With
+                    End If
+            End Select
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Neigung 0 to 3 stands for Solar_30, Solar_45, Solar_60 and Solar_90.
+    ''' </summary>
+    Private Sub Solarwert_Setzen(ByRef Solar As VarSolar, ByVal Neigung As Integer, ByVal Monat As Integer, ByVal Wert As Single)
+        Select Case Neigung
+            Case 0 : Monatswert_Setzen(Solar.Solar_30, Monat, Wert)
+            Case 1 : Monatswert_Setzen(Solar.Solar_45, Monat, Wert)
+            Case 2 : Monatswert_Setzen(Solar.Solar_60, Monat, Wert)
+            Case 3 : Monatswert_Setzen(Solar.Solar_90, Monat, Wert)
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Monat 1 to 12 is Januar to Dezember and 13 the year value.
+    ''' </summary>
+    Private Sub Monatswert_Setzen(ByRef Werte As VarErgebnisse, ByVal Monat As Integer, ByVal Wert As Single)
+        Select Case Monat
+            Case 1 : Werte.Januar = Wert
+            Case 2 : Werte.Februar = Wert
+            Case 3 : Werte.Maerz = Wert
+            Case 4 : Werte.April = Wert
+            Case 5 : Werte.Mai = Wert
+            Case 6 : Werte.Juni = Wert
+            Case 7 : Werte.Juli = Wert
+            Case 8 : Werte.August = Wert
+            Case 9 : Werte.September = Wert
+            Case 10 : Werte.Oktober = Wert
+            Case 11 : Werte.November = Wert
+            Case 12 : Werte.Dezember = Wert
+            Case 13 : Werte.Jahr = Wert
+        End Select
+    End Sub
+
 #End Region
 
 End Module

@@ -190,10 +190,10 @@ Partial Module Modul_Speichern_Laden_Profile
             With VB_Wohnungslueftung(CInt(Nummer))
 
                 'Element mit Attribut erstellen
-                .WriteStartElement("Wohnungslueftung") 'erstes Kind
+                xmlwrite.WriteStartElement("Wohnungslueftung") 'erstes Kind
 
                 'Attribute anheften
-                .WriteAttributeString("Nr", CStr(intNr))
+                xmlwrite.WriteAttributeString("Nr", CStr(intNr))
 
                 'Element anlegen
                 'Element-Kindknoten anfügen
@@ -211,7 +211,7 @@ Partial Module Modul_Speichern_Laden_Profile
 
 
                 'Das Element schließen
-                .WriteEndElement()
+                xmlwrite.WriteEndElement()
 
             End With
 

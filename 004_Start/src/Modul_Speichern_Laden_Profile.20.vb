@@ -32,7 +32,7 @@ Partial Module Modul_Speichern_Laden_Profile
         ' and restored through its key, not by its position. Adding or renaming a field needs both
         ' places changed, and an existing key must never be reused for a different field.
         ' Otherwise old files load into the wrong field.
-        With Wohnbau.Lueftung(Nummer)
+        With VB_Allgemein.Wohnbau.Lueftung(Nummer)
 
             XML_Schreiben(write, "L00", .Bezeichnung) 'Bezeichnung
             ' Each value is written as its own child element under the root, with the short key as
@@ -148,7 +148,7 @@ Partial Module Modul_Speichern_Laden_Profile
                                 ' Wohnbau.Lueftung(Nummer) entry, and nothing is cleared first. A
                                 ' key missing from the file, an unknown key, or an empty element
                                 ' leaves that field with whatever it held before the load.
-                                With Wohnbau.Lueftung(Nummer)
+                                With VB_Allgemein.Wohnbau.Lueftung(Nummer)
                                     ' ElementID keeps the name of the last opened element and is
                                     ' never reset at its end tag. Any text node is therefore
                                     ' written to the field of the most recent key. This relies on

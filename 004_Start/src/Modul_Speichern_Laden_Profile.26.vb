@@ -290,6 +290,14 @@ Partial Module Modul_Speichern_Laden_Profile
     End Sub
 
     ''' <summary>
+    ''' Writes one construction for an .RBT file or the copy buffer, in the keys that
+    ''' Bauteilaufbauten_XML_Laden reads back.
+    ''' </summary>
+    Public Sub Bauteilaufbauten_XML_Speichern(ByVal Nr As Single, ByVal Xw As System.Xml.XmlTextWriter)
+        Bauteilaufbau_Schreiben(Nr, Xw, AddressOf XML_Schreiben)
+    End Sub
+
+    ''' <summary>
     ''' Writes one reference window as a Referenzfenster element with one child per field. A window
     ''' whose Bezeichnung is empty is not written, so a later load does not restore it.
     ''' </summary>

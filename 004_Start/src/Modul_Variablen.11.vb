@@ -512,6 +512,54 @@ Partial Public Module Modul_Variablen
 
     End Sub
     ''' <summary>
+    ''' Resets constructions von through bis. The layer, share and assignment arrays are created
+    ''' anew, with the sizes the construction dialog uses, and both climate sets get the DIN values
+    ''' of that dialog.
+    ''' </summary>
+    Public Sub Variablen_Bauteilaufbauten_Neu(von As Single, bis As Single)
+        For i As Single = von To bis
+            With VB_Bauteilaufbauten(i)
+                .Bezeichnung = ""
+                .Aktiv = True
+                .UWert = 0
+                .UWert_Zuschlag = 0
+                .Typ = 0
+                .RSIWert = 0
+                .RSEWert = 0
+                .Check_ohne_Glaserdiagram = False
+                .DIN_Norm_4108_3 = 0
+                .Bemerkung = ""
+                ReDim .Prozent(4)
+                ReDim .Schichtaufbau(4, 15)
+                ReDim .Zuweisung(VB_Anzahl_Zuweisungen)
+                With .Klima
+                    .Tau_Temp_Innen = 20
+                    .Tau_Temp_Aussen = -10
+                    .Tau_Feucht_Innen = 50
+                    .Tau_Feucht_Aussen = 80
+                    .Tau_Dauer = 60 * 24
+                    .Dunst_Temp_Innen = 12
+                    .Dunst_Temp_Aussen = 12
+                    .Dunst_Feucht_Innen = 70
+                    .Dunst_Feucht_Aussen = 70
+                    .Dunst_Dauer = 90 * 24
+                End With
+                With .Klima_2010
+                    .Tau_Temp_Innen = 20
+                    .Tau_Temp_Aussen = -5
+                    .Tau_Feucht_Innen = 50
+                    .Tau_Feucht_Aussen = 80
+                    .Tau_Dauer = 90 * 24
+                    .Dunst_Dauer = 90 * 24
+                    .Dunst_Wasserdampfteildruck_Innen = 1200
+                    .Dunst_Wasserdampfteildruck_Aussen = 1200
+                    .Dunst_Saettigungsdampfdruck_Taubereich_Wand = 1700
+                    .Dunst_Saettigungsdampfdruck_Taubereich_Dach = 2000
+                End With
+            End With
+        Next
+    End Sub
+    ''' <summary>
     ''' Resets walls von through bis, both ends included. When Erststart is True, the array is first
     ''' rebuilt to VB_Anzahl_BT_Wand, so set that count before calling. bis must not be greater than
     ''' it.

@@ -3,13 +3,6 @@ Imports DLL_Structure.Class_Structure
 
 Public Module Modul_Variablen
 
-    ''' <summary>
-    ''' Declared without bounds, this array is Nothing until it is dimensioned.
-    ''' Variablen_WB_18599_Warmwasser_Neu writes slots 0 to 3, so it must hold at least four
-    ''' elements before that routine runs. Otherwise the first assignment throws.
-    ''' </summary>
-    Public VB_Warmwasser_Nutzung_Wohnbau_18599() As VarWarmwasser
-
 #Region "Übergabe - Wohnbau"
 
     ''' <summary>

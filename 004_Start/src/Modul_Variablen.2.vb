@@ -9,13 +9,6 @@ Public Module Modul_Variablen
     Public VB_Allgemein As DLL_Structure.Class_Structure.VarAllgemein
 
     ''' <summary>
-    ''' Declared Single but used through CInt as an array upper bound in the certificate reset, so
-    ''' only whole values give the intended number of slots. It must be set before
-    ''' Variablen_Allgemein_Energieausweis_Neu runs.
-    ''' </summary>
-    Public VB_Anzahl_EE_Regel As Single 'Anzahl_der_Nutzungseinheiten
-
-    ''' <summary>
     ''' Resets only the file name, the preface and the project address block. Calculation and
     ''' certificate data are reset by the other subs of this module.
     ''' </summary>

@@ -374,4 +374,12 @@ Module Module_EPass
 
     End Function
 
+    ''' <summary>
+    ''' Shows an exception that ended a certificate job, with its message and stack trace, as the
+    ''' other Catch blocks of the program do.
+    ''' </summary>
+    Public Sub Fehlerfenster(ByVal ex As Exception)
+        MsgBox(ex.Message & " / " & ex.StackTrace)
+    End Sub
+
 End Module
