@@ -51,7 +51,7 @@ Public Class Form_EE2024
 					For i As Single = 0 To Auswahl_Art_der_Erfuellung.Items.Count - 1
 					' Item data is unique, so at most one entry matches. If the stored value
 					' matches none, nothing is selected and SelectedIndexChanged does not run.
-					If GetItemData(Auswahl_Art_der_Erfuellung, CInt(i)) = .Art_der_Erfuellung Then
+					If CInt(GetItemData(Auswahl_Art_der_Erfuellung, CInt(i))) = .Art_der_Erfuellung Then
 						Auswahl_Art_der_Erfuellung.SelectedIndex = CInt(i)
 					End If
 				Next
@@ -123,7 +123,7 @@ Public Class Form_EE2024
             With VB_Allgemein.ErneuerbareEnergien_ab_2024
 
 					 'Art der Erfüllung
-                .Art_der_Erfuellung = GetItemData(Auswahl_Art_der_Erfuellung, Auswahl_Art_der_Erfuellung.SelectedIndex)
+                .Art_der_Erfuellung = CInt(GetItemData(Auswahl_Art_der_Erfuellung, Auswahl_Art_der_Erfuellung.SelectedIndex))
                 .Erfuellung_65_EE_Regel = Check_EE_ab_2024_Erfuellung_65_EE_Regel.Checked
                 .Erfuellung_pauschal = Check_EE_ab_2024_Erfuellung_pauschal.Checked
                 .Erfuellung_Berechnung = Check_EE_ab_2024_Erfuellung_Berechnung.Checked
