@@ -1216,7 +1216,7 @@ Module Modul_Chart_Listview
 
     End Sub
 
-    Private Sub ListView_Aktualisieren(ByVal Listview As System.Windows.Forms.ListView, ByVal Zone As VarZonen, ByVal Typ As Integer)
+    Private Sub ListView_Aktualisieren(ByVal Listview As System.Windows.Forms.ListView, ByRef Zone As VarZonen, ByVal Typ As Integer)
 
         ' Any exception thrown while the rows are built ends up in the empty Catch. The rows added
         ' up to that point stay in the list and nothing is reported to the caller.
