@@ -659,22 +659,29 @@ Partial Public Class Form_Arcon_XML_Import
     ''' <summary>
     ''' Books one record of the CAD file. The group records that ArCon_Import_Laden itself creates
     ''' open the entry under the running counter and keep the file's id, and a section stores its
-    ''' share. The values inside these groups are not mapped.
+    ''' share. Inside a group, each child element's name and text arrive as Variable and Wert: the
+    ''' names below (name, area, uvalue, orientation, ...) are the fields this import takes over.
+    ''' A wall is one wall segment; Bauteile_Zusammenfassen sorts the segments into walls, knee
+    ''' walls and basement walls. Numbers use a decimal point.
     ''' </summary>
     Private Sub Datensatz_Bauteil_Import(ByVal Gruppierung As String, ByVal Variable As String, ByVal Wert As String, ByVal Zone_ID As Single, ByVal Raum_ID As Single, ByVal Wand_ID As Single, ByVal Element_ID As Single,
                                          ByVal Decke_ID As Single, ByVal Dach_ID As Single, ByVal Bauteilaufbau_ID As Single, ByVal Schichtbereich_ID As Single, ByVal Schicht_ID As Single, ByVal Dachfenster_ID As Single, ByVal Sohle_ID As Single)
         Dim ID As Long = CLng(Val(Wert))
+        Dim Zahl As Single = CSng(Val(Wert))
         Select Case Variable
             Case "zoneid" : VB_Importbauteil_Zone(Zone_ID).Zone_ID = ID
             Case "roomid"
                 VB_Importbauteil_Raum(Raum_ID).Raum_ID = ID
                 VB_Importbauteil_Raum(Raum_ID).Zone = Zone_ID
             Case "wallid"
-                VB_Importbauteil_Wand(Wand_ID).Wand_ID = ID
-                VB_Importbauteil_Wand(Wand_ID).Raum_ID = VB_Importbauteil_Raum(Raum_ID).Raum_ID
+                VB_Importbauteil_Wandsegmente(Wand_ID).Wand_ID = ID
+                VB_Importbauteil_Wandsegmente(Wand_ID).Wandsegment_ID = ID
+                VB_Importbauteil_Wandsegmente(Wand_ID).Raum_ID = VB_Importbauteil_Raum(Raum_ID).Raum_ID
+                VB_Importbauteil_Wandsegmente(Wand_ID).Zone_1 = Zone_ID
             Case "elementid"
                 VB_Importbauteil_Fenster(Element_ID).Fenster_ID = ID
                 VB_Importbauteil_Fenster(Element_ID).Raum_ID = VB_Importbauteil_Raum(Raum_ID).Raum_ID
+                VB_Importbauteil_Fenster(Element_ID).Wandsegment_ID = VB_Importbauteil_Wandsegmente(Wand_ID).Wandsegment_ID
             Case "ceilingid"
                 VB_Importbauteil_Decke(Decke_ID).Decke_ID = ID
                 VB_Importbauteil_Decke(Decke_ID).Raum_ID = VB_Importbauteil_Raum(Raum_ID).Raum_ID
@@ -683,9 +690,141 @@ Partial Public Class Form_Arcon_XML_Import
                 VB_Importbauteil_Dachfenster(Dachfenster_ID).Fenster_ID = ID
                 VB_Importbauteil_Dachfenster(Dachfenster_ID).Dach_ID = VB_Importbauteil_Dach(Dach_ID).Dach_ID
             Case "soleid" : VB_Importbauteil_Sohle(Sohle_ID).Sohle_ID = ID
-            Case "Bauteilid" : VB_Importbauteil_Bauteil(Bauteilaufbau_ID).CAD_ID = Wert
+            Case "Bauteilid"
+                VB_Importbauteil_Bauteil(Bauteilaufbau_ID).CAD_ID = Wert
+                VB_Importbauteil_Bauteil(Bauteilaufbau_ID).Bauteil_ID = ID
+                VB_Importbauteil_Bauteil(Bauteilaufbau_ID).Aktiv = True
             Case "SchichtbereichAnteil" : VB_Importbauteil_Bauteil(Bauteilaufbau_ID).Prozent(Schichtbereich_ID) = Val(Wert)
+            Case Else
+                Select Case Gruppierung
+                    Case "bauteil"
+                        With VB_Importbauteil_Bauteil(Bauteilaufbau_ID)
+                            Select Case Variable
+                                Case "name" : .Bezeichnung = Wert
+                                Case "type" : .Typ = Zahl
+                                Case "rsi" : .RSIWert = Zahl
+                                Case "rse" : .RSEWert = Zahl
+                            End Select
+                        End With
+                    Case "schicht"
+                        Dim Feld() As String = {"material", "density", "lambda", "capacity", "thickness", "pattern", "mumin", "mumax"}
+                        Dim Nr As Integer = Array.IndexOf(Feld, Variable) + 1
+                        If Nr > 0 Then Datensatz_Lesen_Bauteilaufbauten_Import_Schichtaufbau(If(Nr = 1, Wert, CStr(Zahl)), Bauteilaufbau_ID, Nr, Math.Max(Schichtbereich_ID, 1), Schicht_ID)
+                    Case "zone"
+                        With VB_Importbauteil_Zone(Zone_ID)
+                            Select Case Variable
+                                Case "name" : .Bezeichnung = Wert
+                                Case "heated" : .Beheizt = (Wert = "1" Or LCase(Wert) = "true")
+                                Case "netarea" : .Nettoflaeche = Zahl
+                                Case "grossarea" : .Bruttoflaeche = Zahl
+                                Case "netvolume" : .Nettovolumen = Zahl
+                                Case "grossvolume" : .Bruttovolumen = Zahl
+                            End Select
+                        End With
+                    Case "room"
+                        With VB_Importbauteil_Raum(Raum_ID)
+                            Select Case Variable
+                                Case "name" : .Bezeichnung = Wert
+                                Case "storey" : .Geschoss = Wert
+                                Case "netarea" : .Nettoflaeche = Zahl
+                                Case "grossarea" : .Bruttoflaeche = Zahl
+                                Case "netvolume" : .Nettovolumen = Zahl
+                                Case "grossvolume" : .Bruttovolumen = Zahl
+                            End Select
+                        End With
+                    Case "wall"
+                        With VB_Importbauteil_Wandsegmente(Wand_ID)
+                            Select Case Variable
+                                Case "name" : .Bezeichnung = Wert
+                                Case "area" : .Flaeche = Zahl
+                                Case "uvalue" : .UWert = Zahl
+                                Case "orientation" : .Himmelsrichtung = Zahl
+                                Case "orientationname" : .Himmelsrichtung_Lang = Wert
+                                Case "position" : .Aussenbauteil = Zahl
+                                Case "walltype" : .Wandtyp = Zahl
+                                Case "thickness" : .Dicke = Zahl
+                                Case "superstructureid" : .Bauteilaufbau = Zahl
+                            End Select
+                        End With
+                    Case "element"
+                        With VB_Importbauteil_Fenster(Element_ID)
+                            Select Case Variable
+                                Case "name" : .Bezeichnung = Wert
+                                Case "type" : .Typ = Wert
+                                Case "width" : .Breite = Zahl
+                                Case "height" : .Hoehe = Zahl
+                                Case "area" : .Flaeche = Zahl
+                                Case "uvalue" : .UWert = Zahl
+                                Case "gvalue" : .GWert = Zahl
+                            End Select
+                        End With
+                    Case "ceiling"
+                        With VB_Importbauteil_Decke(Decke_ID)
+                            Select Case Variable
+                                Case "name" : .Bezeichnung = Wert
+                                Case "area" : .Flaeche = Zahl
+                                Case "uvalue" : .UWert = Zahl
+                                Case "type" : .Typ = Zahl
+                                Case "superstructureid" : .Bauteilaufbau = Zahl
+                            End Select
+                        End With
+                    Case "roof"
+                        With VB_Importbauteil_Dach(Dach_ID)
+                            Select Case Variable
+                                Case "name" : .Bezeichnung = Wert
+                                Case "area" : .Flaeche = Zahl
+                                Case "uvalue" : .UWert = Zahl
+                                Case "orientation" : .Himmelsrichtung = Wert
+                                Case "orientationname" : .Himmelsrichtung_Lang = Wert
+                                Case "angle" : .Neigung = Zahl
+                                Case "superstructureid" : .Bauteilaufbau = Zahl
+                            End Select
+                        End With
+                    Case "sole"
+                        With VB_Importbauteil_Sohle(Sohle_ID)
+                            Select Case Variable
+                                Case "name" : .Bezeichnung = Wert
+                                Case "area" : .Flaeche = Zahl
+                                Case "uvalue" : .UWert = Zahl
+                                Case "type" : .Typ = Zahl
+                                Case "superstructureid" : .Bauteilaufbau = Zahl
+                            End Select
+                        End With
+                End Select
         End Select
     End Sub
+
+    ''' <summary>
+    ''' Shows the layer areas of the selected construction, one Glaser diagram per area tab.
+    ''' </summary>
+    Private Sub ListView_Bauteilaufbau_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView_Bauteilaufbau.SelectedIndexChanged
+        If ListView_Bauteilaufbau.SelectedItems.Count = 0 Then Exit Sub
+        Bauteil_Aktiv = ListView_Bauteilaufbau.SelectedItems(0).Name
+        Dim Grafik() As Glaserdiagramm.GlaserControl = {GlaserControl1, GlaserControl2, GlaserControl3, GlaserControl4}
+        With VB_Importbauteil_Bauteil(Bauteil_Aktiv)
+            For Bereich As Integer = 1 To 4
+                With Grafik(Bereich - 1)
+                    .Clear()
+                    .DatenPfad = VB_Version.DatenPfadTemp
+                    .RSI = VB_Importbauteil_Bauteil(Bauteil_Aktiv).RSIWert
+                    .RSE = VB_Importbauteil_Bauteil(Bauteil_Aktiv).RSEWert
+                    .Typ = VB_Importbauteil_Bauteil(Bauteil_Aktiv).Bezeichnung
+                    Dim j As Integer = 0
+                    For i As Integer = 1 To 15
+                        With VB_Importbauteil_Bauteil(Bauteil_Aktiv).Schichtaufbau(Bereich, i)
+                            If .Material <> "" Then
+                                j += 1
+                                Grafik(Bereich - 1).Add(j, .Material, .Dichte, .Dicke, .Lambda, .MueMin, .MueMax, .Muster)
+                            End If
+                        End With
+                    Next
+                    .Prozent = VB_Importbauteil_Bauteil(Bauteil_Aktiv).Prozent(Bereich)
+                    .Schichtbereich = CStr(Bereich)
+                    .Aktualisieren()
+                End With
+            Next
+        End With
+    End Sub
+
 
 End Class

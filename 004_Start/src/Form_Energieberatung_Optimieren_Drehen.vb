@@ -125,7 +125,7 @@ Public Class Form_Energieberatung_Optimieren_Drehen
 
         With ListView_Bauteile
             .BeginUpdate()
-            Dim foo As System.Collections.IEnumerator = .Items().GetEnumerator
+            Dim foo As System.Collections.IEnumerator = .Items().Cast(Of ListViewItem)().ToArray().GetEnumerator
             While foo.MoveNext
                 CType(foo.Current, ListViewItem).Remove()
             End While

@@ -112,7 +112,7 @@ Public Class Form_Energieberatung_Optimieren_Spiegeln
 
         ListView_Bauteile.BeginUpdate()
 
-        For Each LV_Item As ListViewItem In ListView_Bauteile.Items
+        For Each LV_Item As ListViewItem In ListView_Bauteile.Items.Cast(Of ListViewItem)().ToArray()
             LV_Item.Remove()
         Next
 

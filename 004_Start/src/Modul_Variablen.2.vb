@@ -338,6 +338,14 @@ Public Module Modul_Variablen
                 ' all three in step when changing the default.
                 .Waermebrueckenfaktor = 2                 '1 = pauschaler Wert, 2 = differenzierter Wert
                 .Waermebrueckenfaktor_Wert = 0.1          'differenzierter Wert
+                ' The renewable-heat breakdown per generator and carrier that the assessment copies.
+                ReDim .EE2024_Q_Solarthermie(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), .EE2024_Q_w_Solarthermie(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), _
+                      .EE2024_Q_h_Solarthermie(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), .EE2024_Q_c_Solarthermie(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), _
+                      .EE2024_Q_Waermeerzeuger(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), .EE2024_Q_w_Waermeerzeuger(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), _
+                      .EE2024_Q_h_Waermeerzeuger(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), .EE2024_Q_c_Waermeerzeuger(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), _
+                      .EE2024_Anteil_Solarthermie(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), .EE2024_Anteil_w_Solarthermie(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), _
+                      .EE2024_Anteil_h_Solarthermie(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), .EE2024_Anteil_Waermeerzeuger(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), _
+                      .EE2024_Anteil_w_Waermeerzeuger(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), .EE2024_Anteil_h_Waermeerzeuger(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger)
             End With
 
             '--Gebäudetyp
@@ -373,6 +381,14 @@ Public Module Modul_Variablen
                 .Waermebrueckenfaktor = 2                 '1 = pauschaler Wert, 2 = differenzierter Wert
                 .Waermebrueckenfaktor_Wert = 0.1          'differenzierter Wert
                 .Gebaeudetyp = 0                        '0 = Wohngebäude 1 = Nichtwohngebäude
+                ' The renewable-heat breakdown per generator and carrier that the assessment copies.
+                ReDim .EE2024_Q_Solarthermie(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), .EE2024_Q_w_Solarthermie(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), _
+                      .EE2024_Q_h_Solarthermie(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), .EE2024_Q_c_Solarthermie(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), _
+                      .EE2024_Q_Waermeerzeuger(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), .EE2024_Q_w_Waermeerzeuger(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), _
+                      .EE2024_Q_h_Waermeerzeuger(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), .EE2024_Q_c_Waermeerzeuger(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), _
+                      .EE2024_Anteil_Solarthermie(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), .EE2024_Anteil_w_Solarthermie(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), _
+                      .EE2024_Anteil_h_Solarthermie(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), .EE2024_Anteil_Waermeerzeuger(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), _
+                      .EE2024_Anteil_w_Waermeerzeuger(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger), .EE2024_Anteil_h_Waermeerzeuger(VB_Anzahl_EE2024_Erzeuger, VB_Anzahl_EE2024_Energietraeger)
             End With
 
 

@@ -296,6 +296,8 @@ Module Modul_Version
                 VB_Version.DatenPfadEnergieausweis = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\evsario\Energieausweis\"
                 VB_Version.DatenPfadTemp = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\evsario"
         End Select
+        ' The print jobs write their files below this folder, which an installation would have made.
+        If VB_Version.DatenPfadTemp <> "" Then IO.Directory.CreateDirectory(VB_Version.DatenPfadTemp & "\temp")
 
         ' A directory stored in the INI wins. The edition folder under CommonApplicationData is
         ' used only as the fallback passed to ReadString. A Hersteller code with no Case here

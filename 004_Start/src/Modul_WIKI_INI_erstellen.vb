@@ -206,4 +206,55 @@ Partial Module Modul_WIKI_INI_erstellen
 
     End Sub
 
+    ''' <summary>
+    ''' Sets up system 1 of each kind that the presets point at (Heizung_Nr(0), Warmwasser_Nr(0),
+    ''' Wohnungslueftung_Nr and Klima_Nr = 1): reset to its defaults and named after the case.
+    ''' </summary>
+    Private Sub Wiki_INI_WB_Anlage_erstellen(ByVal Welches_Gebaeude As String, ByVal Welcher_Bauteilaufbau As String, ByVal Welche_Variante As String)
+        Dim Bezeichnung As String = Welches_Gebaeude & "-" & Welcher_Bauteilaufbau & "-" & Welche_Variante
+        Variablen_Anlage_Heizung_Neu(1, 1)
+        Variablen_Anlage_Warmwasser_Neu(1, 1)
+        Variablen_Anlage_Wohnungslueftung_Neu(1, 1)
+        Variablen_Anlage_Klima_Neu(1, 1)
+        VB_Heizung(1).Bezeichnung = Bezeichnung
+        VB_Warmwasser(1).Bezeichnung = Bezeichnung
+        VB_Wohnungslueftung(1).Bezeichnung = Bezeichnung
+        VB_Klima(1).Bezeichnung = Bezeichnung
+    End Sub
+
+    ''' <summary>
+    ''' Writes one case to Bezeichnung.ini beside the program: the edition and whether the reference
+    ''' building is meant, then the building's values and the annual results of its heating, hot
+    ''' water, ventilation and cooling, one section each. An older file of that name is replaced.
+    ''' </summary>
+    Private Sub Wiki_INI_WB_speichern(ByVal Bezeichnung As String, ByRef Gebaeude As VarZonen, ByRef Heizung As VarHeizungErgebnisse,
+                                      ByRef Warmwasser As VarWarmwasserErgebnisse, ByRef Wohnungslueftung As VarWohnungslueftungErgebnisse,
+                                      ByRef Klima As VarKlimaErgebnisse, ByVal Welche_Norm As Integer, ByVal Referenzgebaeude As Boolean)
+        Dim Datei As String = My.Application.Info.DirectoryPath & "\" & Bezeichnung & ".ini"
+        If IO.File.Exists(Datei) Then IO.File.Delete(Datei)
+        Dim INI As New Modul_INI(Datei)
+        INI.Write("Allgemein", "Bezeichnung", Bezeichnung)
+        INI.Write("Allgemein", "Norm", Welche_Norm)
+        INI.Write("Allgemein", "Referenzgebaeude", Referenzgebaeude)
+        Wiki_INI_WB_Werte_speichern(INI, "Gebaeude", Gebaeude)
+        Wiki_INI_WB_Werte_speichern(INI, "Heizung", Heizung)
+        Wiki_INI_WB_Werte_speichern(INI, "Warmwasser", Warmwasser)
+        Wiki_INI_WB_Werte_speichern(INI, "Wohnungslueftung", Wohnungslueftung)
+        Wiki_INI_WB_Werte_speichern(INI, "Klima", Klima)
+    End Sub
+
+    ''' <summary>
+    ''' One key per number of the structure; a monthly result gives its annual value (Jahr).
+    ''' </summary>
+    Private Sub Wiki_INI_WB_Werte_speichern(ByVal INI As Modul_INI, ByVal Abschnitt As String, ByVal Werte As Object)
+        For Each Feld As Reflection.FieldInfo In Werte.GetType.GetFields
+            Dim Wert As Object = Feld.GetValue(Werte)
+            If TypeOf Wert Is VarErgebnisse Then
+                INI.Write(Abschnitt, Feld.Name, CType(Wert, VarErgebnisse).Jahr)
+            ElseIf TypeOf Wert Is Single OrElse TypeOf Wert Is Double OrElse TypeOf Wert Is Integer Then
+                INI.Write(Abschnitt, Feld.Name, Wert)
+            End If
+        Next
+    End Sub
+
 End Module

@@ -14,7 +14,7 @@ namespace Infragistics.Win.Misc
     {
         public GroupBoxHeaderPosition HeaderPosition { get; set; }
         public GroupBoxViewStyle ViewStyle { get; set; }
-        public Appearance HeaderAppearance { get; set; }
+        public Appearance HeaderAppearance { get; set; } = new Appearance();
         public UIElementBorderStyle HeaderBorderStyle { get; set; }
         public void BeginInit() { }
         public void EndInit() { }
@@ -27,8 +27,8 @@ namespace Infragistics.Win.Misc
         private bool expanded = true;
         private Size expandedSize;
 
-        public Appearance HeaderCollapsedAppearance { get; set; }
-        public Appearance HeaderExpandedAppearance { get; set; }
+        public Appearance HeaderCollapsedAppearance { get; set; } = new Appearance();
+        public Appearance HeaderExpandedAppearance { get; set; } = new Appearance();
 
         /// <summary>A header at the left or right folds the box sideways.</summary>
         private bool HeaderAtSide

@@ -22,7 +22,7 @@ namespace Infragistics.Win.UltraWinToolbars
 
     public class AppearancesHolder
     {
-        public Appearance Appearance { get; set; }
+        public Appearance Appearance { get; set; } = new Appearance();
     }
 
     public class SharedProps

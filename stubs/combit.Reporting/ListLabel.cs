@@ -66,12 +66,13 @@ namespace combit.Reporting
         }
 
         /// <summary>
-        /// An export goes to the project file's name with a .txt ending; any other print goes to
+        /// The template (project file) must exist. An export goes to the project file's name with a .txt ending; any other print goes to
         /// the file set by LlOptionString.ExportJobFilename, or to that .txt name when none is set.
         /// </summary>
         public void Print(object userData, LlProject projectType, string projectFile, bool showFileSelect, LlPrintMode printMode,
             LlBoxType boxType, IntPtr parentHandle, string dialogTitle, bool showPrintOptions, string tempPath)
         {
+            if (!File.Exists(projectFile)) throw new FileNotFoundException("Die Vorlage fehlt.", projectFile);
             string target = null;
             if ((printMode & LlPrintMode.Export) == 0)
                 Core.Options.TryGetValue(LlOptionString.ExportJobFilename, out target);
