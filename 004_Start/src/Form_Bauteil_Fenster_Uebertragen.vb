@@ -135,7 +135,7 @@ Public Class Form_Bauteil_Fenster_Uebertragen
         'kompletten Bildschirm/Ansicht sperren
         ListView_Bauteile.BeginUpdate()
 
-        For Each item As ListViewItem In ListView_Bauteile.Items
+        For Each item As ListViewItem In ListView_Bauteile.Items.Cast(Of ListViewItem)().ToArray()
             item.Remove()
         Next
 

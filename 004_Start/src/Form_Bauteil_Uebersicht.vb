@@ -113,7 +113,7 @@ Public Class Form_Bauteil_Uebersicht
         ListView_Bauteile.BeginUpdate()
 
         'Items Löschen
-        For Each i As ListViewItem In ListView_Bauteile.Items
+        For Each i As ListViewItem In ListView_Bauteile.Items.Cast(Of ListViewItem)().ToArray()
             i.Remove()
         Next i
 

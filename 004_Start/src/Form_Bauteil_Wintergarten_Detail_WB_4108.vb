@@ -230,7 +230,7 @@ Public Class Form_Bauteil_Wintergarten_Detail_WB_4108
             ListView_Bauteile.BeginUpdate()
 
             'Löschen
-            For Each Element As ListViewItem In ListView_Bauteile.Items
+            For Each Element As ListViewItem In ListView_Bauteile.Items.Cast(Of ListViewItem)().ToArray()
                 Element.Remove()
             Next
 
@@ -305,7 +305,7 @@ Public Class Form_Bauteil_Wintergarten_Detail_WB_4108
         ListView_Ergebnisse.BeginUpdate()
 
         'Löschen
-        For Each Element As ListViewItem In ListView_Ergebnisse.Items
+        For Each Element As ListViewItem In ListView_Ergebnisse.Items.Cast(Of ListViewItem)().ToArray()
             Element.Remove()
         Next
 
