@@ -5,7 +5,7 @@ cd "$(dirname "$0")/.."
 dotnet build Programm.sln -v q -nologo -clp:ErrorsOnly || exit 1
 RUNNER=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472)/xunit.console.exe
 export MONO_IOMAP=all LANG=de_DE.UTF-8  # the program parses German dates and numbers
-xvfb-run -a mono "$RUNNER" tests/bin/Debug/net48/Tests.dll -nologo -noshadow | tee /tmp/xunit.out
+xvfb-run -a mono "$RUNNER" tests/bin/Debug/net48/Tests.dll -nologo -noshadow -parallel none | tee /tmp/xunit.out
 rc=$?
 line=$(grep -E "Total: [0-9]+" /tmp/xunit.out | tail -1)
 total=$(echo "$line" | sed -E 's/.*Total: ([0-9]+).*/\1/')

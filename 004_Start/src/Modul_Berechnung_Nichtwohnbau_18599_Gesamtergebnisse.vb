@@ -158,6 +158,13 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
             .Q_p.Jahr = Jahressumme(.Q_p)
             .Q_p_ohne_Abschlag.Jahr = Jahressumme(.Q_p_ohne_Abschlag)
             .Q_p_KfW.Jahr = Jahressumme(.Q_p_KfW)
+            ' The demands and the shares per use are yearly sums of their months too: the results of
+            ' the systems do not all carry a year value.
+            .Q_w_b.Jahr = Jahressumme(.Q_w_b) : .Q_w_outg.Jahr = Jahressumme(.Q_w_outg) : .Q_w_Solar.Jahr = Jahressumme(.Q_w_Solar)
+            .Q_h_b.Jahr = Jahressumme(.Q_h_b) : .Q_h_outg.Jahr = Jahressumme(.Q_h_outg) : .Q_h_Solar.Jahr = Jahressumme(.Q_h_Solar)
+            .Q_l_f_BW.Jahr = Jahressumme(.Q_l_f_BW) : .Q_w_f_BW.Jahr = Jahressumme(.Q_w_f_BW) : .Q_h_f_BW.Jahr = Jahressumme(.Q_h_f_BW) : .Q_v_f_BW.Jahr = Jahressumme(.Q_v_f_BW) : .Q_c_f_BW.Jahr = Jahressumme(.Q_c_f_BW)
+            .Q_l_f_HW.Jahr = Jahressumme(.Q_l_f_HW) : .Q_w_f_HW.Jahr = Jahressumme(.Q_w_f_HW) : .Q_h_f_HW.Jahr = Jahressumme(.Q_h_f_HW) : .Q_v_f_HW.Jahr = Jahressumme(.Q_v_f_HW) : .Q_c_f_HW.Jahr = Jahressumme(.Q_c_f_HW)
+            .Q_l_p.Jahr = Jahressumme(.Q_l_p) : .Q_w_p.Jahr = Jahressumme(.Q_w_p) : .Q_h_p.Jahr = Jahressumme(.Q_h_p) : .Q_v_p.Jahr = Jahressumme(.Q_v_p) : .Q_c_p.Jahr = Jahressumme(.Q_c_p)
 
             ' Envelope areas of the building, from the component totals.
             With VB_Allgemein.BauteilErgebnisse
