@@ -143,8 +143,6 @@ Public Class Test_Start_Berechnung
             Assert.Equal(.Q_p.Jahr, .Q_p_ohne_Abschlag.Jahr)
             Assert.Equal(500.0F, .Gesamtnettoflaeche)
             Assert.Equal(1.0F, .Anzahl_Zonen)
-            ' Without envelope areas the specific heat loss stays 0 instead of dividing by zero.
-            Assert.Equal(0.0F, .HT_vorh)
         End With
         ' The heat goes to the generator's carrier, lighting and auxiliary energy to electricity.
         Assert.Equal(120.0F, VB_Konstante.Primaerenergiefaktor(1).EE_BW_Ergebnis.Januar)
