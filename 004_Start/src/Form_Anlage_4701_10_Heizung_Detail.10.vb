@@ -214,9 +214,8 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
                     Auswahl_Erzeugung_Energietraeger_2.Items.Add(VB_Konstante.Primaerenergiefaktor(10).Name)
                     SetItemData(Auswahl_Erzeugung_Energietraeger_2, 0, 10)
                     Auswahl_Erzeugung_Energietraeger_2.SelectedIndex = 0
-                ' Generators without a fixed subset get every factor flagged Anzeigen. Unlike the
-                ' fixed lists, no entry is preselected here, so the list is left with no
-                ' selection.
+                ' Generators without a fixed subset get every factor flagged Anzeigen; like the
+                ' fixed lists, the first entry is preselected.
                 Case Else
                     Auswahl_Erzeugung_Energietraeger_2.Items.Clear()
                     ' The bound is inclusive. The table must hold entries 0 through
@@ -229,6 +228,7 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
                             Position2 = Position2 + 1
                         End If
                     Next Position
+                    Auswahl_Erzeugung_Energietraeger_2.SelectedIndex = 0
             End Select
 
         Catch ex As Exception
