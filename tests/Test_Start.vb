@@ -4,10 +4,35 @@ Imports Start
 Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 
 ''' <summary>
-''' The program's infrastructure: combo boxes keep the item data that the screens set, and the INI
-''' class reads back what it wrote to a data file such as Daten.dat.
+''' The program's start up to the demo decision, and its infrastructure: combo boxes keep the item
+''' data that the screens set, and the INI class reads back what it wrote to a data file such as
+''' Daten.dat.
 ''' </summary>
+<Collection("Programm")>
 Public Class Test_Start
+
+    <Fact>
+    Public Sub Start_bis_zur_Demoentscheidung()
+        For Each Hersteller In {91, 90}
+            Using P As New Laufendes_Programm(Hersteller, Demo_starten:=False)
+                Assert.Equal(If(Hersteller = 91, 7.0F, 6.0F), VB_Version.Typ)
+                Assert.Equal(2026, VB_Version.fuer_welche_GEG)
+                Assert.StartsWith(VB_Version.Programmname, P.F.Text)
+                ' No dongle and no licence file: the program runs as its demo version.
+                Assert.True(VB_Version.Registrierung.Demo)
+                Assert.Equal("Demoversion", P.F.UltraStatusBar.Panels("StatusLabelLizenz").Text)
+                Assert.True(Laufendes_Programm.Feld(P.F, "PanelDemoversion").Visible)
+                Assert.True(P.Werkzeug_aktiv("Menue_Daten_Laden"))
+                Assert.Contains("Versionsnummer=", File.ReadAllText(VB_Version.Datendatei))
+                P.Klick(P.F, "Button_Demo_starten")
+                Assert.False(Laufendes_Programm.Feld(P.F, "PanelDemoversion").Visible)
+                ' Ending asks whether to save; "No" closes the main window.
+                P.Antworten.Enqueue("No")
+                P.Werkzeug("Menue_Beenden")
+                Assert.True(P.F.IsDisposed)
+            End Using
+        Next
+    End Sub
 
     <Fact>
     Public Sub ComboBox_gibt_die_gesetzten_ItemData_zurueck()

@@ -50,7 +50,7 @@ Partial Class Form_Allgemeines_NWB_18599
                     Compatibility.VB6.SetItemData(Auswahl_Energieeinsparverordnung, 3, 10)
                     Auswahl_Energieeinsparverordnung.Items.Add(MySprache(My.Settings.Beschriftung_Gebaeudeenergiegesetz) + " 2024 - vom 16.10.2023")
                     Compatibility.VB6.SetItemData(Auswahl_Energieeinsparverordnung, 4, 12)
-                Case 2025
+                Case 2026
                     Auswahl_Energieeinsparverordnung.Items.Add(MySprache(My.Settings.Beschriftung_Gebaeudeenergiegesetz) + " 2023 - vom 08.07.2022")
                     Compatibility.VB6.SetItemData(Auswahl_Energieeinsparverordnung, 3, 10)
                     Auswahl_Energieeinsparverordnung.Items.Add(MySprache(My.Settings.Beschriftung_Gebaeudeenergiegesetz) + " 2024 - vom 16.10.2023")
@@ -90,7 +90,7 @@ Partial Class Form_Allgemeines_NWB_18599
                     Compatibility.VB6.SetItemData(Auswahl_Foerderbedingungen, 6, 6)
 
                     Auswahl_Foerderbedingungen.SelectedIndex = 6
-                Case 2025
+                Case 2026
                     Auswahl_Foerderbedingungen.Items.Add((MySprache(My.Settings.Beschriftung_BEG_NWB_Foerderbedingungen_1)))
                     Compatibility.VB6.SetItemData(Auswahl_Foerderbedingungen, 2, 2)
                     Auswahl_Foerderbedingungen.Items.Add((MySprache(My.Settings.Beschriftung_BEG_NWB_Foerderbedingungen_2)))

@@ -73,7 +73,7 @@ Partial Public Class Form_Allgemeines_WB_4108
                     SetItemData(Auswahl_Energieeinsparverordnung, 3, 9)
                     Auswahl_Energieeinsparverordnung.Items.Add(MySprache(My.MySettings.Default.Beschriftung_Gebaeudeenergiegesetz) & " 2024 - vom 16.10.2023")
                     SetItemData(Auswahl_Energieeinsparverordnung, 4, 11)
-                Case 2025
+                Case 2026
                     Auswahl_Energieeinsparverordnung.Items.Add(MySprache(My.MySettings.Default.Beschriftung_Gebaeudeenergiegesetz) & " 2023 - vom 08.07.2022")
                     SetItemData(Auswahl_Energieeinsparverordnung, 3, 9)
                     Auswahl_Energieeinsparverordnung.Items.Add(MySprache(My.MySettings.Default.Beschriftung_Gebaeudeenergiegesetz) & " 2024 - vom 16.10.2023")
@@ -170,7 +170,7 @@ Partial Public Class Form_Allgemeines_WB_4108
                     Auswahl_Foerderbedingungen.Items.Add(MySprache(My.MySettings.Default.Beschriftung_BEG_WB_Foerderbedingungen_3))
                     SetItemData(Auswahl_Foerderbedingungen, 9, 9)
                     Auswahl_Foerderbedingungen.SelectedIndex = 9
-                Case 2025
+                Case 2026
                     Auswahl_Foerderbedingungen.Items.Add(MySprache(My.MySettings.Default.Beschriftung_BEG_WB_Foerderbedingungen_1))
                     SetItemData(Auswahl_Foerderbedingungen, 7, 7)
                     Auswahl_Foerderbedingungen.Items.Add(MySprache(My.MySettings.Default.Beschriftung_BEG_WB_Foerderbedingungen_2))

@@ -359,7 +359,7 @@ Partial Public Class Form_Zentrale_2
 			Case "Menue_Testlizenz"
 				Aktion_Form_Testlizenz()
 
-			Case "Menue_Lock"
+			Case "Menue_Lock", "Menue_Freischalten"
 				Aktion_Form_Lock()
 
 			Case "Menue_MDI_schliessen"
