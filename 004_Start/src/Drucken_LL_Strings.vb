@@ -15,6 +15,23 @@ Module Drucken_LL_Strings
 #Region "Sub und Function"
 
     ''' <summary>
+    ''' Loads an image of a print job through the file system of the machine, so a path written with
+    ''' backslashes is found wherever the program runs. The file is read at once and not kept open.
+    ''' </summary>
+    Public Function Bild_laden(ByVal Datei As String) As Image
+        Return Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Datei)))
+    End Function
+
+    ''' <summary>
+    ''' Saves an image of a print job the same way Bild_laden reads it.
+    ''' </summary>
+    Public Sub Bild_speichern(ByVal Bild As Image, ByVal Datei As String, ByVal Format As Imaging.ImageFormat)
+        Using Strom As New IO.FileStream(Datei, IO.FileMode.Create)
+            Bild.Save(Strom, Format)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Forces a full garbage collection and then blocks the calling thread until the finalizer
     ''' queue has been drained. The order matters: Collect is what queues unreachable objects that
     ''' have finalizers, so waiting first would return before those finalizers ran.

@@ -178,7 +178,7 @@ Abbruch:
         Exit Sub
 
     End Sub
-    Private Sub ListLabel_AutoDefineNewPage(ByVal sender As Object, ByVal e As combit.Reporting.AutoDefineNewPageEventArgs)
+    Private Sub ListLabel_AutoDefineNewPage(ByVal sender As Object, ByVal e As combit.Reporting.AutoDefineNewPageEventArgs) Handles ListLabel_SE.AutoDefineNewPage
         If Design = True Then
             'Damit die aktuell bearbeitete Vorlage stets korrekt angemeldet ist, muss 
             'in der Prozedur des Ereignis' AutoDefineNewPage die Anmeldefunktion der aktuellen

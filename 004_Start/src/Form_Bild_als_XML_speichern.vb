@@ -21,7 +21,7 @@ Public Class Form_Bild_als_XML_speichern
             ' A cancelled fresh dialog leaves FileName empty, so the preview and stored text stay
             ' unchanged.
             If .FileName <> "" Then
-                PictureBox1.Image = Image.FromFile(neu.FileName)
+                PictureBox1.Image = Bild_laden(neu.FileName)
                 Dim neue_Klasse As New Class_Lock
                 TextBox1.Text = neue_Klasse.StringFromImage(PictureBox1.Image)
                 ' Load reads this value back to restore the preview.

@@ -104,29 +104,29 @@ Partial Public Class Form_Projekt_18599_NWB_Drucken_LL
 
             For i As Integer = 1 To VB_Anzahl_Anlage_Beleuchtung
                 With VB_Beleuchtung(i)
-                    If .Aktiv And Flaeche_der_Zonen(Function(Zone) Zone.Beleuchtung_Nr = i) > 0 Then
+                    If .Aktiv And Flaeche_der_Zonen(Function(z) VB_Zonen(z).Beleuchtung_Nr = i) > 0 Then
                         Druck_18599_NWB(0).BeleuchtungList.Add(New Class_Druck_Beleuchtung(.Bezeichnung, .Berechnungsart.ToString, .Praesenzmelder.ToString, .Kontrollsystem.ToString,
                             .Beleuchtungsart_1.ToString, .Beleuchtungsart_2.ToString, .Beleuchtungsart_3.ToString, .Lampenart_1.ToString, .Lampenart_2.ToString, .Lampenart_3.ToString,
-                            "", .Referenzanlage.ToString, i, Flaeche_der_Zonen(Function(Zone) Zone.Beleuchtung_Nr = i), .Berechnungsart, .Bewertungsleistung, .Anteil_1, .Anteil_2, .Anteil_3))
+                            "", .Referenzanlage.ToString, i, Flaeche_der_Zonen(Function(z) VB_Zonen(z).Beleuchtung_Nr = i), .Berechnungsart, .Bewertungsleistung, .Anteil_1, .Anteil_2, .Anteil_3))
                     End If
                 End With
             Next
             For i As Integer = 1 To VB_Anzahl_Anlage_Warmwasser
-                Dim Flaeche As Single = Flaeche_der_Zonen(Function(Zone) Zone.Warmwasser_Nr.Contains(i))
+                Dim Flaeche As Single = Flaeche_der_Zonen(Function(z) VB_Zonen(z).Warmwasser_Nr.Contains(i))
                 If VB_Warmwasser(i).Aktiv And Flaeche > 0 Then .WarmwasserList.Add(New Class_Druck_Warmwasser(VB_Warmwasser(i).Bezeichnung, Flaeche))
             Next
             For i As Integer = 1 To VB_Anzahl_Anlage_Heizung
-                Dim Flaeche As Single = Flaeche_der_Zonen(Function(Zone) Zone.Heizung_Nr.Contains(i))
+                Dim Flaeche As Single = Flaeche_der_Zonen(Function(z) VB_Zonen(z).Heizung_Nr.Contains(i))
                 If VB_Heizung(i).Aktiv And Flaeche > 0 Then .HeizungList.Add(New Class_Druck_Heizung(VB_Heizung(i).Bezeichnung, Flaeche))
             Next
             For i As Integer = 1 To VB_Anzahl_Anlage_Luftaufbereitung
-                If VB_Luftaufbereitung(i).Aktiv And Flaeche_der_Zonen(Function(Zone) Zone.Luftaufbereitung_Nr = i) > 0 Then .LueftungList.Add(New Class_Druck_Lueftung(VB_Luftaufbereitung(i).Bezeichnung))
+                If VB_Luftaufbereitung(i).Aktiv And Flaeche_der_Zonen(Function(z) VB_Zonen(z).Luftaufbereitung_Nr = i) > 0 Then .LueftungList.Add(New Class_Druck_Lueftung(VB_Luftaufbereitung(i).Bezeichnung))
             Next
             For i As Integer = 1 To VB_Anzahl_Anlage_Klima
                 With VB_Klima(i)
-                    If .Aktiv And Flaeche_der_Zonen(Function(Zone) Zone.Klima_Nr = i) > 0 Then
+                    If .Aktiv And Flaeche_der_Zonen(Function(z) VB_Zonen(z).Klima_Nr = i) > 0 Then
                         Druck_18599_NWB(0).KlimaList.Add(New Class_Druck_Klima(.Bezeichnung, .Kuehlsystem_Art.ToString, "", "", .Uebergabe_Verteilung_Kaeltesystem.ToString, .Uebergabe_Art.ToString,
-                            .Kaeltemaschine_Art_Direkt.ToString, .Teillastregelung_Direkt.ToString, "", i, Flaeche_der_Zonen(Function(Zone) Zone.Klima_Nr = i), .Kuehlsystem_Art))
+                            .Kaeltemaschine_Art_Direkt.ToString, .Teillastregelung_Direkt.ToString, "", i, Flaeche_der_Zonen(Function(z) VB_Zonen(z).Klima_Nr = i), .Kuehlsystem_Art))
                     End If
                 End With
             Next
@@ -136,12 +136,13 @@ Partial Public Class Form_Projekt_18599_NWB_Drucken_LL
     End Function
 
     ''' <summary>
-    ''' Net floor area of the active zones that the condition picks, e.g. those served by a system.
+    ''' Net floor area of the active zones that the condition picks by their number, e.g. those
+    ''' served by a system.
     ''' </summary>
-    Private Function Flaeche_der_Zonen(ByVal Bedingung As Func(Of VarZonen, Boolean)) As Single
+    Private Function Flaeche_der_Zonen(ByVal Bedingung As Func(Of Integer, Boolean)) As Single
         Dim Flaeche As Single = 0
         For z As Integer = 1 To VB_Anzahl_Zonen
-            If VB_Zonen(z).Aktiv AndAlso Bedingung(VB_Zonen(z)) Then Flaeche += VB_Zonen(z).Nettoflaeche
+            If VB_Zonen(z).Aktiv AndAlso Bedingung(z) Then Flaeche += VB_Zonen(z).Nettoflaeche
         Next
         Return Flaeche
     End Function

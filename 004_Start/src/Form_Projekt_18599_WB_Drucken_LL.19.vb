@@ -254,7 +254,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
     ''' <summary>
     ''' Registration here happens only while Design is set. Otherwise this handler does nothing.
     ''' </summary>
-    Private Sub ListLabel_AutoDefineNewPage(ByVal sender As Object, ByVal e As combit.Reporting.AutoDefineNewPageEventArgs)
+    Private Sub ListLabel_AutoDefineNewPage(ByVal sender As Object, ByVal e As combit.Reporting.AutoDefineNewPageEventArgs) Handles ListLabel.AutoDefineNewPage
         If Design Then
             ListLabel_anmelden()
         End If

@@ -140,7 +140,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
 
                 ' The picture is loaded only after Bild_KfW_speichern has run with the same
                 ' Bildnummer. Image.FromFile throws if that file is missing.
-                .Variables.Add("Ergebnisse.KfW.Uebersicht", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\KfW_" & VB_Version.Bildnummer & ".png"))
+                .Variables.Add("Ergebnisse.KfW.Uebersicht", Bild_laden(VB_Version.DatenPfadTemp & "\temp\KfW_" & VB_Version.Bildnummer & ".png"))
 
                 .Variables.Add("Ergebnisse.EE_Klasse.Q_outg_Jahr", VB_Allgemein.Bewertung.KfW.EE_Klasse_Q_outg_Jahr)
                 .Variables.Add("Ergebnisse.EE_Klasse.Q_Solarthermie_Jahr", VB_Allgemein.Bewertung.KfW.EE_Klasse_Q_Solarthermie_Jahr)
@@ -223,24 +223,24 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                 ' reference alike.
                 Hoechstwert = Berechnung_WB_18599_Hoechstwert()
                 Chart_Projekt_Primaerenergie_zeichnen(Chart1, 2, VB_Version.Bildnummer, Hoechstwert)
-                .Variables.Add("Ergebnisse.Bilder.Primaerenergie_Projekt", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Chart_Primaerenergie_Projekt_" & VB_Version.Bildnummer & ".png"))
+                .Variables.Add("Ergebnisse.Bilder.Primaerenergie_Projekt", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Chart_Primaerenergie_Projekt_" & VB_Version.Bildnummer & ".png"))
 
                 Chart_Referenzgebaeude_Primaerenergie_zeichnen(Chart1, 2, VB_Version.Bildnummer, Hoechstwert)
-                .Variables.Add("Ergebnisse.Bilder.Primaerenergie_Referenzgebaeude", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Chart_Primaerenergie_Referenzgebaeude_" & VB_Version.Bildnummer & ".png"))
+                .Variables.Add("Ergebnisse.Bilder.Primaerenergie_Referenzgebaeude", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Chart_Primaerenergie_Referenzgebaeude_" & VB_Version.Bildnummer & ".png"))
 
                 'Übergabe Grafik Endenergiebedarf
                 Chart_Projekt_Endenergie_zeichnen(Chart1, 2, VB_Version.Bildnummer, Hoechstwert)
-                .Variables.Add("Ergebnisse.Bilder.Endenergie_Projekt", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Chart_Endenergie_Projekt_" & VB_Version.Bildnummer & ".png"))
+                .Variables.Add("Ergebnisse.Bilder.Endenergie_Projekt", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Chart_Endenergie_Projekt_" & VB_Version.Bildnummer & ".png"))
 
                 Chart_Referenzgebaeude_Endenergie_zeichnen(Chart1, 2, VB_Version.Bildnummer, Hoechstwert)
-                .Variables.Add("Ergebnisse.Bilder.Endenergie_Referenzgebaeude", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Chart_Endenergie_Referenzgebaeude_" & VB_Version.Bildnummer & ".png"))
+                .Variables.Add("Ergebnisse.Bilder.Endenergie_Referenzgebaeude", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Chart_Endenergie_Referenzgebaeude_" & VB_Version.Bildnummer & ".png"))
 
 
                 'Uebernabe Energietraegerdiagramme
                 Chart_Projekt_Energietraeger_zeichnen(Chart1, 2, VB_Version.Bildnummer, Hoechstwert)
-                .Variables.Add("Ergebnisse.Bilder.Energietraeger_Projekt", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Chart_Energietraeger_Projekt_" & VB_Version.Bildnummer & ".png"))
+                .Variables.Add("Ergebnisse.Bilder.Energietraeger_Projekt", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Chart_Energietraeger_Projekt_" & VB_Version.Bildnummer & ".png"))
                 Chart_Referenzgebaeude_Energietraeger_zeichnen(Chart1, 2, VB_Version.Bildnummer, Hoechstwert)
-                .Variables.Add("Ergebnisse.Bilder.Energietraeger_Referenzgebaeude", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Chart_Energietraeger_Referenzgebaeude_" & VB_Version.Bildnummer & ".png"))
+                .Variables.Add("Ergebnisse.Bilder.Energietraeger_Referenzgebaeude", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Chart_Energietraeger_Referenzgebaeude_" & VB_Version.Bildnummer & ".png"))
 
 
                 'ePass-Label
@@ -264,7 +264,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                 ' with a different prefix.
                 VB_Version.Bildnummer += 1
                 ePass_Label.Picture(VB_Version.Bildnummer)
-                .Variables.Add("Ergebnisse.Bilder.Label", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Label_" & VB_Version.Bildnummer & ".png"))
+                .Variables.Add("Ergebnisse.Bilder.Label", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Label_" & VB_Version.Bildnummer & ".png"))
 
 
             End With
@@ -331,7 +331,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                 ' This path must match the file Chart_erstellen writes from DatenPfad and
                 ' Drucknummer. If the file is missing, Image.FromFile throws and the variable is
                 ' not added.
-                .Variables.Add("Ergebnisse.Bilder.Bauteiluebersicht", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Chart_Bauteiluebersicht_" & VB_Version.Bildnummer & ".png"))
+                .Variables.Add("Ergebnisse.Bilder.Bauteiluebersicht", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Chart_Bauteiluebersicht_" & VB_Version.Bildnummer & ".png"))
 
 
             End With

@@ -570,7 +570,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                             ' This reads the file the call above wrote under the same Bildnummer.
                             ' If that file cannot be read, Image.FromFile throws, and the catch
                             ' below ends the whole loop.
-                            Grafik1 = Scale_Bitmap(Image.FromFile(VB_Version.DatenPfadTemp + "\temp\Temperatur_" + CStr(VB_Version.Bildnummer) + ".jpg"), Transparente)
+                            Grafik1 = Scale_Bitmap(Bild_laden(VB_Version.DatenPfadTemp + "\temp\Temperatur_" + CStr(VB_Version.Bildnummer) + ".jpg"), Transparente)
                         Else
                             Grafik1 = My.Resources.kein_Bild_klein
                         End If
@@ -580,7 +580,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                         ' generate, then load only when that section's Prozent is above zero.
                         Bauteilaufbauten_Grafik_erzeugen(k, 2, VB_Version.Bildnummer)
                         If VB_Bauteilaufbauten(k).Prozent(2) > 0 Then
-                            Grafik2 = Scale_Bitmap(Image.FromFile(VB_Version.DatenPfadTemp + "\temp\Temperatur_" + CStr(VB_Version.Bildnummer) + ".jpg"), Transparente)
+                            Grafik2 = Scale_Bitmap(Bild_laden(VB_Version.DatenPfadTemp + "\temp\Temperatur_" + CStr(VB_Version.Bildnummer) + ".jpg"), Transparente)
                         Else
                             Grafik2 = My.Resources.kein_Bild_klein
                         End If
@@ -588,7 +588,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                         VB_Version.Bildnummer += 1
                         Bauteilaufbauten_Grafik_erzeugen(k, 3, VB_Version.Bildnummer)
                         If VB_Bauteilaufbauten(k).Prozent(3) > 0 Then
-                            Grafik3 = Scale_Bitmap(Image.FromFile(VB_Version.DatenPfadTemp + "\temp\Temperatur_" + CStr(VB_Version.Bildnummer) + ".jpg"), Transparente)
+                            Grafik3 = Scale_Bitmap(Bild_laden(VB_Version.DatenPfadTemp + "\temp\Temperatur_" + CStr(VB_Version.Bildnummer) + ".jpg"), Transparente)
                         Else
                             Grafik3 = My.Resources.kein_Bild_klein
                         End If
@@ -596,7 +596,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                         VB_Version.Bildnummer += 1
                         Bauteilaufbauten_Grafik_erzeugen(k, 4, VB_Version.Bildnummer)
                         If VB_Bauteilaufbauten(k).Prozent(4) > 0 Then
-                            Grafik4 = Scale_Bitmap(Image.FromFile(VB_Version.DatenPfadTemp + "\temp\Temperatur_" + CStr(VB_Version.Bildnummer) + ".jpg"), Transparente)
+                            Grafik4 = Scale_Bitmap(Bild_laden(VB_Version.DatenPfadTemp + "\temp\Temperatur_" + CStr(VB_Version.Bildnummer) + ".jpg"), Transparente)
                         Else
                             Grafik4 = My.Resources.kein_Bild_klein
                         End If

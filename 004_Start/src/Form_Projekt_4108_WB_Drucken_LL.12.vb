@@ -187,17 +187,17 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                 ' Image.FromFile keeps the file open until the image is disposed. The three
                 ' project charts share one Bildnummer and can only coexist because their file name
                 ' prefixes differ.
-                .Variables.Add("Ergebnisse.Bilder.Primaerenergie", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Chart_Primaerenergie_Projekt_" & VB_Version.Bildnummer & ".png"))
+                .Variables.Add("Ergebnisse.Bilder.Primaerenergie", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Chart_Primaerenergie_Projekt_" & VB_Version.Bildnummer & ".png"))
 
                 'Endenergie
 
                 Chart_Projekt_Endenergie_4108_zeichnen(Chart1, VB_Version.Bildnummer, d_Q_p, 900, 350)
-                .Variables.Add("Ergebnisse.Bilder.Endenergie", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Chart_Endenergie_Projekt_" & VB_Version.Bildnummer & ".png"))
+                .Variables.Add("Ergebnisse.Bilder.Endenergie", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Chart_Endenergie_Projekt_" & VB_Version.Bildnummer & ".png"))
 
                 'Energieträger
 
                 Chart_Projekt_Energietraeger_4108_zeichnen(Chart1, VB_Version.Bildnummer, d_Q_p, 900, 350)
-                .Variables.Add("Ergebnisse.Bilder.Energietraeger", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Chart_Energietraeger_Projekt_" & VB_Version.Bildnummer & ".png"))
+                .Variables.Add("Ergebnisse.Bilder.Energietraeger", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Chart_Energietraeger_Projekt_" & VB_Version.Bildnummer & ".png"))
 
                 'Monatsbilanz
 
@@ -374,7 +374,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
                 ' The image must be loaded before Bildnummer changes, because the path is built
                 ' from the current number.
-                .Variables.Add("Ergebnisse.Bilder.Gewinne_Verluste", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Chart_" & VB_Version.Bildnummer & ".png"))
+                .Variables.Add("Ergebnisse.Bilder.Gewinne_Verluste", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Chart_" & VB_Version.Bildnummer & ".png"))
 
                 ' The reference chart is written through the same Chart_P5 with the same Chart_
                 ' prefix. Without this step it would target the file that the image just loaded
@@ -517,7 +517,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
                 ' This reads the file for the current Bildnummer, the one raised after the project
                 ' chart.
-                .Variables.Add("Ergebnisse.Bilder.Gewinne_Verluste_Referenzgebaeude", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Chart_" & VB_Version.Bildnummer & ".png"))
+                .Variables.Add("Ergebnisse.Bilder.Gewinne_Verluste_Referenzgebaeude", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Chart_" & VB_Version.Bildnummer & ".png"))
 
                 'Effizienzklasse
 
@@ -569,7 +569,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
                 ' Picture writes Label_<n>.png with the number passed in. This path must use the
                 ' same Bildnummer, so nothing may change it between the two calls.
-                .Variables.Add("Ergebnisse.Bilder.Label", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Label_" & VB_Version.Bildnummer & ".png"))
+                .Variables.Add("Ergebnisse.Bilder.Label", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Label_" & VB_Version.Bildnummer & ".png"))
 
             End With
 

@@ -89,7 +89,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                 ' This path must match the file that Picture(Bildnummer) wrote in
                 ' Bild_KfW_speichern. It is built from the same incremented Bildnummer, so it must
                 ' stay after that call.
-                .Variables.Add("Ergebnisse.KfW.Uebersicht", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\KfW_" & VB_Version.Bildnummer & ".png"))
+                .Variables.Add("Ergebnisse.KfW.Uebersicht", Bild_laden(VB_Version.DatenPfadTemp & "\temp\KfW_" & VB_Version.Bildnummer & ".png"))
 
                 '****************************************************************************
                 '  EE-Klasse
@@ -196,7 +196,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                 Chart_Balken_Bauteile1.Chart_erstellen()
                 ' No increment happens here. This path must match the name Chart_erstellen builds
                 ' from Drucknummer, which is the current Bildnummer.
-                .Variables.Add("Ergebnisse.Bilder.Bauteiluebersicht", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Chart_Bauteiluebersicht_" & VB_Version.Bildnummer & ".png"))
+                .Variables.Add("Ergebnisse.Bilder.Bauteiluebersicht", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Chart_Bauteiluebersicht_" & VB_Version.Bildnummer & ".png"))
 
             End With
         Catch ex As Exception

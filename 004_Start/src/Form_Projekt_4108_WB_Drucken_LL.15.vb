@@ -942,15 +942,15 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
 
                 ' Bild
-                .Variables.Add("Warmwasser.Bilder.Uebersicht", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Anlage_Warmwasser_Grafik_4701_" & CType(VB_Version.Bildnummer, String) & ".png"))
+                .Variables.Add("Warmwasser.Bilder.Uebersicht", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Anlage_Warmwasser_Grafik_4701_" & CType(VB_Version.Bildnummer, String) & ".png"))
                 ' Like the overview image, the form images are read from the temp folder under the
                 ' same Bildnummer. The ".Png" extension still finds the ".png" file because
                 ' Windows file names ignore case. Image.FromFile keeps each file locked until the
                 ' Image is disposed, so these files cannot be overwritten or deleted while the
                 ' report holds them. A missing file throws, and the Catch below skips every
                 ' variable that would have been added after it.
-                .Variables.Add("Warmwasser.Bilder.Formblatt", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Anlage_Warmwasser_Projekt_" & CType(VB_Version.Bildnummer, String) & ".Png"))
-                .Variables.Add("Warmwasser.Bilder.Formblatt_Referenz", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Anlage_Warmwasser_Referenz_" & CType(VB_Version.Bildnummer, String) & ".Png"))
+                .Variables.Add("Warmwasser.Bilder.Formblatt", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Anlage_Warmwasser_Projekt_" & CType(VB_Version.Bildnummer, String) & ".Png"))
+                .Variables.Add("Warmwasser.Bilder.Formblatt_Referenz", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Anlage_Warmwasser_Referenz_" & CType(VB_Version.Bildnummer, String) & ".Png"))
 
             End With
         Catch ex As Exception

@@ -129,16 +129,16 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
             ' above. If no file is there, Image.FromFile throws, the catch shows the message, and
             ' no combined file is saved. The top band is 870 pixels high at the full width of
             ' 1260.
-            myGraphic.DrawImage(Image.FromFile(Modul_Variablen.VB_Version.DatenPfadTemp & "\temp\Anlage_Warmwasser_Waerme_4701_" & CStr(Bildnummer) & ".png"), 0, 0, 1260, 870)
+            myGraphic.DrawImage(Bild_laden(Modul_Variablen.VB_Version.DatenPfadTemp & "\temp\Anlage_Warmwasser_Waerme_4701_" & CStr(Bildnummer) & ".png"), 0, 0, 1260, 870)
             ' The auxiliary-energy chart fills the lower band. It starts at y = 870 and is 730
             ' high, so 870 + 730 = 1600, which is exactly the bitmap height. If either band
             ' changes, the other band and the bitmap must change with it.
-            myGraphic.DrawImage(Image.FromFile(Modul_Variablen.VB_Version.DatenPfadTemp & "\temp\Anlage_Warmwasser_Hilfsenergie_4701_" & CStr(Bildnummer) & ".png"), 0, 870, 1260, 730)
+            myGraphic.DrawImage(Bild_laden(Modul_Variablen.VB_Version.DatenPfadTemp & "\temp\Anlage_Warmwasser_Hilfsenergie_4701_" & CStr(Bildnummer) & ".png"), 0, 870, 1260, 730)
 
             myPict.Image = myBitmap
             ' The PictureBox only carries the bitmap. Saving goes through its Image, which is the
             ' same bitmap drawn above.
-            myPict.Image.Save(Modul_Variablen.VB_Version.DatenPfadTemp & "\temp\Anlage_Warmwasser_Projekt_" & Bildnummer & ".Png", ImageFormat.Png)
+            Bild_speichern(myPict.Image, Modul_Variablen.VB_Version.DatenPfadTemp & "\temp\Anlage_Warmwasser_Projekt_" & Bildnummer & ".Png", ImageFormat.Png)
 
         Catch ex As Exception
             ' Any failure, such as a missing chart file, ends the method here, and the combined
@@ -228,13 +228,13 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
             myGraphic.TextRenderingHint = Drawing.Text.TextRenderingHint.ClearTypeGridFit
             myGraphic.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
 
-            myGraphic.DrawImage(Image.FromFile(Modul_Variablen.VB_Version.DatenPfadTemp & "\temp\Anlage_Warmwasser_Waerme_4701_" & CStr(Bildnummer + 100) & ".png"), 0, 0, 1260, 870)
-            myGraphic.DrawImage(Image.FromFile(Modul_Variablen.VB_Version.DatenPfadTemp & "\temp\Anlage_Warmwasser_Hilfsenergie_4701_" & CStr(Bildnummer + 100) & ".png"), 0, 870, 1260, 730)
+            myGraphic.DrawImage(Bild_laden(Modul_Variablen.VB_Version.DatenPfadTemp & "\temp\Anlage_Warmwasser_Waerme_4701_" & CStr(Bildnummer + 100) & ".png"), 0, 0, 1260, 870)
+            myGraphic.DrawImage(Bild_laden(Modul_Variablen.VB_Version.DatenPfadTemp & "\temp\Anlage_Warmwasser_Hilfsenergie_4701_" & CStr(Bildnummer + 100) & ".png"), 0, 870, 1260, 730)
 
             myPict.Image = myBitmap
             ' The combined file keeps the plain Bildnummer and differs from the project file only
             ' by the "Referenz_" prefix.
-            myPict.Image.Save(Modul_Variablen.VB_Version.DatenPfadTemp & "\temp\Anlage_Warmwasser_Referenz_" & Bildnummer & ".Png", ImageFormat.Png)
+            Bild_speichern(myPict.Image, Modul_Variablen.VB_Version.DatenPfadTemp & "\temp\Anlage_Warmwasser_Referenz_" & Bildnummer & ".Png", ImageFormat.Png)
 
         Catch ex As Exception
             MsgBox(ex.Message & "-" & ex.StackTrace)

@@ -1344,7 +1344,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
 
                 'Bilder
-                .Variables.Add("Heizung.Bilder.Uebersicht", Bitmap.FromFile(VB_Version.DatenPfadTemp + "\temp\" & "Anlage_Heizung_Grafik_4701_" + CStr(VB_Version.Bildnummer) + ".png"))
+                .Variables.Add("Heizung.Bilder.Uebersicht", Bild_laden(VB_Version.DatenPfadTemp + "\temp\" & "Anlage_Heizung_Grafik_4701_" + CStr(VB_Version.Bildnummer) + ".png"))
                 ' Each image file must already exist under DatenPfadTemp + "\temp\" when its line
                 ' runs. With Bildnummer 7, the three lines read Anlage_Heizung_Grafik_4701_7.png,
                 ' Anlage_Heizung_Projekt_7.Png and Anlage_Heizung_Referenz_7.Png. A missing file
@@ -1352,8 +1352,8 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                 ' registered. GDI+ keeps a file opened by Image.FromFile locked for as long as the
                 ' image exists, so these files cannot be overwritten or deleted while the report
                 ' still holds them.
-                .Variables.Add("Heizung.Bilder.Formblatt", Bitmap.FromFile(VB_Version.DatenPfadTemp + "\temp\" & "Anlage_Heizung_Projekt_" + CStr(VB_Version.Bildnummer) + ".Png"))
-                .Variables.Add("Heizung.Bilder.Formblatt_Referenz", Bitmap.FromFile(VB_Version.DatenPfadTemp + "\temp\" & "Anlage_Heizung_Referenz_" + CStr(VB_Version.Bildnummer) + ".Png"))
+                .Variables.Add("Heizung.Bilder.Formblatt", Bild_laden(VB_Version.DatenPfadTemp + "\temp\" & "Anlage_Heizung_Projekt_" + CStr(VB_Version.Bildnummer) + ".Png"))
+                .Variables.Add("Heizung.Bilder.Formblatt_Referenz", Bild_laden(VB_Version.DatenPfadTemp + "\temp\" & "Anlage_Heizung_Referenz_" + CStr(VB_Version.Bildnummer) + ".Png"))
 
             End With
 

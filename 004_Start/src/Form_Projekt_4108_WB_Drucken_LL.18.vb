@@ -140,13 +140,13 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
             ' The destination rectangle scales each chart to its band, whatever the source size.
             ' If a chart file is missing, FromFile throws, the Catch shows it, and no combined
             ' page is saved.
-            g1.DrawImage(System.Drawing.Image.FromFile(VB_Version.DatenPfadTemp + "\temp\Anlage_Heizung_Waerme_4701_" & Bildnummer & ".png"), 0, 0, 1260, 870)
+            g1.DrawImage(Bild_laden(VB_Version.DatenPfadTemp + "\temp\Anlage_Heizung_Waerme_4701_" & Bildnummer & ".png"), 0, 0, 1260, 870)
 
-            g1.DrawImage(System.Drawing.Image.FromFile(VB_Version.DatenPfadTemp + "\temp\Anlage_Heizung_Hilfsenergie_4701_" & Bildnummer & ".png"), 0, 870, 1260, 770)
+            g1.DrawImage(Bild_laden(VB_Version.DatenPfadTemp + "\temp\Anlage_Heizung_Hilfsenergie_4701_" & Bildnummer & ".png"), 0, 870, 1260, 770)
 
             pbMap.Image = bmpMap
             ' The format is passed explicitly, so the file is PNG whatever the extension casing.
-            pbMap.Image.Save(VB_Version.DatenPfadTemp & "\temp\Anlage_Heizung_Projekt_" & Bildnummer & ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(pbMap.Image, VB_Version.DatenPfadTemp & "\temp\Anlage_Heizung_Projekt_" & Bildnummer & ".Png", System.Drawing.Imaging.ImageFormat.Png)
 
         Catch ex As Exception
             MsgBox(ex.Message + "-" + ex.StackTrace)
@@ -239,14 +239,14 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
             ' + binds tighter than &, so Bildnummer + 100 is added as a number before it is
             ' joined. For example, Bildnummer 3 reads Anlage_Heizung_Waerme_4701_103.png.
-            g1.DrawImage(System.Drawing.Image.FromFile(VB_Version.DatenPfadTemp + "\temp\Anlage_Heizung_Waerme_4701_" & Bildnummer + 100 & ".png"), 0, 0, 1260, 870)
+            g1.DrawImage(Bild_laden(VB_Version.DatenPfadTemp + "\temp\Anlage_Heizung_Waerme_4701_" & Bildnummer + 100 & ".png"), 0, 0, 1260, 870)
 
-            g1.DrawImage(System.Drawing.Image.FromFile(VB_Version.DatenPfadTemp + "\temp\Anlage_Heizung_Hilfsenergie_4701_" & Bildnummer + 100 & ".png"), 0, 870, 1260, 770)
+            g1.DrawImage(Bild_laden(VB_Version.DatenPfadTemp + "\temp\Anlage_Heizung_Hilfsenergie_4701_" & Bildnummer + 100 & ".png"), 0, 870, 1260, 770)
 
             pbMap.Image = bmpMap
             ' The combined page uses Bildnummer without the offset. The "Referenz" name already
             ' separates it from the Projekt page.
-            pbMap.Image.Save(VB_Version.DatenPfadTemp & "\temp\Anlage_Heizung_Referenz_" & Bildnummer & ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(pbMap.Image, VB_Version.DatenPfadTemp & "\temp\Anlage_Heizung_Referenz_" & Bildnummer & ".Png", System.Drawing.Imaging.ImageFormat.Png)
 
         Catch ex As Exception
             MsgBox(ex.Message + "-" + ex.StackTrace)

@@ -232,9 +232,9 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                 ' These paths must match the names written by the image routines, including the
                 ' shared Bildnummer. A missing file throws here, and the catch below then skips
                 ' the remaining images.
-                .Variables.Add("Lueftung.Bilder.Uebersicht", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Anlage_Lueftung_Grafik_4701_" & CStr(VB_Version.Bildnummer) & ".png"))
-                .Variables.Add("Lueftung.Bilder.Formblatt", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Anlage_Lueftung_Projekt_" & CStr(VB_Version.Bildnummer) & ".Png"))
-                .Variables.Add("Lueftung.Bilder.Formblatt_Referenz", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Anlage_Lueftung_Referenz_" & CStr(VB_Version.Bildnummer) & ".Png"))
+                .Variables.Add("Lueftung.Bilder.Uebersicht", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Anlage_Lueftung_Grafik_4701_" & CStr(VB_Version.Bildnummer) & ".png"))
+                .Variables.Add("Lueftung.Bilder.Formblatt", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Anlage_Lueftung_Projekt_" & CStr(VB_Version.Bildnummer) & ".Png"))
+                .Variables.Add("Lueftung.Bilder.Formblatt_Referenz", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Anlage_Lueftung_Referenz_" & CStr(VB_Version.Bildnummer) & ".Png"))
             End With
         Catch ex As Exception
             ' Any failure only shows a message box; the method still returns normally. Variables
@@ -340,12 +340,12 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
             GfxPaint.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             ' Each diagram is scaled into its fixed slot whatever its pixel size. The heat diagram
             ' goes at the top, and the auxiliary diagram starts at y = 870.
-            GfxPaint.DrawImage(Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Anlage_Lueftung_Waerme_4701_" & CStr(Bildnummer) & ".png"), 0, 0, 1260, 870)
-            GfxPaint.DrawImage(Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Anlage_Lueftung_Hilfsenergie_4701_" & CStr(Bildnummer) & ".png"), 0, 870, 1260, 650)
+            GfxPaint.DrawImage(Bild_laden(VB_Version.DatenPfadTemp & "\temp\Anlage_Lueftung_Waerme_4701_" & CStr(Bildnummer) & ".png"), 0, 0, 1260, 870)
+            GfxPaint.DrawImage(Bild_laden(VB_Version.DatenPfadTemp & "\temp\Anlage_Lueftung_Hilfsenergie_4701_" & CStr(Bildnummer) & ".png"), 0, 870, 1260, 650)
             PB_Lueftung.Image = Bild_Lueftung
             ' This file name is the one read for Lueftung.Bilder.Formblatt, with the same
             ' Bildnummer.
-            PB_Lueftung.Image.Save(VB_Version.DatenPfadTemp & "\temp\Anlage_Lueftung_Projekt_" & CStr(Bildnummer) & ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(PB_Lueftung.Image, VB_Version.DatenPfadTemp & "\temp\Anlage_Lueftung_Projekt_" & CStr(Bildnummer) & ".Png", System.Drawing.Imaging.ImageFormat.Png)
 
         Catch ex As Exception
             MsgBox(ex.Message & "-" & ex.StackTrace)

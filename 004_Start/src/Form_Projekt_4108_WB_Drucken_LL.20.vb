@@ -97,13 +97,13 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
             ' joined into the path. For example, Bildnummer 3 reads
             ' "Anlage_Lueftung_Waerme_4701_103.png". This offset must match the value passed to
             ' Picture above, or the file is not found.
-            grafik.DrawImage(Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Anlage_Lueftung_Waerme_4701_" & Bildnummer + 100 & ".png"), 0, 0, 1260, 870)
-            grafik.DrawImage(Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Anlage_Lueftung_Hilfsenergie_4701_" & Bildnummer + 100 & ".png"), 0, 870, 1260, 650)
+            grafik.DrawImage(Bild_laden(VB_Version.DatenPfadTemp & "\temp\Anlage_Lueftung_Waerme_4701_" & Bildnummer + 100 & ".png"), 0, 0, 1260, 870)
+            grafik.DrawImage(Bild_laden(VB_Version.DatenPfadTemp & "\temp\Anlage_Lueftung_Hilfsenergie_4701_" & Bildnummer + 100 & ".png"), 0, 870, 1260, 650)
 
             PB.Image = BIL
             ' The combined image uses the plain Bildnummer, while the two part images use
             ' Bildnummer + 100. This keeps the composite from sharing a name with its parts.
-            PB.Image.Save(VB_Version.DatenPfadTemp & "\temp\Anlage_Lueftung_Referenz_" & Bildnummer & ".Png", ImageFormat.Png)
+            Bild_speichern(PB.Image, VB_Version.DatenPfadTemp & "\temp\Anlage_Lueftung_Referenz_" & Bildnummer & ".Png", ImageFormat.Png)
 
 
 
@@ -235,11 +235,11 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                 ' Each file name must match the folder, base name and Bildnummer passed to Picture
                 ' for the same page, plus "_" and ".png". If page 3 cannot be loaded, pages 1 and
                 ' 2 are already registered and pages 3 to 5 are not.
-                .Variables.Add("Ergebnisse.Bilder.Energieausweis_Seite_1", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Energieausweis_Seite_1_" & VB_Version.Bildnummer & ".png"))
-                .Variables.Add("Ergebnisse.Bilder.Energieausweis_Seite_2", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Energieausweis_Seite_2_" & VB_Version.Bildnummer & ".png"))
-                .Variables.Add("Ergebnisse.Bilder.Energieausweis_Seite_3", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Energieausweis_Seite_3_" & VB_Version.Bildnummer & ".png"))
-                .Variables.Add("Ergebnisse.Bilder.Energieausweis_Seite_4", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Energieausweis_Seite_4_" & VB_Version.Bildnummer & ".png"))
-                .Variables.Add("Ergebnisse.Bilder.Energieausweis_Seite_5", Image.FromFile(VB_Version.DatenPfadTemp & "\temp\Energieausweis_Seite_5_" & VB_Version.Bildnummer & ".png"))
+                .Variables.Add("Ergebnisse.Bilder.Energieausweis_Seite_1", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Energieausweis_Seite_1_" & VB_Version.Bildnummer & ".png"))
+                .Variables.Add("Ergebnisse.Bilder.Energieausweis_Seite_2", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Energieausweis_Seite_2_" & VB_Version.Bildnummer & ".png"))
+                .Variables.Add("Ergebnisse.Bilder.Energieausweis_Seite_3", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Energieausweis_Seite_3_" & VB_Version.Bildnummer & ".png"))
+                .Variables.Add("Ergebnisse.Bilder.Energieausweis_Seite_4", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Energieausweis_Seite_4_" & VB_Version.Bildnummer & ".png"))
+                .Variables.Add("Ergebnisse.Bilder.Energieausweis_Seite_5", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Energieausweis_Seite_5_" & VB_Version.Bildnummer & ".png"))
             End With
 
 

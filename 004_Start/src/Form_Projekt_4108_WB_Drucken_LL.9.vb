@@ -298,7 +298,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
     ''' Variables are registered again only in design mode, so the designer lists them for each new
     ''' page.
     ''' </summary>
-    Private Sub ListLabel_AutoDefineNewPage(sender As Object, e As Reporting.AutoDefineNewPageEventArgs)
+    Private Sub ListLabel_AutoDefineNewPage(sender As Object, e As Reporting.AutoDefineNewPageEventArgs) Handles ListLabel_SE.AutoDefineNewPage
         If Design Then
             ListLabel_anmelden()
         End If

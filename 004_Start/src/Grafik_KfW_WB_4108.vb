@@ -153,7 +153,7 @@ Public Class Grafik_KfW_WB_4108
                 MsgBox("Bitte einen Dateinamen definieren.")
                 Exit Sub
             End If
-            Call Grafik_Temp.Image.Save(Steuerelement.DatenPfad & "\temp\" & Steuerelement.Bildname & ".Png", ImageFormat.Png)
+            Bild_speichern(Grafik_Temp.Image, Steuerelement.DatenPfad & "\temp\" & Steuerelement.Bildname & ".Png", ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub
@@ -166,7 +166,7 @@ Public Class Grafik_KfW_WB_4108
             End If
             ' Zusatz is turned into text with the current culture, so 1.5 becomes "1,5" under
             ' German settings.
-            Call Grafik_Temp.Image.Save(Steuerelement.DatenPfad & "\temp\" & Steuerelement.Bildname & "_" & Zusatz & ".Png", ImageFormat.Png)
+            Bild_speichern(Grafik_Temp.Image, Steuerelement.DatenPfad & "\temp\" & Steuerelement.Bildname & "_" & Zusatz & ".Png", ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub

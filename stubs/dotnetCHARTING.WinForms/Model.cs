@@ -97,7 +97,9 @@ namespace dotnetCHARTING.WinForms
             {
                 using (Graphics graphics = Graphics.FromImage(bitmap))
                     chart.DrawText(graphics, new Rectangle(Point.Empty, bitmap.Size));
-                bitmap.Save(fileName, format);
+                // Through a managed stream, so the program's backslash paths reach the file system as its own file calls do.
+                using (var stream = new FileStream(fileName, FileMode.Create))
+                    bitmap.Save(stream, format);
             }
             return fileName;
         }

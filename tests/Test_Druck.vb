@@ -1,0 +1,135 @@
+Imports System.IO
+Imports System.Reflection
+Imports Start
+Imports Start.Modul_Variablen
+
+''' <summary>
+''' Issue 15: the print screens hand the project's values to the report engine, whose output file
+''' is read back; the wiki export writes a case's values to its INI file; the licence screen keeps
+''' what is typed in Daten.dat. Every test works in its own temporary folder.
+''' </summary>
+Public Class Test_Druck
+    Implements IDisposable
+
+    Private ReadOnly Ordner As String = Path.Combine(Path.GetTempPath(), "Test_Druck_" & Guid.NewGuid().ToString("N"))
+
+    Public Sub New()
+        Directory.CreateDirectory(Path.Combine(Ordner, "temp"))
+        VB_Version.DatenPfadTemp = Ordner
+        VB_Version.DatenPfadVorlagen = AppDomain.CurrentDomain.BaseDirectory
+        VB_Version.Datendatei = Path.Combine(Ordner, "Daten.dat")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(Ordner, True)
+    End Sub
+
+    Private Shared Sub Aufrufen(Ziel As Object, Methode As String)
+        Ziel.GetType().GetMethod(Methode, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ziel, Nothing)
+    End Sub
+
+    <Fact>
+    Public Sub NWB_Ausdruck_enthaelt_die_Zonen_und_die_von_ihnen_genutzten_Anlagen()
+        VB_Allgemein.Projektadressen.Bezeichnung = "Verwaltungsbau Lindenweg"
+        VB_Allgemein.Nichtwohnbau.Gesamtnettoflaeche = 600
+        For z As Integer = 1 To 3
+            VB_Zonen(z).Warmwasser_Nr = New Single(4) {}
+            VB_Zonen(z).Heizung_Nr = New Single(4) {}
+            VB_Zonen(z).Beleuchtung_Nr = 0
+            VB_Zonen(z).Klima_Nr = 0
+        Next
+        VB_Heizung(1).Bezeichnung = "Gas-Brennwertkessel" : VB_Heizung(1).Aktiv = True
+        VB_Klima(1).Bezeichnung = "Split-Geraet" : VB_Klima(1).Aktiv = True
+        VB_Klima(2).Bezeichnung = "Ungenutzt" : VB_Klima(2).Aktiv = True
+        With VB_Zonen(1)
+            .Aktiv = True : .Bezeichnung = "Buero" : .Nettoflaeche = 480 : .Heizung_Nr(0) = 1 : .Klima_Nr = 1
+        End With
+        With VB_Zonen(2)
+            .Aktiv = True : .Bezeichnung = "Besprechung" : .Nettoflaeche = 120 : .Heizung_Nr(0) = 1
+        End With
+        ' An inactive zone is left out, with all it uses.
+        With VB_Zonen(3)
+            .Aktiv = False : .Bezeichnung = "Abgemeldet" : .Nettoflaeche = 50 : .Klima_Nr = 2
+        End With
+
+        Using Formular As New Form_Projekt_18599_NWB_Drucken_LL(1)
+            Aufrufen(Formular, "Ausdruck_starten")
+            Dim Bericht As String = File.ReadAllText(Formular.PreviewControl.FileName)
+
+            Assert.Contains("Vorlage_18599_NWB.lst", Bericht)
+            Assert.Contains("Bauvorhaben.Bezeichnung=Verwaltungsbau Lindenweg", Bericht)
+            Assert.Contains("Allgemein.Berechnungsart=1", Bericht)
+            Assert.Contains(".ZonenList[0].Bezeichnung=Buero", Bericht)
+            Assert.Contains(".ZonenList[0].Heizung_Text=Gas-Brennwertkessel", Bericht)
+            Assert.Contains(".ZonenList[1].Nettoflaeche=120", Bericht)
+            Assert.DoesNotContain(".ZonenList[2]", Bericht)
+            ' A system's area is the net area of the active zones it serves.
+            Assert.Contains(".HeizungList[0].Flaeche=600", Bericht)
+            Assert.Contains(".KlimaList[0].Flaeche=480", Bericht)
+            Assert.DoesNotContain("Ungenutzt", Bericht)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Beiblatt_3_Ausdruck_enthaelt_das_Projekt_und_die_Ausgabedaten()
+        VB_Allgemein.Projektadressen.Bezeichnung = "Einfamilienhaus Birkenweg"
+        VB_Allgemein.Projektadressen.ProjektNr = 17
+        Using Formular As New Form_Beiblatt_3(0)
+            Aufrufen(Formular, "Ausdruck_starten")
+            Dim Bericht As String = File.ReadAllText(Formular.PreviewControl.FileName)
+
+            Assert.Contains("Vorlage_Beiblatt_3.lst", Bericht)
+            Assert.Contains("Bauvorhaben.Bezeichnung=Einfamilienhaus Birkenweg", Bericht)
+            Assert.Contains("Bauvorhaben.ProjektNr=17", Bericht)
+            Assert.Contains("Ausgabe=", Bericht)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Wiki_INI_haelt_Gebaeude_und_Ergebnisse_und_nimmt_fuer_Typ9_das_Referenzgebaeude()
+        VB_Wohnbau_18599.Bruttoflaeche = 180
+        VB_Wohnbau_18599_Referenzgebaeude.Bruttoflaeche = 175
+        VB_Zonen_Ergebnisse_Heizung(1, 0).Q_h_outg_Normal.Jahr = 1234.5F
+        VB_Zonen_Referenzgebaeude_Ergebnisse_Heizung(1, 0).Q_h_outg_Normal.Jahr = 999
+
+        Dim Programm As String = Path.GetDirectoryName(GetType(Form_Zentrale_2).Assembly.Location)
+        Dim Projekt As New Modul_INI(Path.Combine(Programm, "EFH2026-NB-Typ1.ini"))
+        Dim Referenz As New Modul_INI(Path.Combine(Programm, "EFH2026-REF-Typ9.ini"))
+        Try
+            Wiki_INI_WB_2026_erstellen("EFH2026-NB-Typ1")
+            Wiki_INI_WB_2026_erstellen("EFH2026-REF-Typ9")
+
+            Assert.Equal("2026", Projekt.ReadString("Allgemein", "Norm", ""))
+            Assert.False(Projekt.ReadBoolean("Allgemein", "Referenzgebaeude", True))
+            Assert.Equal(180.0F, Projekt.ReadSingle("Gebaeude", "Bruttoflaeche", "0"))
+            Assert.Equal(1234.5F, Projekt.ReadSingle("Heizung", "Q_h_outg_Normal", "0"))
+
+            Assert.True(Referenz.ReadBoolean("Allgemein", "Referenzgebaeude", False))
+            Assert.Equal(175.0F, Referenz.ReadSingle("Gebaeude", "Bruttoflaeche", "0"))
+            Assert.Equal(999.0F, Referenz.ReadSingle("Heizung", "Q_h_outg_Normal", "0"))
+        Finally
+            File.Delete(Path.Combine(Programm, "EFH2026-NB-Typ1.ini"))
+            File.Delete(Path.Combine(Programm, "EFH2026-REF-Typ9.ini"))
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Freischalten_schreibt_die_Eingaben_in_Daten_dat_und_liest_sie_wieder()
+        Using Formular As New Form_Lock
+            Formular.Show()
+            Formular.Text_Benutzername.Text = "Ingenieurbuero Muster"
+            Formular.Text_Lizenznummer.Text = "4711"
+            Formular.Text_Lizenzcode.Text = "LOCK-9999"
+            Formular.GetType().GetMethod("Button_OK_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Formular, New Object() {Nothing, EventArgs.Empty})
+        End Using
+        Assert.Equal("LOCK-9999", New Modul_INI(VB_Version.Datendatei).ReadString("Lock", "Lizenzcode", ""))
+
+        Using Formular As New Form_Lock
+            Formular.Show()
+            Assert.Equal("Ingenieurbuero Muster", Formular.Text_Benutzername.Text)
+            Assert.Equal("4711", Formular.Text_Lizenznummer.Text)
+            Assert.Equal("LOCK-9999", Formular.Text_Lizenzcode.Text)
+        End Using
+    End Sub
+
+End Class
