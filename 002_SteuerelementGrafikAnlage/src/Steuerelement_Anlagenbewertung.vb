@@ -529,7 +529,7 @@ Public Class Steuerelement_Anlagenbewertung
     Public Sub Picture()
         Try
             ' In Datei schreiben
-            PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\Anlage_Bewertung_4701.Png", ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad & "\temp\Anlage_Bewertung_4701.Png", ImageFormat.Png)
         Catch ex As Exception
 
         End Try
@@ -542,7 +542,7 @@ Public Class Steuerelement_Anlagenbewertung
     Public Sub Picture(ByVal Zusatz As Single)
         Try
             ' In Datei schreiben
-            PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\Anlage_Bewertung_4701_" & Zusatz & ".Png", ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad & "\temp\Anlage_Bewertung_4701_" & Zusatz & ".Png", ImageFormat.Png)
         Catch ex As Exception
 
         End Try

@@ -173,7 +173,7 @@ Public Class Steuerelement_Grafik_Anlage_Lueftung
     ''' </summary>
     Public Sub Picture()                                                      'Picture Objekt als Grafik (Png) speichern 
         Try
-            Me.PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\Anlage_Lueftung.Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(Me.PictureBox.Image, Steuerelement.DatenPfad & "\temp\Anlage_Lueftung.Png", System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub
@@ -183,7 +183,7 @@ Public Class Steuerelement_Grafik_Anlage_Lueftung
     ''' </summary>
     Public Sub Picture(ByVal Zusatz As Single)                                                      'Picture Objekt als Grafik (Png) speichern 
         Try
-            Me.PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\Anlage_Lueftung_" & CStr(Zusatz) & ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(Me.PictureBox.Image, Steuerelement.DatenPfad & "\temp\Anlage_Lueftung_" & CStr(Zusatz) & ".Png", System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub

@@ -243,7 +243,7 @@ Public Class Steuerelement_Heizung_4701_Grafik
             ' The temp folder under DatenPfad must already exist. A missing folder, a locked file
             ' or a Nothing image is swallowed by the empty Catch, so the caller gets no sign that
             ' nothing was written.
-            PictureBox.Image.Save(Steuerelement.DatenPfad + "\temp\" + "Anlage_Heizung_Grafik_4701.Png", Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad + "\temp\" + "Anlage_Heizung_Grafik_4701.Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
 
         End Try
@@ -257,7 +257,7 @@ Public Class Steuerelement_Heizung_4701_Grafik
             ' CStr formats Zusatz with the current culture, so 1.5 gives
             ' "Anlage_Heizung_Grafik_4701_1,5.Png" under a German culture and "..._1.5.Png" under
             ' an English one. Callers that rebuild this name must format the number the same way.
-            PictureBox.Image.Save(Steuerelement.DatenPfad + "\temp\" + "Anlage_Heizung_Grafik_4701_" + CStr(Zusatz) + ".Png", Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad + "\temp\" + "Anlage_Heizung_Grafik_4701_" + CStr(Zusatz) + ".Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
 
         End Try

@@ -195,7 +195,7 @@ Public Class Steuerelement_Heizung_4701_Hilfsenergie
         Try
             ' The name is fixed, so each call overwrites the last file. If the temp folder is
             ' missing or no image exists, the exception is caught and no file is written.
-            PictureBox.Image.Save($"{Steuerelement.DatenPfad}\temp\Anlage_Heizung_Hilfsenergie_4701.Png", Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, $"{Steuerelement.DatenPfad}\temp\Anlage_Heizung_Hilfsenergie_4701.Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub
@@ -203,7 +203,7 @@ Public Class Steuerelement_Heizung_4701_Hilfsenergie
         Try
             ' Zusatz goes into the file name in the current culture, so 2 gives "_2" and 1.5 gives
             ' "_1,5" under German settings.
-            PictureBox.Image.Save($"{Steuerelement.DatenPfad}\temp\Anlage_Heizung_Hilfsenergie_4701_{Zusatz}.Png", Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, $"{Steuerelement.DatenPfad}\temp\Anlage_Heizung_Hilfsenergie_4701_{Zusatz}.Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
 
         End Try

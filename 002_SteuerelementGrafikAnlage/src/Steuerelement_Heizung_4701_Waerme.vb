@@ -397,7 +397,7 @@ Public Class Steuerelement_Heizung_4701_Waerme
     Public Sub Picture()
 
         Try
-            PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\" & "Anlage_Heizung_Waerme_4701.Png", Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad & "\temp\" & "Anlage_Heizung_Waerme_4701.Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
 
@@ -412,7 +412,7 @@ Public Class Steuerelement_Heizung_4701_Waerme
     Public Sub Picture(Zusatz As Single)
 
         Try
-            PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\" & "Anlage_Heizung_Waerme_4701_" & Zusatz & ".Png", Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad & "\temp\" & "Anlage_Heizung_Waerme_4701_" & Zusatz & ".Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub

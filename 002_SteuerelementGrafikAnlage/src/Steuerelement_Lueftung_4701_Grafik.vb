@@ -106,7 +106,7 @@ Public Class Steuerelement_Lueftung_4701_Grafik
         ' Any failure while saving, such as a missing temp folder, is caught and dropped. The
         ' caller cannot tell whether the file was written.
         Try
-            Me.PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\Anlage_Lueftung_Grafik_4701.Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(Me.PictureBox.Image, Steuerelement.DatenPfad & "\temp\Anlage_Lueftung_Grafik_4701.Png", System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
             Exit Sub
         End Try
@@ -115,7 +115,7 @@ Public Class Steuerelement_Lueftung_4701_Grafik
         Try
             ' Zusatz is turned into text with the current culture. 2 gives "_2", and under a
             ' German culture 1.5 gives "_1,5".
-            Me.PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\Anlage_Lueftung_Grafik_4701_" & Zusatz & ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(Me.PictureBox.Image, Steuerelement.DatenPfad & "\temp\Anlage_Lueftung_Grafik_4701_" & Zusatz & ".Png", System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
             Exit Sub
         End Try

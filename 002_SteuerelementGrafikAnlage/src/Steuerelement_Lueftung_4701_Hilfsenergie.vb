@@ -162,7 +162,7 @@ Public Class Steuerelement_Lueftung_4701_Hilfsenergie
     Public Sub Picture()
         Try
             ' Save errors are caught and dropped, and the caller gets no signal.
-            Me.PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\Anlage_Lueftung_Hilfsenergie_4701.Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(Me.PictureBox.Image, Steuerelement.DatenPfad & "\temp\Anlage_Lueftung_Hilfsenergie_4701.Png", System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
             Exit Sub
         End Try
@@ -171,7 +171,7 @@ Public Class Steuerelement_Lueftung_4701_Hilfsenergie
         Try
             ' Zusatz is formatted with the current culture, so under a German culture 1.5 gives
             ' "_1,5".
-            Me.PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\Anlage_Lueftung_Hilfsenergie_4701_" & Zusatz & ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(Me.PictureBox.Image, Steuerelement.DatenPfad & "\temp\Anlage_Lueftung_Hilfsenergie_4701_" & Zusatz & ".Png", System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
             Exit Sub
         End Try

@@ -266,7 +266,7 @@ Public Class Steuerelement_Lueftung_4701_Waerme
     ''' </summary>
     Sub Picture()
         Try
-            PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\" & "Anlage_Lueftung_Waerme_4701.Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad & "\temp\" & "Anlage_Lueftung_Waerme_4701.Png", System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
 
         End Try
@@ -279,7 +279,7 @@ Public Class Steuerelement_Lueftung_4701_Waerme
     ''' </summary>
     Sub Picture(Zusatz As Single)
         Try
-            PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\" & "Anlage_Lueftung_Waerme_4701_" & Zusatz & ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad & "\temp\" & "Anlage_Lueftung_Waerme_4701_" & Zusatz & ".Png", System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
 
         End Try

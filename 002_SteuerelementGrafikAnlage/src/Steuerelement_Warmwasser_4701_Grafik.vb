@@ -162,7 +162,7 @@ Public Class Steuerelement_Warmwasser_4701_Grafik
     ''' </summary>
     Public Sub Picture()
         Try
-            PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\Anlage_Warmwasser_Grafik_4701.Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad & "\temp\Anlage_Warmwasser_Grafik_4701.Png", System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
 
         End Try
@@ -174,7 +174,7 @@ Public Class Steuerelement_Warmwasser_4701_Grafik
     ''' </summary>
     Public Sub Picture(ByVal Zusatz As Single)
         Try
-            PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\Anlage_Warmwasser_Grafik_4701_" & Zusatz & ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad & "\temp\Anlage_Warmwasser_Grafik_4701_" & Zusatz & ".Png", System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
 
         End Try

@@ -230,7 +230,7 @@ Public Class Steuerelement_Warmwasser_4701_Hilfsenergie
             ' The file goes into a temp subfolder of DatenPfad. Any error, such as a missing
             ' folder or no image, is swallowed, so the caller gets no sign whether the file was
             ' written.
-            PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\" & "Anlage_Warmwasser_Hilfsenergie_4701" & ".Png", Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad & "\temp\" & "Anlage_Warmwasser_Hilfsenergie_4701" & ".Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub
@@ -239,7 +239,7 @@ Public Class Steuerelement_Warmwasser_4701_Hilfsenergie
         Try
             ' Zusatz is turned into text using the current culture, so 2 gives a name ending in _2
             ' and 1.5 may give _1,5.
-            PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\" & "Anlage_Warmwasser_Hilfsenergie_4701_" & Zusatz & ".Png", Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad & "\temp\" & "Anlage_Warmwasser_Hilfsenergie_4701_" & Zusatz & ".Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub

@@ -358,7 +358,7 @@ Public Class Steuerelement_Warmwasser_4701_Waerme
         Try
             ' Writes to the temp folder below DatenPfad. If there is no image yet, the folder is
             ' missing or the file is locked, the save fails silently and no file is written.
-            PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\Anlage_Warmwasser_Waerme_4701.Png", ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad & "\temp\Anlage_Warmwasser_Waerme_4701.Png", ImageFormat.Png)
         Catch ex As Exception
 
         End Try
@@ -370,7 +370,7 @@ Public Class Steuerelement_Warmwasser_4701_Waerme
             ' Zusatz is turned into text by the current culture, so 1.5 gives the file name
             ' "..._4701_1,5.Png" under German settings. Each distinct Zusatz gives a separate
             ' file, and the same Zusatz overwrites the earlier file.
-            PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\Anlage_Warmwasser_Waerme_4701_" & Zusatz & ".Png", ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad & "\temp\Anlage_Warmwasser_Waerme_4701_" & Zusatz & ".Png", ImageFormat.Png)
         Catch ex As Exception
 
         End Try

@@ -135,7 +135,7 @@ Public Class Steuerelement_NWB_Label
             ' Saves into the temp subfolder of DatenPfad. The message above does not stop the
             ' save. Any exception, such as from a missing folder, is dropped, so the caller cannot
             ' tell whether the file was written.
-            PictureBox.Image.Save(Me.Steuerelement.DatenPfad & "\temp\" & Me.Steuerelement.Bildname & ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Me.Steuerelement.DatenPfad & "\temp\" & Me.Steuerelement.Bildname & ".Png", System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub
@@ -147,7 +147,7 @@ Public Class Steuerelement_NWB_Label
             End If
             ' Zusatz is turned into text with the current culture, so 2.5 gives "Name_2,5.Png" on
             ' a German system.
-            PictureBox.Image.Save(Me.Steuerelement.DatenPfad & "\temp\" & Me.Steuerelement.Bildname & "_" & Zusatz & ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Me.Steuerelement.DatenPfad & "\temp\" & Me.Steuerelement.Bildname & "_" & Zusatz & ".Png", System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub

@@ -339,7 +339,7 @@ Public Class Steuerelement_WB2009_Seite_1
             ' The file name is DatenPfad, then "\temp\", then the image name, then ".Png". A name
             ' "Seite1" ends as "...\temp\Seite1.Png". If the save fails, for example because the
             ' temp folder does not exist, the error is caught and no file is written.
-            PictureBox.Image.Save(Steuerelement.DatenPfad + "\temp\" + Steuerelement.EPASS_Bildname + ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad + "\temp\" + Steuerelement.EPASS_Bildname + ".Png", System.Drawing.Imaging.ImageFormat.Png)
 
         Catch ex As Exception
         End Try
@@ -356,7 +356,7 @@ Public Class Steuerelement_WB2009_Seite_1
 
             ' CStr uses the current culture. Zusatz 2 gives "Seite1_2.Png", and 1.5 gives
             ' "Seite1_1.5.Png" or "Seite1_1,5.Png" depending on regional settings.
-            PictureBox.Image.Save(Steuerelement.DatenPfad + "\temp\" + Steuerelement.EPASS_Bildname + "_" + CStr(Zusatz) + ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad + "\temp\" + Steuerelement.EPASS_Bildname + "_" + CStr(Zusatz) + ".Png", System.Drawing.Imaging.ImageFormat.Png)
 
         Catch ex As Exception
         End Try

@@ -354,7 +354,7 @@ Public Class Steuerelement_WB2009_Seite_2
                 MsgBox("Bitte einen Dateinamen definieren.")
                 Exit Sub
             End If
-            PictureBox.Image.Save(Steuerelement.DatenPfad + "\temp\" + Steuerelement.EPASS_Bildname + ".Png", Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad + "\temp\" + Steuerelement.EPASS_Bildname + ".Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub
@@ -368,7 +368,7 @@ Public Class Steuerelement_WB2009_Seite_2
                 MsgBox("Bitte einen Dateinamen definieren.")
                 Exit Sub
             End If
-            PictureBox.Image.Save(Steuerelement.DatenPfad + "\temp\" + Steuerelement.EPASS_Bildname + "_" + CStr(Zusatz) + ".Png", Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad + "\temp\" + Steuerelement.EPASS_Bildname + "_" + CStr(Zusatz) + ".Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub

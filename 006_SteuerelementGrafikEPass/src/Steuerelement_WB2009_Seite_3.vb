@@ -78,7 +78,7 @@ Public Class Steuerelement_WB2009_Seite_3
         MsgBox("Bitte einen Dateinamen definieren.")
       End If
       ' The temp folder must already exist under DatenPfad.
-      Me.PictureBox.Image.Save(Me.Steuerelement.DatenPfad & "\temp\" & Me.Steuerelement.EPASS_Bildname & ".Png", System.Drawing.Imaging.ImageFormat.Png)
+      Bild_speichern(Me.PictureBox.Image, Me.Steuerelement.DatenPfad & "\temp\" & Me.Steuerelement.EPASS_Bildname & ".Png", System.Drawing.Imaging.ImageFormat.Png)
     Catch ex As Exception
     End Try
   End Sub
@@ -89,7 +89,7 @@ Public Class Steuerelement_WB2009_Seite_3
         MsgBox("Bitte einen Dateinamen definieren.")
       End If
       ' CStr follows the current culture, so a Zusatz of 1.5 may appear as "1,5" in the file name.
-      Me.PictureBox.Image.Save(Me.Steuerelement.DatenPfad & "\temp\" & Me.Steuerelement.EPASS_Bildname & "_" & CStr(Zusatz) & ".Png", System.Drawing.Imaging.ImageFormat.Png)
+      Bild_speichern(Me.PictureBox.Image, Me.Steuerelement.DatenPfad & "\temp\" & Me.Steuerelement.EPASS_Bildname & "_" & CStr(Zusatz) & ".Png", System.Drawing.Imaging.ImageFormat.Png)
     Catch ex As Exception
     End Try
   End Sub

@@ -79,7 +79,7 @@ Public Class Steuerelement_WB2009_Seite_4
         MsgBox("Bitte einen Dateinamen definieren.")
       End If
       ' The temp subfolder under DatenPfad has to exist beforehand.
-      Me.PictureBox.Image.Save(Me.Steuerelement.DatenPfad & "\temp\" & Me.Steuerelement.EPASS_Bildname & ".Png", System.Drawing.Imaging.ImageFormat.Png)
+      Bild_speichern(Me.PictureBox.Image, Me.Steuerelement.DatenPfad & "\temp\" & Me.Steuerelement.EPASS_Bildname & ".Png", System.Drawing.Imaging.ImageFormat.Png)
     Catch ex As Exception
     End Try
   End Sub
@@ -91,7 +91,7 @@ Public Class Steuerelement_WB2009_Seite_4
       End If
       ' CStr uses the current culture; Zusatz 2 gives Bildname_2.Png, while 1.5 may give
       ' Bildname_1,5.Png.
-      Me.PictureBox.Image.Save(Me.Steuerelement.DatenPfad & "\temp\" & Me.Steuerelement.EPASS_Bildname & "_" & CStr(Zusatz) & ".Png", System.Drawing.Imaging.ImageFormat.Png)
+      Bild_speichern(Me.PictureBox.Image, Me.Steuerelement.DatenPfad & "\temp\" & Me.Steuerelement.EPASS_Bildname & "_" & CStr(Zusatz) & ".Png", System.Drawing.Imaging.ImageFormat.Png)
     Catch ex As Exception
     End Try
   End Sub

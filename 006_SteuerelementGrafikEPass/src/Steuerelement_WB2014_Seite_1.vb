@@ -458,7 +458,7 @@ Public Class Steuerelement_WB2014_Seite_1
             ' Writes to DatenPfad\temp\<EPASS_Bildname>.Png, so the name "Seite1" gives
             ' "...\temp\Seite1.Png". The temp folder must already exist. If it is missing, or no
             ' image has been drawn yet, the exception is caught and no file is written.
-            PictureBox.Image.Save(DatenPfad & "\temp\" & EPASS_Bildname & ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, DatenPfad & "\temp\" & EPASS_Bildname & ".Png", System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub
@@ -476,7 +476,7 @@ Public Class Steuerelement_WB2014_Seite_1
             End If
             ' Zusatz is appended after an underscore, so Zusatz = 2 gives "Seite1_2.Png". A
             ' fractional value is converted with the current culture's decimal separator.
-            PictureBox.Image.Save(DatenPfad & "\temp\" & EPASS_Bildname & "_" & Zusatz & ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, DatenPfad & "\temp\" & EPASS_Bildname & "_" & Zusatz & ".Png", System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub

@@ -87,7 +87,7 @@ Public Class Steuerelement_WB2014_Seite_4
             End If
             ' The path is DatenPfad\temp\Name.Png, so DatenPfad "C:\App" and name "Seite4" give
             ' "C:\App\temp\Seite4.Png". The temp folder is not created here.
-            Me.PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\" + Steuerelement.EPASS_Bildname + ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(Me.PictureBox.Image, Steuerelement.DatenPfad & "\temp\" + Steuerelement.EPASS_Bildname + ".Png", System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub
@@ -99,7 +99,7 @@ Public Class Steuerelement_WB2014_Seite_4
             End If
             ' Zusatz is formatted with the current culture: name "Seite4" and Zusatz 2 give
             ' "Seite4_2.Png", while 2.5 under a German culture gives "Seite4_2,5.Png".
-            Me.PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\" + Steuerelement.EPASS_Bildname & "_" & Zusatz & ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(Me.PictureBox.Image, Steuerelement.DatenPfad & "\temp\" + Steuerelement.EPASS_Bildname & "_" & Zusatz & ".Png", System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub

@@ -85,7 +85,7 @@ Public Class Steuerelement_WB2014_Seite_5
             End If
             ' The target is DatenPfad\temp\Name.Png, for example "C:\App\temp\Seite5.Png". The
             ' temp folder must already exist.
-            Me.PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\" + Steuerelement.EPASS_Bildname + ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(Me.PictureBox.Image, Steuerelement.DatenPfad & "\temp\" + Steuerelement.EPASS_Bildname + ".Png", System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub
@@ -97,7 +97,7 @@ Public Class Steuerelement_WB2014_Seite_5
             End If
             ' Zusatz uses current-culture formatting: name "Seite5" with Zusatz 3 gives
             ' "Seite5_3.Png", and 1.5 under a German culture gives "Seite5_1,5.Png".
-            Me.PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\" + Steuerelement.EPASS_Bildname & "_" & Zusatz & ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(Me.PictureBox.Image, Steuerelement.DatenPfad & "\temp\" + Steuerelement.EPASS_Bildname & "_" & Zusatz & ".Png", System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub

@@ -499,7 +499,7 @@ Public Class Steuerelement_WB2020_Seite_1
             End If
             ' The file name is DatenPfad, then "\temp\", then the name, then ".Png". The name must
             ' not include an extension.
-            PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\" & Steuerelement.EPASS_Bildname & ".Png", ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad & "\temp\" & Steuerelement.EPASS_Bildname & ".Png", ImageFormat.Png)
         Catch ex As Exception
 
         End Try
@@ -512,7 +512,7 @@ Public Class Steuerelement_WB2020_Seite_1
             End If
             ' Zusatz is appended after an underscore, so a value of 2 gives "Name_2.Png".
             ' Fractions are written with the current regional decimal separator.
-            PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\" & Steuerelement.EPASS_Bildname & "_" & Zusatz & ".Png", ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad & "\temp\" & Steuerelement.EPASS_Bildname & "_" & Zusatz & ".Png", ImageFormat.Png)
         Catch ex As Exception
 
         End Try
@@ -525,7 +525,7 @@ Public Class Steuerelement_WB2020_Seite_1
             End If
             ' Pfad is joined to the name as is, so it must end with a path separator. Unlike the
             ' other overloads, this one adds no "temp" folder.
-            PictureBox.Image.Save(Pfad & Name & "_" & Zusatz & ".Png", ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Pfad & Name & "_" & Zusatz & ".Png", ImageFormat.Png)
         Catch ex As Exception
             ' Only in this overload is an error reported, by showing its stack trace.
             MsgBox(ex.StackTrace)

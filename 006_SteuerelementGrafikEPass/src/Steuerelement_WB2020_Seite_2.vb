@@ -356,7 +356,7 @@ Public Class Steuerelement_WB2020_Seite_2
             ' or no image yet, is caught and ignored, so the caller gets no sign that saving
             ' failed.
             If Steuerelement.EPASS_Bildname = "" Then MsgBox("Bitte einen Dateinamen definieren.")
-            PictureBox.Image.Save(Steuerelement.DatenPfad + "\temp\" + Steuerelement.EPASS_Bildname + ".Png", Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad + "\temp\" + Steuerelement.EPASS_Bildname + ".Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub
@@ -368,7 +368,7 @@ Public Class Steuerelement_WB2020_Seite_2
     Sub Picture(Zusatz As Single)
         Try
             If Steuerelement.EPASS_Bildname = "" Then MsgBox("Bitte einen Dateinamen definieren.")
-            PictureBox.Image.Save(Steuerelement.DatenPfad + "\temp\" + Steuerelement.EPASS_Bildname + "_" + CStr(Zusatz) + ".Png", Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad + "\temp\" + Steuerelement.EPASS_Bildname + "_" + CStr(Zusatz) + ".Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub
@@ -380,7 +380,7 @@ Public Class Steuerelement_WB2020_Seite_2
     Sub Picture(Pfad As String, Name As String, Zusatz As Single)
         Try
             If Pfad = "" Or Name = "" Then MsgBox("Bitte einen Pfad und Dateinamen definieren.")
-            PictureBox.Image.Save(Pfad + Name + "_" + CStr(Zusatz) + ".Png", Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Pfad + Name + "_" + CStr(Zusatz) + ".Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub
@@ -443,10 +443,10 @@ Public Class Steuerelement_WB2020_Seite_2
             ' CStr of a Single here and CType to String there, and for a whole number both give
             ' the same digits, e.g. 0 gives Label_0.Png. The temp folder must already exist.
             Steuerelement_Label.Picture(Steuerelement.DatenPfad + "\temp\", "Label", CType(Steuerelement.Bildnummer, Single))
-            ' If the label file cannot be read, FromFile throws and the outer Catch skips all
+            ' If the label file cannot be read, Bild_laden throws and the outer Catch skips all
             ' drawing below. The control then keeps its previous image. The label is stretched
             ' into a 1284 x 350 box at (200, 525).
-            GrafikObj.DrawImage(Bitmap.FromFile(Steuerelement.DatenPfad + "\temp\" + "Label_" + CType(Steuerelement.Bildnummer, String) + ".Png"), 200, 525, 1284, 350) ' Kopfzeile' 
+            GrafikObj.DrawImage(Bild_laden(Steuerelement.DatenPfad + "\temp\" + "Label_" + CType(Steuerelement.Bildnummer, String) + ".Png"), 200, 525, 1284, 350) ' Kopfzeile' 
             ' <<< Kopfzeile <<<
 
             ' >>> Liegenschaftsinformationen >>>

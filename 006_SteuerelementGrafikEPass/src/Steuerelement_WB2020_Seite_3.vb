@@ -112,7 +112,7 @@ Public Class Steuerelement_WB2020_Seite_3
             End If
 
             ' Ausgabe
-            PictureBox.Image.Save(Steuerelement.DatenPfad + "\temp\" + Steuerelement.EPASS_Bildname + ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad + "\temp\" + Steuerelement.EPASS_Bildname + ".Png", System.Drawing.Imaging.ImageFormat.Png)
 
         Catch excp As Exception
 
@@ -136,7 +136,7 @@ Public Class Steuerelement_WB2020_Seite_3
             End If
 
             ' Ausgabe
-            PictureBox.Image.Save(Steuerelement.DatenPfad + "\temp\" + Steuerelement.EPASS_Bildname + "_" + CStr(Zusatz) + ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad + "\temp\" + Steuerelement.EPASS_Bildname + "_" + CStr(Zusatz) + ".Png", System.Drawing.Imaging.ImageFormat.Png)
 
         Catch excp As Exception
 
@@ -160,7 +160,7 @@ Public Class Steuerelement_WB2020_Seite_3
             End If
 
             ' Ausgabe
-            PictureBox.Image.Save(Pfad + Name + "_" + CStr(Zusatz) + ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Pfad + Name + "_" + CStr(Zusatz) + ".Png", System.Drawing.Imaging.ImageFormat.Png)
 
         Catch excp As Exception
 

@@ -500,7 +500,7 @@ Public Class Steuerelement_WB2020_Seite_4
                 MsgBox("Bitte einen Dateinamen definieren.")
             End If
 
-            PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\" & Steuerelement.EPASS_Bildname & ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad & "\temp\" & Steuerelement.EPASS_Bildname & ".Png", System.Drawing.Imaging.ImageFormat.Png)
 
         Catch ex As Exception
 
@@ -520,7 +520,7 @@ Public Class Steuerelement_WB2020_Seite_4
 
             ' Zusatz is turned into text with the current culture, e.g. 2 gives "_2" and 1.5 gives
             ' "_1,5" under German settings.
-            PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\" & Steuerelement.EPASS_Bildname & "_" & Zusatz & ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad & "\temp\" & Steuerelement.EPASS_Bildname & "_" & Zusatz & ".Png", System.Drawing.Imaging.ImageFormat.Png)
 
         Catch ex As Exception
 
@@ -542,7 +542,7 @@ Public Class Steuerelement_WB2020_Seite_4
 
             ' As in the other overloads, an error is caught and ignored, so the caller cannot tell
             ' whether the file was written.
-            PictureBox.Image.Save(Pfad & Name & "_" & Zusatz & ".Png", System.Drawing.Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Pfad & Name & "_" & Zusatz & ".Png", System.Drawing.Imaging.ImageFormat.Png)
 
         Catch ex As Exception
 

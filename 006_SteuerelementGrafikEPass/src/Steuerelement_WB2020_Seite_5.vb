@@ -67,7 +67,7 @@ Public Class Steuerelement_WB2020_Seite_5
             End If
             ' The message does not stop the save, so it still runs with the empty name; any
             ' failure is swallowed by the empty Catch.
-            PictureBox.Image.Save(Me.Steuerelement.DatenPfad & "\temp\" & Me.Steuerelement.EPASS_Bildname & ".Png", Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Me.Steuerelement.DatenPfad & "\temp\" & Me.Steuerelement.EPASS_Bildname & ".Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub
@@ -79,7 +79,7 @@ Public Class Steuerelement_WB2020_Seite_5
             End If
             ' Zusatz is turned into text with the current culture, so 1.5 may be written as "1,5"
             ' in the file name.
-            PictureBox.Image.Save(Me.Steuerelement.DatenPfad & "\temp\" & Me.Steuerelement.EPASS_Bildname & "_" & Zusatz & ".Png", Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Me.Steuerelement.DatenPfad & "\temp\" & Me.Steuerelement.EPASS_Bildname & "_" & Zusatz & ".Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub
@@ -90,7 +90,7 @@ Public Class Steuerelement_WB2020_Seite_5
                 MsgBox("Bitte einen Pfad und Dateinamen definieren.")
             End If
             ' Pfad is joined to Name directly, so it must already end with a path separator.
-            PictureBox.Image.Save(Pfad & Name & "_" & Zusatz & ".Png", Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Pfad & Name & "_" & Zusatz & ".Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
     End Sub

@@ -150,7 +150,7 @@ Public Class Steuerelement_WB_Label
             End If
             ' The target is DatenPfad\temp\Bildname.Png. Image.Save does not create the temp
             ' folder, and any failure is caught without a message.
-            PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\" & Steuerelement.Bildname & ".Png", Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad & "\temp\" & Steuerelement.Bildname & ".Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
 
         End Try
@@ -163,7 +163,7 @@ Public Class Steuerelement_WB_Label
             End If
             ' Zusatz is converted with the current culture: Bildname "Skala" with Zusatz 2.5 gives
             ' "Skala_2,5.Png" under a German culture.
-            PictureBox.Image.Save(Steuerelement.DatenPfad & "\temp\" & Steuerelement.Bildname & "_" & Zusatz & ".Png", Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad & "\temp\" & Steuerelement.Bildname & "_" & Zusatz & ".Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
 
         End Try
@@ -175,7 +175,7 @@ Public Class Steuerelement_WB_Label
                 MsgBox("Bitte einen Pfad und Dateinamen definieren.")
             End If
             ' Pfad is joined without a separator, so it must end with a backslash.
-            PictureBox.Image.Save(Pfad & Name & "_" & Zusatz & ".Png", Imaging.ImageFormat.Png)
+            Bild_speichern(PictureBox.Image, Pfad & Name & "_" & Zusatz & ".Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
 
         End Try
