@@ -32,6 +32,8 @@ Public Class Test_Druck
     Public Sub NWB_Ausdruck_enthaelt_die_Zonen_und_die_von_ihnen_genutzten_Anlagen()
         VB_Allgemein.Projektadressen.Bezeichnung = "Verwaltungsbau Lindenweg"
         VB_Allgemein.Nichtwohnbau.Gesamtnettoflaeche = 600
+        ' Zones left by other tests are cleared the way a new project clears them.
+        Variablen_Zonen_Neu(0, VB_Anzahl_Zonen)
         For z As Integer = 1 To 3
             VB_Zonen(z).Warmwasser_Nr = New Single(4) {}
             VB_Zonen(z).Heizung_Nr = New Single(4) {}
@@ -47,7 +49,7 @@ Public Class Test_Druck
         With VB_Zonen(2)
             .Aktiv = True : .Bezeichnung = "Besprechung" : .Nettoflaeche = 120 : .Heizung_Nr(0) = 1
         End With
-        ' An inactive zone is left out, with all it uses.
+        ' An inactive zone is left out, with all it uses; so are the unnamed zones of a new project.
         With VB_Zonen(3)
             .Aktiv = False : .Bezeichnung = "Abgemeldet" : .Nettoflaeche = 50 : .Klima_Nr = 2
         End With

@@ -92,7 +92,7 @@ Partial Public Class Form_Projekt_18599_NWB_Drucken_LL
 
         With Druck_18599_NWB(0)
             For z As Integer = 1 To VB_Anzahl_Zonen
-                If VB_Zonen(z).Aktiv Then
+                If VB_Zonen(z).Bezeichnung <> "" And VB_Zonen(z).Aktiv Then
                     .ZonenList.Add(Zone_anmelden(z))
                     If Not Profile.Contains(VB_Zonen(z).Nutzungsprofil_Normal_Nr) Then Profile.Add(VB_Zonen(z).Nutzungsprofil_Normal_Nr)
                 End If
@@ -142,7 +142,7 @@ Partial Public Class Form_Projekt_18599_NWB_Drucken_LL
     Private Function Flaeche_der_Zonen(ByVal Bedingung As Func(Of Integer, Boolean)) As Single
         Dim Flaeche As Single = 0
         For z As Integer = 1 To VB_Anzahl_Zonen
-            If VB_Zonen(z).Aktiv AndAlso Bedingung(z) Then Flaeche += VB_Zonen(z).Nettoflaeche
+            If VB_Zonen(z).Bezeichnung <> "" And VB_Zonen(z).Aktiv AndAlso Bedingung(z) Then Flaeche += VB_Zonen(z).Nettoflaeche
         Next
         Return Flaeche
     End Function
