@@ -418,8 +418,8 @@ Partial Class Form_Anlage_4701_10_Warmwasser_Detail
         Stapeln(Me.UltraTabPageControl15, Me.Frame_Erzeugung_Detailwerte_3)
         Stapeln(Me.UltraTabPageControl16, Me.Frame_Erzeugung_Herstellerwerte_1, Me.Frame_Erzeugung_Herstellerwerte_2, Me.Frame_Erzeugung_Herstellerwerte_3)
         'Herstellerdatenbanken; die Anzahl der Kollektoren zeigt der Code unter dem verkürzten Gerätebaum
-        Datenbank(Me.Frame_Erzeugerdatenbank, Me.UltraExpandableGroupBoxPanel1, Me.TreeView_Erzeuger_Herstellerdatenbank, Me.TreeView_Erzeuger_Herstellerdatenbank_Detail, Me.Button_Erzeuger_Herstellerdaten_Uebernehmen, Me.Button_Erzeuger_Herstellerdaten_Internet, 350)
-        Datenbank(Me.Frame_Speicherdatenbank, Me.UltraExpandableGroupBoxPanel2, Me.TreeView_Speicher_Herstellerdatenbank, Me.TreeView_Speicher_Herstellerdatenbank_Detail, Me.Button_Speicher_Herstellerdaten_Uebernehmen, Me.Button_Speicher_Herstellerdaten_Internet, 300)
+        Datenbank(Me.Frame_Erzeugerdatenbank, Me.UltraExpandableGroupBoxPanel1, Me.TreeView_Erzeuger_Herstellerdatenbank, Me.TreeView_Erzeuger_Herstellerdatenbank_Detail, Me.Button_Erzeuger_Herstellerdaten_Uebernehmen, Me.Button_Erzeuger_Herstellerdaten_Internet, 350, Me.ImageList1)
+        Datenbank(Me.Frame_Speicherdatenbank, Me.UltraExpandableGroupBoxPanel2, Me.TreeView_Speicher_Herstellerdatenbank, Me.TreeView_Speicher_Herstellerdatenbank_Detail, Me.Button_Speicher_Herstellerdaten_Uebernehmen, Me.Button_Speicher_Herstellerdaten_Internet, 300, Me.ImageList1)
         Me.Label1_Hersteller_Anzahl_Kollektoren.SetBounds(234, 326, 150, 22)
         Me.Hersteller_Anzahl_Kollektoren.SetBounds(390, 326, 60, 22)
         Me.Hersteller_Anzahl_Kollektoren.DecimalPlaces = 0
@@ -539,19 +539,5 @@ Partial Class Form_Anlage_4701_10_Warmwasser_Detail
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
-    End Sub
-
-    'Herstellerdatenbank: Hersteller links, ihre Geräte daneben, die Knöpfe rechts.
-    Private Sub Datenbank(ByVal Rahmen As Infragistics.Win.Misc.UltraExpandableGroupBox, ByVal Feld As Infragistics.Win.Misc.UltraExpandableGroupBoxPanel, ByVal Hersteller As TreeView, ByVal Geraete As TreeView, ByVal Uebernehmen As Button, ByVal Internet As Button, ByVal Hoehe As Integer)
-        Hersteller.SetBounds(8, 4, 220, Hoehe)
-        Geraete.SetBounds(234, 4, 260, Hoehe)
-        Uebernehmen.SetBounds(500, 4, 110, 31)
-        Internet.SetBounds(500, 41, 110, 31)
-        Hersteller.ImageList = Me.ImageList1
-        Geraete.ImageList = Me.ImageList1
-        Feld.Dock = DockStyle.Fill
-        Feld.Controls.AddRange(New Control() {Hersteller, Geraete, Uebernehmen, Internet})
-        Rahmen.Controls.Add(Feld)
-        Rahmen.Height = Hoehe + 34
     End Sub
 End Class

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Layout helpers shared by the re-created InitializeComponent pieces of the 4701-10 heating and
-''' hot-water detail screens and the cooling detail screen.
+''' hot-water detail screens and the cooling detail screen (Datenbank: the two 4701-10 screens).
 ''' </summary>
 Friend Module Modul_Formular_Layout
 
@@ -79,6 +79,20 @@ Friend Module Modul_Formular_Layout
             x += Breite + 6
         Next
         If TypeOf Gruppe Is GroupBox Then Gruppe.Height = y + If(Felder.Length = 1, 36, 22) + 10
+    End Sub
+
+    'Herstellerdatenbank: Hersteller links, ihre Geräte daneben, die Knöpfe rechts.
+    Friend Sub Datenbank(ByVal Rahmen As Infragistics.Win.Misc.UltraExpandableGroupBox, ByVal Feld As Infragistics.Win.Misc.UltraExpandableGroupBoxPanel, ByVal Hersteller As TreeView, ByVal Geraete As TreeView, ByVal Uebernehmen As Button, ByVal Internet As Button, ByVal Hoehe As Integer, ByVal Bilder As ImageList)
+        Hersteller.SetBounds(8, 4, 220, Hoehe)
+        Geraete.SetBounds(234, 4, 260, Hoehe)
+        Uebernehmen.SetBounds(500, 4, 110, 31)
+        Internet.SetBounds(500, 41, 110, 31)
+        Hersteller.ImageList = Bilder
+        Geraete.ImageList = Bilder
+        Feld.Dock = DockStyle.Fill
+        Feld.Controls.AddRange(New Control() {Hersteller, Geraete, Uebernehmen, Internet})
+        Rahmen.Controls.Add(Feld)
+        Rahmen.Height = Hoehe + 34
     End Sub
 
 End Module
