@@ -4,7 +4,7 @@ set -o pipefail
 cd "$(dirname "$0")/.."
 dotnet build Programm.sln -v q -nologo -clp:ErrorsOnly || exit 1
 RUNNER=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472)/xunit.console.exe
-export MONO_IOMAP=all LANG=de_DE.UTF-8  # the program parses German dates and numbers
+export MONO_IOMAP=all MONO_WINFORMS_XIM_STYLE=disabled LANG=de_DE.UTF-8  # the program parses German dates and numbers; Xvfb has no input method
 xvfb-run -a mono "$RUNNER" tests/bin/Debug/net48/Tests.dll -nologo -noshadow -parallel none | tee /tmp/xunit.out
 rc=$?
 line=$(grep -E "Total: [0-9]+" /tmp/xunit.out | tail -1)

@@ -18,7 +18,7 @@ Partial Public Class Form_Allgemeines_NWB_18599
         ListView_Klimazone.BeginUpdate()
 
         ' Vorherigen Inhalt löschen 
-        For Each Eintrag As System.Windows.Forms.ListViewItem In ListView_Klimazone.Items
+        For Each Eintrag As System.Windows.Forms.ListViewItem In ListView_Klimazone.Items.Cast(Of ListViewItem)().ToArray()
             Eintrag.Remove()
         Next
 

@@ -20,7 +20,7 @@ Partial Public Class Form_Allgemeines_WB_18599
 
         ListView_Klimazone.BeginUpdate()
 
-        For Each li As ListViewItem In ListView_Klimazone.Items
+        For Each li As ListViewItem In ListView_Klimazone.Items.Cast(Of ListViewItem)().ToArray()
             li.Remove()
         Next
 

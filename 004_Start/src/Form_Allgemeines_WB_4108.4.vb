@@ -240,7 +240,7 @@ Partial Public Class Form_Allgemeines_WB_4108
         ' Redrawing is suspended while the old rows are removed and about thirty new ones are
         ' added. It must be paired with the EndUpdate at the end of the method.
         ListView_Klimazone.BeginUpdate()
-        For Each Item As System.Windows.Forms.ListViewItem In ListView_Klimazone.Items
+        For Each Item As System.Windows.Forms.ListViewItem In ListView_Klimazone.Items.Cast(Of ListViewItem)().ToArray()
             Item.Remove()
         Next
 

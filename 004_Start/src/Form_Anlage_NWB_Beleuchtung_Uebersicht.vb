@@ -446,7 +446,7 @@ Public Class Form_Anlage_NWB_Beleuchtung_Uebersicht
                 'Projekt-Beleuchtung - Energiedaten
                 ListView.BeginUpdate()
                 ' Removes the items only; the groups from ListView_Abmessung stay.
-                For Each item As ListViewItem In ListView.Items
+                For Each item As ListViewItem In ListView.Items.Cast(Of ListViewItem)().ToArray()
                     item.Remove()
                 Next
                 'Endenergie
@@ -525,7 +525,7 @@ Public Class Form_Anlage_NWB_Beleuchtung_Uebersicht
 
                 'Referenz-Beleuchtung - Energiedaten
                 ListView_Ref.BeginUpdate()
-                For Each item As ListViewItem In ListView_Ref.Items
+                For Each item As ListViewItem In ListView_Ref.Items.Cast(Of ListViewItem)().ToArray()
                     item.Remove()
                 Next
 
@@ -597,7 +597,7 @@ Public Class Form_Anlage_NWB_Beleuchtung_Uebersicht
 
                 'Projekt-Beleuchtung - Energiedaten
                 ListView.BeginUpdate()
-                For Each item As ListViewItem In ListView.Items
+                For Each item As ListViewItem In ListView.Items.Cast(Of ListViewItem)().ToArray()
                     item.Remove()
                 Next
 
@@ -661,7 +661,7 @@ Public Class Form_Anlage_NWB_Beleuchtung_Uebersicht
 
                 'Referenz-Beleuchtung - Energiedaten
                 ListView_Ref.BeginUpdate()
-                For Each item As ListViewItem In ListView_Ref.Items
+                For Each item As ListViewItem In ListView_Ref.Items.Cast(Of ListViewItem)().ToArray()
                     item.Remove()
                 Next
 

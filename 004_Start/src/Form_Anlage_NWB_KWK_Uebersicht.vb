@@ -375,7 +375,7 @@ Public Class Form_Anlage_NWB_KWK_Uebersicht
 
             ' Rahmendaten eintragen
             ListView.BeginUpdate()
-            For Each item As ListViewItem In ListView.Items
+            For Each item As ListViewItem In ListView.Items.Cast(Of ListViewItem)().ToArray()
                 item.Remove()
             Next
 

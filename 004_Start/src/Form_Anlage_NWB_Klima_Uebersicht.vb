@@ -418,7 +418,7 @@ Public Class Form_Anlage_NWB_Klima_Uebersicht
                 ListView.BeginUpdate()
 
                 ' Old rows are removed so each refresh shows only the selected system.
-                For Each lvItem As ListViewItem In ListView.Items
+                For Each lvItem As ListViewItem In ListView.Items.Cast(Of ListViewItem)().ToArray()
                     lvItem.Remove()
                 Next
 
@@ -513,7 +513,7 @@ Public Class Form_Anlage_NWB_Klima_Uebersicht
                 ' results.
                 ListView_Ref.BeginUpdate()
 
-                For Each lvItem As ListViewItem In ListView_Ref.Items
+                For Each lvItem As ListViewItem In ListView_Ref.Items.Cast(Of ListViewItem)().ToArray()
                     lvItem.Remove()
                 Next
 

@@ -449,7 +449,7 @@ Public Class Form_Anlage_NWB_Luftaufbereitung_Uebersicht
             Dim Temp_Projekt_18599 As Boolean
 
             ListView.BeginUpdate()
-            For Each Item As ListViewItem In ListView.Items
+            For Each Item As ListViewItem In ListView.Items.Cast(Of ListViewItem)().ToArray()
                 Item.Remove()
             Next
 
@@ -567,7 +567,7 @@ Public Class Form_Anlage_NWB_Luftaufbereitung_Uebersicht
 
             ListView_Ref.BeginUpdate()
 
-            For Each Item As ListViewItem In ListView_Ref.Items
+            For Each Item As ListViewItem In ListView_Ref.Items.Cast(Of ListViewItem)().ToArray()
                 Item.Remove()
             Next
 

@@ -397,7 +397,7 @@ Public Class Form_Anlage_WB_Heizung_Uebersicht
                 ' Both lists are rebuilt from scratch on every refresh. BeginUpdate stops
                 ' redrawing while the items are added.
                 .BeginUpdate()
-                For Each Einträge As ListViewItem In ListView.Items
+                For Each Einträge As ListViewItem In ListView.Items.Cast(Of ListViewItem)().ToArray()
                     Einträge.Remove()
                 Next
                 ' Endenergie Brennwert
@@ -501,7 +501,7 @@ Public Class Form_Anlage_WB_Heizung_Uebersicht
             '
             With ListView_Ref
                 .BeginUpdate()
-                For Each Einträge As ListViewItem In .Items
+                For Each Einträge As ListViewItem In .Items.Cast(Of ListViewItem)().ToArray()
                     Einträge.Remove()
                 Next
                 ' Endenergie Brennwert

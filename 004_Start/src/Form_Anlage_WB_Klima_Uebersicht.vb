@@ -426,7 +426,7 @@ Public Class Form_Anlage_WB_Klima_Uebersicht
 
                 .BeginUpdate()
                 ' The old rows are removed before the new set is added.
-                For Each Eintrag As ListViewItem In .Items
+                For Each Eintrag As ListViewItem In .Items.Cast(Of ListViewItem)().ToArray()
                     Eintrag.Remove()
                 Next
 
@@ -527,7 +527,7 @@ Public Class Form_Anlage_WB_Klima_Uebersicht
             With ListView_Ref
 
                 .BeginUpdate()
-                For Each Eintrag As ListViewItem In .Items
+                For Each Eintrag As ListViewItem In .Items.Cast(Of ListViewItem)().ToArray()
                     Eintrag.Remove()
                 Next
 

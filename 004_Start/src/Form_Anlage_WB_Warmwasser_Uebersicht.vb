@@ -522,7 +522,7 @@ Public Class Form_Anlage_WB_Warmwasser_Uebersicht
 
             ListView.BeginUpdate()
 
-            For Each x As ListViewItem In ListView.Items
+            For Each x As ListViewItem In ListView.Items.Cast(Of ListViewItem)().ToArray()
                 x.Remove()
             Next
 
@@ -622,7 +622,7 @@ Public Class Form_Anlage_WB_Warmwasser_Uebersicht
             '  Referenzanlage
             ListView_Ref.BeginUpdate()
 
-            For Each x As ListViewItem In ListView_Ref.Items
+            For Each x As ListViewItem In ListView_Ref.Items.Cast(Of ListViewItem)().ToArray()
                 x.Remove()
             Next
 

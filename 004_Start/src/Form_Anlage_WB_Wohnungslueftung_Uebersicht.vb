@@ -551,7 +551,7 @@ Public Class Form_Anlage_WB_Wohnungslueftung_Uebersicht
             'eventuell vorhandene Einträge löschen
             ListView.BeginUpdate()
             'löschen
-            For Each Eintrag As ListViewItem In ListView.Items
+            For Each Eintrag As ListViewItem In ListView.Items.Cast(Of ListViewItem)().ToArray()
                 Eintrag.Remove()
             Next
 
@@ -618,7 +618,7 @@ Public Class Form_Anlage_WB_Wohnungslueftung_Uebersicht
             '---------------------------
             ListView_Ref.BeginUpdate()
             'löschen
-            For Each Eintrag As ListViewItem In ListView_Ref.Items
+            For Each Eintrag As ListViewItem In ListView_Ref.Items.Cast(Of ListViewItem)().ToArray()
                 Eintrag.Remove()
             Next
 

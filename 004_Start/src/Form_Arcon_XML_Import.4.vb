@@ -52,7 +52,7 @@ Partial Public Class Form_Arcon_XML_Import
         ' EndUpdate before the selection step, otherwise the list would stay frozen.
         ListView_Bauteilaufbau.BeginUpdate()
 
-        For Each ListBox As ListViewItem In ListView_Bauteilaufbau.Items
+        For Each ListBox As ListViewItem In ListView_Bauteilaufbau.Items.Cast(Of ListViewItem)().ToArray()
             ListBox.Remove()
         Next
 
@@ -105,7 +105,7 @@ Partial Public Class Form_Arcon_XML_Import
 
         ListView_Zone.BeginUpdate()
 
-        For Each ListBox As ListViewItem In ListView_Zone.Items
+        For Each ListBox As ListViewItem In ListView_Zone.Items.Cast(Of ListViewItem)().ToArray()
             ListBox.Remove()
         Next
 
@@ -156,7 +156,7 @@ Partial Public Class Form_Arcon_XML_Import
 
         ListView_Raum.BeginUpdate()
 
-        For Each ListBox As ListViewItem In ListView_Raum.Items
+        For Each ListBox As ListViewItem In ListView_Raum.Items.Cast(Of ListViewItem)().ToArray()
             ListBox.Remove()
         Next
 
@@ -207,7 +207,7 @@ Partial Public Class Form_Arcon_XML_Import
 
         ListView_Wand.BeginUpdate()
 
-        For Each ListBox As ListViewItem In ListView_Wand.Items
+        For Each ListBox As ListViewItem In ListView_Wand.Items.Cast(Of ListViewItem)().ToArray()
             ListBox.Remove()
         Next
 
@@ -256,7 +256,7 @@ Partial Public Class Form_Arcon_XML_Import
 
         ListView_Fenster.BeginUpdate()
 
-        For Each ListBox As ListViewItem In ListView_Fenster.Items
+        For Each ListBox As ListViewItem In ListView_Fenster.Items.Cast(Of ListViewItem)().ToArray()
             ListBox.Remove()
         Next
 
@@ -303,7 +303,7 @@ Partial Public Class Form_Arcon_XML_Import
 
         ListView_Sohle.BeginUpdate()
 
-        For Each ListBox As ListViewItem In ListView_Sohle.Items
+        For Each ListBox As ListViewItem In ListView_Sohle.Items.Cast(Of ListViewItem)().ToArray()
             ListBox.Remove()
         Next
 
@@ -347,7 +347,7 @@ Partial Public Class Form_Arcon_XML_Import
 
         ListView_Decke.BeginUpdate()
 
-        For Each ListBox As ListViewItem In ListView_Decke.Items
+        For Each ListBox As ListViewItem In ListView_Decke.Items.Cast(Of ListViewItem)().ToArray()
             ListBox.Remove()
         Next
 
@@ -391,7 +391,7 @@ Partial Public Class Form_Arcon_XML_Import
 
         ListView_Dach.BeginUpdate()
 
-        For Each ListBox As ListViewItem In ListView_Dach.Items
+        For Each ListBox As ListViewItem In ListView_Dach.Items.Cast(Of ListViewItem)().ToArray()
             ListBox.Remove()
         Next
 
@@ -439,7 +439,7 @@ Partial Public Class Form_Arcon_XML_Import
 
         ListView_Dachfenster.BeginUpdate()
 
-        For Each ListBox As ListViewItem In ListView_Dachfenster.Items
+        For Each ListBox As ListViewItem In ListView_Dachfenster.Items.Cast(Of ListViewItem)().ToArray()
             ListBox.Remove()
         Next
 
@@ -491,7 +491,7 @@ Partial Public Class Form_Arcon_XML_Import
 
         ListView_Abseite.BeginUpdate()
 
-        For Each ListBox As ListViewItem In ListView_Abseite.Items
+        For Each ListBox As ListViewItem In ListView_Abseite.Items.Cast(Of ListViewItem)().ToArray()
             ListBox.Remove()
         Next
 
@@ -539,7 +539,7 @@ Partial Public Class Form_Arcon_XML_Import
 
         ListView_Keller.BeginUpdate()
 
-        For Each ListBox As ListViewItem In ListView_Keller.Items
+        For Each ListBox As ListViewItem In ListView_Keller.Items.Cast(Of ListViewItem)().ToArray()
             ListBox.Remove()
         Next
 

@@ -216,7 +216,7 @@ Public Class Form_EE2024
 		ListView_Liste_erneuerbare_Energien.BeginUpdate()
 
 		'Liste löschen
-		For Each element As ListViewItem In ListView_Liste_erneuerbare_Energien.Items
+		For Each element As ListViewItem In ListView_Liste_erneuerbare_Energien.Items.Cast(Of ListViewItem)().ToArray()
 			element.Remove()
 		Next
 

@@ -105,7 +105,7 @@ Public Class Form_ISFP_Zentrale
 
         ListView_Fahrplan.BeginUpdate()
 
-        For Each ListvieItem As ListViewItem In ListView_Fahrplan.Items
+        For Each ListvieItem As ListViewItem In ListView_Fahrplan.Items.Cast(Of ListViewItem)().ToArray()
 
             ListvieItem.Remove()
 

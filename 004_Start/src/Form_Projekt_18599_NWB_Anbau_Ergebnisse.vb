@@ -101,7 +101,7 @@ Public Class Form_Projekt_18599_NWB_Anbau_Ergebnisse
             'ListView-Tabelle
             ListView_Ergebnisse.BeginUpdate()
             'Alle Einträge löschen
-            For Each Eintrag As ListViewItem In ListView_Ergebnisse.Items
+            For Each Eintrag As ListViewItem In ListView_Ergebnisse.Items.Cast(Of ListViewItem)().ToArray()
                 Eintrag.Remove()
             Next Eintrag
             ' Only version type 6 gets the U-value section. Every other type shows just the area

@@ -383,7 +383,7 @@ Public Class Form_Projekt_18599_NWB_MZM_Zone_Uebersicht
             With ListView_Bauteile
                 .BeginUpdate()
 
-                For Each item As ListViewItem In ListView_Bauteile.Items
+                For Each item As ListViewItem In ListView_Bauteile.Items.Cast(Of ListViewItem)().ToArray()
                     item.Remove()
                 Next
 

@@ -19,7 +19,7 @@ Partial Public Class Form_Projekt_18599_WB_Ergebnisse
             ListView_Ergebnisse.BeginUpdate()
             ' Old rows are removed first so that a repeated call replaces the list instead of
             ' appending a second copy of every row.
-            For Each ListViewItem_Zeile As ListViewItem In ListView_Ergebnisse.Items
+            For Each ListViewItem_Zeile As ListViewItem In ListView_Ergebnisse.Items.Cast(Of ListViewItem)().ToArray()
                 ListViewItem_Zeile.Remove()
             Next
             ' Per-area value is the yearly total divided by Gesamtnutzflaeche, e.g. 15000 kWh/a
@@ -395,7 +395,7 @@ Partial Public Class Form_Projekt_18599_WB_Ergebnisse
         ' ---------------------------------------------------------------------------------
 
         ListView_PE.BeginUpdate()
-        For Each ListViewItem_Zeile As ListViewItem In ListView_PE.Items
+        For Each ListViewItem_Zeile As ListViewItem In ListView_PE.Items.Cast(Of ListViewItem)().ToArray()
             ListViewItem_Zeile.Remove()
         Next
 
@@ -414,7 +414,7 @@ Partial Public Class Form_Projekt_18599_WB_Ergebnisse
         ' ---------------------------------------------------------------------------------
 
         ListView_PE_Ref.BeginUpdate()
-        For Each ListViewItem_Zeile As ListViewItem In ListView_PE_Ref.Items
+        For Each ListViewItem_Zeile As ListViewItem In ListView_PE_Ref.Items.Cast(Of ListViewItem)().ToArray()
             ListViewItem_Zeile.Remove()
         Next
 
@@ -431,7 +431,7 @@ Partial Public Class Form_Projekt_18599_WB_Ergebnisse
         ' ---------------------------------------------------------------------------------
 
         ListView_EE.BeginUpdate()
-        For Each ListViewItem_Zeile As ListViewItem In ListView_EE.Items
+        For Each ListViewItem_Zeile As ListViewItem In ListView_EE.Items.Cast(Of ListViewItem)().ToArray()
             ListViewItem_Zeile.Remove()
         Next
 
@@ -450,7 +450,7 @@ Partial Public Class Form_Projekt_18599_WB_Ergebnisse
         ' ---------------------------------------------------------------------------------
 
         ListView_EE_Ref.BeginUpdate()
-        For Each ListViewItem_Zeile As ListViewItem In ListView_EE_Ref.Items
+        For Each ListViewItem_Zeile As ListViewItem In ListView_EE_Ref.Items.Cast(Of ListViewItem)().ToArray()
             ListViewItem_Zeile.Remove()
         Next
 
@@ -467,7 +467,7 @@ Partial Public Class Form_Projekt_18599_WB_Ergebnisse
         ' ---------------------------------------------------------------------------------
 
         ListView_ET.BeginUpdate()
-        For Each ListViewItem_Zeile As ListViewItem In ListView_ET.Items
+        For Each ListViewItem_Zeile As ListViewItem In ListView_ET.Items.Cast(Of ListViewItem)().ToArray()
             ListViewItem_Zeile.Remove()
         Next
 
@@ -487,7 +487,7 @@ Partial Public Class Form_Projekt_18599_WB_Ergebnisse
         ' ---------------------------------------------------------------------------------
 
         ListView_ET_Ref.BeginUpdate()
-        For Each ListViewItem_Zeile As ListViewItem In ListView_ET_Ref.Items
+        For Each ListViewItem_Zeile As ListViewItem In ListView_ET_Ref.Items.Cast(Of ListViewItem)().ToArray()
             ListViewItem_Zeile.Remove()
         Next
 

@@ -13,7 +13,7 @@ Partial Public Class Form_Projekt_4108_WB_Ergebnisse
             ' once per row.
             ListView_Ergebnisse.BeginUpdate()
             'ListView leeren
-            For Each oLvi In ListView_Ergebnisse.Items
+            For Each oLvi In ListView_Ergebnisse.Items.Cast(Of ListViewItem)().ToArray()
                 oLvi.Remove()
             Next
             'Waermeverluste
@@ -51,7 +51,7 @@ Partial Public Class Form_Projekt_4108_WB_Ergebnisse
         If VB_Allgemein.Wohnbau.ANutz > 0 Then
             ListView_Ergebnisse.BeginUpdate()
             'ListView leeren
-            For Each oLvi In ListView_Ergebnisse.Items
+            For Each oLvi In ListView_Ergebnisse.Items.Cast(Of ListViewItem)().ToArray()
                 oLvi.Remove()
             Next
 

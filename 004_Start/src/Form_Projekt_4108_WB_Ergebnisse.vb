@@ -38,7 +38,7 @@ Partial Public Class Form_Projekt_4108_WB_Ergebnisse
 
                 ' Removes the rows of an earlier call first, so that calling this method again
                 ' replaces the list instead of appending a second copy.
-                For Each ListView As ListViewItem In Me.ListView_Ergebnisse.Items
+                For Each ListView As ListViewItem In Me.ListView_Ergebnisse.Items.Cast(Of ListViewItem)().ToArray()
                     ListView.Remove()
                 Next
 
@@ -360,7 +360,7 @@ Partial Public Class Form_Projekt_4108_WB_Ergebnisse
 
                 ' Clears the earlier monthly rows so that a repeated call rebuilds the table
                 ' instead of doubling it.
-                For Each ListView As ListViewItem In Me.ListView_Monatsbilanz_Projekt.Items
+                For Each ListView As ListViewItem In Me.ListView_Monatsbilanz_Projekt.Items.Cast(Of ListViewItem)().ToArray()
                     ListView.Remove()
                 Next
 
@@ -448,7 +448,7 @@ Partial Public Class Form_Projekt_4108_WB_Ergebnisse
                 Me.ListView_Monatsbilanz_Referenz.BeginUpdate()
 
                 ' Clears the earlier reference rows for the same reason as in the project table.
-                For Each ListView As ListViewItem In Me.ListView_Monatsbilanz_Referenz.Items
+                For Each ListView As ListViewItem In Me.ListView_Monatsbilanz_Referenz.Items.Cast(Of ListViewItem)().ToArray()
                     ListView.Remove()
                 Next
 

@@ -378,7 +378,7 @@ Public Class Form_Zusatzmodul_Sommerlicher_Waermeschutz_Uebersicht
             ListView.BeginUpdate()
 
             'Alle bisherigen Einträge löschen
-            For Each Element As ListViewItem In ListView.Items
+            For Each Element As ListViewItem In ListView.Items.Cast(Of ListViewItem)().ToArray()
                 Element.Remove()
             Next
 

@@ -1234,7 +1234,7 @@ Module Modul_Chart_Listview
 
                 .BeginUpdate()
 
-                For Each Eintrag As System.Windows.Forms.ListViewItem In .Items
+                For Each Eintrag As System.Windows.Forms.ListViewItem In .Items.Cast(Of ListViewItem)().ToArray()
                     Eintrag.Remove()
                 Next
 
