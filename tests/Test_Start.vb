@@ -84,4 +84,32 @@ Public Class Test_Start
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The 4108 results window, opened again from the main window after a change, refills its list:
+    ''' the rows of the first fill are gone (Mono's list enumerator walks the live rows).
+    ''' </summary>
+    <Fact>
+    Public Sub Ergebnisse_4108_zweimal_geoeffnet_zeigen_nur_die_neuen_Zeilen()
+        Using P As New Laufendes_Programm(91)
+            P.Werkzeug("Menue_Berechnungsverfahren_4108")
+            P.Klick(P.Fenster(Of Form_Allgemeines_WB)(), "Berechnung_nach_4108")
+            With VB_Allgemein.Wohnbau : .Bruttovolumen = 600 : .Nettovolumen = 456 : .Geschosshoehe = 2.75F : End With
+            With VB_BT_Wand(1) : .Bezeichnung = "Außenwand" : .Aktiv = True : .Flaeche = 80 : .UWert = 0.24F : End With
+            Dim Liste As ListView = Nothing
+            Dim Zeilen As New List(Of String())
+            For Each U In {0.24F, 0.5F}
+                VB_BT_Wand(1).UWert = U
+                P.Werkzeug("Menue_Wand")
+                P.Werkzeug("Menue_Ergebnisse_4108")
+                P.Warten(1500)
+                Liste = CType(Laufendes_Programm.Feld(P.Fenster(Of Form_Projekt_4108_WB_Ergebnisse)(), "ListView_Ergebnisse"), ListView)
+                Zeilen.Add(Liste.Items.Cast(Of ListViewItem)().Select(Function(z) String.Join("|", z.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(t) t.Text))).ToArray())
+            Next
+            Assert.NotEmpty(Zeilen(0))
+            Assert.Equal(Zeilen(0).Length, Zeilen(1).Length)
+            ' The project's H'T row follows the worse wall.
+            Assert.NotEqual(Zeilen(0).First(Function(z) z.StartsWith("H`T vorhanden")), Zeilen(1).First(Function(z) z.StartsWith("H`T vorhanden")))
+        End Using
+    End Sub
+
 End Class
