@@ -45,10 +45,17 @@ Public Class Test_Druck
         VB_Klima(2).Bezeichnung = "Ungenutzt" : VB_Klima(2).Aktiv = True
         With VB_Zonen(1)
             .Aktiv = True : .Bezeichnung = "Buero" : .Nettoflaeche = 480 : .Heizung_Nr(0) = 1 : .Klima_Nr = 1
+            .Nutzungsprofil_Normal_Nr = 1 : .Nachtabschaltung_Nutzungstage = 1 : .Fensterlueftung_Art = 1
+            .Windabschirmungsklasse = 2 : .Einstufung_der_Dichtheit = 3
+            .U_Durchschnitt_Opake_vorh = 0.28F : .U_Durchschnitt_Opake_zul = 0.35F : .U_Durchschnitt_BEG_55_Transparent_zul = 1.1F
         End With
         With VB_Zonen(2)
             .Aktiv = True : .Bezeichnung = "Besprechung" : .Nettoflaeche = 120 : .Heizung_Nr(0) = 1
+            .Nutzungsprofil_Normal_Nr = 2 : .Nachtabschaltung_Nicht_Nutzungstage = 2 : .U_Durchschnitt_Lichtband_Prozent = 87.5F
         End With
+        ' The usage profiles the zones use print with their values.
+        VB_Zonen_Nutzungsprofil(1).Bezeichnung = "Einzelbuero" : VB_Zonen_Nutzungsprofil(1).Taegliche_Nutzungszeit_von = 7
+        VB_Zonen_Nutzungsprofil(2).Bezeichnung = "Besprechungsraum" : VB_Zonen_Nutzungsprofil(2).Luftvolumenstrom_flaechenbezogen = 2.5F
         ' An inactive zone is left out, with all it uses; so are the unnamed zones of a new project.
         With VB_Zonen(3)
             .Aktiv = False : .Bezeichnung = "Abgemeldet" : .Nettoflaeche = 50 : .Klima_Nr = 2
@@ -64,6 +71,21 @@ Public Class Test_Druck
             Assert.Contains(".ZonenList[0].Bezeichnung=Buero", Bericht)
             Assert.Contains(".ZonenList[0].Heizung_Text=Gas-Brennwertkessel", Bericht)
             Assert.Contains(".ZonenList[1].Nettoflaeche=120", Bericht)
+            ' Each zone's choices print as the zone screen names them, its mean U-values as stored.
+            With Global.Start.My.MySettingsProperty.Settings
+                Assert.Contains(".ZonenList[0].Nachtabschaltung=" & MySprache(.Beschriftung_Nachtabschaltung_Nutzungstage_2), Bericht)
+                Assert.Contains(".ZonenList[0].Fensterlueftung_Art=" & MySprache(.Beschriftung_Fensterlueftung_Art_2), Bericht)
+                Assert.Contains(".ZonenList[0].Windabschirmungsklasse=" & MySprache(.Beschriftung_Windabschirmungsklasse_3), Bericht)
+                Assert.Contains(".ZonenList[0].Einstufung_der_Dichtheit=" & MySprache(.Beschriftung_Einstufung_der_Dichtheit_4), Bericht)
+                Assert.Contains(".ZonenList[1].Nachtabschaltung_WE=" & MySprache(.Beschriftung_Nachtabschaltung_Nicht_Nutzungstage_3), Bericht)
+            End With
+            Assert.Contains(".ZonenList[0].U_Durchschnitt_Opake_vorh=0,28", Bericht)
+            Assert.Contains(".ZonenList[0].U_Durchschnitt_Opake_zul=0,35", Bericht)
+            Assert.Contains(".ZonenList[0].U_Durchschnitt_KfW_55_Transparent_zul=1,1", Bericht)
+            Assert.Contains(".ZonenList[1].U_Durchschnitt_Lichtband_Prozent=87,5", Bericht)
+            Assert.Contains(".NutzungsrandbedingungenList[0].Bezeichnung=Einzelbuero", Bericht)
+            Assert.Contains(".NutzungsrandbedingungenList[0].Taegliche_Nutzungszeit_von=7", Bericht)
+            Assert.Contains(".NutzungsrandbedingungenList[1].Luftvolumenstrom_flaechenbezogen=2,5", Bericht)
             Assert.DoesNotContain(".ZonenList[2]", Bericht)
             ' A system's area is the net area of the active zones it serves.
             Assert.Contains(".HeizungList[0].Flaeche=600", Bericht)

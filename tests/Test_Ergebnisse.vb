@@ -55,7 +55,7 @@ Public Class Test_Ergebnisse
         f.Auswahl_Konditonierung.SelectedIndex = 1
         Wert(f.Text_Bruttoflaeche, Netto * 1.1D)
         Wert(f.Text_Nettoflaeche, Netto)
-        Wert(f.Text_Nutzflaeche, Netto)
+        Wert(f.Text_Nutzflaeche, Netto * 0.8D)
         Wert(f.Text_Bruttovolumen, Volumen * 1.3D)
         Wert(f.Text_Lueftungsvolumen, Volumen)
         f.Auswahl_Heizung_1.SelectedIndex = 1
@@ -157,6 +157,12 @@ Public Class Test_Ergebnisse
             Dim Liste = Zeilen(Fenster, Fenster.ListView_Ergebnisse)
             Assert.Contains(Liste, Function(z) z.Contains(FormatNumber(VB_Allgemein.Bewertung.Q_p_vorh_Jahr, 2)))
             Assert.Contains(Liste, Function(z) z.Contains(FormatNumber(VB_Allgemein.Bewertung.Q_p_zul_Jahr, 2)))
+            ' The per-m² rows divide by the net floor area, as the rating does, not by the useful area.
+            With VB_Allgemein.Nichtwohnbau
+                Assert.Equal(.Q_p.Jahr / .Gesamtnettoflaeche, VB_Allgemein.Bewertung.Q_p_vorh_Jahr, 2)
+                Assert.Contains(MySprache(Global.Start.My.MySettingsProperty.Settings.Beschriftung_Primaerenergie) & "||" & FormatNumber(VB_Allgemein.Bewertung.Q_p_vorh_Jahr, 2) & "|kWh/m²a", Liste)
+                Assert.Contains(MySprache(Global.Start.My.MySettingsProperty.Settings.Beschriftung_CO2) & "||" & FormatNumber(VB_Allgemein.Bewertung.CO2_vorh_Jahr, 2) & "|kg/(m²a)", Liste)
+            End With
         Finally
             Uhr.Stop()
         End Try
@@ -233,7 +239,7 @@ Public Class Test_Ergebnisse
         f.Auswahl_Konditonierung.SelectedIndex = 1
         Wert(f.Text_Bruttoflaeche, 750)
         Wert(f.Text_Nettoflaeche, 680)
-        Wert(f.Text_Nutzflaeche, 680)
+        Wert(f.Text_Nutzflaeche, 0)
         Wert(f.Text_Bruttovolumen, 2700)
         Wert(f.Text_Lueftungsvolumen, 2040)
         f.Button_OK.PerformClick()
@@ -248,6 +254,8 @@ Public Class Test_Ergebnisse
         Dim Fenster As New Form_Projekt_18599_NWB_EZM_Ergebnisse()
         Dim Liste = Zeilen(Fenster, Fenster.ListView_Ergebnisse)
         Assert.Contains(Liste, Function(z) z.Contains(FormatNumber(VB_Allgemein.Bewertung.Q_p_vorh_Jahr, 2)))
+        ' With the useful area left 0 the per-m² row still divides by the net floor area.
+        Assert.Contains(MySprache(Global.Start.My.MySettingsProperty.Settings.Beschriftung_Primaerenergie) & "||" & FormatNumber(VB_Allgemein.Bewertung.Q_p_vorh_Jahr, 2) & "|kWh/m²a", Liste)
     End Sub
 
     ''' <summary>

@@ -99,7 +99,28 @@ Partial Public Class Form_Projekt_18599_NWB_Drucken_LL
             Next
 
             For Each Nr As Single In Profile
-                .NutzungsrandbedingungenList.Add(New Class_Druck_Nutzungsrandbedingungen(VB_Zonen_Nutzungsprofil(Nr).Bezeichnung, VB_Zonen_Nutzungsprofil(Nr).Nummer_2018))
+                With VB_Zonen_Nutzungsprofil(Nr)
+                    Druck_18599_NWB(0).NutzungsrandbedingungenList.Add(New Class_Druck_Nutzungsrandbedingungen(.Bezeichnung, .Nummer_2018,
+                        .Taegliche_Nutzungszeit_von.ToString, .Taegliche_Nutzungszeit_bis.ToString, .Jaehrliche_Nutzungstage.ToString,
+                        .Jaehrliche_Nutzungsstunden_Tag.ToString, .Jaehrliche_Nutzungsstunden_Nacht.ToString,
+                        .Taegliche_Betriebszeit_RLT_von.ToString, .Taegliche_Betriebszeit_RLT_bis.ToString,
+                        .Jaehrliche_Betriebstage_RLT_Kuehlung_Heizung.ToString, .Taegliche_Betriebszeit_Heizung_von.ToString,
+                        .Taegliche_Betriebszeit_Heizung_bis.ToString, .Raum_Solltemperatur_Heizung.ToString, .Raum_Solltemperatur_Kuehlung.ToString,
+                        .Minimaltemperatur_Auslegung_Heizung.ToString, .Maximaltemperatur_Auslegung_Kuehlung.ToString,
+                        .Temperaturabsenkung_reduzierter_Betrieb.ToString, .Feuchteanforderung.ToString,
+                        .Luftvolumenstrom_personenbezogen.ToString, .Luftvolumenstrom_flaechenbezogen.ToString,
+                        .Luftvolumenstrom_Luftwechsel_von.ToString, .Luftvolumenstrom_Luftwechsel_bis.ToString,
+                        .Luftvolumenstrom_Luftwechsel_Luft_von.ToString, .Luftvolumenstrom_Luftwechsel_Luft_bis.ToString,
+                        .Wartungswert_der_Beleuchtung_erforderlich.ToString, .Hoehe_der_Nutzebene.ToString, .Minderungsfaktor.ToString,
+                        .relative_Abwesenheit.ToString, .Raumindex.ToString, .Minderungsfaktor_Betriebszeit.ToString,
+                        .Belegungsdichte_gering.ToString, .Belegungsdichte_mittel.ToString, .Belegungsdichte_hoch.ToString,
+                        .Intern_Personen_Vollnutzung.ToString, .Intern_Personen_tief.ToString, .Intern_Personen_mittel.ToString,
+                        .Intern_Personen_hoch.ToString, .Intern_Waermezufuhr_Personen_tief.ToString, .Intern_Waermezufuhr_Personen_mittel.ToString,
+                        .Intern_Waermezufuhr_Personen_hoch.ToString, .Intern_Arbeitshilfen_Vollnutzung.ToString, .Intern_Arbeitshilfen_tief.ToString,
+                        .Intern_Arbeitshilfen_mittel.ToString, .Intern_Arbeitshilfen_hoch.ToString, .Intern_Waermezufuhr_Arbeitshilfen_tief.ToString,
+                        .Intern_Waermezufuhr_Arbeitshilfen_mittel.ToString, .Intern_Waermezufuhr_Arbeitshilfen_hoch.ToString,
+                        .DIN, .keine_Kuehlfunktion_Referenzgebaeude))
+                End With
             Next
 
             For i As Integer = 1 To VB_Anzahl_Anlage_Beleuchtung
@@ -147,6 +168,12 @@ Partial Public Class Form_Projekt_18599_NWB_Drucken_LL
         Return Flaeche
     End Function
 
+    ''' <summary>
+    ''' One zone as the zone screen holds it. The choices print as the screen names them; the
+    ''' mean U-values and their texts are those the calculation stored in the zone, the KfW
+    ''' levels from its BEG values of the same level (the zone overview shows them so). The zone
+    ''' holds no value for Charakteristisch_ueber_Gebaeude, which stays False.
+    ''' </summary>
     Private Function Zone_anmelden(ByVal z As Integer) As Class_Druck_Zonen
         With VB_Zonen(z)
             Return New Class_Druck_Zonen(.Bezeichnung, VB_Zonen_Nutzungsprofil(.Nutzungsprofil_Normal_Nr).Bezeichnung,
@@ -158,15 +185,33 @@ Partial Public Class Form_Projekt_18599_NWB_Drucken_LL
                 VB_Warmwasser(.Warmwasser_Nr(4)).Bezeichnung, VB_Heizung(.Heizung_Nr(0)).Bezeichnung,
                 VB_Heizung(.Heizung_Nr(1)).Bezeichnung, VB_Heizung(.Heizung_Nr(2)).Bezeichnung,
                 VB_Heizung(.Heizung_Nr(3)).Bezeichnung, VB_Heizung(.Heizung_Nr(4)).Bezeichnung,
-                VB_Luftaufbereitung(.Luftaufbereitung_Nr).Bezeichnung, VB_Klima(.Klima_Nr).Bezeichnung, "", "", "",
-                "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "",
+                VB_Luftaufbereitung(.Luftaufbereitung_Nr).Bezeichnung, VB_Klima(.Klima_Nr).Bezeichnung,
+                .Beleuchtung_WE_eingeschaltet.ToString, .Warmwasser_WE_eingeschaltet.ToString, .Heizung_WE_eingeschaltet.ToString,
+                .Luftaufbereitung_WE_eingeschaltet.ToString, .Klima_WE_eingeschaltet.ToString,
+                String_Zone_Nachtabschaltung_Nutzungstage(.Nachtabschaltung_Nutzungstage),
+                String_Zone_Nachtabschaltung_Nicht_Nutzungstage(.Nachtabschaltung_Nicht_Nutzungstage),
+                String_Zone_Fensterlueftung_Art(.Fensterlueftung_Art), String_Zone_Windabschirmungsklasse(.Windabschirmungsklasse),
+                String_Zone_Einstufung_der_Dichtheit(.Einstufung_der_Dichtheit), .Nutzungsprofil_Warmwasser.Bezeichnung,
+                String_Zone_RichtwerteWW_Bezug(.RichtwerteWW_Bezug), .Nutzungsprofil_Warmwasser.Nutzungsbezogen_Art.ToString,
+                .U_Durchschnitt_Opake_Text, .U_Durchschnitt_Transparent_Text, .U_Durchschnitt_Lichtband_Text,
+                .U_Durchschnitt_BEG_100_Opake_Text, .U_Durchschnitt_BEG_70_Opake_Text, .U_Durchschnitt_BEG_55_Opake_Text, .U_Durchschnitt_BEG_40_Opake_Text,
+                .U_Durchschnitt_BEG_100_Transparent_Text, .U_Durchschnitt_BEG_70_Transparent_Text, .U_Durchschnitt_BEG_55_Transparent_Text, .U_Durchschnitt_BEG_40_Transparent_Text,
+                .U_Durchschnitt_BEG_100_Lichtband_Text, .U_Durchschnitt_BEG_70_Lichtband_Text, .U_Durchschnitt_BEG_55_Lichtband_Text, .U_Durchschnitt_BEG_40_Lichtband_Text,
                 z, .Bruttoflaeche, .Nettoflaeche, .Nutzflaeche, .Bruttovolumen, .Lueftungsvolumen, .Bauart_Wert,
-                .Laenge, .Breite, .Hoehe, .Geschosse, .Sohlenumfang, .Einstufung_der_Dichtheit_Wert, 0, 0, 0, 0, 0,
-                0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0,
+                .Laenge, .Breite, .Hoehe, .Geschosse, .Sohlenumfang, .Einstufung_der_Dichtheit_Wert,
+                .U_Durchschnitt_Opake_zul, .U_Durchschnitt_Opake_vorh, .U_Durchschnitt_Opake_Prozent,
+                .U_Durchschnitt_Transparent_zul, .U_Durchschnitt_Transparent_vorh, .U_Durchschnitt_Transparent_Prozent,
+                .U_Durchschnitt_Lichtband_zul, .U_Durchschnitt_Lichtband_vorh, .U_Durchschnitt_Lichtband_Prozent,
+                .U_Durchschnitt_BEG_100_Opake_zul, .U_Durchschnitt_BEG_100_Opake_Prozent, .U_Durchschnitt_BEG_70_Opake_zul, .U_Durchschnitt_BEG_70_Opake_Prozent,
+                .U_Durchschnitt_BEG_55_Opake_zul, .U_Durchschnitt_BEG_55_Opake_Prozent, .U_Durchschnitt_BEG_40_Opake_zul, .U_Durchschnitt_BEG_40_Opake_Prozent,
+                .U_Durchschnitt_BEG_100_Transparent_zul, .U_Durchschnitt_BEG_100_Transparent_Prozent, .U_Durchschnitt_BEG_70_Transparent_zul, .U_Durchschnitt_BEG_70_Transparent_Prozent,
+                .U_Durchschnitt_BEG_55_Transparent_zul, .U_Durchschnitt_BEG_55_Transparent_Prozent, .U_Durchschnitt_BEG_40_Transparent_zul, .U_Durchschnitt_BEG_40_Transparent_Prozent,
+                .U_Durchschnitt_BEG_100_Lichtband_zul, .U_Durchschnitt_BEG_100_Lichtband_Prozent, .U_Durchschnitt_BEG_70_Lichtband_zul, .U_Durchschnitt_BEG_70_Lichtband_Prozent,
+                .U_Durchschnitt_BEG_55_Lichtband_zul, .U_Durchschnitt_BEG_55_Lichtband_Prozent, .U_Durchschnitt_BEG_40_Lichtband_zul, .U_Durchschnitt_BEG_40_Lichtband_Prozent,
                 .Flaeche_Volumen_durch_Raum, False, .Beleuchtung_Nr > 0, .Warmwasser_Nr(0) > 0,
                 .Warmwasser_Nr(1) > 0, .Warmwasser_Nr(2) > 0, .Warmwasser_Nr(3) > 0, .Warmwasser_Nr(4) > 0,
                 .Heizung_Nr(0) > 0, .Heizung_Nr(1) > 0, .Heizung_Nr(2) > 0, .Heizung_Nr(3) > 0, .Heizung_Nr(4) > 0,
-                .Luftaufbereitung_Nr > 0, .Klima_Nr > 0, .Fassaden_Wind, .Dichtheitspruefung_erfolgt, False)
+                .Luftaufbereitung_Nr > 0, .Klima_Nr > 0, .Fassaden_Wind, .Dichtheitspruefung_erfolgt, .RichtwerteWW_Bezug = 0)
         End With
     End Function
 

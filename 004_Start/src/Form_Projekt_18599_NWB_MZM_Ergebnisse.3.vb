@@ -275,14 +275,14 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Ergebnisse
         Dim Gebaeude() As VarNichtwohnbau_und_Wohnbau = {VB_Allgemein.Nichtwohnbau, VB_Allgemein.Nichtwohnbau_Referenzgebaeude}
         For Gruppe As Integer = 0 To 1
             With Gebaeude(Gruppe)
-                ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Primaerenergie), .Q_p.Jahr / .Gesamtnutzflaeche, "kWh/m²a", Gruppe, 2))
+                ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Primaerenergie), .Q_p.Jahr / .Gesamtnettoflaeche, "kWh/m²a", Gruppe, 2))
                 ListView_Ergebnisse.Items.Add(ListViewItem("", .Q_p.Jahr, "kWh/a", Gruppe, 2))
-                ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", .Q_f_BW.Jahr / .Gesamtnutzflaeche, "kWh/m²a", Gruppe, 2))
+                ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", .Q_f_BW.Jahr / .Gesamtnettoflaeche, "kWh/m²a", Gruppe, 2))
                 ListView_Ergebnisse.Items.Add(ListViewItem("", .Q_f_BW.Jahr, "kWh/a", Gruppe, 2))
-                ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Heizwert) & ")", .Q_f_HW.Jahr / .Gesamtnutzflaeche, "kWh/m²a", Gruppe, 2))
+                ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Heizwert) & ")", .Q_f_HW.Jahr / .Gesamtnettoflaeche, "kWh/m²a", Gruppe, 2))
                 ListView_Ergebnisse.Items.Add(ListViewItem("", .Q_f_HW.Jahr, "kWh/a", Gruppe, 2))
                 ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_HT_vorh), .HT_vorh, "W/(m²K)", Gruppe, 3))
-                ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_CO2), .CO2 / .Gesamtnutzflaeche, "kg/(m²a)", Gruppe, 2))
+                ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_CO2), .CO2 / .Gesamtnettoflaeche, "kg/(m²a)", Gruppe, 2))
             End With
         Next
         ListView_Ergebnisse.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Primaerenergie_vorh), VB_Allgemein.Bewertung.Q_p_vorh_Jahr, "kWh/m²a", 2, 2))
