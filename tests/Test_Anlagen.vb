@@ -55,10 +55,18 @@ Public Class Test_Anlagen
         Next
     End Sub
 
+    ''' <summary>Each detail-value field of the distribution stays greyed until its box is ticked.</summary>
+    Private Shared Sub Detailwerte_der_Verteilung_gesperrt(f As Form)
+        Dim Felder = f.GetType().GetProperties(BindingFlags.NonPublic Or BindingFlags.Instance).Where(Function(p) p.Name.StartsWith("Text_Detailwert_Verteilung_")).Select(Function(p) CType(p.GetValue(f), Control)).ToList()
+        Assert.Equal(14, Felder.Count)
+        Assert.All(Felder, Sub(c) Assert.False(c.Enabled, c.Name))
+    End Sub
+
     <Fact>
     Public Sub Heizung_4701_Herstellerdaten_uebernehmen_speichern_laden_berechnen()
         Dim f As New Form_Anlage_4701_10_Heizung_Detail()
         f.Show()
+        Detailwerte_der_Verteilung_gesperrt(f)
         Feld(Of TextBox)(f, "Text_Bezeichnung").Text = "Erdwärme EG"
         ' A unit of the manufacturer tree: Thermia Diplomat in the 35/28 brine group.
         Dim Baum = Feld(Of TreeView)(f, "TreeView_Erzeuger_Herstellerdatenbank_Detail")
@@ -120,6 +128,7 @@ Public Class Test_Anlagen
         Code_waehlen(Feld(Of ComboBox)(f, "Auswahl_Erzeugung_Erzeuger_3"), 1)
         Assert.True(Tabs("Detailwerte3").Visible)
 
+        Detailwerte_der_Verteilung_gesperrt(f)
         Dim Strang = Feld(Of CheckBox)(f, "Check_Detailwert_Verteilung_Strangleitung_Laenge")
         Strang.Checked = True
         Feld(Of NumericUpDown)(f, "Text_Detailwert_Verteilung_Strangleitung_Laenge").Value = 25

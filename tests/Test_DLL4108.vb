@@ -155,15 +155,37 @@ Public Class Test_DLL4108
         Assert.Equal(63.6 * 0.1 * 150, Q.EE_Klasse_Q_Solarthermie, 0)
     End Sub
 
-    ' A generator code without a standard value is flagged instead of giving a figure.
+    ' Each kind of generator that the lists offer has its figure and its auxiliary-energy rule:
+    ' heating 97 electric and 99 gas room heater without auxiliary energy; hot water (method 2,
+    ' 150 m²) existing oil boiler with burner exchange, low-temperature and condensing boilers,
+    ' heat pump and gas water heater with 0.3 + 30/150, district heating and electric without.
     <Fact>
-    Public Sub Heizung_4701_10_unbekannter_Erzeuger_meldet_Fehler()
-        Dim H As Var4701Heizung = Heizung_Hersteller_Verluste()
-        H.q_h_g_Erzeuger_1 = 999
+    Public Sub Erzeuger_4701_10_der_Auswahllisten_haben_Aufwandszahl_und_Hilfsenergie()
+        For Each Fall As Double() In {New Double() {97, 1, 0}, New Double() {99, 1.35, 0}}
+            Dim H As Var4701Heizung = Heizung_Hersteller_Verluste()
+            H.q_h_g_Erzeuger_1 = Fall(0)
+            Dim Q As VarHeizung4701Ergebnisse = Heizung_Rechnen(H)
+            Assert.Equal(Fall(1), Q.e_H_g_1, 4)
+            Assert.Equal(63.6 * Fall(1) * 1.1, Q.q_H_P, 3)
+            Assert.Equal(0.8 + Fall(2), Q.q_H_HE_E, 3)
+            Assert.False(Q.Fehler_q_H_g)
+        Next
 
-        Dim Q As VarHeizung4701Ergebnisse = Heizung_Rechnen(H)
-        Assert.True(Q.Fehler_q_H_g)
-        Assert.Equal(0, Q.q_H_E_1, 4)
+        Dim Warmwasser As New Class_4701_Warmwasser
+        Warmwasser.Konstante = Konstante()
+        For Each Fall As Double() In {New Double() {48, 1.6, 0.5}, New Double() {61, 1.27, 0.5}, New Double() {73, 1.16, 0.5}, New Double() {82, 0.41, 0.5}, New Double() {99, 1.3, 0.5}, New Double() {90, 1.14, 0}, New Double() {98, 1, 0}}
+            Dim Ergebnisse As New VarWohnbauErgebnisse
+            ReDim Ergebnisse.Q_W(0)
+            Ergebnisse.Q_W(0).Nutzflaeche = 150
+            Dim W As New Var4701Warmwasser
+            W.q_tw_g_verfahren = 2
+            W.q_tw_g_Erzeuger_1 = Fall(0)
+            With Warmwasser.Berechnung_q_TW_g(W, Ergebnisse, 0).Q_W(0)
+                Assert.Equal(Fall(1), .e_TW_g_1, 4)
+                Assert.Equal(Fall(2), .q_TW_g_HE_1, 4)
+                Assert.False(.Fehler_q_TW_g)
+            End With
+        Next
     End Sub
 
 End Class

@@ -88,7 +88,7 @@ Partial Public Class Class_4701_Heizung
             Case 10 : Return 0.31                       ' Wärmepumpe Luft/Wasser 35/28
             Case 11 : Return 0.33                       ' Wärmepumpe Abluft/Wasser 55/45
             Case 12 : Return 0.29                       ' Wärmepumpe Abluft/Wasser 35/28
-            Case 13, 14, 95, 96 : Return 1              ' elektrische Direkt- und Speicherheizung
+            Case 13, 14, 95, 96, 97 : Return 1          ' elektrische Direkt- und Speicherheizung
             Case 20, 90 : Return 1.01                   ' Fern-/Nahwärme
             Case 24 : Return 1.4                        ' Einzelfeuerstelle
             Case 26 : Return 1.4                        ' Biomasse Stückholz
@@ -104,7 +104,7 @@ Partial Public Class Class_4701_Heizung
             Case 80, 81 : Return 0.3                    ' Bestands-Wärmepumpe Wasser/Wasser
             Case 82, 83 : Return 0.35                   ' Bestands-Wärmepumpe Erdreich/Wasser
             Case 84, 85 : Return 0.45                   ' Bestands-Wärmepumpe Luft/Wasser
-            Case 100 To 104 : Return 1.35               ' Gasraumheizer, Ölöfen
+            Case 99 To 104 : Return 1.35                ' Gasraumheizer, Ölöfen
             Case 105, 106 : Return 1.6                  ' Kachelofen, Kohleofen
             Case Else
                 Fehler = True
@@ -119,7 +119,7 @@ Partial Public Class Class_4701_Heizung
     ''' </summary>
     Private Function Hilfsenergie_Erzeuger(ByVal Erzeuger As Single, ByVal Nutzflaeche As Single) As Single
         Select Case Erzeuger
-            Case 13, 14, 20, 24, 90, 95, 96, 100 To 106 : Return 0
+            Case 13, 14, 20, 24, 90, 95 To 97, 99 To 106 : Return 0
             Case Else : Return 0.5 + 50 / Nutzflaeche
         End Select
     End Function

@@ -59,7 +59,7 @@ Partial Public Class Class_4701_Warmwasser
             ' the area, 0.3 + 30 / A_N (150 m² gives 0.5); electric heaters and district heating
             ' need none.
             Select Case Warmwasser.q_tw_g_Erzeuger_1
-                Case 15, 16, 17, 19 : .q_TW_g_HE_1 = 0
+                Case 15, 16, 17, 19, 90, 98 : .q_TW_g_HE_1 = 0
                 Case Else : .q_TW_g_HE_1 = 0.3 + 30 / .Nutzflaeche
             End Select
         End With
@@ -68,7 +68,11 @@ Partial Public Class Class_4701_Warmwasser
 
     ''' <summary>
     ''' Standard expenditure figure of the hot-water generator type (codes 0 to 26 new systems,
-    ''' 30 to 47 existing boilers). An unknown code gives 0 and sets Fehler.
+    ''' 30 to 99 existing systems). Existing systems follow the kind and age of their caption; the
+    ''' codes from 72 on without a caption of their own follow the order of the list and the same
+    ''' codes of the heating list: 72, 73 the oil condensing boilers after 1978, 80 to 85 heat
+    ''' pumps, 90 district heating, 98 electric, 78 and 99 gas water heaters. An unknown code
+    ''' gives 0 and sets Fehler.
     ''' </summary>
     Private Function Aufwandszahl_Erzeuger(ByVal Erzeuger As Single, ByRef Fehler As Boolean) As Single
         Select Case Erzeuger
@@ -78,7 +82,7 @@ Partial Public Class Class_4701_Warmwasser
             Case 2, 4 : Return 1.14                 ' Brennwertkessel, Kombikessel Brennwert
             Case 18 : Return 1.12                   ' Brennwertkessel verbessert
             Case 26 : Return 1.1                    ' Kombikessel Brennwert DL
-            Case 5 : Return 1.3                     ' Gas-Speicherwassererwärmer
+            Case 5, 78, 99 : Return 1.3             ' Gas-Speicherwassererwärmer
             Case 6 : Return 0.3                     ' Heizungs-Wärmepumpe Wasser/Wasser
             Case 7 : Return 0.34                    ' Heizungs-Wärmepumpe Sole/Wasser
             Case 8 : Return 0.42                    ' Heizungs-Wärmepumpe Luft/Wasser
@@ -87,13 +91,18 @@ Partial Public Class Class_4701_Warmwasser
             Case 11 : Return 0.4                    ' TW-Wärmepumpe Abluft/Zuluft
             Case 12 : Return 0.45                   ' mit WÜT 0,6
             Case 13 : Return 0.5                    ' mit WÜT 0,8
-            Case 15, 16, 17 : Return 1              ' Elektro-Speicher, Durchlauferhitzer
-            Case 19 : Return 1.14                   ' Fern-/Nahwärme
+            Case 15, 16, 17, 98 : Return 1          ' Elektro-Speicher, Durchlauferhitzer
+            Case 19, 90 : Return 1.14               ' Fern-/Nahwärme
             Case 22 : Return 1.6                    ' Biomasse Stückholz
             Case 23, 24 : Return 1.45               ' Biomasse Pellets
-            Case 30, 33, 36, 39, 42, 45 : Return 1.6  ' Bestandskessel vor 1978
-            Case 31, 34, 37, 40, 43, 46 : Return 1.5  ' Bestandskessel 1978-1986
-            Case 32, 35, 38, 41, 44, 47 : Return 1.4  ' Bestandskessel 1987-1994
+            Case 30, 33, 36, 39, 42, 45, 48 : Return 1.6  ' Bestandskessel vor 1978
+            Case 31, 34, 37, 40, 43, 46, 49 : Return 1.5  ' Bestandskessel 1978-1986
+            Case 32, 35, 38, 41, 44, 47, 50 : Return 1.4  ' Bestandskessel 1987-1994
+            Case 51 To 67 : Return 1.27             ' NT-Bestandskessel, NT-Umlaufwasserheizer
+            Case 68 To 73 : Return 1.16             ' Brennwert-Bestandskessel
+            Case 80, 81 : Return 0.36               ' Bestands-Wärmepumpe Wasser/Wasser
+            Case 82, 83 : Return 0.41               ' Bestands-Wärmepumpe Erdreich/Wasser
+            Case 84, 85 : Return 0.5                ' Bestands-Wärmepumpe Luft/Wasser
             Case Else
                 Fehler = True
                 Return 0

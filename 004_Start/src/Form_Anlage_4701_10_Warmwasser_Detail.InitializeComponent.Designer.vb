@@ -454,6 +454,21 @@ Partial Class Form_Anlage_4701_10_Warmwasser_Detail
         Zeile(Me.Frame_Verteilung_Detailwerte_Stichleitungen, Me.Label_Detailwert_Verteilung_Stichleitung_Waermedurchgangskoeffizient, Me.Check_Detailwert_Verteilung_Stichleitung_Waermedurchgangskoeffizient, Me.Text_Detailwert_Verteilung_Stichleitung_Waermedurchgangskoeffizient, Me.Label58, Me.Vorgabe_Detailwert_Verteilung_Stichleitung_Waermedurchgangskoeffizient)
         Zeile(Me.Frame_Verteilung_Detailwerte_Stichleitungen, Me.Label_Detailwert_Verteilung_Stichleitung_mittl_Umgebungstemperatur, Me.Check_Detailwert_Verteilung_Stichleitung_mittl_Umgebungstemperatur, Me.Text_Detailwert_Verteilung_Stichleitung_mittl_Umgebungstemperatur, Me.Label57, Me.Vorgabe_Detailwert_Verteilung_Stichleitung_mittl_Umgebungstemperatur)
         Zeile(Me.Frame_Verteilung_Detailwerte_Stichleitungen, Me.Label_Detailwert_Verteilung_Stichleitung_Waermeverlustfaktor, Me.Check_Detailwert_Verteilung_Stichleitung_Waermeverlustfaktor, Me.Text_Detailwert_Verteilung_Stichleitung_Waermeverlustfaktor, Me.Label53, Me.Vorgabe_Detailwert_Verteilung_Stichleitung_Waermeverlustfaktor)
+        'Ein Feld der Detailwerte der Verteilung bleibt gesperrt, bis sein Häkchen gesetzt ist (so hält es dessen CheckedChanged).
+        Me.Text_Detailwert_Verteilung_Leistungsaufnahme.Enabled = False
+        Me.Text_Detailwert_Verteilung_Laufzeit.Enabled = False
+        Me.Text_Detailwert_Verteilung_Horizontal_Laenge.Enabled = False
+        Me.Text_Detailwert_Verteilung_Horizontal_Waermedurchgangskoeffizient.Enabled = False
+        Me.Text_Detailwert_Verteilung_Horizontal_mittl_Umgebungstemperatur.Enabled = False
+        Me.Text_Detailwert_Verteilung_Horizontal_Waermeverlustfaktor.Enabled = False
+        Me.Text_Detailwert_Verteilung_Strangleitung_Laenge.Enabled = False
+        Me.Text_Detailwert_Verteilung_Strangleitung_Waermedurchgangskoeffizient.Enabled = False
+        Me.Text_Detailwert_Verteilung_Strangleitung_mittl_Umgebungstemperatur.Enabled = False
+        Me.Text_Detailwert_Verteilung_Strangleitung_Waermeverlustfaktor.Enabled = False
+        Me.Text_Detailwert_Verteilung_Stichleitung_Laenge.Enabled = False
+        Me.Text_Detailwert_Verteilung_Stichleitung_Waermedurchgangskoeffizient.Enabled = False
+        Me.Text_Detailwert_Verteilung_Stichleitung_mittl_Umgebungstemperatur.Enabled = False
+        Me.Text_Detailwert_Verteilung_Stichleitung_Waermeverlustfaktor.Enabled = False
         Zeile(Me.Frame_Verteilung_Herstellerwerte, Me.Label_Verteilung_Herstellerwerte_Verlust, Me.Text_Verteilung_Herstellerwerte_Verlust, Me.Label2)
         Zeile(Me.Frame_Verteilung_Herstellerwerte, Me.Label_Verteilung_Herstellerwerte_Gutschrift, Me.Text_Verteilung_Herstellerwerte_Gutschrift, Me.Label15)
         Zeile(Me.Frame_Verteilung_Herstellerwerte, Me.Label_Verteilung_Herstellerwerte_Hilfsenergie, Me.Text_Verteilung_Herstellerwerte_Hilfsenergie, Me.Label4)
