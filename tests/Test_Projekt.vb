@@ -265,6 +265,23 @@ Public Class Test_Projekt
     End Sub
 
     <Fact>
+    Public Sub Randbedingungen_18599_listen_und_behalten_BEG_2022_bis_2024()
+        Using P As New Laufendes_Programm(91)
+            P.Werkzeug("Menue_Randbedingungen_4108")
+            P.Klick(P.Fenster(Of Form_Allgemeines_WB_18599)(), "Button_OK")
+            Assert.Equal(11, VB_Allgemein.Wohnbau_18599.Foerderbedingungen)
+
+            P.Werkzeug("Menue_Randbedingungen_4108")
+            Dim Fm = P.Fenster(Of Form_Allgemeines_WB_18599)()
+            Dim Liste = CType(Laufendes_Programm.Feld(Fm, "Auswahl_Foerderbedingungen"), ComboBox)
+            Assert.Equal(11, Liste.SelectedIndex)
+            Liste.SelectedIndex = 9
+            P.Klick(Fm, "Button_OK")
+            Assert.Equal(9, VB_Allgemein.Wohnbau_18599.Foerderbedingungen)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Primaerenergiefaktor_wird_am_gewaehlten_Energietraeger_geaendert()
         Using P As New Laufendes_Programm(91)
             P.Werkzeug("Menue_Primaerenergiefaktoren_4108")
@@ -320,6 +337,45 @@ Public Class Test_Projekt
             Assert.Equal("Labor", VB_Zonen_Nutzungsprofil(4).Bezeichnung)
             Assert.True(VB_Zonen_Nutzungsprofil(4).Aktiv)
             Assert.Equal("Gruppenbüro", VB_Zonen_Nutzungsprofil(2).Bezeichnung)
+        Finally
+            File.WriteAllBytes(Datei, Vorher)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Kopiertes_Normprofil_wird_bearbeitet_gespeichert_und_wieder_geoeffnet()
+        Dim Datei = Path.Combine(My.Application.Info.DirectoryPath, "Daten", "Nutzungsprofile.xml")
+        Dim Vorher = File.ReadAllBytes(Datei)
+        Try
+            Using P As New Laufendes_Programm(90)
+                P.Werkzeug("Menue_DB_Nutzungsprofile_18599")
+                Dim Fm = P.Fenster(Of Form_Allgemeines_Nutzungsprofile_Uebersicht)()
+                P.Warten(500)
+                Dim Tabelle = CType(Laufendes_Programm.Feld(Fm, "FlexGrid"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                Tabelle.Row = 1
+                Knopf(Fm, "MenuKopieren").PerformClick()
+                Tabelle.Row = 44
+                P.Antworten.Enqueue("Yes")
+                Knopf(Fm, "MenuEinfuegen").PerformClick()
+                P.Warten(300)
+
+                Knopf(Fm, "MenuBearbeiten").PerformClick()
+                P.Warten(300)
+                Dim Detail = P.Fenster(Of Form_Allgemeines_Nutzungsprofile_Detail)()
+                P.Eingeben(Detail, "Text_Bezeichnung=Einzelbüro Nord", "Text_Raum_Solltemperatur_Heizung=22")
+                P.Klick(Detail, "Button_OK")
+                Knopf(Fm, "MenuNutzungsprofile").PerformClick()
+                Variablen_Nutzungsprofil_Neu(1, VB_Anzahl_Nutzungsprofil)
+                Nutzungsprofile_XML_Laden()
+
+                Knopf(Fm, "MenuBearbeiten").PerformClick()
+                P.Warten(300)
+                Detail = P.Fenster(Of Form_Allgemeines_Nutzungsprofile_Detail)()
+                Assert.Equal("Einzelbüro Nord", Laufendes_Programm.Feld(Detail, "Text_Bezeichnung").Text)
+                Assert.Equal("22,00", Laufendes_Programm.Feld(Detail, "Text_Raum_Solltemperatur_Heizung").Text)
+                Assert.Equal("A3", Laufendes_Programm.Feld(Detail, "Combo_Klimakennwerttabelle_1_2023").Text)
+                Assert.Single(P.Meldungen)
+            End Using
         Finally
             File.WriteAllBytes(Datei, Vorher)
         End Try

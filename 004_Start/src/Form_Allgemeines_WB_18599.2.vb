@@ -136,7 +136,7 @@ Partial Public Class Form_Allgemeines_WB_18599
             ' below. Each case then moves the selection to the last entry it added.
             Auswahl_Foerderbedingungen.SelectedIndex = 6
 
-            ' Cases 2024 and 2025 add the same five entries and select the same last one. Case
+            ' Cases 2024 and 2026 add the same five entries and select the same last one. Case
             ' 2023 adds only two and selects index 8.
             Select Case VB_Version.fuer_welche_GEG
                 Case 2023
@@ -159,7 +159,7 @@ Partial Public Class Form_Allgemeines_WB_18599
                     VB6.SetItemData(Auswahl_Foerderbedingungen, 11, 11)
                     Auswahl_Foerderbedingungen.SelectedIndex = 11
 
-                Case 2025
+                Case 2026
                     Auswahl_Foerderbedingungen.Items.Add(MySprache(My.Settings.Beschriftung_BEG_WB_Foerderbedingungen_1))
                     VB6.SetItemData(Auswahl_Foerderbedingungen, 7, 7)
                     Auswahl_Foerderbedingungen.Items.Add(MySprache(My.Settings.Beschriftung_BEG_WB_Foerderbedingungen_2))
