@@ -61,7 +61,7 @@ Partial Public Class Form_Allgemeines_WB_4108
 
             ' The list grows with the edition the program is built for, and each newer edition
             ' keeps all earlier ones. For 2024 there are five entries, with codes up to 11. For
-            ' any value other than 2023, 2024 or 2025, only the three fixed entries exist.
+            ' any value other than 2023, 2024 or 2026, only the three fixed entries exist.
             Select Case VB_Version.fuer_welche_GEG
                 Case 2023
                     Auswahl_Energieeinsparverordnung.Items.Add(MySprache(My.MySettings.Default.Beschriftung_Gebaeudeenergiegesetz) & " 2023 - vom 08.07.2022")
@@ -154,7 +154,7 @@ Partial Public Class Form_Allgemeines_WB_4108
 
 
             ' Each case adds further funding entries, continuing position and code from 7. It then
-            ' preselects the newest one, so index 10 for 2025.
+            ' preselects the newest one, so index 10 for 2026.
             Select Case VB_Version.fuer_welche_GEG
                 Case 2023
                     Auswahl_Foerderbedingungen.Items.Add(MySprache(My.MySettings.Default.Beschriftung_BEG_WB_Foerderbedingungen_1))
