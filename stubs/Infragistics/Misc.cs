@@ -85,6 +85,14 @@ namespace Infragistics.Win.Misc
 
         public Panel ClientArea { get { return clientArea; } }
 
+        // The client area takes the panel's size at once, also while the panel's layout is
+        // suspended, so that the anchors of the controls in it count from the panel's own size.
+        protected override void OnClientSizeChanged(System.EventArgs e)
+        {
+            clientArea.Size = ClientSize;
+            base.OnClientSizeChanged(e);
+        }
+
         public Appearance Appearance
         {
             get { return appearance; }
