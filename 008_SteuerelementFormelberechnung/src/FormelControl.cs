@@ -212,10 +212,9 @@ namespace Steuerelement_Formelberechnung
                     if (Versioned.IsNumeric(RuntimeHelpers.GetObjectValue(Conversions.ToSingle(c1CalcEngine.Evaluate()))))
                     {
                         float num = Conversions.ToSingle(c1CalcEngine.Evaluate());
-                        // Only positive infinity is reported as division by zero; a negative
-                        // divisor such as "-1/0" yields negative infinity and is returned as the
-                        // result unchanged.
-                        if (num == double.PositiveInfinity)
+                        // Any infinite or undefined result, such as "1/0", "-1/0" or "0/0", is
+                        // reported as division by zero.
+                        if (float.IsInfinity(num) || float.IsNaN(num))
                         {
                             Interaction.MsgBox("Ihre Formel enthält eine 'Division durch Null'! [ " + Formel + " ]", MsgBoxStyle.OkOnly, null);
                             result = 0f;
