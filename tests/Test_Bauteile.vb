@@ -80,6 +80,12 @@ Public Class Test_Bauteile
             Dim f As New Form_Bauteil_Wand_Detail_WB_4108_18599(1)
             f.Show()
             Warten()
+            ' A formula dividing by zero gives the program's message and 0, whatever the dividend's sign.
+            For Each Formel In {"-1/0", "0/0"}
+                Formel_eingeben(f.FormelControl_Flaeche, Formel)
+                Assert.Contains("Ihre Formel enthält eine 'Division durch Null'! [ " & Formel & " ]", Meldungen)
+                Assert.Equal(0.0F, f.FormelControl_Flaeche.Wert)
+            Next
             Formel_eingeben(f.FormelControl_Flaeche, "12,5*2,75-1,5")
             Eintrag_waehlen(f.Auswahl_Himmelsrichtung, "Sued")
             f.Text_UWert.Text = "0,28"
