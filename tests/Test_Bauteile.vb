@@ -144,7 +144,7 @@ Public Class Test_Bauteile
     Public Sub Bauteilaufbau_aus_Materialdatenbank_mit_Luftschicht()
         Dim Uhr = Meldungen_beantworten()
         Try
-            VB_Version.DatenPfadVorlagen = Path.GetDirectoryName(Ordner(Path.Combine("004_Start", "src", "Material")))
+            VB_Version.DatenPfadVorlagen = Path.GetDirectoryName(Ordner(Path.Combine("Start", "src", "Material")))
             VB_Bauteilaufbauten(1).Typ = 1
             VB_Bauteilaufbauten(1).RSIWert = 0.13
             VB_Bauteilaufbauten(1).RSEWert = 0.04
