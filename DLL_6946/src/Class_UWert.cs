@@ -61,7 +61,7 @@ namespace DLL_6946
             C1 = 1;
             do
             {
-                VB_Class_Anteil[(int)Math.Round((double)(C1))] = 0;
+                VB_Class_Anteil[C1] = 0;
                 C1 += 1;
             }
             while (!(C1 > 4));
@@ -74,8 +74,8 @@ namespace DLL_6946
                 C3 = 1;
                 do
                 {
-                    VB_Class_BT_Dicke[(int)Math.Round((double)(C2)), (int)Math.Round((double)(C3))] = 0;
-                    VB_Class_BT_Lambda[(int)Math.Round((double)(C2)), (int)Math.Round((double)(C3))] = 0;
+                    VB_Class_BT_Dicke[C2, C3] = 0;
+                    VB_Class_BT_Lambda[C2, C3] = 0;
                     C3 += 1;
                 }
                 while (!(C3 > 15));
@@ -113,8 +113,8 @@ namespace DLL_6946
             float Dicke = 0;
             do
             {
-                Schritt[(int)Math.Round((double)(Count))] = 0;
-                Dicke = (float)(Dicke + VB_Class_BT_Dicke[1, (int)Math.Round((double)(Count))]);
+                Schritt[(int)Math.Round(Count)] = 0;
+                Dicke = Dicke + VB_Class_BT_Dicke[1, (int)Math.Round(Count)];
                 Count += 1;
             }
             while (!(Count > 15));
@@ -129,10 +129,10 @@ namespace DLL_6946
                 {
                     // Layers with conductivity 0 or less add no resistance, so a thickness without
                     // a conductivity is ignored.
-                    if (VB_Class_BT_Lambda[1, (int)Math.Round((double)(Count))] > 0)
+                    if (VB_Class_BT_Lambda[1, (int)Math.Round(Count)] > 0)
                     {
-                        Schritt[(int)Math.Round((double)(Count))] = (float)(VB_Class_BT_Dicke[1, (int)Math.Round((double)(Count))] / VB_Class_BT_Lambda[1, (int)Math.Round((double)(Count))]);
-                        Schritt[0] = Schritt[0] + Schritt[(int)Math.Round((double)(Count))];
+                        Schritt[(int)Math.Round(Count)] = VB_Class_BT_Dicke[1, (int)Math.Round(Count)] / VB_Class_BT_Lambda[1, (int)Math.Round(Count)];
+                        Schritt[0] = Schritt[0] + Schritt[(int)Math.Round(Count)];
                     }
                     Count += 1;
                 }
@@ -167,10 +167,10 @@ namespace DLL_6946
             Count = 1;
             do
             {
-                BS_1_1000[(int)Math.Round((double)(Count))] = 0;
-                BS_2_1000[(int)Math.Round((double)(Count))] = 0;
-                BS_3_1000[(int)Math.Round((double)(Count))] = 0;
-                BS_4_1000[(int)Math.Round((double)(Count))] = 0;
+                BS_1_1000[(int)Math.Round(Count)] = 0;
+                BS_2_1000[(int)Math.Round(Count)] = 0;
+                BS_3_1000[(int)Math.Round(Count)] = 0;
+                BS_4_1000[(int)Math.Round(Count)] = 0;
                 Count += 1;
             }
             while (!(Count > 2000));
@@ -179,14 +179,14 @@ namespace DLL_6946
             float Dicke = 0;
             do
             {
-                Schritt[(int)Math.Round((double)(Count))] = 0;
-                BS_1[(int)Math.Round((double)(Count))] = 0;
-                BS_2[(int)Math.Round((double)(Count))] = 0;
-                BS_3[(int)Math.Round((double)(Count))] = 0;
-                BS_4[(int)Math.Round((double)(Count))] = 0;
+                Schritt[(int)Math.Round(Count)] = 0;
+                BS_1[(int)Math.Round(Count)] = 0;
+                BS_2[(int)Math.Round(Count)] = 0;
+                BS_3[(int)Math.Round(Count)] = 0;
+                BS_4[(int)Math.Round(Count)] = 0;
                 // The guard sums every area's thickness, but the conditional inside repeats the
                 // share test from UWert_Berechnen.
-                Dicke = (float)(Dicke + (VB_Class_BT_Dicke[1, (int)Math.Round((double)(Count))]) + (VB_Class_BT_Dicke[2, (int)Math.Round((double)(Count))]) + (VB_Class_BT_Dicke[3, (int)Math.Round((double)(Count))]) + (VB_Class_BT_Dicke[4, (int)Math.Round((double)(Count))]));
+                Dicke = Dicke + VB_Class_BT_Dicke[1, (int)Math.Round(Count)] + VB_Class_BT_Dicke[2, (int)Math.Round(Count)] + VB_Class_BT_Dicke[3, (int)Math.Round(Count)] + VB_Class_BT_Dicke[4, (int)Math.Round(Count)];
                 Count += 1;
             }
             while (!(Count > 15));
@@ -204,22 +204,19 @@ namespace DLL_6946
                     {
                         // Thickness is taken as metres and rounded to whole millimetres; layers
                         // thinner than 0.5 mm get no cells.
-                        Dicke = (int)Math.Round((double)((float)(VB_Class_BT_Dicke[1, (int)Math.Round((double)(Count))]) * 1000));
+                        Dicke = (int)Math.Round(VB_Class_BT_Dicke[1, (int)Math.Round(Count)] * 1000);
                         if (Dicke > 0)
                         {
-                            float For_Var;
-                            For_Var = Dicke;
-                            Val = 1;
-                            for (; Val <= For_Var; Val++)
+                            for (Val = 1; Val <= Dicke; Val++)
                             {
                                 // Layers are stacked from cell 1 in layer order; if an area's
                                 // layers together exceed 2 m the index passes 2000 and the array
                                 // access throws.
-                                BS_1_1000[(int)Math.Round((double)((Val_Als_BS) + (Val)))] = VB_Class_BT_Lambda[1, (int)Math.Round((double)(Count))];
+                                BS_1_1000[(int)Math.Round(Val_Als_BS + Val)] = VB_Class_BT_Lambda[1, (int)Math.Round(Count)];
                             }
                             // Val_Als_BS tracks the millimetre depth already filled so the next
                             // layer starts right after it.
-                            Val_Als_BS = (float)(Val_Als_BS + Dicke);
+                            Val_Als_BS = Val_Als_BS + Dicke;
                         }
                         Count += 1;
                     }
@@ -229,17 +226,14 @@ namespace DLL_6946
                     Count = 1;
                     do
                     {
-                        Dicke = (int)Math.Round((double)((float)(VB_Class_BT_Dicke[2, (int)Math.Round((double)(Count))]) * 1000));
+                        Dicke = (int)Math.Round(VB_Class_BT_Dicke[2, (int)Math.Round(Count)] * 1000);
                         if (Dicke > 0)
                         {
-                            float For_Var;
-                            For_Var = Dicke;
-                            Val = 1;
-                            for (; Val <= For_Var; Val++)
+                            for (Val = 1; Val <= Dicke; Val++)
                             {
-                                BS_2_1000[(int)Math.Round((double)((Val_Als_BS) + (Val)))] = VB_Class_BT_Lambda[2, (int)Math.Round((double)(Count))];
+                                BS_2_1000[(int)Math.Round(Val_Als_BS + Val)] = VB_Class_BT_Lambda[2, (int)Math.Round(Count)];
                             }
-                            Val_Als_BS = (float)(Val_Als_BS + Dicke);
+                            Val_Als_BS = Val_Als_BS + Dicke;
                         }
                         Count += 1;
                     }
@@ -249,17 +243,14 @@ namespace DLL_6946
                     Count = 1;
                     do
                     {
-                        Dicke = (int)Math.Round((double)((float)(VB_Class_BT_Dicke[3, (int)Math.Round((double)(Count))]) * 1000));
+                        Dicke = (int)Math.Round(VB_Class_BT_Dicke[3, (int)Math.Round(Count)] * 1000);
                         if (Dicke > 0)
                         {
-                            float For_Var;
-                            For_Var = Dicke;
-                            Val = 1;
-                            for (; Val <= For_Var; Val++)
+                            for (Val = 1; Val <= Dicke; Val++)
                             {
-                                BS_3_1000[(int)Math.Round((double)((Val_Als_BS) + (Val)))] = VB_Class_BT_Lambda[3, (int)Math.Round((double)(Count))];
+                                BS_3_1000[(int)Math.Round(Val_Als_BS + Val)] = VB_Class_BT_Lambda[3, (int)Math.Round(Count)];
                             }
-                            Val_Als_BS = (float)(Val_Als_BS + Dicke);
+                            Val_Als_BS = Val_Als_BS + Dicke;
                         }
                         Count += 1;
                     }
@@ -268,17 +259,14 @@ namespace DLL_6946
                     Count = 1;
                     do
                     {
-                        Dicke = (int)Math.Round((double)((float)(VB_Class_BT_Dicke[4, (int)Math.Round((double)(Count))]) * 1000));
+                        Dicke = (int)Math.Round(VB_Class_BT_Dicke[4, (int)Math.Round(Count)] * 1000);
                         if (Dicke > 0)
                         {
-                            float For_Var;
-                            For_Var = Dicke;
-                            Val = 1;
-                            for (; Val <= For_Var; Val++)
+                            for (Val = 1; Val <= Dicke; Val++)
                             {
-                                BS_4_1000[(int)Math.Round((double)((Val_Als_BS) + (Val)))] = VB_Class_BT_Lambda[4, (int)Math.Round((double)(Count))];
+                                BS_4_1000[(int)Math.Round(Val_Als_BS + Val)] = VB_Class_BT_Lambda[4, (int)Math.Round(Count)];
                             }
-                            Val_Als_BS = (float)(Val_Als_BS + Dicke);
+                            Val_Als_BS = Val_Als_BS + Dicke;
                         }
                         Count += 1;
                     }
@@ -302,7 +290,7 @@ namespace DLL_6946
                         BP = (float)(VB_Class_Anteil[4] * 0.01);
                     // Area 1 gets whatever share is left; Anteil[1] itself is never read here.
                     // Example: 20 % and 10 % leave SA = 0.7.
-                    SA = (float)(1 - PA - AA - BP);
+                    SA = 1 - PA - AA - BP;
 
                     // Jetzt wird die Dickenmessung ermittelt und Summiert Thema Dämmung
                     RP = 0;
@@ -312,8 +300,8 @@ namespace DLL_6946
                         // Each millimetre slice combines the conductivities of all areas weighted
                         // by share, then adds 0.001 m divided by that mean; slices where every
                         // area is empty add nothing.
-                        if ((BS_1_1000[(int)Math.Round((double)(Count))] * SA + BS_2_1000[(int)Math.Round((double)(Count))] * PA + BS_3_1000[(int)Math.Round((double)(Count))] * AA + BS_4_1000[(int)Math.Round((double)(Count))] * BP) > 0)
-                            RP = (float)(RP + 0.001 / (BS_1_1000[(int)Math.Round((double)(Count))] * SA + BS_2_1000[(int)Math.Round((double)(Count))] * PA + BS_3_1000[(int)Math.Round((double)(Count))] * AA + BS_4_1000[(int)Math.Round((double)(Count))] * BP));
+                        if ((BS_1_1000[(int)Math.Round(Count)] * SA + BS_2_1000[(int)Math.Round(Count)] * PA + BS_3_1000[(int)Math.Round(Count)] * AA + BS_4_1000[(int)Math.Round(Count)] * BP) > 0)
+                            RP = (float)(RP + 0.001 / (BS_1_1000[(int)Math.Round(Count)] * SA + BS_2_1000[(int)Math.Round(Count)] * PA + BS_3_1000[(int)Math.Round(Count)] * AA + BS_4_1000[(int)Math.Round(Count)] * BP));
                         Count += 1;
                     }
                     while (!(Count > 2000));
@@ -338,10 +326,10 @@ namespace DLL_6946
                     Count = 1;
                     do
                     {
-                        if (VB_Class_BT_Lambda[1, (int)Math.Round((double)(Count))] > 0)
+                        if (VB_Class_BT_Lambda[1, (int)Math.Round(Count)] > 0)
                         {
-                            BS_1[(int)Math.Round((double)(Count))] = (float)(VB_Class_BT_Dicke[1, (int)Math.Round((double)(Count))] / VB_Class_BT_Lambda[1, (int)Math.Round((double)(Count))]);
-                            BS_1[0] = BS_1[0] + BS_1[(int)Math.Round((double)(Count))];
+                            BS_1[(int)Math.Round(Count)] = VB_Class_BT_Dicke[1, (int)Math.Round(Count)] / VB_Class_BT_Lambda[1, (int)Math.Round(Count)];
+                            BS_1[0] = BS_1[0] + BS_1[(int)Math.Round(Count)];
                         }
                         Count += 1;
                     }
@@ -349,10 +337,10 @@ namespace DLL_6946
                     Count = 1;
                     do
                     {
-                        if (VB_Class_BT_Lambda[2, (int)Math.Round((double)(Count))] > 0)
+                        if (VB_Class_BT_Lambda[2, (int)Math.Round(Count)] > 0)
                         {
-                            BS_2[(int)Math.Round((double)(Count))] = (float)(VB_Class_BT_Dicke[2, (int)Math.Round((double)(Count))] / VB_Class_BT_Lambda[2, (int)Math.Round((double)(Count))]);
-                            BS_2[0] = BS_2[0] + BS_2[(int)Math.Round((double)(Count))];
+                            BS_2[(int)Math.Round(Count)] = VB_Class_BT_Dicke[2, (int)Math.Round(Count)] / VB_Class_BT_Lambda[2, (int)Math.Round(Count)];
+                            BS_2[0] = BS_2[0] + BS_2[(int)Math.Round(Count)];
                         }
                         Count += 1;
                     }
@@ -360,10 +348,10 @@ namespace DLL_6946
                     Count = 1;
                     do
                     {
-                        if (VB_Class_BT_Lambda[3, (int)Math.Round((double)(Count))] > 0)
+                        if (VB_Class_BT_Lambda[3, (int)Math.Round(Count)] > 0)
                         {
-                            BS_3[(int)Math.Round((double)(Count))] = (float)(VB_Class_BT_Dicke[3, (int)Math.Round((double)(Count))] / VB_Class_BT_Lambda[3, (int)Math.Round((double)(Count))]);
-                            BS_3[0] = BS_3[0] + BS_3[(int)Math.Round((double)(Count))];
+                            BS_3[(int)Math.Round(Count)] = VB_Class_BT_Dicke[3, (int)Math.Round(Count)] / VB_Class_BT_Lambda[3, (int)Math.Round(Count)];
+                            BS_3[0] = BS_3[0] + BS_3[(int)Math.Round(Count)];
                         }
                         Count += 1;
                     }
@@ -371,10 +359,10 @@ namespace DLL_6946
                     Count = 1;
                     do
                     {
-                        if (VB_Class_BT_Lambda[4, (int)Math.Round((double)(Count))] > 0)
+                        if (VB_Class_BT_Lambda[4, (int)Math.Round(Count)] > 0)
                         {
-                            BS_4[(int)Math.Round((double)(Count))] = (float)(VB_Class_BT_Dicke[4, (int)Math.Round((double)(Count))] / VB_Class_BT_Lambda[4, (int)Math.Round((double)(Count))]);
-                            BS_4[0] = BS_4[0] + BS_4[(int)Math.Round((double)(Count))];
+                            BS_4[(int)Math.Round(Count)] = VB_Class_BT_Dicke[4, (int)Math.Round(Count)] / VB_Class_BT_Lambda[4, (int)Math.Round(Count)];
+                            BS_4[0] = BS_4[0] + BS_4[(int)Math.Round(Count)];
                         }
                         Count += 1;
                     }
@@ -385,18 +373,18 @@ namespace DLL_6946
                     // The upper limit sums share divided by resistance over all areas, i.e.
                     // area-weighted conductances in parallel.
                     if (BS_1[0] != 0)
-                        RK = (float)(RK + SA / BS_1[0]);
+                        RK = RK + SA / BS_1[0];
                     if (BS_2[0] != 0)
-                        RK = (float)(RK + PA / BS_2[0]);
+                        RK = RK + PA / BS_2[0];
                     if (BS_3[0] != 0)
-                        RK = (float)(RK + AA / BS_3[0]);
+                        RK = RK + AA / BS_3[0];
                     if (BS_4[0] != 0)
-                        RK = (float)(RK + BP / BS_4[0]);
+                        RK = RK + BP / BS_4[0];
 
                     // RT is the upper resistance limit; the element resistance is taken as the
                     // mean of RT and RL. Example: RT 0.5 and RL 0.4 give 0.45 and U of about 2.22.
                     RT = 1 / RK;
-                    RK = (float)((RT + RL) / 2);
+                    RK = (RT + RL) / 2;
 
                     VB_UWert = 1 / RK;
                 }
