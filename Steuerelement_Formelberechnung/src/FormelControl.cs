@@ -31,7 +31,7 @@ namespace Steuerelement_Formelberechnung
             InitializeComponent();
             // Kommastellen must be set before this line, since it decides how many decimals the
             // initial 0 shows, for example "0.00" for the default 2.
-            Text_Formel_Wert.Text = Strings.FormatNumber(0, (int)Math.Round((double)Kommastellen), TriState.UseDefault, TriState.UseDefault, TriState.UseDefault);
+            Text_Formel_Wert.Text = Strings.FormatNumber(0, (int)Math.Round(Kommastellen), TriState.UseDefault, TriState.UseDefault, TriState.UseDefault);
         }
 
         public string Formel
@@ -46,7 +46,7 @@ namespace Steuerelement_Formelberechnung
             // Nachkommastellen; a grouped value such as "1,234.50" depends on the current culture
             // for its conversion.
             get { return Conversions.ToSingle(Text_Formel_Wert.Text); }
-            set { Text_Formel_Wert.Text = Strings.FormatNumber(value, (int)Math.Round((double)Kommastellen), TriState.UseDefault, TriState.UseDefault, TriState.UseDefault); }
+            set { Text_Formel_Wert.Text = Strings.FormatNumber(value, (int)Math.Round(Kommastellen), TriState.UseDefault, TriState.UseDefault, TriState.UseDefault); }
         }
 
         /// <summary>
@@ -63,31 +63,31 @@ namespace Steuerelement_Formelberechnung
         {
             add
             {
-                // Lock-free subscription: the combined delegate is written only if the field still
+                // Lock-free subscription: the updated delegate is written only if the field still
                 // holds the value it was built from, otherwise the loop retries with the current
                 // value.
-                FormelControl.DLostAction dLostAction = LostActionEvent;
-                FormelControl.DLostAction dLostAction2;
+                FormelControl.DLostAction current = LostActionEvent;
+                FormelControl.DLostAction snapshot;
                 do
                 {
-                    dLostAction2 = dLostAction;
-                    FormelControl.DLostAction value2 = (FormelControl.DLostAction)Delegate.Combine(dLostAction2, value);
-                    dLostAction = Interlocked.CompareExchange<FormelControl.DLostAction>(ref LostActionEvent, value2, dLostAction2);
+                    snapshot = current;
+                    FormelControl.DLostAction updated = (FormelControl.DLostAction)Delegate.Combine(snapshot, value);
+                    current = Interlocked.CompareExchange<FormelControl.DLostAction>(ref LostActionEvent, updated, snapshot);
                 }
-                while (dLostAction != dLostAction2);
+                while (current != snapshot);
             }
             remove
             {
                 // Same compare-and-swap retry as add, using Delegate.Remove.
-                FormelControl.DLostAction dLostAction = LostActionEvent;
-                FormelControl.DLostAction dLostAction2;
+                FormelControl.DLostAction current = LostActionEvent;
+                FormelControl.DLostAction snapshot;
                 do
                 {
-                    dLostAction2 = dLostAction;
-                    FormelControl.DLostAction value2 = (FormelControl.DLostAction)Delegate.Remove(dLostAction2, value);
-                    dLostAction = Interlocked.CompareExchange<FormelControl.DLostAction>(ref LostActionEvent, value2, dLostAction2);
+                    snapshot = current;
+                    FormelControl.DLostAction updated = (FormelControl.DLostAction)Delegate.Remove(snapshot, value);
+                    current = Interlocked.CompareExchange<FormelControl.DLostAction>(ref LostActionEvent, updated, snapshot);
                 }
-                while (dLostAction != dLostAction2);
+                while (current != snapshot);
             }
         }
 
@@ -97,7 +97,7 @@ namespace Steuerelement_Formelberechnung
         /// </summary>
         private void Button_OK_Click(object sender, EventArgs e)
         {
-            Text_Formel_Wert.Text = Strings.FormatNumber(Formel_Berechnen(Text_Formel.Text), (int)Math.Round((double)Kommastellen), TriState.UseDefault, TriState.UseDefault, TriState.UseDefault);
+            Text_Formel_Wert.Text = Strings.FormatNumber(Formel_Berechnen(Text_Formel.Text), (int)Math.Round(Kommastellen), TriState.UseDefault, TriState.UseDefault, TriState.UseDefault);
         }
 
         private void Text_Formel_KeyPress(object sender, KeyPressEventArgs e)
@@ -121,15 +121,15 @@ namespace Steuerelement_Formelberechnung
             // of reporting an error.
             if (!Versioned.IsNumeric(Text_Formel.Text))
             {
-                if (Operators.CompareString(Text_Formel.Text, "", false) == 0)
+                if (Text_Formel.Text == "")
                 {
                     Text_Formel.Text = "0";
                 }
-                Text_Formel_Wert.Text = Strings.FormatNumber(Formel_Berechnen(Text_Formel.Text), (int)Math.Round((double)Kommastellen), TriState.UseDefault, TriState.UseDefault, TriState.UseDefault);
+                Text_Formel_Wert.Text = Strings.FormatNumber(Formel_Berechnen(Text_Formel.Text), (int)Math.Round(Kommastellen), TriState.UseDefault, TriState.UseDefault, TriState.UseDefault);
             }
             else
             {
-                Text_Formel_Wert.Text = Strings.FormatNumber(Text_Formel.Text, (int)Math.Round((double)Kommastellen), TriState.UseDefault, TriState.UseDefault, TriState.UseDefault);
+                Text_Formel_Wert.Text = Strings.FormatNumber(Text_Formel.Text, (int)Math.Round(Kommastellen), TriState.UseDefault, TriState.UseDefault, TriState.UseDefault);
             }
             // The handler is copied to a local first, so a subscriber removed on another thread
             // between the null check and the call cannot cause a null invocation. The event fires
@@ -137,7 +137,7 @@ namespace Steuerelement_Formelberechnung
             FormelControl.DLostAction lostActionEvent = LostActionEvent;
             if (lostActionEvent != null)
             {
-                lostActionEvent((object)this);
+                lostActionEvent(this);
             }
         }
 
@@ -152,7 +152,6 @@ namespace Steuerelement_Formelberechnung
             catch (Exception ex)
             {
                 ProjectData.SetProjectError(ex);
-                Exception ex2 = ex;
                 ProjectData.ClearProjectError();
             }
         }
@@ -173,9 +172,8 @@ namespace Steuerelement_Formelberechnung
             catch (Exception ex)
             {
                 ProjectData.SetProjectError(ex);
-                Exception ex2 = ex;
                 result = 0f;
-                MessageBox.Show(ex2.Message);
+                MessageBox.Show(ex.Message);
                 ProjectData.ClearProjectError();
             }
             return result;
@@ -187,14 +185,13 @@ namespace Steuerelement_Formelberechnung
             try
             {
                 C1CalcEngine c1CalcEngine = new C1CalcEngine();
-                string numberDecimalSeparator = c1CalcEngine.CultureInfo.NumberFormat.NumberDecimalSeparator;
-                string text = numberDecimalSeparator;
+                string decimalSeparator = c1CalcEngine.CultureInfo.NumberFormat.NumberDecimalSeparator;
                 // Before evaluation, both "." and "," are rewritten to the engine culture's
                 // decimal separator, so "1.5+2,5" becomes "1,5+2,5" under a comma culture. Any
                 // other separator leaves the formula untouched.
-                if (Operators.CompareString(text, ".", false) != 0)
+                if (decimalSeparator != ".")
                 {
-                    if (Operators.CompareString(text, ",", false) == 0)
+                    if (decimalSeparator == ",")
                     {
                         Formel = Strings.Replace(Formel, ".", ",", 1, -1, CompareMethod.Binary);
                     }
@@ -209,19 +206,19 @@ namespace Steuerelement_Formelberechnung
                     // The formula is evaluated twice, once for this check and once for the value.
                     // An evaluation error in either call lands in the catch below and yields 0
                     // without a message.
-                    if (Versioned.IsNumeric(RuntimeHelpers.GetObjectValue(Conversions.ToSingle(c1CalcEngine.Evaluate()))))
+                    if (Versioned.IsNumeric(Conversions.ToSingle(c1CalcEngine.Evaluate())))
                     {
-                        float num = Conversions.ToSingle(c1CalcEngine.Evaluate());
+                        float value = Conversions.ToSingle(c1CalcEngine.Evaluate());
                         // Any infinite or undefined result, such as "1/0", "-1/0" or "0/0", is
                         // reported as division by zero.
-                        if (float.IsInfinity(num) || float.IsNaN(num))
+                        if (float.IsInfinity(value) || float.IsNaN(value))
                         {
                             Interaction.MsgBox("Ihre Formel enthält eine 'Division durch Null'! [ " + Formel + " ]", MsgBoxStyle.OkOnly, null);
                             result = 0f;
                         }
                         else
                         {
-                            result = num;
+                            result = value;
                         }
                     }
                     else
@@ -238,7 +235,6 @@ namespace Steuerelement_Formelberechnung
             catch (Exception ex)
             {
                 ProjectData.SetProjectError(ex);
-                Exception ex2 = ex;
                 result = 0f;
                 ProjectData.ClearProjectError();
             }
@@ -276,12 +272,12 @@ namespace Steuerelement_Formelberechnung
             Text_Formel_Wert.TabStop = false;
             Text_Formel_Wert.Text = "0";
             Text_Formel_Wert.TextAlign = HorizontalAlignment.Center;
-            Text_Formel.Anchor = (AnchorStyles)(AnchorStyles.Top | AnchorStyles.Bottom | AnchorStyles.Left | AnchorStyles.Right);
+            Text_Formel.Anchor = AnchorStyles.Top | AnchorStyles.Bottom | AnchorStyles.Left | AnchorStyles.Right;
             Text_Formel.Location = new Point(84, 0);
             Text_Formel.Name = "Text_Formel";
             Text_Formel.Size = new Size(296, 20);
             Text_Formel.TabIndex = 1;
-            Button_OK.Anchor = (AnchorStyles)(AnchorStyles.Top | AnchorStyles.Right);
+            Button_OK.Anchor = AnchorStyles.Top | AnchorStyles.Right;
             Button_OK.Location = new Point(346, 0);
             Button_OK.Name = "Button_OK";
             Button_OK.Size = new Size(33, 20);
@@ -330,20 +326,20 @@ namespace Steuerelement_Formelberechnung
             {
                 // Handlers are detached from the old TextBox and attached to the new one, so
                 // replacing the control never leaves two subscriptions.
-                KeyPressEventHandler value2 = new KeyPressEventHandler(Text_Formel_KeyPress);
-                EventHandler value3 = new EventHandler(Text_Formel_LostFocus);
+                KeyPressEventHandler keyPressHandler = new KeyPressEventHandler(Text_Formel_KeyPress);
+                EventHandler lostFocusHandler = new EventHandler(Text_Formel_LostFocus);
                 TextBox textBox = _Text_Formel;
                 if (textBox != null)
                 {
-                    textBox.KeyPress -= value2;
-                    textBox.LostFocus -= value3;
+                    textBox.KeyPress -= keyPressHandler;
+                    textBox.LostFocus -= lostFocusHandler;
                 }
                 _Text_Formel = value;
                 textBox = _Text_Formel;
                 if (textBox != null)
                 {
-                    textBox.KeyPress += value2;
-                    textBox.LostFocus += value3;
+                    textBox.KeyPress += keyPressHandler;
+                    textBox.LostFocus += lostFocusHandler;
                 }
             }
         }
@@ -355,17 +351,17 @@ namespace Steuerelement_Formelberechnung
             set
             {
                 // Same detach and reattach pattern as Text_Formel, for the Click handler.
-                EventHandler value2 = new EventHandler(Button_OK_Click);
+                EventHandler clickHandler = new EventHandler(Button_OK_Click);
                 Button button = _Button_OK;
                 if (button != null)
                 {
-                    button.Click -= value2;
+                    button.Click -= clickHandler;
                 }
                 _Button_OK = value;
                 button = _Button_OK;
                 if (button != null)
                 {
-                    button.Click += value2;
+                    button.Click += clickHandler;
                 }
             }
         }
