@@ -11,7 +11,6 @@ Partial Public Class Class_18599_2_2018
     ''' </summary>
     Function Berechnung_H_V_win_seasonal(ByVal Nutzung As VarNutzung) As VarErgebnisse
         Dim Temperaturfaktor As VarErgebnisse
-        Dim Stunden_pro_Jahr As Boolean = True
         Dim n_win As Single = 0
         Dim n_out_Nachtabschaltung As Single = 0
         Dim n_out As Single = 0
@@ -128,78 +127,78 @@ Partial Public Class Class_18599_2_2018
     ''' sources unassigned.
     ''' </summary>
     Function Berechnung_H_V_win_seasonal_Monatswerte(ByVal Nutzung As VarNutzung) As VarErgebnisse
-        Dim VarToDo As VarErgebnisse
-        Dim VarToDo_1 As VarErgebnisse
+        Dim H_V_win_seasonal As VarErgebnisse
+        Dim H_V_win_seasonal_Vorbemessung As VarErgebnisse
 
         With Berechnung_H_V_win_seasonal_Monatswerte
             Select Case Nutzung
                 Case VarNutzung.Nutz
-                    VarToDo = DLL_Zone.H_V_win_seasonal_Normal
-                    VarToDo_1 = DLL_Zone.Vorbemessung_H_V_win_seasonal_Normal
+                    H_V_win_seasonal = DLL_Zone.H_V_win_seasonal_Normal
+                    H_V_win_seasonal_Vorbemessung = DLL_Zone.Vorbemessung_H_V_win_seasonal_Normal
                 Case VarNutzung.WE
-                    VarToDo = DLL_Zone.H_V_win_seasonal_WE
-                    VarToDo_1 = DLL_Zone.Vorbemessung_H_V_win_seasonal_WE
+                    H_V_win_seasonal = DLL_Zone.H_V_win_seasonal_WE
+                    H_V_win_seasonal_Vorbemessung = DLL_Zone.Vorbemessung_H_V_win_seasonal_WE
             End Select
 
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.Januar = True Then
-                .Januar = VarToDo.Januar
+                .Januar = H_V_win_seasonal.Januar
             Else
-                .Januar = VarToDo_1.Januar
+                .Januar = H_V_win_seasonal_Vorbemessung.Januar
             End If
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.Februar = True Then
-                .Februar = VarToDo.Februar
+                .Februar = H_V_win_seasonal.Februar
             Else
-                .Februar = VarToDo_1.Februar
+                .Februar = H_V_win_seasonal_Vorbemessung.Februar
             End If
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.Maerz = True Then
-                .Maerz = VarToDo.Maerz
+                .Maerz = H_V_win_seasonal.Maerz
             Else
-                .Maerz = VarToDo_1.Maerz
+                .Maerz = H_V_win_seasonal_Vorbemessung.Maerz
             End If
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.April = True Then
-                .April = VarToDo.April
+                .April = H_V_win_seasonal.April
             Else
-                .April = VarToDo_1.April
+                .April = H_V_win_seasonal_Vorbemessung.April
             End If
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.Mai = True Then
-                .Mai = VarToDo.Mai
+                .Mai = H_V_win_seasonal.Mai
             Else
-                .Mai = VarToDo_1.Mai
+                .Mai = H_V_win_seasonal_Vorbemessung.Mai
             End If
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.Juni = True Then
-                .Juni = VarToDo.Juni
+                .Juni = H_V_win_seasonal.Juni
             Else
-                .Juni = VarToDo_1.Juni
+                .Juni = H_V_win_seasonal_Vorbemessung.Juni
             End If
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.Juli = True Then
-                .Juli = VarToDo.Juli
+                .Juli = H_V_win_seasonal.Juli
             Else
-                .Juli = VarToDo_1.Juli
+                .Juli = H_V_win_seasonal_Vorbemessung.Juli
             End If
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.August = True Then
-                .August = VarToDo.August
+                .August = H_V_win_seasonal.August
             Else
-                .August = VarToDo_1.August
+                .August = H_V_win_seasonal_Vorbemessung.August
             End If
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.September = True Then
-                .September = VarToDo.September
+                .September = H_V_win_seasonal.September
             Else
-                .September = VarToDo_1.September
+                .September = H_V_win_seasonal_Vorbemessung.September
             End If
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.Oktober = True Then
-                .Oktober = VarToDo.Oktober
+                .Oktober = H_V_win_seasonal.Oktober
             Else
-                .Oktober = VarToDo_1.Oktober
+                .Oktober = H_V_win_seasonal_Vorbemessung.Oktober
             End If
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.November = True Then
-                .November = VarToDo.November
+                .November = H_V_win_seasonal.November
             Else
-                .November = VarToDo_1.November
+                .November = H_V_win_seasonal_Vorbemessung.November
             End If
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.Dezember = True Then
-                .Dezember = VarToDo.Dezember
+                .Dezember = H_V_win_seasonal.Dezember
             Else
-                .Dezember = VarToDo_1.Dezember
+                .Dezember = H_V_win_seasonal_Vorbemessung.Dezember
             End If
 
         End With
@@ -211,78 +210,78 @@ Partial Public Class Class_18599_2_2018
     ''' single values. Every month taken from the same source therefore gets the same number.
     ''' </summary>
     Function Berechnung_H_V_win_Monatswerte(ByVal Nutzung As VarNutzung) As VarErgebnisse
-        Dim VarToDo As Single
-        Dim VarToDo_1 As Single
+        Dim H_V_win As Single
+        Dim H_V_win_Vorbemessung As Single
 
         With Berechnung_H_V_win_Monatswerte
             Select Case Nutzung
                 Case VarNutzung.Nutz
-                    VarToDo = DLL_Zone.H_V_win_Normal
-                    VarToDo_1 = DLL_Zone.Vorbemessung_H_V_win_Normal
+                    H_V_win = DLL_Zone.H_V_win_Normal
+                    H_V_win_Vorbemessung = DLL_Zone.Vorbemessung_H_V_win_Normal
                 Case VarNutzung.WE
-                    VarToDo = DLL_Zone.H_V_win_WE
-                    VarToDo_1 = DLL_Zone.Vorbemessung_H_V_win_WE
+                    H_V_win = DLL_Zone.H_V_win_WE
+                    H_V_win_Vorbemessung = DLL_Zone.Vorbemessung_H_V_win_WE
             End Select
 
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.Januar = True Then
-                .Januar = VarToDo
+                .Januar = H_V_win
             Else
-                .Januar = VarToDo_1
+                .Januar = H_V_win_Vorbemessung
             End If
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.Februar = True Then
-                .Februar = VarToDo
+                .Februar = H_V_win
             Else
-                .Februar = VarToDo_1
+                .Februar = H_V_win_Vorbemessung
             End If
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.Maerz = True Then
-                .Maerz = VarToDo
+                .Maerz = H_V_win
             Else
-                .Maerz = VarToDo_1
+                .Maerz = H_V_win_Vorbemessung
             End If
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.April = True Then
-                .April = VarToDo
+                .April = H_V_win
             Else
-                .April = VarToDo_1
+                .April = H_V_win_Vorbemessung
             End If
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.Mai = True Then
-                .Mai = VarToDo
+                .Mai = H_V_win
             Else
-                .Mai = VarToDo_1
+                .Mai = H_V_win_Vorbemessung
             End If
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.Juni = True Then
-                .Juni = VarToDo
+                .Juni = H_V_win
             Else
-                .Juni = VarToDo_1
+                .Juni = H_V_win_Vorbemessung
             End If
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.Juli = True Then
-                .Juli = VarToDo
+                .Juli = H_V_win
             Else
-                .Juli = VarToDo_1
+                .Juli = H_V_win_Vorbemessung
             End If
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.August = True Then
-                .August = VarToDo
+                .August = H_V_win
             Else
-                .August = VarToDo_1
+                .August = H_V_win_Vorbemessung
             End If
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.September = True Then
-                .September = VarToDo
+                .September = H_V_win
             Else
-                .September = VarToDo_1
+                .September = H_V_win_Vorbemessung
             End If
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.Oktober = True Then
-                .Oktober = VarToDo
+                .Oktober = H_V_win
             Else
-                .Oktober = VarToDo_1
+                .Oktober = H_V_win_Vorbemessung
             End If
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.November = True Then
-                .November = VarToDo
+                .November = H_V_win
             Else
-                .November = VarToDo_1
+                .November = H_V_win_Vorbemessung
             End If
             If DLL_Zone.Vorbemessung_Heizperiode_fuer_Lueftung.Dezember = True Then
-                .Dezember = VarToDo
+                .Dezember = H_V_win
             Else
-                .Dezember = VarToDo_1
+                .Dezember = H_V_win_Vorbemessung
             End If
 
         End With
@@ -294,7 +293,6 @@ Partial Public Class Class_18599_2_2018
     ''' </summary>
     Function Berechnung_n_win_WB(ByVal Nutzung As VarNutzung) As Single
         Dim Einstufung_der_Dichtheit_Wert As Single
-        Dim Stunden_pro_Jahr As Boolean = True
         Dim n_inf As Single = 0
         Dim f_P As Single = 0
         Dim schornsteineinfluss As Single
@@ -457,7 +455,6 @@ Partial Public Class Class_18599_2_2018
     ''' </summary>
     Function Berechnung_delta_n_win_mech(ByVal Nutzung As VarNutzung) As Single
         Dim Einstufung_der_Dichtheit_Wert As Single
-        Dim Stunden_pro_Jahr As Boolean = True
         Dim n_inf As Single = 0
         Dim f_P As Single = 0
         Dim schornsteineinfluss As Single
@@ -589,7 +586,6 @@ Partial Public Class Class_18599_2_2018
     ''' </summary>
     Function Berechnung_n_win_NWB(ByVal Nutzung As VarNutzung) As Single
         Dim Einstufung_der_Dichtheit_Wert As Single
-        Dim Stunden_pro_Jahr As Boolean = True
         Dim n_inf As Single = 0
         Dim f_P As Single = 0
         Dim n_inf_mitWRG As Single

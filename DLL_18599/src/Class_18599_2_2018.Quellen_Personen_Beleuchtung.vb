@@ -130,7 +130,7 @@ Partial Public Class Class_18599_2_2018
     End Function
 #End Region
 
-#Region "Random"
+#Region "Klima_Q_L_p"
 
     ''' <summary>
     ''' Design-day counterpart of Berechnung_Source_Q_L_p for cooling. Only Juli and September are
@@ -261,7 +261,7 @@ Partial Public Class Class_18599_2_2018
         Return Ergebnisse
     End Function
 
-#Region "Random"
+#Region "Klima_Q_L_L"
     ''' <summary>
     ''' Design-day counterpart of Berechnung_Source_Q_L_L. Only Juli and September are filled, each
     ''' being the zone's monthly Q_l_b value divided by the daily RLT operating time. Other months

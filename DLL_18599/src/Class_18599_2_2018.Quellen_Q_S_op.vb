@@ -8,7 +8,6 @@ Partial Public Class Class_18599_2_2018
     ''' at the end. The Nutzung argument is not read in this method.
     ''' </summary>
     Public Function Berechnung_Source_Q_S_op(ByVal Nutzung As Class_18599_2_2018.VarNutzung, ByVal Bilanzanteil As Single) As Class_Structure.VarErgebnisse
-        Dim True_ As Boolean = True
         ' This Single is used as the array index in every loop. It starts at 0 and steps by 1, so
         ' it always holds whole numbers within the bound.
         Dim dI As Single
@@ -186,10 +185,10 @@ Partial Public Class Class_18599_2_2018
                         End Select
                     End If
                 Next dI
-            ' Matches only when DLL_Referenzgebaeude equals True_, which is always True here. Both
+            ' Matches only when DLL_Referenzgebaeude is True. Both
             ' arms repeat the same arithmetic, so a change to the formula in one arm has to be
             ' made in the other as well.
-            Case Is = True_
+            Case Is = True
                 ' Same loop bounds and indexing rule as the other arm: index Anzahl_Bauteil must
                 ' exist in DLL_Bauteil.
                 For dI = 0 To Anzahl_Bauteil

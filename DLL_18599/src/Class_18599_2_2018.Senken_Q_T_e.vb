@@ -11,7 +11,6 @@ Partial Public Class Class_18599_2_2018
     ''' must all be set before the call.
     ''' </summary>
     Function Berechnung_Sink_Q_T_e(Nutzung As VarNutzung, Bilanzanteil As Single, v_i_h As DLL_Structure.Class_Structure.VarErgebnisse) As DLL_Structure.Class_Structure.VarErgebnisse
-        Dim Debug As Boolean = True
 
         ' All months below are built up with +=, so the result must start from the value
         ' Nullnummer(0) returns before any loop runs. Adding anything before this line would be

@@ -13,8 +13,6 @@ Partial Public Class Class_18599_2_2025
     Public Function Berechnung_H_V_win_seasonal(ByVal Nutzung As VarNutzung) As VarErgebnisse
         '**Luftvolumenstrom Fensterlüftung (Januar = Dezember)***
 
-        Dim Aktiviert As Boolean = True
-
         Dim n_win As Single = 0                     'Luftwechsel mit Fensterlüftung [1/h]
         Dim delta_n_win_mech As Single = 0                     'Luftwechsel mit Fensterlüftung [1/h]
 
@@ -36,13 +34,12 @@ Partial Public Class Class_18599_2_2025
         t_d_Lueftung.November = 0.04 * Konstante.Klimazone.Aussentemperatur.November + 0.8
         t_d_Lueftung.Dezember = 0.04 * Konstante.Klimazone.Aussentemperatur.Dezember + 0.8
 
-        ' Case Aktiviert matches True, because Aktiviert is a local set to True.
         Select Case DLL_Wohnbau
             Case False 'kein Wohnbau
                 ' Non-residential zones return this value, assigned through the function name.
                 Berechnung_H_V_win_seasonal = Nullnummer(0)
 
-            Case Aktiviert 'Wohnbau
+            Case True 'Wohnbau
 
                 '--- Mindestluftwechsel Wohnungstür---
                 n_win = Berechnung_n_win_WB(Nutzung)
@@ -353,7 +350,6 @@ Partial Public Class Class_18599_2_2025
         '**Mindestluftwechsel Raum/Pumpbetrieb Infiltration + Fensterlüftung (Wohnbau) + deltann,win,mech***
 
         Berechnung_n_win_WB = 0
-        Dim muschel As Boolean = True
 
         Dim n_min As Single = 0
         Dim n_inf As Single = 0
@@ -425,8 +421,7 @@ Partial Public Class Class_18599_2_2025
             Case False
                 Einstufung_Dichtheit_k_temp = DLL_Zone.Einstufung_der_Dichtheit_Wert
 
-            ' muschel is a local set to True, so this case is the reference-building branch.
-            Case muschel 'Einstufung als Referenzgeömetrie
+            Case True 'Einstufung als Referenzgeömetrie
                 ' Wohnungslueftung_Nr values below 0 match neither case, so the tightness
                 ' class stays at its default of 0.
                 Select Case DLL_Zone.Wohnungslueftung_Nr
@@ -564,7 +559,6 @@ Partial Public Class Class_18599_2_2025
         '**Mindestluftwechsel Raum/Pumpbetrieb Infiltration + Fensterlüftung (Wohnbau) + deltann,win,mech***
 
         Berechnung_delta_n_win_mech = 0
-        Dim muschel As Boolean = True
 
         Dim n_min As Single = 0
         Dim n_inf As Single = 0
@@ -632,7 +626,7 @@ Partial Public Class Class_18599_2_2025
             Case False
                 Einstufung_Dichtheit_k_temp = DLL_Zone.Einstufung_der_Dichtheit_Wert
 
-            Case muschel 'Einstufung als Referenzgeömetrie
+            Case True 'Einstufung als Referenzgeömetrie
                 Select Case DLL_Zone.Wohnungslueftung_Nr
                     Case 0
                         Einstufung_Dichtheit_k_temp = 2
@@ -745,8 +739,6 @@ Partial Public Class Class_18599_2_2025
         '**Berechnung mit Fenster-RLT-Überlappungswahrscheinlichkeit
         Berechnung_n_win_NWB = 0
 
-        Dim muschel As Boolean = True
-
         Dim n_min As Single = 0
         Dim n_inf As Single = 0
         Dim n_inf_Ink As Single
@@ -827,7 +819,7 @@ Partial Public Class Class_18599_2_2025
                 Case False
                     Einstufung_Dichtheit_k_temp = DLL_Zone.Einstufung_der_Dichtheit_Wert
 
-                Case muschel 'Einstufung als Referenzgeömetrie
+                Case True 'Einstufung als Referenzgeömetrie
                     Select Case DLL_Zone.Luftaufbereitung_Nr
                         Case 0
                             Einstufung_Dichtheit_k_temp = 2
@@ -842,7 +834,7 @@ Partial Public Class Class_18599_2_2025
                 Case False
                     Einstufung_Dichtheit_k_temp = DLL_Zone.Einstufung_der_Dichtheit_Wert
 
-                Case muschel 'Einstufung als Referenzgeömetrie
+                Case True 'Einstufung als Referenzgeömetrie
                     Select Case DLL_Zone.Wohnungslueftung_Nr
                         Case 0
                             Einstufung_Dichtheit_k_temp = 2

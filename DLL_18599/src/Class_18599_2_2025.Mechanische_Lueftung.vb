@@ -200,7 +200,7 @@ Partial Public Class Class_18599_2_2025
 
         Dim Zulufttemperatur_Anlagenspezifisch As Single
 
-        Dim Dimmelstunden As Single
+        Dim Q_V_Brutto_Max As Single
 
         Select Case Nutzung
 
@@ -231,7 +231,7 @@ Partial Public Class Class_18599_2_2025
         Zulufttemperatur_Anlagenspezifisch = DLL_Zone.Luftaufbereitung.Anlagenspezifische_Zulufttemperatur
         ' Taking the larger of July and September, 5000 and 6000 give 6000. This value is used
         ' only in the "mit" cooling-coverage branch.
-        Dimmelstunden = Math.Max(DLL_Zone.Q_c_max.Juli, DLL_Zone.Q_c_max.September)
+        Q_V_Brutto_Max = Math.Max(DLL_Zone.Q_c_max.Juli, DLL_Zone.Q_c_max.September)
 
         'Wärmeverluste über Lüftung
 
@@ -301,18 +301,18 @@ Partial Public Class Class_18599_2_2025
                                         ' every month of v_V_mech holds v_nutz - 8, the
                                         ' divisor is 0.34 × 8 = 2.72, so 6000 gives about 2206
                                         ' in each month.
-                                        .V_mech_b.Januar = Dimmelstunden / (0.34 * (v_nutz - .v_V_mech.Januar))
-                                        .V_mech_b.Februar = Dimmelstunden / (0.34 * (v_nutz - .v_V_mech.Februar))
-                                        .V_mech_b.Maerz = Dimmelstunden / (0.34 * (v_nutz - .v_V_mech.Maerz))
-                                        .V_mech_b.April = Dimmelstunden / (0.34 * (v_nutz - .v_V_mech.April))
-                                        .V_mech_b.Mai = Dimmelstunden / (0.34 * (v_nutz - .v_V_mech.Mai))
-                                        .V_mech_b.Juni = Dimmelstunden / (0.34 * (v_nutz - .v_V_mech.Juni))
-                                        .V_mech_b.Juli = Dimmelstunden / (0.34 * (v_nutz - .v_V_mech.Juli))
-                                        .V_mech_b.August = Dimmelstunden / (0.34 * (v_nutz - .v_V_mech.August))
-                                        .V_mech_b.September = Dimmelstunden / (0.34 * (v_nutz - .v_V_mech.September))
-                                        .V_mech_b.Oktober = Dimmelstunden / (0.34 * (v_nutz - .v_V_mech.Oktober))
-                                        .V_mech_b.November = Dimmelstunden / (0.34 * (v_nutz - .v_V_mech.November))
-                                        .V_mech_b.Dezember = Dimmelstunden / (0.34 * (v_nutz - .v_V_mech.Dezember))
+                                        .V_mech_b.Januar = Q_V_Brutto_Max / (0.34 * (v_nutz - .v_V_mech.Januar))
+                                        .V_mech_b.Februar = Q_V_Brutto_Max / (0.34 * (v_nutz - .v_V_mech.Februar))
+                                        .V_mech_b.Maerz = Q_V_Brutto_Max / (0.34 * (v_nutz - .v_V_mech.Maerz))
+                                        .V_mech_b.April = Q_V_Brutto_Max / (0.34 * (v_nutz - .v_V_mech.April))
+                                        .V_mech_b.Mai = Q_V_Brutto_Max / (0.34 * (v_nutz - .v_V_mech.Mai))
+                                        .V_mech_b.Juni = Q_V_Brutto_Max / (0.34 * (v_nutz - .v_V_mech.Juni))
+                                        .V_mech_b.Juli = Q_V_Brutto_Max / (0.34 * (v_nutz - .v_V_mech.Juli))
+                                        .V_mech_b.August = Q_V_Brutto_Max / (0.34 * (v_nutz - .v_V_mech.August))
+                                        .V_mech_b.September = Q_V_Brutto_Max / (0.34 * (v_nutz - .v_V_mech.September))
+                                        .V_mech_b.Oktober = Q_V_Brutto_Max / (0.34 * (v_nutz - .v_V_mech.Oktober))
+                                        .V_mech_b.November = Q_V_Brutto_Max / (0.34 * (v_nutz - .v_V_mech.November))
+                                        .V_mech_b.Dezember = Q_V_Brutto_Max / (0.34 * (v_nutz - .v_V_mech.Dezember))
 
                                         .n_mech_ZUL.Januar = .V_mech_b.Januar / DLL_Zone.Lueftungsvolumen
                                         .n_mech_ZUL.Februar = .V_mech_b.Februar / DLL_Zone.Lueftungsvolumen

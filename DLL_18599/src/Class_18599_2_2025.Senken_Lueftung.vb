@@ -9,14 +9,12 @@ Partial Public Class Class_18599_2_2025
     Function Berechnung_Sink_Q_V_win(Nutzung As VarNutzung, Bilanzanteil As Single, v_i_h As VarErgebnisse) As VarErgebnisse
 
 
-        Dim True1 As Boolean = True
         Dim H_V_win As New VarErgebnisse
 
         H_V_win = Nullnummer(0) 'Initialisierung der Variable
         Berechnung_Sink_Q_V_win = Nullnummer(0)
 
-        ' True1 is always True, so Case True1 matches residential zones and Case False matches
-        ' non-residential zones.
+        ' Case True matches residential zones and Case False matches non-residential zones.
         Select Case DLL_Wohnbau
 
             Case False
@@ -107,7 +105,7 @@ Partial Public Class Class_18599_2_2025
 
                 End Select
 
-            Case True1
+            Case True
                 Dim H_V_win_seasonal = New VarErgebnisse
 
                 ' Residential zones use the seasonal monthly conductance. The formula is otherwise
@@ -377,7 +375,6 @@ Partial Public Class Class_18599_2_2025
     Function Berechnung_Sink_Klima_Q_V_mech(Nutzung As VarNutzung, v_i_c_max As VarErgebnisse) As VarErgebnisse
 
         Dim H_V_mech As Single
-        Dim True1 As Boolean = True
 
         Berechnung_Sink_Klima_Q_V_mech = Nullnummer(0)
 
@@ -405,7 +402,7 @@ Partial Public Class Class_18599_2_2025
 
                 End Select
 
-            Case True1
+            Case True
 
                 ' Berechnung_n_ZUL_WB takes no argument, so in residential zones this value does
                 ' not depend on Nutzung.

@@ -14,9 +14,6 @@ Partial Public Class Class_18599_2_2025
     ''' </summary>
     Public Function Berechnung_Sink_Q_S_op(ByVal Nutzung As VarNutzung, ByVal Bilanzanteil As Single) As DLL_Structure.Class_Structure.VarErgebnisse
 
-        ' Stays True throughout and is only used as the value DLL_Referenzgebaeude is compared
-        ' against in the reference branch.
-        Dim Align_16_to_10 As Boolean = True
         Dim Bauteil_Sink_Q_S_opak As DLL_Structure.Class_Structure.VarErgebnisse
 
         Dim i As Single
@@ -187,10 +184,9 @@ Partial Public Class Class_18599_2_2025
             Next
 
         Else
-            ' Align_16_to_10 is True, so this tests DLL_Referenzgebaeude against True. If the test
-            ' fails, neither loop runs and the result keeps only the start values from
-            ' Nullnummer(0), with Jahr summed from them.
-            If DLL_Referenzgebaeude = Align_16_to_10 Then
+            ' If DLL_Referenzgebaeude is not True, neither loop runs and the result keeps only the
+            ' start values from Nullnummer(0), with Jahr summed from them.
+            If DLL_Referenzgebaeude = True Then
                 '##################################################
                 'Sink_Q_S_op reference building
                 'Bauteil opak

@@ -25,7 +25,6 @@ Partial Public Class Class_18599_8_2018
         Dim f_HZ_sommer As Single, fHZV_winter As Single, zger_Pumpe As Single
         Dim R_w_HK_a As Single, T_raum As Single, t_b_ZLT As Single
         Dim with_Qstich_w_d_aux As VarErgebnisse
-        Dim Erproben As Boolean = True
         Dim T_Steigleitung As VarErgebnisse, T_unbeheizt As VarErgebnisse
         ' These values enter the loss terms as (value − Te) or (value − T_unbeheizt). The k-values
         ' depend on the pipe type, while the Tn-values are fixed at 57.5.
