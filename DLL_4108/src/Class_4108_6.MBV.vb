@@ -14,8 +14,6 @@ Partial Public Class Class_4108_6
     Public Sub Berechnung_MBV()
 
 
-        Dim Bool_True As Boolean = True
-
         ''Luftvolumen
         With DLL_Wohnbau
 
@@ -23,7 +21,7 @@ Partial Public Class Class_4108_6
             ' used in every HV formula below.
             Select Case .Gebaeude_Vollgeschosse
                 Case False : .Ergebnisse_Projekt.MBV.Luftvolumen = 0.8
-                Case Bool_True : .Ergebnisse_Projekt.MBV.Luftvolumen = 0.76
+                Case True : .Ergebnisse_Projekt.MBV.Luftvolumen = 0.76
             End Select
 
 
@@ -124,7 +122,7 @@ Partial Public Class Class_4108_6
 
         ' The internal gain base is 5 per m² of ANutz, scaled each month by the climate zone's
         ' Gewinnkonstante.
-        Dim_Qi = CSng(5 * DLL_Wohnbau.ANutz)
+        Dim_Qi = 5 * DLL_Wohnbau.ANutz
         DLL_Wohnbau.Ergebnisse_Projekt.MBV.QI.Januar = Dim_Qi * Konstante.Klimazone.Gewinnkonstante.Januar
         DLL_Wohnbau.Ergebnisse_Projekt.MBV.QI.Februar = Dim_Qi * Konstante.Klimazone.Gewinnkonstante.Februar
         DLL_Wohnbau.Ergebnisse_Projekt.MBV.QI.Maerz = Dim_Qi * Konstante.Klimazone.Gewinnkonstante.Maerz
@@ -238,21 +236,21 @@ Partial Public Class Class_4108_6
                                     ' For example, 50 × 500 / (200 + 81.6) ≈ 88.8, which gives a
                                     ' C_Index of 1 + 88.8 / 16 ≈ 6.55. A Bauart other than 0 or 1
                                     ' leaves Tau at 0, so C_Index becomes 1.
-                                    Dim_Tau = CSng(50 * .Bruttovolumen / (.Ergebnisse_Projekt.HT + .Ergebnisse_Projekt.HV))
+                                    Dim_Tau = 50 * .Bruttovolumen / (.Ergebnisse_Projekt.HT + .Ergebnisse_Projekt.HV)
 
                                 Case 1
                                     Dim_C_Wirk = 15 * .Bruttovolumen
-                                    Dim_Tau = CSng(15 * .Bruttovolumen / (.Ergebnisse_Projekt.HT + .Ergebnisse_Projekt.HV))
+                                    Dim_Tau = 15 * .Bruttovolumen / (.Ergebnisse_Projekt.HT + .Ergebnisse_Projekt.HV)
                             End Select
 
-                        Case Bool_True
+                        Case True
                             Dim_C_Wirk = .CWirk_Wert * .Bruttovolumen
-                            Dim_Tau = CSng(.CWirk_Wert * .Bruttovolumen / (.Ergebnisse_Projekt.HT + .Ergebnisse_Projekt.HV))
+                            Dim_Tau = .CWirk_Wert * .Bruttovolumen / (.Ergebnisse_Projekt.HT + .Ergebnisse_Projekt.HV)
                     End Select
 
                     ' C_Index is the only storage input passed to Berechnung_Eta for every month.
                     ' Dim_C_Wirk does not feed into it.
-                    Dim_C_Index = CSng(1 + Dim_Tau / 16)
+                    Dim_C_Index = 1 + Dim_Tau / 16
 
                 End With
 

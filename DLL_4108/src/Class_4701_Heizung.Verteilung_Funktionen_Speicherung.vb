@@ -12,14 +12,14 @@ Partial Public Class Class_4701_Heizung
 #Region "Berechnung q_h_d_P_Pumpe"
 
     ''' <summary>
-    ''' Without an As clause the result is an Object holding a Single. Any Systempemperatur other
+    ''' Without an As clause the result is an Object holding a Single. Any Systemtemperatur other
     ''' than 0 to 3 returns 0. For example, case 0 with Nutzflaeche 200 gives 41 + 9.2 = 50.2.
     ''' </summary>
-    Public Function Berechnung_q_h_d_P_Pumpe(ByVal Systempemperatur As Integer, ByVal Nutzflaeche As Single)
+    Public Function Berechnung_q_h_d_P_Pumpe(ByVal Systemtemperatur As Integer, ByVal Nutzflaeche As Single)
 
         Dim Ergebnis As Single
 
-        Select Case Systempemperatur
+        Select Case Systemtemperatur
             Case 0
                 Ergebnis = 41 + 0.046 * Nutzflaeche
             Case 1

@@ -25,8 +25,7 @@ Partial Public Class Class_4701_Warmwasser
                 ' nothing, so the previous area and coefficients remain. Example: A_c = 100 gives
                 ' 100 ^ 0.8 ≈ 39.81, so the area is ≈ 3.58 for tube collectors and ≈ 2.63 for flat
                 ' collectors.
-                Dim lCase_1 = Warmwasser.q_tw_g_Erz_2_Kollektortyp
-                Select Case lCase_1
+                Select Case Warmwasser.q_tw_g_Erz_2_Kollektortyp
                     Case 0 'Röhrenkollektoren:
 
                         Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Kollektorflaeche = 0.09 * A_c ^ 0.8              'Tabelle 68
@@ -77,8 +76,7 @@ Partial Public Class Class_4701_Warmwasser
                 ' System yield per Gl 86 or Gl 87: a linear combination of the collector
                 ' parameters, scaled by collector area. An Art other than 0 or 1 leaves Qsys
                 ' unchanged.
-                Dim lCase_2 = Warmwasser.q_tw_g_Erz_2_Art
-                Select Case lCase_2
+                Select Case Warmwasser.q_tw_g_Erz_2_Art
                     Case 0 '	Kollektor mit integriertem Solarkreis und Speicher
                         Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Qsys = (271 * Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Konversionsfaktor - 18.8 * Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Koeffizient_k1 - 653 * Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Koeffizient_k2 + 172 * Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Einstrahlk_IAM_50 - 0.792 * Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Waermekapazitaet - 20.7) * Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Kollektorflaeche                         'Gl. 86
                     Case 1 '	Kollektor mit integriertem Solarkreis und ohne Speicher
@@ -88,12 +86,10 @@ Partial Public Class Class_4701_Warmwasser
                 ' fNA is set only for the exact orientations -90, -60, -40, -20, 0, 20, 40, 60, 90
                 ' combined with tilts 0 to 90 in steps of 15. Any other value keeps whatever fNA
                 ' held before. There is no interpolation.
-                Dim lCase_3 = Warmwasser.q_tw_g_Erz_2_Ausrichtung
-                Select Case lCase_3
+                Select Case Warmwasser.q_tw_g_Erz_2_Ausrichtung
 
                     Case -90 ' West
-                        Dim lCase_4 = Warmwasser.q_tw_g_Erz_2_Neigung
-                        Select Case lCase_4
+                        Select Case Warmwasser.q_tw_g_Erz_2_Neigung
                             ' A tilt of 0 gives 0.81 for every orientation, so orientation has no
                             ' effect on a horizontal collector.
                             Case 0
@@ -113,8 +109,7 @@ Partial Public Class Class_4701_Warmwasser
                         End Select
 
                     Case -60 'Süd-West
-                        Dim lCase_5 = Warmwasser.q_tw_g_Erz_2_Neigung
-                        Select Case lCase_5
+                        Select Case Warmwasser.q_tw_g_Erz_2_Neigung
                             Case 0
                                 Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fNA = 0.81
                             Case 15
@@ -132,8 +127,7 @@ Partial Public Class Class_4701_Warmwasser
                         End Select
 
                     Case -40 ' Süd-West
-                        Dim lCase_6 = Warmwasser.q_tw_g_Erz_2_Neigung
-                        Select Case lCase_6
+                        Select Case Warmwasser.q_tw_g_Erz_2_Neigung
                             Case 0
                                 Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fNA = 0.81
                             Case 15
@@ -151,8 +145,7 @@ Partial Public Class Class_4701_Warmwasser
                         End Select
 
                     Case -20 'Süd-West
-                        Dim lCase_7 = Warmwasser.q_tw_g_Erz_2_Neigung
-                        Select Case lCase_7
+                        Select Case Warmwasser.q_tw_g_Erz_2_Neigung
                             Case 0
                                 Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fNA = 0.81
                             Case 15
@@ -170,8 +163,7 @@ Partial Public Class Class_4701_Warmwasser
                         End Select
 
                     Case 0 ' Süd
-                        Dim lCase_8 = Warmwasser.q_tw_g_Erz_2_Neigung
-                        Select Case lCase_8
+                        Select Case Warmwasser.q_tw_g_Erz_2_Neigung
                             Case 0
                                 Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fNA = 0.81
                             Case 15
@@ -190,8 +182,7 @@ Partial Public Class Class_4701_Warmwasser
                         End Select
 
                     Case 20 'Süd-Ost
-                        Dim lCase_9 = Warmwasser.q_tw_g_Erz_2_Neigung
-                        Select Case lCase_9
+                        Select Case Warmwasser.q_tw_g_Erz_2_Neigung
                             Case 0
                                 Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fNA = 0.81
                             Case 15
@@ -209,8 +200,7 @@ Partial Public Class Class_4701_Warmwasser
                         End Select
 
                     Case 40 'Süd-Ost
-                        Dim lCase_10 = Warmwasser.q_tw_g_Erz_2_Neigung
-                        Select Case lCase_10
+                        Select Case Warmwasser.q_tw_g_Erz_2_Neigung
                             Case 0
                                 Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fNA = 0.81
                             Case 15
@@ -228,8 +218,7 @@ Partial Public Class Class_4701_Warmwasser
                         End Select
 
                     Case 60 'Süd-Ost
-                        Dim lCase_11 = Warmwasser.q_tw_g_Erz_2_Neigung
-                        Select Case lCase_11
+                        Select Case Warmwasser.q_tw_g_Erz_2_Neigung
                             Case 0
                                 Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fNA = 0.81
                             Case 15
@@ -247,8 +236,7 @@ Partial Public Class Class_4701_Warmwasser
                         End Select
 
                     Case 90 'ost
-                        Dim lCase_12 = Warmwasser.q_tw_g_Erz_2_Neigung
-                        Select Case lCase_12
+                        Select Case Warmwasser.q_tw_g_Erz_2_Neigung
                             Case 0
                                 Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fNA = 0.81
                             Case 15
@@ -266,8 +254,7 @@ Partial Public Class Class_4701_Warmwasser
                         End Select
                 End Select
 
-                Dim lCase_13 = Warmwasser.q_tw_g_Erz_2_Art
-                Select Case lCase_13
+                Select Case Warmwasser.q_tw_g_Erz_2_Art
                     Case 0 '	Kollektor mit integriertem Solarkreis und Speicher
                         ' Computed before the zero-demand check further down. If q_TW_Outg * A_c
                         ' is 0, the ratio is infinite and fslr is not a finite number.
@@ -282,8 +269,7 @@ Partial Public Class Class_4701_Warmwasser
                 ' Without a solar storage volume, fSVsol is 0, which removes the collector term
                 ' from Q_TW_SOL. The error flag is set.
                 If Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Volumen_Solarspeicher > 0 Then
-                    Dim lCase_14 = Warmwasser.q_tw_g_Erz_2_Art
-                    Select Case lCase_14
+                    Select Case Warmwasser.q_tw_g_Erz_2_Art
                         Case 0 '	Kollektor mit integriertem Solarkreis und Speicher
                             ' Both formulas use the storage volume relative to demand (q_TW_Outg *
                             ' A_c). A zero demand makes this ratio infinite.
@@ -299,8 +285,7 @@ Partial Public Class Class_4701_Warmwasser
                 ' Example: a ratio of main storage volume to demand of 0.1 gives 1.12 - 0.236 =
                 ' 0.884.
                 Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fSVaux = 1.12 - 2.36 * (Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Volumen_Hauptspeicher / (Ergebnisse.Q_W(Anlagennummer).q_TW_Outg * A_c))                'Gl 91
-                Dim lCase_16 = Warmwasser.q_tw_g_Erz_2_Art
-                Select Case lCase_16
+                Select Case Warmwasser.q_tw_g_Erz_2_Art
                     Case 0 '	Kollektor mit integriertem Solarkreis und Speicher
                         ' Zero main storage volume would divide by zero. In that case fSloss is 0
                         ' and the error flag is set. This applies only to Art 0; Art 1 always uses
@@ -320,8 +305,7 @@ Partial Public Class Class_4701_Warmwasser
                 Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fSv = 47 / (50 - Ergebnisse.Q_W(Anlagennummer).q_tw_s_Temp)                               'Gl 93
                 ' Fixed ratio ≈ 1.043. It does not depend on any input.
                 Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fSt = 54.75 / 52.5
-                Dim lCase_18 = Warmwasser.q_tw_s_Nachheizung
-                Select Case lCase_18
+                Select Case Warmwasser.q_tw_s_Nachheizung
                     Case 0
                         ' Nachheizung 0 gives 45 / 54 ≈ 0.833. Other values keep the previous
                         ' fSan.

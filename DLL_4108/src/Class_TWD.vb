@@ -147,18 +147,18 @@ Public Class Class_TWD
             ' The month factors 0.744, 0.72 and 0.672 stand in the ratio 31 : 30 : 28, matching
             ' the month lengths, and February always gets 28. A month result turns negative when
             ' the loss term exceeds the solar term.
-            Strahlung.Januar = (FSi * Solar.Januar - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * CDbl(0.744)
-            Strahlung.Februar = (FSi * Solar.Februar - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * CDbl(0.672)
-            Strahlung.Maerz = (FSi * Solar.Maerz - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * CDbl(0.744)
-            Strahlung.April = (FSi * Solar.April - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * CDbl(0.72)
-            Strahlung.Mai = (FSi * Solar.Mai - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * CDbl(0.744)
-            Strahlung.Juni = (FSi * Solar.Juni - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * CDbl(0.72)
-            Strahlung.Juli = (FSi * Solar.Juli - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * CDbl(0.744)
-            Strahlung.August = (FSi * Solar.August - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * CDbl(0.744)
-            Strahlung.September = (FSi * Solar.September - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * CDbl(0.72)
-            Strahlung.Oktober = (FSi * Solar.Oktober - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * CDbl(0.744)
-            Strahlung.November = (FSi * Solar.November - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * CDbl(0.72)
-            Strahlung.Dezember = (FSi * Solar.Dezember - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * CDbl(0.744)
+            Strahlung.Januar = (FSi * Solar.Januar - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * 0.744
+            Strahlung.Februar = (FSi * Solar.Februar - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * 0.672
+            Strahlung.Maerz = (FSi * Solar.Maerz - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * 0.744
+            Strahlung.April = (FSi * Solar.April - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * 0.72
+            Strahlung.Mai = (FSi * Solar.Mai - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * 0.744
+            Strahlung.Juni = (FSi * Solar.Juni - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * 0.72
+            Strahlung.Juli = (FSi * Solar.Juli - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * 0.744
+            Strahlung.August = (FSi * Solar.August - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * 0.744
+            Strahlung.September = (FSi * Solar.September - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * 0.72
+            Strahlung.Oktober = (FSi * Solar.Oktober - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * 0.744
+            Strahlung.November = (FSi * Solar.November - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * 0.72
+            Strahlung.Dezember = (FSi * Solar.Dezember - UWert * Flaeche * Formfaktor * RSI * Abstralungskoeffizient * Temperaturdifferenz) * 0.744
 
         Catch ex As Exception
 
