@@ -198,7 +198,7 @@ Partial Public Class Form_Allgemeines_NWB_18599
         ListView_PE_Faktor.EndUpdate()
     End Sub
 
-    Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView_PE_Faktor.SelectedIndexChanged
+    Private Sub ListView_PE_Faktor_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView_PE_Faktor.SelectedIndexChanged
         If ListView_PE_Faktor.SelectedItems IsNot Nothing AndAlso ListView_PE_Faktor.SelectedItems.Count > 0 Then
             For Each element As System.Windows.Forms.ListViewItem In ListView_PE_Faktor.SelectedItems
             Next

@@ -4,7 +4,7 @@ Imports Microsoft.VisualBasic.Compatibility
 Partial Public Class Form_Allgemeines_Nutzungsprofil_Wohnbau
     Inherits System.Windows.Forms.Form
 
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Form_Allgemeines_Nutzungsprofil_Wohnbau_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         ' Copies the stored profile into the controls. Some values are rounded for display (see
         ' below), and OK saves the rounded values back.

@@ -14,7 +14,7 @@ Partial Public Class Form_Allgemeines_Nutzungsprofile_Detail
 	''' set to a valid entry of VB_Zonen_Nutzungsprofil before the form loads. An out-of-range index
 	''' makes the load fail before any field is filled.
 	''' </summary>
-	Private Sub Form_Zonen_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	Private Sub Form_Allgemeines_Nutzungsprofile_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		
 		' i is a Single. Option Strict Off lets it be passed where the combo index is expected.
 		Dim i As Single

@@ -170,7 +170,7 @@ Public Class Form_Allgemeines_Richtwerte_Warmwasser_Detail
     ''' This copies the record at VB_Nummer_Richtwert into the controls. Which array is used depends
     ''' on the same version number as in the constructor.
     ''' </summary>
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Allgemeines_Richtwerte_Warmwasser_Detail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim Laufvariable As Single
 

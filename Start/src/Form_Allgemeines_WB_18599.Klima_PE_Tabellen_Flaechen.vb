@@ -174,7 +174,7 @@ Partial Public Class Form_Allgemeines_WB_18599
 
     End Sub
 
-    Private Sub ListView1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView_PE_Faktor.SelectedIndexChanged
+    Private Sub ListView_PE_Faktor_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView_PE_Faktor.SelectedIndexChanged
 
         If ListView_PE_Faktor.SelectedItems Is Nothing OrElse ListView_PE_Faktor.SelectedItems.Count <= 0 Then Exit Sub
 

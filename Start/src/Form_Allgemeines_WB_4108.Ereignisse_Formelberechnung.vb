@@ -78,7 +78,7 @@ Partial Public Class Form_Allgemeines_WB_4108
 		ListView_PE_Faktor.EndUpdate()
 	End Sub
 	
-	Private Sub ListView1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView_PE_Faktor.SelectedIndexChanged
+	Private Sub ListView_PE_Faktor_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView_PE_Faktor.SelectedIndexChanged
 		
 		
 		If Not ListView_PE_Faktor.SelectedItems Is Nothing AndAlso ListView_PE_Faktor.SelectedItems.Count > 0 Then

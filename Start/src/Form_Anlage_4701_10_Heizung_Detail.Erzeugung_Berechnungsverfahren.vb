@@ -14,17 +14,17 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
         ' Holds the item-data code of the chosen method, not its position in the list. The Case
         ' values below are compared with this code, so reordering the method list does not change
         ' which branch runs, as long as each entry keeps its code.
-        Dim selectedindex_Berechnungsverfahren As Single
+        Dim Berechnungsverfahren As Single
         ' This read sits outside the Try, so anything it throws bypasses the message box below and
         ' propagates out of this handler.
-        selectedindex_Berechnungsverfahren = GetItemData(Auswahl_Erzeugung_Berechnungsverfahren, Auswahl_Erzeugung_Berechnungsverfahren.SelectedIndex)
+        Berechnungsverfahren = GetItemData(Auswahl_Erzeugung_Berechnungsverfahren, Auswahl_Erzeugung_Berechnungsverfahren.SelectedIndex)
         ' An exception anywhere in the two passes stops everything after it. A list may then be
         ' left cleared or only partly filled, because nothing restores its earlier entries.
         Try
             ' Visibility pass. Detailwerte1 to Detailwerte3 are hidden for every method, and only
             ' Herstellerwerte and the generator controls swap. Tabs are looked up by key string,
             ' so a renamed tab key only fails at run time and ends in the Catch below.
-            Select Case selectedindex_Berechnungsverfahren
+            Select Case Berechnungsverfahren
                 ' Methods 0, 1 and 2 set identical visibility: the manufacturer tab is hidden, and
                 ' all three generator frames and the room-air-independent operation controls are
                 ' shown. Editing one of these three branches alone makes the methods diverge.
@@ -77,7 +77,7 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
             ' List pass. Every branch clears each list before adding, so switching methods back
             ' and forth never stacks entries. Clear also drops the selection, which is why each
             ' list ends by setting SelectedIndex to 0.
-            Select Case selectedindex_Berechnungsverfahren
+            Select Case Berechnungsverfahren
                 ' Methods 0 and 1 share one set of generator types. Erzeuger_1 gets 25 entries
                 ' (positions 0 to 24) with no "none" choice. Erzeuger_2 gets the same 25 preceded
                 ' by "none". Erzeuger_3 offers only none or solar.

@@ -11,7 +11,7 @@ Partial Class Form_Anlage_4701_10_Heizung_Detail
 	''' when the form loads. It only reads VB_Allgemein.Wohnbau and never writes back. Heizung and
 	''' Ergebnisse_Projekt.Q_H must both have an element at index 0, or the first access throws.
 	''' </summary>
-	Private Sub Form_Zonen_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	Private Sub Form_Anlage_4701_10_Heizung_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 		Dim i As Single
 

@@ -40,7 +40,7 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
     End Sub
 
 
-#Region "Prozesse der Jahresmehrertragsberechnung"
+#Region "Prozesse der Übergabe, Verteilung und Speicherung"
 
     ''' <summary>
     ''' The component inputs and the manufacturer tab exclude each other. Methods 0 to 2 use the

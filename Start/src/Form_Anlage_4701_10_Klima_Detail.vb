@@ -35,7 +35,7 @@ Public Class Form_Anlage_4701_10_Klima_Detail
 
     End Sub
 
-    Private Sub Form_Zonen_Detail_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form_Anlage_4701_10_Klima_Detail_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         With VB_Allgemein.Wohnbau.Klima(0)
             Text_Bezeichnung.Text = .Bezeichnung
             Text_gekuehlte_Flaeche.Text = .Gekuehlte_Nutzflaeche

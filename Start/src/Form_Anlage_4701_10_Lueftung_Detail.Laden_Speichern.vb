@@ -7,7 +7,7 @@ Partial Public Class Form_Anlage_4701_10_Lueftung_Detail
     ''' Fills every control from the first ventilation entry, Lueftung(0). OK writes back to that
     ''' same entry, so both methods must use the same index.
     ''' </summary>
-    Private Sub Form_Zonen_Detail_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Anlage_4701_10_Lueftung_Detail_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
 
         'Vorbelegen der Eigenschaften 
         With VB_Allgemein.Wohnbau.Lueftung(0)

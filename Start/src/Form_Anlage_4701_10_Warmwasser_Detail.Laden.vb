@@ -11,7 +11,7 @@ Partial Public Class Form_Anlage_4701_10_Warmwasser_Detail
     ''' Fills every input control from the stored hot-water record, then shows the boiler figures
     ''' calculated for it. Nothing is written back to the record here.
     ''' </summary>
-    Private Sub Form_Zonen_Detail_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Anlage_4701_10_Warmwasser_Detail_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
 
         ' Shared counter for all the list-matching loops; each For statement restarts it at 0.
         Dim i As Single

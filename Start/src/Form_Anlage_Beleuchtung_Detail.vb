@@ -234,7 +234,7 @@ Public Class Form_Anlage_Beleuchtung_Detail
     ''' Fields are filled from the stored record. Each combo box is selected by matching its item
     ''' data against the stored code, so list order can change without changing saved values.
     ''' </summary>
-    Private Sub Form_Zonen_Detail_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form_Anlage_Beleuchtung_Detail_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim Zaehler As Single
 
         With VB_Beleuchtung(VB_Nummer_Anlage)

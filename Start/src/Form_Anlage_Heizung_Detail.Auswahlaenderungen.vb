@@ -440,7 +440,7 @@ Partial Public Class Form_Anlage_Heizung_Detail
         End Select
     End Sub
 
-    Private Sub Check_WB_Heizleistung_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Check_WP_Heizleistung.CheckedChanged
+    Private Sub Check_WP_Heizleistung_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Check_WP_Heizleistung.CheckedChanged
         If Check_WP_Heizleistung.Checked = True Then
             Label_WP_Heizleistung.Enabled = True
             Einheit_WP_Heizleistung.Enabled = True

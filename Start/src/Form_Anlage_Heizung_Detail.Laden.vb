@@ -15,7 +15,7 @@ Partial Public Class Form_Anlage_Heizung_Detail
 	''' Handles MyBase.Load ties this to the form's Load event, so it runs once before the dialog is
 	''' first shown. The method name plays no part in that.
 	''' </summary>
-	Private Sub Form_Zonen_Detail_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+	Private Sub Form_Anlage_Heizung_Detail_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 		' Every control reads from the single entry VB_Heizung(VB_Nummer_Anlage), so
 		' VB_Nummer_Anlage must point at the heating system being edited before the form loads.
 		' Nothing is written back here; the controls only receive the stored values.

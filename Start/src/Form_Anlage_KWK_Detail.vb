@@ -23,7 +23,7 @@ Public Class Form_Anlage_KWK_Detail
         Button_Abbrechen.Text = MySprache(My.Settings.Beschriftung_Abbrechen)
         Button_OK.Text = MySprache(My.Settings.Beschriftung_Speichern)
     End Sub
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Form_Anlage_KWK_Detail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         With VB_KWK(VB_Nummer_Anlage)
 
             Text_Bezeichnung.Text = .Bezeichnung

@@ -9,7 +9,7 @@ Partial Public Class Form_Anlage_Klima_Detail
     ''' point at the system being edited before the dialog is shown. Each list is matched on
     ''' ItemData, the stored code, not on its visible text.
     ''' </summary>
-    Private Sub Form_Zonen_Detail_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Anlage_Klima_Detail_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         Dim VA_Klima As Single
         With VB_Klima(VB_Nummer_Anlage)
             Text_Bezeichnung.Text = .Bezeichnung

@@ -184,7 +184,7 @@ Partial Public Class Form_Anlage_Klima_WB_Detail
     ''' This runs after the constructor has filled every list, so the lookups below can find their
     ''' entries. It reads the record at VB_Nummer_Anlage and only copies values into the controls.
     ''' </summary>
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Anlage_Klima_WB_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         With VB_Klima(VB_Nummer_Anlage)
             Text_Bezeichnung.Text = .Bezeichnung
             CheckAktiv.Checked = .Aktiv

@@ -180,7 +180,7 @@ Partial Public Class Form_Anlage_Luftaufbereitung_Detail
     ''' Copies the unit's stored values into the fields. Each choice list is set by searching for
     ''' the stored code among the item data.
     ''' </summary>
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Anlage_Luftaufbereitung_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim I As Single
 

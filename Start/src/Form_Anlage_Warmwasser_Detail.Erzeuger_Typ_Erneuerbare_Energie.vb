@@ -136,7 +136,7 @@ Partial Public Class Form_Anlage_Warmwasser_Detail
         ' This must run after every type change, because the heat-pump output depends on the type
         ' as well as on its checkbox. Otherwise the output field would stay enabled after
         ' switching away from a heat pump.
-        Checked_WB_Heizleistung()
+        Checked_WP_Heizleistung()
 
     End Sub
 
@@ -144,15 +144,15 @@ Partial Public Class Form_Anlage_Warmwasser_Detail
     ''' Ticking the box re-evaluates against the current type, so a tick has no effect unless a heat
     ''' pump is chosen.
     ''' </summary>
-    Private Sub Check_WB_Heizleistung_CheckedChanged(sender As Object, e As EventArgs) Handles Check_WP_Heizleistung.CheckedChanged
-        Checked_WB_Heizleistung()
+    Private Sub Check_WP_Heizleistung_CheckedChanged(sender As Object, e As EventArgs) Handles Check_WP_Heizleistung.CheckedChanged
+        Checked_WP_Heizleistung()
     End Sub
 
     ''' <summary>
     ''' The output label, unit and field are enabled only when the type code is 125 to 149 and the
     ''' box is ticked. In every other case all three are disabled.
     ''' </summary>
-    Private Sub Checked_WB_Heizleistung()
+    Private Sub Checked_WP_Heizleistung()
 
         Dim ID As Single
         ' The type is read again here rather than passed in, so both the type handler and the

@@ -15,7 +15,7 @@ Partial Public Class Form_Anlage_Warmwasser_Detail
     ''' Copies one stored hot water system into the dialog's controls. It only reads; nothing is
     ''' written back to VB_Warmwasser here.
     ''' </summary>
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Anlage_Warmwasser_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 #Region "Variablen"
 

@@ -85,7 +85,7 @@ Public Class Form_Anlage_Wohnungslueftung_Detail
         Button_OK.Text = MySprache(My.Settings.Beschriftung_Speichern)
 
     End Sub
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Anlage_Wohnungslueftung_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim i As Single
         With VB_Wohnungslueftung(VB_Nummer_Anlage)
             Text_Bezeichnung.Text = .Bezeichnung

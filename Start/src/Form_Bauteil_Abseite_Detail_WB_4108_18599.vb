@@ -75,7 +75,7 @@ Public Class Form_Bauteil_Abseite_Detail_WB_4108_18599
 
     End Sub
 
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Abseite_Detail_WB_4108_18599_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         With VB_BT_Abseite(VB_Nummer_Bauteil)
             Text_Bezeichnung.Text = .Bezeichnung
             CheckAktiv.Checked = .Aktiv

@@ -5,7 +5,7 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
     Inherits System.Windows.Forms.Form
 
 #Region "Form und Textboxen"
-    Private Sub Form_Allgemeines_Referenzbauteil_Detail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Bauteilaufbauten_Detail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Dim i As Single
             With Me.Bauteilaufbau
@@ -82,7 +82,7 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
         Me.Close()
     End Sub
 
-    Private Sub Form_Allgemeines_Referenzbauteil_Detail_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub Form_Bauteil_Bauteilaufbauten_Detail_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' The columns are widened in the timer tick, after the resize handler has returned.
         Timer1.Start()
     End Sub

@@ -252,7 +252,7 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
     ''' Any click on the tab control refreshes while one of the first four tabs is selected, even a
     ''' click on the tab already shown.
     ''' </summary>
-    Private Sub TabControl1_MouseClick(sender As Object, e As MouseEventArgs) Handles TabSchichtbereiche.MouseClick
+    Private Sub TabSchichtbereiche_MouseClick(sender As Object, e As MouseEventArgs) Handles TabSchichtbereiche.MouseClick
 
         Select Case TabSchichtbereiche.SelectedTab.Index
 

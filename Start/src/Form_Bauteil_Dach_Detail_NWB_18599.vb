@@ -123,7 +123,7 @@ Public Class Form_Bauteil_Dach_Detail_NWB_18599
 
     Private VB_Nummer_Bauteil As Single
 
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Dach_Detail_NWB_18599_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         With VB_BT_Dach(VB_Nummer_Bauteil)
             Dim i As Single
 

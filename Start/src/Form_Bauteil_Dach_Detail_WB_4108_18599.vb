@@ -115,7 +115,7 @@ Public Class Form_Bauteil_Dach_Detail_WB_4108_18599
 
     End Sub
 
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Dach_Detail_WB_4108_18599_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Counter As Single
 
         With VB_BT_Dach(VB_Nummer_Bauteil)

@@ -10,7 +10,7 @@ Partial Public Class Form_Bauteil_Dachfenster_Detail_18599_ALT
     ''' Fills every control from the record at VB_Nummer_Bauteil, so that index must point at a roof
     ''' window before the form is shown. Button_OK writes back to the same record.
     ''' </summary>
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Dachfenster_Detail_18599_ALT_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         With VB_BT_Dachfenster(VB_Nummer_Bauteil)

@@ -302,7 +302,7 @@ Public Class Form_Bauteil_Dachfenster_Detail_WB_4108
     End Sub
 #End Region
 
-    Private Sub Form_Zonen_Detail_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Dachfenster_Detail_WB_4108_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Dim a As Single
         With VB_BT_Dachfenster(CInt(VB_Nummer_Bauteil))
 

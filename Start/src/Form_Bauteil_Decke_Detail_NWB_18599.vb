@@ -118,7 +118,7 @@ Public Class Form_Bauteil_Decke_Detail_NWB_18599
 
     End Sub
 
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Decke_Detail_NWB_18599_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         With Modul_Variablen.VB_BT_Decke(VB_Nummer_Bauteil)
             Text_Bezeichnung.Text = .Bezeichnung

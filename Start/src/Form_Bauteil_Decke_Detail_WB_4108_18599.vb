@@ -104,7 +104,7 @@ Public Class Form_Bauteil_Decke_Detail_WB_4108_18599
 
     End Sub
 
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Decke_Detail_WB_4108_18599_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim VB1 As Single
 
         With VB_BT_Decke(VB_Nummer_Bauteil)

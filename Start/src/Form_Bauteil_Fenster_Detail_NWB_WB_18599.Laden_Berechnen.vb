@@ -8,7 +8,7 @@ Partial Public Class Form_Bauteil_Fenster_Detail_NWB_WB_18599
     ''' Copies one stored window record into the controls, then computes area and U-value once so
     ''' the labels are filled on opening.
     ''' </summary>
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Fenster_Detail_NWB_WB_18599_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         With VB_BT_Fenster(VB_Nummer_Bauteil)
 

@@ -6,7 +6,7 @@ Imports Infragistics.Win.UltraWinTabbedMdi
 Partial Public Class Form_Bauteil_Fenster_Detail_WB_4108
 	Inherits System.Windows.Forms.Form
 
-    Private Sub Form_Zonen_Detail_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Fenster_Detail_WB_4108_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim Zaehler As Single
         With VB_BT_Fenster(VB_Nummer_Bauteil)
             Me.Text_Bezeichnung.Text = .Bezeichnung

@@ -127,7 +127,7 @@ Public Class Form_Bauteil_Keller_Detail_WB_4108_18599
 
     End Sub
 
-    Private Sub Form_Zonen_Detail_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Form_Bauteil_Keller_Detail_WB_4108_18599_Load(sender As Object, e As EventArgs) Handles Me.Load
         Dim z As Single
         With VB_BT_Keller(VB_Nummer_Bauteil)
             Text_Bezeichnung.Text = .Bezeichnung

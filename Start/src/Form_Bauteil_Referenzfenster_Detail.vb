@@ -23,7 +23,7 @@ Public Class Form_Bauteil_Referenzfenster_Detail
         Button_OK.Text = MySprache(My.MySettings.Default.Beschriftung_Speichern)
     End Sub
 
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Referenzfenster_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         With VB_Referenzfenster(VB_Nummer_Bauteil)
             Text_Bezeichnung.Text = .Bezeichnung
             CheckAktiv.Checked = .Aktiv

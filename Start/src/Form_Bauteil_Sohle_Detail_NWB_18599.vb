@@ -139,7 +139,7 @@ Public Class Form_Bauteil_Sohle_Detail_NWB_18599
 
     End Sub
 
-    Private Sub Form_Zonen_Detail_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Sohle_Detail_NWB_18599_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         Dim X As Single
 

@@ -181,7 +181,7 @@ Public Class Form_Bauteil_Sohle_Detail_WB_4108_18599
     End Sub
 
 
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Sohle_Detail_WB_4108_18599_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim q As Single
 

@@ -106,7 +106,7 @@ Public Class Form_Bauteil_TWD_Detail_WB_4108
     ''' </summary>
     Dim Sofortbeenden As Single = 0
 
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_TWD_Detail_WB_4108_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim a As Single
 

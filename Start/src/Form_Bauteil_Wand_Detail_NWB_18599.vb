@@ -140,7 +140,7 @@ Public Class Form_Bauteil_Wand_Detail_NWB_18599
         Button_Abbrechen.Text = MySprache(My.Settings.Beschriftung_Abbrechen)
         Button_OK.Text = MySprache(My.Settings.Beschriftung_Speichern)
     End Sub
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Wand_Detail_NWB_18599_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         With VB_BT_Wand(VB_Nummer_Bauteil)
             ' Allgemeines.
             Text_Bezeichnung.Text = .Bezeichnung

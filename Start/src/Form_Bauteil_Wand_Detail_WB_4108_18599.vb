@@ -173,9 +173,9 @@ Public Class Form_Bauteil_Wand_Detail_WB_4108_18599
     End Sub
 
     '##################################################################################
-    '### Form_Zonen_Detail_Load
+    '### Form_Bauteil_Wand_Detail_WB_4108_18599_Load
     '##################################################################################
-    Private Sub Form_Zonen_Detail_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Wand_Detail_WB_4108_18599_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
 
         Dim Zaehler As Single
 

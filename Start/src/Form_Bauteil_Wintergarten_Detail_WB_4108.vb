@@ -56,7 +56,7 @@ Public Class Form_Bauteil_Wintergarten_Detail_WB_4108
     ''' Fills the fields from VB_BT_Wintergarten at the index given to the constructor. The element
     ''' must already exist there.
     ''' </summary>
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Wintergarten_Detail_WB_4108_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Form Variablen
         With VB_BT_Wintergarten(VB_Nummer_Bauteil)
             Text_Bezeichnung.Text = .Bezeichnung

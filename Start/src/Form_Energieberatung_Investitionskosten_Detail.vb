@@ -67,7 +67,7 @@ Public Class Form_Energieberatung_Investitionskosten_Detail
 
     End Sub
 
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Energieberatung_Investitionskosten_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' VB_Nummer_Bauteil selects the entry in the shared array. The edits are written back only
         ' in Button_OK_Click.

@@ -43,7 +43,7 @@ Public Class Form_Projekt_18599_NWB_Anbau_Daten
 
     End Sub
 
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Projekt_18599_NWB_Anbau_Daten_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim schlüssel As Single
         With VB_Anbau
             Text_Bezeichnung.Text = .Bezeichnung

@@ -3,469 +3,469 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Ergebnisse
 
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponentPart5()
-        Dim ca1 As New dotnetCHARTING.WinForms.ChartArea
-        Dim bg1 As New dotnetCHARTING.WinForms.Background
-        Dim el1 As New dotnetCHARTING.WinForms.Element
-        Dim sv1 As New dotnetCHARTING.WinForms.SubValue
-        Dim l1 As New dotnetCHARTING.WinForms.Line
-        Dim hs1 As New dotnetCHARTING.WinForms.Hotspot
-        Dim le1 As New dotnetCHARTING.WinForms.LegendEntry
-        Dim bg2 As New dotnetCHARTING.WinForms.Background
-        Dim l2 As New dotnetCHARTING.WinForms.Line
-        Dim hs2 As New dotnetCHARTING.WinForms.Hotspot
-        Dim l3 As New dotnetCHARTING.WinForms.Line
-        Dim l4 As New dotnetCHARTING.WinForms.Line
-        Dim la1 As New dotnetCHARTING.WinForms.Label
-        Dim hs3 As New dotnetCHARTING.WinForms.Hotspot
-        Dim s1 As New dotnetCHARTING.WinForms.Shadow
-        Dim t1 As New dotnetCHARTING.WinForms.Truncation
-        Dim lb1 As New dotnetCHARTING.WinForms.LegendBox
-        Dim bg3 As New dotnetCHARTING.WinForms.Background
-        Dim le2 As New dotnetCHARTING.WinForms.LegendEntry
-        Dim bg4 As New dotnetCHARTING.WinForms.Background
-        Dim l5 As New dotnetCHARTING.WinForms.Line
-        Dim hs4 As New dotnetCHARTING.WinForms.Hotspot
-        Dim la2 As New dotnetCHARTING.WinForms.Label
-        Dim hs5 As New dotnetCHARTING.WinForms.Hotspot
-        Dim s2 As New dotnetCHARTING.WinForms.Shadow
-        Dim t2 As New dotnetCHARTING.WinForms.Truncation
-        Dim bg5 As New dotnetCHARTING.WinForms.Background
-        Dim le3 As New dotnetCHARTING.WinForms.LegendEntry
-        Dim bg6 As New dotnetCHARTING.WinForms.Background
-        Dim l6 As New dotnetCHARTING.WinForms.Line
-        Dim hs6 As New dotnetCHARTING.WinForms.Hotspot
-        Dim la3 As New dotnetCHARTING.WinForms.Label
-        Dim hs7 As New dotnetCHARTING.WinForms.Hotspot
-        Dim s3 As New dotnetCHARTING.WinForms.Shadow
-        Dim t3 As New dotnetCHARTING.WinForms.Truncation
-        Dim l7 As New dotnetCHARTING.WinForms.Line
-        Dim l8 As New dotnetCHARTING.WinForms.Line
-        Dim s4 As New dotnetCHARTING.WinForms.Shadow
-        Dim l9 As New dotnetCHARTING.WinForms.Line
-        Dim s5 As New dotnetCHARTING.WinForms.Shadow
-        Dim bo1 As New dotnetCHARTING.WinForms.Box
-        Dim bg7 As New dotnetCHARTING.WinForms.Background
-        Dim bg8 As New dotnetCHARTING.WinForms.Background
-        Dim la4 As New dotnetCHARTING.WinForms.Label
-        Dim hs8 As New dotnetCHARTING.WinForms.Hotspot
-        Dim s6 As New dotnetCHARTING.WinForms.Shadow
-        Dim t4 As New dotnetCHARTING.WinForms.Truncation
-        Dim l10 As New dotnetCHARTING.WinForms.Line
-        Dim la5 As New dotnetCHARTING.WinForms.Label
-        Dim hs9 As New dotnetCHARTING.WinForms.Hotspot
-        Dim s7 As New dotnetCHARTING.WinForms.Shadow
-        Dim t5 As New dotnetCHARTING.WinForms.Truncation
-        Dim l11 As New dotnetCHARTING.WinForms.Line
-        Dim s8 As New dotnetCHARTING.WinForms.Shadow
-        Dim a1 As New dotnetCHARTING.WinForms.Axis
-        Dim at1 As New dotnetCHARTING.WinForms.AxisTick
-        Dim l12 As New dotnetCHARTING.WinForms.Line
-        Dim l13 As New dotnetCHARTING.WinForms.Line
-        Dim ti1 As New dotnetCHARTING.WinForms.TimeIntervalAdvanced
-        Dim sr1 As New dotnetCHARTING.WinForms.ScaleRange
-        Dim l14 As New dotnetCHARTING.WinForms.Line
-        Dim ti2 As New dotnetCHARTING.WinForms.TimeIntervalAdvanced
-        Dim at2 As New dotnetCHARTING.WinForms.AxisTick
-        Dim l15 As New dotnetCHARTING.WinForms.Line
-        Dim l16 As New dotnetCHARTING.WinForms.Line
-        Dim a2 As New dotnetCHARTING.WinForms.Axis
-        Dim at3 As New dotnetCHARTING.WinForms.AxisTick
-        Dim l17 As New dotnetCHARTING.WinForms.Line
-        Dim l18 As New dotnetCHARTING.WinForms.Line
-        Dim ti3 As New dotnetCHARTING.WinForms.TimeIntervalAdvanced
-        Dim sr2 As New dotnetCHARTING.WinForms.ScaleRange
-        Dim l19 As New dotnetCHARTING.WinForms.Line
-        Dim ti4 As New dotnetCHARTING.WinForms.TimeIntervalAdvanced
-        Dim at4 As New dotnetCHARTING.WinForms.AxisTick
-        Dim l20 As New dotnetCHARTING.WinForms.Line
-        Dim l21 As New dotnetCHARTING.WinForms.Line
-        Dim a3 As New dotnetCHARTING.WinForms.Axis
-        Dim at5 As New dotnetCHARTING.WinForms.AxisTick
-        Dim l22 As New dotnetCHARTING.WinForms.Line
-        Dim l23 As New dotnetCHARTING.WinForms.Line
-        Dim ti5 As New dotnetCHARTING.WinForms.TimeIntervalAdvanced
-        Dim sr3 As New dotnetCHARTING.WinForms.ScaleRange
-        Dim l24 As New dotnetCHARTING.WinForms.Line
-        Dim ti6 As New dotnetCHARTING.WinForms.TimeIntervalAdvanced
-        Dim at6 As New dotnetCHARTING.WinForms.AxisTick
-        Dim l25 As New dotnetCHARTING.WinForms.Line
-        Dim l26 As New dotnetCHARTING.WinForms.Line
-        Dim el2 As New dotnetCHARTING.WinForms.Element
-        Dim sv2 As New dotnetCHARTING.WinForms.SubValue
-        Dim l27 As New dotnetCHARTING.WinForms.Line
-        Dim hs10 As New dotnetCHARTING.WinForms.Hotspot
-        Dim le4 As New dotnetCHARTING.WinForms.LegendEntry
-        Dim bg9 As New dotnetCHARTING.WinForms.Background
-        Dim l28 As New dotnetCHARTING.WinForms.Line
-        Dim hs11 As New dotnetCHARTING.WinForms.Hotspot
-        Dim l29 As New dotnetCHARTING.WinForms.Line
-        Dim sl1 As New dotnetCHARTING.WinForms.SmartLabel
-        Dim hs12 As New dotnetCHARTING.WinForms.Hotspot
-        Dim l30 As New dotnetCHARTING.WinForms.Line
-        Dim s9 As New dotnetCHARTING.WinForms.Shadow
-        Dim t6 As New dotnetCHARTING.WinForms.Truncation
-        Dim s10 As New dotnetCHARTING.WinForms.Shadow
-        Dim hs13 As New dotnetCHARTING.WinForms.Hotspot
-        Dim s11 As New dotnetCHARTING.WinForms.Shadow
-        Dim t7 As New dotnetCHARTING.WinForms.Truncation
-        Dim ca2 As New dotnetCHARTING.WinForms.ChartArea
-        Dim bg10 As New dotnetCHARTING.WinForms.Background
-        Dim el3 As New dotnetCHARTING.WinForms.Element
-        Dim sv3 As New dotnetCHARTING.WinForms.SubValue
-        Dim l31 As New dotnetCHARTING.WinForms.Line
-        Dim hs14 As New dotnetCHARTING.WinForms.Hotspot
-        Dim le5 As New dotnetCHARTING.WinForms.LegendEntry
-        Dim bg11 As New dotnetCHARTING.WinForms.Background
-        Dim l32 As New dotnetCHARTING.WinForms.Line
-        Dim hs15 As New dotnetCHARTING.WinForms.Hotspot
-        Dim l33 As New dotnetCHARTING.WinForms.Line
-        Dim l34 As New dotnetCHARTING.WinForms.Line
-        Dim la6 As New dotnetCHARTING.WinForms.Label
-        Dim hs16 As New dotnetCHARTING.WinForms.Hotspot
-        Dim s12 As New dotnetCHARTING.WinForms.Shadow
-        Dim t8 As New dotnetCHARTING.WinForms.Truncation
-        Dim l35 As New dotnetCHARTING.WinForms.Line
-        Dim s13 As New dotnetCHARTING.WinForms.Shadow
-        Dim bo2 As New dotnetCHARTING.WinForms.Box
-        Dim bg12 As New dotnetCHARTING.WinForms.Background
-        Dim bg13 As New dotnetCHARTING.WinForms.Background
-        Dim la7 As New dotnetCHARTING.WinForms.Label
-        Dim hs17 As New dotnetCHARTING.WinForms.Hotspot
-        Dim s14 As New dotnetCHARTING.WinForms.Shadow
-        Dim t9 As New dotnetCHARTING.WinForms.Truncation
-        Dim l36 As New dotnetCHARTING.WinForms.Line
-        Dim la8 As New dotnetCHARTING.WinForms.Label
-        Dim hs18 As New dotnetCHARTING.WinForms.Hotspot
-        Dim s15 As New dotnetCHARTING.WinForms.Shadow
-        Dim t10 As New dotnetCHARTING.WinForms.Truncation
-        Dim l37 As New dotnetCHARTING.WinForms.Line
-        Dim s16 As New dotnetCHARTING.WinForms.Shadow
-        Dim a4 As New dotnetCHARTING.WinForms.Axis
-        Dim at7 As New dotnetCHARTING.WinForms.AxisTick
-        Dim l38 As New dotnetCHARTING.WinForms.Line
-        Dim l39 As New dotnetCHARTING.WinForms.Line
-        Dim ti7 As New dotnetCHARTING.WinForms.TimeIntervalAdvanced
-        Dim sr4 As New dotnetCHARTING.WinForms.ScaleRange
-        Dim l40 As New dotnetCHARTING.WinForms.Line
-        Dim ti8 As New dotnetCHARTING.WinForms.TimeIntervalAdvanced
-        Dim at8 As New dotnetCHARTING.WinForms.AxisTick
-        Dim l41 As New dotnetCHARTING.WinForms.Line
-        Dim l42 As New dotnetCHARTING.WinForms.Line
+        Dim ChartArea1 As New dotnetCHARTING.WinForms.ChartArea
+        Dim Background1 As New dotnetCHARTING.WinForms.Background
+        Dim Element1 As New dotnetCHARTING.WinForms.Element
+        Dim SubValue1 As New dotnetCHARTING.WinForms.SubValue
+        Dim Line1 As New dotnetCHARTING.WinForms.Line
+        Dim Hotspot1 As New dotnetCHARTING.WinForms.Hotspot
+        Dim LegendEntry1 As New dotnetCHARTING.WinForms.LegendEntry
+        Dim Background2 As New dotnetCHARTING.WinForms.Background
+        Dim Line2 As New dotnetCHARTING.WinForms.Line
+        Dim Hotspot2 As New dotnetCHARTING.WinForms.Hotspot
+        Dim Line3 As New dotnetCHARTING.WinForms.Line
+        Dim Line4 As New dotnetCHARTING.WinForms.Line
+        Dim Label1 As New dotnetCHARTING.WinForms.Label
+        Dim Hotspot3 As New dotnetCHARTING.WinForms.Hotspot
+        Dim Shadow1 As New dotnetCHARTING.WinForms.Shadow
+        Dim Truncation1 As New dotnetCHARTING.WinForms.Truncation
+        Dim LegendBox1 As New dotnetCHARTING.WinForms.LegendBox
+        Dim Background3 As New dotnetCHARTING.WinForms.Background
+        Dim LegendEntry2 As New dotnetCHARTING.WinForms.LegendEntry
+        Dim Background4 As New dotnetCHARTING.WinForms.Background
+        Dim Line5 As New dotnetCHARTING.WinForms.Line
+        Dim Hotspot4 As New dotnetCHARTING.WinForms.Hotspot
+        Dim Label2 As New dotnetCHARTING.WinForms.Label
+        Dim Hotspot5 As New dotnetCHARTING.WinForms.Hotspot
+        Dim Shadow2 As New dotnetCHARTING.WinForms.Shadow
+        Dim Truncation2 As New dotnetCHARTING.WinForms.Truncation
+        Dim Background5 As New dotnetCHARTING.WinForms.Background
+        Dim LegendEntry3 As New dotnetCHARTING.WinForms.LegendEntry
+        Dim Background6 As New dotnetCHARTING.WinForms.Background
+        Dim Line6 As New dotnetCHARTING.WinForms.Line
+        Dim Hotspot6 As New dotnetCHARTING.WinForms.Hotspot
+        Dim Label3 As New dotnetCHARTING.WinForms.Label
+        Dim Hotspot7 As New dotnetCHARTING.WinForms.Hotspot
+        Dim Shadow3 As New dotnetCHARTING.WinForms.Shadow
+        Dim Truncation3 As New dotnetCHARTING.WinForms.Truncation
+        Dim Line7 As New dotnetCHARTING.WinForms.Line
+        Dim Line8 As New dotnetCHARTING.WinForms.Line
+        Dim Shadow4 As New dotnetCHARTING.WinForms.Shadow
+        Dim Line9 As New dotnetCHARTING.WinForms.Line
+        Dim Shadow5 As New dotnetCHARTING.WinForms.Shadow
+        Dim Box1 As New dotnetCHARTING.WinForms.Box
+        Dim Background7 As New dotnetCHARTING.WinForms.Background
+        Dim Background8 As New dotnetCHARTING.WinForms.Background
+        Dim Label4 As New dotnetCHARTING.WinForms.Label
+        Dim Hotspot8 As New dotnetCHARTING.WinForms.Hotspot
+        Dim Shadow6 As New dotnetCHARTING.WinForms.Shadow
+        Dim Truncation4 As New dotnetCHARTING.WinForms.Truncation
+        Dim Line10 As New dotnetCHARTING.WinForms.Line
+        Dim Label5 As New dotnetCHARTING.WinForms.Label
+        Dim Hotspot9 As New dotnetCHARTING.WinForms.Hotspot
+        Dim Shadow7 As New dotnetCHARTING.WinForms.Shadow
+        Dim Truncation5 As New dotnetCHARTING.WinForms.Truncation
+        Dim Line11 As New dotnetCHARTING.WinForms.Line
+        Dim Shadow8 As New dotnetCHARTING.WinForms.Shadow
+        Dim Axis1 As New dotnetCHARTING.WinForms.Axis
+        Dim AxisTick1 As New dotnetCHARTING.WinForms.AxisTick
+        Dim Line12 As New dotnetCHARTING.WinForms.Line
+        Dim Line13 As New dotnetCHARTING.WinForms.Line
+        Dim TimeIntervalAdvanced1 As New dotnetCHARTING.WinForms.TimeIntervalAdvanced
+        Dim ScaleRange1 As New dotnetCHARTING.WinForms.ScaleRange
+        Dim Line14 As New dotnetCHARTING.WinForms.Line
+        Dim TimeIntervalAdvanced2 As New dotnetCHARTING.WinForms.TimeIntervalAdvanced
+        Dim AxisTick2 As New dotnetCHARTING.WinForms.AxisTick
+        Dim Line15 As New dotnetCHARTING.WinForms.Line
+        Dim Line16 As New dotnetCHARTING.WinForms.Line
+        Dim Axis2 As New dotnetCHARTING.WinForms.Axis
+        Dim AxisTick3 As New dotnetCHARTING.WinForms.AxisTick
+        Dim Line17 As New dotnetCHARTING.WinForms.Line
+        Dim Line18 As New dotnetCHARTING.WinForms.Line
+        Dim TimeIntervalAdvanced3 As New dotnetCHARTING.WinForms.TimeIntervalAdvanced
+        Dim ScaleRange2 As New dotnetCHARTING.WinForms.ScaleRange
+        Dim Line19 As New dotnetCHARTING.WinForms.Line
+        Dim TimeIntervalAdvanced4 As New dotnetCHARTING.WinForms.TimeIntervalAdvanced
+        Dim AxisTick4 As New dotnetCHARTING.WinForms.AxisTick
+        Dim Line20 As New dotnetCHARTING.WinForms.Line
+        Dim Line21 As New dotnetCHARTING.WinForms.Line
+        Dim Axis3 As New dotnetCHARTING.WinForms.Axis
+        Dim AxisTick5 As New dotnetCHARTING.WinForms.AxisTick
+        Dim Line22 As New dotnetCHARTING.WinForms.Line
+        Dim Line23 As New dotnetCHARTING.WinForms.Line
+        Dim TimeIntervalAdvanced5 As New dotnetCHARTING.WinForms.TimeIntervalAdvanced
+        Dim ScaleRange3 As New dotnetCHARTING.WinForms.ScaleRange
+        Dim Line24 As New dotnetCHARTING.WinForms.Line
+        Dim TimeIntervalAdvanced6 As New dotnetCHARTING.WinForms.TimeIntervalAdvanced
+        Dim AxisTick6 As New dotnetCHARTING.WinForms.AxisTick
+        Dim Line25 As New dotnetCHARTING.WinForms.Line
+        Dim Line26 As New dotnetCHARTING.WinForms.Line
+        Dim Element2 As New dotnetCHARTING.WinForms.Element
+        Dim SubValue2 As New dotnetCHARTING.WinForms.SubValue
+        Dim Line27 As New dotnetCHARTING.WinForms.Line
+        Dim Hotspot10 As New dotnetCHARTING.WinForms.Hotspot
+        Dim LegendEntry4 As New dotnetCHARTING.WinForms.LegendEntry
+        Dim Background9 As New dotnetCHARTING.WinForms.Background
+        Dim Line28 As New dotnetCHARTING.WinForms.Line
+        Dim Hotspot11 As New dotnetCHARTING.WinForms.Hotspot
+        Dim Line29 As New dotnetCHARTING.WinForms.Line
+        Dim SmartLabel1 As New dotnetCHARTING.WinForms.SmartLabel
+        Dim Hotspot12 As New dotnetCHARTING.WinForms.Hotspot
+        Dim Line30 As New dotnetCHARTING.WinForms.Line
+        Dim Shadow9 As New dotnetCHARTING.WinForms.Shadow
+        Dim Truncation6 As New dotnetCHARTING.WinForms.Truncation
+        Dim Shadow10 As New dotnetCHARTING.WinForms.Shadow
+        Dim Hotspot13 As New dotnetCHARTING.WinForms.Hotspot
+        Dim Shadow11 As New dotnetCHARTING.WinForms.Shadow
+        Dim Truncation7 As New dotnetCHARTING.WinForms.Truncation
+        Dim ChartArea2 As New dotnetCHARTING.WinForms.ChartArea
+        Dim Background10 As New dotnetCHARTING.WinForms.Background
+        Dim Element3 As New dotnetCHARTING.WinForms.Element
+        Dim SubValue3 As New dotnetCHARTING.WinForms.SubValue
+        Dim Line31 As New dotnetCHARTING.WinForms.Line
+        Dim Hotspot14 As New dotnetCHARTING.WinForms.Hotspot
+        Dim LegendEntry5 As New dotnetCHARTING.WinForms.LegendEntry
+        Dim Background11 As New dotnetCHARTING.WinForms.Background
+        Dim Line32 As New dotnetCHARTING.WinForms.Line
+        Dim Hotspot15 As New dotnetCHARTING.WinForms.Hotspot
+        Dim Line33 As New dotnetCHARTING.WinForms.Line
+        Dim Line34 As New dotnetCHARTING.WinForms.Line
+        Dim Label6 As New dotnetCHARTING.WinForms.Label
+        Dim Hotspot16 As New dotnetCHARTING.WinForms.Hotspot
+        Dim Shadow12 As New dotnetCHARTING.WinForms.Shadow
+        Dim Truncation8 As New dotnetCHARTING.WinForms.Truncation
+        Dim Line35 As New dotnetCHARTING.WinForms.Line
+        Dim Shadow13 As New dotnetCHARTING.WinForms.Shadow
+        Dim Box2 As New dotnetCHARTING.WinForms.Box
+        Dim Background12 As New dotnetCHARTING.WinForms.Background
+        Dim Background13 As New dotnetCHARTING.WinForms.Background
+        Dim Label7 As New dotnetCHARTING.WinForms.Label
+        Dim Hotspot17 As New dotnetCHARTING.WinForms.Hotspot
+        Dim Shadow14 As New dotnetCHARTING.WinForms.Shadow
+        Dim Truncation9 As New dotnetCHARTING.WinForms.Truncation
+        Dim Line36 As New dotnetCHARTING.WinForms.Line
+        Dim Label8 As New dotnetCHARTING.WinForms.Label
+        Dim Hotspot18 As New dotnetCHARTING.WinForms.Hotspot
+        Dim Shadow15 As New dotnetCHARTING.WinForms.Shadow
+        Dim Truncation10 As New dotnetCHARTING.WinForms.Truncation
+        Dim Line37 As New dotnetCHARTING.WinForms.Line
+        Dim Shadow16 As New dotnetCHARTING.WinForms.Shadow
+        Dim Axis4 As New dotnetCHARTING.WinForms.Axis
+        Dim AxisTick7 As New dotnetCHARTING.WinForms.AxisTick
+        Dim Line38 As New dotnetCHARTING.WinForms.Line
+        Dim Line39 As New dotnetCHARTING.WinForms.Line
+        Dim TimeIntervalAdvanced7 As New dotnetCHARTING.WinForms.TimeIntervalAdvanced
+        Dim ScaleRange4 As New dotnetCHARTING.WinForms.ScaleRange
+        Dim Line40 As New dotnetCHARTING.WinForms.Line
+        Dim TimeIntervalAdvanced8 As New dotnetCHARTING.WinForms.TimeIntervalAdvanced
+        Dim AxisTick8 As New dotnetCHARTING.WinForms.AxisTick
+        Dim Line41 As New dotnetCHARTING.WinForms.Line
+        Dim Line42 As New dotnetCHARTING.WinForms.Line
         ' 
         ' Chart_Ref_EE
         ' 
-        bg1.Color = System.Drawing.Color.FromArgb(CType(CType(232, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(238, Byte), Integer))
-        bg1.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
-        ca1.Background = bg1
-        ca1.CornerTopLeft = dotnetCHARTING.WinForms.BoxCorner.Square
-        l1.Color = System.Drawing.Color.FromArgb(CType(CType(93, Byte), Integer), CType(CType(28, Byte), Integer), CType(CType(59, Byte), Integer))
-        sv1.Line = l1
-        sv1.Name = ""
-        el1.DefaultSubValue = sv1
-        el1.Hotspot = hs1
-        bg2.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
-        le1.Background = bg2
-        l2.Color = System.Drawing.Color.Empty
-        le1.DividerLine = l2
-        le1.Hotspot = hs2
-        le1.ShapeType = dotnetCHARTING.WinForms.ShapeType.None
-        el1.LegendEntry = le1
-        el1.Outline = l3
-        el1.ShapeType = dotnetCHARTING.WinForms.ShapeType.None
-        el1.XAxisTick = Nothing
-        el1.YAxisTick = Nothing
-        ca1.DefaultElement = el1
-        l4.Color = System.Drawing.Color.LightGray
-        ca1.InteriorLine = l4
-        la1.Font = New System.Drawing.Font("Tahoma", 8.0!)
-        la1.GlowColor = System.Drawing.Color.Empty
-        la1.Hotspot = hs3
-        la1.Shadow = s1
-        la1.Truncation = t1
-        la1.Type = dotnetCHARTING.WinForms.LabelType.Normal
-        ca1.Label = la1
-        bg3.Color = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(219, Byte), Integer))
-        bg3.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
-        lb1.Background = bg3
-        lb1.CornerBottomRight = dotnetCHARTING.WinForms.BoxCorner.Cut
-        bg4.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
-        le2.Background = bg4
-        l5.Color = System.Drawing.Color.Empty
-        le2.DividerLine = l5
-        le2.Hotspot = hs4
-        la2.GlowColor = System.Drawing.Color.Empty
-        la2.Hotspot = hs5
-        la2.Shadow = s2
-        la2.Truncation = t2
-        la2.Type = dotnetCHARTING.WinForms.LabelType.Normal
-        le2.LabelStyle = la2
-        le2.ShapeType = dotnetCHARTING.WinForms.ShapeType.None
-        lb1.DefaultEntry = le2
-        bg5.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
-        lb1.HeaderBackground = bg5
-        bg6.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
-        le3.Background = bg6
-        l6.Color = System.Drawing.Color.Gray
-        le3.DividerLine = l6
-        le3.Hotspot = hs6
-        le3.Name = "Name"
-        le3.ShapeType = dotnetCHARTING.WinForms.ShapeType.None
-        le3.SortOrder = -1
-        le3.Value = "Value"
-        le3.Visible = False
-        lb1.HeaderEntry = le3
-        la3.GlowColor = System.Drawing.Color.Empty
-        la3.Hotspot = hs7
-        la3.Shadow = s3
-        la3.Truncation = t3
-        la3.Type = dotnetCHARTING.WinForms.LabelType.Normal
-        lb1.HeaderLabel = la3
-        l7.Color = System.Drawing.Color.FromArgb(CType(CType(70, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
-        lb1.InteriorLine = l7
-        lb1.LabelStyle = la2
-        l8.Color = System.Drawing.Color.Gray
-        lb1.Line = l8
-        lb1.Padding = 4
-        lb1.Position = dotnetCHARTING.WinForms.LegendBoxPosition.Top
-        lb1.Shadow = s4
-        lb1.Visible = True
-        ca1.LegendBox = lb1
-        l9.Color = System.Drawing.Color.Gray
-        ca1.Line = l9
-        ca1.Shadow = s5
-        ca1.StartDateOfYear = New Date(CType(0, Long))
-        bg7.Color = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(219, Byte), Integer))
-        bg7.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
-        bo1.Background = bg7
-        bg8.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
-        bo1.HeaderBackground = bg8
-        la4.GlowColor = System.Drawing.Color.Empty
-        la4.Hotspot = hs8
-        la4.Shadow = s6
-        la4.Truncation = t4
-        la4.Type = dotnetCHARTING.WinForms.LabelType.Normal
-        bo1.HeaderLabel = la4
-        l10.Color = System.Drawing.Color.FromArgb(CType(CType(70, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
-        bo1.InteriorLine = l10
-        la5.Color = System.Drawing.Color.FromArgb(CType(CType(97, Byte), Integer), CType(CType(45, Byte), Integer), CType(CType(38, Byte), Integer))
-        la5.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
-        la5.GlowColor = System.Drawing.Color.Empty
-        la5.Hotspot = hs9
-        la5.Shadow = s7
-        la5.Truncation = t5
-        la5.Type = dotnetCHARTING.WinForms.LabelType.Normal
-        bo1.Label = la5
-        l11.Color = System.Drawing.Color.Gray
-        bo1.Line = l11
-        bo1.Position = Nothing
-        bo1.Shadow = s8
-        bo1.Visible = True
-        ca1.TitleBox = bo1
-        l12.Color = System.Drawing.Color.LightGray
-        at1.GridLine = l12
-        l13.Length = 3
-        at1.Line = l13
-        a1.DefaultTick = at1
-        a1.GaugeLabelMode = dotnetCHARTING.WinForms.GaugeLabelMode.Default
-        a1.GaugeNeedleType = dotnetCHARTING.WinForms.GaugeNeedleType.One
-        a1.LabelMarker = Nothing
-        ti1.Start = New Date(CType(0, Long))
-        ti1.TimeSpan = System.TimeSpan.Parse("00:00:00")
-        a1.MinorTimeIntervalAdvanced = ti1
-        a1.ScaleRange = sr1
-        a1.SmartScaleBreakLimit = 2
-        a1.TickLabelSeparatorLine = l14
-        a1.TimeInterval = dotnetCHARTING.WinForms.TimeInterval.Minutes
-        ti2.Start = New Date(CType(0, Long))
-        ti2.TimeSpan = System.TimeSpan.Parse("00:00:00")
-        a1.TimeIntervalAdvanced = ti2
-        l15.Color = System.Drawing.Color.Red
-        at2.GridLine = l15
-        l16.Length = 3
-        at2.Line = l16
-        a1.ZeroTick = at2
-        ca1.XAxis = a1
-        l17.Color = System.Drawing.Color.LightGray
-        at3.GridLine = l17
-        l18.Length = 3
-        at3.Line = l18
-        a2.DefaultTick = at3
-        a2.GaugeLabelMode = dotnetCHARTING.WinForms.GaugeLabelMode.Default
-        a2.GaugeNeedleType = dotnetCHARTING.WinForms.GaugeNeedleType.One
-        a2.LabelMarker = Nothing
-        ti3.Start = New Date(CType(0, Long))
-        ti3.TimeSpan = System.TimeSpan.Parse("00:00:00")
-        a2.MinorTimeIntervalAdvanced = ti3
-        a2.ScaleRange = sr2
-        a2.SmartScaleBreakLimit = 2
-        a2.TickLabelSeparatorLine = l19
-        a2.TimeInterval = dotnetCHARTING.WinForms.TimeInterval.Minutes
-        ti4.Start = New Date(CType(0, Long))
-        ti4.TimeSpan = System.TimeSpan.Parse("00:00:00")
-        a2.TimeIntervalAdvanced = ti4
-        l20.Color = System.Drawing.Color.Red
-        at4.GridLine = l20
-        l21.Length = 3
-        at4.Line = l21
-        a2.ZeroTick = at4
-        ca1.YAxis = a2
-        Me.Chart_Ref_EE.ChartArea = ca1
+        Background1.Color = System.Drawing.Color.FromArgb(CType(CType(232, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(238, Byte), Integer))
+        Background1.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
+        ChartArea1.Background = Background1
+        ChartArea1.CornerTopLeft = dotnetCHARTING.WinForms.BoxCorner.Square
+        Line1.Color = System.Drawing.Color.FromArgb(CType(CType(93, Byte), Integer), CType(CType(28, Byte), Integer), CType(CType(59, Byte), Integer))
+        SubValue1.Line = Line1
+        SubValue1.Name = ""
+        Element1.DefaultSubValue = SubValue1
+        Element1.Hotspot = Hotspot1
+        Background2.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
+        LegendEntry1.Background = Background2
+        Line2.Color = System.Drawing.Color.Empty
+        LegendEntry1.DividerLine = Line2
+        LegendEntry1.Hotspot = Hotspot2
+        LegendEntry1.ShapeType = dotnetCHARTING.WinForms.ShapeType.None
+        Element1.LegendEntry = LegendEntry1
+        Element1.Outline = Line3
+        Element1.ShapeType = dotnetCHARTING.WinForms.ShapeType.None
+        Element1.XAxisTick = Nothing
+        Element1.YAxisTick = Nothing
+        ChartArea1.DefaultElement = Element1
+        Line4.Color = System.Drawing.Color.LightGray
+        ChartArea1.InteriorLine = Line4
+        Label1.Font = New System.Drawing.Font("Tahoma", 8.0!)
+        Label1.GlowColor = System.Drawing.Color.Empty
+        Label1.Hotspot = Hotspot3
+        Label1.Shadow = Shadow1
+        Label1.Truncation = Truncation1
+        Label1.Type = dotnetCHARTING.WinForms.LabelType.Normal
+        ChartArea1.Label = Label1
+        Background3.Color = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(219, Byte), Integer))
+        Background3.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
+        LegendBox1.Background = Background3
+        LegendBox1.CornerBottomRight = dotnetCHARTING.WinForms.BoxCorner.Cut
+        Background4.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
+        LegendEntry2.Background = Background4
+        Line5.Color = System.Drawing.Color.Empty
+        LegendEntry2.DividerLine = Line5
+        LegendEntry2.Hotspot = Hotspot4
+        Label2.GlowColor = System.Drawing.Color.Empty
+        Label2.Hotspot = Hotspot5
+        Label2.Shadow = Shadow2
+        Label2.Truncation = Truncation2
+        Label2.Type = dotnetCHARTING.WinForms.LabelType.Normal
+        LegendEntry2.LabelStyle = Label2
+        LegendEntry2.ShapeType = dotnetCHARTING.WinForms.ShapeType.None
+        LegendBox1.DefaultEntry = LegendEntry2
+        Background5.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
+        LegendBox1.HeaderBackground = Background5
+        Background6.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
+        LegendEntry3.Background = Background6
+        Line6.Color = System.Drawing.Color.Gray
+        LegendEntry3.DividerLine = Line6
+        LegendEntry3.Hotspot = Hotspot6
+        LegendEntry3.Name = "Name"
+        LegendEntry3.ShapeType = dotnetCHARTING.WinForms.ShapeType.None
+        LegendEntry3.SortOrder = -1
+        LegendEntry3.Value = "Value"
+        LegendEntry3.Visible = False
+        LegendBox1.HeaderEntry = LegendEntry3
+        Label3.GlowColor = System.Drawing.Color.Empty
+        Label3.Hotspot = Hotspot7
+        Label3.Shadow = Shadow3
+        Label3.Truncation = Truncation3
+        Label3.Type = dotnetCHARTING.WinForms.LabelType.Normal
+        LegendBox1.HeaderLabel = Label3
+        Line7.Color = System.Drawing.Color.FromArgb(CType(CType(70, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        LegendBox1.InteriorLine = Line7
+        LegendBox1.LabelStyle = Label2
+        Line8.Color = System.Drawing.Color.Gray
+        LegendBox1.Line = Line8
+        LegendBox1.Padding = 4
+        LegendBox1.Position = dotnetCHARTING.WinForms.LegendBoxPosition.Top
+        LegendBox1.Shadow = Shadow4
+        LegendBox1.Visible = True
+        ChartArea1.LegendBox = LegendBox1
+        Line9.Color = System.Drawing.Color.Gray
+        ChartArea1.Line = Line9
+        ChartArea1.Shadow = Shadow5
+        ChartArea1.StartDateOfYear = New Date(CType(0, Long))
+        Background7.Color = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(219, Byte), Integer))
+        Background7.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
+        Box1.Background = Background7
+        Background8.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
+        Box1.HeaderBackground = Background8
+        Label4.GlowColor = System.Drawing.Color.Empty
+        Label4.Hotspot = Hotspot8
+        Label4.Shadow = Shadow6
+        Label4.Truncation = Truncation4
+        Label4.Type = dotnetCHARTING.WinForms.LabelType.Normal
+        Box1.HeaderLabel = Label4
+        Line10.Color = System.Drawing.Color.FromArgb(CType(CType(70, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Box1.InteriorLine = Line10
+        Label5.Color = System.Drawing.Color.FromArgb(CType(CType(97, Byte), Integer), CType(CType(45, Byte), Integer), CType(CType(38, Byte), Integer))
+        Label5.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
+        Label5.GlowColor = System.Drawing.Color.Empty
+        Label5.Hotspot = Hotspot9
+        Label5.Shadow = Shadow7
+        Label5.Truncation = Truncation5
+        Label5.Type = dotnetCHARTING.WinForms.LabelType.Normal
+        Box1.Label = Label5
+        Line11.Color = System.Drawing.Color.Gray
+        Box1.Line = Line11
+        Box1.Position = Nothing
+        Box1.Shadow = Shadow8
+        Box1.Visible = True
+        ChartArea1.TitleBox = Box1
+        Line12.Color = System.Drawing.Color.LightGray
+        AxisTick1.GridLine = Line12
+        Line13.Length = 3
+        AxisTick1.Line = Line13
+        Axis1.DefaultTick = AxisTick1
+        Axis1.GaugeLabelMode = dotnetCHARTING.WinForms.GaugeLabelMode.Default
+        Axis1.GaugeNeedleType = dotnetCHARTING.WinForms.GaugeNeedleType.One
+        Axis1.LabelMarker = Nothing
+        TimeIntervalAdvanced1.Start = New Date(CType(0, Long))
+        TimeIntervalAdvanced1.TimeSpan = System.TimeSpan.Parse("00:00:00")
+        Axis1.MinorTimeIntervalAdvanced = TimeIntervalAdvanced1
+        Axis1.ScaleRange = ScaleRange1
+        Axis1.SmartScaleBreakLimit = 2
+        Axis1.TickLabelSeparatorLine = Line14
+        Axis1.TimeInterval = dotnetCHARTING.WinForms.TimeInterval.Minutes
+        TimeIntervalAdvanced2.Start = New Date(CType(0, Long))
+        TimeIntervalAdvanced2.TimeSpan = System.TimeSpan.Parse("00:00:00")
+        Axis1.TimeIntervalAdvanced = TimeIntervalAdvanced2
+        Line15.Color = System.Drawing.Color.Red
+        AxisTick2.GridLine = Line15
+        Line16.Length = 3
+        AxisTick2.Line = Line16
+        Axis1.ZeroTick = AxisTick2
+        ChartArea1.XAxis = Axis1
+        Line17.Color = System.Drawing.Color.LightGray
+        AxisTick3.GridLine = Line17
+        Line18.Length = 3
+        AxisTick3.Line = Line18
+        Axis2.DefaultTick = AxisTick3
+        Axis2.GaugeLabelMode = dotnetCHARTING.WinForms.GaugeLabelMode.Default
+        Axis2.GaugeNeedleType = dotnetCHARTING.WinForms.GaugeNeedleType.One
+        Axis2.LabelMarker = Nothing
+        TimeIntervalAdvanced3.Start = New Date(CType(0, Long))
+        TimeIntervalAdvanced3.TimeSpan = System.TimeSpan.Parse("00:00:00")
+        Axis2.MinorTimeIntervalAdvanced = TimeIntervalAdvanced3
+        Axis2.ScaleRange = ScaleRange2
+        Axis2.SmartScaleBreakLimit = 2
+        Axis2.TickLabelSeparatorLine = Line19
+        Axis2.TimeInterval = dotnetCHARTING.WinForms.TimeInterval.Minutes
+        TimeIntervalAdvanced4.Start = New Date(CType(0, Long))
+        TimeIntervalAdvanced4.TimeSpan = System.TimeSpan.Parse("00:00:00")
+        Axis2.TimeIntervalAdvanced = TimeIntervalAdvanced4
+        Line20.Color = System.Drawing.Color.Red
+        AxisTick4.GridLine = Line20
+        Line21.Length = 3
+        AxisTick4.Line = Line21
+        Axis2.ZeroTick = AxisTick4
+        ChartArea1.YAxis = Axis2
+        Me.Chart_Ref_EE.ChartArea = ChartArea1
         Me.Chart_Ref_EE.DataGrid = Nothing
-        l22.Color = System.Drawing.Color.LightGray
-        at5.GridLine = l22
-        l23.Length = 3
-        at5.Line = l23
-        a3.DefaultTick = at5
-        a3.GaugeLabelMode = dotnetCHARTING.WinForms.GaugeLabelMode.Default
-        a3.GaugeNeedleType = dotnetCHARTING.WinForms.GaugeNeedleType.One
-        a3.LabelMarker = Nothing
-        ti5.Start = New Date(CType(0, Long))
-        ti5.TimeSpan = System.TimeSpan.Parse("00:00:00")
-        a3.MinorTimeIntervalAdvanced = ti5
-        a3.ScaleRange = sr3
-        a3.SmartScaleBreakLimit = 2
-        a3.TickLabelSeparatorLine = l24
-        a3.TimeInterval = dotnetCHARTING.WinForms.TimeInterval.Minutes
-        ti6.Start = New Date(CType(0, Long))
-        ti6.TimeSpan = System.TimeSpan.Parse("00:00:00")
-        a3.TimeIntervalAdvanced = ti6
-        l25.Color = System.Drawing.Color.Red
-        at6.GridLine = l25
-        l26.Length = 3
-        at6.Line = l26
-        a3.ZeroTick = at6
-        Me.Chart_Ref_EE.DefaultAxis = a3
+        Line22.Color = System.Drawing.Color.LightGray
+        AxisTick5.GridLine = Line22
+        Line23.Length = 3
+        AxisTick5.Line = Line23
+        Axis3.DefaultTick = AxisTick5
+        Axis3.GaugeLabelMode = dotnetCHARTING.WinForms.GaugeLabelMode.Default
+        Axis3.GaugeNeedleType = dotnetCHARTING.WinForms.GaugeNeedleType.One
+        Axis3.LabelMarker = Nothing
+        TimeIntervalAdvanced5.Start = New Date(CType(0, Long))
+        TimeIntervalAdvanced5.TimeSpan = System.TimeSpan.Parse("00:00:00")
+        Axis3.MinorTimeIntervalAdvanced = TimeIntervalAdvanced5
+        Axis3.ScaleRange = ScaleRange3
+        Axis3.SmartScaleBreakLimit = 2
+        Axis3.TickLabelSeparatorLine = Line24
+        Axis3.TimeInterval = dotnetCHARTING.WinForms.TimeInterval.Minutes
+        TimeIntervalAdvanced6.Start = New Date(CType(0, Long))
+        TimeIntervalAdvanced6.TimeSpan = System.TimeSpan.Parse("00:00:00")
+        Axis3.TimeIntervalAdvanced = TimeIntervalAdvanced6
+        Line25.Color = System.Drawing.Color.Red
+        AxisTick6.GridLine = Line25
+        Line26.Length = 3
+        AxisTick6.Line = Line26
+        Axis3.ZeroTick = AxisTick6
+        Me.Chart_Ref_EE.DefaultAxis = Axis3
         Me.Chart_Ref_EE.DefaultCultureName = ""
-        sv2.Line = l27
-        sv2.Name = ""
-        el2.DefaultSubValue = sv2
-        el2.Hotspot = hs10
-        bg9.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
-        le4.Background = bg9
-        l28.Color = System.Drawing.Color.Empty
-        le4.DividerLine = l28
-        le4.Hotspot = hs11
-        le4.ShapeType = dotnetCHARTING.WinForms.ShapeType.None
-        el2.LegendEntry = le4
-        el2.Outline = l29
-        el2.ShapeType = dotnetCHARTING.WinForms.ShapeType.None
-        sl1.Color = System.Drawing.Color.Empty
-        sl1.GlowColor = System.Drawing.Color.Empty
-        sl1.Hotspot = hs12
-        sl1.Line = l30
-        sl1.Shadow = s9
-        sl1.Truncation = t6
-        sl1.Type = dotnetCHARTING.WinForms.LabelType.Normal
-        el2.SmartLabel = sl1
-        el2.XAxisTick = Nothing
-        el2.YAxisTick = Nothing
-        Me.Chart_Ref_EE.DefaultElement = el2
-        Me.Chart_Ref_EE.DefaultShadow = s10
+        SubValue2.Line = Line27
+        SubValue2.Name = ""
+        Element2.DefaultSubValue = SubValue2
+        Element2.Hotspot = Hotspot10
+        Background9.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
+        LegendEntry4.Background = Background9
+        Line28.Color = System.Drawing.Color.Empty
+        LegendEntry4.DividerLine = Line28
+        LegendEntry4.Hotspot = Hotspot11
+        LegendEntry4.ShapeType = dotnetCHARTING.WinForms.ShapeType.None
+        Element2.LegendEntry = LegendEntry4
+        Element2.Outline = Line29
+        Element2.ShapeType = dotnetCHARTING.WinForms.ShapeType.None
+        SmartLabel1.Color = System.Drawing.Color.Empty
+        SmartLabel1.GlowColor = System.Drawing.Color.Empty
+        SmartLabel1.Hotspot = Hotspot12
+        SmartLabel1.Line = Line30
+        SmartLabel1.Shadow = Shadow9
+        SmartLabel1.Truncation = Truncation6
+        SmartLabel1.Type = dotnetCHARTING.WinForms.LabelType.Normal
+        Element2.SmartLabel = SmartLabel1
+        Element2.XAxisTick = Nothing
+        Element2.YAxisTick = Nothing
+        Me.Chart_Ref_EE.DefaultElement = Element2
+        Me.Chart_Ref_EE.DefaultShadow = Shadow10
         Me.Chart_Ref_EE.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Chart_Ref_EE.FunnelNozzleWidthPercentage = 35
         Me.Chart_Ref_EE.Location = New System.Drawing.Point(3, 21)
         Me.Chart_Ref_EE.Name = "Chart_Ref_EE"
         Me.Chart_Ref_EE.NoDataLabel.GlowColor = System.Drawing.Color.Empty
-        Me.Chart_Ref_EE.NoDataLabel.Hotspot = hs13
-        Me.Chart_Ref_EE.NoDataLabel.Shadow = s11
+        Me.Chart_Ref_EE.NoDataLabel.Hotspot = Hotspot13
+        Me.Chart_Ref_EE.NoDataLabel.Shadow = Shadow11
         Me.Chart_Ref_EE.NoDataLabel.Text = "No Data"
-        Me.Chart_Ref_EE.NoDataLabel.Truncation = t7
+        Me.Chart_Ref_EE.NoDataLabel.Truncation = Truncation7
         Me.Chart_Ref_EE.NoDataLabel.Type = dotnetCHARTING.WinForms.LabelType.Normal
         Me.Chart_Ref_EE.Palette = New System.Drawing.Color() {System.Drawing.Color.FromArgb(CType(CType(156, Byte), Integer), CType(CType(154, Byte), Integer), CType(CType(255, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(156, Byte), Integer), CType(CType(48, Byte), Integer), CType(CType(99, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(206, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(206, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(99, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(130, Byte), Integer), CType(CType(132, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(101, Byte), Integer), CType(CType(206, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(206, Byte), Integer), CType(CType(207, Byte), Integer), CType(CType(255, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(132, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(132, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(130, Byte), Integer), CType(CType(132, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(207, Byte), Integer), CType(CType(255, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(206, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(206, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(206, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(156, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(156, Byte), Integer), CType(CType(207, Byte), Integer), CType(CType(255, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(154, Byte), Integer), CType(CType(206, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(206, Byte), Integer), CType(CType(154, Byte), Integer), CType(CType(255, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(207, Byte), Integer), CType(CType(156, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(101, Byte), Integer), CType(CType(255, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(207, Byte), Integer), CType(CType(206, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(156, Byte), Integer), CType(CType(207, Byte), Integer), CType(CType(0, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(207, Byte), Integer), CType(CType(0, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(154, Byte), Integer), CType(CType(0, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(101, Byte), Integer), CType(CType(0, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(101, Byte), Integer), CType(CType(156, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(148, Byte), Integer), CType(CType(150, Byte), Integer), CType(CType(148, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(48, Byte), Integer), CType(CType(99, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(154, Byte), Integer), CType(CType(99, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(48, Byte), Integer), CType(CType(0, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(48, Byte), Integer), CType(CType(0, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(156, Byte), Integer), CType(CType(48, Byte), Integer), CType(CType(0, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(156, Byte), Integer), CType(CType(48, Byte), Integer), CType(CType(99, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(48, Byte), Integer), CType(CType(156, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(48, Byte), Integer), CType(CType(49, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(130, Byte), Integer), CType(CType(0, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(132, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(130, Byte), Integer), CType(CType(0, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(132, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(130, Byte), Integer), CType(CType(132, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(198, Byte), Integer), CType(CType(195, Byte), Integer), CType(CType(198, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(130, Byte), Integer), CType(CType(132, Byte), Integer))}
         Me.Chart_Ref_EE.Size = New System.Drawing.Size(694, 121)
-        Me.Chart_Ref_EE.SmartLabelLine = l30
+        Me.Chart_Ref_EE.SmartLabelLine = Line30
         Me.Chart_Ref_EE.SpacingPercentageNested = 4
         Me.Chart_Ref_EE.StartDateOfYear = New Date(CType(0, Long))
         Me.Chart_Ref_EE.TabIndex = 0
         Me.Chart_Ref_EE.TempDirectory = "C:\Dokumente und Einstellungen\Anwender\Lokale Einstellungen\Temp\"
         Me.Chart_Ref_EE.ToolTipTemplate = ""
-        bg10.Color = System.Drawing.Color.FromArgb(CType(CType(232, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(238, Byte), Integer))
-        bg10.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
-        ca2.Background = bg10
-        ca2.CornerTopLeft = dotnetCHARTING.WinForms.BoxCorner.Square
-        sv3.Line = l31
-        sv3.Name = ""
-        el3.DefaultSubValue = sv3
-        el3.Hotspot = hs14
-        bg11.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
-        le5.Background = bg11
-        l32.Color = System.Drawing.Color.Empty
-        le5.DividerLine = l32
-        le5.Hotspot = hs15
-        le5.ShapeType = dotnetCHARTING.WinForms.ShapeType.None
-        el3.LegendEntry = le5
-        el3.Outline = l33
-        el3.ShapeType = dotnetCHARTING.WinForms.ShapeType.None
-        el3.XAxisTick = Nothing
-        el3.YAxisTick = Nothing
-        ca2.DefaultElement = el3
-        l34.Color = System.Drawing.Color.LightGray
-        ca2.InteriorLine = l34
-        la6.Font = New System.Drawing.Font("Tahoma", 8.0!)
-        la6.GlowColor = System.Drawing.Color.Empty
-        la6.Hotspot = hs16
-        la6.Shadow = s12
-        la6.Truncation = t8
-        la6.Type = dotnetCHARTING.WinForms.LabelType.Normal
-        ca2.Label = la6
-        ca2.LegendBox = Nothing
-        l35.Color = System.Drawing.Color.Gray
-        ca2.Line = l35
-        ca2.Shadow = s13
-        ca2.StartDateOfYear = New Date(CType(0, Long))
-        bg12.Color = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(219, Byte), Integer))
-        bg12.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
-        bo2.Background = bg12
-        bg13.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
-        bo2.HeaderBackground = bg13
-        la7.GlowColor = System.Drawing.Color.Empty
-        la7.Hotspot = hs17
-        la7.Shadow = s14
-        la7.Truncation = t9
-        la7.Type = dotnetCHARTING.WinForms.LabelType.Normal
-        bo2.HeaderLabel = la7
-        l36.Color = System.Drawing.Color.FromArgb(CType(CType(70, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
-        bo2.InteriorLine = l36
-        la8.Color = System.Drawing.Color.FromArgb(CType(CType(97, Byte), Integer), CType(CType(45, Byte), Integer), CType(CType(38, Byte), Integer))
-        la8.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
-        la8.GlowColor = System.Drawing.Color.Empty
-        la8.Hotspot = hs18
-        la8.Shadow = s15
-        la8.Truncation = t10
-        la8.Type = dotnetCHARTING.WinForms.LabelType.Normal
-        bo2.Label = la8
-        l37.Color = System.Drawing.Color.Gray
-        bo2.Line = l37
-        bo2.Position = Nothing
-        bo2.Shadow = s16
-        bo2.Visible = True
-        ca2.TitleBox = bo2
-        ca2.XAxis = a1
-        l38.Color = System.Drawing.Color.LightGray
-        at7.GridLine = l38
-        l39.Length = 3
-        at7.Line = l39
-        a4.DefaultTick = at7
-        a4.GaugeLabelMode = dotnetCHARTING.WinForms.GaugeLabelMode.Default
-        a4.GaugeNeedleType = dotnetCHARTING.WinForms.GaugeNeedleType.One
-        a4.LabelMarker = Nothing
-        ti7.Start = New Date(CType(0, Long))
-        ti7.TimeSpan = System.TimeSpan.Parse("00:00:00")
-        a4.MinorTimeIntervalAdvanced = ti7
-        a4.ScaleRange = sr4
-        a4.SmartScaleBreakLimit = 2
-        a4.TickLabelSeparatorLine = l40
-        a4.TimeInterval = dotnetCHARTING.WinForms.TimeInterval.Minutes
-        ti8.Start = New Date(CType(0, Long))
-        ti8.TimeSpan = System.TimeSpan.Parse("00:00:00")
-        a4.TimeIntervalAdvanced = ti8
-        l41.Color = System.Drawing.Color.Red
-        at8.GridLine = l41
-        l42.Length = 3
-        at8.Line = l42
-        a4.ZeroTick = at8
-        ca2.YAxis = a4
-        Me.Chart_Ref_EE.VolumeArea = ca2
+        Background10.Color = System.Drawing.Color.FromArgb(CType(CType(232, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(238, Byte), Integer))
+        Background10.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
+        ChartArea2.Background = Background10
+        ChartArea2.CornerTopLeft = dotnetCHARTING.WinForms.BoxCorner.Square
+        SubValue3.Line = Line31
+        SubValue3.Name = ""
+        Element3.DefaultSubValue = SubValue3
+        Element3.Hotspot = Hotspot14
+        Background11.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
+        LegendEntry5.Background = Background11
+        Line32.Color = System.Drawing.Color.Empty
+        LegendEntry5.DividerLine = Line32
+        LegendEntry5.Hotspot = Hotspot15
+        LegendEntry5.ShapeType = dotnetCHARTING.WinForms.ShapeType.None
+        Element3.LegendEntry = LegendEntry5
+        Element3.Outline = Line33
+        Element3.ShapeType = dotnetCHARTING.WinForms.ShapeType.None
+        Element3.XAxisTick = Nothing
+        Element3.YAxisTick = Nothing
+        ChartArea2.DefaultElement = Element3
+        Line34.Color = System.Drawing.Color.LightGray
+        ChartArea2.InteriorLine = Line34
+        Label6.Font = New System.Drawing.Font("Tahoma", 8.0!)
+        Label6.GlowColor = System.Drawing.Color.Empty
+        Label6.Hotspot = Hotspot16
+        Label6.Shadow = Shadow12
+        Label6.Truncation = Truncation8
+        Label6.Type = dotnetCHARTING.WinForms.LabelType.Normal
+        ChartArea2.Label = Label6
+        ChartArea2.LegendBox = Nothing
+        Line35.Color = System.Drawing.Color.Gray
+        ChartArea2.Line = Line35
+        ChartArea2.Shadow = Shadow13
+        ChartArea2.StartDateOfYear = New Date(CType(0, Long))
+        Background12.Color = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(219, Byte), Integer))
+        Background12.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
+        Box2.Background = Background12
+        Background13.ShadingEffectMode = dotnetCHARTING.WinForms.ShadingEffectMode.None
+        Box2.HeaderBackground = Background13
+        Label7.GlowColor = System.Drawing.Color.Empty
+        Label7.Hotspot = Hotspot17
+        Label7.Shadow = Shadow14
+        Label7.Truncation = Truncation9
+        Label7.Type = dotnetCHARTING.WinForms.LabelType.Normal
+        Box2.HeaderLabel = Label7
+        Line36.Color = System.Drawing.Color.FromArgb(CType(CType(70, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Box2.InteriorLine = Line36
+        Label8.Color = System.Drawing.Color.FromArgb(CType(CType(97, Byte), Integer), CType(CType(45, Byte), Integer), CType(CType(38, Byte), Integer))
+        Label8.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
+        Label8.GlowColor = System.Drawing.Color.Empty
+        Label8.Hotspot = Hotspot18
+        Label8.Shadow = Shadow15
+        Label8.Truncation = Truncation10
+        Label8.Type = dotnetCHARTING.WinForms.LabelType.Normal
+        Box2.Label = Label8
+        Line37.Color = System.Drawing.Color.Gray
+        Box2.Line = Line37
+        Box2.Position = Nothing
+        Box2.Shadow = Shadow16
+        Box2.Visible = True
+        ChartArea2.TitleBox = Box2
+        ChartArea2.XAxis = Axis1
+        Line38.Color = System.Drawing.Color.LightGray
+        AxisTick7.GridLine = Line38
+        Line39.Length = 3
+        AxisTick7.Line = Line39
+        Axis4.DefaultTick = AxisTick7
+        Axis4.GaugeLabelMode = dotnetCHARTING.WinForms.GaugeLabelMode.Default
+        Axis4.GaugeNeedleType = dotnetCHARTING.WinForms.GaugeNeedleType.One
+        Axis4.LabelMarker = Nothing
+        TimeIntervalAdvanced7.Start = New Date(CType(0, Long))
+        TimeIntervalAdvanced7.TimeSpan = System.TimeSpan.Parse("00:00:00")
+        Axis4.MinorTimeIntervalAdvanced = TimeIntervalAdvanced7
+        Axis4.ScaleRange = ScaleRange4
+        Axis4.SmartScaleBreakLimit = 2
+        Axis4.TickLabelSeparatorLine = Line40
+        Axis4.TimeInterval = dotnetCHARTING.WinForms.TimeInterval.Minutes
+        TimeIntervalAdvanced8.Start = New Date(CType(0, Long))
+        TimeIntervalAdvanced8.TimeSpan = System.TimeSpan.Parse("00:00:00")
+        Axis4.TimeIntervalAdvanced = TimeIntervalAdvanced8
+        Line41.Color = System.Drawing.Color.Red
+        AxisTick8.GridLine = Line41
+        Line42.Length = 3
+        AxisTick8.Line = Line42
+        Axis4.ZeroTick = AxisTick8
+        ChartArea2.YAxis = Axis4
+        Me.Chart_Ref_EE.VolumeArea = ChartArea2
         '
         'UltraTabPageControl10
         '

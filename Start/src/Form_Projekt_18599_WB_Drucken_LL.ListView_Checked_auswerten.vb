@@ -88,7 +88,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
     ''' <summary>
     ''' The timer only defers the print run until after the current event finishes.
     ''' </summary>
-    Private Sub xTimer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
+    Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
         ' Stop first so each start of the timer runs the print exactly once, even if
         ' Ausdruck_starten takes longer than the interval.
         Timer3.Stop()

@@ -11,7 +11,7 @@ Partial Public Class Form_Zusatzmodul_Sommerlicher_Waermeschutz_Detail
     ''' calculation-type list here raises its change event only when the value actually changes, and
     ''' that event is what runs Auswahl_Aktualisieren.
     ''' </summary>
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Zusatzmodul_Sommerlicher_Waermeschutz_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim i As Single
 

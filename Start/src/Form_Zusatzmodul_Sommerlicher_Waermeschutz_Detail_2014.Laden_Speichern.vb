@@ -10,7 +10,7 @@ Partial Public Class Form_Zusatzmodul_Sommerlicher_Waermeschutz_Detail_2014
     ''' calculation construction list here raises Check_Fenster_Aktiv_CheckedChanged, so
     ''' Auswahl_Aktualisieren can run several times while loading.
     ''' </summary>
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Zusatzmodul_Sommerlicher_Waermeschutz_Detail_2014_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         With VB_Sommerlicher_Waermeschutz.Raum(VB_Nummer_Raum)
             Dim i As Single

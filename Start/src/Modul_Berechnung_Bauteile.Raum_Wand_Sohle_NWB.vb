@@ -40,7 +40,7 @@ Partial Module Modul_Berechnung_Bauteile
 
 #End Region
 
-#Region "1.4.2.2 Raum Nichtwohnbau nach DIN 4108 und EnEV 2009"
+#Region "1.4.2.2 Raum Wohnbau nach DIN 4108 und EnEV 2009"
     ''' <summary>
     ''' Same summation as Bauteil_Raum_NWB_18599_Berechnen.
     ''' </summary>
@@ -69,7 +69,7 @@ Partial Module Modul_Berechnung_Bauteile
 
 #End Region
 
-#Region "1.4.2.3 Raum Nichtwohnbau nach EnEV 2014 und DIN 18599"
+#Region "1.4.2.3 Raum Wohnbau nach EnEV 2014 und DIN 18599"
     ''' <summary>
     ''' Same summation as Bauteil_Raum_NWB_18599_Berechnen.
     ''' </summary>
@@ -169,7 +169,7 @@ Partial Module Modul_Berechnung_Bauteile
     End Sub
 #End Region
 
-#Region "1.5.2.2 Wand Nichtwohnbau nach DIN 4108 und EnEV 2009"
+#Region "1.5.2.2 Wand Wohnbau nach DIN 4108 und EnEV 2009"
 
     Sub Bauteil_Wand_WB_4108_Berechnen()
         Try

@@ -12,14 +12,9 @@ Partial Module Modul_Berechnung_Wohnbau_4108
         ' The reference allowance is added only to the primary value.
         Q_H_p_R = VB_Allgemein.Wohnbau.Ergebnisse_Referenzgebaeude.Q_p + VB_Allgemein.Wohnbau.Ergebnisse_Referenzgebaeude.Q_Zulage
 
-        Dim tmp_0 As Single = 0
-        Dim tmp_1 As Single = 0
-        Dim tmp_2 As Single = 0
-        Dim tmp_3 As Single = 0
-
-        ' The four zero terms floor the result at 0, so it never goes negative even if every
+        ' The zero term floors the result at 0, so it never goes negative even if every
         ' energy value does.
-        Return Max(Max(Max(Q_H_f_P, Q_H_p_P), Max(Q_H_f_R, Q_H_p_R)), Max(Max(tmp_0, tmp_1), Max(tmp_2, tmp_3)))
+        Return Max(Max(Max(Q_H_f_P, Q_H_p_P), Max(Q_H_f_R, Q_H_p_R)), 0.0!)
 
     End Function
 

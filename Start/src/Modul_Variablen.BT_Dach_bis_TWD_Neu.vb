@@ -3,7 +3,6 @@ Imports DLL_4108
 Imports DLL_Lock
 Imports DLL_Structure
 Imports DLL_6946
-Imports DDD = DLL_18599.Class_18599
 
 Partial Public Module Modul_Variablen
 

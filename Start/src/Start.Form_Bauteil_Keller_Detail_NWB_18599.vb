@@ -142,7 +142,7 @@ Public Class Form_Bauteil_Keller_Detail_NWB_18599
 
     End Sub
 
-    Private Sub Form_Zonen_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Keller_Detail_NWB_18599_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim z As Single
         With VB_BT_Keller(VB_Nummer_Bauteil)
