@@ -50,7 +50,7 @@ Partial Public Class GlaserControl
             Dim Gesamtdicke As Single
             Dim Left() As Single
             Dim Top() As Single
-            Dim Sonstiges As Single
+            Dim Summe_Widerstand As Single
 
 
             ' Initialisieren
@@ -64,7 +64,7 @@ Partial Public Class GlaserControl
             ReDim Left(7)
             ReDim Top(25)
 
-            Sonstiges = 0
+            Summe_Widerstand = 0
             Gesamtdicke = 0
             'Differenzen zwischen bestimmten Tabellenelementen
             Dim Zeile_Differenz As Single = 10
@@ -165,7 +165,7 @@ Partial Public Class GlaserControl
                 ' correct only while both fonts are the same Arial 12.
                 Textgroesse = DrawArea.MeasureString(FormatNumber(Bauteil.RSI, 3), Font_Ueberschrift)
                 DrawArea.DrawString(FormatNumber(Bauteil.RSI, 3), Font_Normal, Brushes.Black, Left(6) - (Textgroesse.Width / 2), Top(5))
-                Sonstiges = Sonstiges + Bauteil.RSI
+                Summe_Widerstand = Summe_Widerstand + Bauteil.RSI
 
 
                 ' Bauteilschichten einbinden
@@ -196,7 +196,7 @@ Partial Public Class GlaserControl
                             DrawArea.DrawString(FormatNumber(Bauteil.Dicke(Zaehler) / Bauteil.Lambda(Zaehler) / 10000, 3), Font_Ueberschrift, Brushes.Black, Left(6) - (Textgroesse.Width / 2), Top(5 + Zaehler))
                             ' Layer resistance R = d/λ. For example, Dicke 2400 and Lambda 0.8
                             ' give 0.24/0.8 = 0.300 m²K/W.
-                            Sonstiges = Sonstiges + ((Bauteil.Dicke(Zaehler) / Bauteil.Lambda(Zaehler)) / 10000)
+                            Summe_Widerstand = Summe_Widerstand + ((Bauteil.Dicke(Zaehler) / Bauteil.Lambda(Zaehler)) / 10000)
                         Else
 
                             Textgroesse = DrawArea.MeasureString(FormatNumber(0, 3), Font_Ueberschrift)
@@ -211,7 +211,7 @@ Partial Public Class GlaserControl
                 Textgroesse = DrawArea.MeasureString(FormatNumber(Bauteil.RSE, 3), Font_Ueberschrift)
                 DrawArea.DrawString(FormatNumber(Bauteil.RSE, 3), Font_Normal, Brushes.Black, Left(6) - (Textgroesse.Width / 2), Top(21))
 
-                Sonstiges = Sonstiges + Bauteil.RSE
+                Summe_Widerstand = Summe_Widerstand + Bauteil.RSE
 
 
                 ' Grenzlinie unter Wärmedurchlaßwiderstand zeichnen
@@ -219,9 +219,9 @@ Partial Public Class GlaserControl
 
 
                 ' Summe
-                Textgroesse = DrawArea.MeasureString(FormatNumber(Sonstiges, 3), Font_Ueberschrift)
+                Textgroesse = DrawArea.MeasureString(FormatNumber(Summe_Widerstand, 3), Font_Ueberschrift)
                 ' The total is RSI plus every layer R plus RSE.
-                DrawArea.DrawString(FormatNumber(Sonstiges, 3), Font_Normal, Brushes.Black, Left(6) - (Textgroesse.Width / 2), Top(23))
+                DrawArea.DrawString(FormatNumber(Summe_Widerstand, 3), Font_Normal, Brushes.Black, Left(6) - (Textgroesse.Width / 2), Top(23))
             End If
 
             ' Grafikobjekt zeichnen

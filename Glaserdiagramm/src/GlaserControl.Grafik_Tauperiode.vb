@@ -49,11 +49,10 @@ Partial Public Class GlaserControl
             Dim Beschriftung_Titel As String = My.MySettings.Default.Beschriftung_Diffusionsdiagramm_Tauperiode
             ' Label texts come from the user settings. Only the unit strings are fixed here.
             Dim Beschriftung_Dicke As String = My.MySettings.Default.Beschriftung_Dicke & ": "
-            Dim Beschriftung_Dicke_Einheit As String = " [cm]"
             Dim Beschriftung_U_Wert As String = My.MySettings.Default.Beschriftung_U_Wert & ": "
             Dim Beschriftung_U_Wert_Einheit As String = " [W/(m²*K)]"
-            Dim Beschriftung_Golay As String = My.MySettings.Default.Beschriftung_Saettigungsdampfdruck
-            Dim Beschriftung_Golay2 As String = My.MySettings.Default.Beschriftung_Dampfdruck
+            Dim Beschriftung_Saettigungsdampfdruck As String = My.MySettings.Default.Beschriftung_Saettigungsdampfdruck
+            Dim Beschriftung_Dampfdruck As String = My.MySettings.Default.Beschriftung_Dampfdruck
 
             Dim Schrift_Titel As New Font("Arial", 12, FontStyle.Bold)
             Dim Schrift_U_Wert As New Font("Arial", 9, FontStyle.Bold)
@@ -66,7 +65,6 @@ Partial Public Class GlaserControl
             Dim Stift_Rot_Dick As New Pen(Color.Red, 2)
             Dim Stift_Rot_Duenn As New Pen(Color.Red, 1)
             Dim Stift_Gruen_Dick As New Pen(Color.Green, 2)
-            Dim Stift_Gruen_Duenn As New Pen(Color.Green, 1)
 
             Dim Stift_rot_gerissen As New Pen(Color.Red, 1)
             Stift_rot_gerissen.DashStyle = DashStyle.Dot
@@ -538,10 +536,10 @@ Partial Public Class GlaserControl
                 ' The red key goes with the saturation-pressure label and the green key with the
                 ' vapour-pressure label, matching the two curves drawn below.
                 Zeichne_Tau.DrawLine(Stift_Rot_Dick, X_Legende_Text_Anfang + 10, Bauteil_Rechteck_1.Y + 6 + 228, X_Legende_Text_Anfang + 18, Bauteil_Rechteck_1.Y + 6 + 228)
-                Zeichne_Tau.DrawString(Beschriftung_Golay, Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 20, Bauteil_Rechteck_1.Y + 228)
+                Zeichne_Tau.DrawString(Beschriftung_Saettigungsdampfdruck, Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 20, Bauteil_Rechteck_1.Y + 228)
 
                 Zeichne_Tau.DrawLine(Stift_Gruen_Dick, X_Legende_Text_Anfang + 10, Bauteil_Rechteck_1.Y + 6 + 240, X_Legende_Text_Anfang + 18, Bauteil_Rechteck_1.Y + 6 + 240)
-                Zeichne_Tau.DrawString(Beschriftung_Golay2, Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 20, Bauteil_Rechteck_1.Y + 240)
+                Zeichne_Tau.DrawString(Beschriftung_Dampfdruck, Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 20, Bauteil_Rechteck_1.Y + 240)
 
                 Select Case VB_Skalentyp
 
@@ -1082,7 +1080,6 @@ Partial Public Class GlaserControl
 
                 'einfache äussere Diffusionswiderstandzahl errechnen und in Tabelle schreiben
                 Dim Temp_Zeile_Tabelle As Single
-                Dim Temp_Psw As Single
 
                 ' Dampf_Fehler 0 to 15 are cleared on every run, and only the layer blocks below
                 ' set them to 1. Index 0 is the inner surface, index n the interface after layer
@@ -1168,7 +1165,6 @@ Partial Public Class GlaserControl
                 ' scaled by s_d, this straight line is the profile the green line follows wherever
                 ' nothing is clamped. The arrays below collect the vertices of the green line: x
                 ' in pixels and y in Pa.
-                Dim Temp_Dampf_Druck_y_2(15) As Single
                 ' Temp_Psw_Aktuell(n) is the green value at the outer face of layer n, and index 0
                 ' is the inner surface.
                 Dim Temp_Psw_Aktuell(15) As Single
@@ -1199,17 +1195,13 @@ Partial Public Class GlaserControl
                 End If
 
 
-                Dim Temp_Psw_pi As Single
-                Temp_Psw_pi = Temp_Begin_in
-
                 ' Berechnung_Druck_Pi, Berechnung_Druck_Psw and Berechnung_Druck_Pe are not
                 ' locals; their values outlive this call.
                 Berechnung_Druck_Pi = Temp_Begin_in
 
-                Temp_Psw = Temp_Psw_pi 'aussen variable
                 ' Vertex 0 is p_i at the inner face. Temp_Zeile counts vertices and is raised
                 ' after each one, so it always points to the next free slot.
-                Temp_Dampf_Druck_y(Temp_Zeile) = Temp_Psw
+                Temp_Dampf_Druck_y(Temp_Zeile) = Temp_Begin_in
                 Temp_Dampf_Druck_x(Temp_Zeile) = Bauteil_Rechteck_1.X
 
                 Temp_Zeile = Temp_Zeile + 1
@@ -1294,8 +1286,6 @@ Partial Public Class GlaserControl
                     ' clamped or not.
                     Tabelle_Berechnung_rechts.TextMatrix(4, 2) = FormatNumber(Temp_Psw_Aktuell(1), 0)
 
-                    Temp_Dampf_Druck_y_2(1) = Temp_Psw_Aktuell(1)
-
                     Berechnung_Druck_Psw(1) = Temp_Psw_Aktuell(1)
 
                     ' Remembers the last layer with Dicke > 0. After layer 15, p_e is written into
@@ -1340,8 +1330,6 @@ Partial Public Class GlaserControl
 
                     Tabelle_Berechnung_rechts.TextMatrix(5, 2) = FormatNumber(Temp_Psw_Aktuell(2), 0)
 
-                    Temp_Dampf_Druck_y_2(2) = Temp_Psw_Aktuell(2)
-
                     Berechnung_Druck_Psw(2) = Temp_Psw_Aktuell(2)
 
                     Temp_Zeile_Tabelle = 2
@@ -1378,7 +1366,6 @@ Partial Public Class GlaserControl
                     End If
 
                     Tabelle_Berechnung_rechts.TextMatrix(6, 2) = FormatNumber(Temp_Psw_Aktuell(3), 0)
-                    Temp_Dampf_Druck_y_2(3) = Temp_Psw_Aktuell(3)
                     Berechnung_Druck_Psw(3) = Temp_Psw_Aktuell(3)
                     Temp_Zeile_Tabelle = 3
                 Else
@@ -1413,7 +1400,6 @@ Partial Public Class GlaserControl
                     End If
 
                     Tabelle_Berechnung_rechts.TextMatrix(7, 2) = FormatNumber(Temp_Psw_Aktuell(4), 0)
-                    Temp_Dampf_Druck_y_2(4) = Temp_Psw_Aktuell(4)
                     Berechnung_Druck_Psw(4) = Temp_Psw_Aktuell(4)
 
                     Temp_Zeile_Tabelle = 4
@@ -1449,7 +1435,6 @@ Partial Public Class GlaserControl
                     End If
 
                     Tabelle_Berechnung_rechts.TextMatrix(8, 2) = FormatNumber(Temp_Psw_Aktuell(5), 0)
-                    Temp_Dampf_Druck_y_2(5) = Temp_Psw_Aktuell(5)
                     Berechnung_Druck_Psw(5) = Temp_Psw_Aktuell(5)
 
                     Temp_Zeile_Tabelle = 5
@@ -1485,7 +1470,6 @@ Partial Public Class GlaserControl
                     End If
 
                     Tabelle_Berechnung_rechts.TextMatrix(9, 2) = FormatNumber(Temp_Psw_Aktuell(6), 0)
-                    Temp_Dampf_Druck_y_2(6) = Temp_Psw_Aktuell(6)
                     Berechnung_Druck_Psw(6) = Temp_Psw_Aktuell(6)
 
                     Temp_Zeile_Tabelle = 6
@@ -1521,7 +1505,6 @@ Partial Public Class GlaserControl
                     End If
 
                     Tabelle_Berechnung_rechts.TextMatrix(10, 2) = FormatNumber(Temp_Psw_Aktuell(7), 0)
-                    Temp_Dampf_Druck_y_2(7) = Temp_Psw_Aktuell(7)
                     Berechnung_Druck_Psw(7) = Temp_Psw_Aktuell(7)
                     Temp_Zeile_Tabelle = 7
                 Else
@@ -1554,7 +1537,6 @@ Partial Public Class GlaserControl
                     End If
 
                     Tabelle_Berechnung_rechts.TextMatrix(11, 2) = FormatNumber(Temp_Psw_Aktuell(8), 0)
-                    Temp_Dampf_Druck_y_2(8) = Temp_Psw_Aktuell(8)
                     Berechnung_Druck_Psw(8) = Temp_Psw_Aktuell(8)
 
                     Temp_Zeile_Tabelle = 8
@@ -1590,7 +1572,6 @@ Partial Public Class GlaserControl
                     End If
 
                     Tabelle_Berechnung_rechts.TextMatrix(12, 2) = FormatNumber(Temp_Psw_Aktuell(9), 0)
-                    Temp_Dampf_Druck_y_2(9) = Temp_Psw_Aktuell(9)
                     Berechnung_Druck_Psw(9) = Temp_Psw_Aktuell(9)
                     Temp_Zeile_Tabelle = 9
                 Else
@@ -1625,7 +1606,6 @@ Partial Public Class GlaserControl
                     End If
 
                     Tabelle_Berechnung_rechts.TextMatrix(13, 2) = FormatNumber(Temp_Psw_Aktuell(10), 0)
-                    Temp_Dampf_Druck_y_2(10) = Temp_Psw_Aktuell(10)
                     Berechnung_Druck_Psw(10) = Temp_Psw_Aktuell(10)
 
                     Temp_Zeile_Tabelle = 10
@@ -1661,7 +1641,6 @@ Partial Public Class GlaserControl
                     End If
 
                     Tabelle_Berechnung_rechts.TextMatrix(14, 2) = FormatNumber(Temp_Psw_Aktuell(11), 0)
-                    Temp_Dampf_Druck_y_2(11) = Temp_Psw_Aktuell(11)
                     Berechnung_Druck_Psw(11) = Temp_Psw_Aktuell(11)
 
                     Temp_Zeile_Tabelle = 11
@@ -1696,7 +1675,6 @@ Partial Public Class GlaserControl
                     End If
 
                     Tabelle_Berechnung_rechts.TextMatrix(15, 2) = FormatNumber(Temp_Psw_Aktuell(12), 0)
-                    Temp_Dampf_Druck_y_2(12) = Temp_Psw_Aktuell(12)
                     Berechnung_Druck_Psw(12) = Temp_Psw_Aktuell(12)
 
                     Temp_Zeile_Tabelle = 12
@@ -1731,7 +1709,6 @@ Partial Public Class GlaserControl
                     End If
 
                     Tabelle_Berechnung_rechts.TextMatrix(16, 2) = FormatNumber(Temp_Psw_Aktuell(13), 0)
-                    Temp_Dampf_Druck_y_2(13) = Temp_Psw_Aktuell(13)
                     Berechnung_Druck_Psw(13) = Temp_Psw_Aktuell(13)
 
                     Temp_Zeile_Tabelle = 13
@@ -1767,7 +1744,6 @@ Partial Public Class GlaserControl
                     End If
 
                     Tabelle_Berechnung_rechts.TextMatrix(17, 2) = FormatNumber(Temp_Psw_Aktuell(14), 0)
-                    Temp_Dampf_Druck_y_2(14) = Temp_Psw_Aktuell(14)
                     Berechnung_Druck_Psw(14) = Temp_Psw_Aktuell(14)
 
                     Temp_Zeile_Tabelle = 14
@@ -1808,7 +1784,6 @@ Partial Public Class GlaserControl
                     End If
 
                     Tabelle_Berechnung_rechts.TextMatrix(18, 2) = FormatNumber(Temp_Psw_Aktuell(15), 0)
-                    Temp_Dampf_Druck_y_2(15) = Temp_Psw_Aktuell(15)
                     Berechnung_Druck_Psw(15) = Temp_Psw_Aktuell(15)
 
                     Temp_Zeile_Tabelle = 15
@@ -1824,18 +1799,13 @@ Partial Public Class GlaserControl
                 ' 2 of the table always ends with p_e.
                 Tabelle_Berechnung_rechts.TextMatrix(19, 2) = FormatNumber(Temp_Begin_aus, 0)
 
-                Dim Temp_Psw_Aussen As Single
-                ' p_e is the closing vertex of the green line and the number printed at the outer
-                ' face.
-                Temp_Psw_Aussen = Temp_Begin_aus 'aussen variable
-
                 'WSD psw
                 Berechnung_Druck_Pe = Temp_Begin_aus
 
                 ' The closing vertex at the outer face is stored without raising Temp_Zeile. The
                 ' loop below runs to Temp_Zeile - 1, so its last segment still reaches this
                 ' vertex.
-                Temp_Dampf_Druck_y(Temp_Zeile) = Temp_Psw_Aussen
+                Temp_Dampf_Druck_y(Temp_Zeile) = Temp_Begin_aus
                 Temp_Dampf_Druck_x(Temp_Zeile) = Bauteil_Rechteck_gesamt.X + Bauteil_Rechteck_gesamt.Width
 
                 Dim Temp_Anzahl_zaehler As Single
@@ -1850,7 +1820,7 @@ Partial Public Class GlaserControl
                 If VB_Schrift_Temp = 0 Then
                     ' The label sits 2 px right of the outer face and 10 px above its point, in
                     ' the 20 px gap before the legend.
-                    Zeichne_Tau.DrawString(FormatNumber(Temp_Psw_Aussen, 0), Schrift_Temp, Brushes.Green, Bauteil_Rechteck_gesamt.X + Bauteil_Rechteck_gesamt.Width + 2, Bauteil_Rechteck_1.Y + Bauteil_Rechteck_1.Height - (Temp_Psw_Aussen * Faktor_Y_Akse) - 10)
+                    Zeichne_Tau.DrawString(FormatNumber(Temp_Begin_aus, 0), Schrift_Temp, Brushes.Green, Bauteil_Rechteck_gesamt.X + Bauteil_Rechteck_gesamt.Width + 2, Bauteil_Rechteck_1.Y + Bauteil_Rechteck_1.Height - (Temp_Begin_aus * Faktor_Y_Akse) - 10)
                 End If
 
             End If 'Summe Dicke Ende

@@ -46,7 +46,6 @@ Partial Public Class GlaserControl
 
             Dim Beschriftung1 As String = My.Settings.Beschriftung_Temperaturverlauf_im_Schichtaufbau
             Dim Beschriftung2 As String = My.Settings.Beschriftung_Dicke & ": "
-            Dim Beschriftung3 As String = " [cm]"
             Dim Beschriftung4 As String = My.Settings.Beschriftung_U_Wert & ": "
             Dim Beschriftung5 As String = " [W/(m²*K)]"
             Dim Beschriftung6 As String = My.Settings.Beschriftung_Temperaturverlauf
@@ -436,8 +435,7 @@ Partial Public Class GlaserControl
                 ' The scale type sets the span of the vertical axis: 0 is +20 to −10 °C, 1 is +30
                 ' to −10 and 2 is +30 to −20. MinusUWert holds the top limit and PlusUWert the
                 ' bottom.
-                Dim SMinPlus1 As Single = VB_Skalentyp
-                Select Case SMinPlus1
+                Select Case VB_Skalentyp
                     Case 0
                         MinusUWert = 20
                         PlusUWert = -10
@@ -590,8 +588,7 @@ Partial Public Class GlaserControl
                         GrafikFlaeche.DrawString(T10a, Schrift7b, Brushes.Blue, Schicht(1, 0) - 25 - MeasureString10a.Width, (Flaeche(1, 0) - 6) + PuffereinheitenH * 50)
                 End Select
 
-                Dim SMinPlus2 As Single = VB_Skalentyp
-                Select Case SMinPlus2
+                Select Case VB_Skalentyp
                     Case 0
                         ' NullGradHoehe is the distance of the 0 °C line below the top edge. Scale
                         ' 0 runs from +20 down to −10, so 0 °C lies 20 of 30 degrees down, at two
@@ -669,24 +666,25 @@ Partial Public Class GlaserControl
                     '#####################################################################################
 
                     Zeile = 1
-                    Dim MapNR(4) As Single
+                    Dim Pos_Grenzschicht_y(4) As Single
 
                     ' The short curve in the 20 px between the temperature axis and the build-up
                     ' stands for the inner surface resistance. It falls from the air temperature
-                    ' θi to the surface value Temp(0). MapNR(1) and MapNR(4) are its end heights.
-                    MapNR(1) = Flaeche(1, 0) + NullGradHoehe - (Tau_Temp_Innen * 100 * EinGradKelvin)
-                    MapNR(4) = Flaeche(1, 0) + NullGradHoehe - (Bauteilauswertung.Temp(0) * EinGradKelvin)
+                    ' θi to the surface value Temp(0). Pos_Grenzschicht_y(1) and
+                    ' Pos_Grenzschicht_y(4) are its end heights.
+                    Pos_Grenzschicht_y(1) = Flaeche(1, 0) + NullGradHoehe - (Tau_Temp_Innen * 100 * EinGradKelvin)
+                    Pos_Grenzschicht_y(4) = Flaeche(1, 0) + NullGradHoehe - (Bauteilauswertung.Temp(0) * EinGradKelvin)
                     ' Intermediate points at 3/6 and 5/6 of the drop, placed at x offsets 6 and 12
                     ' of 20, make a bent line rather than a straight one. Example: a 12 px drop
                     ' gives heights 0, 6, 10 and 12 px below the start.
-                    MapNR(2) = MapNR(1) + (((MapNR(4) - MapNR(1)) / 6) * 3)
-                    MapNR(3) = MapNR(1) + ((MapNR(4) - MapNR(1)) / 6) * 5
+                    Pos_Grenzschicht_y(2) = Pos_Grenzschicht_y(1) + (((Pos_Grenzschicht_y(4) - Pos_Grenzschicht_y(1)) / 6) * 3)
+                    Pos_Grenzschicht_y(3) = Pos_Grenzschicht_y(1) + ((Pos_Grenzschicht_y(4) - Pos_Grenzschicht_y(1)) / 6) * 5
 
-                    GrafikFlaeche.DrawLine(Stift2b, Schicht(1, 0) - 20, MapNR(1), Schicht(1, 0) - 20 + 6, MapNR(2))
-                    GrafikFlaeche.DrawLine(Stift2b, Schicht(1, 0) - 20 + 6, MapNR(2), Schicht(1, 0) - 20 + 12, MapNR(3))
+                    GrafikFlaeche.DrawLine(Stift2b, Schicht(1, 0) - 20, Pos_Grenzschicht_y(1), Schicht(1, 0) - 20 + 6, Pos_Grenzschicht_y(2))
+                    GrafikFlaeche.DrawLine(Stift2b, Schicht(1, 0) - 20 + 6, Pos_Grenzschicht_y(2), Schicht(1, 0) - 20 + 12, Pos_Grenzschicht_y(3))
                     ' This curve is drawn only when layer 1 has thickness, and no matching curve
                     ' is drawn on the outside.
-                    GrafikFlaeche.DrawLine(Stift2b, Schicht(1, 0) - 20 + 12, MapNR(3), Schicht(1, 0), MapNR(4))
+                    GrafikFlaeche.DrawLine(Stift2b, Schicht(1, 0) - 20 + 12, Pos_Grenzschicht_y(3), Schicht(1, 0), Pos_Grenzschicht_y(4))
 
                 Else
                     ' A layer without thickness copies the previous temperature and gets

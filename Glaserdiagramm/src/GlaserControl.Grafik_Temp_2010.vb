@@ -46,7 +46,6 @@ Partial Public Class GlaserControl
             'Grafiktexte lesen
             Dim text_temperaturverlauf_im_schichtaufbau As String = My.Settings.Beschriftung_Temperaturverlauf_im_Schichtaufbau
             Dim text_dicke As String = My.Settings.Beschriftung_Dicke & ": "
-            Dim text_dicke_end As String = " [cm]"
             Dim text_u_wert As String = My.Settings.Beschriftung_U_Wert & ": "
             Dim text_u_wert_end As String = " [W/(m²*K)]"
             Dim text_temperaturverlauf As String = My.Settings.Beschriftung_Temperaturverlauf
@@ -362,7 +361,7 @@ Skalenende:
                 DrawRotatedString(Inhalt_Beschriftung_unten, grafikobjekt_temp, FONT_Nummer, Brushes.DarkGray, Temp_Kordinate_x1(16) + 7, Y_Balken, 270, GlaserControl.XYPosition.CenterMiddle)
 
                 'U-Wert berechnen und einsetzen:
-                Dim Temp_Novanext As Single
+                Dim Widerstand_Schicht As Single
                 UWert = 0
                 ' Starts from the surface resistances, so with no usable layer resistance UWert
                 ' becomes 1 / (RSI + RSE).
@@ -375,8 +374,8 @@ Skalenende:
                         ' Dicke is kept in tenths of a millimetre, so dividing by 10000 gives
                         ' metres, and d/λ gives the layer's resistance in m²K/W. Example: 1650 is
                         ' 165 mm, or 0.165 m; at λ 0.5 that is 0.33.
-                        Temp_Novanext = Dicke(I) / 10000 / Bauteil.Lambda(I)
-                        UWert = UWert + Temp_Novanext
+                        Widerstand_Schicht = Dicke(I) / 10000 / Bauteil.Lambda(I)
+                        UWert = UWert + Widerstand_Schicht
                     End If
                 Next
                 ' U = 1 / (RSI + RSE + sum of d/λ). Example: RSI 0.13, RSE 0.04 and one layer of

@@ -54,7 +54,6 @@ Partial Public Class GlaserControl
 
             Dim Zeichenkette_Dicke As String = My.Settings.Beschriftung_Dicke
             Dim Zeichenkette_Dicke2 As String = Zeichenkette_Dicke & ": "
-            Dim Zeichenkette_Dicke3 As String = " [cm]"
 
             Dim Zeichenkette_U_Wert As String = My.Settings.Beschriftung_U_Wert
             Dim Zeichenkette_U_Wert2 As String = Zeichenkette_U_Wert & ": "
@@ -68,14 +67,12 @@ Partial Public Class GlaserControl
             Dim GlaserbereichBeschriftungFont As New System.Drawing.Font("Arial Narrow", 8)
             Dim SkalaFont As New System.Drawing.Font("Arial", 7)
             Dim BauteilsBeschriftungsFont As New System.Drawing.Font("Arial", 7, System.Drawing.FontStyle.Bold)
-            Dim BauteilsBeschriftungsFont2 As New System.Drawing.Font("Arial Narrow", 6)
 
             Dim DunkelrotPLinie As New System.Drawing.Pen(Color.Gray, 1)
 
             Dim Saettigung_TD As New System.Drawing.Pen(Color.Red, 2)
             Dim Saettigung_TD_Fein As New System.Drawing.Pen(Color.Red, 1)
             Dim Saettigung_TD_Dust As New System.Drawing.Pen(Color.Green, 2)
-            Dim Saettigung_TD_Dust_Fein As New System.Drawing.Pen(Color.Green, 1)
 
             Dim Saettigung_TD_Kritisch As New System.Drawing.Pen(Color.Red, 1)
             Saettigung_TD_Kritisch.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot
@@ -285,12 +282,10 @@ Partial Public Class GlaserControl
                 ' The tick spacing in metres is half the chosen value, because each step is i *
                 ' 5000 units, which is i / 2 m. Example: 12 m uses step 2 and marks 1, 2, ... 11
                 ' m.
-                Dim Legende_X_Kopie As Single = Legende_X
-                Dim Legende_X_Abstand_Kopie As Single = Skala_X_Abstand
 
                 ' The loop stops before a tick reaches the total, so it never overlaps the total
                 ' label at the outer face. The 500 limit caps the ticks at 250 m.
-                For i As Single = Legende_X_Kopie To 500 Step Legende_X_Abstand_Kopie
+                For i As Single = Legende_X To 500 Step Skala_X_Abstand
                     If i * 5000 >= BT_Gesamtdicke Then
 
                         Exit For
@@ -569,13 +564,13 @@ Partial Public Class GlaserControl
                 ' Example: RSI 0.13, RSE 0.04 and one layer of 0.24 m at lambda 0.8 give R 0.47
                 ' and U about 2.128. Layers with lambda 0 or less add nothing.
                 Bauteil.UWert = Bauteil.RSI + Bauteil.RSE
-                Dim ULoopCount As Single
-                For ULoopCount = 1 To 15
+                Dim Schicht As Single
+                For Schicht = 1 To 15
 
-                    If Bauteil.Lambda(ULoopCount) > 0 Then
+                    If Bauteil.Lambda(Schicht) > 0 Then
 
-                        Dim ErsatzWert As Single = Bauteil.Dicke(ULoopCount) / 10000 / Bauteil.Lambda(ULoopCount)
-                        Bauteil.UWert += ErsatzWert
+                        Dim Widerstand_Schicht As Single = Bauteil.Dicke(Schicht) / 10000 / Bauteil.Lambda(Schicht)
+                        Bauteil.UWert += Widerstand_Schicht
 
 
                     End If
@@ -819,19 +814,19 @@ Partial Public Class GlaserControl
                     gr.DrawLine(Saettigung_TD, Bauteil_X(1), Y_Seite(2) - Bauteilauswertung.Dampf_Dunst(1) * Bewertungsbereichsanteil, Bauteil_X(2), Y_Seite(2) - Bauteilauswertung.Dampf_Dunst(2) * Bewertungsbereichsanteil)
 
                     '-----------------------------Sättigungsschweiffung zeichnen 
-                    Dim Schwellung_S(4) As Single
+                    Dim Pos_Grenzschicht_y(4) As Single
                     ' The curve in the 20 px gap left of the wall shows the drop from room-air to
                     ' inner-surface saturation pressure. Its breakpoints sit at 3/6 and 5/6 of the
                     ' drop. Example: y values 100 and 160 give breakpoints at 130 and 150.
-                    Schwellung_S(1) = Y_Seite(2) - (Bauteilauswertung.Dampf_Dunst(0) * Bewertungsbereichsanteil)
-                    Schwellung_S(4) = Y_Seite(2) - (Bauteilauswertung.Dampf_Dunst(1) * Bewertungsbereichsanteil)
+                    Pos_Grenzschicht_y(1) = Y_Seite(2) - (Bauteilauswertung.Dampf_Dunst(0) * Bewertungsbereichsanteil)
+                    Pos_Grenzschicht_y(4) = Y_Seite(2) - (Bauteilauswertung.Dampf_Dunst(1) * Bewertungsbereichsanteil)
 
-                    Schwellung_S(2) = Schwellung_S(1) + ((Schwellung_S(4) - Schwellung_S(1)) / 6 * 3)
-                    Schwellung_S(3) = Schwellung_S(1) + ((Schwellung_S(4) - Schwellung_S(1)) / 6 * 5)
+                    Pos_Grenzschicht_y(2) = Pos_Grenzschicht_y(1) + ((Pos_Grenzschicht_y(4) - Pos_Grenzschicht_y(1)) / 6 * 3)
+                    Pos_Grenzschicht_y(3) = Pos_Grenzschicht_y(1) + ((Pos_Grenzschicht_y(4) - Pos_Grenzschicht_y(1)) / 6 * 5)
 
-                    gr.DrawLine(Saettigung_TD, Bauteil_X(1) - 20, Schwellung_S(1), Bauteil_X(1) - 14, Schwellung_S(2))
-                    gr.DrawLine(Saettigung_TD, Bauteil_X(1) - 14, Schwellung_S(2), Bauteil_X(1) - 8, Schwellung_S(3))
-                    gr.DrawLine(Saettigung_TD, Bauteil_X(1) - 8, Schwellung_S(3), Bauteil_X(1), Schwellung_S(4))
+                    gr.DrawLine(Saettigung_TD, Bauteil_X(1) - 20, Pos_Grenzschicht_y(1), Bauteil_X(1) - 14, Pos_Grenzschicht_y(2))
+                    gr.DrawLine(Saettigung_TD, Bauteil_X(1) - 14, Pos_Grenzschicht_y(2), Bauteil_X(1) - 8, Pos_Grenzschicht_y(3))
+                    gr.DrawLine(Saettigung_TD, Bauteil_X(1) - 8, Pos_Grenzschicht_y(3), Bauteil_X(1), Pos_Grenzschicht_y(4))
                     '-------------------------------------------------------------------------------
                 Else
                     ' A layer of zero thickness copies the previous pressure and zeroes its
@@ -1120,11 +1115,7 @@ Partial Public Class GlaserControl
                         ' Pi, Pe and the Psw array are read from fields, not computed in this
                         ' routine. Their condensation-period values must already be set before
                         ' this runs, or the report mixes in stale figures.
-                        Dim Berechnung_Druck_Pi_Dunst As Single = Berechnung_Druck_Pi
-                        Dim Berechnung_Druck_Pe_Dunst As Single = Berechnung_Druck_Pe
                         Dim Berechnung_Druck_Psw_Dunst As Single = Berechnung_Druck_Psw(Dunst_Kondensation_1)
-                        Dim Dunst_Uebergangswert_Pi_2 As Single = Dunst_Uebergangswert_Pi
-                        Dim Dunst_Uebergangswert_Pe_Nord_2 As Single = Dunst_Uebergangswert_Pe
                         Dim Dampf_Dunst_2 As Single = Bauteilauswertung.Dampf_Dunst(Dunst_Kondensation_1 + 1)
                         Dim dsd_Schicht_Sd_Hi_2 As Single = 0
                         Dim Schichtzaehler_Di_2 As Single
@@ -1147,8 +1138,8 @@ Partial Public Class GlaserControl
                         Dim dsd_Schicht_Sd_Hi_ges_2 As Single = 1.5 * 10 ^ 6 * dsd_Schicht_Sd_Hi_2 'Sd-Wert [3] 
                         Dim dsd_Schicht_Sd_Ze_ges_2 As Single = 1.5 * 10 ^ 6 * dsd_Sd_Zu_Tau_Winter_2 'Sd-Wert [3] 
                         'Fall C
-                        Dim DG_Hi1_2 As Single = (Berechnung_Druck_Pi_Dunst - Berechnung_Druck_Psw_Dunst) / dsd_Schicht_Sd_Hi_ges_2 * 1000 ' Differenz-Dampfdruckstrom (innen) [1]
-                        Dim DG_Ze1_2 As Single = (Berechnung_Druck_Psw_Dunst - Berechnung_Druck_Pe_Dunst) / dsd_Schicht_Sd_Ze_ges_2 * 1000 ' Differenz-Dampfdruckstrom (außen) 
+                        Dim DG_Hi1_2 As Single = (Berechnung_Druck_Pi - Berechnung_Druck_Psw_Dunst) / dsd_Schicht_Sd_Hi_ges_2 * 1000 ' Differenz-Dampfdruckstrom (innen) [1]
+                        Dim DG_Ze1_2 As Single = (Berechnung_Druck_Psw_Dunst - Berechnung_Druck_Pe) / dsd_Schicht_Sd_Ze_ges_2 * 1000 ' Differenz-Dampfdruckstrom (außen) 
                         ' Despite the inline note, the code multiplies Tau_Dauer by the flux
                         ' difference, and the / 1000 below undoes the * 1000 applied to both
                         ' fluxes. Example: g_i 1.9333, g_e 0.3333, Tau_Dauer 1440 gives 2304, then
@@ -1158,7 +1149,7 @@ Partial Public Class GlaserControl
 
                         '--------------------Ausgabe der Verdunstungsperiodenberechnung
                         'U-Werte
-                        Dim dunstuwerti, dunstuwerte As Single
+                        Dim Dunst_gi, Dunst_ge As Single
                         ' Same values as Z_i and Z_e above; they are listed again under the
                         ' evaporation heading.
                         Dim dHi_int2 As Single = 1.5 * 10 ^ 6 * dsd_Schicht_Sd_Hi_2 'Sd-Wert [3] 
@@ -1166,16 +1157,16 @@ Partial Public Class GlaserControl
                         'Fall D
 
 
-                        dunstuwerti = (Dampf_Dunst_2 - Dunst_Uebergangswert_Pi_2) / dHi_int2 * 1000
-                        dunstuwerte = (Dampf_Dunst_2 - Dunst_Uebergangswert_Pe_Nord_2) / dHe_int2 * 1000
+                        Dunst_gi = (Dampf_Dunst_2 - Dunst_Uebergangswert_Pi) / dHi_int2 * 1000
+                        Dunst_ge = (Dampf_Dunst_2 - Dunst_Uebergangswert_Pe) / dHe_int2 * 1000
                         'Fall D ERGEBNIS: monatliche verdunstungsperiode
-                        Dim dunststabat As Single = Bauteil.Dunst_Dauer * (dunstuwerti + dunstuwerte)
-                        Dim dunststabaat As Single = dunststabat / 1000 'in Monate
+                        Dim Dunst_Menge As Single = Bauteil.Dunst_Dauer * (Dunst_gi + Dunst_ge)
+                        Dim Dunst_m_W_V As Single = Dunst_Menge / 1000 'in Monate
 
                         '---------------------------------------------------------
                         Auswertung_Text_2.Text = My.Settings.Beschriftung_Tauperiode & vbCrLf _
-                        & "Pi: " & FormatNumber(Berechnung_Druck_Pi_Dunst, 1) & vbCrLf _
-                        & "Pe: " & FormatNumber(Berechnung_Druck_Pe_Dunst, 1) & vbCrLf _
+                        & "Pi: " & FormatNumber(Berechnung_Druck_Pi, 1) & vbCrLf _
+                        & "Pe: " & FormatNumber(Berechnung_Druck_Pe, 1) & vbCrLf _
                         & "Psw: " & FormatNumber(Berechnung_Druck_Psw_Dunst, 1) & vbCrLf _
                         & "Z_i: " & FormatNumber(dsd_Schicht_Sd_Hi_ges_2, -1) & vbCrLf _
                         & "Z_e: " & FormatNumber(dsd_Schicht_Sd_Ze_ges_2, -1) & vbCrLf _
@@ -1183,22 +1174,22 @@ Partial Public Class GlaserControl
                         & "g_e: " & FormatNumber(DG_Ze1_2, 5) & vbCrLf _
                         & "m_W_T: " & FormatNumber(Tau_Frost_c_2_DauerM, 5) & vbCrLf _
                         & My.Settings.Beschriftung_Verdunstungsperiode & vbCrLf _
-                        & "Pi: " & FormatNumber(Dunst_Uebergangswert_Pi_2, 1) & vbCrLf _
-                        & "Pe: " & FormatNumber(Dunst_Uebergangswert_Pe_Nord_2, 1) & vbCrLf _
+                        & "Pi: " & FormatNumber(Dunst_Uebergangswert_Pi, 1) & vbCrLf _
+                        & "Pe: " & FormatNumber(Dunst_Uebergangswert_Pe, 1) & vbCrLf _
                         & "Psw: " & FormatNumber(Dampf_Dunst_2, 1) & vbCrLf _
                         & "Z_i: " & FormatNumber(dHi_int2, -1) & vbCrLf _
                         & "Z_e: " & FormatNumber(dHe_int2, -1) & vbCrLf _
-                        & "g_i: " & FormatNumber(dunstuwerti, 5) & vbCrLf _
-                        & "g_e: " & FormatNumber(dunstuwerte, 5) & vbCrLf _
-                        & "m_W_V: " & FormatNumber(dunststabaat, 5)
+                        & "g_i: " & FormatNumber(Dunst_gi, 5) & vbCrLf _
+                        & "g_e: " & FormatNumber(Dunst_ge, 5) & vbCrLf _
+                        & "m_W_V: " & FormatNumber(Dunst_m_W_V, 5)
 
                         Ergebnis.Fall = My.Settings.Beschriftung_Fall_b 'Fall b)
                         Ergebnis.Tauwasser_gi = DG_Hi1_2
                         Ergebnis.Tauwasser_ge = DG_Ze1_2
                         Ergebnis.Tauwasser_m_W_T = Tau_Frost_c_2_DauerM
-                        Ergebnis.Verdunstung_gi = dunstuwerti
-                        Ergebnis.Verdunstung_ge = dunstuwerte
-                        Ergebnis.Verdunstung_m_W_V = dunststabaat
+                        Ergebnis.Verdunstung_gi = Dunst_gi
+                        Ergebnis.Verdunstung_ge = Dunst_ge
+                        Ergebnis.Verdunstung_m_W_V = Dunst_m_W_V
 
                         ' Two separate failure conditions: the condensate exceeds 0.5 in this
                         ' scaled unit, or more condenses than can evaporate. Or evaluates both
@@ -1234,9 +1225,9 @@ Partial Public Class GlaserControl
                             End If
                         Next
 
-                        Dim dkondper As Single = 0
+                        Dim Anzahl_Kondensationsbereiche As Single = 0
                         'Anzahl der Kondensationen bestimmen
-                        If Dampf_Fehler(0) = 1 And Dampf_Fehler(1) = 1 Then dkondper += 1
+                        If Dampf_Fehler(0) = 1 And Dampf_Fehler(1) = 1 Then Anzahl_Kondensationsbereiche += 1
                         For Zaehler = 1 To 15
                             ' Each change from an unflagged to a flagged plane starts a new run,
                             ' so this counts separate condensation zones, not flagged planes.
@@ -1244,10 +1235,10 @@ Partial Public Class GlaserControl
                             ' a run beginning at index 0 is counted only through the check above,
                             ' and that check needs index 1 flagged as well.
                             If Dampf_Fehler(Zaehler) = 1 And Dampf_Fehler(Zaehler - 1) = 0 Then
-                                dkondper += 1
+                                Anzahl_Kondensationsbereiche += 1
                             End If
                         Next
-                        Select Case dkondper
+                        Select Case Anzahl_Kondensationsbereiche
 
                             Case Is = 1 '------------------------Nur eine zusammenhängende Dunst-Kondensation; Fall d
 
@@ -1276,14 +1267,10 @@ Partial Public Class GlaserControl
                                 gr.FillRectangle(Dunst_Kond4, Kondensation4)
 
 
-                                Dim Berechnung_Druck_Pi_Dunst As Single = Berechnung_Druck_Pi
-                                Dim Berechnung_Druck_Pe_Dunst As Single = Berechnung_Druck_Pe
                                 ' In the two-plane cases the inner side uses the first plane's
                                 ' saturation pressure and the outer side the second's.
                                 Dim Berechnung_Druck_Psw_Dunst As Single = Berechnung_Druck_Psw(Dunst_Kondensation_1)
                                 Dim Berechnung_Druck_Psw_Dunst2 As Single = Berechnung_Druck_Psw(Dunst_Kondensation_2)
-                                Dim Dunst_Uebergangswert_Pi_2 As Single = Dunst_Uebergangswert_Pi
-                                Dim Dunst_Uebergangswert_Pe_Nord_2 As Single = Dunst_Uebergangswert_Pe
                                 Dim Dampf_Dunst_2 As Single = Bauteilauswertung.Dampf_Dunst(Dunst_Kondensation_1 + 1)
                                 Dim dsd_Schicht_Sd_Hi_2 As Single = 0
                                 Dim Schichtzaehler_Di_2 As Single
@@ -1302,31 +1289,31 @@ Partial Public Class GlaserControl
                                 Dim dsd_Schicht_Sd_Hi_ges_2 As Single = 1.5 * 10 ^ 6 * dsd_Schicht_Sd_Hi_2 'Sd-Wert [3] 
                                 Dim dsd_Schicht_Sd_Ze_ges_2 As Single = 1.5 * 10 ^ 6 * dsd_Sd_Zu_Tau_Winter_2 'Sd-Wert [3] 
                                 'Fall C
-                                Dim DG_Hi1_2 As Single = (Berechnung_Druck_Pi_Dunst - Berechnung_Druck_Psw_Dunst) / dsd_Schicht_Sd_Hi_ges_2 * 1000 ' Differenz-Dampfdruckstrom (innen) [1]
+                                Dim DG_Hi1_2 As Single = (Berechnung_Druck_Pi - Berechnung_Druck_Psw_Dunst) / dsd_Schicht_Sd_Hi_ges_2 * 1000 ' Differenz-Dampfdruckstrom (innen) [1]
                                 ' Outer flux uses the second plane's pressure, while the
                                 ' evaporation part below uses only the first plane's pressure.
-                                Dim DG_Ze1_2 As Single = (Berechnung_Druck_Psw_Dunst2 - Berechnung_Druck_Pe_Dunst) / dsd_Schicht_Sd_Ze_ges_2 * 1000 ' Differenz-Dampfdruckstrom (außen) 
+                                Dim DG_Ze1_2 As Single = (Berechnung_Druck_Psw_Dunst2 - Berechnung_Druck_Pe) / dsd_Schicht_Sd_Ze_ges_2 * 1000 ' Differenz-Dampfdruckstrom (außen) 
                                 Dim Tau_Frost_c_2_Dauer As Single = Bauteil.Tau_Dauer * (DG_Hi1_2 - DG_Ze1_2) 'Periodendauer in Sekunden [s]**5
                                 Dim Tau_Frost_c_2_DauerM As Single = Tau_Frost_c_2_Dauer / 1000 'in Monate
 
                                 '--------------------Ausgabe der Verdunstungsperiodenberechnung
                                 'U-Werte
-                                Dim dunstuwerti, dunstuwerte As Single
+                                Dim Dunst_gi, Dunst_ge As Single
                                 Dim dHi_int2 As Single = 1.5 * 10 ^ 6 * dsd_Schicht_Sd_Hi_2 'Sd-Wert [3] 
                                 Dim dHe_int2 As Single = 1.5 * 10 ^ 6 * dsd_Sd_Zu_Tau_Winter_2 'Sd-Wert [3] 
                                 'Fall D
 
 
-                                dunstuwerti = (Dampf_Dunst_2 - Dunst_Uebergangswert_Pi_2) / dHi_int2 * 1000
-                                dunstuwerte = (Dampf_Dunst_2 - Dunst_Uebergangswert_Pe_Nord_2) / dHe_int2 * 1000
+                                Dunst_gi = (Dampf_Dunst_2 - Dunst_Uebergangswert_Pi) / dHi_int2 * 1000
+                                Dunst_ge = (Dampf_Dunst_2 - Dunst_Uebergangswert_Pe) / dHe_int2 * 1000
                                 'Fall D ERGEBNIS: monatliche verdunstungsperiode
-                                Dim dunststabat As Single = Bauteil.Dunst_Dauer * (dunstuwerti + dunstuwerte)
-                                Dim dunststabaat As Single = dunststabat / 1000 'in Monate
+                                Dim Dunst_Menge As Single = Bauteil.Dunst_Dauer * (Dunst_gi + Dunst_ge)
+                                Dim Dunst_m_W_V As Single = Dunst_Menge / 1000 'in Monate
 
                                 '---------------------------------------------------------
                                 Auswertung_Text_2.Text = My.Settings.Beschriftung_Tauperiode & vbCrLf _
-                                & "Pi: " & FormatNumber(Berechnung_Druck_Pi_Dunst, 1) & vbCrLf _
-                                & "Pe: " & FormatNumber(Berechnung_Druck_Pe_Dunst, 1) & vbCrLf _
+                                & "Pi: " & FormatNumber(Berechnung_Druck_Pi, 1) & vbCrLf _
+                                & "Pe: " & FormatNumber(Berechnung_Druck_Pe, 1) & vbCrLf _
                                 & "Psw1: " & FormatNumber(Berechnung_Druck_Psw_Dunst, 1) & vbCrLf _
                                 & "Psw2: " & FormatNumber(Berechnung_Druck_Psw_Dunst2, 1) & vbCrLf _
                                 & "Z_i: " & FormatNumber(dsd_Schicht_Sd_Hi_ges_2, -1) & vbCrLf _
@@ -1335,22 +1322,22 @@ Partial Public Class GlaserControl
                                 & "g_e: " & FormatNumber(DG_Ze1_2, 5) & vbCrLf _
                                 & "m_W_T: " & FormatNumber(Tau_Frost_c_2_DauerM, 5) & vbCrLf _
                                 & My.Settings.Beschriftung_Verdunstungsperiode & vbCrLf _
-                                & "Pi: " & FormatNumber(Dunst_Uebergangswert_Pi_2, 1) & vbCrLf _
-                                & "Pe: " & FormatNumber(Dunst_Uebergangswert_Pe_Nord_2, 1) & vbCrLf _
+                                & "Pi: " & FormatNumber(Dunst_Uebergangswert_Pi, 1) & vbCrLf _
+                                & "Pe: " & FormatNumber(Dunst_Uebergangswert_Pe, 1) & vbCrLf _
                                 & "Psw: " & FormatNumber(Dampf_Dunst_2, 1) & vbCrLf _
                                 & "Z_i: " & FormatNumber(dHi_int2, -1) & vbCrLf _
                                 & "Z_e: " & FormatNumber(dHe_int2, -1) & vbCrLf _
-                                & "g_i: " & FormatNumber(dunstuwerti, 5) & vbCrLf _
-                                & "g_e: " & FormatNumber(dunstuwerte, 5) & vbCrLf _
-                                & "m_W_V: " & FormatNumber(dunststabaat, 5)
+                                & "g_i: " & FormatNumber(Dunst_gi, 5) & vbCrLf _
+                                & "g_e: " & FormatNumber(Dunst_ge, 5) & vbCrLf _
+                                & "m_W_V: " & FormatNumber(Dunst_m_W_V, 5)
 
                                 Ergebnis.Fall = My.Settings.Beschriftung_Fall_d 'Fall d)
                                 Ergebnis.Tauwasser_gi = DG_Hi1_2
                                 Ergebnis.Tauwasser_ge = DG_Ze1_2
                                 Ergebnis.Tauwasser_m_W_T = Tau_Frost_c_2_DauerM
-                                Ergebnis.Verdunstung_gi = dunstuwerti
-                                Ergebnis.Verdunstung_ge = dunstuwerte
-                                Ergebnis.Verdunstung_m_W_V = dunststabaat
+                                Ergebnis.Verdunstung_gi = Dunst_gi
+                                Ergebnis.Verdunstung_ge = Dunst_ge
+                                Ergebnis.Verdunstung_m_W_V = Dunst_m_W_V
 
                                 If Ergebnis.Tauwasser_m_W_T > 0.5 Or Ergebnis.Tauwasser_m_W_T > Ergebnis.Verdunstung_m_W_V Then
                                     Ergebnis.Ergebnis = My.Settings.Beschriftung_Nicht_Erfuellt 'nicht erfüllt
@@ -1388,13 +1375,8 @@ Partial Public Class GlaserControl
                                 gr.FillRectangle(Dunst_Kond4, Kondensation4)
 
 
-                                Dim Berechnung_Druck_Pi_Dunst As Single = Berechnung_Druck_Pi
-                                Dim Berechnung_Druck_Pe_Dunst As Single = Berechnung_Druck_Pe
                                 Dim Berechnung_Druck_Psw_Dunst As Single = Berechnung_Druck_Psw(Dunst_Kondensation_1)
                                 Dim Berechnung_Druck_Psw_Dunst2 As Single = Berechnung_Druck_Psw(Dunst_Kondensation_2)
-                                Dim Dunst_Uebergangswert_Pi_2 As Single = Dunst_Uebergangswert_Pi
-
-                                Dim Dunst_Uebergangswert_Pe_2 As Single = Dunst_Uebergangswert_Pe
                                 Dim Dampf_Dunst_2 As Single = Bauteilauswertung.Dampf_Dunst(Dunst_Kondensation_1 + 1)
                                 Dim Dampf_Dunst_3 As Single = Bauteilauswertung.Dampf_Dunst(Dunst_Kondensation_2 + 1)
                                 Dim dsd_Schicht_Sd_Hi_2 As Single = 0
@@ -1421,8 +1403,8 @@ Partial Public Class GlaserControl
                                 Dim dsd_Schicht_Sd_Ze_ges_2 As Single = 1.5 * 10 ^ 6 * dsd_Sd_Zu_Tau_Winter_2 'Sd-Wert [3] 
                                 Dim dsd_Schicht_Sd_Ze_ges_2_ges As Single = 1.5 * 10 ^ 6 * dsd_Sd_Zu_Tau_Winter_2_ges 'Sd-Wert [3] 
                                 'Fall C
-                                Dim DG_Hi1_2 As Single = (Berechnung_Druck_Pi_Dunst - Berechnung_Druck_Psw_Dunst) / dsd_Schicht_Sd_Hi_ges_2 * 1000 ' Differenz-Dampfdruckstrom (innen) [1]
-                                Dim DG_Ze1_2 As Single = (Berechnung_Druck_Psw_Dunst2 - Berechnung_Druck_Pe_Dunst) / dsd_Schicht_Sd_Ze_ges_2 * 1000 ' Differenz-Dampfdruckstrom (außen) 
+                                Dim DG_Hi1_2 As Single = (Berechnung_Druck_Pi - Berechnung_Druck_Psw_Dunst) / dsd_Schicht_Sd_Hi_ges_2 * 1000 ' Differenz-Dampfdruckstrom (innen) [1]
+                                Dim DG_Ze1_2 As Single = (Berechnung_Druck_Psw_Dunst2 - Berechnung_Druck_Pe) / dsd_Schicht_Sd_Ze_ges_2 * 1000 ' Differenz-Dampfdruckstrom (außen) 
                                 ' Flux between the two planes, driven by the difference of their
                                 ' saturation pressures.
                                 Dim DG_Zw1_2 As Single = (Berechnung_Druck_Psw_Dunst - Berechnung_Druck_Psw_Dunst2) / dsd_Schicht_Sd_Ze_ges_2_ges * 1000 ' Differenz-Dampfdruckstrom (zwischen) 
@@ -1438,38 +1420,38 @@ Partial Public Class GlaserControl
 
                                 '--------------------Ausgabe der Verdunstungsperiodenberechnung
                                 'U-Werte
-                                Dim dunstuwerti, dunstuwerte, dunstsdwerti, dunstsdwerte As Single
+                                Dim Dunst_gi, Dunst_ge, Dunst_t_V_1, Dunst_t_V_2 As Single
                                 Dim dHi_int2 As Single = 1.5 * 10 ^ 6 * dsd_Schicht_Sd_Hi_2 'Sd-Wert [3] 
                                 Dim dHe_int2 As Single = 1.5 * 10 ^ 6 * dsd_Sd_Zu_Tau_Winter_2 'Sd-Wert [3] 
                                 Dim dZw_int2 As Single = 1.5 * 10 ^ 6 * dsd_Sd_Zu_Tau_Winter_2_ges 'Sd-Wert [3] 
                                 'Fall D
 
-                                dunstuwerti = (Dampf_Dunst_2 - Dunst_Uebergangswert_Pi_2) / dHi_int2 * 1000
-                                dunstuwerte = (Dampf_Dunst_3 - Dunst_Uebergangswert_Pe_2) / dHe_int2 * 1000
+                                Dunst_gi = (Dampf_Dunst_2 - Dunst_Uebergangswert_Pi) / dHi_int2 * 1000
+                                Dunst_ge = (Dampf_Dunst_3 - Dunst_Uebergangswert_Pe) / dHe_int2 * 1000
                                 ' Time each plane needs to dry out at its own evaporation flux, in
                                 ' the same time unit as Tau_Dauer. Example: a partial amount of
                                 ' 1728 at g_i 2.0 gives 864.
-                                dunstsdwerti = Tau_Frost_c_2_Dauer1 / dunstuwerti
-                                dunstsdwerte = Tau_Frost_c_2_Dauer2 / dunstuwerte
+                                Dunst_t_V_1 = Tau_Frost_c_2_Dauer1 / Dunst_gi
+                                Dunst_t_V_2 = Tau_Frost_c_2_Dauer2 / Dunst_ge
                                 'Fall D ERGEBNIS: monatliche verdunstungsperiode
-                                Dim dunststabat As Single
+                                Dim Dunst_Menge As Single
                                 ' Until the faster plane is dry, both planes evaporate. For the
                                 ' rest of Dunst_Dauer the formula switches to a flux whose
                                 ' resistance adds the zone between the planes to the side that
                                 ' dried first. Which branch runs depends only on which drying time
                                 ' is shorter.
-                                If dunstsdwerti < dunstsdwerte Then
-                                    dunststabat = dunstsdwerti * (dunstuwerti + dunstuwerte) + (Bauteil.Dunst_Dauer - dunstsdwerti) * ((Dampf_Dunst_2 - Dunst_Uebergangswert_Pi_2) / (dHi_int2 + dZw_int2) + dunstuwerte)
+                                If Dunst_t_V_1 < Dunst_t_V_2 Then
+                                    Dunst_Menge = Dunst_t_V_1 * (Dunst_gi + Dunst_ge) + (Bauteil.Dunst_Dauer - Dunst_t_V_1) * ((Dampf_Dunst_2 - Dunst_Uebergangswert_Pi) / (dHi_int2 + dZw_int2) + Dunst_ge)
                                 Else
-                                    dunststabat = dunstsdwerte * (dunstuwerti + dunstuwerte) + (Bauteil.Dunst_Dauer - dunstsdwerte) * (dunstuwerti + (Dampf_Dunst_2 - Dunst_Uebergangswert_Pe_2) / (dHe_int2 + dZw_int2))
+                                    Dunst_Menge = Dunst_t_V_2 * (Dunst_gi + Dunst_ge) + (Bauteil.Dunst_Dauer - Dunst_t_V_2) * (Dunst_gi + (Dampf_Dunst_2 - Dunst_Uebergangswert_Pe) / (dHe_int2 + dZw_int2))
                                 End If
-                                Dim dunststabaat As Single = dunststabat / 1000 'in Monate
+                                Dim Dunst_m_W_V As Single = Dunst_Menge / 1000 'in Monate
 
                                 '---------------------------------------------------------
                                 Auswertung_Text_2.Text = "" 'Leeren
                                 Auswertung_Text_2.Text = My.Settings.Beschriftung_Tauperiode & vbCrLf _
-                                & "Pi: " & FormatNumber(Berechnung_Druck_Pi_Dunst, 1) & vbCrLf _
-                                & "Pe: " & FormatNumber(Berechnung_Druck_Pe_Dunst, 1) & vbCrLf _
+                                & "Pi: " & FormatNumber(Berechnung_Druck_Pi, 1) & vbCrLf _
+                                & "Pe: " & FormatNumber(Berechnung_Druck_Pe, 1) & vbCrLf _
                                 & "Psw1: " & FormatNumber(Berechnung_Druck_Psw_Dunst, 1) & vbCrLf _
                                 & "Psw2: " & FormatNumber(Berechnung_Druck_Psw_Dunst2, 1) & vbCrLf _
                                 & "Z_i: " & FormatNumber(dsd_Schicht_Sd_Hi_ges_2, -1) & vbCrLf _
@@ -1480,25 +1462,25 @@ Partial Public Class GlaserControl
                                 & "g_z: " & FormatNumber(DG_Zw1_2, 5) & vbCrLf _
                                 & "m_W_T: " & FormatNumber(Tau_Frost_c_2_DauerM, 5) & vbCrLf _
                                 & My.Settings.Beschriftung_Verdunstungsperiode & vbCrLf _
-                                & "Pi: " & FormatNumber(Dunst_Uebergangswert_Pi_2, 1) & vbCrLf _
-                                & "Pe: " & FormatNumber(Dunst_Uebergangswert_Pe_2, 1) & vbCrLf _
+                                & "Pi: " & FormatNumber(Dunst_Uebergangswert_Pi, 1) & vbCrLf _
+                                & "Pe: " & FormatNumber(Dunst_Uebergangswert_Pe, 1) & vbCrLf _
                                 & "Psw: " & FormatNumber(Dampf_Dunst_2, 1) & vbCrLf _
                                 & "Z_i: " & FormatNumber(dHi_int2, -1) & vbCrLf _
                                 & "Z_e: " & FormatNumber(dHe_int2, -1) & vbCrLf _
                                 & "Z_z: " & FormatNumber(dZw_int2, -1) & vbCrLf _
-                                & "g_i: " & FormatNumber(dunstuwerti, 5) & vbCrLf _
-                                & "g_e: " & FormatNumber(dunstuwerte, 5) & vbCrLf _
-                                & "t_V_1: " & FormatNumber(dunstsdwerti, 5) & vbCrLf _
-                                & "t_V_2: " & FormatNumber(dunstsdwerte, 5) & vbCrLf _
-                                & "m_W_V: " & FormatNumber(dunststabaat, 5)
+                                & "g_i: " & FormatNumber(Dunst_gi, 5) & vbCrLf _
+                                & "g_e: " & FormatNumber(Dunst_ge, 5) & vbCrLf _
+                                & "t_V_1: " & FormatNumber(Dunst_t_V_1, 5) & vbCrLf _
+                                & "t_V_2: " & FormatNumber(Dunst_t_V_2, 5) & vbCrLf _
+                                & "m_W_V: " & FormatNumber(Dunst_m_W_V, 5)
 
                                 Ergebnis.Fall = My.Settings.Beschriftung_Fall_c 'Fall c)
                                 Ergebnis.Tauwasser_gi = DG_Hi1_2
                                 Ergebnis.Tauwasser_ge = DG_Ze1_2
                                 Ergebnis.Tauwasser_m_W_T = Tau_Frost_c_2_DauerM
-                                Ergebnis.Verdunstung_gi = dunstuwerti
-                                Ergebnis.Verdunstung_ge = dunstuwerte
-                                Ergebnis.Verdunstung_m_W_V = dunststabaat
+                                Ergebnis.Verdunstung_gi = Dunst_gi
+                                Ergebnis.Verdunstung_ge = Dunst_ge
+                                Ergebnis.Verdunstung_m_W_V = Dunst_m_W_V
 
                                 If Ergebnis.Tauwasser_m_W_T > 0.5 Or Ergebnis.Tauwasser_m_W_T > Ergebnis.Verdunstung_m_W_V Then
                                     Ergebnis.Ergebnis = My.Settings.Beschriftung_Nicht_Erfuellt 'nicht erfüllt

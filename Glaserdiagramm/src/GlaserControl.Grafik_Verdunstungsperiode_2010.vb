@@ -25,14 +25,14 @@ Partial Public Class GlaserControl
             Grafik_Dunst.Width = Me.Width - 20
             Grafik_Dunst.Height = Me.Height - 38
 
-            Dim Tretcher As New Bitmap(Grafik_Dunst.Width, Grafik_Dunst.Height, PixelFormat.Format32bppArgb)
-            Dim tmp8 As Graphics = Graphics.FromImage(Tretcher)
-            tmp8.Clear(Color.White)
+            Dim myBitmap As New Bitmap(Grafik_Dunst.Width, Grafik_Dunst.Height, PixelFormat.Format32bppArgb)
+            Dim myGraphics As Graphics = Graphics.FromImage(myBitmap)
+            myGraphics.Clear(Color.White)
 
 
             ' The bitmap is attached before anything is drawn, so an aborted redraw still shows
             ' whatever part was finished. It is assigned again at the end.
-            Grafik_Dunst.Image = Tretcher
+            Grafik_Dunst.Image = myBitmap
 
 
             ' Values other than 0 and 1 leave the Graphics defaults in place.
@@ -40,15 +40,15 @@ Partial Public Class GlaserControl
 
                 Case 0
 
-                    tmp8.CompositingQuality = CompositingQuality.HighSpeed
-                    tmp8.TextRenderingHint = Drawing.Text.TextRenderingHint.SingleBitPerPixel
-                    tmp8.SmoothingMode = SmoothingMode.HighSpeed
+                    myGraphics.CompositingQuality = CompositingQuality.HighSpeed
+                    myGraphics.TextRenderingHint = Drawing.Text.TextRenderingHint.SingleBitPerPixel
+                    myGraphics.SmoothingMode = SmoothingMode.HighSpeed
 
                 Case 1
 
-                    tmp8.CompositingQuality = CompositingQuality.HighQuality
-                    tmp8.TextRenderingHint = Drawing.Text.TextRenderingHint.ClearTypeGridFit
-                    tmp8.SmoothingMode = SmoothingMode.HighQuality
+                    myGraphics.CompositingQuality = CompositingQuality.HighQuality
+                    myGraphics.TextRenderingHint = Drawing.Text.TextRenderingHint.ClearTypeGridFit
+                    myGraphics.SmoothingMode = SmoothingMode.HighQuality
 
             End Select
 
@@ -69,13 +69,11 @@ Partial Public Class GlaserControl
             Dim Font8 As New Font("Arial Narrow", 8)
             Dim Font7 As New Font("Arial", 7)
             Dim Font7B As New Font("Arial", 7, FontStyle.Bold)
-            Dim Font6 As New Font("Arial Narrow", 6)
 
             Dim Linie1 As New Pen(Color.Gray, 1)
             Dim Linie2r As New Pen(Color.Red, 2)
             Dim Linie1r As New Pen(Color.Red, 1)
             Dim Linie2g As New Pen(Color.Green, 2)
-            Dim Linie1g As New Pen(Color.Green, 1)
             Dim Linie1rPunkt As New Pen(Color.Red, 1)
             Dim Linie1gPunkt As New Pen(Color.Green, 1)
             Dim Linie2s As New Pen(Color.Black, 2)
@@ -108,20 +106,20 @@ Partial Public Class GlaserControl
             REM ---------- ys ----------
             Dim C_yS_Gesamt As Single = Grafik_Dunst.Height - 80
             Dim C_OBERER_RAND_DUNST As Single = 35
-            Dim C_UNTERER_RAND_DUNST As Single = 300
+            Dim Beschriftungstreifen_Breite As Single = 300
             ' C_yS_Gesamt, just above, is the plot height: control height minus 80. This factor is
             ' horizontal pixels per unit of Dicke * Mue_Min. It spreads the width, less 35 and
             ' less 300 reserved for the legend, over the total sd. Example: a 900 px bitmap and a
             ' total of 20000 (2 m) give 565 / 20000 = 0.02825 px, so 0.5 m of sd is about 141 px.
             ' If every Dicke * Mue_Min product is 0, this divides by zero and every position built
             ' from it is not finite.
-            Dim C_yS_LS_Gesamt_bis_Trennung As Single = (Grafik_Dunst.Width - C_OBERER_RAND_DUNST - C_UNTERER_RAND_DUNST) / C_S_Gesamt_d
+            Dim C_yS_LS_Gesamt_bis_Trennung As Single = (Grafik_Dunst.Width - C_OBERER_RAND_DUNST - Beschriftungstreifen_Breite) / C_S_Gesamt_d
 
             REM ---------- xS ----------
             Dim C_xS_LS_Gesamt As Single = 60
 
             REM ---------- x ----------
-            Dim Dunst_x_Masseinheit As Single = Grafik_Dunst.Width - (C_UNTERER_RAND_DUNST - 45)
+            Dim X_Legende_Text_Anfang As Single = Grafik_Dunst.Width - (Beschriftungstreifen_Breite - 45)
             REM --------------------------------------------
 
             Dunst_X(1) = 0 + C_xS_LS_Gesamt
@@ -208,20 +206,20 @@ Partial Public Class GlaserControl
             If C_S_Gesamt > 0 Then
 
                 REM ---------- Überschrift ... ----------
-                tmp8.DrawString(Bezeichnung_Dunst.ToString, Font12B, Brushes.Black, Dunst_X(1), 10)
+                myGraphics.DrawString(Bezeichnung_Dunst.ToString, Font12B, Brushes.Black, Dunst_X(1), 10)
                 REM ----------------------------------------
 
                 REM ---------- Beschriftung Masseinheit...
-                tmp8.DrawString("[m] 0", Font7, Brushes.Black, Dunst_X(1) - 30, Dunst_Y(2) + 15)
-                tmp8.DrawLine(Linie1, Dunst_X(1), Dunst_Y(2) + 10, Dunst_X(16), Dunst_Y(2) + 10)
-                tmp8.DrawLine(Linie1, Dunst_X(1), Dunst_Y(2) + 5, Dunst_X(1), Dunst_Y(2) + 15)
-                tmp8.DrawLine(Linie1, Dunst_X(16), Dunst_Y(2) + 5, Dunst_X(16), Dunst_Y(2) + 15)
+                myGraphics.DrawString("[m] 0", Font7, Brushes.Black, Dunst_X(1) - 30, Dunst_Y(2) + 15)
+                myGraphics.DrawLine(Linie1, Dunst_X(1), Dunst_Y(2) + 10, Dunst_X(16), Dunst_Y(2) + 10)
+                myGraphics.DrawLine(Linie1, Dunst_X(1), Dunst_Y(2) + 5, Dunst_X(1), Dunst_Y(2) + 15)
+                myGraphics.DrawLine(Linie1, Dunst_X(16), Dunst_Y(2) + 5, Dunst_X(16), Dunst_Y(2) + 15)
 
                 ' The right-end label is the total sd in metres; for example, 20000 is shown as
                 ' 2.0.
-                tmp8.DrawString(FormatNumber(C_S_Gesamt_d / 10000, 1), Font7, Brushes.Black, Dunst_X(16), Dunst_Y(2) + 15)
-                tmp8.DrawString(My.Settings.Beschriftung_aequiv_Luftschichtdicke & " s", Font8, Brushes.Black, Dunst_X(1), Dunst_Y(2) + 23) 'REM------------- äquivalente Luftschichtdicke s ----------------------
-                tmp8.DrawString("d", Font8, Brushes.Black, Dunst_X(1) + 102, Dunst_Y(2) + 27)
+                myGraphics.DrawString(FormatNumber(C_S_Gesamt_d / 10000, 1), Font7, Brushes.Black, Dunst_X(16), Dunst_Y(2) + 15)
+                myGraphics.DrawString(My.Settings.Beschriftung_aequiv_Luftschichtdicke & " s", Font8, Brushes.Black, Dunst_X(1), Dunst_Y(2) + 23) 'REM------------- äquivalente Luftschichtdicke s ----------------------
+                myGraphics.DrawString("d", Font8, Brushes.Black, Dunst_X(1) + 102, Dunst_Y(2) + 27)
 
                 REM **************************************************************
                 REM ****************** Einheitensystem ***************************
@@ -275,8 +273,8 @@ Partial Public Class GlaserControl
                 ' With a total of exactly 0.5 m, no inner tick appears.
                 For E As Single = Einheiten_Dunst To 500 Step Einheiten_PosDunst
                     If (E * 5000) < C_S_Gesamt_d Then
-                        tmp8.DrawLine(Linie1, Dunst_X(1) + E * 5000 * C_yS_LS_Gesamt_bis_Trennung, Dunst_Y(2) + 5, Dunst_X(1) + E * 5000 * C_yS_LS_Gesamt_bis_Trennung, Dunst_Y(2) + 15)
-                        tmp8.DrawString(FormatNumber((E * 5000) / 10000, 1), Font7, Brushes.Black, Dunst_X(1) + E * 5000 * C_yS_LS_Gesamt_bis_Trennung, Dunst_Y(2) + 15)
+                        myGraphics.DrawLine(Linie1, Dunst_X(1) + E * 5000 * C_yS_LS_Gesamt_bis_Trennung, Dunst_Y(2) + 5, Dunst_X(1) + E * 5000 * C_yS_LS_Gesamt_bis_Trennung, Dunst_Y(2) + 15)
+                        myGraphics.DrawString(FormatNumber((E * 5000) / 10000, 1), Font7, Brushes.Black, Dunst_X(1) + E * 5000 * C_yS_LS_Gesamt_bis_Trennung, Dunst_Y(2) + 15)
                     End If
                 Next
 
@@ -284,195 +282,195 @@ Partial Public Class GlaserControl
                 ' Dunst_Y(1) + 12 * (n - 1) still stays reserved, so later rows do not move up.
                 If Bauteil.Dicke(1) > 0 Then
                     Dim Flaecheneinfuellung1 As Brush = FunktionHatch(101)
-                    tmp8.FillRectangle(Flaecheneinfuellung1, Flaeche1) 'REM --------- Material 1 grau anfällen
-                    tmp8.DrawRectangle(Linie1, Flaeche1)
+                    myGraphics.FillRectangle(Flaecheneinfuellung1, Flaeche1) 'REM --------- Material 1 grau anfällen
+                    myGraphics.DrawRectangle(Linie1, Flaeche1)
 
                     REM ----- Nummer in Schicht eintragen... -----
-                    tmp8.DrawString("1", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(1) - 3, Schichtdickennummer)
+                    myGraphics.DrawString("1", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(1) - 3, Schichtdickennummer)
 
                     REM ----- Legende aufzeichnen... -----
-                    If VB_Legende = 1 Then tmp8.DrawString("1) " & Bauteil.Bezeichnung(1), Font8, Brushes.Black, Dunst_x_Masseinheit, Dunst_Y(1) + 0)
+                    If VB_Legende = 1 Then myGraphics.DrawString("1) " & Bauteil.Bezeichnung(1), Font8, Brushes.Black, X_Legende_Text_Anfang, Dunst_Y(1) + 0)
                 End If
 
                 If Bauteil.Dicke(2) > 0 Then
                     Dim Flaecheneinfuellung2 As Brush = FunktionHatch(101)
-                    tmp8.FillRectangle(Flaecheneinfuellung2, Flaeche2) 'REM --------- Material 2 grau anfällen
-                    tmp8.DrawRectangle(Linie1, Flaeche2)
+                    myGraphics.FillRectangle(Flaecheneinfuellung2, Flaeche2) 'REM --------- Material 2 grau anfällen
+                    myGraphics.DrawRectangle(Linie1, Flaeche2)
 
                     REM ----- Nummer in Schicht eintragen... -----
-                    tmp8.DrawString("2", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(2) - 3, Schichtdickennummer)
+                    myGraphics.DrawString("2", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(2) - 3, Schichtdickennummer)
 
                     REM ----- Legende aufzeichnen... -----
-                    If VB_Legende = 1 Then tmp8.DrawString("2) " & Bauteil.Bezeichnung(2), Font8, Brushes.Black, Dunst_x_Masseinheit, Dunst_Y(1) + 12)
+                    If VB_Legende = 1 Then myGraphics.DrawString("2) " & Bauteil.Bezeichnung(2), Font8, Brushes.Black, X_Legende_Text_Anfang, Dunst_Y(1) + 12)
                 End If
 
                 If Bauteil.Dicke(3) > 0 Then
                     Dim Flaecheneinfuellung3 As Brush = FunktionHatch(101)
-                    tmp8.FillRectangle(Flaecheneinfuellung3, Flaeche3) 'REM --------- Material 3 grau anfällen
-                    tmp8.DrawRectangle(Linie1, Flaeche3)
+                    myGraphics.FillRectangle(Flaecheneinfuellung3, Flaeche3) 'REM --------- Material 3 grau anfällen
+                    myGraphics.DrawRectangle(Linie1, Flaeche3)
 
                     REM ----- Nummer in Schicht eintragen... -----
-                    tmp8.DrawString("3", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(3) - 3, Schichtdickennummer)
+                    myGraphics.DrawString("3", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(3) - 3, Schichtdickennummer)
 
                     REM ----- Legende aufzeichnen... -----
-                    If VB_Legende = 1 Then tmp8.DrawString("3) " & Bauteil.Bezeichnung(3), Font8, Brushes.Black, Dunst_x_Masseinheit, Dunst_Y(1) + 24)
+                    If VB_Legende = 1 Then myGraphics.DrawString("3) " & Bauteil.Bezeichnung(3), Font8, Brushes.Black, X_Legende_Text_Anfang, Dunst_Y(1) + 24)
                 End If
 
                 If Bauteil.Dicke(4) > 0 Then
                     Dim Flaecheneinfuellung4 As Brush = FunktionHatch(101)
-                    tmp8.FillRectangle(Flaecheneinfuellung4, Flaeche4) 'REM --------- Material 4 grau anfällen
-                    tmp8.DrawRectangle(Linie1, Flaeche4)
+                    myGraphics.FillRectangle(Flaecheneinfuellung4, Flaeche4) 'REM --------- Material 4 grau anfällen
+                    myGraphics.DrawRectangle(Linie1, Flaeche4)
 
                     REM ----- Nummer in Schicht eintragen... -----
-                    tmp8.DrawString("4", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(4) - 3, Schichtdickennummer)
+                    myGraphics.DrawString("4", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(4) - 3, Schichtdickennummer)
 
                     REM ----- Legende aufzeichnen... -----
-                    If VB_Legende = 1 Then tmp8.DrawString("4) " & Bauteil.Bezeichnung(4), Font8, Brushes.Black, Dunst_x_Masseinheit, Dunst_Y(1) + 36)
+                    If VB_Legende = 1 Then myGraphics.DrawString("4) " & Bauteil.Bezeichnung(4), Font8, Brushes.Black, X_Legende_Text_Anfang, Dunst_Y(1) + 36)
                 End If
 
                 If Bauteil.Dicke(5) > 0 Then
                     Dim Flaecheneinfuellung5 As Brush = FunktionHatch(101)
-                    tmp8.FillRectangle(Flaecheneinfuellung5, Flaeche5) 'REM --------- Material 5 grau anfällen
-                    tmp8.DrawRectangle(Linie1, Flaeche5)
+                    myGraphics.FillRectangle(Flaecheneinfuellung5, Flaeche5) 'REM --------- Material 5 grau anfällen
+                    myGraphics.DrawRectangle(Linie1, Flaeche5)
 
                     REM ----- Nummer in Schicht eintragen... -----
-                    tmp8.DrawString("5", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(5) - 3, Schichtdickennummer)
+                    myGraphics.DrawString("5", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(5) - 3, Schichtdickennummer)
 
                     REM ----- Legende aufzeichnen... -----
-                    If VB_Legende = 1 Then tmp8.DrawString("5) " & Bauteil.Bezeichnung(5), Font8, Brushes.Black, Dunst_x_Masseinheit, Dunst_Y(1) + 48)
+                    If VB_Legende = 1 Then myGraphics.DrawString("5) " & Bauteil.Bezeichnung(5), Font8, Brushes.Black, X_Legende_Text_Anfang, Dunst_Y(1) + 48)
                 End If
 
                 If Bauteil.Dicke(6) > 0 Then
                     Dim Flaecheneinfuellung6 As Brush = FunktionHatch(101)
-                    tmp8.FillRectangle(Flaecheneinfuellung6, Flaeche6) 'REM --------- Material 6 grau anfällen
-                    tmp8.DrawRectangle(Linie1, Flaeche6)
+                    myGraphics.FillRectangle(Flaecheneinfuellung6, Flaeche6) 'REM --------- Material 6 grau anfällen
+                    myGraphics.DrawRectangle(Linie1, Flaeche6)
 
                     REM ----- Nummer in Schicht eintragen... -----
-                    tmp8.DrawString("6", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(6) - 3, Schichtdickennummer)
+                    myGraphics.DrawString("6", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(6) - 3, Schichtdickennummer)
 
                     REM ----- Legende aufzeichnen... -----
-                    If VB_Legende = 1 Then tmp8.DrawString("6) " & Bauteil.Bezeichnung(6), Font8, Brushes.Black, Dunst_x_Masseinheit, Dunst_Y(1) + 60)
+                    If VB_Legende = 1 Then myGraphics.DrawString("6) " & Bauteil.Bezeichnung(6), Font8, Brushes.Black, X_Legende_Text_Anfang, Dunst_Y(1) + 60)
                 End If
 
                 If Bauteil.Dicke(7) > 0 Then
                     Dim Flaecheneinfuellung7 As Brush = FunktionHatch(101)
-                    tmp8.FillRectangle(Flaecheneinfuellung7, Flaeche7) 'REM --------- Material 7 grau anfällen
-                    tmp8.DrawRectangle(Linie1, Flaeche7)
+                    myGraphics.FillRectangle(Flaecheneinfuellung7, Flaeche7) 'REM --------- Material 7 grau anfällen
+                    myGraphics.DrawRectangle(Linie1, Flaeche7)
 
                     REM ----- Nummer in Schicht eintragen... -----
-                    tmp8.DrawString("7", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(7) - 3, Schichtdickennummer)
+                    myGraphics.DrawString("7", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(7) - 3, Schichtdickennummer)
 
                     REM ----- Legende aufzeichnen... -----
-                    If VB_Legende = 1 Then tmp8.DrawString("7) " & Bauteil.Bezeichnung(7), Font8, Brushes.Black, Dunst_x_Masseinheit, Dunst_Y(1) + 72)
+                    If VB_Legende = 1 Then myGraphics.DrawString("7) " & Bauteil.Bezeichnung(7), Font8, Brushes.Black, X_Legende_Text_Anfang, Dunst_Y(1) + 72)
                 End If
 
                 If Bauteil.Dicke(8) > 0 Then
                     Dim Flaecheneinfuellung8 As Brush = FunktionHatch(101)
-                    tmp8.FillRectangle(Flaecheneinfuellung8, Flaeche8) 'REM --------- Material 8 grau anfällen
-                    tmp8.DrawRectangle(Linie1, Flaeche8)
+                    myGraphics.FillRectangle(Flaecheneinfuellung8, Flaeche8) 'REM --------- Material 8 grau anfällen
+                    myGraphics.DrawRectangle(Linie1, Flaeche8)
 
                     REM ----- Nummer in Schicht eintragen... -----
-                    tmp8.DrawString("8", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(8) - 3, Schichtdickennummer)
+                    myGraphics.DrawString("8", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(8) - 3, Schichtdickennummer)
 
                     REM ----- Legende aufzeichnen... -----
-                    If VB_Legende = 1 Then tmp8.DrawString("8) " & Bauteil.Bezeichnung(8), Font8, Brushes.Black, Dunst_x_Masseinheit, Dunst_Y(1) + 84)
+                    If VB_Legende = 1 Then myGraphics.DrawString("8) " & Bauteil.Bezeichnung(8), Font8, Brushes.Black, X_Legende_Text_Anfang, Dunst_Y(1) + 84)
                 End If
 
                 If Bauteil.Dicke(9) > 0 Then
                     Dim Flaecheneinfuellung9 As Brush = FunktionHatch(101)
-                    tmp8.FillRectangle(Flaecheneinfuellung9, Flaeche9) 'REM --------- Material 9 grau anfällen
-                    tmp8.DrawRectangle(Linie1, Flaeche9)
+                    myGraphics.FillRectangle(Flaecheneinfuellung9, Flaeche9) 'REM --------- Material 9 grau anfällen
+                    myGraphics.DrawRectangle(Linie1, Flaeche9)
 
                     REM ----- Nummer in Schicht eintragen... -----
-                    tmp8.DrawString("9", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(9) - 3, Schichtdickennummer)
+                    myGraphics.DrawString("9", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(9) - 3, Schichtdickennummer)
 
                     REM ----- Legende aufzeichnen... -----
-                    If VB_Legende = 1 Then tmp8.DrawString("9) " & Bauteil.Bezeichnung(9), Font8, Brushes.Black, Dunst_x_Masseinheit, Dunst_Y(1) + 96)
+                    If VB_Legende = 1 Then myGraphics.DrawString("9) " & Bauteil.Bezeichnung(9), Font8, Brushes.Black, X_Legende_Text_Anfang, Dunst_Y(1) + 96)
                 End If
 
                 If Bauteil.Dicke(10) > 0 Then
                     Dim Flaecheneinfuellung10 As Brush = FunktionHatch(101)
-                    tmp8.FillRectangle(Flaecheneinfuellung10, Flaeche10) 'REM --------- Material 10 grau anfällen
-                    tmp8.DrawRectangle(Linie1, Flaeche10)
+                    myGraphics.FillRectangle(Flaecheneinfuellung10, Flaeche10) 'REM --------- Material 10 grau anfällen
+                    myGraphics.DrawRectangle(Linie1, Flaeche10)
 
                     REM ----- Nummer in Schicht eintragen... -----
-                    tmp8.DrawString("10", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(10) - 7, Schichtdickennummer)
+                    myGraphics.DrawString("10", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(10) - 7, Schichtdickennummer)
 
                     REM ----- Legende aufzeichnen... -----
-                    If VB_Legende = 1 Then tmp8.DrawString("10) " & Bauteil.Bezeichnung(10), Font8, Brushes.Black, Dunst_x_Masseinheit, Dunst_Y(1) + 108)
+                    If VB_Legende = 1 Then myGraphics.DrawString("10) " & Bauteil.Bezeichnung(10), Font8, Brushes.Black, X_Legende_Text_Anfang, Dunst_Y(1) + 108)
                 End If
 
                 If Bauteil.Dicke(11) > 0 Then
                     Dim Flaecheneinfuellung11 As Brush = FunktionHatch(101)
-                    tmp8.FillRectangle(Flaecheneinfuellung11, Flaeche11) 'REM --------- Material 11 grau anfällen
-                    tmp8.DrawRectangle(Linie1, Flaeche11)
+                    myGraphics.FillRectangle(Flaecheneinfuellung11, Flaeche11) 'REM --------- Material 11 grau anfällen
+                    myGraphics.DrawRectangle(Linie1, Flaeche11)
 
                     REM ----- Nummer in Schicht eintragen... -----
-                    tmp8.DrawString("11", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(11) - 7, Schichtdickennummer)
+                    myGraphics.DrawString("11", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(11) - 7, Schichtdickennummer)
 
                     REM ----- Legende aufzeichnen... -----
-                    If VB_Legende = 1 Then tmp8.DrawString("11) " & Bauteil.Bezeichnung(11), Font8, Brushes.Black, Dunst_x_Masseinheit, Dunst_Y(1) + 120)
+                    If VB_Legende = 1 Then myGraphics.DrawString("11) " & Bauteil.Bezeichnung(11), Font8, Brushes.Black, X_Legende_Text_Anfang, Dunst_Y(1) + 120)
                 End If
 
                 If Bauteil.Dicke(12) > 0 Then
                     Dim Flaecheneinfuellung12 As Brush = FunktionHatch(101)
-                    tmp8.FillRectangle(Flaecheneinfuellung12, Flaeche12) 'REM --------- Material 12 grau anfällen
-                    tmp8.DrawRectangle(Linie1, Flaeche12)
+                    myGraphics.FillRectangle(Flaecheneinfuellung12, Flaeche12) 'REM --------- Material 12 grau anfällen
+                    myGraphics.DrawRectangle(Linie1, Flaeche12)
 
                     REM ----- Nummer in Schicht eintragen... -----
-                    tmp8.DrawString("12", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(12) - 7, Schichtdickennummer)
+                    myGraphics.DrawString("12", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(12) - 7, Schichtdickennummer)
 
                     REM ----- Legende aufzeichnen... -----
-                    If VB_Legende = 1 Then tmp8.DrawString("12) " & Bauteil.Bezeichnung(12), Font8, Brushes.Black, Dunst_x_Masseinheit, Dunst_Y(1) + 132)
+                    If VB_Legende = 1 Then myGraphics.DrawString("12) " & Bauteil.Bezeichnung(12), Font8, Brushes.Black, X_Legende_Text_Anfang, Dunst_Y(1) + 132)
                 End If
 
                 If Bauteil.Dicke(13) > 0 Then
                     Dim Flaecheneinfuellung13 As Brush = FunktionHatch(101)
-                    tmp8.FillRectangle(Flaecheneinfuellung13, Flaeche13) 'REM --------- Material 13 grau anfällen
-                    tmp8.DrawRectangle(Linie1, Flaeche13)
+                    myGraphics.FillRectangle(Flaecheneinfuellung13, Flaeche13) 'REM --------- Material 13 grau anfällen
+                    myGraphics.DrawRectangle(Linie1, Flaeche13)
 
                     REM ----- Nummer in Schicht eintragen... -----
-                    tmp8.DrawString("13", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(13) - 7, Schichtdickennummer)
+                    myGraphics.DrawString("13", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(13) - 7, Schichtdickennummer)
 
                     REM ----- Legende aufzeichnen... -----
-                    If VB_Legende = 1 Then tmp8.DrawString("13) " & Bauteil.Bezeichnung(13), Font8, Brushes.Black, Dunst_x_Masseinheit, Dunst_Y(1) + 144)
+                    If VB_Legende = 1 Then myGraphics.DrawString("13) " & Bauteil.Bezeichnung(13), Font8, Brushes.Black, X_Legende_Text_Anfang, Dunst_Y(1) + 144)
                 End If
 
                 If Bauteil.Dicke(14) > 0 Then
                     Dim Flaecheneinfuellung14 As Brush = FunktionHatch(101)
-                    tmp8.FillRectangle(Flaecheneinfuellung14, Flaeche14) 'REM --------- Material 14 grau anfällen
-                    tmp8.DrawRectangle(Linie1, Flaeche14)
+                    myGraphics.FillRectangle(Flaecheneinfuellung14, Flaeche14) 'REM --------- Material 14 grau anfällen
+                    myGraphics.DrawRectangle(Linie1, Flaeche14)
 
                     REM ----- Nummer in Schicht eintragen... -----
-                    tmp8.DrawString("14", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(14) - 7, Schichtdickennummer)
+                    myGraphics.DrawString("14", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(14) - 7, Schichtdickennummer)
 
                     REM ----- Legende aufzeichnen... -----
-                    If VB_Legende = 1 Then tmp8.DrawString("14) " & Bauteil.Bezeichnung(14), Font8, Brushes.Black, Dunst_x_Masseinheit, Dunst_Y(1) + 156)
+                    If VB_Legende = 1 Then myGraphics.DrawString("14) " & Bauteil.Bezeichnung(14), Font8, Brushes.Black, X_Legende_Text_Anfang, Dunst_Y(1) + 156)
                 End If
 
                 If Bauteil.Dicke(15) > 0 Then
                     Dim Flaecheneinfuellung15 As Brush = FunktionHatch(101)
-                    tmp8.FillRectangle(Flaecheneinfuellung15, Flaeche15) 'REM --------- Material 15 grau anfällen
-                    tmp8.DrawRectangle(Linie1, Flaeche15)
+                    myGraphics.FillRectangle(Flaecheneinfuellung15, Flaeche15) 'REM --------- Material 15 grau anfällen
+                    myGraphics.DrawRectangle(Linie1, Flaeche15)
 
                     REM ----- Nummer in Schicht eintragen... -----
-                    tmp8.DrawString("15", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(15) - 7, Schichtdickennummer)
+                    myGraphics.DrawString("15", Font7B, Brushes.Black, Dunst_X_Zahlenabstand(15) - 7, Schichtdickennummer)
 
                     REM ----- Legende aufzeichnen... -----
-                    If VB_Legende = 1 Then tmp8.DrawString("15) " & Bauteil.Bezeichnung(15), Font8, Brushes.Black, Dunst_x_Masseinheit, Dunst_Y(1) + 168)
+                    If VB_Legende = 1 Then myGraphics.DrawString("15) " & Bauteil.Bezeichnung(15), Font8, Brushes.Black, X_Legende_Text_Anfang, Dunst_Y(1) + 168)
                 End If
 
                 REM ----- Hintergrundrahmen zeichnen... -----'darf nicht eher gemacht werden, wie die Zahlen nache den Linien werden...
-                tmp8.DrawRectangle(Linie2s, Flaeche_Rahmen)
+                myGraphics.DrawRectangle(Linie2s, Flaeche_Rahmen)
 
                 Dim Text_Oben_Dunst As String = My.Settings.Beschriftung_Innenseite
                 ' The inside label is placed 7 px left of Dunst_X(1) and the outside label 7 px
                 ' right of Dunst_X(16). Both are rotated 270 degrees and centred on the vertical
                 ' middle.
-                DrawRotatedString(Text_Oben_Dunst, tmp8, Font7B, Brushes.DarkGray, Dunst_X(1) - 7, Schichtdickennummer, 270, XYPosition.CenterMiddle)
+                DrawRotatedString(Text_Oben_Dunst, myGraphics, Font7B, Brushes.DarkGray, Dunst_X(1) - 7, Schichtdickennummer, 270, XYPosition.CenterMiddle)
 
                 Dim Text_Unten_Dunst As String = My.Settings.Beschriftung_Aussenseite
-                DrawRotatedString(Text_Unten_Dunst, tmp8, Font7B, Brushes.DarkGray, Dunst_X(16) + 7, Schichtdickennummer, 270, XYPosition.CenterMiddle)
+                DrawRotatedString(Text_Unten_Dunst, myGraphics, Font7B, Brushes.DarkGray, Dunst_X(16) + 7, Schichtdickennummer, 270, XYPosition.CenterMiddle)
 
 
                 REM --------------------------------------------------
@@ -484,13 +482,13 @@ Partial Public Class GlaserControl
                 ' U = 2.128. This overwrites Bauteil.UWert on every redraw.
                 Bauteil.UWert = Bauteil.RSI + Bauteil.RSE
 
-                Dim mmn As Single
+                Dim Schicht As Single
 
-                For mmn = 1 To 15 'REM --- lücke=0... +
+                For Schicht = 1 To 15 'REM --- lücke=0... +
 
-                    If Bauteil.Lambda(mmn) > 0 Then
-                        Dim Produkt_diff_uw_1 As Single = Bauteil.Dicke(mmn) / 10000 / Bauteil.Lambda(mmn)
-                        Bauteil.UWert = Bauteil.UWert + Produkt_diff_uw_1
+                    If Bauteil.Lambda(Schicht) > 0 Then
+                        Dim Widerstand_Schicht As Single = Bauteil.Dicke(Schicht) / 10000 / Bauteil.Lambda(Schicht)
+                        Bauteil.UWert = Bauteil.UWert + Widerstand_Schicht
                     End If
                 Next
 
@@ -502,22 +500,22 @@ Partial Public Class GlaserControl
                 REM ----------------------------------------------------
 
                 REM ---------- U-Wert... ----------
-                tmp8.DrawString(TextUWert & FormatNumber(Bauteil.UWert, 3) & Masseinheit_W_m2K, Font9B, Brushes.Black, Dunst_x_Masseinheit + 10, Dunst_Y(1) + 192)
+                myGraphics.DrawString(TextUWert & FormatNumber(Bauteil.UWert, 3) & Masseinheit_W_m2K, Font9B, Brushes.Black, X_Legende_Text_Anfang + 10, Dunst_Y(1) + 192)
                 REM ------------------------------
 
                 REM ---------- Dicke... ----------
-                tmp8.DrawString(TextDicke & FormatNumber(C_S_Gesamt / 100, 1) & Masseinheit_cm, Font9B, Brushes.Black, Dunst_x_Masseinheit + 10, Dunst_Y(1) + 207.6)
+                myGraphics.DrawString(TextDicke & FormatNumber(C_S_Gesamt / 100, 1) & Masseinheit_cm, Font9B, Brushes.Black, X_Legende_Text_Anfang + 10, Dunst_Y(1) + 207.6)
                 REM ------------------------------
 
                 REM ---------- Kurve ... ----------
-                tmp8.DrawLine(Linie2r, Dunst_x_Masseinheit + 10, (Dunst_Y(1) + 6) + 222, (Dunst_x_Masseinheit + 18), (Dunst_Y(1) + 6) + 222)
+                myGraphics.DrawLine(Linie2r, X_Legende_Text_Anfang + 10, (Dunst_Y(1) + 6) + 222, (X_Legende_Text_Anfang + 18), (Dunst_Y(1) + 6) + 222)
                 ' The curve legend sits at fixed offsets 222 and 234 below the top. That keeps it
                 ' under the 15 legend rows (which reach 168), the U-value line (192) and the
                 ' thickness line (207.6).
-                tmp8.DrawString(B_S_Kurve, Font8, Brushes.Black, Dunst_x_Masseinheit + 20, Dunst_Y(1) + 222)
+                myGraphics.DrawString(B_S_Kurve, Font8, Brushes.Black, X_Legende_Text_Anfang + 20, Dunst_Y(1) + 222)
 
-                tmp8.DrawLine(Linie2g, Dunst_x_Masseinheit + 10, (Dunst_Y(1) + 6) + 234, (Dunst_x_Masseinheit + 18), (Dunst_Y(1) + 6) + 234)
-                tmp8.DrawString(B_D_Kurve, Font8, Brushes.Black, Dunst_x_Masseinheit + 20, Dunst_Y(1) + 234)
+                myGraphics.DrawLine(Linie2g, X_Legende_Text_Anfang + 10, (Dunst_Y(1) + 6) + 234, (X_Legende_Text_Anfang + 18), (Dunst_Y(1) + 6) + 234)
+                myGraphics.DrawString(B_D_Kurve, Font8, Brushes.Black, X_Legende_Text_Anfang + 20, Dunst_Y(1) + 234)
                 REM ------------------------------
 
                 Dim Hoch As Single
@@ -552,7 +550,7 @@ Partial Public Class GlaserControl
                 End Select
 
                 REM ---------- Vertikale Liniendrucklinie zeichnen... ----------
-                tmp8.DrawLine(Linie1r, Dunst_X(1) - 20, Dunst_Y(1), Dunst_X(1) - 20, Dunst_Y(2))
+                myGraphics.DrawLine(Linie1r, Dunst_X(1) - 20, Dunst_Y(1), Dunst_X(1) - 20, Dunst_Y(2))
 
                 REM ----------------------------------------------------------------
 
@@ -560,7 +558,7 @@ Partial Public Class GlaserControl
                     ' Ticks are placed every 100 Pa, with Hoehe counted down from the top edge.
                     ' The first tick is the scale maximum and the last lands on Dunst_Y(2), which
                     ' is 0 Pa.
-                    tmp8.DrawLine(Linie1r, Dunst_X(1) - 22, (Dunst_Y(1) + ((Teiler * Hoehe) / 100)), Dunst_X(1) - 18, (Dunst_Y(1) + ((Teiler * Hoehe) / 100)))
+                    myGraphics.DrawLine(Linie1r, Dunst_X(1) - 22, (Dunst_Y(1) + ((Teiler * Hoehe) / 100)), Dunst_X(1) - 18, (Dunst_Y(1) + ((Teiler * Hoehe) / 100)))
                 Next
 
                 REM --------------------------------------------------
@@ -572,78 +570,78 @@ Partial Public Class GlaserControl
                     Case 0 'REM --- DIN 4108: 2500 Pa bis 0 -
 
                         Dim Text1 As String = "[Pa]"
-                        Dim textsize1 As SizeF = tmp8.MeasureString(Text1, Font7B)
-                        tmp8.DrawString(Text1, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize1.Width, Dunst_Y(1) - 20)
+                        Dim textsize1 As SizeF = myGraphics.MeasureString(Text1, Font7B)
+                        myGraphics.DrawString(Text1, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize1.Width, Dunst_Y(1) - 20)
 
                         Dim Text2 As String = "2500"
-                        Dim textsize2 As SizeF = tmp8.MeasureString(Text2, Font7B)
-                        tmp8.DrawString(Text2, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize2.Width, Dunst_Y(1) - 6)
+                        Dim textsize2 As SizeF = myGraphics.MeasureString(Text2, Font7B)
+                        myGraphics.DrawString(Text2, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize2.Width, Dunst_Y(1) - 6)
 
                         Dim Text3 As String = "2000"
-                        Dim textsize3 As SizeF = tmp8.MeasureString(Text3, Font7B)
-                        tmp8.DrawString(Text3, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize3.Width, (Dunst_Y(1) - 6) + (Teiler * 5))
+                        Dim textsize3 As SizeF = myGraphics.MeasureString(Text3, Font7B)
+                        myGraphics.DrawString(Text3, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize3.Width, (Dunst_Y(1) - 6) + (Teiler * 5))
 
                         Dim Text4 As String = "1500"
-                        Dim textsize4 As SizeF = tmp8.MeasureString(Text4, Font7B)
-                        tmp8.DrawString(Text4, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize4.Width, (Dunst_Y(1) - 6) + (Teiler * 10))
+                        Dim textsize4 As SizeF = myGraphics.MeasureString(Text4, Font7B)
+                        myGraphics.DrawString(Text4, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize4.Width, (Dunst_Y(1) - 6) + (Teiler * 10))
 
                         Dim Text5 As String = "1000"
-                        Dim textsize5 As SizeF = tmp8.MeasureString(Text5, Font7B)
-                        tmp8.DrawString(Text5, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize5.Width, (Dunst_Y(1) - 6) + (Teiler * 15))
+                        Dim textsize5 As SizeF = myGraphics.MeasureString(Text5, Font7B)
+                        myGraphics.DrawString(Text5, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize5.Width, (Dunst_Y(1) - 6) + (Teiler * 15))
 
                         Dim Text6 As String = "500"
-                        Dim textsize6 As SizeF = tmp8.MeasureString(Text6, Font7B)
-                        tmp8.DrawString(Text6, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize6.Width, (Dunst_Y(1) - 6) + (Teiler * 20))
+                        Dim textsize6 As SizeF = myGraphics.MeasureString(Text6, Font7B)
+                        myGraphics.DrawString(Text6, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize6.Width, (Dunst_Y(1) - 6) + (Teiler * 20))
 
                         Dim Text7 As String = "0"
-                        Dim textsize7 As SizeF = tmp8.MeasureString(Text7, Font7B)
-                        tmp8.DrawString(Text7, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize7.Width, (Dunst_Y(1) - 6) + (Teiler * 25))
+                        Dim textsize7 As SizeF = myGraphics.MeasureString(Text7, Font7B)
+                        myGraphics.DrawString(Text7, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize7.Width, (Dunst_Y(1) - 6) + (Teiler * 25))
 
                     Case 1, 2 'REM --- normal: 4500 Pa bis 0 -
 
                         Dim Text1 As String = "[Pa]"
-                        Dim textsize1 As SizeF = tmp8.MeasureString(Text1, Font7B)
-                        tmp8.DrawString(Text1, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize1.Width, Dunst_Y(1) - 20)
+                        Dim textsize1 As SizeF = myGraphics.MeasureString(Text1, Font7B)
+                        myGraphics.DrawString(Text1, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize1.Width, Dunst_Y(1) - 20)
 
                         Dim Text2 As String = "4500"
-                        Dim textsize2 As SizeF = tmp8.MeasureString(Text2, Font7B)
-                        tmp8.DrawString(Text2, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize2.Width, (Dunst_Y(1) - 6))
+                        Dim textsize2 As SizeF = myGraphics.MeasureString(Text2, Font7B)
+                        myGraphics.DrawString(Text2, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize2.Width, (Dunst_Y(1) - 6))
 
                         Dim Text3 As String = "4000"
-                        Dim textsize3 As SizeF = tmp8.MeasureString(Text3, Font7B)
-                        tmp8.DrawString(Text3, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize3.Width, (Dunst_Y(1) - 6) + (Teiler * 5))
+                        Dim textsize3 As SizeF = myGraphics.MeasureString(Text3, Font7B)
+                        myGraphics.DrawString(Text3, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize3.Width, (Dunst_Y(1) - 6) + (Teiler * 5))
 
                         Dim Text4 As String = "3500"
-                        Dim textsize4 As SizeF = tmp8.MeasureString(Text4, Font7B)
-                        tmp8.DrawString(Text4, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize4.Width, (Dunst_Y(1) - 6) + (Teiler * 10))
+                        Dim textsize4 As SizeF = myGraphics.MeasureString(Text4, Font7B)
+                        myGraphics.DrawString(Text4, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize4.Width, (Dunst_Y(1) - 6) + (Teiler * 10))
 
                         Dim Text5 As String = "3000"
-                        Dim textsize5 As SizeF = tmp8.MeasureString(Text5, Font7B)
-                        tmp8.DrawString(Text5, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize5.Width, (Dunst_Y(1) - 6) + (Teiler * 15))
+                        Dim textsize5 As SizeF = myGraphics.MeasureString(Text5, Font7B)
+                        myGraphics.DrawString(Text5, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize5.Width, (Dunst_Y(1) - 6) + (Teiler * 15))
 
                         Dim Text6 As String = "2500"
-                        Dim textsize6 As SizeF = tmp8.MeasureString(Text6, Font7B)
-                        tmp8.DrawString(Text6, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize6.Width, (Dunst_Y(1) - 6) + (Teiler * 20))
+                        Dim textsize6 As SizeF = myGraphics.MeasureString(Text6, Font7B)
+                        myGraphics.DrawString(Text6, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize6.Width, (Dunst_Y(1) - 6) + (Teiler * 20))
 
                         Dim Text7 As String = "2000"
-                        Dim textsize7 As SizeF = tmp8.MeasureString(Text7, Font7B)
-                        tmp8.DrawString(Text7, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize7.Width, (Dunst_Y(1) - 6) + (Teiler * 25))
+                        Dim textsize7 As SizeF = myGraphics.MeasureString(Text7, Font7B)
+                        myGraphics.DrawString(Text7, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize7.Width, (Dunst_Y(1) - 6) + (Teiler * 25))
 
                         Dim Text8 As String = "1500"
-                        Dim textsize8 As SizeF = tmp8.MeasureString(Text8, Font7B)
-                        tmp8.DrawString(Text8, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize8.Width, (Dunst_Y(1) - 6) + (Teiler * 30))
+                        Dim textsize8 As SizeF = myGraphics.MeasureString(Text8, Font7B)
+                        myGraphics.DrawString(Text8, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize8.Width, (Dunst_Y(1) - 6) + (Teiler * 30))
 
                         Dim Text9 As String = "1000"
-                        Dim textsize9 As SizeF = tmp8.MeasureString(Text9, Font7B)
-                        tmp8.DrawString(Text9, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize9.Width, (Dunst_Y(1) - 6) + (Teiler * 35))
+                        Dim textsize9 As SizeF = myGraphics.MeasureString(Text9, Font7B)
+                        myGraphics.DrawString(Text9, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize9.Width, (Dunst_Y(1) - 6) + (Teiler * 35))
 
                         Dim Text10 As String = "500"
-                        Dim textsize10 As SizeF = tmp8.MeasureString(Text10, Font7B)
-                        tmp8.DrawString(Text10, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize10.Width, (Dunst_Y(1) - 6) + (Teiler * 40))
+                        Dim textsize10 As SizeF = myGraphics.MeasureString(Text10, Font7B)
+                        myGraphics.DrawString(Text10, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize10.Width, (Dunst_Y(1) - 6) + (Teiler * 40))
 
                         Dim Text11 As String = "0"
-                        Dim textsize11 As SizeF = tmp8.MeasureString(Text11, Font7B)
-                        tmp8.DrawString(Text11, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize11.Width, (Dunst_Y(1) - 6) + (Teiler * 45))
+                        Dim textsize11 As SizeF = myGraphics.MeasureString(Text11, Font7B)
+                        myGraphics.DrawString(Text11, Font7B, Brushes.Red, Dunst_X(1) - 25 - textsize11.Width, (Dunst_Y(1) - 6) + (Teiler * 45))
 
                 End Select
 
@@ -728,7 +726,7 @@ Partial Public Class GlaserControl
                 REM --------------------------------------------------
 
                 REM --- Dampfdruckteilkurve ---------------------------------------
-                tmp8.DrawLine(Linie1gPunkt, Dunst_X(1), Dunst_Y(2) - PC_Dunst_Regressionsgerade_Y_Knick * Teiler, Dunst_X(16), Dunst_Y(2) - PC_Dunst_Regressionsgerade_Y_Knick * Teiler)
+                myGraphics.DrawLine(Linie1gPunkt, Dunst_X(1), Dunst_Y(2) - PC_Dunst_Regressionsgerade_Y_Knick * Teiler, Dunst_X(16), Dunst_Y(2) - PC_Dunst_Regressionsgerade_Y_Knick * Teiler)
                 REM --------------------------------------------------
 
                 Dim dWK As Single = PC_Dunst_Wert - PC_Dunst_Maximal
@@ -763,20 +761,20 @@ Partial Public Class GlaserControl
                     ' the resistance from the inside up to this point (RSI plus Lambda(1..n)).
                     ' That temperature is converted back to a saturation pressure.
                     Bauteilauswertung.Dampf_Dunst(2) = Wert_DampfDruck_2010(Wert_DampfTemp_2010(PC_Dunst_Maximal) - Winter_W * (Bauteil.RSI + Bauteilauswertung.Lambda(1)))
-                    tmp8.DrawLine(Linie2r, Dunst_X(1), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(1) * Teiler, Dunst_X(2), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(2) * Teiler)
+                    myGraphics.DrawLine(Linie2r, Dunst_X(1), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(1) * Teiler, Dunst_X(2), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(2) * Teiler)
 
                     ' This draws the inner-surface transition in the 20 px margin left of the
                     ' element. It is three segments from Dampf_Dunst(0) down to Dampf_Dunst(1),
                     ' breaking at 3/6 and 5/6 of the vertical drop. It is drawn only when layer 1
                     ' has a thickness.
-                    Dim yWX(4) As Single
-                    yWX(1) = Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(0) * Teiler
-                    yWX(4) = Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(1) * Teiler
-                    yWX(2) = yWX(1) + (yWX(4) - yWX(1)) / 6 * 3
-                    yWX(3) = yWX(1) + (yWX(4) - yWX(1)) / 6 * 5
-                    tmp8.DrawLine(Linie2r, Dunst_X(1) - 20, yWX(1), Dunst_X(1) - 14, yWX(2))
-                    tmp8.DrawLine(Linie2r, Dunst_X(1) - 14, yWX(2), Dunst_X(1) - 8, yWX(3))
-                    tmp8.DrawLine(Linie2r, Dunst_X(1) - 8, yWX(3), Dunst_X(1), yWX(4))
+                    Dim Pos_Grenzschicht_y(4) As Single
+                    Pos_Grenzschicht_y(1) = Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(0) * Teiler
+                    Pos_Grenzschicht_y(4) = Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(1) * Teiler
+                    Pos_Grenzschicht_y(2) = Pos_Grenzschicht_y(1) + (Pos_Grenzschicht_y(4) - Pos_Grenzschicht_y(1)) / 6 * 3
+                    Pos_Grenzschicht_y(3) = Pos_Grenzschicht_y(1) + (Pos_Grenzschicht_y(4) - Pos_Grenzschicht_y(1)) / 6 * 5
+                    myGraphics.DrawLine(Linie2r, Dunst_X(1) - 20, Pos_Grenzschicht_y(1), Dunst_X(1) - 14, Pos_Grenzschicht_y(2))
+                    myGraphics.DrawLine(Linie2r, Dunst_X(1) - 14, Pos_Grenzschicht_y(2), Dunst_X(1) - 8, Pos_Grenzschicht_y(3))
+                    myGraphics.DrawLine(Linie2r, Dunst_X(1) - 8, Pos_Grenzschicht_y(3), Dunst_X(1), Pos_Grenzschicht_y(4))
 
                 Else
                     ' An absent layer passes the previous interface pressure through unchanged and
@@ -801,7 +799,7 @@ Partial Public Class GlaserControl
                     ' more Lambda term. The sum must always run over every earlier slot, in order,
                     ' for the interface temperature to be right.
                     Bauteilauswertung.Dampf_Dunst(3) = Wert_DampfDruck_2010(Wert_DampfTemp_2010(PC_Dunst_Maximal) - Winter_W * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2)))
-                    tmp8.DrawLine(Linie2r, Dunst_X(2), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(2) * Teiler, Dunst_X(3), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(3) * Teiler)
+                    myGraphics.DrawLine(Linie2r, Dunst_X(2), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(2) * Teiler, Dunst_X(3), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(3) * Teiler)
                 Else
                     Bauteilauswertung.Dampf_Dunst(3) = Bauteilauswertung.Dampf_Dunst(2)
                     Bauteilauswertung.Lambda(2) = 0
@@ -818,7 +816,7 @@ Partial Public Class GlaserControl
                     End If
 
                     Bauteilauswertung.Dampf_Dunst(4) = Wert_DampfDruck_2010(Wert_DampfTemp_2010(PC_Dunst_Maximal) - Winter_W * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3)))
-                    tmp8.DrawLine(Linie2r, Dunst_X(3), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(3) * Teiler, Dunst_X(4), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(4) * Teiler)
+                    myGraphics.DrawLine(Linie2r, Dunst_X(3), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(3) * Teiler, Dunst_X(4), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(4) * Teiler)
                 Else
                     Bauteilauswertung.Dampf_Dunst(4) = Bauteilauswertung.Dampf_Dunst(3)
                     Bauteilauswertung.Lambda(3) = 0
@@ -835,7 +833,7 @@ Partial Public Class GlaserControl
                     End If
 
                     Bauteilauswertung.Dampf_Dunst(5) = Wert_DampfDruck_2010(Wert_DampfTemp_2010(PC_Dunst_Maximal) - Winter_W * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4)))
-                    tmp8.DrawLine(Linie2r, Dunst_X(4), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(4) * Teiler, Dunst_X(5), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(5) * Teiler)
+                    myGraphics.DrawLine(Linie2r, Dunst_X(4), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(4) * Teiler, Dunst_X(5), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(5) * Teiler)
                 Else
                     Bauteilauswertung.Dampf_Dunst(5) = Bauteilauswertung.Dampf_Dunst(4)
                     Bauteilauswertung.Lambda(4) = 0
@@ -852,7 +850,7 @@ Partial Public Class GlaserControl
                     End If
 
                     Bauteilauswertung.Dampf_Dunst(6) = Wert_DampfDruck_2010(Wert_DampfTemp_2010(PC_Dunst_Maximal) - Winter_W * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4) + Bauteilauswertung.Lambda(5)))
-                    tmp8.DrawLine(Linie2r, Dunst_X(5), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(5) * Teiler, Dunst_X(6), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(6) * Teiler)
+                    myGraphics.DrawLine(Linie2r, Dunst_X(5), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(5) * Teiler, Dunst_X(6), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(6) * Teiler)
                 Else
                     Bauteilauswertung.Dampf_Dunst(6) = Bauteilauswertung.Dampf_Dunst(5)
                     Bauteilauswertung.Lambda(5) = 0
@@ -869,7 +867,7 @@ Partial Public Class GlaserControl
                     End If
 
                     Bauteilauswertung.Dampf_Dunst(7) = Wert_DampfDruck_2010(Wert_DampfTemp_2010(PC_Dunst_Maximal) - Winter_W * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4) + Bauteilauswertung.Lambda(5) + Bauteilauswertung.Lambda(6)))
-                    tmp8.DrawLine(Linie2r, Dunst_X(6), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(6) * Teiler, Dunst_X(7), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(7) * Teiler)
+                    myGraphics.DrawLine(Linie2r, Dunst_X(6), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(6) * Teiler, Dunst_X(7), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(7) * Teiler)
                 Else
                     Bauteilauswertung.Dampf_Dunst(7) = Bauteilauswertung.Dampf_Dunst(6)
                     Bauteilauswertung.Lambda(6) = 0
@@ -886,7 +884,7 @@ Partial Public Class GlaserControl
                     End If
 
                     Bauteilauswertung.Dampf_Dunst(8) = Wert_DampfDruck_2010(Wert_DampfTemp_2010(PC_Dunst_Maximal) - Winter_W * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4) + Bauteilauswertung.Lambda(5) + Bauteilauswertung.Lambda(6) + Bauteilauswertung.Lambda(7)))
-                    tmp8.DrawLine(Linie2r, Dunst_X(7), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(7) * Teiler, Dunst_X(8), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(8) * Teiler)
+                    myGraphics.DrawLine(Linie2r, Dunst_X(7), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(7) * Teiler, Dunst_X(8), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(8) * Teiler)
                 Else
                     Bauteilauswertung.Dampf_Dunst(8) = Bauteilauswertung.Dampf_Dunst(7)
                     Bauteilauswertung.Lambda(7) = 0
@@ -903,7 +901,7 @@ Partial Public Class GlaserControl
                     End If
 
                     Bauteilauswertung.Dampf_Dunst(9) = Wert_DampfDruck_2010(Wert_DampfTemp_2010(PC_Dunst_Maximal) - Winter_W * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4) + Bauteilauswertung.Lambda(5) + Bauteilauswertung.Lambda(6) + Bauteilauswertung.Lambda(7) + Bauteilauswertung.Lambda(8)))
-                    tmp8.DrawLine(Linie2r, Dunst_X(8), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(8) * Teiler, Dunst_X(9), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(9) * Teiler)
+                    myGraphics.DrawLine(Linie2r, Dunst_X(8), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(8) * Teiler, Dunst_X(9), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(9) * Teiler)
                 Else
                     Bauteilauswertung.Dampf_Dunst(9) = Bauteilauswertung.Dampf_Dunst(8)
                     Bauteilauswertung.Lambda(8) = 0
@@ -920,7 +918,7 @@ Partial Public Class GlaserControl
                     End If
 
                     Bauteilauswertung.Dampf_Dunst(10) = Wert_DampfDruck_2010(Wert_DampfTemp_2010(PC_Dunst_Maximal) - Winter_W * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4) + Bauteilauswertung.Lambda(5) + Bauteilauswertung.Lambda(6) + Bauteilauswertung.Lambda(7) + Bauteilauswertung.Lambda(8) + Bauteilauswertung.Lambda(9)))
-                    tmp8.DrawLine(Linie2r, Dunst_X(9), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(9) * Teiler, Dunst_X(10), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(10) * Teiler)
+                    myGraphics.DrawLine(Linie2r, Dunst_X(9), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(9) * Teiler, Dunst_X(10), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(10) * Teiler)
                 Else
                     Bauteilauswertung.Dampf_Dunst(10) = Bauteilauswertung.Dampf_Dunst(9)
                     Bauteilauswertung.Lambda(9) = 0
@@ -937,7 +935,7 @@ Partial Public Class GlaserControl
                     End If
 
                     Bauteilauswertung.Dampf_Dunst(11) = Wert_DampfDruck_2010(Wert_DampfTemp_2010(PC_Dunst_Maximal) - Winter_W * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4) + Bauteilauswertung.Lambda(5) + Bauteilauswertung.Lambda(6) + Bauteilauswertung.Lambda(7) + Bauteilauswertung.Lambda(8) + Bauteilauswertung.Lambda(9) + Bauteilauswertung.Lambda(10)))
-                    tmp8.DrawLine(Linie2r, Dunst_X(10), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(10) * Teiler, Dunst_X(11), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(11) * Teiler)
+                    myGraphics.DrawLine(Linie2r, Dunst_X(10), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(10) * Teiler, Dunst_X(11), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(11) * Teiler)
                 Else
                     Bauteilauswertung.Dampf_Dunst(11) = Bauteilauswertung.Dampf_Dunst(10)
                     Bauteilauswertung.Lambda(10) = 0
@@ -954,7 +952,7 @@ Partial Public Class GlaserControl
                     End If
 
                     Bauteilauswertung.Dampf_Dunst(12) = Wert_DampfDruck_2010(Wert_DampfTemp_2010(PC_Dunst_Maximal) - Winter_W * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4) + Bauteilauswertung.Lambda(5) + Bauteilauswertung.Lambda(6) + Bauteilauswertung.Lambda(7) + Bauteilauswertung.Lambda(8) + Bauteilauswertung.Lambda(9) + Bauteilauswertung.Lambda(10) + Bauteilauswertung.Lambda(11)))
-                    tmp8.DrawLine(Linie2r, Dunst_X(11), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(11) * Teiler, Dunst_X(12), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(12) * Teiler)
+                    myGraphics.DrawLine(Linie2r, Dunst_X(11), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(11) * Teiler, Dunst_X(12), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(12) * Teiler)
                 Else
                     Bauteilauswertung.Dampf_Dunst(12) = Bauteilauswertung.Dampf_Dunst(11)
                     Bauteilauswertung.Lambda(11) = 0
@@ -971,7 +969,7 @@ Partial Public Class GlaserControl
                     End If
 
                     Bauteilauswertung.Dampf_Dunst(13) = Wert_DampfDruck_2010(Wert_DampfTemp_2010(PC_Dunst_Maximal) - Winter_W * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4) + Bauteilauswertung.Lambda(5) + Bauteilauswertung.Lambda(6) + Bauteilauswertung.Lambda(7) + Bauteilauswertung.Lambda(8) + Bauteilauswertung.Lambda(9) + Bauteilauswertung.Lambda(10) + Bauteilauswertung.Lambda(11) + Bauteilauswertung.Lambda(12)))
-                    tmp8.DrawLine(Linie2r, Dunst_X(12), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(12) * Teiler, Dunst_X(13), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(13) * Teiler)
+                    myGraphics.DrawLine(Linie2r, Dunst_X(12), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(12) * Teiler, Dunst_X(13), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(13) * Teiler)
                 Else
                     Bauteilauswertung.Dampf_Dunst(13) = Bauteilauswertung.Dampf_Dunst(12)
                     Bauteilauswertung.Lambda(12) = 0
@@ -988,7 +986,7 @@ Partial Public Class GlaserControl
                     End If
 
                     Bauteilauswertung.Dampf_Dunst(14) = Wert_DampfDruck_2010(Wert_DampfTemp_2010(PC_Dunst_Maximal) - Winter_W * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4) + Bauteilauswertung.Lambda(5) + Bauteilauswertung.Lambda(6) + Bauteilauswertung.Lambda(7) + Bauteilauswertung.Lambda(8) + Bauteilauswertung.Lambda(9) + Bauteilauswertung.Lambda(10) + Bauteilauswertung.Lambda(11) + Bauteilauswertung.Lambda(12) + Bauteilauswertung.Lambda(13)))
-                    tmp8.DrawLine(Linie2r, Dunst_X(13), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(13) * Teiler, Dunst_X(14), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(14) * Teiler)
+                    myGraphics.DrawLine(Linie2r, Dunst_X(13), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(13) * Teiler, Dunst_X(14), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(14) * Teiler)
                 Else
                     Bauteilauswertung.Dampf_Dunst(14) = Bauteilauswertung.Dampf_Dunst(13)
                     Bauteilauswertung.Lambda(13) = 0
@@ -1005,7 +1003,7 @@ Partial Public Class GlaserControl
                     End If
 
                     Bauteilauswertung.Dampf_Dunst(15) = Wert_DampfDruck_2010(Wert_DampfTemp_2010(PC_Dunst_Maximal) - Winter_W * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4) + Bauteilauswertung.Lambda(5) + Bauteilauswertung.Lambda(6) + Bauteilauswertung.Lambda(7) + Bauteilauswertung.Lambda(8) + Bauteilauswertung.Lambda(9) + Bauteilauswertung.Lambda(10) + Bauteilauswertung.Lambda(11) + Bauteilauswertung.Lambda(12) + Bauteilauswertung.Lambda(13) + Bauteilauswertung.Lambda(14)))
-                    tmp8.DrawLine(Linie2r, Dunst_X(14), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(14) * Teiler, Dunst_X(15), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(15) * Teiler)
+                    myGraphics.DrawLine(Linie2r, Dunst_X(14), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(14) * Teiler, Dunst_X(15), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(15) * Teiler)
                 Else
                     Bauteilauswertung.Dampf_Dunst(15) = Bauteilauswertung.Dampf_Dunst(14)
                     Bauteilauswertung.Lambda(14) = 0
@@ -1022,7 +1020,7 @@ Partial Public Class GlaserControl
                     End If
 
                     Bauteilauswertung.Dampf_Dunst(16) = Wert_DampfDruck_2010(Wert_DampfTemp_2010(PC_Dunst_Maximal) - Winter_W * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4) + Bauteilauswertung.Lambda(5) + Bauteilauswertung.Lambda(6) + Bauteilauswertung.Lambda(7) + Bauteilauswertung.Lambda(8) + Bauteilauswertung.Lambda(9) + Bauteilauswertung.Lambda(10) + Bauteilauswertung.Lambda(11) + Bauteilauswertung.Lambda(12) + Bauteilauswertung.Lambda(13) + Bauteilauswertung.Lambda(14) + Bauteilauswertung.Lambda(15)))
-                    tmp8.DrawLine(Linie2r, Dunst_X(15), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(15) * Teiler, Dunst_X(16), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(16) * Teiler)
+                    myGraphics.DrawLine(Linie2r, Dunst_X(15), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(15) * Teiler, Dunst_X(16), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(16) * Teiler)
                 Else
                     Bauteilauswertung.Dampf_Dunst(16) = Bauteilauswertung.Dampf_Dunst(15)
                     Bauteilauswertung.Lambda(15) = 0
@@ -1031,25 +1029,25 @@ Partial Public Class GlaserControl
                 REM ----------------------------------------------------
                 REM ----------------------------------------------------
 
-                Dim _Richtig As Single = 0
+                Dim Kondensierung As Single = 0
 
-                ' _Richtig adds the values of Dampf_Fehler(0 To 15), not a count. With flags of 0
-                ' or 1 it is the number of flagged interfaces. Case 0 means none, Case 1 exactly
-                ' one, anything above means several. A flag at index ew refers to Dunst_X(ew + 1)
-                ' and Dampf_Dunst(ew + 1). This routine only reads Dampf_Fehler, so the flags must
-                ' already match the current layers.
+                ' Kondensierung adds the values of Dampf_Fehler(0 To 15), not a count. With flags
+                ' of 0 or 1 it is the number of flagged interfaces. Case 0 means none, Case 1
+                ' exactly one, anything above means several. A flag at index ew refers to
+                ' Dunst_X(ew + 1) and Dampf_Dunst(ew + 1). This routine only reads Dampf_Fehler, so
+                ' the flags must already match the current layers.
                 For ew = 0 To 15
-                    _Richtig += Dampf_Fehler(ew)
+                    Kondensierung += Dampf_Fehler(ew)
                 Next
 
-                Select Case _Richtig
+                Select Case Kondensierung
 
                     Case 0
 
                         ' With no flagged interface, the partial pressure is one straight line
                         ' from the inside to the outside drying-period pressure. This is case a:
                         ' both amounts are 0 and the requirement is met.
-                        tmp8.DrawLine(Linie2g, Dunst_X(1), Dunst_Y(2) - PC_Dunst_Regressionsgerade_Y_Knick * Teiler, Dunst_X(16), Dunst_Y(2) - PC_Dunst_Minimal * Teiler)
+                        myGraphics.DrawLine(Linie2g, Dunst_X(1), Dunst_Y(2) - PC_Dunst_Regressionsgerade_Y_Knick * Teiler, Dunst_X(16), Dunst_Y(2) - PC_Dunst_Minimal * Teiler)
                         Auswertung_Text_2.Text = ""
                         Ergebnis.Fall = My.Settings.Beschriftung_Fall_a
                         Ergebnis.Tauwasser_m_W_T = 0
@@ -1058,7 +1056,6 @@ Partial Public Class GlaserControl
 
                     Case 1
 
-                        Dim Schnittpunkt_Massstab_Dunst As Single
                         Dim ew_Dampf_Dunst As Single
                         Dim Spitze_Dunst As Single
 
@@ -1068,36 +1065,32 @@ Partial Public Class GlaserControl
                             If Dampf_Fehler(ew) = 1 Then
                                 Spitze_Dunst = Dunst_X(ew + 1)
                                 ew_Dampf_Dunst = ew
-                                Schnittpunkt_Massstab_Dunst = ew
                             End If
                         Next
 
                         ' The partial-pressure line is drawn as two straight pieces that meet the
                         ' saturation value at the flagged interface.
-                        tmp8.DrawLine(Linie2g, Dunst_X(1), Dunst_Y(2) - PC_Dunst_Regressionsgerade_Y_Knick * Teiler, Spitze_Dunst, Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(ew_Dampf_Dunst + 1) * Teiler)
-                        tmp8.DrawLine(Linie2g, Spitze_Dunst, Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(ew_Dampf_Dunst + 1) * Teiler, Dunst_X(16), Dunst_Y(2) - PC_Dunst_Minimal * Teiler)
+                        myGraphics.DrawLine(Linie2g, Dunst_X(1), Dunst_Y(2) - PC_Dunst_Regressionsgerade_Y_Knick * Teiler, Spitze_Dunst, Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(ew_Dampf_Dunst + 1) * Teiler)
+                        myGraphics.DrawLine(Linie2g, Spitze_Dunst, Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(ew_Dampf_Dunst + 1) * Teiler, Dunst_X(16), Dunst_Y(2) - PC_Dunst_Minimal * Teiler)
 
                         ' Hatch 102 fills the 20 px right of the plane and hatch 103 the 20 px
                         ' left of it. Every condensation end below is marked the same way.
                         Dim Bereich_Spitze_Dunst As New Rectangle(Spitze_Dunst, Dunst_Y(1), 20, C_yS_Gesamt)
-                        Dim dfgkjj2 As Brush = FunktionHatch(102)
-                        tmp8.FillRectangle(dfgkjj2, Bereich_Spitze_Dunst)
+                        Dim Dunst_Kond As Brush = FunktionHatch(102)
+                        myGraphics.FillRectangle(Dunst_Kond, Bereich_Spitze_Dunst)
 
                         Dim Bereich_Spitze_Dunstg As New Rectangle(Spitze_Dunst - 20, Dunst_Y(1), 20, C_yS_Gesamt)
-                        Dim dfg2 As Brush = FunktionHatch(103)
-                        tmp8.FillRectangle(dfg2, Bereich_Spitze_Dunstg)
+                        Dim Dunst_Kond2 As Brush = FunktionHatch(103)
+                        myGraphics.FillRectangle(Dunst_Kond2, Bereich_Spitze_Dunstg)
 
                         REM ---------------------------------
 
-                        Dim binder1 As Single = Berechnung_Druck_Pi
-                        ' binder1, binderC and binderD are the condensation-period values, shown
-                        ' as Pi, Pe and Pc. binderE, binderF and binderG are the drying-period
-                        ' values under the same labels.
-                        Dim binderC As Single = Berechnung_Druck_Pe
-                        Dim binderD As Single = Berechnung_Druck_Psw(ew_Dampf_Dunst)
-                        Dim binderE As Single = PC_Dunst_Regressionsgerade_Y_Knick
-                        Dim binderF As Single = PC_Dunst_Minimal
-                        Dim binderG As Single = PC_Dunst_Wert
+                        Dim Druck_Pi_Tau As Single = Berechnung_Druck_Pi
+                        Dim Druck_Pe_Tau As Single = Berechnung_Druck_Pe
+                        Dim Druck_Pc_Tau As Single = Berechnung_Druck_Psw(ew_Dampf_Dunst)
+                        Dim Druck_Pi_Dunst As Single = PC_Dunst_Regressionsgerade_Y_Knick
+                        Dim Druck_Pe_Dunst As Single = PC_Dunst_Minimal
+                        Dim Druck_Pc_Dunst As Single = PC_Dunst_Wert
 
                         ' sd_T is the total sd in metres over all 15 slots. The loop below adds
                         ' the sd from the inside up to and including layer ew.
@@ -1122,16 +1115,16 @@ Partial Public Class GlaserControl
                         ' h give 2e-10 * (400 - 50) * 5 184 000 = 0.363. When ew_Dampf_Dunst is 0,
                         ' sd_c is 0 and the first quotient is not finite. A plane behind slot 15
                         ' makes the second denominator 0.
-                        Dim Tauperiode_1 As Single = 2 * 10 ^ -10 * ((binder1 - binderD) / (Summe_Winter_Dunst_Sd) - (binderD - binderC) / (Winter_Dunst_Sd_T - Summe_Winter_Dunst_Sd)) * (Bauteil.Tau_Dauer * 60 * 60)
+                        Dim Tauperiode_1 As Single = 2 * 10 ^ -10 * ((Druck_Pi_Tau - Druck_Pc_Tau) / (Summe_Winter_Dunst_Sd) - (Druck_Pc_Tau - Druck_Pe_Tau) / (Winter_Dunst_Sd_T - Summe_Winter_Dunst_Sd)) * (Bauteil.Tau_Dauer * 60 * 60)
                         ' Evaporation adds two flows because in the drying period vapour leaves
                         ' the plane towards both sides: (Pc - Pi) / sd_c + (Pc - Pe) / (sd_T -
                         ' sd_c). These use the drying-period pressures and time. Example: Pc 1400,
                         ' Pi and Pe 1200, sd_c 1 m, sd_T 11 m and 2160 h give 2e-10 * (200 + 20) *
                         ' 7 776 000 = 0.342.
-                        Dim Tauperiode_2 As Single = 2 * 10 ^ -10 * ((binderG - binderE) / (Summe_Winter_Dunst_Sd) + (binderG - binderF) / (Winter_Dunst_Sd_T - Summe_Winter_Dunst_Sd)) * (Bauteil.Dunst_Dauer * 60 * 60)
+                        Dim Tauperiode_2 As Single = 2 * 10 ^ -10 * ((Druck_Pc_Dunst - Druck_Pi_Dunst) / (Summe_Winter_Dunst_Sd) + (Druck_Pc_Dunst - Druck_Pe_Dunst) / (Winter_Dunst_Sd_T - Summe_Winter_Dunst_Sd)) * (Bauteil.Dunst_Dauer * 60 * 60)
                         ' A digit count of -1 in FormatNumber uses the regional default number of
                         ' decimals. Durations are shown in seconds, i.e. hours * 3600.
-                        Auswertung_Text_2.Text = My.Settings.Beschriftung_Tauperiode & vbCrLf & "Pi: " & FormatNumber(binder1, 1) & vbCrLf & "Pe: " & FormatNumber(binderC, 1) & vbCrLf & "Pc: " & FormatNumber(binderD, 1) & vbCrLf & "tc: " & FormatNumber((Bauteil.Tau_Dauer * 60 * 60), -1) & vbCrLf & "S_d,T: " & FormatNumber(Winter_Dunst_Sd_T, 2) & vbCrLf & "S_d,c: " & FormatNumber(Summe_Winter_Dunst_Sd, 2) & vbCrLf & "M_c: " & FormatNumber(Tauperiode_1, 5) & vbCrLf & vbCrLf & My.Settings.Beschriftung_Verdunstungsperiode & vbCrLf & "Pi: " & FormatNumber(binderE, 1) & vbCrLf & "Pe: " & FormatNumber(binderF, 1) & vbCrLf & "Pc: " & FormatNumber(binderG, 1) & vbCrLf & "tev: " & FormatNumber((Bauteil.Dunst_Dauer * 60 * 60), -1) & vbCrLf & "S_d,T: " & FormatNumber(Winter_Dunst_Sd_T, 2) & vbCrLf & "S_d,c: " & FormatNumber(Summe_Winter_Dunst_Sd, 2) & vbCrLf & "M_ev: " & FormatNumber(Tauperiode_2, 5)
+                        Auswertung_Text_2.Text = My.Settings.Beschriftung_Tauperiode & vbCrLf & "Pi: " & FormatNumber(Druck_Pi_Tau, 1) & vbCrLf & "Pe: " & FormatNumber(Druck_Pe_Tau, 1) & vbCrLf & "Pc: " & FormatNumber(Druck_Pc_Tau, 1) & vbCrLf & "tc: " & FormatNumber((Bauteil.Tau_Dauer * 60 * 60), -1) & vbCrLf & "S_d,T: " & FormatNumber(Winter_Dunst_Sd_T, 2) & vbCrLf & "S_d,c: " & FormatNumber(Summe_Winter_Dunst_Sd, 2) & vbCrLf & "M_c: " & FormatNumber(Tauperiode_1, 5) & vbCrLf & vbCrLf & My.Settings.Beschriftung_Verdunstungsperiode & vbCrLf & "Pi: " & FormatNumber(Druck_Pi_Dunst, 1) & vbCrLf & "Pe: " & FormatNumber(Druck_Pe_Dunst, 1) & vbCrLf & "Pc: " & FormatNumber(Druck_Pc_Dunst, 1) & vbCrLf & "tev: " & FormatNumber((Bauteil.Dunst_Dauer * 60 * 60), -1) & vbCrLf & "S_d,T: " & FormatNumber(Winter_Dunst_Sd_T, 2) & vbCrLf & "S_d,c: " & FormatNumber(Summe_Winter_Dunst_Sd, 2) & vbCrLf & "M_ev: " & FormatNumber(Tauperiode_2, 5)
                         Ergebnis.Fall = My.Settings.Beschriftung_Fall_b
                         Ergebnis.Tauwasser_m_W_T = Tauperiode_1
                         Ergebnis.Verdunstung_m_W_V = Tauperiode_2
@@ -1142,11 +1135,9 @@ Partial Public Class GlaserControl
 
                     Case Is > 1
 
-                        Dim Schnittpunkt_Massstab_Dunst As Single
                         Dim ew_Dampf_Dunst_Tau As Single
                         Dim Spitze_Dunst_Tau As Single
 
-                        Dim Schnittpunkt_SattP_Dunst As Single
                         Dim ew_Dampf_Dunst_Verdunstung As Single
                         Dim Spitze_Dunst_Verdunstung As Single
 
@@ -1157,7 +1148,6 @@ Partial Public Class GlaserControl
                             If Dampf_Fehler(ew) = 1 Then
                                 Spitze_Dunst_Tau = Dunst_X(ew + 1)
                                 ew_Dampf_Dunst_Tau = ew
-                                Schnittpunkt_Massstab_Dunst = ew
                                 Exit For
                             End If
                         Next
@@ -1166,22 +1156,21 @@ Partial Public Class GlaserControl
                             If Dampf_Fehler(ew) = 1 Then
                                 Spitze_Dunst_Verdunstung = Dunst_X(ew + 1)
                                 ew_Dampf_Dunst_Verdunstung = ew
-                                Schnittpunkt_SattP_Dunst = ew
                             End If
                         Next
 
-                        ' VAT counts separate runs of consecutive flags: each flagged index whose
-                        ' predecessor is unflagged starts a new run. Because the loop starts at 1,
-                        ' index 0 is counted only when index 1 is also flagged. Example: flags at
-                        ' 3, 4 and 5 give 1, a single condensation zone (case d). Flags at 3 and 7
-                        ' give 2, two separate planes (case c).
-                        Dim VAT As Single = 0
-                        If Dampf_Fehler(0) = 1 And Dampf_Fehler(1) = 1 Then VAT += 1
+                        ' Anzahl_Kondensationsbereiche counts separate runs of consecutive flags:
+                        ' each flagged index whose predecessor is unflagged starts a new run.
+                        ' Because the loop starts at 1, index 0 is counted only when index 1 is
+                        ' also flagged. Example: flags at 3, 4 and 5 give 1, a single condensation
+                        ' zone (case d). Flags at 3 and 7 give 2, two separate planes (case c).
+                        Dim Anzahl_Kondensationsbereiche As Single = 0
+                        If Dampf_Fehler(0) = 1 And Dampf_Fehler(1) = 1 Then Anzahl_Kondensationsbereiche += 1
                         For yS As Single = 1 To 15
-                            If Dampf_Fehler(yS) = 1 And Dampf_Fehler(yS - 1) = 0 Then VAT += 1
+                            If Dampf_Fehler(yS) = 1 And Dampf_Fehler(yS - 1) = 0 Then Anzahl_Kondensationsbereiche += 1
                         Next
 
-                        Select Case VAT
+                        Select Case Anzahl_Kondensationsbereiche
 
                             Case 1
 
@@ -1197,37 +1186,34 @@ Partial Public Class GlaserControl
                                 Dim Spitze_X_T As Single = (yS_Vorne_T - yS_Hinten_T) / 2 + yS_Hinten_T
                                 Dim Spitze_Y_T As Single = (Bauteilauswertung.Dampf_Dunst(ew_Dampf_Dunst_Verdunstung + 1) - Bauteilauswertung.Dampf_Dunst(ew_Dampf_Dunst_Tau + 1)) / 2 + Bauteilauswertung.Dampf_Dunst(ew_Dampf_Dunst_Tau + 1)
 
-                                tmp8.DrawLine(Linie2g, Dunst_X(1), Dunst_Y(2) - PC_Dunst_Regressionsgerade_Y_Knick * Teiler, Spitze_X_T, Dunst_Y(2) - Spitze_Y_T * Teiler)
-                                tmp8.DrawLine(Linie2g, Spitze_X_T, Dunst_Y(2) - Spitze_Y_T * Teiler, Dunst_X(16), Dunst_Y(2) - PC_Dunst_Minimal * Teiler)
+                                myGraphics.DrawLine(Linie2g, Dunst_X(1), Dunst_Y(2) - PC_Dunst_Regressionsgerade_Y_Knick * Teiler, Spitze_X_T, Dunst_Y(2) - Spitze_Y_T * Teiler)
+                                myGraphics.DrawLine(Linie2g, Spitze_X_T, Dunst_Y(2) - Spitze_Y_T * Teiler, Dunst_X(16), Dunst_Y(2) - PC_Dunst_Minimal * Teiler)
 
                                 ' Each end of the zone gets the same pair of 20 px hatches as a
                                 ' single plane.
                                 Dim Bereich_Spitze_Dunst_Tau_B As New Rectangle(yS_Hinten_T, Dunst_Y(1), 20, C_yS_Gesamt)
-                                Dim dfgkjj2_t_b As Brush = FunktionHatch(102)
-                                tmp8.FillRectangle(dfgkjj2_t_b, Bereich_Spitze_Dunst_Tau_B)
+                                Dim Dunst_Kond_Tau_B As Brush = FunktionHatch(102)
+                                myGraphics.FillRectangle(Dunst_Kond_Tau_B, Bereich_Spitze_Dunst_Tau_B)
 
                                 Dim Bereich_Spitze_Dunst_Tau_B_W As New Rectangle(yS_Hinten_T - 20, Dunst_Y(1), 20, C_yS_Gesamt)
-                                Dim dfgkjj2_t_b_w As Brush = FunktionHatch(103)
-                                tmp8.FillRectangle(dfgkjj2_t_b_w, Bereich_Spitze_Dunst_Tau_B_W)
+                                Dim Dunst_Kond2_Tau_B As Brush = FunktionHatch(103)
+                                myGraphics.FillRectangle(Dunst_Kond2_Tau_B, Bereich_Spitze_Dunst_Tau_B_W)
 
                                 Dim Bereich_Spitze_Dunst_Tau_O As New Rectangle(yS_Vorne_T, Dunst_Y(1), 20, C_yS_Gesamt)
-                                Dim dfgkjj2_t_o As Brush = FunktionHatch(102)
-                                tmp8.FillRectangle(dfgkjj2_t_o, Bereich_Spitze_Dunst_Tau_O)
+                                Dim Dunst_Kond_Tau_O As Brush = FunktionHatch(102)
+                                myGraphics.FillRectangle(Dunst_Kond_Tau_O, Bereich_Spitze_Dunst_Tau_O)
 
                                 Dim Bereich_Spitze_Dunst_Tau_O_W As New Rectangle(yS_Vorne_T - 20, Dunst_Y(1), 20, C_yS_Gesamt)
-                                Dim dfgkjj2_t_o_w As Brush = FunktionHatch(103)
-                                tmp8.FillRectangle(dfgkjj2_t_o_w, Bereich_Spitze_Dunst_Tau_O_W)
+                                Dim Dunst_Kond2_Tau_O As Brush = FunktionHatch(103)
+                                myGraphics.FillRectangle(Dunst_Kond2_Tau_O, Bereich_Spitze_Dunst_Tau_O_W)
 
-                                Dim L1 As Single = Berechnung_Druck_Pi
-                                Dim L2 As Single = Berechnung_Druck_Pe
-                                Dim L3 As Single = Berechnung_Druck_Psw(ew_Dampf_Dunst_Tau)
-                                Dim L3a As Single = Berechnung_Druck_Psw(ew_Dampf_Dunst_Verdunstung)
-                                Dim L4 As Single = PC_Dunst_Regressionsgerade_Y_Knick
-                                Dim L5 As Single = PC_Dunst_Minimal
-                                Dim L6 As Single = PC_Dunst_Wert
-
-                                Dim L7 As Single = Bauteilauswertung.Dampf_Dunst(ew_Dampf_Dunst_Tau)
-                                Dim L7a As Single = Bauteilauswertung.Dampf_Dunst(ew_Dampf_Dunst_Verdunstung)
+                                Dim Druck_Pi_Tau As Single = Berechnung_Druck_Pi
+                                Dim Druck_Pe_Tau As Single = Berechnung_Druck_Pe
+                                Dim Druck_Pc1_Tau As Single = Berechnung_Druck_Psw(ew_Dampf_Dunst_Tau)
+                                Dim Druck_Pc2_Tau As Single = Berechnung_Druck_Psw(ew_Dampf_Dunst_Verdunstung)
+                                Dim Druck_Pi_Dunst As Single = PC_Dunst_Regressionsgerade_Y_Knick
+                                Dim Druck_Pe_Dunst As Single = PC_Dunst_Minimal
+                                Dim Druck_Pc_Dunst As Single = PC_Dunst_Wert
 
                                 Dim Dunst_Winter As Single = 0
                                 For Dunst_z = 1 To 15
@@ -1250,7 +1236,7 @@ Partial Public Class GlaserControl
                                 ' / sd_c1, minus the outflow from its outer end, (Pc2 - Pe) /
                                 ' (sd_T - sd_c2), over the condensation time. The sd between the
                                 ' two ends does not enter.
-                                Dim Tauperiode_1 As Single = 2 * 10 ^ -10 * ((L1 - L3) / Summe_Winter_Dunst_Sd1 - (L3a - L2) / (Dunst_Winter - Summe_Winter_Dunst_Sd2)) * (Bauteil.Tau_Dauer * 60 * 60)
+                                Dim Tauperiode_1 As Single = 2 * 10 ^ -10 * ((Druck_Pi_Tau - Druck_Pc1_Tau) / Summe_Winter_Dunst_Sd1 - (Druck_Pc2_Tau - Druck_Pe_Tau) / (Dunst_Winter - Summe_Winter_Dunst_Sd2)) * (Bauteil.Tau_Dauer * 60 * 60)
 
                                 REM ---------------------------------
 
@@ -1261,8 +1247,8 @@ Partial Public Class GlaserControl
                                 ' plane.
                                 Summe_Winter_mitte = Summe_Winter_Dunst_Sd1 + 0.5 * (Summe_Winter_Dunst_Sd2 - Summe_Winter_Dunst_Sd1)
 
-                                Dim Tauperiode_2 As Single = 2 * 10 ^ -10 * ((L6 - L4) / Summe_Winter_mitte + (L6 - L5) / (Dunst_Winter - Summe_Winter_mitte)) * (Bauteil.Dunst_Dauer * 60 * 60)
-                                Auswertung_Text_2.Text = My.Settings.Beschriftung_Tauperiode & vbCrLf & "Pi: " & FormatNumber(L1, 1) & vbCrLf & "Pe: " & FormatNumber(L2, 1) & vbCrLf & "Pc1: " & FormatNumber(L3, 1) & vbCrLf & "Pc2: " & FormatNumber(L3a, 1) & vbCrLf & "tc: " & FormatNumber((Bauteil.Tau_Dauer * 60 * 60), -1) & vbCrLf & "S_d,T: " & FormatNumber(Dunst_Winter, 2) & vbCrLf & "S_d,c1: " & FormatNumber(Summe_Winter_Dunst_Sd1, 2) & vbCrLf & "S_d,c2: " & FormatNumber(Summe_Winter_Dunst_Sd2, 2) & vbCrLf & "M_c: " & FormatNumber(Tauperiode_1, 5) & vbCrLf & vbCrLf & My.Settings.Beschriftung_Verdunstungsperiode & vbCrLf & "Pi: " & FormatNumber(L4, 1) & vbCrLf & "Pe: " & FormatNumber(L5, 1) & vbCrLf & "Pc: " & FormatNumber(L6, 1) & vbCrLf & "tev: " & FormatNumber((Bauteil.Dunst_Dauer * 60 * 60), -1) & vbCrLf & "S_d,T: " & FormatNumber(Dunst_Winter, 2) & vbCrLf & "S_d,c1: " & FormatNumber(Summe_Winter_Dunst_Sd1, 2) & vbCrLf & "S_d,c2: " & FormatNumber(Summe_Winter_Dunst_Sd2, 2) & vbCrLf & "S_d,c,m: " & FormatNumber(Summe_Winter_mitte, 2) & vbCrLf & "M_ev: " & FormatNumber(Tauperiode_2, 5)
+                                Dim Tauperiode_2 As Single = 2 * 10 ^ -10 * ((Druck_Pc_Dunst - Druck_Pi_Dunst) / Summe_Winter_mitte + (Druck_Pc_Dunst - Druck_Pe_Dunst) / (Dunst_Winter - Summe_Winter_mitte)) * (Bauteil.Dunst_Dauer * 60 * 60)
+                                Auswertung_Text_2.Text = My.Settings.Beschriftung_Tauperiode & vbCrLf & "Pi: " & FormatNumber(Druck_Pi_Tau, 1) & vbCrLf & "Pe: " & FormatNumber(Druck_Pe_Tau, 1) & vbCrLf & "Pc1: " & FormatNumber(Druck_Pc1_Tau, 1) & vbCrLf & "Pc2: " & FormatNumber(Druck_Pc2_Tau, 1) & vbCrLf & "tc: " & FormatNumber((Bauteil.Tau_Dauer * 60 * 60), -1) & vbCrLf & "S_d,T: " & FormatNumber(Dunst_Winter, 2) & vbCrLf & "S_d,c1: " & FormatNumber(Summe_Winter_Dunst_Sd1, 2) & vbCrLf & "S_d,c2: " & FormatNumber(Summe_Winter_Dunst_Sd2, 2) & vbCrLf & "M_c: " & FormatNumber(Tauperiode_1, 5) & vbCrLf & vbCrLf & My.Settings.Beschriftung_Verdunstungsperiode & vbCrLf & "Pi: " & FormatNumber(Druck_Pi_Dunst, 1) & vbCrLf & "Pe: " & FormatNumber(Druck_Pe_Dunst, 1) & vbCrLf & "Pc: " & FormatNumber(Druck_Pc_Dunst, 1) & vbCrLf & "tev: " & FormatNumber((Bauteil.Dunst_Dauer * 60 * 60), -1) & vbCrLf & "S_d,T: " & FormatNumber(Dunst_Winter, 2) & vbCrLf & "S_d,c1: " & FormatNumber(Summe_Winter_Dunst_Sd1, 2) & vbCrLf & "S_d,c2: " & FormatNumber(Summe_Winter_Dunst_Sd2, 2) & vbCrLf & "S_d,c,m: " & FormatNumber(Summe_Winter_mitte, 2) & vbCrLf & "M_ev: " & FormatNumber(Tauperiode_2, 5)
                                 Ergebnis.Fall = My.Settings.Beschriftung_Fall_d
                                 Ergebnis.Tauwasser_m_W_T = Tauperiode_1
                                 Ergebnis.Verdunstung_m_W_V = Tauperiode_2
@@ -1274,41 +1260,40 @@ Partial Public Class GlaserControl
                                 ' For two planes the line runs straight to the first plane, then
                                 ' follows the saturation values from the first flagged interface
                                 ' to the last, then runs straight to the outside.
-                                tmp8.DrawLine(Linie2g, Dunst_X(1), Dunst_Y(2) - PC_Dunst_Regressionsgerade_Y_Knick * Teiler, Spitze_Dunst_Tau, Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(ew_Dampf_Dunst_Tau + 1) * Teiler)
+                                myGraphics.DrawLine(Linie2g, Dunst_X(1), Dunst_Y(2) - PC_Dunst_Regressionsgerade_Y_Knick * Teiler, Spitze_Dunst_Tau, Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(ew_Dampf_Dunst_Tau + 1) * Teiler)
 
                                 For yS = ew_Dampf_Dunst_Tau + 1 To ew_Dampf_Dunst_Verdunstung
-                                    tmp8.DrawLine(Linie2g, Dunst_X(yS), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(yS) * Teiler, Dunst_X(yS + 1), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(yS + 1) * Teiler)
+                                    myGraphics.DrawLine(Linie2g, Dunst_X(yS), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(yS) * Teiler, Dunst_X(yS + 1), Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(yS + 1) * Teiler)
                                 Next
 
-                                tmp8.DrawLine(Linie2g, Spitze_Dunst_Verdunstung, Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(ew_Dampf_Dunst_Verdunstung + 1) * Teiler, Dunst_X(16), Dunst_Y(2) - PC_Dunst_Minimal * Teiler)
+                                myGraphics.DrawLine(Linie2g, Spitze_Dunst_Verdunstung, Dunst_Y(2) - Bauteilauswertung.Dampf_Dunst(ew_Dampf_Dunst_Verdunstung + 1) * Teiler, Dunst_X(16), Dunst_Y(2) - PC_Dunst_Minimal * Teiler)
 
                                 Dim Bereich_Spitze_Dunst_Tau_D As New Rectangle(Spitze_Dunst_Tau, Dunst_Y(1), 20, C_yS_Gesamt)
-                                Dim dfgkjj2_t As Brush = FunktionHatch(102)
-                                tmp8.FillRectangle(dfgkjj2_t, Bereich_Spitze_Dunst_Tau_D)
+                                Dim Dunst_Kond_Tau As Brush = FunktionHatch(102)
+                                myGraphics.FillRectangle(Dunst_Kond_Tau, Bereich_Spitze_Dunst_Tau_D)
 
                                 Dim Bereich_Spitze_Dunst_Tau_Dg As New Rectangle(Spitze_Dunst_Tau - 20, Dunst_Y(1), 20, C_yS_Gesamt)
-                                Dim dfg2_t As Brush = FunktionHatch(103)
-                                tmp8.FillRectangle(dfg2_t, Bereich_Spitze_Dunst_Tau_Dg)
+                                Dim Dunst_Kond2_Tau As Brush = FunktionHatch(103)
+                                myGraphics.FillRectangle(Dunst_Kond2_Tau, Bereich_Spitze_Dunst_Tau_Dg)
 
                                 Dim Bereich_Spitze_Dunst_Verdunstung_D As New Rectangle(Spitze_Dunst_Verdunstung, Dunst_Y(1), 20, C_yS_Gesamt)
-                                Dim dfgkjj2_v As Brush = FunktionHatch(102)
-                                tmp8.FillRectangle(dfgkjj2_v, Bereich_Spitze_Dunst_Verdunstung_D)
+                                Dim Dunst_Kond_Verdunstung As Brush = FunktionHatch(102)
+                                myGraphics.FillRectangle(Dunst_Kond_Verdunstung, Bereich_Spitze_Dunst_Verdunstung_D)
                                 Dim Bereich_Spitze_Dunst_Verdunstung_Dg As New Rectangle(Spitze_Dunst_Verdunstung - 20, Dunst_Y(1), 20, C_yS_Gesamt)
-                                Dim dfg2_v As Brush = FunktionHatch(103)
-                                tmp8.FillRectangle(dfg2_v, Bereich_Spitze_Dunst_Verdunstung_Dg)
+                                Dim Dunst_Kond2_Verdunstung As Brush = FunktionHatch(103)
+                                myGraphics.FillRectangle(Dunst_Kond2_Verdunstung, Bereich_Spitze_Dunst_Verdunstung_Dg)
 
                                 REM ---------------------------------
 
-                                Dim L1 As Single = Berechnung_Druck_Pi
-                                Dim L2 As Single = Berechnung_Druck_Pe
-                                Dim L3 As Single = Berechnung_Druck_Psw(ew_Dampf_Dunst_Tau)
-                                Dim L3a As Single = Berechnung_Druck_Psw(ew_Dampf_Dunst_Verdunstung)
-                                Dim L4 As Single = PC_Dunst_Regressionsgerade_Y_Knick
-                                Dim L5 As Single = PC_Dunst_Minimal
-                                Dim L6 As Single = PC_Dunst_Wert
+                                Dim Druck_Pi_Tau As Single = Berechnung_Druck_Pi
+                                Dim Druck_Pe_Tau As Single = Berechnung_Druck_Pe
+                                Dim Druck_Pc1_Tau As Single = Berechnung_Druck_Psw(ew_Dampf_Dunst_Tau)
+                                Dim Druck_Pc2_Tau As Single = Berechnung_Druck_Psw(ew_Dampf_Dunst_Verdunstung)
+                                Dim Druck_Pi_Dunst As Single = PC_Dunst_Regressionsgerade_Y_Knick
+                                Dim Druck_Pe_Dunst As Single = PC_Dunst_Minimal
+                                Dim Druck_Pc_Dunst As Single = PC_Dunst_Wert
 
-                                Dim L7 As Single = Bauteilauswertung.Dampf_Dunst(ew_Dampf_Dunst_Tau + 1)
-                                Dim L7a As Single = Bauteilauswertung.Dampf_Dunst(ew_Dampf_Dunst_Verdunstung + 1)
+                                Dim Druck_Pc2_Dunst As Single = Bauteilauswertung.Dampf_Dunst(ew_Dampf_Dunst_Verdunstung + 1)
 
                                 Dim Dunst_Winter As Single = 0
                                 For Dunst_z = 1 To 15
@@ -1333,33 +1318,34 @@ Partial Public Class GlaserControl
                                 ' flow in, minus the outflow to the outside. Example: Pi 1200, Pc1
                                 ' 900, Pc2 600, Pe 300, sd_c1 1 m, sd_c2 3 m, sd_T 11 m and 5 184
                                 ' 000 s give 0.156 + 0.117 = 0.272 in Tauperiode3.
-                                Dim Tauperiode1 As Single = 2 * 10 ^ -10 * ((L1 - L3) / Summe_Winter_Dunst_Sd1 - (L3 - L3a) / (Summe_Winter_Dunst_Sd2 - Summe_Winter_Dunst_Sd1)) * (Bauteil.Tau_Dauer * 60 * 60)
-                                Dim Tauperiode2 As Single = 2 * 10 ^ -10 * ((L3 - L3a) / (Summe_Winter_Dunst_Sd2 - Summe_Winter_Dunst_Sd1) - (L3a - L2) / (Dunst_Winter - Summe_Winter_Dunst_Sd2)) * (Bauteil.Tau_Dauer * 60 * 60)
+                                Dim Tauperiode1 As Single = 2 * 10 ^ -10 * ((Druck_Pi_Tau - Druck_Pc1_Tau) / Summe_Winter_Dunst_Sd1 - (Druck_Pc1_Tau - Druck_Pc2_Tau) / (Summe_Winter_Dunst_Sd2 - Summe_Winter_Dunst_Sd1)) * (Bauteil.Tau_Dauer * 60 * 60)
+                                Dim Tauperiode2 As Single = 2 * 10 ^ -10 * ((Druck_Pc1_Tau - Druck_Pc2_Tau) / (Summe_Winter_Dunst_Sd2 - Summe_Winter_Dunst_Sd1) - (Druck_Pc2_Tau - Druck_Pe_Tau) / (Dunst_Winter - Summe_Winter_Dunst_Sd2)) * (Bauteil.Tau_Dauer * 60 * 60)
                                 Dim Tauperiode3 As Single = Tauperiode1 + Tauperiode2
 
                                 REM --------------------------------------------------
 
-                                Dim Verdunstungperiode1 As Single = 2 * 10 ^ -10 * ((L6 - L4) / Summe_Winter_Dunst_Sd1)
+                                Dim Verdunstungperiode1 As Single = 2 * 10 ^ -10 * ((Druck_Pc_Dunst - Druck_Pi_Dunst) / Summe_Winter_Dunst_Sd1)
                                 ' These are rates per second with no time factor. The first is
                                 ' evaporation from the inner plane to the inside; this one is from
-                                ' the outer plane to the outside. A rate of 0, when L6 equals L4
-                                ' or L5, makes the divisions below non-finite.
-                                Dim Verdunstungperiode1a As Single = 2 * 10 ^ -10 * ((L6 - L5) / (Dunst_Winter - Summe_Winter_Dunst_Sd2))
+                                ' the outer plane to the outside. A rate of 0, when Druck_Pc_Dunst
+                                ' equals Druck_Pi_Dunst or Druck_Pe_Dunst, makes the divisions below
+                                ' non-finite.
+                                Dim Verdunstungperiode1a As Single = 2 * 10 ^ -10 * ((Druck_Pc_Dunst - Druck_Pe_Dunst) / (Dunst_Winter - Summe_Winter_Dunst_Sd2))
 
                                 ' Dividing an amount by a rate gives a duration in seconds, shown
                                 ' as tev1 and tev2.
                                 Dim A1 As Single = Tauperiode3 / Verdunstungperiode1
                                 Dim A2 As Single = Tauperiode2 / Verdunstungperiode1a
 
-                                Dim Verdunstungperiode2 As Single = 2 * 10 ^ -10 * ((L6 - L5) / (Summe_Winter_Dunst_Sd2 - Summe_Winter_Dunst_Sd1)) * (Bauteil.Dunst_Dauer * 60 * 60)
-                                Dim Verdunstungperiode1b As Single = 2 * 10 ^ -10 * ((L7a - L3a) / Summe_Winter_Dunst_Sd2)
-                                Dim Verdunstungperiode1c As Single = 2 * 10 ^ -10 * ((L7a - L2) / (Dunst_Winter - Summe_Winter_Dunst_Sd2)) * (Bauteil.Dunst_Dauer * 60 * 60)
+                                Dim Verdunstungperiode2 As Single = 2 * 10 ^ -10 * ((Druck_Pc_Dunst - Druck_Pe_Dunst) / (Summe_Winter_Dunst_Sd2 - Summe_Winter_Dunst_Sd1)) * (Bauteil.Dunst_Dauer * 60 * 60)
+                                Dim Verdunstungperiode1b As Single = 2 * 10 ^ -10 * ((Druck_Pc2_Dunst - Druck_Pc2_Tau) / Summe_Winter_Dunst_Sd2)
+                                Dim Verdunstungperiode1c As Single = 2 * 10 ^ -10 * ((Druck_Pc2_Dunst - Druck_Pe_Tau) / (Dunst_Winter - Summe_Winter_Dunst_Sd2)) * (Bauteil.Dunst_Dauer * 60 * 60)
 
                                 ' The reported evaporation is the sum of these three terms. The
                                 ' requirement below compares Tauperiode3 against it.
                                 Dim Verdunstungperiode61 As Single = Verdunstungperiode2 + Verdunstungperiode1b + Verdunstungperiode1c
 
-                                Auswertung_Text_2.Text = My.Settings.Beschriftung_Tauperiode & vbCrLf & "Pi: " & FormatNumber(L1, 1) & vbCrLf & "Pe: " & FormatNumber(L2, 1) & vbCrLf & "Pc1: " & FormatNumber(L3, 1) & vbCrLf & "Pc2: " & FormatNumber(L3a, 1) & vbCrLf & "tc: " & FormatNumber((Bauteil.Tau_Dauer * 60 * 60), -1) & vbCrLf & "S_d,T: " & FormatNumber(Dunst_Winter, 2) & vbCrLf & "S_d,c1: " & FormatNumber(Summe_Winter_Dunst_Sd1, 2) & vbCrLf & "S_d,c2: " & FormatNumber(Summe_Winter_Dunst_Sd2, 2) & vbCrLf & "M_c1: " & FormatNumber(Tauperiode1, 5) & vbCrLf & "M_c2: " & FormatNumber(Tauperiode2, 5) & vbCrLf & "M_c: " & FormatNumber(Tauperiode3, 5) & vbCrLf & vbCrLf & My.Settings.Beschriftung_Verdunstungsperiode & vbCrLf & "Pi: " & FormatNumber(L4, 1) & vbCrLf & "Pe: " & FormatNumber(L5, 1) & vbCrLf & "Pc: " & FormatNumber(L6, 1) & vbCrLf & "gev1: " & FormatNumber(Verdunstungperiode1, 10) & vbCrLf & "gev2: " & FormatNumber(Verdunstungperiode1a, 10) & vbCrLf & "tev1: " & FormatNumber(A1, -1) & vbCrLf & "tev2: " & FormatNumber(A2, -1) & vbCrLf & "S_d,T: " & FormatNumber(Dunst_Winter, 2) & vbCrLf & "S_d,c1: " & FormatNumber(Summe_Winter_Dunst_Sd1, 2) & vbCrLf & "S_d,c2: " & FormatNumber(Summe_Winter_Dunst_Sd2, 2) & vbCrLf & "M_ev1: " & FormatNumber(Verdunstungperiode2, 5) & vbCrLf & "M_ev2: " & FormatNumber(Verdunstungperiode1b, 5) & vbCrLf & "M_ev: " & FormatNumber(Verdunstungperiode61, 5)
+                                Auswertung_Text_2.Text = My.Settings.Beschriftung_Tauperiode & vbCrLf & "Pi: " & FormatNumber(Druck_Pi_Tau, 1) & vbCrLf & "Pe: " & FormatNumber(Druck_Pe_Tau, 1) & vbCrLf & "Pc1: " & FormatNumber(Druck_Pc1_Tau, 1) & vbCrLf & "Pc2: " & FormatNumber(Druck_Pc2_Tau, 1) & vbCrLf & "tc: " & FormatNumber((Bauteil.Tau_Dauer * 60 * 60), -1) & vbCrLf & "S_d,T: " & FormatNumber(Dunst_Winter, 2) & vbCrLf & "S_d,c1: " & FormatNumber(Summe_Winter_Dunst_Sd1, 2) & vbCrLf & "S_d,c2: " & FormatNumber(Summe_Winter_Dunst_Sd2, 2) & vbCrLf & "M_c1: " & FormatNumber(Tauperiode1, 5) & vbCrLf & "M_c2: " & FormatNumber(Tauperiode2, 5) & vbCrLf & "M_c: " & FormatNumber(Tauperiode3, 5) & vbCrLf & vbCrLf & My.Settings.Beschriftung_Verdunstungsperiode & vbCrLf & "Pi: " & FormatNumber(Druck_Pi_Dunst, 1) & vbCrLf & "Pe: " & FormatNumber(Druck_Pe_Dunst, 1) & vbCrLf & "Pc: " & FormatNumber(Druck_Pc_Dunst, 1) & vbCrLf & "gev1: " & FormatNumber(Verdunstungperiode1, 10) & vbCrLf & "gev2: " & FormatNumber(Verdunstungperiode1a, 10) & vbCrLf & "tev1: " & FormatNumber(A1, -1) & vbCrLf & "tev2: " & FormatNumber(A2, -1) & vbCrLf & "S_d,T: " & FormatNumber(Dunst_Winter, 2) & vbCrLf & "S_d,c1: " & FormatNumber(Summe_Winter_Dunst_Sd1, 2) & vbCrLf & "S_d,c2: " & FormatNumber(Summe_Winter_Dunst_Sd2, 2) & vbCrLf & "M_ev1: " & FormatNumber(Verdunstungperiode2, 5) & vbCrLf & "M_ev2: " & FormatNumber(Verdunstungperiode1b, 5) & vbCrLf & "M_ev: " & FormatNumber(Verdunstungperiode61, 5)
                                 Ergebnis.Fall = My.Settings.Beschriftung_Fall_c
                                 Ergebnis.Tauwasser_m_W_T = Tauperiode3
                                 Ergebnis.Verdunstung_m_W_V = Verdunstungperiode61
@@ -1380,7 +1366,7 @@ Partial Public Class GlaserControl
             End If
 
             REM ----- Grafik aktualisieren... -----
-            Grafik_Dunst.Image = Tretcher
+            Grafik_Dunst.Image = myBitmap
 
         Catch ex As Exception
 

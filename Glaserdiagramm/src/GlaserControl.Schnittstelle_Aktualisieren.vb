@@ -424,16 +424,16 @@ Partial Public Class GlaserControl
         ' cleared.
         Tabelle_Berechnung_links.TextMatrix(2, 4) = ""
         Tabelle_Berechnung_links.TextMatrix(18, 4) = ""
-        ' The first TextMatrix index is the row. Rows 3 to 17 are layers 1 to 15, columns 1 to 6
-        ' are cleared, and column 0 keeps its labels.
-        For Spalte = 3 To 17
-            For Zeile = 1 To 6
-                Tabelle_Berechnung_links.TextMatrix(Spalte, Zeile) = ""
+        ' Rows 3 to 17 are layers 1 to 15, columns 1 to 6 are cleared, and column 0 keeps its
+        ' labels.
+        For Zeile = 3 To 17
+            For Spalte = 1 To 6
+                Tabelle_Berechnung_links.TextMatrix(Zeile, Spalte) = ""
             Next
         Next
-        For Spalte = 2 To 19
-            For Zeile = 0 To 2
-                Tabelle_Berechnung_rechts.TextMatrix(Spalte, Zeile) = ""
+        For Zeile = 2 To 19
+            For Spalte = 0 To 2
+                Tabelle_Berechnung_rechts.TextMatrix(Zeile, Spalte) = ""
             Next
         Next
     End Sub
