@@ -15,7 +15,7 @@ Partial Public Class Class_4108_6
             End Select
         End With
 
-        Dim Brutto As Single
+        Dim Dim_Qi As Single
 
         If DLL_Referenz_Anbau = False Then
             With DLL_Wohnbau
@@ -108,22 +108,22 @@ Partial Public Class Class_4108_6
             .Ergebnisse_Referenzgebaeude.MBV.HV.Jahr = Jahressumme(.Ergebnisse_Referenzgebaeude.MBV.HV)
             .Ergebnisse_Referenzgebaeude.QV = .Ergebnisse_Referenzgebaeude.MBV.HV.Jahr
 
-            ' Brutto holds the base for internal gains, 5 * ANutz, not a gross volume. Example:
-            ' ANutz 150 gives 750, which is then scaled by each month's Gewinnkonstante.
-            Brutto = 5 * .ANutz
+            ' Dim_Qi holds the base for internal gains, 5 * ANutz. Example: ANutz 150 gives 750,
+            ' which is then scaled by each month's Gewinnkonstante.
+            Dim_Qi = 5 * .ANutz
 
-            .Ergebnisse_Referenzgebaeude.MBV.QI.Januar = Brutto * Konstante.Klimazone.Gewinnkonstante.Januar
-            .Ergebnisse_Referenzgebaeude.MBV.QI.Februar = Brutto * Konstante.Klimazone.Gewinnkonstante.Februar
-            .Ergebnisse_Referenzgebaeude.MBV.QI.Maerz = Brutto * Konstante.Klimazone.Gewinnkonstante.Maerz
-            .Ergebnisse_Referenzgebaeude.MBV.QI.April = Brutto * Konstante.Klimazone.Gewinnkonstante.April
-            .Ergebnisse_Referenzgebaeude.MBV.QI.Mai = Brutto * Konstante.Klimazone.Gewinnkonstante.Mai
-            .Ergebnisse_Referenzgebaeude.MBV.QI.Juni = Brutto * Konstante.Klimazone.Gewinnkonstante.Juni
-            .Ergebnisse_Referenzgebaeude.MBV.QI.Juli = Brutto * Konstante.Klimazone.Gewinnkonstante.Juli
-            .Ergebnisse_Referenzgebaeude.MBV.QI.August = Brutto * Konstante.Klimazone.Gewinnkonstante.August
-            .Ergebnisse_Referenzgebaeude.MBV.QI.September = Brutto * Konstante.Klimazone.Gewinnkonstante.September
-            .Ergebnisse_Referenzgebaeude.MBV.QI.Oktober = Brutto * Konstante.Klimazone.Gewinnkonstante.Oktober
-            .Ergebnisse_Referenzgebaeude.MBV.QI.November = Brutto * Konstante.Klimazone.Gewinnkonstante.November
-            .Ergebnisse_Referenzgebaeude.MBV.QI.Dezember = Brutto * Konstante.Klimazone.Gewinnkonstante.Dezember
+            .Ergebnisse_Referenzgebaeude.MBV.QI.Januar = Dim_Qi * Konstante.Klimazone.Gewinnkonstante.Januar
+            .Ergebnisse_Referenzgebaeude.MBV.QI.Februar = Dim_Qi * Konstante.Klimazone.Gewinnkonstante.Februar
+            .Ergebnisse_Referenzgebaeude.MBV.QI.Maerz = Dim_Qi * Konstante.Klimazone.Gewinnkonstante.Maerz
+            .Ergebnisse_Referenzgebaeude.MBV.QI.April = Dim_Qi * Konstante.Klimazone.Gewinnkonstante.April
+            .Ergebnisse_Referenzgebaeude.MBV.QI.Mai = Dim_Qi * Konstante.Klimazone.Gewinnkonstante.Mai
+            .Ergebnisse_Referenzgebaeude.MBV.QI.Juni = Dim_Qi * Konstante.Klimazone.Gewinnkonstante.Juni
+            .Ergebnisse_Referenzgebaeude.MBV.QI.Juli = Dim_Qi * Konstante.Klimazone.Gewinnkonstante.Juli
+            .Ergebnisse_Referenzgebaeude.MBV.QI.August = Dim_Qi * Konstante.Klimazone.Gewinnkonstante.August
+            .Ergebnisse_Referenzgebaeude.MBV.QI.September = Dim_Qi * Konstante.Klimazone.Gewinnkonstante.September
+            .Ergebnisse_Referenzgebaeude.MBV.QI.Oktober = Dim_Qi * Konstante.Klimazone.Gewinnkonstante.Oktober
+            .Ergebnisse_Referenzgebaeude.MBV.QI.November = Dim_Qi * Konstante.Klimazone.Gewinnkonstante.November
+            .Ergebnisse_Referenzgebaeude.MBV.QI.Dezember = Dim_Qi * Konstante.Klimazone.Gewinnkonstante.Dezember
             .Ergebnisse_Referenzgebaeude.MBV.QI.Jahr = Jahressumme(.Ergebnisse_Referenzgebaeude.MBV.QI)
             .Ergebnisse_Referenzgebaeude.QI = .Ergebnisse_Referenzgebaeude.MBV.QI.Jahr
 
@@ -167,7 +167,6 @@ Partial Public Class Class_4108_6
         Dim Massenbezug As Single
         Dim Aktivierungskoeffizient As Single
         Dim Massezahl As Single
-        Dim Ausnutzungsgrad As Single
 
         With DLL_Wohnbau
 

@@ -42,8 +42,6 @@ Partial Public Class Class_4108_6
                     ' the previous one changes L_na, Gamma and Gamma_N together.
                     Ergebnisse_P_C_M_US = .Ergebnisse_Projekt.Gesamt_Fenster_FXUA + .Ergebnisse_Projekt.Gesamt_Dachfenster_FXUA + (.Gesamt_Fenster_Flaeche + .Gesamt_Dachfenster_Flaeche) * .Ergebnisse_Projekt.UWB_Wert
                     Ergebnisse_P_C_M_DS = Ergebnisse_P_HV + Ergebnisse_P_C_M_US
-                    Dim A_GF_WB As Single
-                    A_GF_WB = .Ergebnisse_Projekt.UWB_Wert * .Umfassungsflaeche
                     Dim Ergebnisse_H As Single
                     ' The total loss coefficient. Many steps below divide by it, so a zero total
                     ' gives infinite or undefined temperatures.
@@ -69,12 +67,10 @@ Partial Public Class Class_4108_6
                     ' steps below divide by it. It stays positive as long as Ergebnisse_P_C_M_DS
                     ' is greater than -C_iNa.
                     Gamma_N = C_iNa / (C_iNa + Ergebnisse_P_C_M_DS)
-                    Dim Unt_1 As Single
-                    ' Unt_1 is used as the time scale for both the exponential decay and the
-                    ' logarithm below. It is 0 whenever C_Wirk_pro_BV is 0.
-                    Unt_1 = Gamma * C_Wirk_pro_BV / (Gamma_N * Ergebnisse_H)
-                    Dim tau As Single
-                    tau = Gamma_N * (C_Wirk_pro_BV / (L_na + C_iNa))
+                    Dim Zeitkonstante_Tau As Single
+                    ' Zeitkonstante_Tau is used as the time scale for both the exponential decay
+                    ' and the logarithm below. It is 0 whenever C_Wirk_pro_BV is 0.
+                    Zeitkonstante_Tau = Gamma * C_Wirk_pro_BV / (Gamma_N * Ergebnisse_H)
                     Dim Ergebnisse_Gewinne As Single
                     ' This value does not depend on the month; the factor 31 is fixed and does not
                     ' come from t. So every month gets the same offset Ergebnisse_Gewinne /
@@ -282,20 +278,21 @@ Partial Public Class Class_4108_6
                     End With
                     Dim T_hF_min_st_j As New DLL_Structure.Class_Structure.VarErgebnisse
                     With T_hF_min_st_j
-                        ' The night-time difference decays by the factor Exp(-hours / Unt_1).
-                        ' Example: 7 hours with Unt_1 = 35 gives Exp(-0.2), about 0.819.
-                        .Januar = T_inat_min_j.Januar + Gamma_N * (T_h_min_j.Januar - T_ha_min_k_j.Januar) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Unt_1))
-                        .Februar = T_inat_min_j.Februar + Gamma_N * (T_h_min_j.Februar - T_ha_min_k_j.Februar) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Unt_1))
-                        .Maerz = T_inat_min_j.Maerz + Gamma_N * (T_h_min_j.Maerz - T_ha_min_k_j.Maerz) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Unt_1))
-                        .April = T_inat_min_j.April + Gamma_N * (T_h_min_j.April - T_ha_min_k_j.April) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Unt_1))
-                        .Mai = T_inat_min_j.Mai + Gamma_N * (T_h_min_j.Mai - T_ha_min_k_j.Mai) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Unt_1))
-                        .Juni = T_inat_min_j.Juni + Gamma_N * (T_h_min_j.Juni - T_ha_min_k_j.Juni) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Unt_1))
-                        .Juli = T_inat_min_j.Juli + Gamma_N * (T_h_min_j.Juli - T_ha_min_k_j.Juli) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Unt_1))
-                        .August = T_inat_min_j.August + Gamma_N * (T_h_min_j.August - T_ha_min_k_j.August) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Unt_1))
-                        .September = T_inat_min_j.September + Gamma_N * (T_h_min_j.September - T_ha_min_k_j.September) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Unt_1))
-                        .Oktober = T_inat_min_j.Oktober + Gamma_N * (T_h_min_j.Oktober - T_ha_min_k_j.Oktober) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Unt_1))
-                        .November = T_inat_min_j.November + Gamma_N * (T_h_min_j.November - T_ha_min_k_j.November) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Unt_1))
-                        .Dezember = T_inat_min_j.Dezember + Gamma_N * (T_h_min_j.Dezember - T_ha_min_k_j.Dezember) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Unt_1))
+                        ' The night-time difference decays by the factor Exp(-hours /
+                        ' Zeitkonstante_Tau). Example: 7 hours with Zeitkonstante_Tau = 35 gives
+                        ' Exp(-0.2), about 0.819.
+                        .Januar = T_inat_min_j.Januar + Gamma_N * (T_h_min_j.Januar - T_ha_min_k_j.Januar) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Zeitkonstante_Tau))
+                        .Februar = T_inat_min_j.Februar + Gamma_N * (T_h_min_j.Februar - T_ha_min_k_j.Februar) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Zeitkonstante_Tau))
+                        .Maerz = T_inat_min_j.Maerz + Gamma_N * (T_h_min_j.Maerz - T_ha_min_k_j.Maerz) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Zeitkonstante_Tau))
+                        .April = T_inat_min_j.April + Gamma_N * (T_h_min_j.April - T_ha_min_k_j.April) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Zeitkonstante_Tau))
+                        .Mai = T_inat_min_j.Mai + Gamma_N * (T_h_min_j.Mai - T_ha_min_k_j.Mai) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Zeitkonstante_Tau))
+                        .Juni = T_inat_min_j.Juni + Gamma_N * (T_h_min_j.Juni - T_ha_min_k_j.Juni) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Zeitkonstante_Tau))
+                        .Juli = T_inat_min_j.Juli + Gamma_N * (T_h_min_j.Juli - T_ha_min_k_j.Juli) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Zeitkonstante_Tau))
+                        .August = T_inat_min_j.August + Gamma_N * (T_h_min_j.August - T_ha_min_k_j.August) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Zeitkonstante_Tau))
+                        .September = T_inat_min_j.September + Gamma_N * (T_h_min_j.September - T_ha_min_k_j.September) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Zeitkonstante_Tau))
+                        .Oktober = T_inat_min_j.Oktober + Gamma_N * (T_h_min_j.Oktober - T_ha_min_k_j.Oktober) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Zeitkonstante_Tau))
+                        .November = T_inat_min_j.November + Gamma_N * (T_h_min_j.November - T_ha_min_k_j.November) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Zeitkonstante_Tau))
+                        .Dezember = T_inat_min_j.Dezember + Gamma_N * (T_h_min_j.Dezember - T_ha_min_k_j.Dezember) * System.Math.Exp(-(DLL_Wohnbau.Nachtabschaltung_Stunden / Zeitkonstante_Tau))
                     End With
                     ' This reverses the Gamma_N scaling from the previous step, so a Gamma_N of 0
                     ' gives infinite values here.
@@ -332,58 +329,58 @@ Partial Public Class Class_4108_6
                         .Dezember = T_ha_min_st_j.Dezember
                     End With
                     ' A log ratio below 1 gives a negative result, which is clamped to 0; this
-                    ' clamp assumes Unt_1 is positive. A zero ratio gives negative infinity, which
-                    ' the same clamp also turns into 0. Each month must be clamped before its
-                    ' value is tested in the T_h_a_min_IcU_j block.
+                    ' clamp assumes Zeitkonstante_Tau is positive. A zero ratio gives negative
+                    ' infinity, which the same clamp also turns into 0. Each month must be clamped
+                    ' before its value is tested in the T_h_a_min_IcU_j block.
                     Dim Dt_non_j As New DLL_Structure.Class_Structure.VarErgebnisse
                     With Dt_non_j
                         ' The denominator T_he_IgU - T_i is zero when the gains offset exactly
                         ' reaches the inside temperature.
-                        .Januar = Unt_1 * System.Math.Log(Gamma_N * (T_h_j.Januar - T_he_min_IgU_j.Januar) / (T_he_IgU_ohne_Umschalten_j.Januar - T_i_j.Januar))
+                        .Januar = Zeitkonstante_Tau * System.Math.Log(Gamma_N * (T_h_j.Januar - T_he_min_IgU_j.Januar) / (T_he_IgU_ohne_Umschalten_j.Januar - T_i_j.Januar))
                         If .Januar < 0 Then
                             .Januar = 0
                         End If
-                        .Februar = Unt_1 * System.Math.Log(Gamma_N * (T_h_j.Februar - T_he_min_IgU_j.Februar) / (T_he_IgU_ohne_Umschalten_j.Februar - T_i_j.Februar))
+                        .Februar = Zeitkonstante_Tau * System.Math.Log(Gamma_N * (T_h_j.Februar - T_he_min_IgU_j.Februar) / (T_he_IgU_ohne_Umschalten_j.Februar - T_i_j.Februar))
                         If .Februar < 0 Then
                             .Februar = 0
                         End If
-                        .Maerz = Unt_1 * System.Math.Log(Gamma_N * (T_h_j.Maerz - T_he_min_IgU_j.Maerz) / (T_he_IgU_ohne_Umschalten_j.Maerz - T_i_j.Maerz))
+                        .Maerz = Zeitkonstante_Tau * System.Math.Log(Gamma_N * (T_h_j.Maerz - T_he_min_IgU_j.Maerz) / (T_he_IgU_ohne_Umschalten_j.Maerz - T_i_j.Maerz))
                         If .Maerz < 0 Then
                             .Maerz = 0
                         End If
-                        .April = Unt_1 * System.Math.Log(Gamma_N * (T_h_j.April - T_he_min_IgU_j.April) / (T_he_IgU_ohne_Umschalten_j.April - T_i_j.April))
+                        .April = Zeitkonstante_Tau * System.Math.Log(Gamma_N * (T_h_j.April - T_he_min_IgU_j.April) / (T_he_IgU_ohne_Umschalten_j.April - T_i_j.April))
                         If .April < 0 Then
                             .April = 0
                         End If
-                        .Mai = Unt_1 * System.Math.Log(Gamma_N * (T_h_j.Mai - T_he_min_IgU_j.Mai) / (T_he_IgU_ohne_Umschalten_j.Mai - T_i_j.Mai))
+                        .Mai = Zeitkonstante_Tau * System.Math.Log(Gamma_N * (T_h_j.Mai - T_he_min_IgU_j.Mai) / (T_he_IgU_ohne_Umschalten_j.Mai - T_i_j.Mai))
                         If .Mai < 0 Then
                             .Mai = 0
                         End If
-                        .Juni = Unt_1 * System.Math.Log(Gamma_N * (T_h_j.Juni - T_he_min_IgU_j.Juni) / (T_he_IgU_ohne_Umschalten_j.Juni - T_i_j.Juni))
+                        .Juni = Zeitkonstante_Tau * System.Math.Log(Gamma_N * (T_h_j.Juni - T_he_min_IgU_j.Juni) / (T_he_IgU_ohne_Umschalten_j.Juni - T_i_j.Juni))
                         If .Juni < 0 Then
                             .Juni = 0
                         End If
-                        .Juli = Unt_1 * System.Math.Log(Gamma_N * (T_h_j.Juli - T_he_min_IgU_j.Juli) / (T_he_IgU_ohne_Umschalten_j.Juli - T_i_j.Juli))
+                        .Juli = Zeitkonstante_Tau * System.Math.Log(Gamma_N * (T_h_j.Juli - T_he_min_IgU_j.Juli) / (T_he_IgU_ohne_Umschalten_j.Juli - T_i_j.Juli))
                         If .Juli < 0 Then
                             .Juli = 0
                         End If
-                        .August = Unt_1 * System.Math.Log(Gamma_N * (T_h_j.August - T_he_min_IgU_j.August) / (T_he_IgU_ohne_Umschalten_j.August - T_i_j.August))
+                        .August = Zeitkonstante_Tau * System.Math.Log(Gamma_N * (T_h_j.August - T_he_min_IgU_j.August) / (T_he_IgU_ohne_Umschalten_j.August - T_i_j.August))
                         If .August < 0 Then
                             .August = 0
                         End If
-                        .September = Unt_1 * System.Math.Log(Gamma_N * (T_h_j.September - T_he_min_IgU_j.September) / (T_he_IgU_ohne_Umschalten_j.September - T_i_j.September))
+                        .September = Zeitkonstante_Tau * System.Math.Log(Gamma_N * (T_h_j.September - T_he_min_IgU_j.September) / (T_he_IgU_ohne_Umschalten_j.September - T_i_j.September))
                         If .September < 0 Then
                             .September = 0
                         End If
-                        .Oktober = Unt_1 * System.Math.Log(Gamma_N * (T_h_j.Oktober - T_he_min_IgU_j.Oktober) / (T_he_IgU_ohne_Umschalten_j.Oktober - T_i_j.Oktober))
+                        .Oktober = Zeitkonstante_Tau * System.Math.Log(Gamma_N * (T_h_j.Oktober - T_he_min_IgU_j.Oktober) / (T_he_IgU_ohne_Umschalten_j.Oktober - T_i_j.Oktober))
                         If .Oktober < 0 Then
                             .Oktober = 0
                         End If
-                        .November = Unt_1 * System.Math.Log(Gamma_N * (T_h_j.November - T_he_min_IgU_j.November) / (T_he_IgU_ohne_Umschalten_j.November - T_i_j.November))
+                        .November = Zeitkonstante_Tau * System.Math.Log(Gamma_N * (T_h_j.November - T_he_min_IgU_j.November) / (T_he_IgU_ohne_Umschalten_j.November - T_i_j.November))
                         If .November < 0 Then
                             .November = 0
                         End If
-                        .Dezember = Unt_1 * System.Math.Log(Gamma_N * (T_h_j.Dezember - T_he_min_IgU_j.Dezember) / (T_he_IgU_ohne_Umschalten_j.Dezember - T_i_j.Dezember))
+                        .Dezember = Zeitkonstante_Tau * System.Math.Log(Gamma_N * (T_h_j.Dezember - T_he_min_IgU_j.Dezember) / (T_he_IgU_ohne_Umschalten_j.Dezember - T_i_j.Dezember))
                         If .Dezember < 0 Then
                             .Dezember = 0
                         End If

@@ -58,7 +58,6 @@ Partial Public Class Class_4108_6
                     ' Because HV is part of both sums, SummeHVUBHFXUA − SummeHTFXUA is exactly
                     ' SummeQVFXUA, and FXUA below relies on that.
                     Dim SummeHTFXUA As Single = SummeHVFXUA + SummeQFFXUA
-                    Dim SummeHVUBH As Single = .Ergebnisse_Referenzgebaeude.UWB_Wert * .Umfassungsflaeche
 
                     ' HV+UBH (Gleichung C.1)
                     Dim SummeHVUBHFXUA As Single = SummeQVFXUA + SummeQFFXUA + SummeHVFXUA
@@ -77,7 +76,6 @@ Partial Public Class Class_4108_6
                     ' Taufheiz. It must therefore be in the same time unit as those hours. A zero
                     ' CWirk_Zeitraum makes Tau zero.
                     Dim Zeitkonstante_Tau As Single = f_sink * CWirk_Zeitraum / (f_source * SummeHVUBHFXUA)
-                    Dim Zeitkonstante_Tau_Masse As Single = f_source * (CWirk_Zeitraum / (FXUA + mHtr))
 
                     ' Maximale Heizleistung beim Wiederaufheizen
                     Dim Phi_Heiz_Max As Single = 1.5 * (SummeQVFXUA + SummeQFFXUA + 0.34 * .Ergebnisse_Referenzgebaeude.MBV.Luftvolumen * 0.5 * .Bruttovolumen) * 31
@@ -581,21 +579,18 @@ Partial Public Class Class_4108_6
         ' Eta starts at 0 and stays 0 when no branch matches. That happens for a NaN Gamma, since
         ' every comparison with NaN is false.
         Dim Eta As Single
-        Dim Temp_Gamma As Single
-
-        Temp_Gamma = Gamma
 
         ' The utilisation factor depends on Gamma and Numerischer_Parameter. A negative Gamma
         ' gives 0. Gamma exactly 1 uses the limit a / (a + 1), because the general formula is 0 /
         ' 0 there. Every other Gamma uses (1 − Gamma^a) / (1 − Gamma^(a+1)). Example: Gamma 0.5
         ' and parameter 2 give 0.75 / 0.875 ≈ 0.857. Gamma 1 with parameter 2 gives 2/3.
-        If Temp_Gamma < 0 Then
+        If Gamma < 0 Then
             Eta = 0
-        ElseIf Temp_Gamma = 1 Then
+        ElseIf Gamma = 1 Then
             ' The comparison is exact on Single, so values just off 1 go through the general
             ' formula below.
             Eta = Numerischer_Parameter / (Numerischer_Parameter + 1)
-        ElseIf (Temp_Gamma >= 0 And Temp_Gamma <= 1) Or Temp_Gamma > 1 Then
+        ElseIf (Gamma >= 0 And Gamma <= 1) Or Gamma > 1 Then
             ' The condition covers every Gamma ≥ 0, so it acts as the else case. Math.Pow works in
             ' Double, and the result is narrowed to Single.
             Eta = (1 - Math.Pow((Gamma), Numerischer_Parameter)) / (1 - Math.Pow((Gamma), (Numerischer_Parameter + 1)))

@@ -270,7 +270,6 @@ Partial Public Class Class_4108_6
 
                     'Qsi Wärmegewinn durch einfallendes Licht
 
-                    'geänderte Berechnung  AP013
                     Dim Anrechenbare_Bodenflaeche As Single = 0.0
                     ' Floor area that receives light is collected from the floor slab entries of
                     ' this sunroom. Only slabs with usage type 6 count, each at 80 % of its area,

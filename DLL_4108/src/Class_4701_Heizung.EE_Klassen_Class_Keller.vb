@@ -174,8 +174,8 @@ Public Class Class_Keller
     Sub Berechnung()
 
         'Variablendeklaration
-        Dim UmfangzuFlaeche, Kehrwert_of_UWert As Single
-        Dim FX_mindestwärmeschutz As Single
+        Dim UmfangzuFlaeche, Schichtwiderstand As Single
+        Dim UWert_Soll As Single
 
         With DLL_Bauteil
 
@@ -258,7 +258,7 @@ Public Class Class_Keller
                             UmfangzuFlaeche = .Bodenplattenmass_Flaeche / (0.5 * .Bodenplattenmass_Umfang)
                             ' Layer resistance without surface resistances, e.g. 1 / 0.5 - 0.17 -
                             ' 0.17 = 1.66, which is above 1.
-                            Kehrwert_of_UWert = (1 / .UWert) - .RSI - .RSE
+                            Schichtwiderstand = (1 / .UWert) - .RSI - .RSE
 
                             .FX = 0
 
@@ -268,21 +268,21 @@ Public Class Class_Keller
                                 Case 0
                                     Select Case UmfangzuFlaeche
                                         Case Is < 5
-                                            Select Case Kehrwert_of_UWert
+                                            Select Case Schichtwiderstand
                                                 Case Is <= 1
                                                     .FX = 0.4
                                                 Case Is > 1
                                                     .FX = 0.6
                                             End Select
                                         Case 5 To 10
-                                            Select Case Kehrwert_of_UWert
+                                            Select Case Schichtwiderstand
                                                 Case Is <= 1
                                                     .FX = 0.4
                                                 Case Is > 1
                                                     .FX = 0.6
                                             End Select
                                         Case Is > 10
-                                            Select Case Kehrwert_of_UWert
+                                            Select Case Schichtwiderstand
                                                 Case Is <= 1
                                                     .FX = 0.4
                                                 Case Is > 1
@@ -366,19 +366,19 @@ Public Class Class_Keller
                         .Bauteilverfahren_UWert_Soll = "-"
                         .Bauteilverfahren_Bewertung = "-"
                     Case Is = 51, 52, 54
-                        FX_mindestwärmeschutz = 0.3
+                        UWert_Soll = 0.3
                         .Bauteilverfahren_UWert_Ist = FormatNumber(.UWert, 2, , , ).ToString
-                        .Bauteilverfahren_UWert_Soll = FormatNumber(FX_mindestwärmeschutz, 2, , , ).ToString
-                        If .UWert <= FX_mindestwärmeschutz Then
+                        .Bauteilverfahren_UWert_Soll = FormatNumber(UWert_Soll, 2, , , ).ToString
+                        If .UWert <= UWert_Soll Then
                             .Bauteilverfahren_Bewertung = "erfüllt"
                         Else
                             .Bauteilverfahren_Bewertung = "nicht erfüllt"
                         End If
                     Case 53
-                        FX_mindestwärmeschutz = 0.5
+                        UWert_Soll = 0.5
                         .Bauteilverfahren_UWert_Ist = FormatNumber(.UWert, 2, , , ).ToString
-                        .Bauteilverfahren_UWert_Soll = FormatNumber(FX_mindestwärmeschutz, 2, , , ).ToString
-                        If .UWert <= FX_mindestwärmeschutz Then
+                        .Bauteilverfahren_UWert_Soll = FormatNumber(UWert_Soll, 2, , , ).ToString
+                        If .UWert <= UWert_Soll Then
                             .Bauteilverfahren_Bewertung = "erfüllt"
                         Else
                             .Bauteilverfahren_Bewertung = "nicht erfüllt"

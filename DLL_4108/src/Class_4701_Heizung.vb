@@ -21,7 +21,6 @@ Partial Public Class Class_4701_Heizung
     ''' the nearest Integer, ties to even, on each use.
     ''' </summary>
     Public Sub Berechnung(Anlagennummer As Single)
-        Dim Bilanz As Boolean = True
         Dim Ergebnisse As New Class_Structure.VarWohnbauErgebnisse
         ReDim Ergebnisse.Q_H(200)
         Dim Heizung As Class_Structure.Var4701Heizung
@@ -224,7 +223,6 @@ Partial Public Class Class_4701_Heizung
     ''' </summary>
     Public Function Berechnung_q_h_ce(Heizung As Class_Structure.Var4701Heizung, Ergebnisse As Class_Structure.VarWohnbauErgebnisse, Anlagennummer As Single) As Class_Structure.VarWohnbauErgebnisse
 
-        Dim Nutzflaeche As Single = Ergebnisse.Q_H(Anlagennummer).Nutzflaeche
         Try
             Select Case Heizung.q_h_ce_verfahren
                 Case 0, 1, 2

@@ -100,7 +100,7 @@ Partial Public Class Class_4701_Warmwasser
 
 #End Region
 
-#Region "Logarithmische Berechnugn"
+#Region "Logarithmische Berechnung"
     ''' <summary>
     ''' With no As clause, the result is an Object that holds a Double.
     ''' </summary>

@@ -11,7 +11,7 @@ Partial Public Class Class_4701_Warmwasser
 
         'Variable Definition
         '-----------------------------------------------------------------------
-        Dim A_c As Single = Ergebnisse.Q_W(Anlagennummer).Nutzflaeche
+        Dim AN As Single = Ergebnisse.Q_W(Anlagennummer).Nutzflaeche
 
         'Berechnung
         '-----------------------------------------------------------------------
@@ -19,16 +19,16 @@ Partial Public Class Class_4701_Warmwasser
             ' The solar branch runs only when the second generator flag is 1 and the floor area is
             ' positive. Otherwise the four outputs are reset to 0. All other Q_W fields from an
             ' earlier run stay as they were.
-            If Warmwasser.q_tw_g_Erzeuger_2 = 1 And A_c > 0 Then
+            If Warmwasser.q_tw_g_Erzeuger_2 = 1 And AN > 0 Then
 
                 ' Table 68 default parameters by collector type. A type other than 0 or 1 sets
-                ' nothing, so the previous area and coefficients remain. Example: A_c = 100 gives
+                ' nothing, so the previous area and coefficients remain. Example: AN = 100 gives
                 ' 100 ^ 0.8 ≈ 39.81, so the area is ≈ 3.58 for tube collectors and ≈ 2.63 for flat
                 ' collectors.
                 Select Case Warmwasser.q_tw_g_Erz_2_Kollektortyp
                     Case 0 'Röhrenkollektoren:
 
-                        Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Kollektorflaeche = 0.09 * A_c ^ 0.8              'Tabelle 68
+                        Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Kollektorflaeche = 0.09 * AN ^ 0.8              'Tabelle 68
 
                         Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Konversionsfaktor = 0.77                           'Tabelle 68
                         Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Koeffizient_k1 = 3.5                                'Tabelle 68
@@ -38,7 +38,7 @@ Partial Public Class Class_4701_Warmwasser
 
                     Case 1 'Flachkollektoren:
 
-                        Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Kollektorflaeche = 0.066 * A_c ^ 0.8              'Tabelle 68
+                        Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Kollektorflaeche = 0.066 * AN ^ 0.8              'Tabelle 68
 
                         Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Konversionsfaktor = 0.71                           'Tabelle 68
                         Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Koeffizient_k1 = 1                                 'Tabelle 68
@@ -256,11 +256,11 @@ Partial Public Class Class_4701_Warmwasser
 
                 Select Case Warmwasser.q_tw_g_Erz_2_Art
                     Case 0 '	Kollektor mit integriertem Solarkreis und Speicher
-                        ' Computed before the zero-demand check further down. If q_TW_Outg * A_c
+                        ' Computed before the zero-demand check further down. If q_TW_Outg * AN
                         ' is 0, the ratio is infinite and fslr is not a finite number.
-                        Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fslr = -2.73 - 0.6 * Math.Log(Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Kollektorflaeche / (Ergebnisse.Q_W(Anlagennummer).q_TW_Outg * A_c))     'Gl 84
+                        Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fslr = -2.73 - 0.6 * Math.Log(Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Kollektorflaeche / (Ergebnisse.Q_W(Anlagennummer).q_TW_Outg * AN))     'Gl 84
                     Case 1 'Kollektor mit integriertem Solarkreis und ohne Speicher
-                        Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fslr = -2.9 - 0.6 * Math.Log(Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Kollektorflaeche / (Ergebnisse.Q_W(Anlagennummer).q_TW_Outg * A_c))       'Gl 85
+                        Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fslr = -2.9 - 0.6 * Math.Log(Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Kollektorflaeche / (Ergebnisse.Q_W(Anlagennummer).q_TW_Outg * AN))       'Gl 85
                 End Select
 
                 ' Pipe length correction. Example: 40 m gives 1.037 - 0.00185 * 40 = 0.963.
@@ -272,10 +272,10 @@ Partial Public Class Class_4701_Warmwasser
                     Select Case Warmwasser.q_tw_g_Erz_2_Art
                         Case 0 '	Kollektor mit integriertem Solarkreis und Speicher
                             ' Both formulas use the storage volume relative to demand (q_TW_Outg *
-                            ' A_c). A zero demand makes this ratio infinite.
-                            Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fSVsol = 0.8 + 5.305 * (Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Volumen_Solarspeicher / (Ergebnisse.Q_W(Anlagennummer).q_TW_Outg * A_c)) - 27.02 * ((Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Volumen_Solarspeicher / (Ergebnisse.Q_W(Anlagennummer).q_TW_Outg * A_c)) ^ 2)       'Gl 89
+                            ' AN). A zero demand makes this ratio infinite.
+                            Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fSVsol = 0.8 + 5.305 * (Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Volumen_Solarspeicher / (Ergebnisse.Q_W(Anlagennummer).q_TW_Outg * AN)) - 27.02 * ((Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Volumen_Solarspeicher / (Ergebnisse.Q_W(Anlagennummer).q_TW_Outg * AN)) ^ 2)       'Gl 89
                         Case 1 '	Kollektor mit integriertem Solarkreis und ohne Speicher
-                            Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fSVsol = 1.207 * ((Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Volumen_Solarspeicher / (Ergebnisse.Q_W(Anlagennummer).q_TW_Outg * A_c)) ^ 0.07)            'Gl 90
+                            Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fSVsol = 1.207 * ((Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Volumen_Solarspeicher / (Ergebnisse.Q_W(Anlagennummer).q_TW_Outg * AN)) ^ 0.07)            'Gl 90
                     End Select
                 Else
                     Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fSVsol = 0
@@ -284,14 +284,14 @@ Partial Public Class Class_4701_Warmwasser
 
                 ' Example: a ratio of main storage volume to demand of 0.1 gives 1.12 - 0.236 =
                 ' 0.884.
-                Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fSVaux = 1.12 - 2.36 * (Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Volumen_Hauptspeicher / (Ergebnisse.Q_W(Anlagennummer).q_TW_Outg * A_c))                'Gl 91
+                Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fSVaux = 1.12 - 2.36 * (Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Volumen_Hauptspeicher / (Ergebnisse.Q_W(Anlagennummer).q_TW_Outg * AN))                'Gl 91
                 Select Case Warmwasser.q_tw_g_Erz_2_Art
                     Case 0 '	Kollektor mit integriertem Solarkreis und Speicher
                         ' Zero main storage volume would divide by zero. In that case fSloss is 0
                         ' and the error flag is set. This applies only to Art 0; Art 1 always uses
                         ' 1.
                         If Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Volumen_Hauptspeicher <> 0 Then
-                            Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fSloss = 1.22 - 0.464 * Math.Sqrt(Ergebnisse.Q_W(Anlagennummer).q_TW_Outg * A_c) * (Ergebnisse.Q_W(Anlagennummer).q_tw_s_q_B_S / Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Volumen_Hauptspeicher)        'Gl 92
+                            Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fSloss = 1.22 - 0.464 * Math.Sqrt(Ergebnisse.Q_W(Anlagennummer).q_TW_Outg * AN) * (Ergebnisse.Q_W(Anlagennummer).q_tw_s_q_B_S / Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Volumen_Hauptspeicher)        'Gl 92
                         Else
                             Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fSloss = 0
                             Ergebnisse.Q_W(Anlagennummer).Fehler_q_TW_g_sol = True
@@ -314,7 +314,7 @@ Partial Public Class Class_4701_Warmwasser
                         Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fSan = 1
                 End Select
 
-                ' Gl 83: the collector yield product plus the storage term q_TW_s * A_c * fSv *
+                ' Gl 83: the collector yield product plus the storage term q_TW_s * AN * fSv *
                 ' fSt * fSan. A zero in any solar factor (fNA, fSVsol, fSloss) cancels only the
                 ' first term, not the storage term.
                 Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Q_TW_SOL = Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Qsys *
@@ -324,16 +324,16 @@ Partial Public Class Class_4701_Warmwasser
                     Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fSVsol *
                     Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fSVaux *
                     Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fSloss +
-                    Ergebnisse.Q_W(Anlagennummer).q_TW_s * A_c *
+                    Ergebnisse.Q_W(Anlagennummer).q_TW_s * AN *
                     Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fSv *
                     Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fSt *
                     Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_fSan                                                                                                                                                             'Gl 83
                 'Ergebnis bestimmen
 
-                If Not (Ergebnisse.Q_W(Anlagennummer).q_TW_Outg * A_c) = 0 Then
+                If Not (Ergebnisse.Q_W(Anlagennummer).q_TW_Outg * AN) = 0 Then
                     ' Solar share is yield divided by demand. A negative result is turned
                     ' positive, so the sign of Q_TW_SOL is lost here.
-                    Ergebnisse.Q_W(Anlagennummer).Anteil_TW_g_2 = Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Q_TW_SOL / (Ergebnisse.Q_W(Anlagennummer).q_TW_Outg * A_c)
+                    Ergebnisse.Q_W(Anlagennummer).Anteil_TW_g_2 = Ergebnisse.Q_W(Anlagennummer).q_tw_g_Erz_2_Q_TW_SOL / (Ergebnisse.Q_W(Anlagennummer).q_TW_Outg * AN)
 
                     If Ergebnisse.Q_W(Anlagennummer).Anteil_TW_g_2 < 0 Then
                         Ergebnisse.Q_W(Anlagennummer).Anteil_TW_g_2 = Ergebnisse.Q_W(Anlagennummer).Anteil_TW_g_2 * (-1)
@@ -347,11 +347,11 @@ Partial Public Class Class_4701_Warmwasser
                 Ergebnisse.Q_W(Anlagennummer).e_TW_g_2 = 0
 
                 'Bestimmung des Wärmeengpasses des Trinkwasserspeichers
-                If Not (1000 * A_c * Ergebnisse.Q_W(Anlagennummer).Anteil_TW_g_2) = 0 Then
-                    ' Storage heat bottleneck. Example: A_c = 100 and share 0.5 give (30 + 5) *
+                If Not (1000 * AN * Ergebnisse.Q_W(Anlagennummer).Anteil_TW_g_2) = 0 Then
+                    ' Storage heat bottleneck. Example: AN = 100 and share 0.5 give (30 + 5) *
                     ' 1750 / (1000 * 100 * 0.5) = 61250 / 50000 = 1.225. A share of exactly 0
                     ' yields 0 instead of dividing.
-                    Ergebnisse.Q_W(Anlagennummer).q_TW_g_HE_2 = ((30 + 0.05 * A_c) * 1750) / (1000 * A_c * Ergebnisse.Q_W(Anlagennummer).Anteil_TW_g_2)
+                    Ergebnisse.Q_W(Anlagennummer).q_TW_g_HE_2 = ((30 + 0.05 * AN) * 1750) / (1000 * AN * Ergebnisse.Q_W(Anlagennummer).Anteil_TW_g_2)
                 Else
                     Ergebnisse.Q_W(Anlagennummer).q_TW_g_HE_2 = 0
                 End If

@@ -14,7 +14,6 @@ Partial Public Class Class_4701_Warmwasser
     Function Berechnung_q_TW_d(Warmwasser As Var4701Warmwasser, ByVal Ergebnisse As VarWohnbauErgebnisse, Anlagennummer As Single) As VarWohnbauErgebnisse
 
 
-        Dim Eingabe As Single
         Dim Nutzfläche As Single
         ' These loss totals start at zero on every call. If q_tw_d_Zirkulation is neither 0 nor 1,
         ' the loss Select below sets none of them and leaves q_TW_d as it was. The heat credit is
@@ -37,10 +36,9 @@ Partial Public Class Class_4701_Warmwasser
 
 
             ''''''''''''''''''''''' Auswahl Verfahren oder pauschal
-            Eingabe = Warmwasser.q_tw_d_verfahren
-            ' Eingabe is a Single and Select Case compares it exactly, so only the whole values 0
-            ' to 3 select a method.
-            Select Case Eingabe
+            ' q_tw_d_verfahren is a Single and Select Case compares it exactly, so only the whole
+            ' values 0 to 3 select a method.
+            Select Case Warmwasser.q_tw_d_verfahren
 
                 ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''' Norm
                 Case 0

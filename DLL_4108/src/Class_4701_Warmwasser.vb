@@ -20,7 +20,6 @@ Partial Public Class Class_4701_Warmwasser
     ''' </summary>
     Public Sub Berechnung(Anlagennummer As Single, Referenzanlagennummer As Single)
         Dim Warmwasser_Daten As New DLL_Structure.Class_Structure.Var4701Warmwasser
-        Dim Zuluft_Temp As Boolean = True
 
         Dim Ergebnis_Temp As New DLL_Structure.Class_Structure.VarWohnbauErgebnisse
 
@@ -40,10 +39,9 @@ Partial Public Class Class_4701_Warmwasser
                             .Warmwasser_Referenzgebaeude(Referenzanlagennummer).q_tw_g_Erz_2_Art = 0
                         End If
                         Warmwasser_Daten = .Warmwasser_Referenzgebaeude(Referenzanlagennummer)
-                    ' Zuluft_Temp is always True here, so this case is the reference
-                    ' extension. It uses the project's own hot-water system data under the
-                    ' project index, not the reference index.
-                    Case Zuluft_Temp
+                    ' This case is the reference extension. It uses the project's own
+                    ' hot-water system data under the project index, not the reference index.
+                    Case True
                         Warmwasser_Daten = .Warmwasser(Anlagennummer)
                 End Select
             End If
@@ -278,8 +276,6 @@ Partial Public Class Class_4701_Warmwasser
     ''' updated results.
     ''' </summary>
     Public Function Berechnung_q_TW_ce(Warmwasser As DLL_Structure.Class_Structure.Var4701Warmwasser, Ergebnisse As DLL_Structure.Class_Structure.VarWohnbauErgebnisse, Anlagennummer As Single) As DLL_Structure.Class_Structure.VarWohnbauErgebnisse
-
-        Dim Nutzflaeche_Temp As Single = Ergebnisse.Q_W(Anlagennummer).Nutzflaeche
 
         Try
 

@@ -184,7 +184,6 @@ Public Class Class_Abseite
 
     End Sub
     Public Sub Berechnung()
-        Dim UA_Ursprung As Single
         '---------------------------------------------------------------------------------------------
 
         With DLL_Bauteil

@@ -659,7 +659,7 @@ Public Class Class_Dachfenster
             End Select
 
             Dim X, Y As Single
-            Dim Solar_Grundwert_2, Solar_Sued_2 As VarErgebnisse
+            Dim Solar_Grundwert_2, Solar_Endwert_2 As VarErgebnisse
 
             ' The four bands are contiguous and cover 0 to 90 degrees inclusive, with each
             ' boundary belonging to the lower band. Neigung must lie in that range for a band to
@@ -668,28 +668,28 @@ Public Class Class_Dachfenster
                 X = 30
                 Y = 0
                 Solar_Grundwert_2 = SOLAR_WERTE.Solar_0
-                Solar_Sued_2 = SOLAR_WERTE.Solar_30
+                Solar_Endwert_2 = SOLAR_WERTE.Solar_30
             End If
 
             If Neigung > 30 And Neigung <= 45 Then
                 X = 15
                 Y = 30
                 Solar_Grundwert_2 = SOLAR_WERTE.Solar_30
-                Solar_Sued_2 = SOLAR_WERTE.Solar_45
+                Solar_Endwert_2 = SOLAR_WERTE.Solar_45
             End If
 
             If Neigung > 45 And Neigung <= 60 Then
                 X = 15
                 Y = 45
                 Solar_Grundwert_2 = SOLAR_WERTE.Solar_45
-                Solar_Sued_2 = SOLAR_WERTE.Solar_60
+                Solar_Endwert_2 = SOLAR_WERTE.Solar_60
             End If
 
             If Neigung > 60 And Neigung <= 90 Then
                 X = 30
                 Y = 60
                 Solar_Grundwert_2 = SOLAR_WERTE.Solar_60
-                Solar_Sued_2 = SOLAR_WERTE.Solar_90
+                Solar_Endwert_2 = SOLAR_WERTE.Solar_90
             End If
 
 
@@ -697,18 +697,18 @@ Public Class Class_Dachfenster
             ' band width and Y as its lower tilt. Example: Neigung 40 gives X 15 and Y 30, so
             ' January = Solar_30 − (Solar_30 − Solar_45) / 15 × 10, two thirds of the way towards
             ' Solar_45.
-            Solar_Neigung.Januar = Solar_Grundwert_2.Januar - (((Solar_Grundwert_2.Januar - Solar_Sued_2.Januar) / X) * (Neigung - Y))
-            Solar_Neigung.Februar = Solar_Grundwert_2.Februar - (((Solar_Grundwert_2.Februar - Solar_Sued_2.Februar) / X) * (Neigung - Y))
-            Solar_Neigung.Maerz = Solar_Grundwert_2.Maerz - (((Solar_Grundwert_2.Maerz - Solar_Sued_2.Maerz) / X) * (Neigung - Y))
-            Solar_Neigung.April = Solar_Grundwert_2.April - (((Solar_Grundwert_2.April - Solar_Sued_2.April) / X) * (Neigung - Y))
-            Solar_Neigung.Mai = Solar_Grundwert_2.Mai - (((Solar_Grundwert_2.Mai - Solar_Sued_2.Mai) / X) * (Neigung - Y))
-            Solar_Neigung.Juni = Solar_Grundwert_2.Juni - (((Solar_Grundwert_2.Juni - Solar_Sued_2.Juni) / X) * (Neigung - Y))
-            Solar_Neigung.Juli = Solar_Grundwert_2.Juli - (((Solar_Grundwert_2.Juli - Solar_Sued_2.Juli) / X) * (Neigung - Y))
-            Solar_Neigung.August = Solar_Grundwert_2.August - (((Solar_Grundwert_2.August - Solar_Sued_2.August) / X) * (Neigung - Y))
-            Solar_Neigung.September = Solar_Grundwert_2.September - (((Solar_Grundwert_2.September - Solar_Sued_2.September) / X) * (Neigung - Y))
-            Solar_Neigung.Oktober = Solar_Grundwert_2.Oktober - (((Solar_Grundwert_2.Oktober - Solar_Sued_2.Oktober) / X) * (Neigung - Y))
-            Solar_Neigung.November = Solar_Grundwert_2.November - (((Solar_Grundwert_2.November - Solar_Sued_2.November) / X) * (Neigung - Y))
-            Solar_Neigung.Dezember = Solar_Grundwert_2.Dezember - (((Solar_Grundwert_2.Dezember - Solar_Sued_2.Dezember) / X) * (Neigung - Y))
+            Solar_Neigung.Januar = Solar_Grundwert_2.Januar - (((Solar_Grundwert_2.Januar - Solar_Endwert_2.Januar) / X) * (Neigung - Y))
+            Solar_Neigung.Februar = Solar_Grundwert_2.Februar - (((Solar_Grundwert_2.Februar - Solar_Endwert_2.Februar) / X) * (Neigung - Y))
+            Solar_Neigung.Maerz = Solar_Grundwert_2.Maerz - (((Solar_Grundwert_2.Maerz - Solar_Endwert_2.Maerz) / X) * (Neigung - Y))
+            Solar_Neigung.April = Solar_Grundwert_2.April - (((Solar_Grundwert_2.April - Solar_Endwert_2.April) / X) * (Neigung - Y))
+            Solar_Neigung.Mai = Solar_Grundwert_2.Mai - (((Solar_Grundwert_2.Mai - Solar_Endwert_2.Mai) / X) * (Neigung - Y))
+            Solar_Neigung.Juni = Solar_Grundwert_2.Juni - (((Solar_Grundwert_2.Juni - Solar_Endwert_2.Juni) / X) * (Neigung - Y))
+            Solar_Neigung.Juli = Solar_Grundwert_2.Juli - (((Solar_Grundwert_2.Juli - Solar_Endwert_2.Juli) / X) * (Neigung - Y))
+            Solar_Neigung.August = Solar_Grundwert_2.August - (((Solar_Grundwert_2.August - Solar_Endwert_2.August) / X) * (Neigung - Y))
+            Solar_Neigung.September = Solar_Grundwert_2.September - (((Solar_Grundwert_2.September - Solar_Endwert_2.September) / X) * (Neigung - Y))
+            Solar_Neigung.Oktober = Solar_Grundwert_2.Oktober - (((Solar_Grundwert_2.Oktober - Solar_Endwert_2.Oktober) / X) * (Neigung - Y))
+            Solar_Neigung.November = Solar_Grundwert_2.November - (((Solar_Grundwert_2.November - Solar_Endwert_2.November) / X) * (Neigung - Y))
+            Solar_Neigung.Dezember = Solar_Grundwert_2.Dezember - (((Solar_Grundwert_2.Dezember - Solar_Endwert_2.Dezember) / X) * (Neigung - Y))
 
             Dim Solar As VarErgebnisse
             ' Each month's factor equals days × 24 / 1000, so 31 days give 0.744 and 30 days give

@@ -83,7 +83,7 @@ Public Class Class_Sohle
 
                 'Fx-Faktor
                 Dim Flaechenverhaeltnis As Single
-                Dim Waermedurchgangskoeffizient As Single
+                Dim Schichtwiderstand As Single
                 ' Any method value other than 0, 1 or 2 leaves FX at the 0 set in the reset block.
                 Select Case DLL_Berechnungsverfahren
                     Case 0
@@ -94,7 +94,7 @@ Public Class Class_Sohle
                             Flaechenverhaeltnis = .Bodenplattenmass_Flaeche / (0.5 * .Bodenplattenmass_Umfang)
                             ' This is the resistance of the layers alone. For example, U 0.35
                             ' gives 2.857 - 0.17 - 0 = 2.69, which selects the column above 1.
-                            Waermedurchgangskoeffizient = (1 / .UWert) - .RSI - .RSE
+                            Schichtwiderstand = (1 / .UWert) - .RSI - .RSE
                             .FX = 0
                             Select Case .Nutzungsart
                                 Case 0
@@ -102,21 +102,21 @@ Public Class Class_Sohle
                                     ' every Single value lands in exactly one row.
                                     Select Case Flaechenverhaeltnis
                                         Case Is < 5
-                                            Select Case Waermedurchgangskoeffizient
+                                            Select Case Schichtwiderstand
                                                 Case Is <= 1
                                                     .FX = 0.45
                                                 Case Is > 1
                                                     .FX = 0.6
                                             End Select
                                         Case 5 To 10
-                                            Select Case Waermedurchgangskoeffizient
+                                            Select Case Schichtwiderstand
                                                 Case Is <= 1
                                                     .FX = 0.4
                                                 Case Is > 1
                                                     .FX = 0.5
                                             End Select
                                         Case Is > 10
-                                            Select Case Waermedurchgangskoeffizient
+                                            Select Case Schichtwiderstand
                                                 Case Is <= 1
                                                     .FX = 0.25
                                                 Case Is > 1
@@ -144,21 +144,21 @@ Public Class Class_Sohle
                                 Case 3
                                     Select Case Flaechenverhaeltnis
                                         Case Is < 5
-                                            Select Case Waermedurchgangskoeffizient
+                                            Select Case Schichtwiderstand
                                                 Case Is <= 1
                                                     .FX = 0.3
                                                 Case Is > 1
                                                     .FX = 0.45
                                             End Select
                                         Case 5 To 10
-                                            Select Case Waermedurchgangskoeffizient
+                                            Select Case Schichtwiderstand
                                                 Case Is <= 1
                                                     .FX = 0.25
                                                 Case Is > 1
                                                     .FX = 0.4
                                             End Select
                                         Case Is > 10
-                                            Select Case Waermedurchgangskoeffizient
+                                            Select Case Schichtwiderstand
                                                 Case Is <= 1
                                                     .FX = 0.2
                                                 Case Is > 1
@@ -171,21 +171,21 @@ Public Class Class_Sohle
                                 Case 5
                                     Select Case Flaechenverhaeltnis
                                         Case Is < 5
-                                            Select Case Waermedurchgangskoeffizient
+                                            Select Case Schichtwiderstand
                                                 Case Is <= 1
                                                     .FX = 0.2
                                                 Case Is > 1
                                                     .FX = 0.55
                                             End Select
                                         Case 5 To 10
-                                            Select Case Waermedurchgangskoeffizient
+                                            Select Case Schichtwiderstand
                                                 Case Is <= 1
                                                     .FX = 0.15
                                                 Case Is > 1
                                                     .FX = 0.5
                                             End Select
                                         Case Is > 10
-                                            Select Case Waermedurchgangskoeffizient
+                                            Select Case Schichtwiderstand
                                                 Case Is <= 1
                                                     .FX = 0.1
                                                 Case Is > 1
@@ -249,7 +249,7 @@ Public Class Class_Sohle
                         .FXUA_UWB_Referenz_EnEV = 0
                 End Select
 
-                Dim U_Wert_Berechnungsverfahren_Grenzwert, Waermedurchlasswiderstand, Waermedurchgangskoeffizient_Grenzwert As Single
+                Dim U_Wert_Berechnungsverfahren_Grenzwert, Waermedurchlasswiderstand, Waermedurchlasswiderstand_Grenzwert As Single
                 ' Values other than 0 and 51 to 54 leave the three check texts as an earlier call
                 ' left them.
                 Select Case .Bauteilverfahren
@@ -287,11 +287,11 @@ Public Class Class_Sohle
                     Select Case .Nutzungsart
                         Case 0, 1, 2, 3, 4, 5
                             'Mindestwärmeschutz
-                            Waermedurchgangskoeffizient_Grenzwert = 0.9
+                            Waermedurchlasswiderstand_Grenzwert = 0.9
                             .Mindestwaermeschutz_RWert_Ist = FormatNumber(Waermedurchlasswiderstand, 2).ToString
-                            .Mindestwaermeschutz_RWert_Soll = FormatNumber(Waermedurchgangskoeffizient_Grenzwert, 2).ToString
+                            .Mindestwaermeschutz_RWert_Soll = FormatNumber(Waermedurchlasswiderstand_Grenzwert, 2).ToString
 
-                            If Waermedurchlasswiderstand >= Waermedurchgangskoeffizient_Grenzwert Then
+                            If Waermedurchlasswiderstand >= Waermedurchlasswiderstand_Grenzwert Then
                                 .Mindestwaermeschutz_Bewertung = "erfüllt"
                             Else
                                 .Mindestwaermeschutz_Bewertung = "nicht erfüllt"
