@@ -563,11 +563,11 @@ Public Class Steuerelement_Anlagenbewertung
             ' Basisdaten
             ' ##########
 
-            Dim FontHeader As Font = New Font("Arial", CSng(14), FontStyle.Regular)
-            Dim FontAnlage As Font = New Font("Arial", CSng(16), FontStyle.Bold)
-            Dim FontSmall As Font = New Font("Arial", CSng(9), FontStyle.Regular)
-            Dim FontNormal As Font = New Font("Arial", CSng(10), FontStyle.Regular)
-            Dim FontRandbezeichnung As Font = New Font("Arial", CSng(8), FontStyle.Regular)
+            Dim FontHeader As Font = New Font("Arial", 14, FontStyle.Regular)
+            Dim FontAnlage As Font = New Font("Arial", 16, FontStyle.Bold)
+            Dim FontSmall As Font = New Font("Arial", 9, FontStyle.Regular)
+            Dim FontNormal As Font = New Font("Arial", 10, FontStyle.Regular)
+            Dim FontRandbezeichnung As Font = New Font("Arial", 8, FontStyle.Regular)
             Dim PrintBrush As SolidBrush = New SolidBrush(Color.Black)
 
             ' Bitmap erzeugen
@@ -593,7 +593,6 @@ Public Class Steuerelement_Anlagenbewertung
             ' ##########
 
             Dim Str As String
-            Dim Abstand As Single
             Dim X As Single
             Dim Y As Single
 

@@ -163,7 +163,7 @@ Public Class Steuerelement_Grafik_Anlage_Lueftung
     ''' Redraws on every resize because the bitmap has a fixed size and would otherwise no longer
     ''' fit the picture box.
     ''' </summary>
-    Private Sub Dachschnitt_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize  'Prozedur unter Me.Resize wenn Grafik skaliert wird.
+    Private Sub Bild_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize  'Prozedur unter Me.Resize wenn Grafik skaliert wird.
         Me.Grafik_Aktualisieren()
     End Sub
 
@@ -191,7 +191,7 @@ Public Class Steuerelement_Grafik_Anlage_Lueftung
     Private Sub Grafik_Aktualisieren()
         Try
             Dim Beschriftung_Anlagennummer As New Font("Arial", 10, FontStyle.Regular)
-            Dim Zeichenfläche_unten As Single
+            Dim Zeichenfläche_links As Single
             ' A new bitmap sized to the current picture box is built on every redraw, so the image
             ' always matches the control size after a resize.
             Dim oImage As New Bitmap(Me.PictureBox.Width, Me.PictureBox.Height, System.Drawing.Imaging.PixelFormat.Format32bppArgb)  'Grafik wird in Bitmap-Object gespeichert
@@ -203,78 +203,78 @@ Public Class Steuerelement_Grafik_Anlage_Lueftung
             ' Centres the fixed 600-pixel-wide schematic horizontally. For example, a width of 800
             ' gives (800 - 600) / 2 = 100, so the drawing spans x = 100 to 700. Every x position
             ' below adds this offset.
-            Zeichenfläche_unten = (Me.PictureBox.Width - 600) / 2
+            Zeichenfläche_links = (Me.PictureBox.Width - 600) / 2
             ' Only 1, 2 and 3 draw a unit. Any other value, including the default 0, leaves only
             ' the white background and the unit number label.
             Select Case Me.RLT_Anlagentyp                                                            'Anlagentyp erzeugt Grafik.
                 Case 1
-                    oGraphic.DrawImage(My.Resources.Abluftanlage, (0 + Zeichenfläche_unten), 0, 600, 200)                   'Grafik Abluftanlage wird auf Graphic-Area übertragen.
+                    oGraphic.DrawImage(My.Resources.Abluftanlage, (0 + Zeichenfläche_links), 0, 600, 200)                   'Grafik Abluftanlage wird auf Graphic-Area übertragen.
 
                 Case 2
-                    oGraphic.DrawImage(My.Resources.Zuluftanlage, (0 + Zeichenfläche_unten), 0, 600, 200)                   'Grafik Zuluftanlage wird auf Graphic-Area übertragen.
+                    oGraphic.DrawImage(My.Resources.Zuluftanlage, (0 + Zeichenfläche_links), 0, 600, 200)                   'Grafik Zuluftanlage wird auf Graphic-Area übertragen.
                 ' Sections are placed left to right on a 200-pixel-high strip: A/B 0–23, C 23–213,
                 ' D 213–261, E 261–309, F 309–368, G 368–418, H/I 418–484. Images drawn later
                 ' cover earlier ones, so the sections land on top of the full-size J image.
                 Case 3 'Zu_und_Abluftanlage_mit_WRG
-                    oGraphic.DrawImage(My.Resources.A, (0 + Zeichenfläche_unten), 0, 23, 100)                               'Grafik Umgebungsluft A wird auf Graphic-Area übertragen.
-                    oGraphic.DrawImage(My.Resources.B, (0 + Zeichenfläche_unten), 100, 23, 100)                             'Grafik Fluftrichtung B wird auf Graphic-Area übertragen.
-                    oGraphic.DrawImage(My.Resources.J, (0 + Zeichenfläche_unten), 0, 600, 200)
+                    oGraphic.DrawImage(My.Resources.A, (0 + Zeichenfläche_links), 0, 23, 100)                               'Grafik Umgebungsluft A wird auf Graphic-Area übertragen.
+                    oGraphic.DrawImage(My.Resources.B, (0 + Zeichenfläche_links), 100, 23, 100)                             'Grafik Fluftrichtung B wird auf Graphic-Area übertragen.
+                    oGraphic.DrawImage(My.Resources.J, (0 + Zeichenfläche_links), 0, 600, 200)
                     If Not Me.Waermerueckgewinnung_vorhanden Then                                                           'Wärmerückgewinnungstyp
-                        oGraphic.DrawImage(My.Resources.C_1, (23 + Zeichenfläche_unten), 0, 190, 200)                       'Grafik C ohne WRG wird auf Graphic-Area übertragen.
+                        oGraphic.DrawImage(My.Resources.C_1, (23 + Zeichenfläche_links), 0, 190, 200)                       'Grafik C ohne WRG wird auf Graphic-Area übertragen.
                     Else
                         ' If heat recovery is present and the type is neither 1 nor 2, no C image
                         ' is drawn.
                         Select Case Me.WRG_Typ
                             Case 1
-                                oGraphic.DrawImage(My.Resources.C_2, (23 + Zeichenfläche_unten), 0, 190, 200)               'Grafik C Plattenwärmetauscher  wird auf Graphic-Area übertragen.
+                                oGraphic.DrawImage(My.Resources.C_2, (23 + Zeichenfläche_links), 0, 190, 200)               'Grafik C Plattenwärmetauscher  wird auf Graphic-Area übertragen.
 
                             Case 2
-                                oGraphic.DrawImage(My.Resources.C_3, (23 + Zeichenfläche_unten), 0, 190, 200)               'Grafik C Rotations-Wärmetauscher  wird auf Graphic-Area übertragen.
+                                oGraphic.DrawImage(My.Resources.C_3, (23 + Zeichenfläche_links), 0, 190, 200)               'Grafik C Rotations-Wärmetauscher  wird auf Graphic-Area übertragen.
 
                         End Select
                     End If
                     If Not Me.Heizregister_vorhanden Then                                                                   'Heizregister oder Kühlregister vorhanden ?
-                        oGraphic.DrawImage(My.Resources.D_1, (213 + Zeichenfläche_unten), 0, 48, 200)                       'Grafik D ohne Heizregister wird auf Graphic-Area übertragen.
+                        oGraphic.DrawImage(My.Resources.D_1, (213 + Zeichenfläche_links), 0, 48, 200)                       'Grafik D ohne Heizregister wird auf Graphic-Area übertragen.
 
                     Else
-                        oGraphic.DrawImage(My.Resources.D_2, (213 + Zeichenfläche_unten), 0, 48, 200)                       'Grafik D mit Heizregister wird auf Graphic-Area übertragen.
+                        oGraphic.DrawImage(My.Resources.D_2, (213 + Zeichenfläche_links), 0, 48, 200)                       'Grafik D mit Heizregister wird auf Graphic-Area übertragen.
 
                     End If
                     If Not Me.Kuehlregister_vorhanden Then                                                                  'Kühlregister vorhanden ?
-                        oGraphic.DrawImage(My.Resources.E_1, (261 + Zeichenfläche_unten), 0, 48, 200)                       'Grafik E ohne Kühlregister wird auf Graphic-Area übertragen.
+                        oGraphic.DrawImage(My.Resources.E_1, (261 + Zeichenfläche_links), 0, 48, 200)                       'Grafik E ohne Kühlregister wird auf Graphic-Area übertragen.
 
                     Else
-                        oGraphic.DrawImage(My.Resources.E_2, (261 + Zeichenfläche_unten), 0, 48, 200)                       'Grafik E mit Kühlregister wird auf Graphic-Area übertragen.
+                        oGraphic.DrawImage(My.Resources.E_2, (261 + Zeichenfläche_links), 0, 48, 200)                       'Grafik E mit Kühlregister wird auf Graphic-Area übertragen.
 
                     End If
                     If Not Me.Befeuchter_vorhanden Then                                                                     'Befeuchter vorhanden ?
-                        oGraphic.DrawImage(My.Resources.F_1, (309 + Zeichenfläche_unten), 0, 59, 200)                       'Grafik F Luftfilter wird auf Graphic-Area übertragen.
-                        oGraphic.DrawImage(My.Resources.G_1, (368 + Zeichenfläche_unten), 0, 50, 200)                       'Grafik G Ventilator ohne Befeuchter wird auf Graphic-Area übertragen.
+                        oGraphic.DrawImage(My.Resources.F_1, (309 + Zeichenfläche_links), 0, 59, 200)                       'Grafik F Luftfilter wird auf Graphic-Area übertragen.
+                        oGraphic.DrawImage(My.Resources.G_1, (368 + Zeichenfläche_links), 0, 50, 200)                       'Grafik G Ventilator ohne Befeuchter wird auf Graphic-Area übertragen.
                     Else
                         ' Types 1 and 2 share the same F and G images. Any other type draws no F
                         ' or G image, even though a humidifier is present.
                         Select Case Me.Befeuchter_Typ
                             Case 1, 2                                                                   'Befeuchtungstyp
-                                oGraphic.DrawImage(My.Resources.F_2, (309 + Zeichenfläche_unten), 0, 59, 200)                     'Grafik F Luftfilter wird auf Graphic-Area übertragen.
-                                oGraphic.DrawImage(My.Resources.G_2, (368 + Zeichenfläche_unten), 0, 50, 200)
+                                oGraphic.DrawImage(My.Resources.F_2, (309 + Zeichenfläche_links), 0, 59, 200)                     'Grafik F Luftfilter wird auf Graphic-Area übertragen.
+                                oGraphic.DrawImage(My.Resources.G_2, (368 + Zeichenfläche_links), 0, 50, 200)
                             Case 3
-                                oGraphic.DrawImage(My.Resources.F_3, (309 + Zeichenfläche_unten), 0, 59, 200)                     'Grafik F Luftfilter wird auf Graphic-Area übertragen.
-                                oGraphic.DrawImage(My.Resources.G_2, (368 + Zeichenfläche_unten), 0, 50, 200)                                                                   'Grafik G Ventilator mit Befeuchter wird auf Graphic-Area übertragen.
+                                oGraphic.DrawImage(My.Resources.F_3, (309 + Zeichenfläche_links), 0, 59, 200)                     'Grafik F Luftfilter wird auf Graphic-Area übertragen.
+                                oGraphic.DrawImage(My.Resources.G_2, (368 + Zeichenfläche_links), 0, 50, 200)                                                                   'Grafik G Ventilator mit Befeuchter wird auf Graphic-Area übertragen.
                         End Select
                     End If
                     ' The supply fan takes the lower half (y 100–200) of the column at x 418. The
                     ' exhaust fan below takes the upper half of the same column.
                     If Not Me.Zuluftventilator_vorhanden Then                                                               'Zuluftventilator vorhanden ?
-                        oGraphic.DrawImage(My.Resources.H_1, (418 + Zeichenfläche_unten), 100, 66, 100)
+                        oGraphic.DrawImage(My.Resources.H_1, (418 + Zeichenfläche_links), 100, 66, 100)
 
                     Else
-                        oGraphic.DrawImage(My.Resources.H_2, (418 + Zeichenfläche_unten), 100, 66, 100)
+                        oGraphic.DrawImage(My.Resources.H_2, (418 + Zeichenfläche_links), 100, 66, 100)
 
                     End If
                     If Not Me.Abluftventilator_vorhanden Then                                                               'Abluftventilator vorhanden ?
-                        oGraphic.DrawImage(My.Resources.I_1, (418 + Zeichenfläche_unten), 0, 66, 100)                       'Grafik I Abluftventilator ohne Ventilator wird auf Graphic-Area übertragen.
+                        oGraphic.DrawImage(My.Resources.I_1, (418 + Zeichenfläche_links), 0, 66, 100)                       'Grafik I Abluftventilator ohne Ventilator wird auf Graphic-Area übertragen.
                     Else
-                        oGraphic.DrawImage(My.Resources.I_2, (418 + Zeichenfläche_unten), 0, 66, 100)                       'Grafik I Abluftventilator mit Ventilator wird auf Graphic-Area übertragen.
+                        oGraphic.DrawImage(My.Resources.I_2, (418 + Zeichenfläche_links), 0, 66, 100)                       'Grafik I Abluftventilator mit Ventilator wird auf Graphic-Area übertragen.
 
                     End If
             End Select
@@ -282,9 +282,9 @@ Public Class Steuerelement_Grafik_Anlage_Lueftung
             ' invalid-number text instead of a number. Both labels start at x 215 plus the offset,
             ' and y 10.
             If Steuerelement.Anlagennummer = 0 Then
-                oGraphic.DrawString(My.Settings.Beschriftung_ungueltige_Anlagennummer, Beschriftung_Anlagennummer, Brushes.Red, 215 + Zeichenfläche_unten, 10)  'Beschriftet die Grafik mit Anlagennummer
+                oGraphic.DrawString(My.Settings.Beschriftung_ungueltige_Anlagennummer, Beschriftung_Anlagennummer, Brushes.Red, 215 + Zeichenfläche_links, 10)  'Beschriftet die Grafik mit Anlagennummer
             Else
-                oGraphic.DrawString(My.Settings.Beschriftung_Anlagennummer & ": " & Steuerelement.Anlagennummer.ToString, Beschriftung_Anlagennummer, Brushes.Black, 215 + Zeichenfläche_unten, 10)  'Beschriftet die Grafik mit Anlagennummer
+                oGraphic.DrawString(My.Settings.Beschriftung_Anlagennummer & ": " & Steuerelement.Anlagennummer.ToString, Beschriftung_Anlagennummer, Brushes.Black, 215 + Zeichenfläche_links, 10)  'Beschriftet die Grafik mit Anlagennummer
             End If
 
             ' The bitmap is assigned only after all drawing is done, so the picture box never

@@ -290,10 +290,6 @@ Public Class Steuerelement_Heizung_4701_Grafik
 
         Try
 
-            Dim Schriftart_1 As New System.Drawing.Font("Arial", 14, FontStyle.Regular)
-            Dim Schriftart_2 As New System.Drawing.Font("Arial", 7, FontStyle.Regular)
-            Dim Schriftfarbe As New SolidBrush(Color.Black)
-
             '32 Bit für Transparenz
             Dim Hintergrundbild As New Bitmap(700, 450, Imaging.PixelFormat.Format32bppArgb)
             Dim Zeichenbereich As Graphics = Graphics.FromImage(Hintergrundbild)

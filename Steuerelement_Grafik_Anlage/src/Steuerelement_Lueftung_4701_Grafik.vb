@@ -127,9 +127,6 @@ Public Class Steuerelement_Lueftung_4701_Grafik
     End Sub
     Private Sub Grafik_Aktualisieren()
         Try
-            Dim Schriftart As New Font("Arial", 14, FontStyle.Regular)
-            Dim Schriftart_Legende As New Font("Arial", 7, FontStyle.Regular)
-            Dim Schreibfarbe As New SolidBrush(Color.Black)
             Dim bmp As New Bitmap(700, 450, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
             Dim gr As Graphics = Graphics.FromImage(bmp)
             gr.Clear(Color.White)

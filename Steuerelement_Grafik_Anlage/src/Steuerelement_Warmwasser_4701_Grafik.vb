@@ -192,10 +192,6 @@ Public Class Steuerelement_Warmwasser_4701_Grafik
     Private Sub Grafik_Aktualisieren()
         ' If drawing fails, the previous image stays visible.
         Try
-            Dim Schrift_Regular As New Font("Arial", 14, FontStyle.Regular)
-            Dim Schrift_Regular_Klein As New Font("Arial", 7, FontStyle.Regular)
-            Dim Schwarz As New SolidBrush(Color.Black)
-
             ' The layout uses 150-pixel columns at x = 50, 200, 350 and 500. The generators are
             ' stacked at y = 50, 150 and 250 with a height of 100 each, so the drawing ends at x
             ' 650 and y 350.
