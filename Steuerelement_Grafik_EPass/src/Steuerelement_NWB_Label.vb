@@ -202,261 +202,261 @@ Public Class Steuerelement_NWB_Label
             End Select
 
 
-            Dim Textbreite As Single, Hoehe As Single, Text As String, Skalierung As Single
+            Dim Position_x As Single, Position_y As Single, Text As String, Skalierung As Single
 
             ' Each scale puts 11 labels 200 px apart from x 100 to 2100, stepping by Skalierung /
             ' 10 (Skala 1: 0, 100 … ≥1.000). A Skala outside 0 to 3 draws no labels and leaves
             ' Skalierung at 0.
             Select Case Me.Steuerelement.Skala
                 Case 0
-                    Hoehe = 270
+                    Position_y = 270
                     Text = "0"
-                    Textbreite = 100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "50"
-                    Textbreite = 300 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 300 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "100"
-                    Textbreite = 500 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 500 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "150"
-                    Textbreite = 700 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 700 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "200"
-                    Textbreite = 900 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 900 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "250"
-                    Textbreite = 1100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 1100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "300"
-                    Textbreite = 1300 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 1300 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "350"
-                    Textbreite = 1500 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 1500 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "400"
-                    Textbreite = 1700 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 1700 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "450"
-                    Textbreite = 1900 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 1900 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
 
                     Text = "≥500"
-                    Textbreite = 2100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 2100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Skalierung = 500
 
                 Case 1
 
-                    Hoehe = 270
+                    Position_y = 270
                     Text = "0"
-                    Textbreite = 100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "100"
-                    Textbreite = 300 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 300 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "200"
-                    Textbreite = 500 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 500 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "300"
-                    Textbreite = 700 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 700 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "400"
-                    Textbreite = 900 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 900 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "500"
-                    Textbreite = 1100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 1100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "600"
-                    Textbreite = 1300 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 1300 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "700"
-                    Textbreite = 1500 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 1500 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "800"
-                    Textbreite = 1700 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 1700 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "900"
-                    Textbreite = 1900 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 1900 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "≥1.000"
-                    Textbreite = 2100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 2100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Skalierung = 1000
 
                 Case 2
 
-                    Hoehe = 270
+                    Position_y = 270
                     Text = "0"
-                    Textbreite = 100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "150"
-                    Textbreite = 300 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 300 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "300"
-                    Textbreite = 500 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 500 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "450"
-                    Textbreite = 700 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 700 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "600"
-                    Textbreite = 900 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 900 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "750"
-                    Textbreite = 1100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 1100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "900"
-                    Textbreite = 1300 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 1300 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "1050"
-                    Textbreite = 1500 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 1500 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "1200"
-                    Textbreite = 1700 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 1700 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "1350"
-                    Textbreite = 1900 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 1900 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "≥1.500"
-                    Textbreite = 2100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 2100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Skalierung = 1500
 
                 Case 3
 
-                    Hoehe = 270
+                    Position_y = 270
                     Text = "0"
-                    Textbreite = 100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "200"
-                    Textbreite = 300 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 300 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "400"
-                    Textbreite = 500 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 500 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "600"
-                    Textbreite = 700 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 700 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "800"
-                    Textbreite = 900 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 900 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "1.000"
-                    Textbreite = 1100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 1100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "1.200"
-                    Textbreite = 1300 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 1300 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "1.400"
-                    Textbreite = 1500 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 1500 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "1.600"
-                    Textbreite = 1700 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 1700 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "1.800"
-                    Textbreite = 1900 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 1900 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Text = "≥2.000"
-                    Textbreite = 2100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
-                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Textbreite, Hoehe)
+                    Position_x = 2100 - _graphics.MeasureString(Text, Schriftart_Klein).Width * 0.5
+                    _graphics.DrawString(Text, Schriftart_Klein, Fuellindex_black, Position_x, Position_y)
 
                     Skalierung = 2000
             End Select
 
             '---------------------------------------------------
 
-            Textbreite = 100 + 2000 / Skalierung * Me.Steuerelement.Wert_vorh - 60 'Festlegung der Pfeilposition'
+            Position_x = 100 + 2000 / Skalierung * Me.Steuerelement.Wert_vorh - 60 'Festlegung der Pfeilposition'
 
             ' 2000 px span the scale from 0 at x 100 to Skalierung at x 2100. The 60 px offset
             ' centres the 120 px arrow. Example: Skalierung 500 and Wert_vorh 125 give 100 + 4 *
             ' 125 - 60 = 540. Values are not clamped, so a value above Skalierung moves the arrow
             ' past the ≥ label.
-            _graphics.DrawImage(My.Resources.Pfeil_oben, Textbreite, 25, 120, 150)
+            _graphics.DrawImage(My.Resources.Pfeil_oben, Position_x, 25, 120, 150)
 
             Text = "Dieses Gebäude"
             ' Text goes right of the arrow on the left half and left of it on the right half. Both
             ' checks can apply: an arrow edge between 980 and 1100 is pushed past 1100 by the
             ' first check and moved back by the second, so the text ends 10 px left of the arrow.
             ' At exactly 1100 neither applies and the text starts at the arrow's edge.
-            If Textbreite < 1100 Then
-                Textbreite = Textbreite + 120
+            If Position_x < 1100 Then
+                Position_x = Position_x + 120
             End If
-            If Textbreite > 1100 Then
-                Textbreite = Textbreite - 130 - _graphics.MeasureString(Text, Schriftart_Groß).Width
+            If Position_x > 1100 Then
+                Position_x = Position_x - 130 - _graphics.MeasureString(Text, Schriftart_Groß).Width
             End If
 
             ' The value line below reuses this x, so both lines stay aligned on the same side of
             ' the arrow.
-            _graphics.DrawString(Text, Schriftart_Groß, Fuellindex_black, Textbreite, 15)
+            _graphics.DrawString(Text, Schriftart_Groß, Fuellindex_black, Position_x, 15)
 
             ' FormatNumber uses the current culture, so a German system shows 123,45.
             Text = FormatNumber(Me.Steuerelement.Wert_vorh, 2) & " kWh/(m²a)"
-            _graphics.DrawString(Text, Schriftart_Groß, Fuellindex_black, Textbreite, 80)
+            _graphics.DrawString(Text, Schriftart_Groß, Fuellindex_black, Position_x, 80)
 
 
             'Zul. warmflächbezogenen Transmissionswärmeverlust Pfeil Unten'
 
-            Textbreite = 100 + 2000 / Skalierung * Me.Steuerelement.Wert_zul_Neubau - 60
+            Position_x = 100 + 2000 / Skalierung * Me.Steuerelement.Wert_zul_Neubau - 60
             ' Same x formula as the upper arrow, so equal values place the upper and lower arrows
             ' in line.
-            _graphics.DrawImage(My.Resources.Pfeil_unten, Textbreite, 425, 120, 150)
+            _graphics.DrawImage(My.Resources.Pfeil_unten, Position_x, 425, 120, 150)
 
             Text = "Neubau"
             ' Right-aligns the label so it ends 30 px inside the Neubau arrow's left edge, keeping
             ' it on the left side of that arrow.
-            Textbreite = 100 + 2000 / Skalierung * Me.Steuerelement.Wert_zul_Neubau - 60 - _graphics.MeasureString(Text, Schriftart_Groß).Width + 30
-            _graphics.DrawString(Text, Schriftart_Groß, Fuellindex_gray, Textbreite, 445)
+            Position_x = 100 + 2000 / Skalierung * Me.Steuerelement.Wert_zul_Neubau - 60 - _graphics.MeasureString(Text, Schriftart_Groß).Width + 30
+            _graphics.DrawString(Text, Schriftart_Groß, Fuellindex_gray, Position_x, 445)
 
-            Textbreite = 100 + 2000 / Skalierung * Me.Steuerelement.Wert_zul_Altbau - 60
-            _graphics.DrawImage(My.Resources.Pfeil_unten, Textbreite, 425, 120, 150)
+            Position_x = 100 + 2000 / Skalierung * Me.Steuerelement.Wert_zul_Altbau - 60
+            _graphics.DrawImage(My.Resources.Pfeil_unten, Position_x, 425, 120, 150)
 
             Text = "Modernisierung"
             ' Modernisierung starts 100 px past its arrow's left edge, on the right side, opposite
             ' the Neubau label.
-            Textbreite = Textbreite + 100
-            _graphics.DrawString(Text, Schriftart_Groß, Fuellindex_gray, Textbreite, 445)
+            Position_x = Position_x + 100
+            _graphics.DrawString(Text, Schriftart_Groß, Fuellindex_gray, Position_x, 445)
 
             ' Blanks y 535 down to the bitmap's bottom at 600. This cuts the last 40 px off both
             ' lower arrows (drawn from y 425, 150 px tall), so the caption sits on white.
@@ -466,8 +466,8 @@ Public Class Steuerelement_NWB_Label
             ' Centres the caption between the centres of the two lower arrows; there is no -60
             ' here. Example: Skalierung 500, Neubau 100 and Altbau 140 give centres 500 and 660,
             ' midpoint 580, minus half the text width.
-            Textbreite = ((100 + 2000 / Skalierung * Me.Steuerelement.Wert_zul_Altbau + (100 + 2000 / Skalierung * Me.Steuerelement.Wert_zul_Neubau)) / 2) - (_graphics.MeasureString(Text, Schriftart_Groß).Width / 2)
-            _graphics.DrawString(Text, Schriftart_Groß, Fuellindex_gray, Textbreite, 535)
+            Position_x = ((100 + 2000 / Skalierung * Me.Steuerelement.Wert_zul_Altbau + (100 + 2000 / Skalierung * Me.Steuerelement.Wert_zul_Neubau)) / 2) - (_graphics.MeasureString(Text, Schriftart_Groß).Width / 2)
+            _graphics.DrawString(Text, Schriftart_Groß, Fuellindex_gray, Position_x, 535)
 
             PictureBox.Image = _bitmap
 

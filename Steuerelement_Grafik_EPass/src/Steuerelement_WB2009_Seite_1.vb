@@ -369,11 +369,8 @@ Public Class Steuerelement_WB2009_Seite_1
     Private Sub Grafik_Aktualisieren()
         Try
 
-            Dim Font_13 As New Font("Arial", 13, FontStyle.Regular)
-            Dim Font_15 As New Font("Arial", 15, FontStyle.Regular)
             Dim Font_17 As New Font("Arial", 17, FontStyle.Regular)
             Dim Font_19 As New Font("Arial", 19, FontStyle.Regular)
-            Dim Font_21 As New Font("Arial", 21, FontStyle.Regular)
             Dim Brush_Schwarz As New SolidBrush(Color.Black)
             Dim Stift_Schwarz2 As New Pen(Color.Black, 2)
             ' Every coordinate in this method is in pixels of this bitmap, not of the control. The

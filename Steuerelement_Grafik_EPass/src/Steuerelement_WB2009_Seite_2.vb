@@ -383,15 +383,12 @@ Public Class Steuerelement_WB2009_Seite_2
         Dim x, w1, w2, h1, h2 As Single
         Try
             ' Fonts
-            Dim Schrift_13 As Font = New Font("Arial", 13, FontStyle.Regular)
             Dim Schrift_15 As Font = New Font("Arial", 15, FontStyle.Regular)
             Dim Schrift_17 As Font = New Font("Arial", 17, FontStyle.Regular)
-            Dim Schrift_19 As Font = New Font("Arial", 19, FontStyle.Regular)
-            Dim Schrift_21 As Font = New Font("Arial", 21, FontStyle.Regular)
 
             ' Farben
-            Dim Schreibweise As SolidBrush = New SolidBrush(Color.Black)
-            Dim Linienweise As Pen = New Pen(Color.Black, 2)
+            Dim Schriftfarbe As SolidBrush = New SolidBrush(Color.Black)
+            Dim Linienfarbe As Pen = New Pen(Color.Black, 2)
 
             ' These are the fixed page dimensions. Every coordinate below is an absolute pixel
             ' position on this bitmap, so changing the size moves nothing else with it.
@@ -426,7 +423,7 @@ Public Class Steuerelement_WB2009_Seite_2
                 ' is the top edge of the text.
                 w1 = 339 + x + 85 + 36
                 h1 = 607
-                g.DrawString(a, Schrift_17, Schreibweise, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
+                g.DrawString(a, Schrift_17, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
             End If
             If Steuerelement.EPASS_Zahl_0 > 200 And Steuerelement.EPASS_Zahl_0 <= 400 Then
                 ' Above 200 the right-pointing arrow is used and restarts at 200. Example: 300
@@ -436,7 +433,7 @@ Public Class Steuerelement_WB2009_Seite_2
                 a = FormatNumber(Steuerelement.EPASS_Zahl_0, 1).ToString
                 w1 = 560 + x + 51 + 36
                 h1 = 607
-                g.DrawString(a, Schrift_17, Schreibweise, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
+                g.DrawString(a, Schrift_17, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
             End If
             If Steuerelement.EPASS_Zahl_0 > 400 Then
                 ' 1020 equals 560 + 2.3 * 200. Values above 400 park the arrow at the 400
@@ -445,7 +442,7 @@ Public Class Steuerelement_WB2009_Seite_2
                 a = FormatNumber(Steuerelement.EPASS_Zahl_0, 1).ToString
                 w1 = 1020 + 51 + 36
                 h1 = 607
-                g.DrawString(a, Schrift_17, Schreibweise, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
+                g.DrawString(a, Schrift_17, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
             End If
 
 
@@ -458,7 +455,7 @@ Public Class Steuerelement_WB2009_Seite_2
                 a = FormatNumber(Steuerelement.EPASS_Zahl_1, 1).ToString
                 w1 = 336 + x + 87 + 36
                 h1 = 809
-                g.DrawString(a, Schrift_17, Schreibweise, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
+                g.DrawString(a, Schrift_17, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
             End If
             If Steuerelement.EPASS_Zahl_1 > 200 And Steuerelement.EPASS_Zahl_1 <= 400 Then
                 x = 2.3 * (Steuerelement.EPASS_Zahl_1 - 200)
@@ -466,7 +463,7 @@ Public Class Steuerelement_WB2009_Seite_2
                 a = FormatNumber(Steuerelement.EPASS_Zahl_1, 1).ToString
                 w1 = 188 + x + 429 + 36
                 h1 = 809
-                g.DrawString(a, Schrift_17, Schreibweise, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
+                g.DrawString(a, Schrift_17, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
             End If
             If Steuerelement.EPASS_Zahl_1 > 400 Then
                 ' 648 equals 188 + 2.3 * 200, the position for 400.
@@ -474,7 +471,7 @@ Public Class Steuerelement_WB2009_Seite_2
                 a = FormatNumber(Steuerelement.EPASS_Zahl_1, 1).ToString
                 w1 = 648 + 429 + 36
                 h1 = 809
-                g.DrawString(a, Schrift_17, Schreibweise, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
+                g.DrawString(a, Schrift_17, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
             End If
 
             ' Grenzwertcheck
@@ -485,40 +482,40 @@ Public Class Steuerelement_WB2009_Seite_2
                 w2 = 1055
                 h1 = 1012
                 h2 = 1024
-                g.DrawLine(Linienweise, w1, h1, w2, h2)
-                g.DrawLine(Linienweise, w1, h2, w2, h1)
+                g.DrawLine(Linienfarbe, w1, h1, w2, h2)
+                g.DrawLine(Linienfarbe, w1, h2, w2, h1)
             End If
             If Steuerelement.EPASS_Check_2 Then
                 w1 = 1043
                 w2 = 1055
                 h1 = 1054
                 h2 = 1065
-                g.DrawLine(Linienweise, w1, h1, w2, h2)
-                g.DrawLine(Linienweise, w1, h2, w2, h1)
+                g.DrawLine(Linienfarbe, w1, h1, w2, h2)
+                g.DrawLine(Linienfarbe, w1, h2, w2, h1)
             End If
             If Steuerelement.EPASS_Check_3 Then
                 w1 = 1043
                 w2 = 1055
                 h1 = 1095
                 h2 = 1107
-                g.DrawLine(Linienweise, w1, h1, w2, h2)
-                g.DrawLine(Linienweise, w1, h2, w2, h1)
+                g.DrawLine(Linienfarbe, w1, h1, w2, h2)
+                g.DrawLine(Linienfarbe, w1, h2, w2, h1)
             End If
             If Steuerelement.EPASS_Check_4 Then
                 w1 = 634
                 w2 = 645
                 h1 = 1137
                 h2 = 1149
-                g.DrawLine(Linienweise, w1, h1, w2, h2)
-                g.DrawLine(Linienweise, w1, h2, w2, h1)
+                g.DrawLine(Linienfarbe, w1, h1, w2, h2)
+                g.DrawLine(Linienfarbe, w1, h2, w2, h1)
             End If
             If Steuerelement.EPASS_Check_5 Then
                 w1 = 161
                 w2 = 173
                 h1 = 1635
                 h2 = 1646
-                g.DrawLine(Linienweise, w1, h1, w2, h2)
-                g.DrawLine(Linienweise, w1, h2, w2, h1)
+                g.DrawLine(Linienfarbe, w1, h1, w2, h2)
+                g.DrawLine(Linienfarbe, w1, h2, w2, h1)
             End If
 
 
@@ -528,21 +525,21 @@ Public Class Steuerelement_WB2009_Seite_2
             ' shows with 2 decimals. These result rows draw even when the value is 0.
             w1 = 306
             h1 = 1000
-            g.DrawString(a, Schrift_17, Schreibweise, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
+            g.DrawString(a, Schrift_17, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
             a = FormatNumber(Steuerelement.EPASS_Zahl_2, 2).ToString
             w1 = 788
             h1 = 1000
-            g.DrawString(a, Schrift_17, Schreibweise, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
+            g.DrawString(a, Schrift_17, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
 
             ' Ergebniszeile PE
             a = FormatNumber(Steuerelement.EPASS_Zahl_3, 3).ToString
             w1 = 306
             h1 = 1084
-            g.DrawString(a, Schrift_17, Schreibweise, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
+            g.DrawString(a, Schrift_17, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
             a = FormatNumber(Steuerelement.EPASS_Zahl_4, 3).ToString
             w1 = 788
             h1 = 1084
-            g.DrawString(a, Schrift_17, Schreibweise, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
+            g.DrawString(a, Schrift_17, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
 
             ' A row draws only when its text is non-empty. The four values of the row are skipped
             ' with it, whatever they hold, and Nothing counts as empty.
@@ -551,7 +548,7 @@ Public Class Steuerelement_WB2009_Seite_2
                 w1 = 134
                 h1 = 1344
                 ' The row text is left-aligned at x 134. Only the number columns are centred.
-                g.DrawString(a, Schrift_15, Schreibweise, w1, h1)
+                g.DrawString(a, Schrift_15, Schriftfarbe, w1, h1)
 
                 ' The values are stored by column. Row 1 uses Zahl_5, 8, 11 and 14, row 2 uses 6,
                 ' 9, 12 and 15, and row 3 uses 7, 10, 13 and 16. The column x positions are 610,
@@ -559,85 +556,85 @@ Public Class Steuerelement_WB2009_Seite_2
                 a = FormatNumber(Steuerelement.EPASS_Zahl_5, 2).ToString            ' Wert 1
                 w1 = 610
                 h1 = 1344
-                g.DrawString(a, Schrift_15, Schreibweise, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
+                g.DrawString(a, Schrift_15, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
                 a = FormatNumber(Steuerelement.EPASS_Zahl_8, 2).ToString           ' Wert 2
                 w1 = 847
                 h1 = 1344
-                g.DrawString(a, Schrift_15, Schreibweise, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
+                g.DrawString(a, Schrift_15, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
 
                 a = FormatNumber(Steuerelement.EPASS_Zahl_11, 2).ToString           ' Wert 3
                 w1 = 1084
                 h1 = 1344
-                g.DrawString(a, Schrift_15, Schreibweise, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
+                g.DrawString(a, Schrift_15, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
                 a = FormatNumber(Steuerelement.EPASS_Zahl_14, 2).ToString              ' Wert 4
                 w1 = 1383
                 h1 = 1344
-                g.DrawString(a, Schrift_15, Schreibweise, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
+                g.DrawString(a, Schrift_15, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
             End If
 
             If Steuerelement.EPASS_Text_2 <> "" Then      ' Text Zeile 2
                 a = Steuerelement.EPASS_Text_2
                 w1 = 134
                 h1 = 1380
-                g.DrawString(a, Schrift_15, Schreibweise, w1, h1)
+                g.DrawString(a, Schrift_15, Schriftfarbe, w1, h1)
 
                 a = FormatNumber(Steuerelement.EPASS_Zahl_6, 2).ToString            ' Wert 1
                 w1 = 610
                 h1 = 1380
-                g.DrawString(a, Schrift_15, Schreibweise, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
+                g.DrawString(a, Schrift_15, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
                 a = FormatNumber(Steuerelement.EPASS_Zahl_9, 2).ToString           ' Wert 2
                 w1 = 847
                 h1 = 1380
-                g.DrawString(a, Schrift_15, Schreibweise, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
+                g.DrawString(a, Schrift_15, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
 
                 a = FormatNumber(Steuerelement.EPASS_Zahl_12, 2).ToString           ' Wert 3
                 w1 = 1084
                 h1 = 1380
-                g.DrawString(a, Schrift_15, Schreibweise, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
+                g.DrawString(a, Schrift_15, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
                 a = FormatNumber(Steuerelement.EPASS_Zahl_15, 2).ToString            ' Wert 4
                 w1 = 1383
                 h1 = 1380
-                g.DrawString(a, Schrift_15, Schreibweise, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
+                g.DrawString(a, Schrift_15, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
             End If
 
             If Steuerelement.EPASS_Text_3 <> "" Then    ' Text Zeile 3
                 a = Steuerelement.EPASS_Text_3
                 w1 = 134
                 h1 = 1417
-                g.DrawString(a, Schrift_15, Schreibweise, w1, h1)
+                g.DrawString(a, Schrift_15, Schriftfarbe, w1, h1)
 
                 a = FormatNumber(Steuerelement.EPASS_Zahl_7, 2).ToString           ' Wert 1
                 w1 = 610
                 h1 = 1417
-                g.DrawString(a, Schrift_15, Schreibweise, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
+                g.DrawString(a, Schrift_15, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
                 a = FormatNumber(Steuerelement.EPASS_Zahl_10, 2).ToString           ' Wert 2
                 w1 = 847
                 h1 = 1417
-                g.DrawString(a, Schrift_15, Schreibweise, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
+                g.DrawString(a, Schrift_15, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
 
                 a = FormatNumber(Steuerelement.EPASS_Zahl_13, 2).ToString           ' Wert 3
                 w1 = 1084
                 h1 = 1417
-                g.DrawString(a, Schrift_15, Schreibweise, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
+                g.DrawString(a, Schrift_15, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
                 a = FormatNumber(Steuerelement.EPASS_Zahl_16, 2).ToString            ' Wert 4
                 w1 = 1383
                 h1 = 1417
-                g.DrawString(a, Schrift_15, Schreibweise, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
+                g.DrawString(a, Schrift_15, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_15).Width * 0.5), h1)
             End If
 
             ' EPASS
             a = FormatNumber(Steuerelement.EPASS_Zahl_17, 1).ToString          ' EPASS
             w1 = 591
             h1 = 1746
-            g.DrawString(a, Schrift_17, Schreibweise, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
+            g.DrawString(a, Schrift_17, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
             a = FormatNumber(Steuerelement.EPASS_Zahl_18, 2).ToString          ' Wert 1
             w1 = 548
             h1 = 1837
-            g.DrawString(a, Schrift_17, Schreibweise, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
+            g.DrawString(a, Schrift_17, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
             a = FormatNumber(Steuerelement.EPASS_Zahl_19, 3).ToString          ' Wert 2
             w1 = 548
             h1 = 1921
-            g.DrawString(a, Schrift_17, Schreibweise, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
+            g.DrawString(a, Schrift_17, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
 
             ' _______________________________________
             PictureBox.Image = bmp

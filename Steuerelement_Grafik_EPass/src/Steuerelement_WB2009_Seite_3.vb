@@ -96,15 +96,6 @@ Public Class Steuerelement_WB2009_Seite_3
 
   Private Sub Grafik_Aktualisieren()
     Try
-      'Objekte initialisieren
-      Dim Font_13b As New Font("Arial", 13, FontStyle.Regular)
-      Dim Font_15b As New Font("Arial", 15, FontStyle.Regular)
-      Dim Font_17b As New Font("Arial", 17, FontStyle.Regular)
-      Dim Font_19b As New Font("Arial", 19, FontStyle.Regular)
-      Dim Font_21b As New Font("Arial", 21, FontStyle.Regular)
-      Dim BG_Schriftfarbe As New SolidBrush(Color.Black)
-      Dim Stift As New Pen(Color.Black, 2)
-
       ' Bitmap erstellen
       Dim Bild As New System.Drawing.Bitmap(1653, 2339, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
       ' The bitmap size is fixed; the Zoom mode scales it to the control, so a resize rebuilds the

@@ -491,11 +491,8 @@ Public Class Steuerelement_WB2014_Seite_1
 
         Try
 
-            Dim Schriftart_13 As New System.Drawing.Font("Arial", 13, System.Drawing.FontStyle.Regular)
-            Dim Schriftart_15 As New System.Drawing.Font("Arial", 15, System.Drawing.FontStyle.Regular)
             Dim Schriftart_17 As New System.Drawing.Font("Arial", 17, System.Drawing.FontStyle.Regular)
             Dim Schriftart_19 As New System.Drawing.Font("Arial", 19, System.Drawing.FontStyle.Regular)
-            Dim Schriftart_21 As New System.Drawing.Font("Arial", 21, System.Drawing.FontStyle.Regular)
             Dim Brush As New System.Drawing.SolidBrush(System.Drawing.Color.Black)
             Dim Stift As New System.Drawing.Pen(System.Drawing.Color.Black, 2)
             ' Every coordinate below is a pixel position on this fixed 1653 × 2339 sheet, whatever
@@ -577,13 +574,13 @@ Public Class Steuerelement_WB2014_Seite_1
             Position_y = 676
             g.DrawString(Text, Schriftart_17, Brush, Position_x, Position_y)
             ' No decimal places. Grouping follows the current culture.
-            Text = CStr(FormatNumber(EPASS_Zahl_1, 0))
+            Text = FormatNumber(EPASS_Zahl_1, 0)
             Position_x = 543
             Position_y = 725
             g.DrawString(Text, Schriftart_17, Brush, Position_x, Position_y)
             ' Two decimal places with the unit appended, so 85.5 gives "85.50 m²" or "85,50 m²"
             ' depending on the culture's decimal separator.
-            Text = CStr(FormatNumber(EPASS_Zahl_2, 2)) & " m²"
+            Text = FormatNumber(EPASS_Zahl_2, 2) & " m²"
             Position_x = 543
             Position_y = 774
             g.DrawString(Text, Schriftart_17, Brush, Position_x, Position_y)

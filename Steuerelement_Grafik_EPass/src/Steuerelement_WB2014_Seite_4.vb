@@ -107,15 +107,6 @@ Public Class Steuerelement_WB2014_Seite_4
     Private Sub Grafik_Aktualisieren()
         Try
 
-            Dim Arial_8 As New Font("Arial", 13, FontStyle.Regular)
-            Dim Arial_9 As New Font("Arial", 15, FontStyle.Regular)
-            Dim Arial_10 As New Font("Arial", 17, FontStyle.Regular)
-            Dim Arial_11 As New Font("Arial", 19, FontStyle.Regular)
-            Dim Arial_12 As New Font("Arial", 21, FontStyle.Regular)
-
-            Dim Black As New SolidBrush(Color.Black)
-            Dim Balken As New Pen(Color.Black, 2)
-
             Dim _bmp As Bitmap
             ' 1653 x 2339 px is A4 (210 x 297 mm) at about 200 dpi, since 210 / 25.4 * 200 ≈ 1653.
             _bmp = New Bitmap(1653, 2339, Imaging.PixelFormat.Format32bppArgb) ' A4: 1653 x 2339 px, A3: 2339 x 3307 px

@@ -536,22 +536,18 @@ Public Class Steuerelement_WB2020_Seite_1
         ' If any step throws, the exception is swallowed and the rest of the page is not drawn.
         ' The PictureBox then keeps whatever image it showed before.
         Try
-            ' Sizes are in points. The number in each name does not match the size; for example,
-            ' Schriftart_14 is 17 pt.
-            Dim Schriftart_10 As New Font("Arial", 13, FontStyle.Regular)
-            Dim Schriftart_12 As New Font("Arial", 15, FontStyle.Regular)
-            Dim Schriftart_14 As New Font("Arial", 17, FontStyle.Regular)
-            Dim Schriftart_16 As New Font("Arial", 19, FontStyle.Regular)
-            Dim Schriftart_18 As New Font("Arial", 21, FontStyle.Regular)
+            Dim Schriftart_17 As New Font("Arial", 17, FontStyle.Regular)
+            Dim Schriftart_21 As New Font("Arial", 21, FontStyle.Regular)
             Dim Schriftfarbe As New SolidBrush(Color.Black)
             Dim Linienfarbe As New Pen(Color.Black, 2)
 
             Dim Text As String
             Dim PosX, PosX1, PosX2, PosY, PosY1, PosY2 As Single
-            ' OffsetX1 and OffsetY1 move left-aligned text 5 px into its form cell. OffsetY2 is
-            ' the line spacing for fields with more than one line.
+            ' OffsetX1 and OffsetY1 move left-aligned text 5 px into its form cell, and OffsetY3
+            ' moves centred text 7 px down. OffsetY2 is the line spacing for fields with more than
+            ' one line.
             Dim OffsetX1 As Single = 5
-            Dim OffsetX2 As Single = 7
+            Dim OffsetY3 As Single = 7
             Dim OffsetY1 As Single = 5
             Dim OffsetY2 As Single = 25
 
@@ -591,123 +587,123 @@ Public Class Steuerelement_WB2020_Seite_1
             ' text is then shifted left by half its measured width, so a 100 px wide string starts
             ' at 884.5.
             PosX = PosX1 + (PosX2 - PosX1) / 2
-            ' OffsetX2 (7) is added to Y here, as a vertical nudge. It is not a horizontal shift.
-            PosY = 205 + OffsetX2
+            ' OffsetY3 (7) moves centred text down into its cell.
+            PosY = 205 + OffsetY3
             ' MeasureString must use the same font as DrawString. Otherwise the half-width shift
             ' no longer centres the text.
-            gr.DrawString(Text, Schriftart_14, Schriftfarbe, PosX - (gr.MeasureString(Text, Schriftart_14).Width * 0.5), PosY)
+            gr.DrawString(Text, Schriftart_17, Schriftfarbe, PosX - (gr.MeasureString(Text, Schriftart_17).Width * 0.5), PosY)
 
             Text = Steuerelement.EPASS_Text_1
             PosX = 275
             PosY = 319
-            gr.DrawString(Text, Schriftart_18, Schriftfarbe, PosX, PosY)
+            gr.DrawString(Text, Schriftart_21, Schriftfarbe, PosX, PosY)
 
             Text = Steuerelement.EPASS_Text_2
             PosX1 = 1188
             PosX2 = 1458
             PosX = PosX1 + (PosX2 - PosX1) / 2
-            PosY = 319 + OffsetX2
-            gr.DrawString(Text, Schriftart_14, Schriftfarbe, PosX - (gr.MeasureString(Text, Schriftart_14).Width * 0.5), PosY)
+            PosY = 319 + OffsetY3
+            gr.DrawString(Text, Schriftart_17, Schriftfarbe, PosX - (gr.MeasureString(Text, Schriftart_17).Width * 0.5), PosY)
 
             Text = Steuerelement.EPASS_Text_3
             PosX = 591 + OffsetX1
             PosY = 448 + OffsetY1
-            gr.DrawString(Text, Schriftart_14, Schriftfarbe, PosX, PosY)
+            gr.DrawString(Text, Schriftart_17, Schriftfarbe, PosX, PosY)
 
             Text = Steuerelement.EPASS_Text_4
             PosX = 591 + OffsetX1
             PosY = 519 + OffsetY1
-            gr.DrawString(Text, Schriftart_14, Schriftfarbe, PosX, PosY)
+            gr.DrawString(Text, Schriftart_17, Schriftfarbe, PosX, PosY)
             Text = Steuerelement.EPASS_Text_4_1
             PosX = 591 + OffsetX1
             ' The second line of this field sits OffsetY2 (25) below the first, at 519 + 5 + 25 =
             ' 549.
             PosY = 519 + OffsetY1 + OffsetY2
-            gr.DrawString(Text, Schriftart_14, Schriftfarbe, PosX, PosY)
+            gr.DrawString(Text, Schriftart_17, Schriftfarbe, PosX, PosY)
 
             Text = Steuerelement.EPASS_Text_5
             PosX = 591 + OffsetX1
             PosY = 591 + OffsetY1
-            gr.DrawString(Text, Schriftart_14, Schriftfarbe, PosX, PosY)
+            gr.DrawString(Text, Schriftart_17, Schriftfarbe, PosX, PosY)
 
             Text = Steuerelement.EPASS_Text_6
             PosX = 591 + OffsetX1
             PosY = 629 + OffsetY1
-            gr.DrawString(Text, Schriftart_14, Schriftfarbe, PosX, PosY)
+            gr.DrawString(Text, Schriftart_17, Schriftfarbe, PosX, PosY)
 
             Text = Steuerelement.EPASS_Text_7
             PosX = 591 + OffsetX1
             PosY = 667 + OffsetY1
-            gr.DrawString(Text, Schriftart_14, Schriftfarbe, PosX, PosY)
+            gr.DrawString(Text, Schriftart_17, Schriftfarbe, PosX, PosY)
 
             ' FormatNumber rounds to whole numbers and groups digits by the current regional
             ' settings. With German settings, 1234.6 is shown as "1.235".
             Text = FormatNumber(Steuerelement.EPASS_Zahl_1, 0).ToString()
             PosX = 591 + OffsetX1
             PosY = 739 + OffsetY1
-            gr.DrawString(Text, Schriftart_14, Schriftfarbe, PosX, PosY)
+            gr.DrawString(Text, Schriftart_17, Schriftfarbe, PosX, PosY)
             ' This value is shown with two decimals and the unit " m²", for example "145,50 m²"
             ' with German settings.
             Text = FormatNumber(Steuerelement.EPASS_Zahl_2, 2).ToString() & " m²"
             PosX = 591 + OffsetX1
             PosY = 777 + OffsetY1
-            gr.DrawString(Text, Schriftart_14, Schriftfarbe, PosX, PosY)
+            gr.DrawString(Text, Schriftart_17, Schriftfarbe, PosX, PosY)
 
             Text = Steuerelement.EPASS_Text_10
             PosX = 591 + OffsetX1
             PosY = 815 + OffsetY1
-            gr.DrawString(Text, Schriftart_14, Schriftfarbe, PosX, PosY)
+            gr.DrawString(Text, Schriftart_17, Schriftfarbe, PosX, PosY)
 
             Text = Steuerelement.EPASS_Text_11
             PosX = 591 + OffsetX1
             PosY = 852 + OffsetY1
-            gr.DrawString(Text, Schriftart_14, Schriftfarbe, PosX, PosY)
+            gr.DrawString(Text, Schriftart_17, Schriftfarbe, PosX, PosY)
 
             Text = Steuerelement.EPASS_Text_12
             ' This field starts at 600 rather than 591, so it does not line up with the column
             ' above.
             PosX = 600 + OffsetX1
             PosY = 920 + OffsetY1
-            gr.DrawString(Text, Schriftart_14, Schriftfarbe, PosX, PosY)
+            gr.DrawString(Text, Schriftart_17, Schriftfarbe, PosX, PosY)
 
             Text = Steuerelement.EPASS_Text_13
             PosX = 986 + OffsetX1
             PosY = 920 + OffsetY1
-            gr.DrawString(Text, Schriftart_14, Schriftfarbe, PosX, PosY)
+            gr.DrawString(Text, Schriftart_17, Schriftfarbe, PosX, PosY)
 
             ' This number is also shown without decimals and with regional digit grouping.
             Text = FormatNumber(Steuerelement.EPASS_Zahl_3, 0).ToString()
             PosX = 678 + OffsetX1
             PosY = 1113 + OffsetY1
-            gr.DrawString(Text, Schriftart_14, Schriftfarbe, PosX, PosY)
+            gr.DrawString(Text, Schriftart_17, Schriftfarbe, PosX, PosY)
 
             Text = Steuerelement.EPASS_Text_15
             PosX = 1251 + OffsetX1
             PosY = 1113 + OffsetY1
-            gr.DrawString(Text, Schriftart_14, Schriftfarbe, PosX, PosY)
+            gr.DrawString(Text, Schriftart_17, Schriftfarbe, PosX, PosY)
 
             Text = Steuerelement.EPASS_Text_16
             PosX = 143 + OffsetX1
             PosY = 1961 + OffsetY1
-            gr.DrawString(Text, Schriftart_14, Schriftfarbe, PosX, PosY)
+            gr.DrawString(Text, Schriftart_17, Schriftfarbe, PosX, PosY)
             Text = Steuerelement.EPASS_Text_17
             PosX = 143 + OffsetX1
             ' The five lines from EPASS_Text_16 to EPASS_Text_20 are 25 px apart, at Y = 1966,
             ' 1991, 2016, 2041 and 2066.
             PosY = 1961 + OffsetY1 + OffsetY2 * 1
-            gr.DrawString(Text, Schriftart_14, Schriftfarbe, PosX, PosY)
+            gr.DrawString(Text, Schriftart_17, Schriftfarbe, PosX, PosY)
             Text = Steuerelement.EPASS_Text_18
             PosX = 143 + OffsetX1
             PosY = 1961 + OffsetY1 + OffsetY2 * 2
-            gr.DrawString(Text, Schriftart_14, Schriftfarbe, PosX, PosY)
+            gr.DrawString(Text, Schriftart_17, Schriftfarbe, PosX, PosY)
             Text = Steuerelement.EPASS_Text_19
             PosX = 143 + OffsetX1
             PosY = 1961 + OffsetY1 + OffsetY2 * 3
-            gr.DrawString(Text, Schriftart_14, Schriftfarbe, PosX, PosY)
+            gr.DrawString(Text, Schriftart_17, Schriftfarbe, PosX, PosY)
             Text = Steuerelement.EPASS_Text_20
             PosX = 143 + OffsetX1
             PosY = 1961 + OffsetY1 + OffsetY2 * 4
-            gr.DrawString(Text, Schriftart_14, Schriftfarbe, PosX, PosY)
+            gr.DrawString(Text, Schriftart_17, Schriftfarbe, PosX, PosY)
 
             Text = Steuerelement.EPASS_Text_21
             PosX1 = 1377
@@ -715,8 +711,8 @@ Public Class Steuerelement_WB2020_Seite_1
             ' This centres the text in the cell 1377 to 1542, around X = 1459.5, in the same way
             ' as EPASS_Text_0.
             PosX = PosX1 + (PosX2 - PosX1) / 2
-            PosY = 2071 + OffsetX2
-            gr.DrawString(Text, Schriftart_14, Schriftfarbe, PosX - (gr.MeasureString(Text, Schriftart_14).Width * 0.5), PosY)
+            PosY = 2071 + OffsetY3
+            gr.DrawString(Text, Schriftart_17, Schriftfarbe, PosX - (gr.MeasureString(Text, Schriftart_17).Width * 0.5), PosY)
 
             ' Each check mark is an X made of two diagonals across a box about 13 to 14 px square.
             ' When the flag is False, nothing is drawn and the empty box of the template remains.

@@ -392,11 +392,10 @@ Public Class Steuerelement_WB2020_Seite_2
     ''' </summary>
     Private Sub Grafik_Aktualisieren()
         Try
-            Dim Schriftart_Text_7 = New Font("Arial", 11, FontStyle.Regular)
-            Dim Schriftart_Text_12 = New Font("Arial", 15, FontStyle.Regular)
-            Dim Schriftart_Text_14 = New Font("Arial", 17, FontStyle.Regular)
-            Dim Schriftart_Text_16 = New Font("Arial", 19, FontStyle.Regular)
-            Dim Schriftart_Text_24 = New Font("Arial", 28, FontStyle.Regular)
+            Dim Schriftart_Text_11 = New Font("Arial", 11, FontStyle.Regular)
+            Dim Schriftart_Text_15 = New Font("Arial", 15, FontStyle.Regular)
+            Dim Schriftart_Text_17 = New Font("Arial", 17, FontStyle.Regular)
+            Dim Schriftart_Text_28 = New Font("Arial", 28, FontStyle.Regular)
             Dim Zeichenbrush = New SolidBrush(System.Drawing.Color.Black)
             Dim Zeichenstift = New Pen(Color.Black, 2)
             ' 32 bpp ARGB keeps an alpha channel for the PNG.
@@ -414,18 +413,15 @@ Public Class Steuerelement_WB2020_Seite_2
 
             Dim Text As String ' enthält den aktuellen Textinhalt
             Dim x1, x2, xm As Single ' Text mittig innerhalb der x1 und x2 Koordinaten
-            Dim y1, y2, ym As Single ' Text mittig innerhalb der y1 und y2 Koordinaten
+            Dim y1, y2 As Single
             Dim yoff As Single
 
             ' Startwerte
-            Const Label_Text_y_Versatz As Single = 5
             ' Offsets are added to the base y of a row so that the text sits inside the form field
             ' instead of on its top edge.
             Const Zeile_0_Text_y_Versatz As Single = 7
-            Const Zeile_1_Text_y_Versatz As Single = 5
             Const Zeile_2_Text_y_Versatz As Single = 2
             Const Zeile_3_Text_y_Versatz As Single = 10
-            Const Zeile_4_Text_y_Versatz As Single = 25
 
             ' >>> Kopfzeile >>>
             Dim Steuerelement_Label As New Steuerelement_WB_Label
@@ -457,25 +453,25 @@ Public Class Steuerelement_WB2020_Seite_2
             ' and the text starts half its measured width to the left of that.
             xm = x1 + (x2 - x1) / 2
             yoff = 205 + Zeile_0_Text_y_Versatz
-            GrafikObj.DrawString(Text, Schriftart_Text_14, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_14).Width) * 0.5), yoff)
+            GrafikObj.DrawString(Text, Schriftart_Text_17, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_17).Width) * 0.5), yoff)
 
             Text = Steuerelement.EPASS_Text_1
             x1 = 1188
             x2 = 1458
             xm = x1 + (x2 - x1) / 2
             yoff = 319 + Zeile_0_Text_y_Versatz
-            GrafikObj.DrawString(Text, Schriftart_Text_14, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_14).Width) * 0.5), yoff)
+            GrafikObj.DrawString(Text, Schriftart_Text_17, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_17).Width) * 0.5), yoff)
 
             ' Zahl_2 and Zahl_3 texts are left aligned at x = 144, not centered.
             Text = Steuerelement.EPASS_Text_2
             xm = 144
             yoff = 1492 + Zeile_0_Text_y_Versatz
-            GrafikObj.DrawString(Text, Schriftart_Text_12, Zeichenbrush, xm, yoff)
+            GrafikObj.DrawString(Text, Schriftart_Text_15, Zeichenbrush, xm, yoff)
 
             Text = Steuerelement.EPASS_Text_3
             xm = 144
             yoff = 1534 + Zeile_0_Text_y_Versatz
-            GrafikObj.DrawString(Text, Schriftart_Text_12, Zeichenbrush, xm, yoff)
+            GrafikObj.DrawString(Text, Schriftart_Text_15, Zeichenbrush, xm, yoff)
 
             ' Zeile_2
             Text = FormatNumber(Steuerelement.EPASS_Zahl_0, 1).ToString
@@ -483,21 +479,21 @@ Public Class Steuerelement_WB2020_Seite_2
             x2 = 1181
             xm = x1 + (x2 - x1) / 2
             yoff = 470 + Zeile_0_Text_y_Versatz
-            GrafikObj.DrawString(Text, Schriftart_Text_14, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_14).Width) * 0.5), yoff)
+            GrafikObj.DrawString(Text, Schriftart_Text_17, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_17).Width) * 0.5), yoff)
 
             Text = FormatNumber(Steuerelement.EPASS_Zahl_3, 1).ToString
             x1 = 239
             x2 = 322
             xm = x1 + (x2 - x1) / 2
             yoff = 958 + Zeile_0_Text_y_Versatz
-            GrafikObj.DrawString(Text, Schriftart_Text_14, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_14).Width) * 0.5), yoff)
+            GrafikObj.DrawString(Text, Schriftart_Text_17, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_17).Width) * 0.5), yoff)
 
             Text = FormatNumber(Steuerelement.EPASS_Zahl_4, 1).ToString
             x1 = 665
             x2 = 747
             xm = x1 + (x2 - x1) / 2
             yoff = 958 + Zeile_0_Text_y_Versatz
-            GrafikObj.DrawString(Text, Schriftart_Text_14, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_14).Width) * 0.5), yoff)
+            GrafikObj.DrawString(Text, Schriftart_Text_17, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_17).Width) * 0.5), yoff)
 
             ' Zahl_5 and Zahl_6 are shown with three decimals, all other numbers with one.
             Text = FormatNumber(Steuerelement.EPASS_Zahl_5, 3).ToString
@@ -505,14 +501,14 @@ Public Class Steuerelement_WB2020_Seite_2
             x2 = 322
             xm = x1 + (x2 - x1) / 2
             yoff = 1054 + Zeile_0_Text_y_Versatz
-            GrafikObj.DrawString(Text, Schriftart_Text_14, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_14).Width) * 0.5), yoff)
+            GrafikObj.DrawString(Text, Schriftart_Text_17, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_17).Width) * 0.5), yoff)
 
             Text = FormatNumber(Steuerelement.EPASS_Zahl_6, 3).ToString
             x1 = 665
             x2 = 747
             xm = x1 + (x2 - x1) / 2
             yoff = 1054 + Zeile_0_Text_y_Versatz
-            GrafikObj.DrawString(Text, Schriftart_Text_14, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_14).Width) * 0.5), yoff)
+            GrafikObj.DrawString(Text, Schriftart_Text_17, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_17).Width) * 0.5), yoff)
 
             ' This value uses the largest font (28) and its own row offset of 10.
             Text = FormatNumber(Steuerelement.EPASS_Zahl_7, 1).ToString
@@ -520,49 +516,49 @@ Public Class Steuerelement_WB2020_Seite_2
             x2 = 1415
             xm = x1 + (x2 - x1) / 2
             yoff = 1184 + Zeile_3_Text_y_Versatz
-            GrafikObj.DrawString(Text, Schriftart_Text_24, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_24).Width) * 0.5), yoff)
+            GrafikObj.DrawString(Text, Schriftart_Text_28, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_28).Width) * 0.5), yoff)
 
             Text = FormatNumber(Steuerelement.EPASS_Zahl_8, 1).ToString
             x1 = 597
             x2 = 668
             xm = x1 + (x2 - x1) / 2
             yoff = 1492 + Zeile_0_Text_y_Versatz
-            GrafikObj.DrawString(Text, Schriftart_Text_12, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_12).Width) * 0.5), yoff)
+            GrafikObj.DrawString(Text, Schriftart_Text_15, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_15).Width) * 0.5), yoff)
 
             Text = FormatNumber(Steuerelement.EPASS_Zahl_9, 1).ToString
             x1 = 711
             x2 = 783
             xm = x1 + (x2 - x1) / 2
             yoff = 1492 + Zeile_0_Text_y_Versatz
-            GrafikObj.DrawString(Text, Schriftart_Text_12, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_12).Width) * 0.5), yoff)
+            GrafikObj.DrawString(Text, Schriftart_Text_15, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_15).Width) * 0.5), yoff)
 
             Text = FormatNumber(Steuerelement.EPASS_Zahl_10, 1).ToString
             x1 = 597
             x2 = 668
             xm = x1 + (x2 - x1) / 2
             yoff = 1534 + Zeile_0_Text_y_Versatz
-            GrafikObj.DrawString(Text, Schriftart_Text_12, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_12).Width) * 0.5), yoff)
+            GrafikObj.DrawString(Text, Schriftart_Text_15, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_15).Width) * 0.5), yoff)
 
             Text = FormatNumber(Steuerelement.EPASS_Zahl_11, 1).ToString
             x1 = 711
             x2 = 783
             xm = x1 + (x2 - x1) / 2
             yoff = 1534 + Zeile_0_Text_y_Versatz
-            GrafikObj.DrawString(Text, Schriftart_Text_12, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_12).Width) * 0.5), yoff)
+            GrafikObj.DrawString(Text, Schriftart_Text_15, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_15).Width) * 0.5), yoff)
 
             Text = FormatNumber(Steuerelement.EPASS_Zahl_12, 1).ToString
             x1 = 597
             x2 = 668
             xm = x1 + (x2 - x1) / 2
             yoff = 1574 + Zeile_0_Text_y_Versatz
-            GrafikObj.DrawString(Text, Schriftart_Text_12, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_12).Width) * 0.5), yoff)
+            GrafikObj.DrawString(Text, Schriftart_Text_15, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_15).Width) * 0.5), yoff)
 
             Text = FormatNumber(Steuerelement.EPASS_Zahl_13, 1).ToString
             x1 = 711
             x2 = 783
             xm = x1 + (x2 - x1) / 2
             yoff = 1574 + Zeile_0_Text_y_Versatz
-            GrafikObj.DrawString(Text, Schriftart_Text_12, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_12).Width) * 0.5), yoff)
+            GrafikObj.DrawString(Text, Schriftart_Text_15, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_15).Width) * 0.5), yoff)
 
             Text = FormatNumber(Steuerelement.EPASS_Zahl_14, 1).ToString
             x1 = 688
@@ -571,14 +567,14 @@ Public Class Steuerelement_WB2020_Seite_2
             ' The box is only 40 px wide and nothing is clipped, so a longer number spreads past
             ' both edges.
             yoff = 1909 + Zeile_2_Text_y_Versatz
-            GrafikObj.DrawString(Text, Schriftart_Text_7, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_7).Width) * 0.5), yoff)
+            GrafikObj.DrawString(Text, Schriftart_Text_11, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_11).Width) * 0.5), yoff)
 
             Text = FormatNumber(Steuerelement.EPASS_Zahl_15, 1).ToString
             x1 = 578
             x2 = 617
             xm = x1 + (x2 - x1) / 2
             yoff = 1936 + Zeile_2_Text_y_Versatz
-            GrafikObj.DrawString(Text, Schriftart_Text_7, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_7).Width) * 0.5), yoff)
+            GrafikObj.DrawString(Text, Schriftart_Text_11, Zeichenbrush, CSng(xm - (GrafikObj.MeasureString(Text, Schriftart_Text_11).Width) * 0.5), yoff)
 
             ' A tick is a cross made of the two diagonals of the box. The boxes in this column are
             ' 32 px apart (917, 949, 981, 1013).

@@ -183,16 +183,6 @@ Public Class Steuerelement_WB2020_Seite_3
             '   Hintergrund Seite 3 
             ' *************************************************************************************
 
-            ' Definitionen
-            Dim Schriftart_6 As New System.Drawing.Font("Arial", 13, FontStyle.Regular)
-            Dim Schriftart_7 As New System.Drawing.Font("Arial", 15, FontStyle.Regular)
-            Dim Schriftart_8 As New System.Drawing.Font("Arial", 17, FontStyle.Regular)
-            Dim Schriftart_9 As New System.Drawing.Font("Arial", 19, FontStyle.Regular)
-            Dim Schriftart_10 As New System.Drawing.Font("Arial", 21, FontStyle.Regular)
-
-            Dim Pinsel_Schriftfarbe As New System.Drawing.SolidBrush(Color.Black)
-            Dim Pfad_Farbig As New Pen(Color.Black, 2)
-
             ' Bitmap in dem gezeichnet wird
             Dim Grafik As New Bitmap(1653, 2339, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
             Dim g As Graphics = Graphics.FromImage(Grafik)

@@ -557,15 +557,12 @@ Public Class Steuerelement_WB2020_Seite_4
 
         Try
 
-            Dim NrF_1 As New Font("Arial", 13, FontStyle.Regular)
             Dim NrF_2 As New Font("Arial", 15, FontStyle.Regular)
             Dim NrF_3 As New Font("Arial", 17, FontStyle.Regular)
-            Dim NrF_4 As New Font("Arial", 19, FontStyle.Regular)
-            Dim NrF_5 As New Font("Arial", 21, FontStyle.Regular)
 
             Dim SchriftFarbe As New SolidBrush(Color.Black)
             Dim Strich As New Pen(Color.Black, 2)
-            Dim x As Graphics
+            Dim g As Graphics
             ' All coordinates below are pixels on this 1653 × 2339 bitmap and must match the
             ' background picture stretched to the same size.
             Dim MX As Integer = 1653
@@ -576,15 +573,15 @@ Public Class Steuerelement_WB2020_Seite_4
             ' while keeping the aspect ratio.
             bild = New Bitmap(MX, MaxY, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
 
-            x = Graphics.FromImage(bild)
-            x.Clear(Color.White)
+            g = Graphics.FromImage(bild)
+            g.Clear(Color.White)
 
-            x.CompositingQuality = Drawing2D.CompositingQuality.HighQuality
-            x.TextRenderingHint = Drawing.Text.TextRenderingHint.ClearTypeGridFit
-            x.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
+            g.CompositingQuality = Drawing2D.CompositingQuality.HighQuality
+            g.TextRenderingHint = Drawing.Text.TextRenderingHint.ClearTypeGridFit
+            g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
 
             '************ BILD für den Hintergrund hinzufügen *************
-            x.DrawImage(My.Resources.GEG2020_WB_Seite_4, 0, 0, MX, MaxY)
+            g.DrawImage(My.Resources.GEG2020_WB_Seite_4, 0, 0, MX, MaxY)
 
             ' A and B hold the x and y of a text start point; l, r, o and u are the left, right,
             ' top and bottom of a field.
@@ -603,7 +600,6 @@ Public Class Steuerelement_WB2020_Seite_4
             Dim Rand_y2 As Single = 10
             Dim Rand_y3 As Single = 15
             Dim Rand_y4 As Single = 20
-            Dim Rand_y5 As Single = 25
 
             Dim Rechteck As RectangleF
             Dim l, r, o, u As Single
@@ -622,7 +618,7 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 1026
             A = l + (r - l) / 2
             o = 205 + Rand_y
-            x.DrawString(Text, NrF_3, SchriftFarbe, A - x.MeasureString(Text, NrF_3).Width * 0.5, o)
+            g.DrawString(Text, NrF_3, SchriftFarbe, A - g.MeasureString(Text, NrF_3).Width * 0.5, o)
 
             ' Überschrift 2
             Text = Steuerelement.EPASS_Text_1
@@ -631,7 +627,7 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 1458
             A = l + (r - l) / 2
             o = 319 + Rand_y
-            x.DrawString(Text, NrF_3, SchriftFarbe, A - x.MeasureString(Text, NrF_3).Width * 0.5, o)
+            g.DrawString(Text, NrF_3, SchriftFarbe, A - g.MeasureString(Text, NrF_3).Width * 0.5, o)
 
             '**************************************
 
@@ -641,7 +637,7 @@ Public Class Steuerelement_WB2020_Seite_4
             A = 670 + Rand_x3
             B = 1417 + Rand_y3
 
-            x.DrawString(Text, NrF_3, SchriftFarbe, A, B)
+            g.DrawString(Text, NrF_3, SchriftFarbe, A, B)
 
             Text = Steuerelement.EPASS_Text_3
 
@@ -660,7 +656,7 @@ Public Class Steuerelement_WB2020_Seite_4
 
             ' With a rectangle DrawString wraps the text at the width, and text that does not fit
             ' in the height is not drawn.
-            x.DrawString(Text, NrF_3, SchriftFarbe, Rechteck)
+            g.DrawString(Text, NrF_3, SchriftFarbe, Rechteck)
 
 
             '**************************************
@@ -675,7 +671,7 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 196
             A = l + (r - l) / 2
             B = 754 + Rand_y2
-            x.DrawString(Text, NrF_2, SchriftFarbe, A - x.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
 
             Text = Steuerelement.EPAS_Empfehlung_1.Bauteil
 
@@ -690,7 +686,7 @@ Public Class Steuerelement_WB2020_Seite_4
             Rechteck.Width = r - l
             Rechteck.Height = u - o
 
-            x.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
+            g.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
 
             Text = Steuerelement.EPAS_Empfehlung_1.Massnahme
 
@@ -705,7 +701,7 @@ Public Class Steuerelement_WB2020_Seite_4
             Rechteck.Width = r - l
             Rechteck.Height = u - o
 
-            x.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
+            g.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
 
             ' A tick is drawn as a cross from the two diagonals of a box about 15 × 14 pixels;
             ' unset flags leave the printed box empty.
@@ -714,8 +710,8 @@ Public Class Steuerelement_WB2020_Seite_4
                 r = 1075
                 o = 771
                 u = 785
-                x.DrawLine(Strich, l, o, r, u)
-                x.DrawLine(Strich, l, u, r, o)
+                g.DrawLine(Strich, l, o, r, u)
+                g.DrawLine(Strich, l, u, r, o)
             End If
 
             If Steuerelement.EPAS_Empfehlung_1.Empfohlen_2 Then
@@ -723,8 +719,8 @@ Public Class Steuerelement_WB2020_Seite_4
                 r = 1169
                 o = 771
                 u = 785
-                x.DrawLine(Strich, l, o, r, u)
-                x.DrawLine(Strich, l, u, r, o)
+                g.DrawLine(Strich, l, o, r, u)
+                g.DrawLine(Strich, l, u, r, o)
             End If
 
             ' FormatNumber with 1 decimal uses the current culture, e.g. 7.5 becomes "7,5 J."
@@ -734,7 +730,7 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 1326
             A = l + (r - l) / 2
             B = 754 + Rand_y2
-            x.DrawString(Text, NrF_2, SchriftFarbe, A - x.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
 
             ' Rounded to whole euros in the current culture's number format and centred between
             ' 1329 and 1560, so a wide amount grows evenly to both sides.
@@ -743,7 +739,7 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 1560
             A = l + (r - l) / 2
             B = 754 + Rand_y2
-            x.DrawString(Text, NrF_2, SchriftFarbe, A - x.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
 
             'Zweite Zeile
 
@@ -754,7 +750,7 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 196
             A = l + (r - l) / 2
             B = 865 + Rand_y2
-            x.DrawString(Text, NrF_2, SchriftFarbe, A - x.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
 
             Text = Steuerelement.EPAS_Empfehlung_2.Bauteil
 
@@ -767,7 +763,7 @@ Public Class Steuerelement_WB2020_Seite_4
             Rechteck.Width = r - l
             Rechteck.Height = u - o
 
-            x.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
+            g.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
 
             Text = Steuerelement.EPAS_Empfehlung_2.Massnahme
 
@@ -780,15 +776,15 @@ Public Class Steuerelement_WB2020_Seite_4
             Rechteck.Width = r - l
             Rechteck.Height = u - o
 
-            x.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
+            g.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
 
             If Steuerelement.EPAS_Empfehlung_2.Empfohlen_1 Then
                 l = 1060
                 r = 1075
                 o = 882
                 u = 896
-                x.DrawLine(Strich, l, o, r, u)
-                x.DrawLine(Strich, l, u, r, o)
+                g.DrawLine(Strich, l, o, r, u)
+                g.DrawLine(Strich, l, u, r, o)
             End If
 
             If Steuerelement.EPAS_Empfehlung_2.Empfohlen_2 Then
@@ -796,8 +792,8 @@ Public Class Steuerelement_WB2020_Seite_4
                 r = 1169
                 o = 882
                 u = 896
-                x.DrawLine(Strich, l, o, r, u)
-                x.DrawLine(Strich, l, u, r, o)
+                g.DrawLine(Strich, l, o, r, u)
+                g.DrawLine(Strich, l, u, r, o)
             End If
 
             Text = FormatNumber(Steuerelement.EPAS_Empfehlung_2.Amortisationszeit, 1).ToString & " J."
@@ -805,14 +801,14 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 1326
             A = l + (r - l) / 2
             B = 865 + Rand_y2
-            x.DrawString(Text, NrF_2, SchriftFarbe, A - x.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
 
             Text = FormatNumber(Steuerelement.EPAS_Empfehlung_2.Kosten, 0).ToString & " Euro"
             l = 1329
             r = 1560
             A = l + (r - l) / 2
             B = 865 + Rand_y2
-            x.DrawString(Text, NrF_2, SchriftFarbe, A - x.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
 
             'Dritte Zeile
 
@@ -824,7 +820,7 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 196
             A = l + (r - l) / 2
             B = 976 + Rand_y2
-            x.DrawString(Text, NrF_2, SchriftFarbe, A - x.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
 
             Text = Steuerelement.EPAS_Empfehlung_3.Bauteil
 
@@ -837,7 +833,7 @@ Public Class Steuerelement_WB2020_Seite_4
             Rechteck.Width = r - l
             Rechteck.Height = u - o
 
-            x.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
+            g.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
 
             Text = Steuerelement.EPAS_Empfehlung_3.Massnahme
 
@@ -850,15 +846,15 @@ Public Class Steuerelement_WB2020_Seite_4
             Rechteck.Width = r - l
             Rechteck.Height = u - o
 
-            x.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
+            g.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
 
             If Steuerelement.EPAS_Empfehlung_3.Empfohlen_1 Then
                 l = 1060
                 r = 1075
                 o = 992
                 u = 1007
-                x.DrawLine(Strich, l, o, r, u)
-                x.DrawLine(Strich, l, u, r, o)
+                g.DrawLine(Strich, l, o, r, u)
+                g.DrawLine(Strich, l, u, r, o)
             End If
 
             If Steuerelement.EPAS_Empfehlung_3.Empfohlen_2 Then
@@ -866,8 +862,8 @@ Public Class Steuerelement_WB2020_Seite_4
                 r = 1169
                 o = 992
                 u = 1007
-                x.DrawLine(Strich, l, o, r, u)
-                x.DrawLine(Strich, l, u, r, o)
+                g.DrawLine(Strich, l, o, r, u)
+                g.DrawLine(Strich, l, u, r, o)
             End If
 
             Text = FormatNumber(Steuerelement.EPAS_Empfehlung_3.Amortisationszeit, 1).ToString & " J."
@@ -875,14 +871,14 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 1326
             A = l + (r - l) / 2
             B = 976 + Rand_y2
-            x.DrawString(Text, NrF_2, SchriftFarbe, A - x.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
 
             Text = FormatNumber(Steuerelement.EPAS_Empfehlung_3.Kosten, 0).ToString & " Euro"
             l = 1329
             r = 1560
             A = l + (r - l) / 2
             B = 976 + Rand_y2
-            x.DrawString(Text, NrF_2, SchriftFarbe, A - x.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
 
             'Vierte Zeile
 
@@ -893,7 +889,7 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 196
             A = l + (r - l) / 2
             B = 1086 + Rand_y2
-            x.DrawString(Text, NrF_2, SchriftFarbe, A - x.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
 
             Text = Steuerelement.EPAS_Empfehlung_4.Bauteil
 
@@ -906,7 +902,7 @@ Public Class Steuerelement_WB2020_Seite_4
             Rechteck.Width = r - l
             Rechteck.Height = u - o
 
-            x.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
+            g.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
 
             Text = Steuerelement.EPAS_Empfehlung_4.Massnahme
 
@@ -919,14 +915,14 @@ Public Class Steuerelement_WB2020_Seite_4
             Rechteck.Width = r - l
             Rechteck.Height = u - o
 
-            x.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
+            g.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
             If Steuerelement.EPAS_Empfehlung_4.Empfohlen_1 Then
                 l = 1060
                 r = 1075
                 o = 1103
                 u = 1117
-                x.DrawLine(Strich, l, o, r, u)
-                x.DrawLine(Strich, l, u, r, o)
+                g.DrawLine(Strich, l, o, r, u)
+                g.DrawLine(Strich, l, u, r, o)
             End If
 
             If Steuerelement.EPAS_Empfehlung_4.Empfohlen_2 Then
@@ -934,8 +930,8 @@ Public Class Steuerelement_WB2020_Seite_4
                 r = 1169
                 o = 1103
                 u = 1117
-                x.DrawLine(Strich, l, o, r, u)
-                x.DrawLine(Strich, l, u, r, o)
+                g.DrawLine(Strich, l, o, r, u)
+                g.DrawLine(Strich, l, u, r, o)
             End If
 
             Text = FormatNumber(Steuerelement.EPAS_Empfehlung_4.Amortisationszeit, 1).ToString & " J."
@@ -943,14 +939,14 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 1326
             A = l + (r - l) / 2
             B = 1086 + Rand_y2
-            x.DrawString(Text, NrF_2, SchriftFarbe, A - x.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
 
             Text = FormatNumber(Steuerelement.EPAS_Empfehlung_4.Kosten, 0).ToString & " Euro"
             l = 1329
             r = 1560
             A = l + (r - l) / 2
             B = 1086 + Rand_y2
-            x.DrawString(Text, NrF_2, SchriftFarbe, A - x.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
 
             'fünfte Zeile
 
@@ -961,7 +957,7 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 196
             A = l + (r - l) / 2
             B = 1197 + Rand_y2
-            x.DrawString(Text, NrF_2, SchriftFarbe, A - x.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
 
             Text = Steuerelement.EPAS_Empfehlung_5.Bauteil
 
@@ -973,7 +969,7 @@ Public Class Steuerelement_WB2020_Seite_4
             Rechteck.Y = o
             Rechteck.Width = r - l
             Rechteck.Height = u - o
-            x.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
+            g.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
 
             Text = Steuerelement.EPAS_Empfehlung_5.Massnahme
             l = 389 + Rand_x2
@@ -984,15 +980,15 @@ Public Class Steuerelement_WB2020_Seite_4
             Rechteck.Y = o
             Rechteck.Width = r - l
             Rechteck.Height = u - o
-            x.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
+            g.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
 
             If Steuerelement.EPAS_Empfehlung_5.Empfohlen_1 Then
                 l = 1060
                 r = 1075
                 o = 1213
                 u = 1228
-                x.DrawLine(Strich, l, o, r, u)
-                x.DrawLine(Strich, l, u, r, o)
+                g.DrawLine(Strich, l, o, r, u)
+                g.DrawLine(Strich, l, u, r, o)
             End If
 
             If Steuerelement.EPAS_Empfehlung_5.Empfohlen_2 Then
@@ -1000,8 +996,8 @@ Public Class Steuerelement_WB2020_Seite_4
                 r = 1169
                 o = 1213
                 u = 1228
-                x.DrawLine(Strich, l, o, r, u)
-                x.DrawLine(Strich, l, u, r, o)
+                g.DrawLine(Strich, l, o, r, u)
+                g.DrawLine(Strich, l, u, r, o)
             End If
 
             Text = FormatNumber(Steuerelement.EPAS_Empfehlung_5.Amortisationszeit, 1).ToString & " J."
@@ -1009,14 +1005,14 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 1326
             A = l + (r - l) / 2
             B = 1197 + Rand_y2
-            x.DrawString(Text, NrF_2, SchriftFarbe, A - x.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
 
             Text = FormatNumber(Steuerelement.EPAS_Empfehlung_5.Kosten, 0).ToString & " Euro"
             l = 1329
             r = 1560
             A = l + (r - l) / 2
             B = 1197 + Rand_y2
-            x.DrawString(Text, NrF_2, SchriftFarbe, A - x.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
 
             'Checkbox ankreuzen
 
@@ -1027,8 +1023,8 @@ Public Class Steuerelement_WB2020_Seite_4
                 r = 970
                 o = 475
                 u = 489
-                x.DrawLine(Strich, l, o, r, u)
-                x.DrawLine(Strich, l, u, r, o)
+                g.DrawLine(Strich, l, o, r, u)
+                g.DrawLine(Strich, l, u, r, o)
             End If
 
             If Steuerelement.EPASS_Check_2 Then
@@ -1036,8 +1032,8 @@ Public Class Steuerelement_WB2020_Seite_4
                 r = 1125
                 o = 475
                 u = 489
-                x.DrawLine(Strich, l, o, r, u)
-                x.DrawLine(Strich, l, u, r, o)
+                g.DrawLine(Strich, l, o, r, u)
+                g.DrawLine(Strich, l, u, r, o)
             End If
 
             If Steuerelement.EPASS_Check_3 Then
@@ -1045,8 +1041,8 @@ Public Class Steuerelement_WB2020_Seite_4
                 r = 172
                 o = 1320
                 u = 1333
-                x.DrawLine(Strich, l, o, r, u)
-                x.DrawLine(Strich, l, u, r, o)
+                g.DrawLine(Strich, l, o, r, u)
+                g.DrawLine(Strich, l, u, r, o)
             End If
 
             ' Assigned only after all drawing succeeded; Zoom is set again so the full page stays

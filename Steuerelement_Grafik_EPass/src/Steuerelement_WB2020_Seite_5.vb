@@ -97,13 +97,8 @@ Public Class Steuerelement_WB2020_Seite_5
 
     Private Sub Grafik_Aktualisieren()
         Try
-            Dim Font1 As New Font("Arial", 13, FontStyle.Regular)
-            Dim Font2 As New Font("Arial", 15, FontStyle.Regular)
             Dim Font3 As New Font("Arial", 17, FontStyle.Regular)
-            Dim Font4 As New Font("Arial", 19, FontStyle.Regular)
-            Dim Font5 As New Font("Arial", 21, FontStyle.Regular)
             Dim textBrush0 As New SolidBrush(Color.Black)
-            Dim Pen1 As New Pen(Color.Black, 2)
             ' Fixed page size in pixels; the page image is stretched to exactly this size, so the
             ' text positions below are in these pixels.
             Dim Bild = New System.Drawing.Bitmap(1653, 2339, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
@@ -117,10 +112,9 @@ Public Class Steuerelement_WB2020_Seite_5
             Grafik.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             Grafik.DrawImage(My.Resources.GEG2020_WB_Seite_5, 0, 0, 1653, 2339)
 
-            Dim FZ As Single = 5 ' Faktor Zusatzabstand
             Dim FZ1 As Single = 5
 
-            Dim S1, X11, X12, Y1, Y2 As Single
+            Dim S1, X11, X12, Y1 As Single
             Dim tx0 = EPASS_Text_0
 
 
