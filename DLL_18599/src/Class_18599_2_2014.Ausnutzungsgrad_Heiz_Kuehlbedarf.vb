@@ -9,7 +9,6 @@ Partial Public Class Class_18599_2_2014
         Dim Erg As VarErgebnisse
         ' A Nutzung other than Nutz or WE returns this all-zero result.
         Erg = Nullnummer(0)
-        Dim ua As Single
         Select Case Nutzung
             Case VarNutzung.Nutz
                 Erg.Januar = DLL_Zone.Nutzungsprofil_Normal.Intern_WB_Waermequelle * DLL_Zone.Nettoflaeche / 1000 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
@@ -46,36 +45,36 @@ Partial Public Class Class_18599_2_2014
         Dim Bauteilmasse As Single
         ' Example: Bauart_Wert 50 and a net floor area of 200 give 50 / 1000 × 200 = 10.
         Bauteilmasse = DLL_Zone.Bauart_Wert / 1000 * DLL_Zone.Nettoflaeche
-        Dim Nutzungsbeginn As Single
-        Dim Nutzungsende As Single
+        Dim Jahresnutzungstage As Single
+        Dim Differenz_zu_365_Tage As Single
         Dim Ausnutzungsgrad As VarErgebnisse
         Dim Nutzungstage As VarErgebnisse
         Dim Nichtnutzungstage As VarErgebnisse
         ' Both profiles take their annual usage days from the Normal profile, including the WE
         ' case.
-        Nutzungsbeginn = DLL_Zone.Nutzungsprofil_Normal.Jaehrliche_Nutzungstage
-        Nutzungsende = Nutzungsbeginn - 365
-        Dim the_delta_theta_hr As Single
-        Dim theta_sink As Single
-        Dim Nutzungstemp As Single
+        Jahresnutzungstage = DLL_Zone.Nutzungsprofil_Normal.Jaehrliche_Nutzungstage
+        Differenz_zu_365_Tage = Jahresnutzungstage - 365
+        Dim Nichtnutzungstage_pro_Woche As Single
+        Dim Solltemperatur As Single
+        Dim Absenkung As Single
         Nutzungstage = Berechnung_Anzahl_Nutzungstage()
         Nichtnutzungstage = Berechnung_Anzahl_Nichtnutzungstage()
         Dim Erg As VarErgebnisse
         Erg = Nullnummer(0)
         ' A zone used on 365 days or more has no non-use days and gets no reduced-operation
         ' saving.
-        If Nutzungsbeginn < 365 Then
+        If Jahresnutzungstage < 365 Then
             Select Case Nutzung
                 Case VarNutzung.Nutz
-                    theta_sink = DLL_Zone.Nutzungsprofil_Normal.Raum_Solltemperatur_Heizung
-                    Nutzungstemp = DLL_Zone.Nutzungsprofil_Normal.Temperaturabsenkung_reduzierter_Betrieb
+                    Solltemperatur = DLL_Zone.Nutzungsprofil_Normal.Raum_Solltemperatur_Heizung
+                    Absenkung = DLL_Zone.Nutzungsprofil_Normal.Temperaturabsenkung_reduzierter_Betrieb
                     ' Example: 250 annual usage days give (1 − 250/365) × 7 ≈ 2.205. In this
                     ' branch the day count is below 365, so the divisor is always positive.
-                    the_delta_theta_hr = (1 - (Nutzungsbeginn / 365)) * 7
+                    Nichtnutzungstage_pro_Woche = (1 - (Jahresnutzungstage / 365)) * 7
                 Case VarNutzung.WE
-                    theta_sink = DLL_Zone.Nutzungsprofil_WE.Raum_Solltemperatur_Heizung
-                    Nutzungstemp = DLL_Zone.Nutzungsprofil_WE.Temperaturabsenkung_reduzierter_Betrieb
-                    the_delta_theta_hr = (1 - (Nutzungsbeginn / 365)) * 7
+                    Solltemperatur = DLL_Zone.Nutzungsprofil_WE.Raum_Solltemperatur_Heizung
+                    Absenkung = DLL_Zone.Nutzungsprofil_WE.Temperaturabsenkung_reduzierter_Betrieb
+                    Nichtnutzungstage_pro_Woche = (1 - (Jahresnutzungstage / 365)) * 7
             End Select
             ' This recomputes the time constant and therefore also rewrites the coefficients
             ' stored on DLL_Zone.
@@ -90,33 +89,33 @@ Partial Public Class Class_18599_2_2014
                 ' temperature, each divided by the setback spread and multiplied by the non-use
                 ' days, and the heating demand left after utilised gains. The last bound keeps the
                 ' saving from exceeding that remaining demand.
-                Erg.Januar = Min(Bauteilmasse * 2 * (theta_sink - v_i_h.Januar) / the_delta_theta_hr * Nichtnutzungstage.Januar, Min(Bauteilmasse * Nutzungstemp / the_delta_theta_hr * Nichtnutzungstage.Januar, Q_sink.Januar - (Ausnutzungsgrad.Januar * Q_source.Januar)))
+                Erg.Januar = Min(Bauteilmasse * 2 * (Solltemperatur - v_i_h.Januar) / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.Januar, Min(Bauteilmasse * Absenkung / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.Januar, Q_sink.Januar - (Ausnutzungsgrad.Januar * Q_source.Januar)))
                 ' When v_i_h is above the setpoint, the first bound goes negative and would win
                 ' the Min. The month is forced to zero here, so this check has to stay after the
                 ' Min.
-                If theta_sink < v_i_h.Januar Then Erg.Januar = 0
-                Erg.Februar = Min(Bauteilmasse * 2 * (theta_sink - v_i_h.Februar) / the_delta_theta_hr * Nichtnutzungstage.Februar, Min(Bauteilmasse * Nutzungstemp / the_delta_theta_hr * Nichtnutzungstage.Februar, Q_sink.Februar - (Ausnutzungsgrad.Februar * Q_source.Februar)))
-                If theta_sink < v_i_h.Februar Then Erg.Februar = 0
-                Erg.Maerz = Min(Bauteilmasse * 2 * (theta_sink - v_i_h.Maerz) / the_delta_theta_hr * Nichtnutzungstage.Maerz, Min(Bauteilmasse * Nutzungstemp / the_delta_theta_hr * Nichtnutzungstage.Maerz, Q_sink.Maerz - (Ausnutzungsgrad.Maerz * Q_source.Maerz)))
-                If theta_sink < v_i_h.Maerz Then Erg.Maerz = 0
-                Erg.April = Min(Bauteilmasse * 2 * (theta_sink - v_i_h.April) / the_delta_theta_hr * Nichtnutzungstage.April, Min(Bauteilmasse * Nutzungstemp / the_delta_theta_hr * Nichtnutzungstage.April, Q_sink.April - (Ausnutzungsgrad.April * Q_source.April)))
-                If theta_sink < v_i_h.April Then Erg.April = 0
-                Erg.Mai = Min(Bauteilmasse * 2 * (theta_sink - v_i_h.Mai) / the_delta_theta_hr * Nichtnutzungstage.Mai, Min(Bauteilmasse * Nutzungstemp / the_delta_theta_hr * Nichtnutzungstage.Mai, Q_sink.Mai - (Ausnutzungsgrad.Mai * Q_source.Mai)))
-                If theta_sink < v_i_h.Mai Then Erg.Mai = 0
-                Erg.Juni = Min(Bauteilmasse * 2 * (theta_sink - v_i_h.Juni) / the_delta_theta_hr * Nichtnutzungstage.Juni, Min(Bauteilmasse * Nutzungstemp / the_delta_theta_hr * Nichtnutzungstage.Juni, Q_sink.Juni - (Ausnutzungsgrad.Juni * Q_source.Juni)))
-                If theta_sink < v_i_h.Juni Then Erg.Juni = 0
-                Erg.Juli = Min(Bauteilmasse * 2 * (theta_sink - v_i_h.Juli) / the_delta_theta_hr * Nichtnutzungstage.Juli, Min(Bauteilmasse * Nutzungstemp / the_delta_theta_hr * Nichtnutzungstage.Juli, Q_sink.Juli - (Ausnutzungsgrad.Juli * Q_source.Juli)))
-                If theta_sink < v_i_h.Juli Then Erg.Juli = 0
-                Erg.August = Min(Bauteilmasse * 2 * (theta_sink - v_i_h.August) / the_delta_theta_hr * Nichtnutzungstage.August, Min(Bauteilmasse * Nutzungstemp / the_delta_theta_hr * Nichtnutzungstage.August, Q_sink.August - (Ausnutzungsgrad.August * Q_source.August)))
-                If theta_sink < v_i_h.August Then Erg.August = 0
-                Erg.September = Min(Bauteilmasse * 2 * (theta_sink - v_i_h.September) / the_delta_theta_hr * Nichtnutzungstage.September, Min(Bauteilmasse * Nutzungstemp / the_delta_theta_hr * Nichtnutzungstage.September, Q_sink.September - (Ausnutzungsgrad.September * Q_source.September)))
-                If theta_sink < v_i_h.September Then Erg.September = 0
-                Erg.Oktober = Min(Bauteilmasse * 2 * (theta_sink - v_i_h.Oktober) / the_delta_theta_hr * Nichtnutzungstage.Oktober, Min(Bauteilmasse * Nutzungstemp / the_delta_theta_hr * Nichtnutzungstage.Oktober, Q_sink.Oktober - (Ausnutzungsgrad.Oktober * Q_source.Oktober)))
-                If theta_sink < v_i_h.Oktober Then Erg.Oktober = 0
-                Erg.November = Min(Bauteilmasse * 2 * (theta_sink - v_i_h.November) / the_delta_theta_hr * Nichtnutzungstage.November, Min(Bauteilmasse * Nutzungstemp / the_delta_theta_hr * Nichtnutzungstage.November, Q_sink.November - (Ausnutzungsgrad.November * Q_source.November)))
-                If theta_sink < v_i_h.November Then Erg.November = 0
-                Erg.Dezember = Min(Bauteilmasse * 2 * (theta_sink - v_i_h.Dezember) / the_delta_theta_hr * Nichtnutzungstage.Dezember, Min(Bauteilmasse * Nutzungstemp / the_delta_theta_hr * Nichtnutzungstage.Dezember, Q_sink.Dezember - (Ausnutzungsgrad.Dezember * Q_source.Dezember)))
-                If theta_sink < v_i_h.Dezember Then Erg.Dezember = 0
+                If Solltemperatur < v_i_h.Januar Then Erg.Januar = 0
+                Erg.Februar = Min(Bauteilmasse * 2 * (Solltemperatur - v_i_h.Februar) / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.Februar, Min(Bauteilmasse * Absenkung / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.Februar, Q_sink.Februar - (Ausnutzungsgrad.Februar * Q_source.Februar)))
+                If Solltemperatur < v_i_h.Februar Then Erg.Februar = 0
+                Erg.Maerz = Min(Bauteilmasse * 2 * (Solltemperatur - v_i_h.Maerz) / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.Maerz, Min(Bauteilmasse * Absenkung / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.Maerz, Q_sink.Maerz - (Ausnutzungsgrad.Maerz * Q_source.Maerz)))
+                If Solltemperatur < v_i_h.Maerz Then Erg.Maerz = 0
+                Erg.April = Min(Bauteilmasse * 2 * (Solltemperatur - v_i_h.April) / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.April, Min(Bauteilmasse * Absenkung / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.April, Q_sink.April - (Ausnutzungsgrad.April * Q_source.April)))
+                If Solltemperatur < v_i_h.April Then Erg.April = 0
+                Erg.Mai = Min(Bauteilmasse * 2 * (Solltemperatur - v_i_h.Mai) / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.Mai, Min(Bauteilmasse * Absenkung / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.Mai, Q_sink.Mai - (Ausnutzungsgrad.Mai * Q_source.Mai)))
+                If Solltemperatur < v_i_h.Mai Then Erg.Mai = 0
+                Erg.Juni = Min(Bauteilmasse * 2 * (Solltemperatur - v_i_h.Juni) / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.Juni, Min(Bauteilmasse * Absenkung / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.Juni, Q_sink.Juni - (Ausnutzungsgrad.Juni * Q_source.Juni)))
+                If Solltemperatur < v_i_h.Juni Then Erg.Juni = 0
+                Erg.Juli = Min(Bauteilmasse * 2 * (Solltemperatur - v_i_h.Juli) / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.Juli, Min(Bauteilmasse * Absenkung / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.Juli, Q_sink.Juli - (Ausnutzungsgrad.Juli * Q_source.Juli)))
+                If Solltemperatur < v_i_h.Juli Then Erg.Juli = 0
+                Erg.August = Min(Bauteilmasse * 2 * (Solltemperatur - v_i_h.August) / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.August, Min(Bauteilmasse * Absenkung / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.August, Q_sink.August - (Ausnutzungsgrad.August * Q_source.August)))
+                If Solltemperatur < v_i_h.August Then Erg.August = 0
+                Erg.September = Min(Bauteilmasse * 2 * (Solltemperatur - v_i_h.September) / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.September, Min(Bauteilmasse * Absenkung / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.September, Q_sink.September - (Ausnutzungsgrad.September * Q_source.September)))
+                If Solltemperatur < v_i_h.September Then Erg.September = 0
+                Erg.Oktober = Min(Bauteilmasse * 2 * (Solltemperatur - v_i_h.Oktober) / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.Oktober, Min(Bauteilmasse * Absenkung / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.Oktober, Q_sink.Oktober - (Ausnutzungsgrad.Oktober * Q_source.Oktober)))
+                If Solltemperatur < v_i_h.Oktober Then Erg.Oktober = 0
+                Erg.November = Min(Bauteilmasse * 2 * (Solltemperatur - v_i_h.November) / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.November, Min(Bauteilmasse * Absenkung / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.November, Q_sink.November - (Ausnutzungsgrad.November * Q_source.November)))
+                If Solltemperatur < v_i_h.November Then Erg.November = 0
+                Erg.Dezember = Min(Bauteilmasse * 2 * (Solltemperatur - v_i_h.Dezember) / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.Dezember, Min(Bauteilmasse * Absenkung / Nichtnutzungstage_pro_Woche * Nichtnutzungstage.Dezember, Q_sink.Dezember - (Ausnutzungsgrad.Dezember * Q_source.Dezember)))
+                If Solltemperatur < v_i_h.Dezember Then Erg.Dezember = 0
             End If
         Else
             Erg = Nullnummer(0)

@@ -98,11 +98,9 @@ Partial Public Class Class_18599_2_2014
     Function Berechnung_H_T_D(Nutzung As VarNutzung) As Single
         Dim i As Single
         Dim Summe_H_T_D As Single
-        Const Referenzgebaeude = True
-
         Summe_H_T_D = 0
         'Bauteile 
-        If DLL_Referenzgebaeude = Not Referenzgebaeude Then
+        If DLL_Referenzgebaeude = False Then
             ' Loop bounds are inclusive: Anzahl_Bauteil and Anzahl_Bauteil_Fenster act as the last
             ' array index, not the element count. Only elements with Zone_Bauteillage = 1 are
             ' summed.
@@ -116,7 +114,7 @@ Partial Public Class Class_18599_2_2014
                     Summe_H_T_D += (DLL_Bauteil_Fenster(i).UA_UWB)
                 End If
             Next
-        ElseIf DLL_Referenzgebaeude = Referenzgebaeude Then
+        ElseIf DLL_Referenzgebaeude = True Then
             'NWG Referenz-Wert
             For i = 0 To Anzahl_Bauteil
                 If DLL_Bauteil(i).Zone_Bauteillage = 1 Then
@@ -136,11 +134,9 @@ Partial Public Class Class_18599_2_2014
     Function Berechnung_H_T_D_Fx(Nutzung As VarNutzung) As Single
         Dim i As Single
         Dim Summe_H_T_D_FX As Single
-        Const Referenzgebaeude = True
-
         Summe_H_T_D_FX = 0
         'Bauteile 
-        If DLL_Referenzgebaeude = Not Referenzgebaeude Then
+        If DLL_Referenzgebaeude = False Then
             ' Same selection as Berechnung_H_T_D, but summing FXUA_UWB. This sum feeds
             ' Berechnung_Q_h_max.
             For i = 0 To Anzahl_Bauteil
@@ -153,7 +149,7 @@ Partial Public Class Class_18599_2_2014
                     Summe_H_T_D_FX += (DLL_Bauteil_Fenster(i).FXUA_UWB)
                 End If
             Next
-        ElseIf DLL_Referenzgebaeude = Referenzgebaeude Then
+        ElseIf DLL_Referenzgebaeude = True Then
             'NWG Referenz-Wert
             For i = 0 To Anzahl_Bauteil
                 If DLL_Bauteil(i).Zone_Bauteillage = 1 Then
@@ -173,12 +169,10 @@ Partial Public Class Class_18599_2_2014
     Function Berechnung_H_T_iu(Nutzung As VarNutzung) As Single
         Dim i As Single
         Dim Summe_H_T_ue As Single
-        Const Referenzgebaeude = True
-
         Summe_H_T_ue = 0
 
         'Bauteile 
-        If DLL_Referenzgebaeude = Not Referenzgebaeude Then
+        If DLL_Referenzgebaeude = False Then
             ' Only elements with Zone_Bauteillage = 3 count here; value 1 belongs to H_T_D and
             ' H_T_s.
             For i = 0 To Anzahl_Bauteil
@@ -191,7 +185,7 @@ Partial Public Class Class_18599_2_2014
                     Summe_H_T_ue += (DLL_Bauteil_Fenster(i).UA_UWB)
                 End If
             Next
-        ElseIf DLL_Referenzgebaeude = Referenzgebaeude Then
+        ElseIf DLL_Referenzgebaeude = True Then
             'NWG Referenz-Wert
             For i = 0 To Anzahl_Bauteil
                 If DLL_Bauteil(i).Zone_Bauteillage = 3 Then
@@ -212,12 +206,10 @@ Partial Public Class Class_18599_2_2014
     Function Berechnung_H_T_iu_Fx(Nutzung As VarNutzung) As Single
         Dim i As Single
         Dim Summe_H_T_iu_FX As Single
-        Const Referenzgebaeude = True
-
         Summe_H_T_iu_FX = 0
 
         'Bauteile 
-        If DLL_Referenzgebaeude = Not Referenzgebaeude Then
+        If DLL_Referenzgebaeude = False Then
             For i = 0 To Anzahl_Bauteil
                 If DLL_Bauteil(i).Zone_Bauteillage = 3 Then
                     Summe_H_T_iu_FX += DLL_Bauteil(i).FXUA_UWB
@@ -228,7 +220,7 @@ Partial Public Class Class_18599_2_2014
                     Summe_H_T_iu_FX += (DLL_Bauteil_Fenster(i).FXUA_UWB)
                 End If
             Next
-        ElseIf DLL_Referenzgebaeude = Referenzgebaeude Then
+        ElseIf DLL_Referenzgebaeude = True Then
             'NWG Referenz-Wert
             For i = 0 To Anzahl_Bauteil
                 If DLL_Bauteil(i).Zone_Bauteillage = 3 Then
@@ -248,12 +240,10 @@ Partial Public Class Class_18599_2_2014
     End Function
     'W/K Tab.3 H_iz
     Function Berechnung_H_T_iz(Nutzung As VarNutzung) As Single
-        Const Referenzgebaeude = True
-
         'Bauteile 
-        If DLL_Referenzgebaeude = Not Referenzgebaeude Then
+        If DLL_Referenzgebaeude = False Then
 
-        ElseIf DLL_Referenzgebaeude = Referenzgebaeude Then
+        ElseIf DLL_Referenzgebaeude = True Then
             'NWG Referenz-Wert
 
         End If
@@ -261,12 +251,10 @@ Partial Public Class Class_18599_2_2014
     End Function
     'W/K Tab.3 H_iz
     Function Berechnung_H_T_iz_Fx(Nutzung As VarNutzung) As Single
-        Const Referenzgebaeude = True
-
         'Bauteile 
-        If DLL_Referenzgebaeude = Not Referenzgebaeude Then
+        If DLL_Referenzgebaeude = False Then
 
-        ElseIf DLL_Referenzgebaeude = Referenzgebaeude Then
+        ElseIf DLL_Referenzgebaeude = True Then
             'NWG Referenz-Wert
 
         End If
@@ -278,12 +266,10 @@ Partial Public Class Class_18599_2_2014
 
         Dim H_T_S As Single
         Dim i As Single
-        Const Referenzgebaeude = True
-
         H_T_S = 0
 
         'Bauteile 
-        If DLL_Referenzgebaeude = Not Referenzgebaeude Then
+        If DLL_Referenzgebaeude = False Then
             ' Slabs are read only from DLL_Bauteil_Sohle. An element with Zone_Bauteillage = 1 in
             ' DLL_Bauteil is already counted in H_T_D, so listing it in both arrays counts it
             ' twice.
@@ -292,7 +278,7 @@ Partial Public Class Class_18599_2_2014
                     H_T_S += (DLL_Bauteil_Sohle(i).UA_UWB)
                 End If
             Next
-        ElseIf DLL_Referenzgebaeude = Referenzgebaeude Then
+        ElseIf DLL_Referenzgebaeude = True Then
             'NWG Referenz-Wert
             For i = 0 To Anzahl_Bauteil_Sohle
                 If DLL_Bauteil_Sohle(i).Zone_Bauteillage = 1 Then
@@ -309,18 +295,16 @@ Partial Public Class Class_18599_2_2014
 
         Dim H_T_S_Fx As Single
         Dim i As Single
-        Const Referenzgebaeude = True
-
         H_T_S_Fx = 0
 
         'Bauteile 
-        If DLL_Referenzgebaeude = Not Referenzgebaeude Then
+        If DLL_Referenzgebaeude = False Then
             For i = 0 To Anzahl_Bauteil_Sohle
                 If DLL_Bauteil_Sohle(i).Zone_Bauteillage = 1 Then
                     H_T_S_Fx += (DLL_Bauteil_Sohle(i).FXUA_UWB)
                 End If
             Next
-        ElseIf DLL_Referenzgebaeude = Referenzgebaeude Then
+        ElseIf DLL_Referenzgebaeude = True Then
             'NWG Referenz-Wert
             For i = 0 To Anzahl_Bauteil_Sohle
                 If DLL_Bauteil_Sohle(i).Zone_Bauteillage = 1 Then
@@ -342,15 +326,13 @@ Partial Public Class Class_18599_2_2014
 #Region "Lüftungswäremverluste"
     'W/K DIN V 18599-10 Kapitel 5.2.2.4.2
     Function Berechnung_H_V_inf(Nutzung As VarNutzung) As Single
-        Const Wohngebaeude = True
-
         Dim n_inf As Single = 0 'Luftwechsel Infiltration
 
         ' Wenn Wohngebäude DIN 18599-2 2018-09 - zudem durch die Neue Tabelle 1 die Randbedingungen neu formuliert -
         ' Lüftungswärmeverluste Infiltration und Lüftungsanlage kombiniert
-        If DLL_Wohnbau = Not Wohngebaeude Then
+        If DLL_Wohnbau = False Then
             n_inf = Berechnung_n_inf_NWB(Nutzung, False) 'Luftwechselrate (Infiltration)
-        ElseIf DLL_Wohnbau = Wohngebaeude Then
+        ElseIf DLL_Wohnbau = True Then
             n_inf = Berechnung_n_inf_WB(Nutzung) 'Luftwechselrate (Infiltration)
         End If
 
@@ -371,27 +353,25 @@ Partial Public Class Class_18599_2_2014
     ' n_inf
     ' Exfitlration angenommen = Infiltration
     Function Berechnung_n_inf_WB(Nutzung As VarNutzung) As Single
-        Const Wohngebaeude = True
         Dim n_inf_50Pa_min As Single 'Mindestluftwechsel
-        Dim e, f As Single        'einstufung_der_Dichtheit
-        Dim Faktor_Abschr, Faktor_Wind1, Faktor_Wind2 As Single
+        Dim e As Single        'einstufung_der_Dichtheit
+        Dim Faktor_Abschr, Faktor_Wind2 As Single
         Dim Nutzungsdauer_RLT As Single
         Dim n_ZUL, n_ABL As Single
-        Dim n_inf_50Pa_max, n_AWU As Single
-        Dim n_inf As Single = 0
+        Dim n_AWU As Single
 
         'Anlage 4
         n_inf_50Pa_min = 0.07 '[1/h] m³/(hm²)
         'Tabelle 5
         Faktor_Wind2 = 15 ' 27.02.2018 DIN V/TS
         'Einstufung_der_Dichtheit
-        If DLL_Referenzgebaeude = Not Wohngebaeude Then
+        If DLL_Referenzgebaeude = False Then
             ' The actual building uses the zone's own airtightness value. A reference building
             ' that is not an extension (DLL_Anbau False) uses 2.0 without and 1.0 with residential
             ' ventilation. An extension keeps the zone value.
             e = DLL_Zone.Einstufung_der_Dichtheit_Wert
-        ElseIf DLL_Referenzgebaeude = Wohngebaeude Then
-            If DLL_Anbau = Not Wohngebaeude Then
+        ElseIf DLL_Referenzgebaeude = True Then
+            If DLL_Anbau = False Then
                 Select Case DLL_Zone.Wohnungslueftung_Nr
                     Case 0 'ohne
                         e = 2.0
@@ -462,22 +442,20 @@ Partial Public Class Class_18599_2_2014
     ''' Luftaufbereitung_Nr is, and the supply/exhaust correction is skipped.
     ''' </summary>
     Function Berechnung_n_inf_NWB(Nutzung As VarNutzung, Typ_Null As Boolean) As Single
-        Const Referenzgebaeude = True
-        Dim e, f As Single        'einstufung_der_Dichtheit
-        Dim Faktor_Abschr, Faktor_Wind1, Faktor_Wind2 As Single
+        Dim e As Single        'einstufung_der_Dichtheit
+        Dim Faktor_Abschr, Faktor_Wind2 As Single
         Dim Nutzungsdauer_RLT As Single
         Dim n_ZUL, n_ABL As Single
-        Dim n_inf_50Pa_min, n_inf_50Pa_max, n_AWU As Single
-        Dim n_inf As Single = 0
+        Dim n_inf_50Pa_min, n_AWU As Single
         'Anlage 4
         n_inf_50Pa_min = 0.07 '[1/h] m³/(hm²)
         'Tabelle 5
         Faktor_Wind2 = 15 ' 27.02.2018 DIN V/TS
         'Einstufung_der_Dichtheit
-        If DLL_Referenzgebaeude = Not Referenzgebaeude Then
+        If DLL_Referenzgebaeude = False Then
             e = DLL_Zone.Einstufung_der_Dichtheit_Wert
-        ElseIf DLL_Referenzgebaeude = Referenzgebaeude Then
-            If DLL_Anbau = Not Referenzgebaeude Then
+        ElseIf DLL_Referenzgebaeude = True Then
+            If DLL_Anbau = False Then
                 ' The non-residential reference building uses Luftaufbereitung_Nr in place of
                 ' Wohnungslueftung_Nr to pick e.
                 Select Case DLL_Zone.Luftaufbereitung_Nr
@@ -538,14 +516,13 @@ Partial Public Class Class_18599_2_2014
 #End Region
 
     Function Berechnung_H_V_win(Nutzung As VarNutzung) As Single
-        Const Wohngebaeude = True
         Dim n_win As Single = 0 'Luftwechselrate Fensterlüftung win
 
         'Luftwechselrate (Fensterlüftung)
         ' Unterscheidung Wohn- / Nichtwohngebäude
-        If DLL_Wohnbau = Not Wohngebaeude Then
+        If DLL_Wohnbau = False Then
             n_win = Berechnung_n_win_NWB(Nutzung)
-        ElseIf DLL_Wohnbau = Wohngebaeude Then
+        ElseIf DLL_Wohnbau = True Then
             n_win = Berechnung_n_win_WB(Nutzung)
         End If
         ' Unlike infiltration, window ventilation counts only for Art 0; Art 1 and Art 2 both give
@@ -559,8 +536,6 @@ Partial Public Class Class_18599_2_2014
     End Function
 
     Function Berechnung_H_V_win_seasonal(Nutzung As VarNutzung) As DLL_Structure.Class_Structure.VarErgebnisse
-        Const Wohngebaeude = True
-
         Dim n_x, delta_n, H_deltan_win_mech As Single
         Dim n_win_month As DLL_Structure.Class_Structure.VarErgebnisse
         Dim t_NU As Single
@@ -581,9 +556,9 @@ Partial Public Class Class_18599_2_2014
 
         'Luftwechselrate (Fensterlüftung)
         ' Unterscheidung Wohn- / Nichtwohngebäude
-        If DLL_Wohnbau = Not Wohngebaeude Then
+        If DLL_Wohnbau = False Then
 
-        ElseIf DLL_Wohnbau = Wohngebaeude Then
+        ElseIf DLL_Wohnbau = True Then
             n_x = Berechnung_n_win_WB(Nutzung)
             delta_n = Berechnung_delta_n_win_mech(Nutzung)
             Select Case Nutzung
@@ -644,7 +619,6 @@ Partial Public Class Class_18599_2_2014
 
 #Region "Berechnung von Luftwechsel n_x"
     Function Berechnung_n_win_WB(Nutzung As VarNutzung) As Single
-        Const Wohngebaeude = True
         Dim n_rec As Single = 0 'Mindestluftwechsel
         Dim n_inf2 As Single = 0
         Dim n_Zu, n_Ab As Single
@@ -689,9 +663,9 @@ Partial Public Class Class_18599_2_2014
         'Tabelle 5
         Faktor_Wind2 = 15 ' 27.02.2018 DIN V/TS
         'Einstufung_der_Dichtheit
-        If DLL_Referenzgebaeude = Not Wohngebaeude Then
+        If DLL_Referenzgebaeude = False Then
             e = DLL_Zone.Einstufung_der_Dichtheit_Wert
-        ElseIf DLL_Referenzgebaeude = Wohngebaeude Then
+        ElseIf DLL_Referenzgebaeude = True Then
             If Not DLL_Anbau Then
                 Select Case DLL_Zone.Wohnungslueftung_Nr
                     Case 0 'ohne

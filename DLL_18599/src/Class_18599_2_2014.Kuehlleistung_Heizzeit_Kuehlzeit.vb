@@ -14,36 +14,33 @@ Partial Public Class Class_18599_2_2014
         Try
             Dim Tau As Single = Berechnung_Zeitkonstante_2(Nutzung)
             Dim Bauart As Single = DLL_Zone.Bauart_Wert
-            Dim Nutzungstage As Single
-            ' If Nutzung is neither Nutz nor WE, Nutzungstage stays 0 and 12 / Nutzungstage is a
+            Dim Nutzungsdauer As Single
+            ' If Nutzung is neither Nutz nor WE, Nutzungsdauer stays 0 and 12 / Nutzungsdauer is a
             ' division by zero in Single arithmetic.
             Select Case Nutzung
                 Case VarNutzung.Nutz
-                    Nutzungstage = Berechnung_Nutzungsdauer(DLL_Zone.Nutzungsprofil_Normal.Taegliche_Betriebszeit_RLT_von, DLL_Zone.Nutzungsprofil_Normal.Taegliche_Betriebszeit_RLT_bis)
+                    Nutzungsdauer = Berechnung_Nutzungsdauer(DLL_Zone.Nutzungsprofil_Normal.Taegliche_Betriebszeit_RLT_von, DLL_Zone.Nutzungsprofil_Normal.Taegliche_Betriebszeit_RLT_bis)
                 Case VarNutzung.WE
-                    Nutzungstage = Berechnung_Nutzungsdauer(DLL_Zone.Nutzungsprofil_WE.Taegliche_Betriebszeit_RLT_von, DLL_Zone.Nutzungsprofil_WE.Taegliche_Betriebszeit_RLT_bis)
+                    Nutzungsdauer = Berechnung_Nutzungsdauer(DLL_Zone.Nutzungsprofil_WE.Taegliche_Betriebszeit_RLT_von, DLL_Zone.Nutzungsprofil_WE.Taegliche_Betriebszeit_RLT_bis)
             End Select
             ' With Delta_T_non_Kuehlung at 2, the Bauart / 60 * (Delta_T_non_Kuehlung - 2) term in
             ' the July and September formulas is zero. Any other value lowers both results by
             ' Bauart / 60 for each unit above 2.
             Dim Delta_T_non_Kuehlung As Single = 2
-            Dim T_non_kuehlung As Single = 1 + Math.Exp(-(Tau / 120))
-            Dim T_bau As Single = Bauart / 60 * (Delta_T_non_Kuehlung - 2)
-            Dim T_korr As Single = Bauart / 40 * ((12 / Nutzungstage) - 1)
 
             ' Only Juli and September are filled; every other month is left as the return value
             ' starts. The factor 1 + Exp(-Tau / 120) lies between 2 (Tau = 0) and 1 (large Tau). A
-            ' Nutzungstage of 12 cancels the Bauart / 40 term; smaller values raise the result and
+            ' Nutzungsdauer of 12 cancels the Bauart / 40 term; smaller values raise the result and
             ' larger ones lower it. Example: Q_source 500, Q_sink 300, Tau 120, Bauart 40 and
-            ' Nutzungstage 10 give 0.8 * 200 * 1.368 = 218.9, plus 40 / 40 * (1.2 - 1) = 0.2, so
+            ' Nutzungsdauer 10 give 0.8 * 200 * 1.368 = 218.9, plus 40 / 40 * (1.2 - 1) = 0.2, so
             ' 219.1 before Q_V_mech is taken off.
-            Berechnung_Maximale_Kuehlleistung.Juli = (0.8 * (Q_source.Juli - Q_sink.Juli)) * (1 + Math.Exp(-(Tau / 120))) - Bauart / 60 * (Delta_T_non_Kuehlung - 2) + Bauart / 40 * ((12 / Nutzungstage) - 1)
+            Berechnung_Maximale_Kuehlleistung.Juli = (0.8 * (Q_source.Juli - Q_sink.Juli)) * (1 + Math.Exp(-(Tau / 120))) - Bauart / 60 * (Delta_T_non_Kuehlung - 2) + Bauart / 40 * ((12 / Nutzungsdauer) - 1)
             ' Q_V_mech is subtracted after the whole bracket, so it is not scaled by 0.8 or by the
             ' Tau factor.
             Berechnung_Maximale_Kuehlleistung.Juli = Berechnung_Maximale_Kuehlleistung.Juli - Q_V_mech.Juli ' Subtraktion der mechanischen Wärmeverluste
-            ' September uses the same Tau, Bauart and Nutzungstage as July; only that month's
+            ' September uses the same Tau, Bauart and Nutzungsdauer as July; only that month's
             ' source, sink and Q_V_mech differ.
-            Berechnung_Maximale_Kuehlleistung.September = (0.8 * (Q_source.September - Q_sink.September)) * (1 + Math.Exp(-(Tau / 120))) - Bauart / 60 * (Delta_T_non_Kuehlung - 2) + Bauart / 40 * ((12 / Nutzungstage) - 1)
+            Berechnung_Maximale_Kuehlleistung.September = (0.8 * (Q_source.September - Q_sink.September)) * (1 + Math.Exp(-(Tau / 120))) - Bauart / 60 * (Delta_T_non_Kuehlung - 2) + Bauart / 40 * ((12 / Nutzungsdauer) - 1)
             Berechnung_Maximale_Kuehlleistung.September = Berechnung_Maximale_Kuehlleistung.September - Q_V_mech.September 'Subtraktion der mechanischen Wärmeverluste
 
         Catch ex As Exception

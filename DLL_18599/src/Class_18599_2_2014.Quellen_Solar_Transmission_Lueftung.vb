@@ -11,11 +11,10 @@ Partial Public Class Class_18599_2_2014
     ''' returned by Nullnummer(0).
     ''' </summary>
     Public Function Berechnung_Source_Klima_Q_S_op(Nutzung As VarNutzung) As Class_Structure.VarErgebnisse
-        Dim Nullnummer_Ein As Boolean = True
         Dim Ergebnis As Class_Structure.VarErgebnisse = Nullnummer(0)
         Dim a As Single
         Dim i As Single
-        Dim tauS5 As Single = 0.8F
+        Dim Emissionsgrad As Single = 0.8F
 
         Select Case DLL_Referenzgebaeude
             Case False
@@ -24,17 +23,17 @@ Partial Public Class Class_18599_2_2014
                 For a = 0 To Anzahl_Bauteil
                     If DLL_Bauteil(a).Zone_Bauteillage = 1 And DLL_Bauteil(a).Opak = 1 Then
                         ' A component adds gain only when its absorbed radiation exceeds
-                        ' Formfaktor × 5 × tauS5 × 10, which is Formfaktor × 40 here.
+                        ' Formfaktor × 5 × Emissionsgrad × 10, which is Formfaktor × 40 here.
                         ' Otherwise it adds nothing, never a negative value. Example:
                         ' absorption 0.6, intensity 100 and Formfaktor 0.5 give 60 against 20,
                         ' so the net is 40. With RSE 0.04, UWert 0.3 and net area 8, July
                         ' gains 0.04 × 0.3 × 8 × 40 = 3.84.
-                        If (DLL_Bauteil(a).Strahlungsabsorptionsgrad * DLL_Bauteil(a).Strahlungsintensitaet.Juli > (DLL_Bauteil(a).Formfaktor * (5 * tauS5)) * 10) Then
+                        If (DLL_Bauteil(a).Strahlungsabsorptionsgrad * DLL_Bauteil(a).Strahlungsintensitaet.Juli > (DLL_Bauteil(a).Formfaktor * (5 * Emissionsgrad)) * 10) Then
                             ' Opaque parts use the net area, Flaeche minus Abzugsflaeche.
-                            Ergebnis.Juli += DLL_Bauteil(a).RSE * DLL_Bauteil(a).UWert * (DLL_Bauteil(a).Flaeche - DLL_Bauteil(a).Abzugsflaeche) * (DLL_Bauteil(a).Strahlungsabsorptionsgrad * DLL_Bauteil(a).Strahlungsintensitaet.Juli - DLL_Bauteil(a).Formfaktor * (5 * tauS5) * 10)
+                            Ergebnis.Juli += DLL_Bauteil(a).RSE * DLL_Bauteil(a).UWert * (DLL_Bauteil(a).Flaeche - DLL_Bauteil(a).Abzugsflaeche) * (DLL_Bauteil(a).Strahlungsabsorptionsgrad * DLL_Bauteil(a).Strahlungsintensitaet.Juli - DLL_Bauteil(a).Formfaktor * (5 * Emissionsgrad) * 10)
                         End If
-                        If (DLL_Bauteil(a).Strahlungsabsorptionsgrad * DLL_Bauteil(a).Strahlungsintensitaet.September > (DLL_Bauteil(a).Formfaktor * (5 * tauS5)) * 10) Then
-                            Ergebnis.September += DLL_Bauteil(a).RSE * DLL_Bauteil(a).UWert * (DLL_Bauteil(a).Flaeche - DLL_Bauteil(a).Abzugsflaeche) * (DLL_Bauteil(a).Strahlungsabsorptionsgrad * DLL_Bauteil(a).Strahlungsintensitaet.September - DLL_Bauteil(a).Formfaktor * (5 * tauS5) * 10)
+                        If (DLL_Bauteil(a).Strahlungsabsorptionsgrad * DLL_Bauteil(a).Strahlungsintensitaet.September > (DLL_Bauteil(a).Formfaktor * (5 * Emissionsgrad)) * 10) Then
+                            Ergebnis.September += DLL_Bauteil(a).RSE * DLL_Bauteil(a).UWert * (DLL_Bauteil(a).Flaeche - DLL_Bauteil(a).Abzugsflaeche) * (DLL_Bauteil(a).Strahlungsabsorptionsgrad * DLL_Bauteil(a).Strahlungsintensitaet.September - DLL_Bauteil(a).Formfaktor * (5 * Emissionsgrad) * 10)
                         End If
                     End If
                 Next a
@@ -46,13 +45,13 @@ Partial Public Class Class_18599_2_2014
                     Select Case DLL_Bauteil_Fenster(i).Nutzungsart
                         Case 5
                             If DLL_Bauteil_Fenster(i).Zone_Bauteillage = 1 Then
-                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juli > (DLL_Bauteil_Fenster(i).Formfaktor * (5 * tauS5)) * 10) Then
+                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juli > (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad)) * 10) Then
                                     ' Windows use their full Flaeche and UWert_Gesamt, with no
                                     ' Abzugsflaeche deducted.
-                                    Ergebnis.Juli += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juli - DLL_Bauteil_Fenster(i).Formfaktor * (5 * tauS5) * 10)
+                                    Ergebnis.Juli += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juli - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10)
                                 End If
-                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.September > (DLL_Bauteil_Fenster(i).Formfaktor * (5 * tauS5)) * 10) Then
-                                    Ergebnis.September += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.September - DLL_Bauteil_Fenster(i).Formfaktor * (5 * tauS5) * 10)
+                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.September > (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad)) * 10) Then
+                                    Ergebnis.September += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.September - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10)
                                 End If
                             End If
                         Case 0 To 4
@@ -60,17 +59,16 @@ Partial Public Class Class_18599_2_2014
                             Ergebnis.September += 0
                     End Select
                 Next i
-            ' Nullnummer_Ein is always True, so this branch runs when DLL_Referenzgebaeude is
-            ' True. It uses the reference radiation intensities and reference U-values in
-            ' place of the real ones.
-            Case Nullnummer_Ein
+            ' This branch runs when DLL_Referenzgebaeude is True. It uses the reference
+            ' radiation intensities and reference U-values in place of the real ones.
+            Case True
                 For a = 0 To Anzahl_Bauteil
                     If DLL_Bauteil(a).Zone_Bauteillage = 1 And DLL_Bauteil(a).Opak = 1 Then
-                        If (DLL_Bauteil(a).Strahlungsabsorptionsgrad * DLL_Bauteil(a).Strahlungsintensitaet_Referenz.Juli > (DLL_Bauteil(a).Formfaktor * (5 * tauS5)) * 10) Then
-                            Ergebnis.Juli += DLL_Bauteil(a).RSE * DLL_Bauteil(a).UWert_Referenz * (DLL_Bauteil(a).Flaeche - DLL_Bauteil(a).Abzugsflaeche) * (DLL_Bauteil(a).Strahlungsabsorptionsgrad * DLL_Bauteil(a).Strahlungsintensitaet_Referenz.Juli - DLL_Bauteil(a).Formfaktor * (5 * tauS5) * 10)
+                        If (DLL_Bauteil(a).Strahlungsabsorptionsgrad * DLL_Bauteil(a).Strahlungsintensitaet_Referenz.Juli > (DLL_Bauteil(a).Formfaktor * (5 * Emissionsgrad)) * 10) Then
+                            Ergebnis.Juli += DLL_Bauteil(a).RSE * DLL_Bauteil(a).UWert_Referenz * (DLL_Bauteil(a).Flaeche - DLL_Bauteil(a).Abzugsflaeche) * (DLL_Bauteil(a).Strahlungsabsorptionsgrad * DLL_Bauteil(a).Strahlungsintensitaet_Referenz.Juli - DLL_Bauteil(a).Formfaktor * (5 * Emissionsgrad) * 10)
                         End If
-                        If (DLL_Bauteil(a).Strahlungsabsorptionsgrad * DLL_Bauteil(a).Strahlungsintensitaet_Referenz.September > (DLL_Bauteil(a).Formfaktor * (5 * tauS5)) * 10) Then
-                            Ergebnis.September += DLL_Bauteil(a).RSE * DLL_Bauteil(a).UWert_Referenz * (DLL_Bauteil(a).Flaeche - DLL_Bauteil(a).Abzugsflaeche) * (DLL_Bauteil(a).Strahlungsabsorptionsgrad * DLL_Bauteil(a).Strahlungsintensitaet_Referenz.September - DLL_Bauteil(a).Formfaktor * (5 * tauS5) * 10)
+                        If (DLL_Bauteil(a).Strahlungsabsorptionsgrad * DLL_Bauteil(a).Strahlungsintensitaet_Referenz.September > (DLL_Bauteil(a).Formfaktor * (5 * Emissionsgrad)) * 10) Then
+                            Ergebnis.September += DLL_Bauteil(a).RSE * DLL_Bauteil(a).UWert_Referenz * (DLL_Bauteil(a).Flaeche - DLL_Bauteil(a).Abzugsflaeche) * (DLL_Bauteil(a).Strahlungsabsorptionsgrad * DLL_Bauteil(a).Strahlungsintensitaet_Referenz.September - DLL_Bauteil(a).Formfaktor * (5 * Emissionsgrad) * 10)
                         End If
                     End If
                 Next a
@@ -78,13 +76,13 @@ Partial Public Class Class_18599_2_2014
                     Select Case DLL_Bauteil_Fenster(i).Nutzungsart
                         Case 5
                             If DLL_Bauteil_Fenster(i).Zone_Bauteillage = 1 Then
-                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juli > (DLL_Bauteil_Fenster(i).Formfaktor * (5 * tauS5)) * 10) Then
+                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juli > (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad)) * 10) Then
                                     ' The reference window uses UWert_Referenz in place of
                                     ' UWert_Gesamt.
-                                    Ergebnis.Juli += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juli - DLL_Bauteil_Fenster(i).Formfaktor * (5 * tauS5) * 10)
+                                    Ergebnis.Juli += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juli - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10)
                                 End If
-                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.September > (DLL_Bauteil_Fenster(i).Formfaktor * (5 * tauS5)) * 10) Then
-                                    Ergebnis.September += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.September - DLL_Bauteil_Fenster(i).Formfaktor * (5 * tauS5) * 10)
+                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.September > (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad)) * 10) Then
+                                    Ergebnis.September += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.September - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10)
                                 End If
                             End If
                         Case 0 To 4

@@ -13,7 +13,6 @@ Partial Public Class Class_18599_2_2014
 #Region "Lastmodule Sink"
 
     Public Function Berechnung_Sink_Q_V_win(ByVal Nutzung As VarNutzung, ByVal Bilanzanteil As Single, ByVal v_i_h As VarErgebnisse) As VarErgebnisse
-        Dim Wohnbau As Boolean = True
         Dim Berechnung_H_V_win_sum As VarErgebnisse
         Dim H_V_win As Single = 0
         Dim v_l_sink_WE As VarErgebnisse = Nullnummer(0.0#)
@@ -76,10 +75,10 @@ Partial Public Class Class_18599_2_2014
                     '1 = Nachtlüftung und 2 = keine Lüftung (reine Nachtlüftung und Klimatisierung)
                     v_l_sink_WE = Nullnummer(0.0#)
             End Select
-        ElseIf DLL_Wohnbau = Wohnbau Then
+        ElseIf DLL_Wohnbau = True Then
             ' Residential zones use a separate coefficient for each month, whereas the
-            ' non-residential branch uses one coefficient for the whole year. The local Wohnbau is
-            ' always True, so this ElseIf catches every case the first If does not.
+            ' non-residential branch uses one coefficient for the whole year. This ElseIf catches
+            ' every case the first If does not.
             Berechnung_H_V_win_sum = Berechnung_H_V_win_seasonal(Nutzung)
             Select Case DLL_Zone.Fensterlueftung_Art
                 Case 0
@@ -250,7 +249,6 @@ Partial Public Class Class_18599_2_2014
     End Function
 
     Public Function Berechnung_Sink_Klima_Q_V_mech(ByVal Nutzung As VarNutzung, ByVal v_i_c_max As VarErgebnisse) As VarErgebnisse   'Berechnung_Sink_Klima_Q_V_mech(hier) und in der 18599-2 Kap. 4.4.3.2 
-        Dim Wohnbau As Boolean = True
         Dim v_l_sink_c_WE As VarErgebnisse
         Dim n_ZUL_NWB As Single
         v_l_sink_c_WE = Nullnummer(0.0#)
@@ -272,7 +270,7 @@ Partial Public Class Class_18599_2_2014
                     v_l_sink_c_WE.September = CSng((n_ZUL_NWB * 0.34 * (v_i_c_max.September - DLL_Zone.Luftaufbereitung_Normal_Werte.v_V_mech.September)))
             End Select
             Return v_l_sink_c_WE
-        ElseIf DLL_Wohnbau = Wohnbau Then
+        ElseIf DLL_Wohnbau = True Then
             ' Luftwechsel nach Formel 9 Kapitel 0
             n_ZUL_NWB = Berechnung_n_ZUL_NWB(Nutzung)
             'Berechnung der Koeffizienten
@@ -307,13 +305,13 @@ Partial Public Class Class_18599_2_2014
         If DLL_Wohnbau = False Then
             Select Case DLL_Zone.Luftaufbereitung_Nr 'Prüfung gerechnet Konst.
                 Case 0
-                    v_l_sink_c_WE.Januar = CSng(0.0#) 'nach 18599-10 Kap.4.1
+                    v_l_sink_c_WE.Januar = 0 'nach 18599-10 Kap.4.1
                 Case Is > 0
             End Select
         Else 'Wohnbau
             Select Case DLL_Zone.Wohnungslueftung_Nr
                 Case 0
-                    v_l_sink_c_WE.Januar = CSng(0.0#)
+                    v_l_sink_c_WE.Januar = 0
                 Case Is > 0
                     ' Residential reference temperature blends the outside temperature towards a
                     ' fixed 21 °C interior by n_exch_mth. For example, outside -1 °C and

@@ -122,8 +122,6 @@ Partial Public Class Class_18599_2_2014
     ''' </summary>
     Function Berechnung_Source_Q_S_tr(ByVal Nutzung As VarNutzung, ByVal Bilanzanteil As Single) As VarErgebnisse
 
-        ' Used as the Case label for True, so the second branch runs for the reference building.
-        Dim Ref_Berechnung As Boolean = True
         Dim Vars As VarErgebnisse = Nullnummer(0)
         Dim laufvariable_i As Single
 
@@ -174,7 +172,7 @@ Partial Public Class Class_18599_2_2014
                     End If
                 Next
             ' Same rules as the actual building, but reading QS_mth_Referenzgebaeude.
-            Case Ref_Berechnung
+            Case True
                 For laufvariable_i = 0 To Anzahl_Bauteil_Fenster
                     If DLL_Bauteil_Fenster(laufvariable_i).Zone_Bauteillage = 1 Then
                         Select Case DLL_Bauteil_Fenster(laufvariable_i).Nutzungsart
@@ -220,7 +218,6 @@ Partial Public Class Class_18599_2_2014
     ''' </summary>
     Function Berechnung_Source_Klima_Q_S_tr(ByVal Nutzung As VarNutzung) As VarErgebnisse
 
-        Dim Ref_Berechnung As Boolean = True
         Dim Vars As VarErgebnisse = Nullnummer(0)
         Dim laufvariable_i As Single
 
@@ -244,7 +241,7 @@ Partial Public Class Class_18599_2_2014
 
                 ' Reference building: reads QS_mth_Klima_Referenzgebaeude under the same zone and
                 ' Nutzungsart filters.
-                Case Ref_Berechnung
+                Case True
                     If DLL_Bauteil_Fenster(laufvariable_i).Zone_Bauteillage = 1 Then
                         Select Case DLL_Bauteil_Fenster(laufvariable_i).Nutzungsart
                             Case 0 To 4

@@ -308,25 +308,25 @@ Partial Public Class Class_18599_2_2014
     Public Function Tabelle_7_Teil_6(Rueckwaermzahl As Single) As VarErgebnisse
         ' The temperature the outdoor value is pulled towards. At Rueckwaermzahl = 1 every month
         ' returns exactly this value.
-        Dim Gemittelte_Temperatur_Apper As Single = 21
+        Dim Innentemperatur As Single = 21
         ' Rueckwaermzahl is used here as a plain multiplier, not matched against table levels.
         ' With 0 the outdoor temperature is returned, with 1 the value 21, and values in between
         ' blend linearly. Example: outdoor 1.0 and a factor of 0.5 give 1.0 + 0.5 * (21 - 1.0) =
         ' 11.0. A factor above 1 or below 0 is not limited, so the result overshoots 21 or moves
         ' away from it. The result is rounded to one decimal. Math.Round uses round-half-to-even
         ' by default, so an exact midpoint goes to the even digit.
-        Tabelle_7_Teil_6.Januar = Math.Round(Konstante.Klimazone.Aussentemperatur.Januar + Rueckwaermzahl * (Gemittelte_Temperatur_Apper - Konstante.Klimazone.Aussentemperatur.Januar), 1)
-        Tabelle_7_Teil_6.Februar = Math.Round(Konstante.Klimazone.Aussentemperatur.Februar + Rueckwaermzahl * (Gemittelte_Temperatur_Apper - Konstante.Klimazone.Aussentemperatur.Februar), 1)
-        Tabelle_7_Teil_6.Maerz = Math.Round(Konstante.Klimazone.Aussentemperatur.Maerz + Rueckwaermzahl * (Gemittelte_Temperatur_Apper - Konstante.Klimazone.Aussentemperatur.Maerz), 1)
-        Tabelle_7_Teil_6.April = Math.Round(Konstante.Klimazone.Aussentemperatur.April + Rueckwaermzahl * (Gemittelte_Temperatur_Apper - Konstante.Klimazone.Aussentemperatur.April), 1)
-        Tabelle_7_Teil_6.Mai = Math.Round(Konstante.Klimazone.Aussentemperatur.Mai + Rueckwaermzahl * (Gemittelte_Temperatur_Apper - Konstante.Klimazone.Aussentemperatur.Mai), 1)
-        Tabelle_7_Teil_6.Juni = Math.Round(Konstante.Klimazone.Aussentemperatur.Juni + Rueckwaermzahl * (Gemittelte_Temperatur_Apper - Konstante.Klimazone.Aussentemperatur.Juni), 1)
-        Tabelle_7_Teil_6.Juli = Math.Round(Konstante.Klimazone.Aussentemperatur.Juli + Rueckwaermzahl * (Gemittelte_Temperatur_Apper - Konstante.Klimazone.Aussentemperatur.Juli), 1)
-        Tabelle_7_Teil_6.August = Math.Round(Konstante.Klimazone.Aussentemperatur.August + Rueckwaermzahl * (Gemittelte_Temperatur_Apper - Konstante.Klimazone.Aussentemperatur.August), 1)
-        Tabelle_7_Teil_6.September = Math.Round(Konstante.Klimazone.Aussentemperatur.September + Rueckwaermzahl * (Gemittelte_Temperatur_Apper - Konstante.Klimazone.Aussentemperatur.September), 1)
-        Tabelle_7_Teil_6.Oktober = Math.Round(Konstante.Klimazone.Aussentemperatur.Oktober + Rueckwaermzahl * (Gemittelte_Temperatur_Apper - Konstante.Klimazone.Aussentemperatur.Oktober), 1)
-        Tabelle_7_Teil_6.November = Math.Round(Konstante.Klimazone.Aussentemperatur.November + Rueckwaermzahl * (Gemittelte_Temperatur_Apper - Konstante.Klimazone.Aussentemperatur.November), 1)
-        Tabelle_7_Teil_6.Dezember = Math.Round(Konstante.Klimazone.Aussentemperatur.Dezember + Rueckwaermzahl * (Gemittelte_Temperatur_Apper - Konstante.Klimazone.Aussentemperatur.Dezember), 1)
+        Tabelle_7_Teil_6.Januar = Math.Round(Konstante.Klimazone.Aussentemperatur.Januar + Rueckwaermzahl * (Innentemperatur - Konstante.Klimazone.Aussentemperatur.Januar), 1)
+        Tabelle_7_Teil_6.Februar = Math.Round(Konstante.Klimazone.Aussentemperatur.Februar + Rueckwaermzahl * (Innentemperatur - Konstante.Klimazone.Aussentemperatur.Februar), 1)
+        Tabelle_7_Teil_6.Maerz = Math.Round(Konstante.Klimazone.Aussentemperatur.Maerz + Rueckwaermzahl * (Innentemperatur - Konstante.Klimazone.Aussentemperatur.Maerz), 1)
+        Tabelle_7_Teil_6.April = Math.Round(Konstante.Klimazone.Aussentemperatur.April + Rueckwaermzahl * (Innentemperatur - Konstante.Klimazone.Aussentemperatur.April), 1)
+        Tabelle_7_Teil_6.Mai = Math.Round(Konstante.Klimazone.Aussentemperatur.Mai + Rueckwaermzahl * (Innentemperatur - Konstante.Klimazone.Aussentemperatur.Mai), 1)
+        Tabelle_7_Teil_6.Juni = Math.Round(Konstante.Klimazone.Aussentemperatur.Juni + Rueckwaermzahl * (Innentemperatur - Konstante.Klimazone.Aussentemperatur.Juni), 1)
+        Tabelle_7_Teil_6.Juli = Math.Round(Konstante.Klimazone.Aussentemperatur.Juli + Rueckwaermzahl * (Innentemperatur - Konstante.Klimazone.Aussentemperatur.Juli), 1)
+        Tabelle_7_Teil_6.August = Math.Round(Konstante.Klimazone.Aussentemperatur.August + Rueckwaermzahl * (Innentemperatur - Konstante.Klimazone.Aussentemperatur.August), 1)
+        Tabelle_7_Teil_6.September = Math.Round(Konstante.Klimazone.Aussentemperatur.September + Rueckwaermzahl * (Innentemperatur - Konstante.Klimazone.Aussentemperatur.September), 1)
+        Tabelle_7_Teil_6.Oktober = Math.Round(Konstante.Klimazone.Aussentemperatur.Oktober + Rueckwaermzahl * (Innentemperatur - Konstante.Klimazone.Aussentemperatur.Oktober), 1)
+        Tabelle_7_Teil_6.November = Math.Round(Konstante.Klimazone.Aussentemperatur.November + Rueckwaermzahl * (Innentemperatur - Konstante.Klimazone.Aussentemperatur.November), 1)
+        Tabelle_7_Teil_6.Dezember = Math.Round(Konstante.Klimazone.Aussentemperatur.Dezember + Rueckwaermzahl * (Innentemperatur - Konstante.Klimazone.Aussentemperatur.Dezember), 1)
 
         Return Tabelle_7_Teil_6
     End Function

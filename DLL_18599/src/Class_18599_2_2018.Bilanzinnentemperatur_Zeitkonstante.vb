@@ -8,7 +8,6 @@ Partial Public Class Class_18599_2_2018
 
     Function Berechnung_Bilanzinnentemperatur(ByVal typ As Single) As VarErgebnisse
 
-        Dim aktiv As Boolean = True
         Dim Bilanz_innentemperatur As VarErgebnisse
 
         With DLL_Zone
@@ -113,7 +112,7 @@ Partial Public Class Class_18599_2_2018
 
                             End Select
 
-                        Case aktiv
+                        Case True
 
                             Delta_theta_0 = 0.8 * (1 - Math.Exp(-(Q_h_max / (.Nettoflaeche * 35)))) * f_mit ^ 2
                             ' Korrekturfaktor für die Bilanzinnentemperatur

@@ -589,7 +589,6 @@ Partial Public Class Class_18599_2_2018
         Dim n_inf As Single = 0
         Dim f_P As Single = 0
         Dim n_inf_mitWRG As Single
-        Dim Anlagenbetriebszeitfaktor As Single
         Dim Luftwechsel_ZUL As Single = 0
         Dim Luftwechsel_ABL As Single = 0
         Dim Nutzungsdauer_ND_inf As Single = 0

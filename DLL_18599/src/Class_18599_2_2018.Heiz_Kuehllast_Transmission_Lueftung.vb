@@ -108,7 +108,7 @@ Partial Public Class Class_18599_2_2018
         Dim Bauart_Wert As Single
         Dim Nettoflaeche As Single
         Dim Q_h_mech As Single
-        Dim Q_c_min As Single
+        Dim Nutzungsdauer As Single
 
 
         ' Any exception is swallowed, and whatever Q_c_max holds at that point is returned.
@@ -116,14 +116,14 @@ Partial Public Class Class_18599_2_2018
             Zeitkonstante = Berechnung_Zeitkonstante_2(Nutzung)
             Bauart_Wert = Me.DLL_Zone.Bauart_Wert
             Nettoflaeche = Me.DLL_Zone.Nettoflaeche
-            ' Any Nutzung other than Nutz or WE leaves Q_c_min at 0, and so do zero operating
+            ' Any Nutzung other than Nutz or WE leaves Nutzungsdauer at 0, and so do zero operating
             ' hours. 12 / 0 then gives a non-finite Single rather than an exception, so the Catch
             ' does not see it and both months come out non-finite.
             Select Case Nutzung
                 Case VarNutzung.Nutz
-                    Q_c_min = Berechnung_Nutzungsdauer(Me.DLL_Zone.Nutzungsprofil_Normal.Taegliche_Betriebszeit_RLT_von, Me.DLL_Zone.Nutzungsprofil_Normal.Taegliche_Betriebszeit_RLT_bis)
+                    Nutzungsdauer = Berechnung_Nutzungsdauer(Me.DLL_Zone.Nutzungsprofil_Normal.Taegliche_Betriebszeit_RLT_von, Me.DLL_Zone.Nutzungsprofil_Normal.Taegliche_Betriebszeit_RLT_bis)
                 Case VarNutzung.WE
-                    Q_c_min = Berechnung_Nutzungsdauer(Me.DLL_Zone.Nutzungsprofil_WE.Taegliche_Betriebszeit_RLT_von, Me.DLL_Zone.Nutzungsprofil_WE.Taegliche_Betriebszeit_RLT_bis)
+                    Nutzungsdauer = Berechnung_Nutzungsdauer(Me.DLL_Zone.Nutzungsprofil_WE.Taegliche_Betriebszeit_RLT_von, Me.DLL_Zone.Nutzungsprofil_WE.Taegliche_Betriebszeit_RLT_bis)
                 Case Else
 
             End Select
@@ -133,21 +133,18 @@ Partial Public Class Class_18599_2_2018
 
             ' Inertia factor: a time constant of 120 h gives 1 + 0.3 * e^-1 ≈ 1.11. It approaches
             ' 1.3 for a time constant near 0 and 1 for very long ones.
-            Dim Q_sink_Auslegung As Single = 1 + 0.3 * Math.Exp(-(Zeitkonstante / 120))
-            Dim Q_h_mech_Korrektur As Single = Bauart_Wert * (Nettoflaeche) / (60) * (Q_h_mech - 2)
             ' Operating-hours term: exactly 12 h gives zero, fewer hours raise the load and more
             ' hours lower it. Example: Bauart_Wert 50, Nettoflaeche 100 and 10 h give 50 * 100 /
             ' 40 * (12 / 10 - 1) = 25.
-            Dim Q_c_min_Korrektur As Single = Bauart_Wert * (Nettoflaeche) / (40) * ((12 / Q_c_min) - 1)
 
-            ' Source minus sink is scaled by 0.8 and the inertia factor, and the same correction
-            ' terms as above are added. July and September use identical coefficients. Example:
+            ' Source minus sink is scaled by 0.8 and the inertia factor, and the correction terms
+            ' described above are added. July and September use identical coefficients. Example:
             ' source 1000, sink 400 and factor 1.11 give 0.8 * 600 * 1.11 ≈ 533 before
             ' corrections.
-            Q_c_max.Juli = 0.8 * (Q_source.Juli - Q_sink.Juli) * (1 + 0.3 * Math.Exp(-(Zeitkonstante / 120))) - Bauart_Wert * (Nettoflaeche) / (60) * (Q_h_mech - 2) + Bauart_Wert * (Nettoflaeche) / (40) * ((12 / Q_c_min) - 1)
+            Q_c_max.Juli = 0.8 * (Q_source.Juli - Q_sink.Juli) * (1 + 0.3 * Math.Exp(-(Zeitkonstante / 120))) - Bauart_Wert * (Nettoflaeche) / (60) * (Q_h_mech - 2) + Bauart_Wert * (Nettoflaeche) / (40) * ((12 / Nutzungsdauer) - 1)
             ' The mechanical ventilation value is subtracted only after the corrections.
             Q_c_max.Juli = Q_c_max.Juli - Q_V_mech.Juli
-            Q_c_max.September = 0.8 * (Q_source.September - Q_sink.September) * (1 + 0.3 * Math.Exp(-(Zeitkonstante / 120))) - Bauart_Wert * (Nettoflaeche) / (60) * (Q_h_mech - 2) + Bauart_Wert * (Nettoflaeche) / (40) * ((12 / Q_c_min) - 1)
+            Q_c_max.September = 0.8 * (Q_source.September - Q_sink.September) * (1 + 0.3 * Math.Exp(-(Zeitkonstante / 120))) - Bauart_Wert * (Nettoflaeche) / (60) * (Q_h_mech - 2) + Bauart_Wert * (Nettoflaeche) / (40) * ((12 / Nutzungsdauer) - 1)
             Q_c_max.September = Q_c_max.September - Q_V_mech.September
 
         Catch ex As Exception
@@ -163,8 +160,6 @@ Partial Public Class Class_18599_2_2018
     ''' UA_Referenz instead.
     ''' </summary>
     Public Function Berechnung_H_T_D(ByVal Nutzung As VarNutzung) As Single
-
-        Dim Temp_Ref_Gebaude As Boolean = True
 
         Dim H_T_D As Single
 
@@ -188,7 +183,7 @@ Partial Public Class Class_18599_2_2018
             ' always matches. The same holds for every Select Case on DLL_Referenzgebaeude or
             ' DLL_Wohnbau inside an Else below.
             Select Case Me.DLL_Referenzgebaeude
-                Case Temp_Ref_Gebaude
+                Case True
                     For Iterator = 0 To Anzahl_Bauteil
                         If DLL_Bauteil(Iterator).Zone_Bauteillage = 1 Then 'gegen Außenluft
                             H_T_D = H_T_D + DLL_Bauteil(Iterator).UA_Referenz
@@ -212,8 +207,6 @@ Partial Public Class Class_18599_2_2018
     ''' Same selection as Berechnung_H_T_D, summing FXUA or FXUA_Referenz.
     ''' </summary>
     Public Function Berechnung_H_T_D_Fx(ByVal Nutzung As VarNutzung) As Single
-        Dim Temp_Ref_Gebaude As Boolean = True
-
         Dim H_T_D As Single
 
         H_T_D = 0
@@ -234,7 +227,7 @@ Partial Public Class Class_18599_2_2018
             Next Iterator
         Else
             Select Case Me.DLL_Referenzgebaeude
-                Case Temp_Ref_Gebaude
+                Case True
                     For Iterator = 0 To Anzahl_Bauteil
                         If DLL_Bauteil(Iterator).Zone_Bauteillage = 1 Then 'gegen Außenluft
                             H_T_D = H_T_D + DLL_Bauteil(Iterator).FXUA_Referenz
@@ -259,8 +252,6 @@ Partial Public Class Class_18599_2_2018
     ''' position enter none of the sums in this file.
     ''' </summary>
     Public Function Berechnung_H_T_UWB(ByVal Nutzung As VarNutzung) As Single
-        Dim Temp_Ref_Gebaude As Boolean = True
-
         Dim H_T_UWB As Single
         Dim Iterator As Single
 
@@ -304,7 +295,7 @@ Partial Public Class Class_18599_2_2018
             Next Iterator
         Else
             Select Case Me.DLL_Referenzgebaeude
-                Case Temp_Ref_Gebaude
+                Case True
                     ' Wand
                     For Iterator = 0 To Anzahl_Bauteil
                         If DLL_Bauteil(Iterator).Zone_Bauteillage = 1 Then 'gegen Unbeheiztes Gebäudeteil
@@ -349,8 +340,6 @@ Partial Public Class Class_18599_2_2018
     ''' Walls and windows with Zone_Bauteillage 3.
     ''' </summary>
     Public Function Berechnung_H_T_iu(ByVal Nutzung As VarNutzung) As Single
-        Dim Temp_Ref_Gebaude As Boolean = True
-
         Dim H_T_iu As Single
         Dim Iterator As Single
 
@@ -371,7 +360,7 @@ Partial Public Class Class_18599_2_2018
             Next Iterator
         Else
             Select Case Me.DLL_Referenzgebaeude
-                Case Temp_Ref_Gebaude
+                Case True
                     For Iterator = 0 To Anzahl_Bauteil
                         If DLL_Bauteil(Iterator).Zone_Bauteillage = 3 Then 'Dachraum
                             H_T_iu = H_T_iu + DLL_Bauteil(Iterator).UA_Referenz
@@ -391,8 +380,6 @@ Partial Public Class Class_18599_2_2018
     End Function
 
     Public Function Berechnung_H_T_iu_Fx(ByVal Nutzung As VarNutzung) As Single
-        Dim Temp_Ref_Gebaude As Boolean = True
-
         Dim H_T_iu As Single
         Dim Iterator As Single
 
@@ -412,7 +399,7 @@ Partial Public Class Class_18599_2_2018
             Next Iterator
         Else
             Select Case Me.DLL_Referenzgebaeude
-                Case Temp_Ref_Gebaude
+                Case True
                     For Iterator = 0 To Anzahl_Bauteil
                         If DLL_Bauteil(Iterator).Zone_Bauteillage = 3 Then 'Dachraum
                             H_T_iu = H_T_iu + DLL_Bauteil(Iterator).FXUA_Referenz
@@ -435,8 +422,6 @@ Partial Public Class Class_18599_2_2018
     ''' Floor elements with Zone_Bauteillage 1.
     ''' </summary>
     Public Function Berechnung_H_T_s(ByVal Nutzung As VarNutzung) As Single
-        Dim Temp_Ref_Gebaude As Boolean = True
-
         Dim H_T_s As Single
 
         Dim Iterator As Single
@@ -451,7 +436,7 @@ Partial Public Class Class_18599_2_2018
             Next Iterator
         Else
             Select Case Me.DLL_Referenzgebaeude
-                Case Temp_Ref_Gebaude
+                Case True
                     For Iterator = 0 To Anzahl_Bauteil_Sohle
                         If DLL_Bauteil_Sohle(Iterator).Zone_Bauteillage = 1 Then
                             H_T_s = H_T_s + DLL_Bauteil_Sohle(Iterator).UA_Referenz
@@ -465,8 +450,6 @@ Partial Public Class Class_18599_2_2018
     End Function
 
     Public Function Berechnung_H_T_s_Fx(ByVal Nutzung As VarNutzung) As Single
-        Dim Temp_Ref_Gebaude As Boolean = True
-
         Dim H_T_s As Single
         Dim Iterator As Single
 
@@ -479,7 +462,7 @@ Partial Public Class Class_18599_2_2018
             Next Iterator
         Else
             Select Case Me.DLL_Referenzgebaeude
-                Case Temp_Ref_Gebaude
+                Case True
                     For Iterator = 0 To Anzahl_Bauteil_Sohle
                         If DLL_Bauteil_Sohle(Iterator).Zone_Bauteillage = 1 Then
                             H_T_s = H_T_s + DLL_Bauteil_Sohle(Iterator).FXUA_Referenz
@@ -506,8 +489,6 @@ Partial Public Class Class_18599_2_2018
 
 #Region "Lüftungswärmeströme"
     Public Function Berechnung_H_V_inf(ByVal Nutzung As VarNutzung) As Single
-        Dim Temp_Wohnungsbau As Boolean = True
-
         Dim Luftwechselzahl As Single
         Luftwechselzahl = 0
         If (DLL_Wohnbau = False) Then
@@ -515,7 +496,7 @@ Partial Public Class Class_18599_2_2018
         Else
             Select Case Me.DLL_Wohnbau
 
-                Case Temp_Wohnungsbau
+                Case True
                     Luftwechselzahl = Berechnung_n_inf_WB(Nutzung)
             End Select
         End If
@@ -636,15 +617,12 @@ Partial Public Class Class_18599_2_2018
     ''' Infiltration air change rate for residential zones.
     ''' </summary>
     Public Function Berechnung_n_inf_WB(ByVal Nutzung As VarNutzung) As Single
-        Dim Temp_Ref_Gebaude As Boolean = True
         Dim Einstufung_der_Dichtheit As Single
-        Dim Luftaufbereitung As Single
 
         Dim UberstroemOeffnungsbeiwert As Single
         Dim UberstroemBeiwert As Single
         Dim Schornsteinhoehe As Single
         Dim Aussenluftdurchlaesse As Single
-        Dim Fensterlueftung As Single
         Dim Betriebszeit As Single
         Dim n_exch_reg_uncorr As Single
         Dim Corr_factor As Single
@@ -662,7 +640,7 @@ Partial Public Class Class_18599_2_2018
             Einstufung_der_Dichtheit = DLL_Zone.Einstufung_der_Dichtheit_Wert
         Else
             Select Case Me.DLL_Referenzgebaeude
-                Case Temp_Ref_Gebaude
+                Case True
                     ' The reference building uses Einstufung 2 without Wohnungslueftung and 1 with
                     ' it. A negative Nr leaves 0, which makes the rate 0.
                     Select Case Me.DLL_Zone.Wohnungslueftung_Nr
@@ -739,15 +717,12 @@ Partial Public Class Class_18599_2_2018
     ''' hours. Typ_Null True skips the correction just as Vorbemessung does.
     ''' </summary>
     Public Function Berechnung_n_inf_NWB(ByVal Nutzung As VarNutzung, ByVal Typ_Null As Boolean) As Single
-        Dim Temp_Ref_Gebaude As Boolean = True
         Dim Einstufung_der_Dichtheit As Single
-        Dim Luftaufbereitung As Single
 
         Dim UberstroemOeffnungsbeiwert As Single
         Dim UberstroemBeiwert As Single
         Dim Schornsteinhoehe As Single
         Dim Aussenluftdurchlaesse As Single
-        Dim Fensterlueftung As Single
         Dim Betriebszeit As Single
         Dim n_exch_reg_uncorr As Single
         Dim Corr_factor As Single
@@ -764,7 +739,7 @@ Partial Public Class Class_18599_2_2018
             Einstufung_der_Dichtheit = Me.DLL_Zone.Einstufung_der_Dichtheit_Wert
         Else
             Select Case Me.DLL_Referenzgebaeude
-                Case Temp_Ref_Gebaude
+                Case True
                     Select Case Me.DLL_Zone.Luftaufbereitung_Nr
                         Case 0
                             Einstufung_der_Dichtheit = 2
@@ -826,8 +801,6 @@ Partial Public Class Class_18599_2_2018
     End Function
 
     Public Function Berechnung_H_V_win(ByVal Nutzung As VarNutzung) As Single
-        Dim Temp_Wohnungsbau As Boolean = True
-
         Dim Luftwechselzahl As Single
         Luftwechselzahl = 0
         If (DLL_Wohnbau = False) Then
@@ -835,7 +808,7 @@ Partial Public Class Class_18599_2_2018
         Else
             Select Case Me.DLL_Wohnbau
 
-                Case Temp_Wohnungsbau
+                Case True
                     Luftwechselzahl = Berechnung_n_win_WB(Nutzung)
             End Select
         End If

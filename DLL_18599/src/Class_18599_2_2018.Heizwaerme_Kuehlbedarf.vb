@@ -75,12 +75,10 @@ Partial Public Class Class_18599_2_2018
   Public Function Berechnung_delta_Q_C_b(ByVal Nutzung As VarNutzung, ByVal Q_sink As VarErgebnisse, ByVal Q_source As VarErgebnisse, ByVal v_i_h As VarErgebnisse, ByVal Normal As Boolean) As VarErgebnisse
     ' Example: Bauart_Wert 50 and Nettoflaeche 200 give 50 / 1000 * 200 = 10.
     Dim Speichermasse As Single = DLL_Zone.Bauart_Wert / 1000 * DLL_Zone.Nettoflaeche
-    Dim Setpoint As Single
-    Dim Temperaturdifferenz As Single
+    Dim Nichtnutzungstage_pro_Woche As Single
+    Dim Solltemperatur As Single
     Dim Setback As Single
     Dim f_h0 As Single = DLL_Zone.Nutzungsprofil_Normal.Jaehrliche_Nutzungstage
-    Dim delta_f_h0 As Single = f_h0 - 365
-    Dim f_NU As VarErgebnisse = Berechnung_Anzahl_Nutzungstage()
     Dim f_NU_resi As VarErgebnisse = Berechnung_Anzahl_Nichtnutzungstage()
     Dim ausnutzungsgrad As VarErgebnisse
 
@@ -88,20 +86,20 @@ Partial Public Class Class_18599_2_2018
     Dim ergebnisse As VarErgebnisse = Nullnummer(0)
 
     ' Only zones with fewer than 365 yearly usage days get a correction. For Nutz and WE this also
-    ' keeps Setpoint above zero, so the divisions below never divide by zero. Usage days always
+    ' keeps Nichtnutzungstage_pro_Woche above zero, so the divisions below never divide by zero. Usage days always
     ' come from the normal profile, even when Nutzung is WE.
     If f_h0 < 365 Then
       Select Case Nutzung
         Case VarNutzung.Nutz
-          Temperaturdifferenz = DLL_Zone.Nutzungsprofil_Normal.Raum_Solltemperatur_Heizung
+          Solltemperatur = DLL_Zone.Nutzungsprofil_Normal.Raum_Solltemperatur_Heizung
           Setback = DLL_Zone.Nutzungsprofil_Normal.Temperaturabsenkung_reduzierter_Betrieb
-          ' Example: 250 usage days give (1 - 250 / 365) * 7 ≈ 2.2. Fewer usage days make Setpoint
+          ' Example: 250 usage days give (1 - 250 / 365) * 7 ≈ 2.2. Fewer usage days make Nichtnutzungstage_pro_Woche
           ' larger and so both storage bounds smaller.
-          Setpoint = (1 - f_h0 / 365) * 7
+          Nichtnutzungstage_pro_Woche = (1 - f_h0 / 365) * 7
         Case VarNutzung.WE
-          Temperaturdifferenz = DLL_Zone.Nutzungsprofil_WE.Raum_Solltemperatur_Heizung
+          Solltemperatur = DLL_Zone.Nutzungsprofil_WE.Raum_Solltemperatur_Heizung
           Setback = DLL_Zone.Nutzungsprofil_WE.Temperaturabsenkung_reduzierter_Betrieb
-          Setpoint = (1 - f_h0 / 365) * 7
+          Nichtnutzungstage_pro_Woche = (1 - f_h0 / 365) * 7
       End Select
 
       ausnutzungsgrad = Berechnung_Ausnutzungsgrad(Nutzung, Q_sink, Q_source, False)
@@ -111,39 +109,39 @@ Partial Public Class Class_18599_2_2018
         ergebnisse = Nullnummer(0)
       Else
         ' Each month takes the smallest of three bounds. The first is twice Speichermasse times
-        ' the gap between Temperaturdifferenz and v_i_h. The second is Speichermasse times
-        ' Setback. Both are divided by Setpoint and scaled by the month's non-use days. The third
+        ' the gap between Solltemperatur and v_i_h. The second is Speichermasse times
+        ' Setback. Both are divided by Nichtnutzungstage_pro_Woche and scaled by the month's non-use days. The third
         ' is Q_sink minus ausnutzungsgrad times Q_source. Example: Speichermasse 10,
-        ' Temperaturdifferenz 20, v_i_h 17, Setback 4, Setpoint 2.2, f_NU_resi 10 and a third
+        ' Solltemperatur 20, v_i_h 17, Setback 4, Nichtnutzungstage_pro_Woche 2.2, f_NU_resi 10 and a third
         ' bound of 300 give min(272.7, 181.8, 300) = 181.8.
-        ergebnisse.Januar = Min(Speichermasse * 2 * (Temperaturdifferenz - v_i_h.Januar) / Setpoint * f_NU_resi.Januar, Min(Speichermasse * Setback / Setpoint * f_NU_resi.Januar, Q_sink.Januar - ausnutzungsgrad.Januar * Q_source.Januar))
-        ' Once v_i_h exceeds Temperaturdifferenz, the first bound turns negative, and this check
+        ergebnisse.Januar = Min(Speichermasse * 2 * (Solltemperatur - v_i_h.Januar) / Nichtnutzungstage_pro_Woche * f_NU_resi.Januar, Min(Speichermasse * Setback / Nichtnutzungstage_pro_Woche * f_NU_resi.Januar, Q_sink.Januar - ausnutzungsgrad.Januar * Q_source.Januar))
+        ' Once v_i_h exceeds Solltemperatur, the first bound turns negative, and this check
         ' forces the month to 0 instead. At exact equality the first bound is 0 and the check does
         ' not fire. Apart from this check nothing clamps the month, so a negative third bound
         ' passes through.
-        If Temperaturdifferenz < v_i_h.Januar Then ergebnisse.Januar = 0
-        ergebnisse.Februar = Min(Speichermasse * 2 * (Temperaturdifferenz - v_i_h.Februar) / Setpoint * f_NU_resi.Februar, Min(Speichermasse * Setback / Setpoint * f_NU_resi.Februar, Q_sink.Februar - ausnutzungsgrad.Februar * Q_source.Februar))
-        If Temperaturdifferenz < v_i_h.Februar Then ergebnisse.Februar = 0
-        ergebnisse.Maerz = Min(Speichermasse * 2 * (Temperaturdifferenz - v_i_h.Maerz) / Setpoint * f_NU_resi.Maerz, Min(Speichermasse * Setback / Setpoint * f_NU_resi.Maerz, Q_sink.Maerz - ausnutzungsgrad.Maerz * Q_source.Maerz))
-        If Temperaturdifferenz < v_i_h.Maerz Then ergebnisse.Maerz = 0
-        ergebnisse.April = Min(Speichermasse * 2 * (Temperaturdifferenz - v_i_h.April) / Setpoint * f_NU_resi.April, Min(Speichermasse * Setback / Setpoint * f_NU_resi.April, Q_sink.April - ausnutzungsgrad.April * Q_source.April))
-        If Temperaturdifferenz < v_i_h.April Then ergebnisse.April = 0
-        ergebnisse.Mai = Min(Speichermasse * 2 * (Temperaturdifferenz - v_i_h.Mai) / Setpoint * f_NU_resi.Mai, Min(Speichermasse * Setback / Setpoint * f_NU_resi.Mai, Q_sink.Mai - ausnutzungsgrad.Mai * Q_source.Mai))
-        If Temperaturdifferenz < v_i_h.Mai Then ergebnisse.Mai = 0
-        ergebnisse.Juni = Min(Speichermasse * 2 * (Temperaturdifferenz - v_i_h.Juni) / Setpoint * f_NU_resi.Juni, Min(Speichermasse * Setback / Setpoint * f_NU_resi.Juni, Q_sink.Juni - ausnutzungsgrad.Juni * Q_source.Juni))
-        If Temperaturdifferenz < v_i_h.Juni Then ergebnisse.Juni = 0
-        ergebnisse.Juli = Min(Speichermasse * 2 * (Temperaturdifferenz - v_i_h.Juli) / Setpoint * f_NU_resi.Juli, Min(Speichermasse * Setback / Setpoint * f_NU_resi.Juli, Q_sink.Juli - ausnutzungsgrad.Juli * Q_source.Juli))
-        If Temperaturdifferenz < v_i_h.Juli Then ergebnisse.Juli = 0
-        ergebnisse.August = Min(Speichermasse * 2 * (Temperaturdifferenz - v_i_h.August) / Setpoint * f_NU_resi.August, Min(Speichermasse * Setback / Setpoint * f_NU_resi.August, Q_sink.August - ausnutzungsgrad.August * Q_source.August))
-        If Temperaturdifferenz < v_i_h.August Then ergebnisse.August = 0
-        ergebnisse.September = Min(Speichermasse * 2 * (Temperaturdifferenz - v_i_h.September) / Setpoint * f_NU_resi.September, Min(Speichermasse * Setback / Setpoint * f_NU_resi.September, Q_sink.September - ausnutzungsgrad.September * Q_source.September))
-        If Temperaturdifferenz < v_i_h.September Then ergebnisse.September = 0
-        ergebnisse.Oktober = Min(Speichermasse * 2 * (Temperaturdifferenz - v_i_h.Oktober) / Setpoint * f_NU_resi.Oktober, Min(Speichermasse * Setback / Setpoint * f_NU_resi.Oktober, Q_sink.Oktober - ausnutzungsgrad.Oktober * Q_source.Oktober))
-        If Temperaturdifferenz < v_i_h.Oktober Then ergebnisse.Oktober = 0
-        ergebnisse.November = Min(Speichermasse * 2 * (Temperaturdifferenz - v_i_h.November) / Setpoint * f_NU_resi.November, Min(Speichermasse * Setback / Setpoint * f_NU_resi.November, Q_sink.November - ausnutzungsgrad.November * Q_source.November))
-        If Temperaturdifferenz < v_i_h.November Then ergebnisse.November = 0
-        ergebnisse.Dezember = Min(Speichermasse * 2 * (Temperaturdifferenz - v_i_h.Dezember) / Setpoint * f_NU_resi.Dezember, Min(Speichermasse * Setback / Setpoint * f_NU_resi.Dezember, Q_sink.Dezember - ausnutzungsgrad.Dezember * Q_source.Dezember))
-        If Temperaturdifferenz < v_i_h.Dezember Then ergebnisse.Dezember = 0
+        If Solltemperatur < v_i_h.Januar Then ergebnisse.Januar = 0
+        ergebnisse.Februar = Min(Speichermasse * 2 * (Solltemperatur - v_i_h.Februar) / Nichtnutzungstage_pro_Woche * f_NU_resi.Februar, Min(Speichermasse * Setback / Nichtnutzungstage_pro_Woche * f_NU_resi.Februar, Q_sink.Februar - ausnutzungsgrad.Februar * Q_source.Februar))
+        If Solltemperatur < v_i_h.Februar Then ergebnisse.Februar = 0
+        ergebnisse.Maerz = Min(Speichermasse * 2 * (Solltemperatur - v_i_h.Maerz) / Nichtnutzungstage_pro_Woche * f_NU_resi.Maerz, Min(Speichermasse * Setback / Nichtnutzungstage_pro_Woche * f_NU_resi.Maerz, Q_sink.Maerz - ausnutzungsgrad.Maerz * Q_source.Maerz))
+        If Solltemperatur < v_i_h.Maerz Then ergebnisse.Maerz = 0
+        ergebnisse.April = Min(Speichermasse * 2 * (Solltemperatur - v_i_h.April) / Nichtnutzungstage_pro_Woche * f_NU_resi.April, Min(Speichermasse * Setback / Nichtnutzungstage_pro_Woche * f_NU_resi.April, Q_sink.April - ausnutzungsgrad.April * Q_source.April))
+        If Solltemperatur < v_i_h.April Then ergebnisse.April = 0
+        ergebnisse.Mai = Min(Speichermasse * 2 * (Solltemperatur - v_i_h.Mai) / Nichtnutzungstage_pro_Woche * f_NU_resi.Mai, Min(Speichermasse * Setback / Nichtnutzungstage_pro_Woche * f_NU_resi.Mai, Q_sink.Mai - ausnutzungsgrad.Mai * Q_source.Mai))
+        If Solltemperatur < v_i_h.Mai Then ergebnisse.Mai = 0
+        ergebnisse.Juni = Min(Speichermasse * 2 * (Solltemperatur - v_i_h.Juni) / Nichtnutzungstage_pro_Woche * f_NU_resi.Juni, Min(Speichermasse * Setback / Nichtnutzungstage_pro_Woche * f_NU_resi.Juni, Q_sink.Juni - ausnutzungsgrad.Juni * Q_source.Juni))
+        If Solltemperatur < v_i_h.Juni Then ergebnisse.Juni = 0
+        ergebnisse.Juli = Min(Speichermasse * 2 * (Solltemperatur - v_i_h.Juli) / Nichtnutzungstage_pro_Woche * f_NU_resi.Juli, Min(Speichermasse * Setback / Nichtnutzungstage_pro_Woche * f_NU_resi.Juli, Q_sink.Juli - ausnutzungsgrad.Juli * Q_source.Juli))
+        If Solltemperatur < v_i_h.Juli Then ergebnisse.Juli = 0
+        ergebnisse.August = Min(Speichermasse * 2 * (Solltemperatur - v_i_h.August) / Nichtnutzungstage_pro_Woche * f_NU_resi.August, Min(Speichermasse * Setback / Nichtnutzungstage_pro_Woche * f_NU_resi.August, Q_sink.August - ausnutzungsgrad.August * Q_source.August))
+        If Solltemperatur < v_i_h.August Then ergebnisse.August = 0
+        ergebnisse.September = Min(Speichermasse * 2 * (Solltemperatur - v_i_h.September) / Nichtnutzungstage_pro_Woche * f_NU_resi.September, Min(Speichermasse * Setback / Nichtnutzungstage_pro_Woche * f_NU_resi.September, Q_sink.September - ausnutzungsgrad.September * Q_source.September))
+        If Solltemperatur < v_i_h.September Then ergebnisse.September = 0
+        ergebnisse.Oktober = Min(Speichermasse * 2 * (Solltemperatur - v_i_h.Oktober) / Nichtnutzungstage_pro_Woche * f_NU_resi.Oktober, Min(Speichermasse * Setback / Nichtnutzungstage_pro_Woche * f_NU_resi.Oktober, Q_sink.Oktober - ausnutzungsgrad.Oktober * Q_source.Oktober))
+        If Solltemperatur < v_i_h.Oktober Then ergebnisse.Oktober = 0
+        ergebnisse.November = Min(Speichermasse * 2 * (Solltemperatur - v_i_h.November) / Nichtnutzungstage_pro_Woche * f_NU_resi.November, Min(Speichermasse * Setback / Nichtnutzungstage_pro_Woche * f_NU_resi.November, Q_sink.November - ausnutzungsgrad.November * Q_source.November))
+        If Solltemperatur < v_i_h.November Then ergebnisse.November = 0
+        ergebnisse.Dezember = Min(Speichermasse * 2 * (Solltemperatur - v_i_h.Dezember) / Nichtnutzungstage_pro_Woche * f_NU_resi.Dezember, Min(Speichermasse * Setback / Nichtnutzungstage_pro_Woche * f_NU_resi.Dezember, Q_sink.Dezember - ausnutzungsgrad.Dezember * Q_source.Dezember))
+        If Solltemperatur < v_i_h.Dezember Then ergebnisse.Dezember = 0
 
       End If
     Else

@@ -46,7 +46,6 @@ Partial Public Class Class_18599_2_2018
     Function Berechnung_Source_Q_T_u(ByVal Nutzung As VarNutzung, ByVal Bilanzanteil As Single, ByVal v_i_h As VarErgebnisse, ByVal Kuehlung As Boolean) As VarErgebnisse
 
 
-        Const Bilanzgrenze_EU As Boolean = True
         Berechnung_Source_Q_T_u = Nullnummer(0)
 
 
@@ -86,8 +85,7 @@ Partial Public Class Class_18599_2_2018
                 End If
 
 
-                ' Bilanzgrenze_EU is the constant True, so the second case is the reference
-                ' building branch. That branch multiplies by UA_Referenz, while the first
+                ' The second case is the reference building branch. That branch multiplies by UA_Referenz, while the first
                 ' multiplies by UA. Apart from that factor the two branches are identical month
                 ' for month.
                 Select Case DLL_Referenzgebaeude
@@ -148,7 +146,7 @@ Partial Public Class Class_18599_2_2018
                             Berechnung_Source_Q_T_u.Dezember += DLL_Bauteil(y).UA * (t_u_m.Dezember - v_i_h.Dezember) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
                         End If
 
-                    Case Bilanzgrenze_EU
+                    Case True
 
                         If (t_u_m.Januar > v_i_h.Januar) Then
                             Berechnung_Source_Q_T_u.Januar += DLL_Bauteil(y).UA_Referenz * (t_u_m.Januar - v_i_h.Januar) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
@@ -278,7 +276,7 @@ Partial Public Class Class_18599_2_2018
                             Berechnung_Source_Q_T_u.Dezember += DLL_Bauteil_Fenster(y).UA * (t_u_m.Dezember - v_i_h.Dezember) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
                         End If
 
-                    Case Bilanzgrenze_EU
+                    Case True
 
                         If (t_u_m.Januar > v_i_h.Januar) Then
                             Berechnung_Source_Q_T_u.Januar += DLL_Bauteil_Fenster(y).UA_Referenz * (t_u_m.Januar - v_i_h.Januar) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
@@ -348,7 +346,6 @@ Partial Public Class Class_18599_2_2018
     ''' </summary>
     Function Berechnung_Source_Klima_Q_T_u(ByVal Nutzung As VarNutzung, ByVal v_e_max As VarErgebnisse) As VarErgebnisse
 
-        Const Bilanzgrenze_EU As Boolean = True
         Dim Q_T As VarErgebnisse = Nullnummer(0)
         Dim i As Integer
         Dim t As VarErgebnisse
@@ -371,9 +368,8 @@ Partial Public Class Class_18599_2_2018
                             Q_T.September += DLL_Bauteil(i).UA * (t.September - v_e_max.September)
                         End If
 
-                    ' Bilanzgrenze_EU is True, so this is the reference building case, using
-                    ' UA_Referenz.
-                    Case Bilanzgrenze_EU
+                    ' This is the reference building case, using UA_Referenz.
+                    Case True
 
                         If (t.Juli > v_e_max.Juli) Then
                             Q_T.Juli += DLL_Bauteil(i).UA_Referenz * (t.Juli - v_e_max.Juli)
@@ -402,7 +398,7 @@ Partial Public Class Class_18599_2_2018
                             Q_T.September += DLL_Bauteil_Fenster(i).UA * (t.September - v_e_max.September)
                         End If
 
-                    Case Bilanzgrenze_EU
+                    Case True
 
                         If (t.Juli > v_e_max.Juli) Then
                             Q_T.Juli += DLL_Bauteil_Fenster(i).UA_Referenz * (t.Juli - v_e_max.Juli)

@@ -11,7 +11,6 @@ Partial Public Class Class_18599_2_2018
     ''' </summary>
     Public Function Berechnung_Source_Q_L_p(ByVal Nutzung As VarNutzung, ByVal Bilanzanteil As Single, ByVal Aktiv As Boolean, ByVal Anteil As Single) As DLL_Structure.Class_Structure.VarErgebnisse
         Dim Ergebnisse As DLL_Structure.Class_Structure.VarErgebnisse = Nullnummer(0)
-        Dim NDauer As Single
         If Aktiv = True Then
             ' The zone's Waermezufuhr picks which profile value is used: niedrig takes _tief,
             ' mittel takes _mittel and hoch takes _hoch. Any other value matches no case, so the

@@ -11,10 +11,10 @@ Partial Public Class Class_18599_2_2018
         ' This Single is used as the array index in every loop. It starts at 0 and steps by 1, so
         ' it always holds whole numbers within the bound.
         Dim dI As Single
-        ' Held as a Single, so 5 * utminl is only approximately 4.5 and the threshold only
+        ' Held as a Single, so 5 * Emissionsgrad is only approximately 4.5 and the threshold only
         ' approximately Formfaktor * 45. Values lying right on the threshold may fall either side
         ' of the strict comparison.
-        Dim utminl As Single = 0.9
+        Dim Emissionsgrad As Single = 0.9
         ' All twelve monthly fields are accumulated with += onto this starting value. The result
         ' therefore depends on what Nullnummer(0) returns in each month field.
         Berechnung_Source_Q_S_op = Nullnummer(0)
@@ -36,14 +36,14 @@ Partial Public Class Class_18599_2_2018
                     ' months.
                     If DLL_Bauteil(dI).Zone_Bauteillage = 1 And DLL_Bauteil(dI).Opak = 1 Then
                         ' Only absorbed radiation above a threshold counts. The threshold is
-                        ' Formfaktor * (5 * utminl) * 10, which is Formfaktor * 45 with utminl =
+                        ' Formfaktor * (5 * Emissionsgrad) * 10, which is Formfaktor * 45 with Emissionsgrad =
                         ' 0.9. For Formfaktor 0.5 it is 22.5. Absorbed radiation is
                         ' Strahlungsabsorptionsgrad times the month's intensity, and it must be
                         ' strictly greater than the threshold. At or below it the month adds
                         ' nothing for this component, so a dull month can never lower the total.
                         ' The threshold is the same for all twelve months; only the intensity
                         ' changes.
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.Januar > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.Januar > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             ' Worked example: RSE 0.04, UWert 0.3, Flaeche 20, Abzugsflaeche 2,
                             ' absorption 0.6, intensity 100, Formfaktor 0.5, 31 days and
                             ' Bilanzanteil 1. The absorbed value is 60 and the excess is 60 - 22.5
@@ -51,54 +51,54 @@ Partial Public Class Class_18599_2_2018
                             ' is 0.1944, and times 31 days gives about 6.03 for the month.
                             ' Bilanzanteil 0.5 would halve this to about 3.01.
                             Berechnung_Source_Q_S_op.Januar += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet.Januar - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet.Januar - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
                         End If
                         ' Same rule as January with the February intensity and day count. Each
                         ' month is tested on its own, so a component can add in some months and
                         ' not in others.
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.Februar > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.Februar > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             Berechnung_Source_Q_S_op.Februar += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet.Februar - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet.Februar - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
                         End If
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.Maerz > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.Maerz > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             Berechnung_Source_Q_S_op.Maerz += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet.Maerz - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet.Maerz - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
                         End If
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.April > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.April > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             Berechnung_Source_Q_S_op.April += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet.April - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet.April - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
                         End If
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.Mai > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.Mai > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             Berechnung_Source_Q_S_op.Mai += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet.Mai - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet.Mai - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
                         End If
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.Juni > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.Juni > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             Berechnung_Source_Q_S_op.Juni += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet.Juni - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet.Juni - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
                         End If
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.Juli > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.Juli > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             Berechnung_Source_Q_S_op.Juli += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet.Juli - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet.Juli - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
                         End If
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.August > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.August > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             Berechnung_Source_Q_S_op.August += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet.August - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet.August - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
                         End If
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.September > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.September > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             Berechnung_Source_Q_S_op.September += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet.September - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet.September - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
                         End If
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.Oktober > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.Oktober > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             Berechnung_Source_Q_S_op.Oktober += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet.Oktober - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet.Oktober - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
                         End If
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.November > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.November > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             Berechnung_Source_Q_S_op.November += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet.November - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet.November - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
                         End If
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.Dezember > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet.Dezember > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             Berechnung_Source_Q_S_op.Dezember += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet.Dezember - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet.Dezember - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
                         End If
                     End If
                 Next dI
@@ -116,57 +116,57 @@ Partial Public Class Class_18599_2_2018
                                 ' The window test uses the same threshold rule as opaque
                                 ' components: strictly above Formfaktor * 45, otherwise no gain
                                 ' for that month.
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Januar > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Januar > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     ' The area here is the full Flaeche. Unlike opaque components,
                                     ' nothing is subtracted, and the U value is UWert_Gesamt.
                                     ' Otherwise the formula matches the opaque one: RSE * U * area
                                     ' * (absorbed - threshold) * 0.024 * days * Bilanzanteil.
                                     Berechnung_Source_Q_S_op.Januar += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Gesamt * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Januar - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Januar - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
                                 End If
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Februar > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Februar > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     Berechnung_Source_Q_S_op.Februar += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Gesamt * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Februar - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Februar - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
                                 End If
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Maerz > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Maerz > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     Berechnung_Source_Q_S_op.Maerz += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Gesamt * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Maerz - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Maerz - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
                                 End If
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.April > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.April > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     Berechnung_Source_Q_S_op.April += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Gesamt * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.April - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.April - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
                                 End If
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Mai > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Mai > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     Berechnung_Source_Q_S_op.Mai += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Gesamt * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Mai - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Mai - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
                                 End If
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Juni > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Juni > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     Berechnung_Source_Q_S_op.Juni += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Gesamt * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Juni - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Juni - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
                                 End If
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Juli > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Juli > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     Berechnung_Source_Q_S_op.Juli += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Gesamt * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Juli - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Juli - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
                                 End If
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.August > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.August > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     Berechnung_Source_Q_S_op.August += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Gesamt * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.August - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.August - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
                                 End If
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.September > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.September > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     Berechnung_Source_Q_S_op.September += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Gesamt * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.September - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.September - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
                                 End If
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Oktober > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Oktober > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     Berechnung_Source_Q_S_op.Oktober += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Gesamt * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Oktober - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Oktober - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
                                 End If
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.November > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.November > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     Berechnung_Source_Q_S_op.November += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Gesamt * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.November - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.November - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
                                 End If
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Dezember > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Dezember > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     Berechnung_Source_Q_S_op.Dezember += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Gesamt * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Dezember - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet.Dezember - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
                                 End If
                             Case 0 To 4
                                 Berechnung_Source_Q_S_op.Januar += 0
@@ -202,55 +202,55 @@ Partial Public Class Class_18599_2_2018
                         ' and absorption are the same fields as in the other arm, so for the same
                         ' intensity a component passes or fails the threshold the same way in both
                         ' arms.
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Januar > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Januar > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             ' UWert_Referenz replaces UWert. The area is still Flaeche minus
                             ' Abzugsflaeche, exactly as in the other arm.
                             Berechnung_Source_Q_S_op.Januar += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert_Referenz * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Januar - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Januar - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
                         End If
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Februar > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Februar > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             Berechnung_Source_Q_S_op.Februar += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert_Referenz * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Februar - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Februar - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
                         End If
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Maerz > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Maerz > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             Berechnung_Source_Q_S_op.Maerz += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert_Referenz * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Maerz - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Maerz - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
                         End If
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.April > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.April > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             Berechnung_Source_Q_S_op.April += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert_Referenz * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.April - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.April - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
                         End If
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Mai > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Mai > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             Berechnung_Source_Q_S_op.Mai += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert_Referenz * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Mai - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Mai - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
                         End If
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Juni > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Juni > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             Berechnung_Source_Q_S_op.Juni += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert_Referenz * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Juni - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Juni - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
                         End If
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Juli > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Juli > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             Berechnung_Source_Q_S_op.Juli += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert_Referenz * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Juli - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Juli - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
                         End If
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.August > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.August > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             Berechnung_Source_Q_S_op.August += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert_Referenz * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.August - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.August - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
                         End If
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.September > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.September > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             Berechnung_Source_Q_S_op.September += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert_Referenz * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.September - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.September - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
                         End If
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Oktober > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Oktober > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             Berechnung_Source_Q_S_op.Oktober += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert_Referenz * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Oktober - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Oktober - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
                         End If
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.November > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.November > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             Berechnung_Source_Q_S_op.November += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert_Referenz * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.November - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.November - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
                         End If
-                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Dezember > DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10 Then
+                        If DLL_Bauteil(dI).Strahlungsabsorptionsgrad * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Dezember > DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                             Berechnung_Source_Q_S_op.Dezember += DLL_Bauteil(dI).RSE * DLL_Bauteil(dI).UWert_Referenz * (DLL_Bauteil(dI).Flaeche - DLL_Bauteil(dI).Abzugsflaeche) * (DLL_Bauteil(dI).Strahlungsabsorptionsgrad _
-                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Dezember - DLL_Bauteil(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
+                            * DLL_Bauteil(dI).Strahlungsintensitaet_Referenz.Dezember - DLL_Bauteil(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
                         End If
                     End If
                 Next dI
@@ -263,56 +263,56 @@ Partial Public Class Class_18599_2_2018
                             Case 5
                                 ' Strahlungsintensitaet_Referenz replaces the actual intensity for
                                 ' the threshold test and for the excess.
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Januar > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Januar > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     ' Windows in this arm use UWert_Referenz, whereas the other
                                     ' arm uses UWert_Gesamt. Like the other arm, the full Flaeche
                                     ' is used with no Abzugsflaeche deduction.
                                     Berechnung_Source_Q_S_op.Januar += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Referenz * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Januar - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Januar - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
                                 End If
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Februar > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Februar > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     Berechnung_Source_Q_S_op.Februar += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Referenz * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Februar - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Februar - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
                                 End If
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Maerz > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Maerz > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     Berechnung_Source_Q_S_op.Maerz += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Referenz * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Maerz - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Maerz - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
                                 End If
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.April > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.April > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     Berechnung_Source_Q_S_op.April += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Referenz * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.April - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.April - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
                                 End If
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Mai > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Mai > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     Berechnung_Source_Q_S_op.Mai += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Referenz * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Mai - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Mai - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
                                 End If
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Juni > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Juni > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     Berechnung_Source_Q_S_op.Juni += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Referenz * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Juni - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Juni - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
                                 End If
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Juli > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Juli > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     Berechnung_Source_Q_S_op.Juli += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Referenz * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Juli - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Juli - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
                                 End If
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.August > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.August > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     Berechnung_Source_Q_S_op.August += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Referenz * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.August - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.August - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
                                 End If
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.September > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.September > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     Berechnung_Source_Q_S_op.September += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Referenz * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.September - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.September - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
                                 End If
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Oktober > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Oktober > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     Berechnung_Source_Q_S_op.Oktober += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Referenz * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Oktober - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Oktober - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
                                 End If
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.November > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.November > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     Berechnung_Source_Q_S_op.November += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Referenz * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.November - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.November - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
                                 End If
-                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Dezember > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10 Then
+                                If DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Dezember > DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     Berechnung_Source_Q_S_op.Dezember += DLL_Bauteil_Fenster(dI).RSE * DLL_Bauteil_Fenster(dI).UWert_Referenz * DLL_Bauteil_Fenster(dI).Flaeche * (DLL_Bauteil_Fenster(dI).Strahlungsabsorptionsgrad _
-                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Dezember - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * utminl) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
+                                    * DLL_Bauteil_Fenster(dI).Strahlungsintensitaet_Referenz.Dezember - DLL_Bauteil_Fenster(dI).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
                                 End If
                             Case 0 To 4
                                 Berechnung_Source_Q_S_op.Januar += 0

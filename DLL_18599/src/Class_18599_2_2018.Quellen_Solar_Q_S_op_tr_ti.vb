@@ -15,15 +15,12 @@ Partial Public Class Class_18599_2_2018
     'Source: Strahlung
     Public Function Berechnung_Source_Klima_Q_S_op(Nutzung As VarNutzung) As VarErgebnisse
 
-        'Berechung der Referenzanlage
-        Dim Referenzanlage As Boolean = True
-
         'Deklaration der Variablen
-        Dim Wahrnehmungsfaktor, i As Single
+        Dim Emissionsgrad, i As Single
         Dim Ergebnisse As VarErgebnisse
 
         'Zahlenkonstanten
-        Wahrnehmungsfaktor = 0.9
+        Emissionsgrad = 0.9
 
         'Nullung
         Ergebnisse = Nullnummer(0)
@@ -42,19 +39,19 @@ Partial Public Class Class_18599_2_2018
                     ' The threshold is Formfaktor * 45, because 5 * 0.9 * 10 = 45. Only the
                     ' absorbed radiation above it counts. With Formfaktor 0.5 the threshold is
                     ' 22.5. Absorptionsgrad 0.5 at intensity 100 gives 50, so the excess is 27.5.
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Kuehl_Juli > DLL_Bauteil(i).Formfaktor * (5 * Wahrnehmungsfaktor) * 10 Then
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Kuehl_Juli > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
                         ' Only the net area Flaeche minus Abzugsflaeche counts. With RSE 0.04,
                         ' UWert 0.3, area 20 - 2 = 18 and an excess of 27.5, July gains 0.04 * 0.3
                         ' * 18 * 27.5 = 5.94.
-                        Ergebnisse.Juli += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Kuehl_Juli - DLL_Bauteil(i).Formfaktor * (5 * Wahrnehmungsfaktor) * 10)
+                        Ergebnisse.Juli += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Kuehl_Juli - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10)
                     End If
 
                     ' September is tested on its own, so a component can add to July and not to
                     ' September, or the reverse. A month at or below the threshold adds nothing
                     ' rather than a negative amount.
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Kuehl_September > DLL_Bauteil(i).Formfaktor * (5 * Wahrnehmungsfaktor) * 10 Then
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Kuehl_September > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
 
-                        Ergebnisse.September += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Kuehl_September - DLL_Bauteil(i).Formfaktor * (5 * Wahrnehmungsfaktor) * 10)
+                        Ergebnisse.September += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Kuehl_September - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10)
                     End If
 
                 End If
@@ -73,15 +70,15 @@ Partial Public Class Class_18599_2_2018
 
                         If DLL_Bauteil_Fenster(i).Zone_Bauteillage = 1 Then
                             'Sommer
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Kuehl_Juli > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Wahrnehmungsfaktor) * 10 Then
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Kuehl_Juli > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                 ' Windows use UWert_Gesamt and the full Flaeche with no
                                 ' Abzugsflaeche deducted. The threshold of Formfaktor * 45 is the
                                 ' same as for opaque parts.
-                                Ergebnisse.Juli += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Kuehl_Juli - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Wahrnehmungsfaktor) * 10)
+                                Ergebnisse.Juli += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Kuehl_Juli - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10)
                             End If
 
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Kuehl_September > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Wahrnehmungsfaktor) * 10 Then
-                                Ergebnisse.September += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Kuehl_September - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Wahrnehmungsfaktor) * 10)
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Kuehl_September > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Ergebnisse.September += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Kuehl_September - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10)
                             End If
                         End If
 
@@ -100,7 +97,7 @@ Partial Public Class Class_18599_2_2018
         Else
 
             'Bauteile
-            If DLL_Referenzgebaeude = Referenzanlage Then
+            If DLL_Referenzgebaeude = True Then
 
                 'Sommer
                 For i = 0 To Anzahl_Bauteil
@@ -111,12 +108,12 @@ Partial Public Class Class_18599_2_2018
                         ' For the reference building only the radiation intensity and the U-value
                         ' switch to their _Referenz fields. Absorption, Formfaktor and net area
                         ' stay those of the actual component.
-                        If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Kuehl_Juli > DLL_Bauteil(i).Formfaktor * (5 * Wahrnehmungsfaktor) * 10 Then
-                            Ergebnisse.Juli += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Kuehl_Juli - DLL_Bauteil(i).Formfaktor * (5 * Wahrnehmungsfaktor) * 10)
+                        If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Kuehl_Juli > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                            Ergebnisse.Juli += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Kuehl_Juli - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10)
                         End If
 
-                        If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Kuehl_September > DLL_Bauteil(i).Formfaktor * (5 * Wahrnehmungsfaktor) * 10 Then
-                            Ergebnisse.September += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Kuehl_September - DLL_Bauteil(i).Formfaktor * (5 * Wahrnehmungsfaktor) * 10)
+                        If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Kuehl_September > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                            Ergebnisse.September += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Kuehl_September - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10)
                         End If
 
                     End If
@@ -133,14 +130,14 @@ Partial Public Class Class_18599_2_2018
 
                             If DLL_Bauteil_Fenster(i).Zone_Bauteillage = 1 Then
                                 'Sommer
-                                If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Kuehl_Juli > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Wahrnehmungsfaktor) * 10 Then
+                                If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Kuehl_Juli > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                     ' The reference window uses UWert_Referenz in place of
                                     ' UWert_Gesamt. The area and the threshold rule are unchanged.
-                                    Ergebnisse.Juli += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Kuehl_Juli - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Wahrnehmungsfaktor) * 10)
+                                    Ergebnisse.Juli += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Kuehl_Juli - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10)
                                 End If
 
-                                If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Kuehl_September > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Wahrnehmungsfaktor) * 10 Then
-                                    Ergebnisse.September += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Kuehl_September - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Wahrnehmungsfaktor) * 10)
+                                If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Kuehl_September > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                    Ergebnisse.September += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Kuehl_September - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10)
                                 End If
                             End If
 
@@ -165,9 +162,6 @@ Partial Public Class Class_18599_2_2018
 
     'Source: Strahlung transparent (Q_S_tr)
     Public Function Berechnung_Source_Q_S_tr(Nutzung As VarNutzung, ByVal Bilanzanteil As Single) As VarErgebnisse
-
-        'Berechung der Referenzanlage
-        Dim Referenzanlage As Boolean = True
 
         'Deklaration der Variablen
         Dim i As Single
@@ -238,7 +232,7 @@ Partial Public Class Class_18599_2_2018
         Else
 
             'Bauteiltransmission
-            If DLL_Referenzgebaeude = Referenzanlage Then
+            If DLL_Referenzgebaeude = True Then
 
                 'Sommer und Winter
                 For i = 0 To Anzahl_Bauteil_Fenster
@@ -303,9 +297,6 @@ Partial Public Class Class_18599_2_2018
     ''' </summary>
     Public Function Berechnung_Source_Klima_Q_S_tr(Nutzung As VarNutzung) As VarErgebnisse
 
-        'Berechung der Referenzanlage
-        Dim Referenzanlage As Boolean = True
-
         'Deklaration der Variablen
         Dim i As Single
         Dim Ergebnisse As VarErgebnisse
@@ -317,11 +308,11 @@ Partial Public Class Class_18599_2_2018
         For i = 0 To Anzahl_Bauteil_Fenster
 
             ' DLL_Referenzgebaeude does not change inside the loop, so every window takes the same
-            ' branch. Case Not Referenzanlage matches False.
+            ' branch.
             Select Case DLL_Referenzgebaeude
 
                 'Berechnung der Bestandsanlage
-                Case Not Referenzanlage
+                Case False
 
                     If DLL_Bauteil_Fenster(i).Zone_Bauteillage = 1 Then
                         Select Case DLL_Bauteil_Fenster(i).Nutzungsart
@@ -344,7 +335,7 @@ Partial Public Class Class_18599_2_2018
                     End If
 
                 'Berechung der Referenzanlage
-                Case Referenzanlage
+                Case True
 
                     If DLL_Bauteil_Fenster(i).Zone_Bauteillage = 1 Then
                         Select Case DLL_Bauteil_Fenster(i).Nutzungsart

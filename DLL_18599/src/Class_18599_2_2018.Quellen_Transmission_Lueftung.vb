@@ -16,9 +16,6 @@ Partial Public Class Class_18599_2_2018
                                             ByVal v_i_h As VarErgebnisse,
                                             ByVal Kuehlung As Boolean) As VarErgebnisse
 
-        ' The constant is not read anywhere in this method.
-        Const Heizung As Boolean = True
-
         ' Starts at zero because each matching element adds its share with +=; elements that give
         ' no gain leave a month at zero.
         Berechnung_Source_Q_T_s = Nullnummer(0)

@@ -16,9 +16,7 @@ Partial Public Class Class_18599_2_2018
     ''' days, Bilanzanteil 1 gives 100 * 15 * 0.024 * 31 = 1116.
     ''' </summary>
     Public Function Berechnung_Sink_Q_V_win(ByVal Nutzung As VarNutzung, ByVal Bilanzanteil As Single, ByVal v_i_h As VarErgebnisse) As VarErgebnisse
-        ' Constant True, so Case Not ak below is the non-residential branch and Case ak is the
-        ' residential one.
-        Const ak As Boolean = True
+        ' Case False below is the non-residential branch and Case True is the residential one.
 
         Dim e_win As New VarErgebnisse
         Dim H_V_win As New VarErgebnisse
@@ -33,7 +31,7 @@ Partial Public Class Class_18599_2_2018
 
         Select Case DLL_Wohnbau
 
-            Case Not ak
+            Case False
 
                 ' Non-residential zones use monthly H values from Berechnung_H_V_win_Monatswerte.
                 ' Residential zones use the seasonal variant below.
@@ -69,7 +67,7 @@ Partial Public Class Class_18599_2_2018
                         e_win = Nullnummer(0)
                 End Select
 
-            Case ak
+            Case True
 
                 ' Residential zones use the seasonal monthly H values. The formula is otherwise
                 ' the same as in the non-residential branch.
@@ -239,9 +237,7 @@ Partial Public Class Class_18599_2_2018
     ''' </summary>
     Public Function Berechnung_Sink_Klima_Q_V_mech(ByVal Nutzung As VarNutzung, ByVal v_i_c_max As VarErgebnisse) As VarErgebnisse
 
-        ' Constant True, so Case Not ak is the non-residential branch and Case ak is the
-        ' residential one.
-        Const ak As Boolean = True
+        ' Case False is the non-residential branch and Case True is the residential one.
 
         Dim n_ZUL As Single
         Dim e_mech_k As New VarErgebnisse
@@ -250,7 +246,7 @@ Partial Public Class Class_18599_2_2018
 
         Select Case DLL_Wohnbau
 
-            Case Not ak
+            Case False
                 'Für Nichtwohnbau
                 n_ZUL = Berechnung_n_ZUL_NWB(Nutzung)
 
@@ -271,7 +267,7 @@ Partial Public Class Class_18599_2_2018
 
                 End Select
 
-            Case ak
+            Case True
                 'Für Wohnbau
                 n_ZUL = Berechnung_n_ZUL_WB()
 

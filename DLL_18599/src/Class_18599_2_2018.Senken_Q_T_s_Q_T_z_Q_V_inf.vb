@@ -9,10 +9,6 @@ Partial Public Class Class_18599_2_2018
     ''' </summary>
     Public Function Berechnung_Sink_Heiz_Q_T_u(Nutzung As VarNutzung, v_i_h_min As DLL_Structure.Class_Structure.VarErgebnisse) As DLL_Structure.Class_Structure.VarErgebnisse
 
-        ' Compared with DLL_Referenzgebaeude in the reference branches below. It never changes
-        ' within this method.
-        Dim Berechne_oben As Boolean = True
-
         'Laufvariable bt-elm(i) für Schleife: 0 ist Parameter 
         Dim Laufvariable_i As Single = 0
 
@@ -40,9 +36,9 @@ Partial Public Class Class_18599_2_2018
                         Sink_Heiz_Q_T_u.Januar += DLL_Bauteil(Laufvariable_i).FXUA * (v_i_h_min.Januar - Konstante.Strahlungsintensitaet.Temperatur.Januar)
                     End If
                 Else
-                    ' This branch is reached only when DLL_Referenzgebaeude is True, and
-                    ' Berechne_oben is True, so the test always passes.
-                    If Me.DLL_Referenzgebaeude = Berechne_oben Then
+                    ' This branch is reached only when DLL_Referenzgebaeude is True, so the test
+                    ' always passes.
+                    If Me.DLL_Referenzgebaeude = True Then
 
                         If v_i_h_min.Januar > Konstante.Strahlungsintensitaet.Temperatur.Januar Then
                             Sink_Heiz_Q_T_u.Januar += DLL_Bauteil(Laufvariable_i).FXUA_Referenz * (v_i_h_min.Januar - Konstante.Strahlungsintensitaet.Temperatur.Januar)
@@ -80,7 +76,7 @@ Partial Public Class Class_18599_2_2018
                     End If
 
                 Else
-                    If Me.DLL_Referenzgebaeude = Berechne_oben Then
+                    If Me.DLL_Referenzgebaeude = True Then
 
                         If v_i_h_min.Januar > Konstante.Strahlungsintensitaet.Temperatur.Januar Then
                             Sink_Heiz_Q_T_u.Januar += DLL_Bauteil_Fenster(Laufvariable_i).FXUA_Referenz * (v_i_h_min.Januar - Konstante.Strahlungsintensitaet.Temperatur.Januar)
@@ -107,8 +103,6 @@ Partial Public Class Class_18599_2_2018
     ''' month.
     ''' </summary>
     Public Function Berechnung_Sink_Q_T_s(Nutzung As VarNutzung, Bilanzanteil As Single, v_i_h As DLL_Structure.Class_Structure.VarErgebnisse, Kuehlung As Boolean) As DLL_Structure.Class_Structure.VarErgebnisse
-
-        Dim Berechne_oben As Boolean = True
 
         'Initialisieren des Rückgabeobjektes
         Dim Sink_Q_T_s As DLL_Structure.Class_Structure.VarErgebnisse = Nullnummer(0)
@@ -204,7 +198,7 @@ Partial Public Class Class_18599_2_2018
 
                     ' The monthly reference case uses UA_Referenz with the same aussenputz, so
                     ' proof and reference differ only in the coefficient.
-                    If Me.DLL_Referenzgebaeude = Berechne_oben Then
+                    If Me.DLL_Referenzgebaeude = True Then
                         'Wenn Referenzgebäude soll auch in der Heizperiode Monatsweise Q_T_s_Referenz berechnet werden
 
                         If v_i_h.Januar > aussenputz.Januar Then
@@ -295,9 +289,6 @@ Partial Public Class Class_18599_2_2018
     ''' </summary>
     Public Function Berechnung_Sink_Heiz_Q_T_s(Nutzung As VarNutzung, v_i_h_min As DLL_Structure.Class_Structure.VarErgebnisse) As DLL_Structure.Class_Structure.VarErgebnisse
 
-        'Dieser Wert wird genutzt beim berechnen des Wärmestroms in das Bauteilelement von da usssen nach innen.
-        Dim Berechne_oben As Boolean = True
-
         'Initialisieren des Rückgabeobjektes
         Dim Sink_Heiz_Q_T_s As DLL_Structure.Class_Structure.VarErgebnisse = Nullnummer(0)
 
@@ -324,7 +315,7 @@ Partial Public Class Class_18599_2_2018
 
                 Else
                     'Wenn Referenzgebäude soll auch in der Heizperiode Monatsweise Q_T_s_Referenz berechnet werden
-                    If Me.DLL_Referenzgebaeude = Berechne_oben Then
+                    If Me.DLL_Referenzgebaeude = True Then
 
                         If v_i_h_min.Januar > Konstante.Strahlungsintensitaet.Temperatur.Januar Then
                             Sink_Heiz_Q_T_s.Januar += DLL_Bauteil_Sohle(Laufvariable_i).FXUA_Referenz * (v_i_h_min.Januar - Konstante.Strahlungsintensitaet.Temperatur.Januar)

@@ -334,7 +334,7 @@ Partial Public Class Class_18599_2_2018
         Dim Ergebnisse As DLL_Structure.Class_Structure.VarErgebnisse
 
         'Tabelle 8
-        Dim Top As Single = 21 + 0
+        Dim Top As Single = 21
 
         ' Example: outdoor 1.0 and Rueckwaermzahl 0.6 give 1.0 + 0.6 * (21 - 1.0) = 13.0.
         ' Math.Round to one decimal rounds midpoints to even by default, so 12.25 becomes 12.2.

@@ -13,7 +13,6 @@ Partial Public Class Class_18599_2_2025
         ' Berechnung fills DLL_Zone from its geometry and use profiles. The steps run in this
         ' order: envelope data, temperatures and shares, coefficients, climate peak, heating
         ' demand, cooling demand, heating load, and finally times and operating days.
-        Dim i_Wochentage As Single
 
         'Wichtig: Erst Baukörper berechnen
         'Gebäudedaten Berechnen (Wärmeübertragende Umfassungsfläche, Fensterflächenanteil,...)

@@ -83,7 +83,7 @@ Partial Public Class Class_18599_2_2025
         Dim tau_h As Single
         Dim const_c As Single
 
-        Dim zeta_C_dyn_Region As Single
+        Dim Nettoflaeche As Single
         Dim C_dyn As Single
 
         Dim Dauer As Single
@@ -95,7 +95,7 @@ Partial Public Class Class_18599_2_2025
         Try
             tau_h = Berechnung_Zeitkonstante_2(Nutzung) 'h
             const_c = DLL_Zone.Bauart_Wert '-
-            zeta_C_dyn_Region = DLL_Zone.Nettoflaeche 'm2
+            Nettoflaeche = DLL_Zone.Nettoflaeche 'm2
 
             ' Dauer is only set for Nutz and WE.
             Select Case Nutzung
@@ -109,19 +109,19 @@ Partial Public Class Class_18599_2_2025
             ' Example: tau_h = 120 h gives 1 + 0.3 * e^-1 = 1.110. Longer time constants push the
             ' factor towards 1.
             zeta_b = 1 + 0.3 * Math.Exp(-(tau_h / 120))
-            Q_sink_C_dyn = const_c * zeta_C_dyn_Region / 60 * (theta_a_max - 2)
+            Q_sink_C_dyn = const_c * Nettoflaeche / 60 * (theta_a_max - 2)
             ' At Dauer = 12 h this term is 0, and shorter operating times raise it. Example:
             ' const_c = 50, area 200 m², Dauer = 10 gives 50 * 200 / 40 * 0.2 = 50.
-            C_dyn = const_c * zeta_C_dyn_Region / 40 * (12 / Dauer - 1)
+            C_dyn = const_c * Nettoflaeche / 40 * (12 / Dauer - 1)
 
             ' The locals zeta_b, Q_sink_C_dyn and C_dyn hold the same expressions that are written
             ' inline here and in September. A change to one must be repeated in both months.
-            Berechnung_Q_c_max.Juli = 0.8 * (Q_source.Juli - Q_sink.Juli) * (1 + 0.3 * Math.Exp(-(tau_h / 120))) - const_c * zeta_C_dyn_Region / 60 * (theta_a_max - 2) + const_c * zeta_C_dyn_Region / 40 * (12 / Dauer - 1) '[Gl. (122)]
+            Berechnung_Q_c_max.Juli = 0.8 * (Q_source.Juli - Q_sink.Juli) * (1 + 0.3 * Math.Exp(-(tau_h / 120))) - const_c * Nettoflaeche / 60 * (theta_a_max - 2) + const_c * Nettoflaeche / 40 * (12 / Dauer - 1) '[Gl. (122)]
 
             'Dauerlüftung
             Berechnung_Q_c_max.Juli = Berechnung_Q_c_max.Juli - Q_V_mech.Juli
 
-            Berechnung_Q_c_max.September = 0.8 * (Q_source.September - Q_sink.September) * (1 + 0.3 * Math.Exp(-(tau_h / 120))) - const_c * zeta_C_dyn_Region / 60 * (theta_a_max - 2) + const_c * zeta_C_dyn_Region / 40 * (12 / Dauer - 1) '[Gl. (122)]
+            Berechnung_Q_c_max.September = 0.8 * (Q_source.September - Q_sink.September) * (1 + 0.3 * Math.Exp(-(tau_h / 120))) - const_c * Nettoflaeche / 60 * (theta_a_max - 2) + const_c * Nettoflaeche / 40 * (12 / Dauer - 1) '[Gl. (122)]
 
             'Dauerlüftung
             Berechnung_Q_c_max.September = Berechnung_Q_c_max.September - Q_V_mech.September
@@ -437,7 +437,6 @@ Partial Public Class Class_18599_2_2025
 
     Public Function Berechnung_H_T_z(ByVal Nutzung As VarNutzung) As Single
 
-        Dim Zaehler As Single
 
         Berechnung_H_T_z = 0
 
@@ -445,7 +444,6 @@ Partial Public Class Class_18599_2_2025
 
     Public Function Berechnung_H_T_z_Fx(ByVal Nutzung As VarNutzung) As Single
 
-        Dim Zaehler As Single
 
         'n.B.
         Berechnung_H_T_z_Fx = 0
@@ -571,7 +569,6 @@ Partial Public Class Class_18599_2_2025
 
     Public Function Berechnung_n_inf_WB(ByVal Nutzung As VarNutzung) As Single
 
-        Dim n_50 As Single
 
         Dim Einstufung_Dichtheit As Single
         Dim n_50_bestimmt_durch As Single
@@ -676,7 +673,6 @@ Partial Public Class Class_18599_2_2025
 
     Public Function Berechnung_n_inf_NWB(ByVal Nutzung As VarNutzung, ByVal Typ_Null As Boolean) As Single
 
-        Dim n_50 As Single
 
         Dim Einstufung_Dichtheit As Single
         Dim n_50_bestimmt_durch As Single

@@ -94,7 +94,7 @@ Partial Public Class Class_18599_2_2025
         Dim C As Single
         Dim Solltemperatur As Single
         Dim Absenkung As Single
-        Dim Anzahl_Stunden_pro_Woche As Single
+        Dim Nichtnutzungstage_pro_Woche As Single
         Dim tau_h_0 As VarErgebnisse
         Dim Jahresnutzungstage As Single
         Dim Differenz_zu_365_Tage As Single
@@ -124,11 +124,11 @@ Partial Public Class Class_18599_2_2025
                     ' VB "/" always divides in floating point, so the fraction is not truncated.
                     ' With 250 use days: (1 - 250/365) * 7 = 0.315 * 7 ≈ 2.205. Both use types use
                     ' the same formula.
-                    Anzahl_Stunden_pro_Woche = (1.0F - Jahresnutzungstage / 365) * 7.0F
+                    Nichtnutzungstage_pro_Woche = (1.0F - Jahresnutzungstage / 365) * 7.0F
                 Case VarNutzung.WE
                     Solltemperatur = Me.DLL_Zone.Nutzungsprofil_WE.Raum_Solltemperatur_Heizung
                     Absenkung = DLL_Zone.Nutzungsprofil_WE.Temperaturabsenkung_reduzierter_Betrieb
-                    Anzahl_Stunden_pro_Woche = (1.0F - Jahresnutzungstage / 365) * 7.0F
+                    Nichtnutzungstage_pro_Woche = (1.0F - Jahresnutzungstage / 365) * 7.0F
             End Select
 
             ' The False flag selects the heating utilisation factor, the same call
@@ -145,35 +145,35 @@ Partial Public Class Class_18599_2_2025
                     ' Three bounds take the smallest value: twice the gap between the setpoint and
                     ' v_i_h, the setback Absenkung, and the sink left after used gains, Q_sink -
                     ' tau_h_0 * Q_source. The first two are scaled by C and by non-use days per
-                    ' Anzahl_Stunden_pro_Woche. The third bound equals the heating demand before
+                    ' Nichtnutzungstage_pro_Woche. The third bound equals the heating demand before
                     ' reduction, so with the same inputs the reduction cannot push that demand
                     ' below zero.
-                    .Januar = Math.Min(C * 2 * (Solltemperatur - v_i_h.Januar) / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.Januar, Math.Min(C * Absenkung / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.Januar, Q_sink.Januar - tau_h_0.Januar * Q_source.Januar))
+                    .Januar = Math.Min(C * 2 * (Solltemperatur - v_i_h.Januar) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Januar, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Januar, Q_sink.Januar - tau_h_0.Januar * Q_source.Januar))
                     ' This must run after the Min, because a setpoint below v_i_h makes the first
                     ' bound negative. Only this check forces zero here; the other two bounds are
                     ' taken as they are.
                     If Solltemperatur < v_i_h.Januar Then .Januar = 0
-                    .Februar = Math.Min(C * 2 * (Solltemperatur - v_i_h.Februar) / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.Februar, Math.Min(C * Absenkung / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.Februar, Q_sink.Februar - tau_h_0.Februar * Q_source.Februar))
+                    .Februar = Math.Min(C * 2 * (Solltemperatur - v_i_h.Februar) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Februar, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Februar, Q_sink.Februar - tau_h_0.Februar * Q_source.Februar))
                     If Solltemperatur < v_i_h.Februar Then .Februar = 0
-                    .Maerz = Math.Min(C * 2 * (Solltemperatur - v_i_h.Maerz) / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.Maerz, Math.Min(C * Absenkung / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.Maerz, Q_sink.Maerz - tau_h_0.Maerz * Q_source.Maerz))
+                    .Maerz = Math.Min(C * 2 * (Solltemperatur - v_i_h.Maerz) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Maerz, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Maerz, Q_sink.Maerz - tau_h_0.Maerz * Q_source.Maerz))
                     If Solltemperatur < v_i_h.Maerz Then .Maerz = 0
-                    .April = Math.Min(C * 2 * (Solltemperatur - v_i_h.April) / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.April, Math.Min(C * Absenkung / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.April, Q_sink.April - tau_h_0.April * Q_source.April))
+                    .April = Math.Min(C * 2 * (Solltemperatur - v_i_h.April) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.April, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.April, Q_sink.April - tau_h_0.April * Q_source.April))
                     If Solltemperatur < v_i_h.April Then .April = 0
-                    .Mai = Math.Min(C * 2 * (Solltemperatur - v_i_h.Mai) / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.Mai, Math.Min(C * Absenkung / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.Mai, Q_sink.Mai - tau_h_0.Mai * Q_source.Mai))
+                    .Mai = Math.Min(C * 2 * (Solltemperatur - v_i_h.Mai) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Mai, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Mai, Q_sink.Mai - tau_h_0.Mai * Q_source.Mai))
                     If Solltemperatur < v_i_h.Mai Then .Mai = 0
-                    .Juni = Math.Min(C * 2 * (Solltemperatur - v_i_h.Juni) / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.Juni, Math.Min(C * Absenkung / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.Juni, Q_sink.Juni - tau_h_0.Juni * Q_source.Juni))
+                    .Juni = Math.Min(C * 2 * (Solltemperatur - v_i_h.Juni) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Juni, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Juni, Q_sink.Juni - tau_h_0.Juni * Q_source.Juni))
                     If Solltemperatur < v_i_h.Juni Then .Juni = 0
-                    .Juli = Math.Min(C * 2 * (Solltemperatur - v_i_h.Juli) / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.Juli, Math.Min(C * Absenkung / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.Juli, Q_sink.Juli - tau_h_0.Juli * Q_source.Juli))
+                    .Juli = Math.Min(C * 2 * (Solltemperatur - v_i_h.Juli) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Juli, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Juli, Q_sink.Juli - tau_h_0.Juli * Q_source.Juli))
                     If Solltemperatur < v_i_h.Juli Then .Juli = 0
-                    .August = Math.Min(C * 2 * (Solltemperatur - v_i_h.August) / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.August, Math.Min(C * Absenkung / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.August, Q_sink.August - tau_h_0.August * Q_source.August))
+                    .August = Math.Min(C * 2 * (Solltemperatur - v_i_h.August) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.August, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.August, Q_sink.August - tau_h_0.August * Q_source.August))
                     If Solltemperatur < v_i_h.August Then .August = 0
-                    .September = Math.Min(C * 2 * (Solltemperatur - v_i_h.September) / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.September, Math.Min(C * Absenkung / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.September, Q_sink.September - tau_h_0.September * Q_source.September))
+                    .September = Math.Min(C * 2 * (Solltemperatur - v_i_h.September) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.September, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.September, Q_sink.September - tau_h_0.September * Q_source.September))
                     If Solltemperatur < v_i_h.September Then .September = 0
-                    .Oktober = Math.Min(C * 2 * (Solltemperatur - v_i_h.Oktober) / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.Oktober, Math.Min(C * Absenkung / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.Oktober, Q_sink.Oktober - tau_h_0.Oktober * Q_source.Oktober))
+                    .Oktober = Math.Min(C * 2 * (Solltemperatur - v_i_h.Oktober) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Oktober, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Oktober, Q_sink.Oktober - tau_h_0.Oktober * Q_source.Oktober))
                     If Solltemperatur < v_i_h.Oktober Then .Oktober = 0
-                    .November = Math.Min(C * 2 * (Solltemperatur - v_i_h.November) / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.November, Math.Min(C * Absenkung / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.November, Q_sink.November - tau_h_0.November * Q_source.November))
+                    .November = Math.Min(C * 2 * (Solltemperatur - v_i_h.November) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.November, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.November, Q_sink.November - tau_h_0.November * Q_source.November))
                     If Solltemperatur < v_i_h.November Then .November = 0
-                    .Dezember = Math.Min(C * 2 * (Solltemperatur - v_i_h.Dezember) / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.Dezember, Math.Min(C * Absenkung / Anzahl_Stunden_pro_Woche * Anzahl_Nicht_Nutzungstage.Dezember, Q_sink.Dezember - tau_h_0.Dezember * Q_source.Dezember))
+                    .Dezember = Math.Min(C * 2 * (Solltemperatur - v_i_h.Dezember) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Dezember, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Dezember, Q_sink.Dezember - tau_h_0.Dezember * Q_source.Dezember))
                     If Solltemperatur < v_i_h.Dezember Then .Dezember = 0
                 End With
             End If

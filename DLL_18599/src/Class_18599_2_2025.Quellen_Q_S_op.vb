@@ -15,21 +15,13 @@ Partial Public Class Class_18599_2_2025
     ''' </summary>
     Function Berechnung_Source_Q_S_op(Nutzung As VarNutzung, Bilanzanteil As Single) As Class_Structure.VarErgebnisse
 
-        Dim Fensteranpassungsfaktor As Boolean
-
-        ' This flag is always True. Its only use is as the comparison value in the ElseIf below,
-        ' so that branch handles the reference building. If it were set to False, the ElseIf could
-        ' never be reached, because the first If already takes that case.
-        Fensteranpassungsfaktor = True
-
-        Dim Q_Sink_Fenster As Class_Structure.VarErgebnisse
         Dim Q_Sink As Class_Structure.VarErgebnisse
         Dim i As Single
-        ' Every threshold below is Formfaktor * (5 * Temperatur_Differenz) * 10, which is 45 ×
+        ' Every threshold below is Formfaktor * (5 * Emissionsgrad) * 10, which is 45 ×
         ' Formfaktor with this value. A Formfaktor of 0.5 gives a threshold of 22.5. Changing this
         ' one value moves the threshold for every element, every month and both building variants
         ' at once.
-        Dim Temperatur_Differenz As Single = 0.9
+        Dim Emissionsgrad As Single = 0.9
 
         ' Q_Sink starts from Nullnummer(0), and the loops below only add to its month fields.
         ' Whatever Nullnummer(0) puts in the months therefore stays part of the result.
@@ -52,45 +44,45 @@ Partial Public Class Class_18599_2_2025
                     ' added. The same guard-then-add pattern repeats for each of the twelve
                     ' months. An edit to the formula must be made in all twelve places of this
                     ' loop and of the three other loops.
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Januar > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Januar > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
                         ' Worked example with RSE 0.04, UWert 0.3, net area 10, absorption 0.5,
                         ' intensity 100, Formfaktor 0.5 and Bilanzanteil 1. The bracket is 50 -
                         ' 22.5 = 27.5. Then 0.04 × 0.3 × 10 × 27.5 = 3.3, and 3.3 × 0.024 × 31
                         ' days = 2.4552 added to January.
-                        Q_Sink.Januar += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Januar - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
+                        Q_Sink.Januar += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Januar - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
                     End If
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Februar > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                        Q_Sink.Februar += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Februar - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Februar > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                        Q_Sink.Februar += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Februar - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
                     End If
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Maerz > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                        Q_Sink.Maerz += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Maerz - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Maerz > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                        Q_Sink.Maerz += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Maerz - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
                     End If
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.April > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                        Q_Sink.April += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.April - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.April > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                        Q_Sink.April += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.April - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
                     End If
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Mai > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                        Q_Sink.Mai += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Mai - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Mai > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                        Q_Sink.Mai += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Mai - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
                     End If
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Juni > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                        Q_Sink.Juni += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Juni - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Juni > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                        Q_Sink.Juni += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Juni - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
                     End If
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Juli > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                        Q_Sink.Juli += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Juli - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Juli > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                        Q_Sink.Juli += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Juli - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
                     End If
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.August > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                        Q_Sink.August += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.August - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.August > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                        Q_Sink.August += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.August - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
                     End If
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.September > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                        Q_Sink.September += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.September - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.September > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                        Q_Sink.September += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.September - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
                     End If
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Oktober > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                        Q_Sink.Oktober += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Oktober - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Oktober > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                        Q_Sink.Oktober += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Oktober - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
                     End If
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.November > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                        Q_Sink.November += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.November - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.November > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                        Q_Sink.November += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.November - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
                     End If
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Dezember > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                        Q_Sink.Dezember += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Dezember - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Dezember > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                        Q_Sink.Dezember += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Dezember - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
                     End If
 
                 End If
@@ -110,44 +102,44 @@ Partial Public Class Class_18599_2_2025
                     Select Case DLL_Bauteil_Fenster(i).Nutzungsart
                         Case Is = 5
 
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Januar > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Januar > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                 ' Windows use the full Flaeche with no Abzugsflaeche deducted, and
                                 ' UWert_Gesamt in place of UWert. The threshold, the guard and the
                                 ' day factor are the same as for opaque elements.
-                                Q_Sink.Januar += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Januar - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
+                                Q_Sink.Januar += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Januar - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
                             End If
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Februar > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                                Q_Sink.Februar += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Februar - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Februar > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Q_Sink.Februar += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Februar - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
                             End If
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Maerz > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                                Q_Sink.Maerz += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Maerz - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Maerz > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Q_Sink.Maerz += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Maerz - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
                             End If
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.April > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                                Q_Sink.April += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.April - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.April > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Q_Sink.April += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.April - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
                             End If
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Mai > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                                Q_Sink.Mai += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Mai - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Mai > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Q_Sink.Mai += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Mai - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
                             End If
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juni > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                                Q_Sink.Juni += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juni - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juni > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Q_Sink.Juni += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juni - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
                             End If
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juli > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                                Q_Sink.Juli += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juli - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juli > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Q_Sink.Juli += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juli - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
                             End If
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.August > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                                Q_Sink.August += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.August - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.August > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Q_Sink.August += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.August - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
                             End If
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.September > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                                Q_Sink.September += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.September - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.September > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Q_Sink.September += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.September - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
                             End If
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Oktober > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                                Q_Sink.Oktober += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Oktober - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Oktober > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Q_Sink.Oktober += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Oktober - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
                             End If
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.November > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                                Q_Sink.November += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.November - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.November > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Q_Sink.November += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.November - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
                             End If
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Dezember > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                                Q_Sink.Dezember += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Dezember - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Dezember > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Q_Sink.Dezember += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Dezember - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
                             End If
 
                         Case 0 To 4
@@ -175,7 +167,7 @@ Partial Public Class Class_18599_2_2025
 
             Next
 
-        ElseIf DLL_Referenzgebaeude = Fensteranpassungsfaktor Then
+        ElseIf DLL_Referenzgebaeude = True Then
 
             ' The reference branch mirrors the actual-building branch but reads
             ' Strahlungsintensitaet_Referenz and UWert_Referenz. Absorption, Formfaktor, RSE,
@@ -189,44 +181,44 @@ Partial Public Class Class_18599_2_2025
 
                     ' The guard uses the reference intensity, so an element can contribute in a
                     ' month for one building variant and not for the other.
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Januar > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Januar > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
                         ' The net area Flaeche - Abzugsflaeche is used as in the actual-building
                         ' branch. With the same inputs as the January example but reference
                         ' values, the result scales directly with UWert_Referenz.
-                        Q_Sink.Januar += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Januar - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
+                        Q_Sink.Januar += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Januar - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
                     End If
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Februar > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                        Q_Sink.Februar += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Februar - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Februar > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                        Q_Sink.Februar += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Februar - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
                     End If
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Maerz > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                        Q_Sink.Maerz += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Maerz - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Maerz > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                        Q_Sink.Maerz += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Maerz - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
                     End If
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.April > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                        Q_Sink.April += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.April - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.April > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                        Q_Sink.April += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.April - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
                     End If
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Mai > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                        Q_Sink.Mai += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Mai - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Mai > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                        Q_Sink.Mai += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Mai - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
                     End If
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Juni > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                        Q_Sink.Juni += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Juni - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Juni > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                        Q_Sink.Juni += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Juni - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
                     End If
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Juli > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                        Q_Sink.Juli += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Juli - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Juli > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                        Q_Sink.Juli += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Juli - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
                     End If
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.August > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                        Q_Sink.August += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.August - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.August > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                        Q_Sink.August += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.August - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
                     End If
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.September > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                        Q_Sink.September += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.September - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.September > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                        Q_Sink.September += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.September - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
                     End If
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Oktober > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                        Q_Sink.Oktober += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Oktober - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Oktober > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                        Q_Sink.Oktober += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Oktober - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
                     End If
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.November > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                        Q_Sink.November += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.November - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.November > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                        Q_Sink.November += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.November - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
                     End If
-                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Dezember > DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                        Q_Sink.Dezember += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Dezember - DLL_Bauteil(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
+                    If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Dezember > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                        Q_Sink.Dezember += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Dezember - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
                     End If
 
                 End If
@@ -244,43 +236,43 @@ Partial Public Class Class_18599_2_2025
                     Select Case DLL_Bauteil_Fenster(i).Nutzungsart
                         Case Is = 5
 
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Januar > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Januar > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                 ' Reference windows use UWert_Referenz where the actual-building
                                 ' windows use UWert_Gesamt. The area is again the full Flaeche.
-                                Q_Sink.Januar += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Januar - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
+                                Q_Sink.Januar += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Januar - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
                             End If
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Februar > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                                Q_Sink.Februar += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Februar - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Februar > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Q_Sink.Februar += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Februar - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
                             End If
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Maerz > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                                Q_Sink.Maerz += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Maerz - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Maerz > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Q_Sink.Maerz += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Maerz - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
                             End If
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.April > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                                Q_Sink.April += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.April - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.April > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Q_Sink.April += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.April - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
                             End If
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Mai > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                                Q_Sink.Mai += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Mai - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Mai > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Q_Sink.Mai += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Mai - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
                             End If
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juni > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                                Q_Sink.Juni += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juni - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juni > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Q_Sink.Juni += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juni - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
                             End If
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juli > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                                Q_Sink.Juli += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juli - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juli > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Q_Sink.Juli += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juli - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
                             End If
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.August > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                                Q_Sink.August += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.August - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.August > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Q_Sink.August += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.August - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
                             End If
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.September > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                                Q_Sink.September += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.September - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.September > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Q_Sink.September += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.September - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
                             End If
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Oktober > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                                Q_Sink.Oktober += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Oktober - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Oktober > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Q_Sink.Oktober += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Oktober - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
                             End If
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.November > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                                Q_Sink.November += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.November - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.November > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Q_Sink.November += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.November - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
                             End If
-                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Dezember > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10 Then
-                                Q_Sink.Dezember += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Dezember - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Temperatur_Differenz) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
+                            If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Dezember > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
+                                Q_Sink.Dezember += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Dezember - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
                             End If
 
                         Case 0 To 4

@@ -13,7 +13,7 @@ Partial Public Class Class_18599_2_2025
 		Dim Bauteil_Laufeinwert_Ivar, Bauteil_Fenster_Laufeinwert_Ivar As Single
 		' With this factor the sky radiation term Formfaktor * (5 * 0.9) * 10 becomes Formfaktor *
 		' 45. For a Formfaktor of 0.5 that is 22.5.
-		Dim Strahlungsaustauschkoeffizient_BauteilZumHimmel As Single = 0.9F
+		Dim Emissionsgrad As Single = 0.9F
 		QS = Nullnummer(0)
 		Select Case DLL_Referenzgebaeude
 			Case False
@@ -21,17 +21,17 @@ Partial Public Class Class_18599_2_2025
 				' Strict allows no implicit narrowing.
 				For Bauteil_Laufeinwert_Ivar = 0 To Anzahl_Bauteil
 					If DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Zone_Bauteillage = 1 And DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Opak = 1 Then
-						If DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsintensitaet.Kuehl_Juli > DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Formfaktor * (5 * Strahlungsaustauschkoeffizient_BauteilZumHimmel) * 10 Then 'also, wenn einstrahlung größer als Abstrahlung!
+						If DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsintensitaet.Kuehl_Juli > DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Formfaktor * (5 * Emissionsgrad) * 10 Then 'also, wenn einstrahlung größer als Abstrahlung!
 							' Example: an absorption of 0.5 and a July intensity of 100 give 50,
 							' and subtracting the sky term of 22.5 leaves 27.5. With RSE 0.04,
 							' UWert 0.3 and a net area of 10, the gain is 0.04 * 0.3 * 10 * 27.5 =
 							' 3.3. The net area is Flaeche minus Abzugsflaeche. A component whose
 							' sky term reaches or exceeds its absorbed radiation adds nothing
 							' rather than lowering the sum.
-							QS.Juli = QS.Juli + DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).RSE * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).UWert * (DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Flaeche - DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Abzugsflaeche) * (DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsintensitaet.Kuehl_Juli - DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Formfaktor * (5 * Strahlungsaustauschkoeffizient_BauteilZumHimmel) * 10)
+							QS.Juli = QS.Juli + DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).RSE * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).UWert * (DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Flaeche - DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Abzugsflaeche) * (DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsintensitaet.Kuehl_Juli - DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Formfaktor * (5 * Emissionsgrad) * 10)
 						End If
-						If DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsintensitaet.Kuehl_September > DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Formfaktor * (5 * Strahlungsaustauschkoeffizient_BauteilZumHimmel) * 10 Then 'also, wenn einstrahlung größer als Abstrahlung!
-							QS.September = QS.September + DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).RSE * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).UWert * (DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Flaeche - DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Abzugsflaeche) * (DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsintensitaet.Kuehl_September - DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Formfaktor * (5 * Strahlungsaustauschkoeffizient_BauteilZumHimmel) * 10)
+						If DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsintensitaet.Kuehl_September > DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Formfaktor * (5 * Emissionsgrad) * 10 Then 'also, wenn einstrahlung größer als Abstrahlung!
+							QS.September = QS.September + DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).RSE * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).UWert * (DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Flaeche - DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Abzugsflaeche) * (DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsintensitaet.Kuehl_September - DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Formfaktor * (5 * Emissionsgrad) * 10)
 						End If
 					End If
 				Next
@@ -44,14 +44,14 @@ Partial Public Class Class_18599_2_2025
 					Select Case DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Nutzungsart
 						Case 5
 							If DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Zone_Bauteillage = 1 Then
-								If DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsintensitaet.Kuehl_Juli > DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Formfaktor * (5 * Strahlungsaustauschkoeffizient_BauteilZumHimmel) * 10 Then 'also, wenn einstrahlung größer als Abstrahlung!
+								If DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsintensitaet.Kuehl_Juli > DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Formfaktor * (5 * Emissionsgrad) * 10 Then 'also, wenn einstrahlung größer als Abstrahlung!
 									' Windows use their full Flaeche with no deduction, and
 									' UWert_Gesamt instead of UWert.
-									QS.Juli = QS.Juli + DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).RSE * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).UWert_Gesamt * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Flaeche * (DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsintensitaet.Kuehl_Juli - DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Formfaktor * (5 * Strahlungsaustauschkoeffizient_BauteilZumHimmel) * 10)
+									QS.Juli = QS.Juli + DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).RSE * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).UWert_Gesamt * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Flaeche * (DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsintensitaet.Kuehl_Juli - DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Formfaktor * (5 * Emissionsgrad) * 10)
 								End If
 
-								If DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsintensitaet.Kuehl_September > DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Formfaktor * (5 * Strahlungsaustauschkoeffizient_BauteilZumHimmel) * 10 Then 'also, wenn einstrahlung größer als Abstrahlung!
-									QS.September = QS.September + DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).RSE * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).UWert_Gesamt * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Flaeche * (DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsintensitaet.Kuehl_September - DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Formfaktor * (5 * Strahlungsaustauschkoeffizient_BauteilZumHimmel) * 10)
+								If DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsintensitaet.Kuehl_September > DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Formfaktor * (5 * Emissionsgrad) * 10 Then 'also, wenn einstrahlung größer als Abstrahlung!
+									QS.September = QS.September + DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).RSE * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).UWert_Gesamt * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Flaeche * (DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsintensitaet.Kuehl_September - DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Formfaktor * (5 * Emissionsgrad) * 10)
 								End If
 							End If
 						' These branches add nothing, because windows with Nutzungsart 0 to 4 are
@@ -68,11 +68,11 @@ Partial Public Class Class_18599_2_2025
 				' UWert_Referenz in place of UWert_Gesamt, while the sky term stays the same.
 				For Bauteil_Laufeinwert_Ivar = 0 To Anzahl_Bauteil
 					If DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Zone_Bauteillage = 1 And DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Opak = 1 Then 'Also, wenn Bauteil Opak und aussenliegend!
-						If DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsintensitaet_Referenz.Kuehl_Juli > DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Formfaktor * (5 * Strahlungsaustauschkoeffizient_BauteilZumHimmel) * 10 Then 'also, wenn einstrahlung größer als Abstrahlung!
-							QS.Juli = QS.Juli + DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).RSE * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).UWert_Referenz * (DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Flaeche - DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Abzugsflaeche) * (DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsintensitaet_Referenz.Kuehl_Juli - DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Formfaktor * (5 * Strahlungsaustauschkoeffizient_BauteilZumHimmel) * 10)
+						If DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsintensitaet_Referenz.Kuehl_Juli > DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Formfaktor * (5 * Emissionsgrad) * 10 Then 'also, wenn einstrahlung größer als Abstrahlung!
+							QS.Juli = QS.Juli + DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).RSE * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).UWert_Referenz * (DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Flaeche - DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Abzugsflaeche) * (DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsintensitaet_Referenz.Kuehl_Juli - DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Formfaktor * (5 * Emissionsgrad) * 10)
 						End If
-						If DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsintensitaet_Referenz.Kuehl_September > DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Formfaktor * (5 * Strahlungsaustauschkoeffizient_BauteilZumHimmel) * 10 Then 'also, wenn einstrahlung größer als Abstrahlung!
-							QS.September = QS.September + DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).RSE * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).UWert_Referenz * (DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Flaeche - DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Abzugsflaeche) * (DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsintensitaet_Referenz.Kuehl_September - DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Formfaktor * (5 * Strahlungsaustauschkoeffizient_BauteilZumHimmel) * 10)
+						If DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsintensitaet_Referenz.Kuehl_September > DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Formfaktor * (5 * Emissionsgrad) * 10 Then 'also, wenn einstrahlung größer als Abstrahlung!
+							QS.September = QS.September + DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).RSE * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).UWert_Referenz * (DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Flaeche - DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Abzugsflaeche) * (DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Strahlungsintensitaet_Referenz.Kuehl_September - DLL_Bauteil(CInt(Bauteil_Laufeinwert_Ivar)).Formfaktor * (5 * Emissionsgrad) * 10)
 						End If
 					End If
 				Next
@@ -81,12 +81,12 @@ Partial Public Class Class_18599_2_2025
 					Select Case DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Nutzungsart
 						Case 5
 							If DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Zone_Bauteillage = 1 Then
-								If DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsintensitaet_Referenz.Kuehl_Juli > DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Formfaktor * (5 * Strahlungsaustauschkoeffizient_BauteilZumHimmel) * 10 Then 'also, wenn einstrahlung größer als Abstrahlung!
-									QS.Juli = QS.Juli + DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).RSE * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).UWert_Referenz * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Flaeche * (DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsintensitaet_Referenz.Kuehl_Juli - DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Formfaktor * (5 * Strahlungsaustauschkoeffizient_BauteilZumHimmel) * 10)
+								If DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsintensitaet_Referenz.Kuehl_Juli > DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Formfaktor * (5 * Emissionsgrad) * 10 Then 'also, wenn einstrahlung größer als Abstrahlung!
+									QS.Juli = QS.Juli + DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).RSE * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).UWert_Referenz * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Flaeche * (DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsintensitaet_Referenz.Kuehl_Juli - DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Formfaktor * (5 * Emissionsgrad) * 10)
 								End If
 
-								If DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsintensitaet_Referenz.Kuehl_September > DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Formfaktor * (5 * Strahlungsaustauschkoeffizient_BauteilZumHimmel) * 10 Then 'also, wenn einstrahlung größer als Abstrahlung!
-									QS.September = QS.September + DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).RSE * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).UWert_Referenz * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Flaeche * (DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsintensitaet_Referenz.Kuehl_September - DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Formfaktor * (5 * Strahlungsaustauschkoeffizient_BauteilZumHimmel) * 10)
+								If DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsintensitaet_Referenz.Kuehl_September > DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Formfaktor * (5 * Emissionsgrad) * 10 Then 'also, wenn einstrahlung größer als Abstrahlung!
+									QS.September = QS.September + DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).RSE * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).UWert_Referenz * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Flaeche * (DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Strahlungsintensitaet_Referenz.Kuehl_September - DLL_Bauteil_Fenster(CInt(Bauteil_Fenster_Laufeinwert_Ivar)).Formfaktor * (5 * Emissionsgrad) * 10)
 								End If
 							End If
 						Case 0 To 4

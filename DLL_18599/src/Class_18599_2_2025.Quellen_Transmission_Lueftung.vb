@@ -10,7 +10,6 @@ Partial Public Class Class_18599_2_2025
     Function Berechnung_Source_Q_T_s(ByVal Nutzung As VarNutzung, ByVal Bilanzanteil As Single, ByVal v_i_h As VarErgebnisse, ByVal Kuehlung As Boolean) As VarErgebnisse
         Dim i As Single
         Dim Temp_diff As VarErgebnisse
-        Dim x As Boolean = True
 
         ' The result starts at zero because every matching element adds to it with +=.
         Berechnung_Source_Q_T_s = Nullnummer(0)

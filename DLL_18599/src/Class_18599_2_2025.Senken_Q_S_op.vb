@@ -19,7 +19,7 @@ Partial Public Class Class_18599_2_2025
         Dim i As Single
         ' Every threshold uses 5 * 0.9 * 10 = 45, so the threshold is Formfaktor * 45. Changing
         ' this value moves the threshold and the size of every sink term together.
-        Dim Faktor_ueBeTemp As Single = 0.9
+        Dim Emissionsgrad As Single = 0.9
 
         ' Every month field is accumulated with +=, so whatever Nullnummer(0) returns is the base
         ' each month starts from. Jahr is overwritten at the end.
@@ -41,61 +41,61 @@ Partial Public Class Class_18599_2_2025
                     ' difference that is added is always positive. The gate and the summand repeat
                     ' the same threshold expression, so they must be changed together or a month
                     ' can take a negative difference.
-                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Januar < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
+                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Januar < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
                         ' Opaque parts use the net area Flaeche - Abzugsflaeche. Example: RSE
                         ' 0.04, UWert 0.3, Flaeche 100, Abzugsflaeche 10, Formfaktor 0.5,
                         ' Strahlungsabsorptionsgrad 0.5, Strahlungsintensitaet 20, 31 days,
                         ' Bilanzanteil 1. The threshold is 22.5 and the absorbed value is 10,
                         ' leaving a difference of 12.5. Then 0.04 * 0.3 * 90 * 12.5 = 13.5, 13.5 *
                         ' 0.024 = 0.324, and times 31 this gives 10.044 for the month.
-                        Bauteil_Sink_Q_S_opak.Januar += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Januar)) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
+                        Bauteil_Sink_Q_S_opak.Januar += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Januar)) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
                     End If
 
-                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Februar < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                        Bauteil_Sink_Q_S_opak.Februar += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Februar)) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
+                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Februar < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                        Bauteil_Sink_Q_S_opak.Februar += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Februar)) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
                     End If
 
-                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Maerz < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                        Bauteil_Sink_Q_S_opak.Maerz += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Maerz)) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
+                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Maerz < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                        Bauteil_Sink_Q_S_opak.Maerz += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Maerz)) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
                     End If
 
-                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.April < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                        Bauteil_Sink_Q_S_opak.April += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.April)) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
+                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.April < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                        Bauteil_Sink_Q_S_opak.April += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.April)) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
                     End If
 
-                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Mai < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                        Bauteil_Sink_Q_S_opak.Mai += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Mai)) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
+                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Mai < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                        Bauteil_Sink_Q_S_opak.Mai += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Mai)) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
                     End If
 
-                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Juni < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                        Bauteil_Sink_Q_S_opak.Juni += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Juni)) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
+                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Juni < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                        Bauteil_Sink_Q_S_opak.Juni += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Juni)) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
                     End If
 
-                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Juli < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                        Bauteil_Sink_Q_S_opak.Juli += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Juli)) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
+                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Juli < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                        Bauteil_Sink_Q_S_opak.Juli += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Juli)) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
                     End If
 
-                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.August < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                        Bauteil_Sink_Q_S_opak.August += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.August)) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
+                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.August < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                        Bauteil_Sink_Q_S_opak.August += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.August)) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
                     End If
 
-                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.September < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                        Bauteil_Sink_Q_S_opak.September += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.September)) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
+                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.September < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                        Bauteil_Sink_Q_S_opak.September += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.September)) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
                     End If
 
-                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Oktober < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                        Bauteil_Sink_Q_S_opak.Oktober += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Oktober)) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
+                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Oktober < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                        Bauteil_Sink_Q_S_opak.Oktober += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Oktober)) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
                     End If
 
-                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.November < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                        Bauteil_Sink_Q_S_opak.November += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.November)) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
+                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.November < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                        Bauteil_Sink_Q_S_opak.November += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.November)) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
                     End If
 
-                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Dezember < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
+                    If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Dezember < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
                         ' The twelve month blocks differ only in the month field of
                         ' Strahlungsintensitaet and Konstante.Anzahl_Tage. Within a block, the
                         ' gate, the difference and the day count must all read the same month.
-                        Bauteil_Sink_Q_S_opak.Dezember += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Dezember)) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
+                        Bauteil_Sink_Q_S_opak.Dezember += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Dezember)) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
                     End If
 
                 End If
@@ -112,57 +112,57 @@ Partial Public Class Class_18599_2_2025
                         Case 5
                             ' Same gate as for opaque parts: no term is added once absorbed
                             ' radiation reaches Formfaktor * 45.
-                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Januar < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
+                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Januar < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
                                 ' Unlike opaque parts, window-type elements use the full Flaeche
                                 ' with nothing subtracted, and UWert_Gesamt in place of UWert.
                                 ' Take UWert_Gesamt 1.0, Flaeche 2 and the other values from the
                                 ' opaque example. The month then gets 0.04 * 1.0 * 2 * 12.5 *
                                 ' 0.024 * 31 = 0.744.
-                                Bauteil_Sink_Q_S_opak.Januar += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Januar)) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
+                                Bauteil_Sink_Q_S_opak.Januar += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Januar)) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
                             End If
 
-                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Februar < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                Bauteil_Sink_Q_S_opak.Februar += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Februar)) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
+                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Februar < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                Bauteil_Sink_Q_S_opak.Februar += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Februar)) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
                             End If
 
-                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Maerz < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                Bauteil_Sink_Q_S_opak.Maerz += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Maerz)) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
+                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Maerz < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                Bauteil_Sink_Q_S_opak.Maerz += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Maerz)) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
                             End If
 
-                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.April < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                Bauteil_Sink_Q_S_opak.April += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.April)) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
+                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.April < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                Bauteil_Sink_Q_S_opak.April += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.April)) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
                             End If
 
-                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Mai < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                Bauteil_Sink_Q_S_opak.Mai += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Mai)) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
+                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Mai < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                Bauteil_Sink_Q_S_opak.Mai += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Mai)) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
                             End If
 
-                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juni < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                Bauteil_Sink_Q_S_opak.Juni += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juni)) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
+                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juni < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                Bauteil_Sink_Q_S_opak.Juni += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juni)) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
                             End If
 
-                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juli < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                Bauteil_Sink_Q_S_opak.Juli += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juli)) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
+                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juli < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                Bauteil_Sink_Q_S_opak.Juli += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juli)) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
                             End If
 
-                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.August < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                Bauteil_Sink_Q_S_opak.August += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.August)) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
+                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.August < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                Bauteil_Sink_Q_S_opak.August += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.August)) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
                             End If
 
-                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.September < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                Bauteil_Sink_Q_S_opak.September += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.September)) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
+                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.September < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                Bauteil_Sink_Q_S_opak.September += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.September)) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
                             End If
 
-                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Oktober < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                Bauteil_Sink_Q_S_opak.Oktober += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Oktober)) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
+                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Oktober < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                Bauteil_Sink_Q_S_opak.Oktober += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Oktober)) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
                             End If
 
-                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.November < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                Bauteil_Sink_Q_S_opak.November += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.November)) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
+                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.November < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                Bauteil_Sink_Q_S_opak.November += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.November)) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
                             End If
 
-                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Dezember < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                Bauteil_Sink_Q_S_opak.Dezember += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Dezember)) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
+                            If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Dezember < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                Bauteil_Sink_Q_S_opak.Dezember += (DLL_Bauteil_Fenster(i).RSE * (DLL_Bauteil_Fenster(i).UWert_Gesamt) * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Dezember)) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
                             End If
 
                         Case 0 To 4
@@ -200,54 +200,54 @@ Partial Public Class Class_18599_2_2025
                         ' The gate reads Strahlungsintensitaet_Referenz. Gate and summand must use
                         ' the same month and the same _Referenz field, or the added difference can
                         ' turn negative.
-                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Januar < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
+                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Januar < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
                             ' With UWert_Referenz and Strahlungsintensitaet_Referenz equal to the
                             ' actual values, this term matches the actual-building term exactly.
-                            Bauteil_Sink_Q_S_opak.Januar += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Januar)) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
+                            Bauteil_Sink_Q_S_opak.Januar += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Januar)) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
                         End If
 
-                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Februar < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                            Bauteil_Sink_Q_S_opak.Februar += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Februar)) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
+                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Februar < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                            Bauteil_Sink_Q_S_opak.Februar += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Februar)) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
                         End If
 
-                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Maerz < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                            Bauteil_Sink_Q_S_opak.Maerz += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Maerz)) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
+                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Maerz < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                            Bauteil_Sink_Q_S_opak.Maerz += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Maerz)) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
                         End If
 
-                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.April < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                            Bauteil_Sink_Q_S_opak.April += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.April)) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
+                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.April < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                            Bauteil_Sink_Q_S_opak.April += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.April)) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
                         End If
 
-                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Mai < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                            Bauteil_Sink_Q_S_opak.Mai += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Mai)) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
+                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Mai < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                            Bauteil_Sink_Q_S_opak.Mai += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Mai)) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
                         End If
 
-                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Juni < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                            Bauteil_Sink_Q_S_opak.Juni += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Juni)) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
+                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Juni < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                            Bauteil_Sink_Q_S_opak.Juni += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Juni)) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
                         End If
 
-                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Juli < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                            Bauteil_Sink_Q_S_opak.Juli += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Juli)) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
+                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Juli < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                            Bauteil_Sink_Q_S_opak.Juli += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Juli)) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
                         End If
 
-                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.August < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                            Bauteil_Sink_Q_S_opak.August += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.August)) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
+                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.August < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                            Bauteil_Sink_Q_S_opak.August += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.August)) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
                         End If
 
-                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.September < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                            Bauteil_Sink_Q_S_opak.September += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.September)) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
+                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.September < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                            Bauteil_Sink_Q_S_opak.September += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.September)) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
                         End If
 
-                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Oktober < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                            Bauteil_Sink_Q_S_opak.Oktober += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Oktober)) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
+                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Oktober < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                            Bauteil_Sink_Q_S_opak.Oktober += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Oktober)) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
                         End If
 
-                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.November < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                            Bauteil_Sink_Q_S_opak.November += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.November)) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
+                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.November < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                            Bauteil_Sink_Q_S_opak.November += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.November)) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
                         End If
 
-                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Dezember < DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                            Bauteil_Sink_Q_S_opak.Dezember += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Dezember)) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
+                        If (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Dezember < DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                            Bauteil_Sink_Q_S_opak.Dezember += (DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Dezember)) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
                         End If
 
                     End If
@@ -262,52 +262,52 @@ Partial Public Class Class_18599_2_2025
                                 ' The gate uses Strahlungsintensitaet_Referenz with the shared
                                 ' Strahlungsabsorptionsgrad and Formfaktor, the same as the
                                 ' summand below it.
-                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Januar < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                    Bauteil_Sink_Q_S_opak.Januar += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Januar)) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
+                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Januar < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                    Bauteil_Sink_Q_S_opak.Januar += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Januar)) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
                                 End If
 
-                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Februar < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                    Bauteil_Sink_Q_S_opak.Februar += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Februar)) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
+                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Februar < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                    Bauteil_Sink_Q_S_opak.Februar += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Februar)) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
                                 End If
 
-                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Maerz < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                    Bauteil_Sink_Q_S_opak.Maerz += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Maerz)) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
+                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Maerz < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                    Bauteil_Sink_Q_S_opak.Maerz += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Maerz)) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
                                 End If
 
-                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.April < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                    Bauteil_Sink_Q_S_opak.April += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.April)) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
+                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.April < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                    Bauteil_Sink_Q_S_opak.April += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.April)) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
                                 End If
 
-                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Mai < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                    Bauteil_Sink_Q_S_opak.Mai += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Mai)) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
+                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Mai < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                    Bauteil_Sink_Q_S_opak.Mai += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Mai)) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
                                 End If
 
-                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juni < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                    Bauteil_Sink_Q_S_opak.Juni += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juni)) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
+                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juni < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                    Bauteil_Sink_Q_S_opak.Juni += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juni)) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
                                 End If
 
-                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juli < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                    Bauteil_Sink_Q_S_opak.Juli += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juli)) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
+                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juli < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                    Bauteil_Sink_Q_S_opak.Juli += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juli)) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
                                 End If
 
-                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.August < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                    Bauteil_Sink_Q_S_opak.August += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.August)) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
+                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.August < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                    Bauteil_Sink_Q_S_opak.August += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.August)) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
                                 End If
 
-                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.September < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                    Bauteil_Sink_Q_S_opak.September += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.September)) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
+                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.September < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                    Bauteil_Sink_Q_S_opak.September += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.September)) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
                                 End If
 
-                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Oktober < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                    Bauteil_Sink_Q_S_opak.Oktober += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Oktober)) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
+                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Oktober < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                    Bauteil_Sink_Q_S_opak.Oktober += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Oktober)) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
                                 End If
 
-                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.November < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                    Bauteil_Sink_Q_S_opak.November += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.November)) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
+                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.November < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                    Bauteil_Sink_Q_S_opak.November += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.November)) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
                                 End If
 
-                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Dezember < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10) Then
-                                    Bauteil_Sink_Q_S_opak.Dezember += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Faktor_ueBeTemp) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Dezember)) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
+                                If (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Dezember < DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) Then
+                                    Bauteil_Sink_Q_S_opak.Dezember += (DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 - DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Dezember)) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
                                 End If
 
                             Case 0 To 4

@@ -13,8 +13,6 @@ Partial Public Class Class_18599_2_2025
     ''' <returns></returns>
     ''' <remarks>Q_T_u [kWh/Monat]</remarks>
     Public Function Berechnung_Sink_Heiz_Q_T_u(ByVal Nutzung As VarNutzung, ByVal v_i_h_min As VarErgebnisse) As VarErgebnisse
-        ' Fall_Ref is always True, so "Case Is = Fall_Ref" is the reference-building branch.
-        Dim Fall_Ref As Boolean = True
         Dim Q_T_u As VarErgebnisse = Nullnummer(0)
         Dim NBT As Single
 
@@ -34,7 +32,7 @@ Partial Public Class Class_18599_2_2025
                         If v_i_h_min.Januar > Konstante.Strahlungsintensitaet.Temperatur.Januar Then
                             Q_T_u.Januar += DLL_Bauteil(NBT).FXUA * (v_i_h_min.Januar - Konstante.Strahlungsintensitaet.Temperatur.Januar)
                         End If
-                    Case Is = Fall_Ref
+                    Case Is = True
                         If v_i_h_min.Januar > Konstante.Strahlungsintensitaet.Temperatur.Januar Then
                             Q_T_u.Januar += DLL_Bauteil(NBT).FXUA_Referenz * (v_i_h_min.Januar - Konstante.Strahlungsintensitaet.Temperatur.Januar)
                         End If
@@ -50,7 +48,7 @@ Partial Public Class Class_18599_2_2025
                         If v_i_h_min.Januar > Konstante.Strahlungsintensitaet.Temperatur.Januar Then
                             Q_T_u.Januar += DLL_Bauteil_Fenster(NBT).FXUA * (v_i_h_min.Januar - Konstante.Strahlungsintensitaet.Temperatur.Januar)
                         End If
-                    Case Is = Fall_Ref
+                    Case Is = True
                         If v_i_h_min.Januar > Konstante.Strahlungsintensitaet.Temperatur.Januar Then
                             Q_T_u.Januar += DLL_Bauteil_Fenster(NBT).FXUA_Referenz * (v_i_h_min.Januar - Konstante.Strahlungsintensitaet.Temperatur.Januar)
                         End If
@@ -70,7 +68,6 @@ Partial Public Class Class_18599_2_2025
     ''' <returns></returns>
     ''' <remarks>Q_T_s [kWh/Monat]</remarks>
     Public Function Berechnung_Sink_Q_T_s(ByVal Nutzung As VarNutzung, ByVal Bilanzanteil As Single, ByVal v_i_h As VarErgebnisse, Optional ByVal Kuehlung As Boolean = Nothing) As VarErgebnisse
-        Dim Fall_Ref As Boolean = True
         Dim Q_T_s As VarErgebnisse = Nullnummer(0)
         Dim NBT As Single
         ' Every month is assigned in either branch before the comparisons below read it.
@@ -152,7 +149,7 @@ Partial Public Class Class_18599_2_2025
                         If v_i_h.Dezember > v_i_h_oE.Dezember Then
                             Q_T_s.Dezember += Me.DLL_Bauteil_Sohle(NBT).UA * (v_i_h.Dezember - v_i_h_oE.Dezember) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
                         End If
-                    Case Is = Fall_Ref
+                    Case Is = True
                         If v_i_h.Januar > v_i_h_oE.Januar Then
                             Q_T_s.Januar += Me.DLL_Bauteil_Sohle(NBT).UA_Referenz * (v_i_h.Januar - v_i_h_oE.Januar) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
                         End If
@@ -240,7 +237,6 @@ Partial Public Class Class_18599_2_2025
     ''' <remarks>Q_T_s [kWh/Monat]</remarks>
     Public Function Berechnung_Sink_Heiz_Q_T_s(ByVal Nutzung As VarNutzung, _
                                                ByVal v_i_h_min As VarErgebnisse) As VarErgebnisse
-        Dim Fall_Ref As Boolean = True
         Dim Q_T_s As VarErgebnisse = Nullnummer(0)
         Dim NBT As Single
 
@@ -254,7 +250,7 @@ Partial Public Class Class_18599_2_2025
                         If v_i_h_min.Januar > Konstante.Strahlungsintensitaet.Temperatur.Januar Then
                             Q_T_s.Januar += Me.DLL_Bauteil_Sohle(NBT).FXUA * (v_i_h_min.Januar - Konstante.Strahlungsintensitaet.Temperatur.Januar)
                         End If
-                    Case Is = Fall_Ref
+                    Case Is = True
                         If v_i_h_min.Januar > Konstante.Strahlungsintensitaet.Temperatur.Januar Then
                             Q_T_s.Januar += Me.DLL_Bauteil_Sohle(NBT).FXUA_Referenz * (v_i_h_min.Januar - Konstante.Strahlungsintensitaet.Temperatur.Januar)
                         End If

@@ -73,8 +73,6 @@ Partial Public Class Class_18599_3_2018
                 Dim PV_ZUL As New VarErgebnisse
                 Dim PV_ABL As New VarErgebnisse
 
-                Dim Zuluft_Luftaufbereitung As VarErgebnisse_StartZeit_Dauer
-                Dim Abluft_Luftaufbereitung As VarErgebnisse_StartZeit_Dauer
 
 
                 ' Both fan powers start at zero in every month. An absent fan therefore

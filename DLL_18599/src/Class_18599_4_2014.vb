@@ -206,8 +206,6 @@ Public Class Class_18599_4_2014
                 Dim p_B_Nutz_1 As Single
                 Dim p_B_Nutz_2 As Single
                 Dim p_B_Nutz_3 As Single
-                'Leistungsdichte Beleuchten gesamt
-                Dim p_B_Nutz_gesamt As Single
                 'Leistungsdichte
                 Dim p_J As Single
 
@@ -351,8 +349,6 @@ Public Class Class_18599_4_2014
                 'Detailrechnung Kontrollsystemfaktor
                 Dim C_TL_kon As Single = 0
                 'Berechnung des Tagesversorgungsfaktor und Kontrollsystemfaktor
-                Dim E_m As Single
-                'Funktion berechnung von E_m
                 Dim Nettoflaeche_SNA As Single
                 'Tageslichtbereich des einzelnen Fensters
                 Dim Tageslichtbereich_Flaeche_Fenster As Single
@@ -894,7 +890,6 @@ Public Class Class_18599_4_2014
             Dim Klassifizierung_8 As Single
             Dim Klassifizierung_9 As Single
             Dim Klassifizierung_10 As Single
-            Dim Klassifizierung_11 As Single
 
             ' An unknown Nr leaves all row values at 0, so the function returns 0.
             Select Case Nr
@@ -1154,7 +1149,7 @@ Public Class Class_18599_4_2014
     Function Funktion_C_TL_kon(ByVal Kontrollsystem As Single, ByVal D_Rb As Single, ByVal E_m As Single) As Single
 
         'zwischenwerte für Kontrollsystem
-        Dim zwischen1, zwischen2, zwischen3, zwischen4, zwischen5, zwischen6, zwischen7, zwischen8, zwischen9, zwischen10 As Single
+        Dim zwischen1, zwischen2, zwischen3, zwischen4, zwischen5, zwischen6, zwischen7, zwischen8, zwischen10 As Single
         'Für den fall das D_Rb klein o. gr. ist
         If D_Rb < 2 Then
             ' D_Rb selects the table row: below 2 is row 0, 2 to 4 is row 1, 4 to 6 is row 2, and
@@ -1402,7 +1397,7 @@ Public Class Class_18599_4_2014
             A = 0.89
             C = 0.1
         End If
-        Dim X, Y, Z, zwischen1, zwischen2, zwischen3 As Single
+        Dim X, Y, zwischen1, zwischen2, zwischen3 As Single
         ' Example: E_m 400 gives A = 0.89 − 0.31 / 200 × 100 = 0.735 and C = 0.1 + 0.3 / 200 × 100
         ' = 0.25.
         If E_m >= 300 And E_m <= 500 Then
@@ -1477,13 +1472,11 @@ Public Class Class_18599_4_2014
         'Minderung C_Minus2, Minus1, Plus1 und Plus2
         Dim Minus2WertMinderung, Minus1WertMinderung, PlusWert1Minderung, PlusWert2Minderung As Single
         'Zwischenspeicher 1 & 2 für E_m Wert
-        Dim E_m_zwi1, E_m_zwi2, E_m_zwi3 As Single
+        Dim E_m_zwi1, E_m_zwi3 As Single
         'Winkel Minus2, Minus1, Plus1 und Plus2 aus Tabelle 9
         Dim Winkel_Minus2, Winkel_Minus1, Winkel_Plus1, Winkel_Plus2 As Single
         'Minderng für Winkel Minus2, Minus1, Plus1 und Plus2 aus Tabelle 9
         Dim Winkel_Minus2_Minder, Winkel_Minus1_Minder, Winkel_Plus1_Minder, Winkel_Plus2_Minder As Single
-        'Winkel die eingegeben werden aus Tabelle 9
-        Dim Eingabe_Winkel_BIS As Single = 10
         Select Case Klassifizierung
             Case 0
                 Minus2Wert = Winkel_Minus2 = 0
@@ -1950,13 +1943,11 @@ Public Class Class_18599_4_2014
         'Minderung C_Minus2, Minus1, Plus1 und Plus2
         Dim Minus2WertMinderung, Minus1WertMinderung, PlusWert1Minderung, PlusWert2Minderung As Single
         'Zwischenspeicher 1 & 2 für E_m Wert
-        Dim E_m_zwi1, E_m_zwi2, E_m_zwi3 As Single
+        Dim E_m_zwi1, E_m_zwi3 As Single
         'Winkel Minus2, Minus1, Plus1 und Plus2 aus Tabelle 9
         Dim Winkel_Minus2, Winkel_Minus1, Winkel_Plus1, Winkel_Plus2 As Single
         'Minderng für Winkel Minus2, Minus1, Plus1 und Plus2 aus Tabelle 9
         Dim Winkel_Minus2_Minder, Winkel_Minus1_Minder, Winkel_Plus1_Minder, Winkel_Plus2_Minder As Single
-        'Winkel die eingegeben werden aus Tabelle 9
-        Dim Eingabe_Winkel_BIS As Single = 10
         Select Case Klassifizierung
             Case 0
                 Minus2Wert = Winkel_Minus2 = 0
@@ -2423,13 +2414,11 @@ Public Class Class_18599_4_2014
         'Minderung C_Minus2, Minus1, Plus1 und Plus2
         Dim Minus2WertMinderung, Minus1WertMinderung, PlusWert1Minderung, PlusWert2Minderung As Single
         'Zwischenspeicher 1 & 2 für E_m Wert
-        Dim E_m_zwi1, E_m_zwi2, E_m_zwi3 As Single
+        Dim E_m_zwi1, E_m_zwi3 As Single
         'Winkel Minus2, Minus1, Plus1 und Plus2 (A-Wert) aus Tabelle 9
         Dim Winkel_Minus2, Winkel_Minus1, Winkel_Plus1, Winkel_Plus2 As Single
         'Minderng für Winkel Minus2, Minus1, Plus1 und Plus2 (B-Wert) aus Tabelle 9
         Dim Winkel_Minus2_Minder, Winkel_Minus1_Minder, Winkel_Plus1_Minder, Winkel_Plus2_Minder As Single
-        'Winkel die eingegeben werden aus Tabelle 9
-        Dim Eingabe_Winkel_BIS As Single = 10
 
         Select Case Klassifizierung
             Case 0

@@ -15,9 +15,6 @@ Partial Public Class Class_18599_5_2014
             ' written to the zone results.
             With DLL_Zone_Ergebnisse
 
-                'Umrechnung Watt zu Kilowatt
-                Dim Q_h_max As Single = DLL_Zone.Q_h_max.Januar / 1000
-
                 'Abweichend von 18599-5:2014-07 9.2 wird vereinfachend angenommen, 
                 'dass sich extern angeordnete Wärmeerzeuger in demselben thermischen Zustand befinden, wie sich die der Zone entsprechen
 

@@ -24,8 +24,6 @@ Partial Public Class Class_18599_5_2014
 
 #Region "Übergabe Daten"
 
-                Dim Nutzflaeche As Single = DLL_Zone.Nutzflaeche
-                Dim Nettoflaeche As Single = DLL_Zone.Nettoflaeche
 
                 ' Month arrays are declared with bound 12, giving indexes 0 to 12. Months use 1 to
                 ' 12, and index 0 is either unused or holds the annual value.
@@ -56,11 +54,6 @@ Partial Public Class Class_18599_5_2014
                 Dim Eingabe_WP_Wassergehalt As Integer = DLL_Zone.Heizung(DLL_Anlagennummer).WP_Wassergehalt
                 Dim Eingabe_WP_Eigenschaften_Flaechenheizung As Integer = DLL_Zone.Heizung(DLL_Anlagennummer).WP_Eigenschaften_Flaechenheizung
                 Dim Eingabe_WP_Verlegeabstand As Integer = DLL_Zone.Heizung(DLL_Anlagennummer).WP_Verlegeabstand
-
-                'Wärmepumpenbereitstellung Innen- oder Außentemperaturbereich
-                Dim Eingabe_WP_Q_Quelle As Single = 40000
-                Dim Eingabe_WP_Q_Quelle_B As Single = 40000
-                Dim Eingabe_WP_t_WPB_zuschaltung As Single = 10
 
                 Dim Normal_E_H_Soll_m(12) As Single
                 Dim Normal_E_H_Soll_m_gt(12) As Single

@@ -24,7 +24,6 @@ Partial Public Class Class_18599_5_2014
         Try
             With DLL_Zone_Ergebnisse
                 If DLL_Zone.Heizung(DLL_Anlagennummer).Speicher_vorhanden = True Then
-                    Dim Flaeche As Single = DLL_Zone.Nutzflaeche
                     Dim Nettoflaeche As Single = DLL_Zone.Nettoflaeche
                     Select Case Nutzung
                         Case VarNutzung.Nutz

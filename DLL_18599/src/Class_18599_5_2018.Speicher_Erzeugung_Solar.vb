@@ -191,7 +191,6 @@ Partial Public Class Class_18599_5_2018
                     End Select
                     'DIN V 18599-5 20181205 S 59
                     If DLL_Referenzgebaeude = True Then
-                        Dim Q_h_s_u_max As Single = 0 ' Vorgabe 0
                     End If
                     'beta_h_s_l bleibt null
                 Else

@@ -13,7 +13,6 @@ Partial Public Class Class_18599_5_2018
         Dim z As Integer
 
         Dim Anzahl_Stunden As Single = 0
-        Dim Summe_Anzahl_Stunden As Single = 0 ' Summe der Anzahl der Stunden
 
         ' Summieren aller Stunden = Anzahl_Stunden
         For z = 1 To 51

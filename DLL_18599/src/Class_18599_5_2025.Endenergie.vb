@@ -18,8 +18,6 @@ Partial Public Class Class_18599_5_2025
             ' (Q_h_sol, Q_h_in, Q_h_b_Anteil, Q_h_ce, Q_h_d, Q_h_s, Q_h_g and their aux parts) are
             ' read here and must already hold this run's values.
             With DLL_Zone_Ergebnisse
-                Dim Faktor_PE As Single
-                Dim Faktor_CO2 As Single
                 Dim Faktor_Primaerenergie_aux As Single
                 Dim Faktor_Primaerenergie_Erneuerbarer_Anteil_aux As Single
 

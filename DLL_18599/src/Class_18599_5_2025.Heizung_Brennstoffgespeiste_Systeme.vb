@@ -7,7 +7,6 @@ Partial Public Class Class_18599_5_2025
         Try
 
             Dim Q_h_max As Single
-            Dim Keine_Warmwasserbereitung As Boolean
 
             With DLL_Zone_Ergebnisse
 

@@ -18,7 +18,6 @@ Partial Public Class Class_18599_5_2025
             With DLL_Zone_Ergebnisse
                 If DLL_Zone.Heizung(DLL_Anlagennummer).Speicher_vorhanden = True Then
                     'Zonenbesonderheiten
-                    Dim A_NF As Single = DLL_Zone.Nutzflaeche
                     Dim A_N As Single = DLL_Zone.Nettoflaeche
 
                     'vgl. DIN V 18599-5:2018-09, 6.5.2.3

@@ -75,7 +75,6 @@ Partial Public Class Class_18599_5_2025
 
                 Dim vLaenge_Leitungen As Single
                 Dim vMassenstrom_Heizkreis As Single
-                Dim vBetriebsbedingung_Ablauf As Single
 
                 If DLL_Zone.Heizung(DLL_Anlagennummer).Verteilung_vorhanden = True Then
                     Select Case Nutzung

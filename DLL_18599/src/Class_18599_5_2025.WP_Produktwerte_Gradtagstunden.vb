@@ -639,7 +639,6 @@ Partial Public Class Class_18599_5_2025
         Dim Ergebnis_Rueck As Single = 0
         Dim Anzahl_Zeile As Integer
         Dim Anzahl_Stunden As Single = 0
-        Dim Ergebnis As Single = 0
 
         ' Ermittelt im Block Anzahl aller Stunden mit nur dem Grenzwert 
         ' Wert_Monat - spezifiziert den Monat bzw. das Jahr wie folgt: 0 = Jahr, 1 bis 12 = Monat 1 = Jan. bis 12 = Dez.
@@ -754,7 +753,6 @@ Partial Public Class Class_18599_5_2025
         Dim Ergebnis_Rueck As Single = 0
         Dim Anzahl_Zeile As Integer
         Dim Gradtagstunden As Single = 0
-        Dim Ergebnis As Single
 
         ' Ermittelt im Block g die Gradtagstunden nur beim Grenzwert 
         ' Wert_Monat - spezifiziert den Monat bzw. das Jahr wie folgt: 0 = Jahr, 1 bis 12 = Monat 1 = Jan. bis 12 = Dez.

@@ -115,7 +115,6 @@ Partial Public Class Class_18599_7_2014
                 Dim Breite As Single = .Breite
                 Dim Hoehe As Single = .Hoehe
                 Dim Geschosse As Single = .Geschosse
-                Dim Q_l_max As Single = Math.Max(DLL_Zone.Q_c_max.Juli, DLL_Zone.Q_c_max.September)
                 Dim f_R_VK As Single
                 Dim Kuehlzeit As VarErgebnisse
                 Dim Q_c_b As VarErgebnisse

@@ -122,9 +122,6 @@ Partial Public Class Class_18599_7_2018
                 Dim Hoehe_Referenz As Single = .Hoehe
                 Dim Geschosse_Referenz As Single = .Geschosse
 
-                '7.3.1.3
-                Dim Dauer_Abkuehlung As Single = Math.Max(DLL_Zone.Q_c_max.Juli, DLL_Zone.Q_c_max.September)  ' angenommen wird, dass das Juli u. Sep die strang Monate sind die abgekühlt werden muessen
-
                 Dim Klimakennwerttabelle_2018 As Single
                 Dim Kuehlzeit As VarErgebnisse
                 Dim Q_c_b As VarErgebnisse

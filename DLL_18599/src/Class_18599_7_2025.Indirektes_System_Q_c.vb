@@ -17,7 +17,6 @@ Partial Public Class Class_18599_7_2025
                 Dim Hoehe As Single = .Hoehe
                 Dim Anzahl_vollgeschosse As Single = .Geschosse
 
-                Dim Q_c_max As Single = Math.Max(DLL_Zone.Q_c_max.Juli, DLL_Zone.Q_c_max.September)
 
                 Dim Kuehlzeit As VarErgebnisse
                 Dim Q_c_b As VarErgebnisse
@@ -49,7 +48,6 @@ Partial Public Class Class_18599_7_2025
                 Dim EER As Single
                 Dim PLV_av As Single
                 Dim EER_ref As Single
-                Dim Kaeltemaschine_Art As Single = .Klima.Kaeltemaschine_Art_Indirekt
                 ' Types 7 and 8 use the same part-load table and the same water-cooled EER
                 ' formula. Type 9 uses the air-cooled variants. Types 10 and 11 get EER = 0 and
                 ' PLV_av = 0, so their chiller electricity below comes out as zero.
@@ -103,11 +101,6 @@ Partial Public Class Class_18599_7_2025
                         Q_c_f_therm = Berechnung_Q_c_f_therm(Waermeverhaeltnis, PLV_av, Q_c_outg, .Klima.Baujahr)
                 End Select
 
-                Dim PLV_av_elektr As Single = PLV_av
-                Dim EER_elektr As Single = EER
-                Dim EER_ref_elektr As Single = EER_ref
-                Dim Q_c_f_R_elektr_elektr As VarErgebnisse = Q_c_f_R_elektr
-                Dim Q_c_f_therm_therm As VarErgebnisse = Q_c_f_therm
 
                 Select Case .Klima.Kaeltemaschine_Art_Indirekt
                     Case 7, 8, 9 'Kompressionskältemaschinen

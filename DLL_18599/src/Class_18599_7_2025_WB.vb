@@ -150,7 +150,6 @@ Public Class Class_18599_7_2025_WB
         With DLL_Zone
             Dim i As Integer
             Dim Vn As Single = .Lueftungsvolumen
-            Dim Anf_Af As Single = .Nutzflaeche
             Dim Anf_An As Single = .Nettoflaeche
 
 
@@ -165,7 +164,6 @@ Public Class Class_18599_7_2025_WB
             ' Klima.Flaeche is written from the cooled area on every call.
             .Klima.Flaeche = f_WB_Gek_K
 
-            Dim Anf_Q_c_max As VarErgebnisse = .Q_c_max
             Dim eta_c_g As Single = 0
             Dim W_Umluft_max As Single = 0
             Dim F_c_r As Single = 0

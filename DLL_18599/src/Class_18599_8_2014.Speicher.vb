@@ -12,30 +12,18 @@ Partial Public Class Class_18599_8_2014
         Dim t_d As Single
         Dim v_i_speicher As VarErgebnisse
         Dim a_V As Single
-        Dim v_f As Single
-        Dim sum_c_p_theta_f As Single
-        Dim fb_vf As Single
         Dim V_aux As Single
         Dim a_V_sol_TWW As Single
-        Dim d_theta_vf As Single
         Dim d_theta_khf As Single
         Dim theta_vl As Single
         Dim theta_khl As Single
-        Dim theta_sb As Single
         Dim q_B_S As Single
         Dim f_brh As Single
-        Dim theta_mb As Single
         Dim fb_S_sol As Single
         Dim nu_S As Single
         Dim q_N As VarErgebnisse
-        Dim q As Single
         Dim l_ges As VarErgebnisse
-        Dim fb_a_sol As Single
-        Dim quotient_bf_l As Single
-        Dim theta_db As Single
         Dim q_stern_rl As Single
-        Dim V_d As Single
-        Dim sum_theta As Single
 
         Dim TWW_WBF As Single
         Dim flaeche As Single

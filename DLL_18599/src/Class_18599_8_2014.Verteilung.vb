@@ -44,11 +44,6 @@ Partial Public Class Class_18599_8_2014
         Dim Zeitraum_Versorgung_WW_Zirkulation As Single
         Dim Verteilung_Zirkulationspumpe_e As VarErgebnisse
 
-        ' This flag is used only as the True label in the Select Case on Speicher_vorhanden.
-        ' If it were set to False, both labels would read False, a present storage would match
-        ' no case, and the count would stay 0.
-        Dim boolean_Richtwerte As Boolean = True
-
         Dim Nutzfläche As Single
         Dim Nettoflaeche As Single
         Dim Aussentemperatur As VarErgebnisse
@@ -84,7 +79,6 @@ Partial Public Class Class_18599_8_2014
         Dim Grundlast_Verteilung_Zirkulationspumpe As Single
         Dim Vollbenutzungsstunden_Verteilung_Zirkulationspumpe As Single
         Dim Nennlast_Verteilung_Zirkulationspumpe_pro_WE As Single
-        Dim Bereitstellung_aux_d As Single
 
         Try
             ' Every dotted assignment below goes to DLL_Zone_Ergebnisse.
@@ -1395,12 +1389,9 @@ Partial Public Class Class_18599_8_2014
                                     Select Case DLL_Zone.Warmwasser(DLL_Anlagennummer).Speicher_vorhanden
                                         Case False
                                             Hilfsvariable_Anzahl_Wohneinheiten = 15
-                                        ' boolean_Richtwerte is set to True where it is
-                                        ' declared and never reassigned, so this case catches
-                                        ' Speicher_vorhanden = True. With a storage present
-                                        ' the count is 1; without one it is 15. Any other
-                                        ' outcome leaves the count at 0.
-                                        Case boolean_Richtwerte
+                                        ' This case catches Speicher_vorhanden = True. With a
+                                        ' storage present the count is 1; without one it is 15.
+                                        Case True
                                             Hilfsvariable_Anzahl_Wohneinheiten = 1
                                     End Select
 

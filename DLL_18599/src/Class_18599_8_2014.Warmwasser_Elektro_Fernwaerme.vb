@@ -18,8 +18,8 @@ Partial Public Class Class_18599_8_2014
     ''' Fills only the result fields for the given Nutzung. Call once per use to fill both.
     ''' </summary>
     Public Sub Berechnung_Warmwasser_Elektro(ByVal Nutzung As VarNutzung)
-        Dim val1 As Single, Gleicher_Erzeuger_Heizung As Single
-        Dim Erzeuger_Typ As Single, Version As String
+        Dim val1 As Single
+        Dim Erzeuger_Typ As Single
         Try
 
             With DLL_Zone_Ergebnisse
@@ -68,10 +68,8 @@ Partial Public Class Class_18599_8_2014
         Dim Daemmklasse As Single, h_tw_max As Single
         Dim Q_p_w_max As Single, Faktor2 As Single
         Dim Solltemperatur_6tage_3continuierlich_24h As Single, Monatsmitteltemperatur As Single
-        Dim Gleicher_Erzeuger_Heizung As Single, B As Single
-        Dim Nutzungsdauer_h As Single, h_BW As Single, Erzeuger_Typ As Single, Version As Single
-        Dim Eingegebene_Solltemperatur As Single, Anlagen_ID_Wert As Single
-        Dim A_N As Single
+        Dim Gleicher_Erzeuger_Heizung As Single
+        Dim Nutzungsdauer_h As Single, Erzeuger_Typ As Single, Version As Single
         Dim v As VarErgebnisse
         Try
 

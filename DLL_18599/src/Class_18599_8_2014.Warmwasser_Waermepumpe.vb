@@ -55,7 +55,6 @@ Partial Public Class Class_18599_8_2014
 
                 If DLL_Zone.Warmwasser(DLL_Anlagennummer).Erzeuger_Zone = 0 Then ue_Erzeuger = Tabelle_9_unbeheizt()
 
-                Dim Q_w_b As Single = .q_w_b
 
 
                 'Paragraph 8.2.4.4 / "Korrektur des Wärmebedarf nach Art der Nutzung"

@@ -61,7 +61,6 @@ Partial Public Class Class_18599_8_2018
 
             With DLL_Zone_Ergebnisse
 
-                Dim Faktor As Single = 0
 
 
                 ' Q_w_g_Faktor is set only for types 60 and 61. Any other type keeps whatever
@@ -130,7 +129,6 @@ Partial Public Class Class_18599_8_2018
                 Dim Bilanzierungszeitraum As Single
                 Dim Nutzungsdauer As Single
 
-                Dim Uebergabe As Single
 
                 Dim v_i As DLL_Structure.Class_Structure.VarErgebnisse
 

@@ -11,9 +11,6 @@ Partial Public Class Class_18599_8_2018
     Public Sub Berechnung_Speicher(Nutzung As VarNutzung)
         Try
             Dim n As Single '= Nutzungsdauer
-            ' Prüfung_Speicher is never changed, so Case Prüfung_Speicher is the branch taken when
-            ' Speicher_vorhanden is True.
-            Dim Prüfung_Speicher As Boolean = True
             Dim Zk2 As Single
             Dim Bezugsgroeße_E As Single
             Dim flaechenbezogenerNutzwaermebedarf As VarErgebnisse
@@ -89,7 +86,7 @@ Partial Public Class Class_18599_8_2018
                                 .Q_w_s_aux_WE = Nullnummer(0)
                                 .Q_w_s_a_WE = 0
                         End Select
-                    Case Prüfung_Speicher
+                    Case True
                         ' Speicher_Typ runs from 0 to 3. Any other value writes nothing for this
                         ' use, so earlier results stay in place.
                         Select Case DLL_Zone.Warmwasser(DLL_Anlagennummer).Speicher_Typ

@@ -50,7 +50,6 @@ Partial Public Class Class_18599_8_2018
                 '_______________________________________________________________________________________________________
                 ' Leitungslängen
                 '_______________________________________________________________________________________________________
-                Dim Breite As Single = .Breite
                 Dim Laenge As Single = .Laenge
                 Dim Hoehe As Single = .Hoehe
                 ' Geschosse is used by the single-zone length formulas, the storey split of partly

@@ -15,8 +15,6 @@ Partial Public Class Class_18599_8_2018
     Public Sub Berechnung_Warmwasser_Solar(ByVal Nutzung As VarNutzung)
         Try
             With DLL_Zone_Ergebnisse
-                Dim Status As Boolean = True
-
                 '###################################################################################################################################################
                 '############################################################## Solarthermische Anlagen ############################################################
                 '###################################################################################################################################################
@@ -81,7 +79,7 @@ Partial Public Class Class_18599_8_2018
                     '#################################################################################################################################################################
                     '############################################################# Solaranlage vorhanden #############################################################################
                     '#################################################################################################################################################################
-                    If DLL_Zone.Warmwasser(DLL_Anlagennummer).Solaranlage_vorhanden = Status Then
+                    If DLL_Zone.Warmwasser(DLL_Anlagennummer).Solaranlage_vorhanden = True Then
                         ' Only Solar_Anlagentyp 0 computes results. Other values leave the result
                         ' fields as they were.
                         Select Case DLL_Zone.Warmwasser(DLL_Anlagennummer).Solar_Anlagentyp

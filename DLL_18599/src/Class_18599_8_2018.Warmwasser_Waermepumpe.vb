@@ -28,7 +28,7 @@ Partial Public Class Class_18599_8_2018
             Dim k, l, m, n, o, p As Integer
             Dim alpha, alpha_1_Batterie, alpha_2_Batterie, alpha_3_Batterie, alpha_4_Batterie As Single
             Dim Q_N_WP, Q_N_WP_Vorlauf As Single
-            Dim t_h_max, theta_w_min_WP, theta_w_max_WP, theta_e_min_h_max, theta_e_WN, theta_e_WP, C_B_WN, C_B_WP As Single
+            Dim t_h_max, theta_w_min_WP, theta_w_max_WP, theta_e_min_h_max, theta_e_WN, theta_e_WP, C_B_WN As Single
             Dim c_d_1_1, c_d_1_2, c_d_1_3 As Single
 
             Dim theta_e(12) As Single

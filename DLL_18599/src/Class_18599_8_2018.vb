@@ -165,7 +165,7 @@ Partial Public Class Class_18599_8_2018
                         Nutzungstage = 365 * Me.DLL_Zone.Bilanzanteil_WE
                 End Select
 
-                Dim q_w_f, Bezug, Multi_Fläche As Single
+                Dim q_w_f As Single
                 If Me.DLL_Wohnbau = False Then
 
                     ' The overridden area also scales the monthly values below. It does not scale

@@ -38,7 +38,6 @@ Partial Public Class Class_18599_8_2025
     Sub Berechnung_Warmwasser_Elektro(ByVal Nutzung As VarNutzung)
         Try
             With DLL_Zone_Ergebnisse
-                Dim Wert As Single = 0
                 ' The factor is set only for types 60 and 61. Any other type leaves the previous
                 ' Q_w_g_Faktor in place.
                 Select Case DLL_Zone.Warmwasser(DLL_Anlagennummer).Erzeuger_Typ

@@ -19,20 +19,14 @@ Partial Public Class Class_18599_8_2025
         Dim Nutzungsdauer_WW_Jahr As Single
         Dim Innentemperatur_Heiz As VarErgebnisse
         Dim Aussentemperatur_Heiz As VarErgebnisse
-        Dim Warmwasser_Aufwandszahl As Single
-        ' Always True in this method. It serves only as the second Case label in the storage test
-        ' below, where it matches Speicher_vorhanden = True.
-        Dim Berechnung_Gueteklasse As Boolean = True
         Try
             With DLL_Zone_Ergebnisse
-                Dim Nutzflaeche As Single = DLL_Zone.Nutzflaeche
                 Dim Nettoflaeche As Single = DLL_Zone.Nettoflaeche
                 ' When RichtwerteWW_Bezugsflaeche_Aktiv is set, RichtwerteWW_Bezugsflaeche
                 ' replaces Nettoflaeche for everything below. That covers the one-zone length
                 ' formulas, the coefficient area bands, the circulation hours and the unit count
                 ' for decentral systems. Nettoflaeche_San is not affected.
                 If DLL_Zone.RichtwerteWW_Bezugsflaeche_Aktiv Then Nettoflaeche = DLL_Zone.RichtwerteWW_Bezugsflaeche
-                Dim Breite As Single = DLL_Zone.Breite
                 Dim Laenge As Single = DLL_Zone.Laenge
                 Dim Hoehe As Single = DLL_Zone.Hoehe
                 Dim Geschosse As Single = DLL_Zone.Geschosse
@@ -1151,12 +1145,10 @@ Partial Public Class Class_18599_8_2025
                                     Select Case DLL_Zone.Warmwasser(DLL_Anlagennummer).Speicher_vorhanden
                                         Case False
                                             Q_ZV_Zählerverdrängungs_energie = 15
-                                        ' Berechnung_Gueteklasse is set True at the top and never
-                                        ' changed, so this arm is the True case. A storage tank
-                                        ' present adds 1 to the flushing sum, no tank adds 15.
-                                        ' Either value of Speicher_vorhanden matches one arm, so
-                                        ' the term is never left at 0.
-                                        Case Berechnung_Gueteklasse
+                                        ' A storage tank present adds 1 to the flushing sum, no
+                                        ' tank adds 15. Either value of Speicher_vorhanden
+                                        ' matches one arm, so the term is never left at 0.
+                                        Case True
                                             Q_ZV_Zählerverdrängungs_energie = 1
                                     End Select
                                     ' Flushing sum: 0.1 per loop metre, plus the fixed 12, plus

@@ -13,7 +13,7 @@ Partial Public Class Class_18599_8_2025
 
         Dim Bilanzanteil As Single
 
-        Dim Betriebsdauer, NutzungsdauerEnergieerzeugung, Fkorr_ha As Single
+        Dim NutzungsdauerEnergieerzeugung, Fkorr_ha As Single
         Dim Kesselverluste As DLL_Structure.Class_Structure.VarErgebnisse
         Dim B_w, C_w, D_w, ak, bk, ck, dk, Q_max, Q_min, t_min_w As Single
         Dim WarmwasserSpeicherung, Zirkulation As Boolean
@@ -21,16 +21,13 @@ Partial Public Class Class_18599_8_2025
 
         Dim Bezugsflaeche As Single
 
-        Dim Verteilung_z_Normal, Verteilung_aus_z_Normal, Tges_Komfort, Tges_normal, theta_w_L_Normal, theta_w_L_Normal_mit_z, Deltat_w_l_Normal, Kv1_w_l_Normal, Deltat_w_g_Normal As Single
-        Dim Verteilung_z_WE, Verteilung_aus_z_WE, theta_w_L_WE, Kv1_w_l_WE As Single
+        Dim Verteilung_z_Normal, Verteilung_aus_z_Normal, Tges_Komfort, Tges_normal, theta_w_L_Normal, Deltat_w_l_Normal, Kv1_w_l_Normal, Deltat_w_g_Normal As Single
         Dim Betriebstage As DLL_Structure.Class_Structure.VarErgebnisse
         Dim Q_w_g_l As DLL_Structure.Class_Structure.VarErgebnisse
-        Dim Q_w_outg, Q_w_outg_mit_Solarabzug, Q_w_outg_ohne_Solarabzug As DLL_Structure.Class_Structure.VarErgebnisse
         Dim Q_w_ls, Q_W_GEN_Heizung_WW As DLL_Structure.Class_Structure.VarErgebnisse
-        Dim Q_W_w_ref, Q_w_outg_Warmwasser As DLL_Structure.Class_Structure.VarErgebnisse
+        Dim Q_W_w_ref As DLL_Structure.Class_Structure.VarErgebnisse
 
         Dim theta_w_a_Norm_WW As Single
-        Dim Aufteilung_Komfort_Normal_WE As DLL_Structure.Class_Structure.VarErgebnisse
         Dim Waermeueberg_Regelung, Referenzfaktor As Single
         Dim theta_w_a As Single
         Dim Primaerenergiefaktor As Single

@@ -228,9 +228,9 @@ Public Class Class_18599_9_2025
         Dim Strahlung_Horizontal_Jan As Single
         Dim Strahlung_Horizontal_Jul As Single
         Dim Strahlung_Horizontal_Sep As Single
-        Dim Strahlung_Modene_Jan As Single
-        Dim Strahlung_Modene_Jul As Single
-        Dim Strahlung_Modene_Sep As Single
+        Dim Strahlung_Vertikal_Jan As Single
+        Dim Strahlung_Vertikal_Jul As Single
+        Dim Strahlung_Vertikal_Sep As Single
         Dim Menge As Single
         Dim Neigung_Start As Single
         Dim Solar_Start As Class_Structure.VarErgebnisse
@@ -253,9 +253,9 @@ Public Class Class_18599_9_2025
                     Strahlung_Horizontal_Jan = Konstante.Strahlungsintensitaet.Horizontal.Januar
                     Strahlung_Horizontal_Jul = Konstante.Strahlungsintensitaet.Horizontal.Juli
                     Strahlung_Horizontal_Sep = Konstante.Strahlungsintensitaet.Horizontal.September
-                    Strahlung_Modene_Jan = Konstante.Strahlungsintensitaet.N.Januar
-                    Strahlung_Modene_Jul = Konstante.Strahlungsintensitaet.N.Juli
-                    Strahlung_Modene_Sep = Konstante.Strahlungsintensitaet.N.September
+                    Strahlung_Vertikal_Jan = Konstante.Strahlungsintensitaet.N.Januar
+                    Strahlung_Vertikal_Jul = Konstante.Strahlungsintensitaet.N.Juli
+                    Strahlung_Vertikal_Sep = Konstante.Strahlungsintensitaet.N.September
                 Case -1
                     'Nord-Ost
                     With Solar
@@ -268,9 +268,9 @@ Public Class Class_18599_9_2025
                     Strahlung_Horizontal_Jan = Konstante.Strahlungsintensitaet.Horizontal.Januar
                     Strahlung_Horizontal_Jul = Konstante.Strahlungsintensitaet.Horizontal.Juli
                     Strahlung_Horizontal_Sep = Konstante.Strahlungsintensitaet.Horizontal.September
-                    Strahlung_Modene_Jan = Konstante.Strahlungsintensitaet.NO.Januar
-                    Strahlung_Modene_Jul = Konstante.Strahlungsintensitaet.NO.Juli
-                    Strahlung_Modene_Sep = Konstante.Strahlungsintensitaet.NO.September
+                    Strahlung_Vertikal_Jan = Konstante.Strahlungsintensitaet.NO.Januar
+                    Strahlung_Vertikal_Jul = Konstante.Strahlungsintensitaet.NO.Juli
+                    Strahlung_Vertikal_Sep = Konstante.Strahlungsintensitaet.NO.September
                 Case -3
                     'Nord-West
                     With Solar
@@ -283,9 +283,9 @@ Public Class Class_18599_9_2025
                     Strahlung_Horizontal_Jan = Konstante.Strahlungsintensitaet.Horizontal.Januar
                     Strahlung_Horizontal_Jul = Konstante.Strahlungsintensitaet.Horizontal.Juli
                     Strahlung_Horizontal_Sep = Konstante.Strahlungsintensitaet.Horizontal.September
-                    Strahlung_Modene_Jan = Konstante.Strahlungsintensitaet.NW.Januar
-                    Strahlung_Modene_Jul = Konstante.Strahlungsintensitaet.NW.Juli
-                    Strahlung_Modene_Sep = Konstante.Strahlungsintensitaet.NW.September
+                    Strahlung_Vertikal_Jan = Konstante.Strahlungsintensitaet.NW.Januar
+                    Strahlung_Vertikal_Jul = Konstante.Strahlungsintensitaet.NW.Juli
+                    Strahlung_Vertikal_Sep = Konstante.Strahlungsintensitaet.NW.September
                 Case -4
                     'Ost
                     With Solar
@@ -298,9 +298,9 @@ Public Class Class_18599_9_2025
                     Strahlung_Horizontal_Jan = Konstante.Strahlungsintensitaet.Horizontal.Januar
                     Strahlung_Horizontal_Jul = Konstante.Strahlungsintensitaet.Horizontal.Juli
                     Strahlung_Horizontal_Sep = Konstante.Strahlungsintensitaet.Horizontal.September
-                    Strahlung_Modene_Jan = Konstante.Strahlungsintensitaet.O.Januar
-                    Strahlung_Modene_Jul = Konstante.Strahlungsintensitaet.O.Juli
-                    Strahlung_Modene_Sep = Konstante.Strahlungsintensitaet.O.September
+                    Strahlung_Vertikal_Jan = Konstante.Strahlungsintensitaet.O.Januar
+                    Strahlung_Vertikal_Jul = Konstante.Strahlungsintensitaet.O.Juli
+                    Strahlung_Vertikal_Sep = Konstante.Strahlungsintensitaet.O.September
                 Case -6
                     'West
                     With Solar
@@ -313,9 +313,9 @@ Public Class Class_18599_9_2025
                     Strahlung_Horizontal_Jan = Konstante.Strahlungsintensitaet.Horizontal.Januar
                     Strahlung_Horizontal_Jul = Konstante.Strahlungsintensitaet.Horizontal.Juli
                     Strahlung_Horizontal_Sep = Konstante.Strahlungsintensitaet.Horizontal.September
-                    Strahlung_Modene_Jan = Konstante.Strahlungsintensitaet.W.Januar
-                    Strahlung_Modene_Jul = Konstante.Strahlungsintensitaet.W.Juli
-                    Strahlung_Modene_Sep = Konstante.Strahlungsintensitaet.W.September
+                    Strahlung_Vertikal_Jan = Konstante.Strahlungsintensitaet.W.Januar
+                    Strahlung_Vertikal_Jul = Konstante.Strahlungsintensitaet.W.Juli
+                    Strahlung_Vertikal_Sep = Konstante.Strahlungsintensitaet.W.September
                 Case 0
                     'Süd-Ost
                     With Solar
@@ -328,9 +328,9 @@ Public Class Class_18599_9_2025
                     Strahlung_Horizontal_Jan = Konstante.Strahlungsintensitaet.Horizontal.Januar
                     Strahlung_Horizontal_Jul = Konstante.Strahlungsintensitaet.Horizontal.Juli
                     Strahlung_Horizontal_Sep = Konstante.Strahlungsintensitaet.Horizontal.September
-                    Strahlung_Modene_Jan = Konstante.Strahlungsintensitaet.SO.Januar
-                    Strahlung_Modene_Jul = Konstante.Strahlungsintensitaet.SO.Juli
-                    Strahlung_Modene_Sep = Konstante.Strahlungsintensitaet.SO.September
+                    Strahlung_Vertikal_Jan = Konstante.Strahlungsintensitaet.SO.Januar
+                    Strahlung_Vertikal_Jul = Konstante.Strahlungsintensitaet.SO.Juli
+                    Strahlung_Vertikal_Sep = Konstante.Strahlungsintensitaet.SO.September
                 Case -2
                     'Süd-West
                     With Solar
@@ -343,9 +343,9 @@ Public Class Class_18599_9_2025
                     Strahlung_Horizontal_Jan = Konstante.Strahlungsintensitaet.Horizontal.Januar
                     Strahlung_Horizontal_Jul = Konstante.Strahlungsintensitaet.Horizontal.Juli
                     Strahlung_Horizontal_Sep = Konstante.Strahlungsintensitaet.Horizontal.September
-                    Strahlung_Modene_Jan = Konstante.Strahlungsintensitaet.SW.Januar
-                    Strahlung_Modene_Jul = Konstante.Strahlungsintensitaet.SW.Juli
-                    Strahlung_Modene_Sep = Konstante.Strahlungsintensitaet.SW.September
+                    Strahlung_Vertikal_Jan = Konstante.Strahlungsintensitaet.SW.Januar
+                    Strahlung_Vertikal_Jul = Konstante.Strahlungsintensitaet.SW.Juli
+                    Strahlung_Vertikal_Sep = Konstante.Strahlungsintensitaet.SW.September
                 Case -5
                     'Süd
                     With Solar
@@ -358,9 +358,9 @@ Public Class Class_18599_9_2025
                     Strahlung_Horizontal_Jan = Konstante.Strahlungsintensitaet.Horizontal.Januar
                     Strahlung_Horizontal_Jul = Konstante.Strahlungsintensitaet.Horizontal.Juli
                     Strahlung_Horizontal_Sep = Konstante.Strahlungsintensitaet.Horizontal.September
-                    Strahlung_Modene_Jan = Konstante.Strahlungsintensitaet.S.Januar
-                    Strahlung_Modene_Jul = Konstante.Strahlungsintensitaet.S.Juli
-                    Strahlung_Modene_Sep = Konstante.Strahlungsintensitaet.S.September
+                    Strahlung_Vertikal_Jan = Konstante.Strahlungsintensitaet.S.Januar
+                    Strahlung_Vertikal_Jul = Konstante.Strahlungsintensitaet.S.Juli
+                    Strahlung_Vertikal_Sep = Konstante.Strahlungsintensitaet.S.September
             End Select
 
             'Strahlungsintensität in Abhängigkeit der Dachneigung bestimmen

@@ -21,7 +21,6 @@ Public Class Class_NWB_Bauteil_Dach
     Public Sub Berechnung()
 
         Dim UWB As Single
-        Dim UA As Single
 
         With DLL_Bauteil
             Select Case DLL_Energieeinsparverordnung
