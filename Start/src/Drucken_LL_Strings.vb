@@ -310,14 +310,11 @@ Module Drucken_LL_Strings
     ''' German and is not translated.
     ''' </summary>
     Public Function String_Warmwasser_Ja_Nein(ByVal Wert As Boolean) As String
-        ' Ja is only a named True for the Case below, so Case Ja behaves the same as Case True.
-        Const Ja As Boolean = True
-
         String_Warmwasser_Ja_Nein = ""
 
         Select Case Wert
             Case False : Return "Nein"
-            Case Ja : Return "Ja"
+            Case True : Return "Ja"
         End Select
     End Function
 
@@ -801,13 +798,11 @@ Module Drucken_LL_Strings
     ''' Same as String_Warmwasser_Ja_Nein: every Boolean has a Case, and the text is fixed German.
     ''' </summary>
     Public Function String_Heizung_Ja_Nein(ByVal Wert As Boolean) As String
-        Const Ja As Boolean = True
-
         String_Heizung_Ja_Nein = ""
 
         Select Case Wert
             Case False : Return "Nein"
-            Case Ja : Return "Ja"
+            Case True : Return "Ja"
         End Select
     End Function
 

@@ -184,10 +184,8 @@ Public Class Grafik_KfW_WB_4108
             Dim Font_45 As New Font("Arial", 12, FontStyle.Regular)
             Dim Font_35 As New Font("Arial", 10, FontStyle.Regular)
 
-            Dim S1 As New SolidBrush(Color.Black)
             Dim S2 As New SolidBrush(Color.WhiteSmoke)
             Dim S3 As New SolidBrush(Color.LightGray)
-            Dim S4 As New SolidBrush(Color.Gray)
             Dim S5 As New SolidBrush(Color.FromArgb(220, Color.Yellow))
             Dim S6 As New SolidBrush(Color.FromArgb(220, Color.Magenta))
 

@@ -1655,22 +1655,22 @@ Module Modul_Bauteilaktionen
     ''' Warmwasser_XML_Speichern, which writes the file itself. Cancelling writes nothing.
     ''' </summary>
     Public Sub Anlage_Speichern_Warmwasser(ByVal Nr As Single)
-        Dim Bauteilaufbau As SaveFileDialog
-        Bauteilaufbau = New SaveFileDialog
-        Bauteilaufbau.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Speichern
-        Bauteilaufbau.AddExtension = True
-        Bauteilaufbau.CheckPathExists = True
-        Bauteilaufbau.CreatePrompt = False
-        Bauteilaufbau.OverwritePrompt = True
-        Bauteilaufbau.ValidateNames = True
-        Bauteilaufbau.ShowHelp = False
-        Bauteilaufbau.DefaultExt = "NWBW"
-        Bauteilaufbau.FileName = (VB_Warmwasser(Nr).Bezeichnung & ".NWBW").ToString
-        Bauteilaufbau.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.NWBW"
-        Bauteilaufbau.FilterIndex = 1
-        Bauteilaufbau.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
-        If Bauteilaufbau.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Warmwasser_XML_Speichern(Bauteilaufbau.FileName, Nr)
+        Dim Dateidialog As SaveFileDialog
+        Dateidialog = New SaveFileDialog
+        Dateidialog.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Speichern
+        Dateidialog.AddExtension = True
+        Dateidialog.CheckPathExists = True
+        Dateidialog.CreatePrompt = False
+        Dateidialog.OverwritePrompt = True
+        Dateidialog.ValidateNames = True
+        Dateidialog.ShowHelp = False
+        Dateidialog.DefaultExt = "NWBW"
+        Dateidialog.FileName = (VB_Warmwasser(Nr).Bezeichnung & ".NWBW").ToString
+        Dateidialog.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.NWBW"
+        Dateidialog.FilterIndex = 1
+        Dateidialog.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
+        If Dateidialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Warmwasser_XML_Speichern(Dateidialog.FileName, Nr)
         End If
     End Sub
     ''' <summary>
@@ -1678,19 +1678,19 @@ Module Modul_Bauteilaktionen
     ''' unchanged, so they now point to the loaded system.
     ''' </summary>
     Public Sub Anlage_Laden_Warmwasser(ByVal Nr As Single)
-        Dim Bauteilaufbau As OpenFileDialog
-        Bauteilaufbau = New OpenFileDialog
-        Bauteilaufbau.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Laden
-        Bauteilaufbau.AddExtension = True
-        Bauteilaufbau.CheckPathExists = True
-        Bauteilaufbau.ValidateNames = True
-        Bauteilaufbau.ShowHelp = False
-        Bauteilaufbau.DefaultExt = "NWBW"
-        Bauteilaufbau.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.NWBW"
-        Bauteilaufbau.FilterIndex = 1
-        Bauteilaufbau.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
-        If Bauteilaufbau.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Warmwasser_XML_Laden(Bauteilaufbau.FileName, Nr)
+        Dim Dateidialog As OpenFileDialog
+        Dateidialog = New OpenFileDialog
+        Dateidialog.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Laden
+        Dateidialog.AddExtension = True
+        Dateidialog.CheckPathExists = True
+        Dateidialog.ValidateNames = True
+        Dateidialog.ShowHelp = False
+        Dateidialog.DefaultExt = "NWBW"
+        Dateidialog.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.NWBW"
+        Dateidialog.FilterIndex = 1
+        Dateidialog.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
+        If Dateidialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Warmwasser_XML_Laden(Dateidialog.FileName, Nr)
         End If
     End Sub
 #End Region
@@ -1799,41 +1799,41 @@ Module Modul_Bauteilaktionen
     ''' ".NWBH".
     ''' </summary>
     Public Sub Anlage_Speichern_Heizung(ByVal Nr As Single)
-        Dim Bauteilaufbau As SaveFileDialog
-        Bauteilaufbau = New SaveFileDialog
-        Bauteilaufbau.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Speichern
-        Bauteilaufbau.AddExtension = True
-        Bauteilaufbau.CheckPathExists = True
-        Bauteilaufbau.CreatePrompt = False
-        Bauteilaufbau.OverwritePrompt = True
-        Bauteilaufbau.ValidateNames = True
-        Bauteilaufbau.ShowHelp = False
-        Bauteilaufbau.DefaultExt = "NWBH"
-        Bauteilaufbau.FileName = (VB_Heizung(Nr).Bezeichnung & ".NWBH").ToString
-        Bauteilaufbau.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.NWBH"
-        Bauteilaufbau.FilterIndex = 1
-        Bauteilaufbau.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
-        If Bauteilaufbau.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Heizung_XML_Speichern(Bauteilaufbau.FileName, Nr)
+        Dim Dateidialog As SaveFileDialog
+        Dateidialog = New SaveFileDialog
+        Dateidialog.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Speichern
+        Dateidialog.AddExtension = True
+        Dateidialog.CheckPathExists = True
+        Dateidialog.CreatePrompt = False
+        Dateidialog.OverwritePrompt = True
+        Dateidialog.ValidateNames = True
+        Dateidialog.ShowHelp = False
+        Dateidialog.DefaultExt = "NWBH"
+        Dateidialog.FileName = (VB_Heizung(Nr).Bezeichnung & ".NWBH").ToString
+        Dateidialog.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.NWBH"
+        Dateidialog.FilterIndex = 1
+        Dateidialog.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
+        If Dateidialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Heizung_XML_Speichern(Dateidialog.FileName, Nr)
         End If
     End Sub
     ''' <summary>
     ''' Loads a .NWBH file into slot Nr and overwrites it without asking.
     ''' </summary>
     Public Sub Anlage_Laden_Heizung(ByVal Nr As Single)
-        Dim Bauteilaufbau As OpenFileDialog
-        Bauteilaufbau = New OpenFileDialog
-        Bauteilaufbau.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Laden
-        Bauteilaufbau.AddExtension = True
-        Bauteilaufbau.CheckPathExists = True
-        Bauteilaufbau.ValidateNames = True
-        Bauteilaufbau.ShowHelp = False
-        Bauteilaufbau.DefaultExt = "NWBH"
-        Bauteilaufbau.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.NWBH"
-        Bauteilaufbau.FilterIndex = 1
-        Bauteilaufbau.Title = MySprache(My.Settings.Meldung_Laden_Titel)
-        If Bauteilaufbau.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Heizung_XML_Laden(Bauteilaufbau.FileName, Nr)
+        Dim Dateidialog As OpenFileDialog
+        Dateidialog = New OpenFileDialog
+        Dateidialog.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Laden
+        Dateidialog.AddExtension = True
+        Dateidialog.CheckPathExists = True
+        Dateidialog.ValidateNames = True
+        Dateidialog.ShowHelp = False
+        Dateidialog.DefaultExt = "NWBH"
+        Dateidialog.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.NWBH"
+        Dateidialog.FilterIndex = 1
+        Dateidialog.Title = MySprache(My.Settings.Meldung_Laden_Titel)
+        If Dateidialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Heizung_XML_Laden(Dateidialog.FileName, Nr)
         End If
     End Sub
 #End Region
@@ -1932,41 +1932,41 @@ Module Modul_Bauteilaktionen
     ''' Saves one air-handling system to a .NWBV file. Cancelling writes nothing.
     ''' </summary>
     Public Sub Anlage_Speichern_Luftaufbereitung(ByVal Nr As Single)
-        Dim Bauteilaufbau As SaveFileDialog
-        Bauteilaufbau = New SaveFileDialog
-        Bauteilaufbau.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Speichern
-        Bauteilaufbau.AddExtension = True
-        Bauteilaufbau.CheckPathExists = True
-        Bauteilaufbau.CreatePrompt = False
-        Bauteilaufbau.OverwritePrompt = True
-        Bauteilaufbau.ValidateNames = True
-        Bauteilaufbau.ShowHelp = False
-        Bauteilaufbau.DefaultExt = "NWBV"
-        Bauteilaufbau.FileName = (VB_Luftaufbereitung(Nr).Bezeichnung & ".NWBV").ToString
-        Bauteilaufbau.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.NWBV"
-        Bauteilaufbau.FilterIndex = 1
-        Bauteilaufbau.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
-        If Bauteilaufbau.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Luftaufbereitung_XML_Speichern(Bauteilaufbau.FileName, Nr)
+        Dim Dateidialog As SaveFileDialog
+        Dateidialog = New SaveFileDialog
+        Dateidialog.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Speichern
+        Dateidialog.AddExtension = True
+        Dateidialog.CheckPathExists = True
+        Dateidialog.CreatePrompt = False
+        Dateidialog.OverwritePrompt = True
+        Dateidialog.ValidateNames = True
+        Dateidialog.ShowHelp = False
+        Dateidialog.DefaultExt = "NWBV"
+        Dateidialog.FileName = (VB_Luftaufbereitung(Nr).Bezeichnung & ".NWBV").ToString
+        Dateidialog.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.NWBV"
+        Dateidialog.FilterIndex = 1
+        Dateidialog.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
+        If Dateidialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Luftaufbereitung_XML_Speichern(Dateidialog.FileName, Nr)
         End If
     End Sub
     ''' <summary>
     ''' Loads a .NWBV file into slot Nr and overwrites it without asking.
     ''' </summary>
     Public Sub Anlage_Laden_Luftaufbereitung(ByVal Nr As Single)
-        Dim Bauteilaufbau As OpenFileDialog
-        Bauteilaufbau = New OpenFileDialog
-        Bauteilaufbau.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Laden
-        Bauteilaufbau.AddExtension = True
-        Bauteilaufbau.CheckPathExists = True
-        Bauteilaufbau.ValidateNames = True
-        Bauteilaufbau.ShowHelp = False
-        Bauteilaufbau.DefaultExt = "NWBV"
-        Bauteilaufbau.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.NWBV"
-        Bauteilaufbau.FilterIndex = 1
-        Bauteilaufbau.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
-        If Bauteilaufbau.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Luftaufbereitung_XML_Laden(Bauteilaufbau.FileName, Nr)
+        Dim Dateidialog As OpenFileDialog
+        Dateidialog = New OpenFileDialog
+        Dateidialog.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Laden
+        Dateidialog.AddExtension = True
+        Dateidialog.CheckPathExists = True
+        Dateidialog.ValidateNames = True
+        Dateidialog.ShowHelp = False
+        Dateidialog.DefaultExt = "NWBV"
+        Dateidialog.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.NWBV"
+        Dateidialog.FilterIndex = 1
+        Dateidialog.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
+        If Dateidialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Luftaufbereitung_XML_Laden(Dateidialog.FileName, Nr)
         End If
     End Sub
 #End Region
@@ -2064,41 +2064,41 @@ Module Modul_Bauteilaktionen
     ''' Saves one lighting system to a .NWBL file.
     ''' </summary>
     Public Sub Anlage_Speichern_Beleuchtung(ByVal Nr As Single)
-        Dim Bauteilaufbau As SaveFileDialog
-        Bauteilaufbau = New SaveFileDialog
-        Bauteilaufbau.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Speichern
-        Bauteilaufbau.AddExtension = True
-        Bauteilaufbau.CheckPathExists = True
-        Bauteilaufbau.CreatePrompt = False
-        Bauteilaufbau.OverwritePrompt = True
-        Bauteilaufbau.ValidateNames = True
-        Bauteilaufbau.ShowHelp = False
-        Bauteilaufbau.DefaultExt = "NWBL"
-        Bauteilaufbau.FileName = (VB_Beleuchtung(Nr).Bezeichnung & ".NWBL").ToString
-        Bauteilaufbau.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.NWBL"
-        Bauteilaufbau.FilterIndex = 1
-        Bauteilaufbau.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
-        If Bauteilaufbau.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Beleuchtung_XML_Speichern(Bauteilaufbau.FileName, Nr)
+        Dim Dateidialog As SaveFileDialog
+        Dateidialog = New SaveFileDialog
+        Dateidialog.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Speichern
+        Dateidialog.AddExtension = True
+        Dateidialog.CheckPathExists = True
+        Dateidialog.CreatePrompt = False
+        Dateidialog.OverwritePrompt = True
+        Dateidialog.ValidateNames = True
+        Dateidialog.ShowHelp = False
+        Dateidialog.DefaultExt = "NWBL"
+        Dateidialog.FileName = (VB_Beleuchtung(Nr).Bezeichnung & ".NWBL").ToString
+        Dateidialog.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.NWBL"
+        Dateidialog.FilterIndex = 1
+        Dateidialog.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
+        If Dateidialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Beleuchtung_XML_Speichern(Dateidialog.FileName, Nr)
         End If
     End Sub
     ''' <summary>
     ''' Loads a .NWBL file into slot Nr and overwrites it without asking.
     ''' </summary>
     Public Sub Anlage_Laden_Beleuchtung(ByVal Nr As Single)
-        Dim Bauteilaufbau As OpenFileDialog
-        Bauteilaufbau = New OpenFileDialog
-        Bauteilaufbau.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Laden
-        Bauteilaufbau.AddExtension = True
-        Bauteilaufbau.CheckPathExists = True
-        Bauteilaufbau.ValidateNames = True
-        Bauteilaufbau.ShowHelp = False
-        Bauteilaufbau.DefaultExt = "NWBL"
-        Bauteilaufbau.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.NWBL"
-        Bauteilaufbau.FilterIndex = 1
-        Bauteilaufbau.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
-        If Bauteilaufbau.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Beleuchtung_XML_Laden(Bauteilaufbau.FileName, Nr)
+        Dim Dateidialog As OpenFileDialog
+        Dateidialog = New OpenFileDialog
+        Dateidialog.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Laden
+        Dateidialog.AddExtension = True
+        Dateidialog.CheckPathExists = True
+        Dateidialog.ValidateNames = True
+        Dateidialog.ShowHelp = False
+        Dateidialog.DefaultExt = "NWBL"
+        Dateidialog.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.NWBL"
+        Dateidialog.FilterIndex = 1
+        Dateidialog.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
+        If Dateidialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Beleuchtung_XML_Laden(Dateidialog.FileName, Nr)
         End If
     End Sub
 #End Region
@@ -2196,41 +2196,41 @@ Module Modul_Bauteilaktionen
     ''' Saves one cooling system to a .NWBC file.
     ''' </summary>
     Public Sub Anlage_Speichern_Klima(ByVal Nr As Single)
-        Dim Bauteilaufbau As SaveFileDialog
-        Bauteilaufbau = New SaveFileDialog
-        Bauteilaufbau.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Speichern
-        Bauteilaufbau.AddExtension = True
-        Bauteilaufbau.CheckPathExists = True
-        Bauteilaufbau.CreatePrompt = False
-        Bauteilaufbau.OverwritePrompt = True
-        Bauteilaufbau.ValidateNames = True
-        Bauteilaufbau.ShowHelp = False
-        Bauteilaufbau.DefaultExt = "NWBC"
-        Bauteilaufbau.FileName = (VB_Klima(Nr).Bezeichnung & ".NWBC").ToString
-        Bauteilaufbau.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.NWBC"
-        Bauteilaufbau.FilterIndex = 1
-        Bauteilaufbau.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
-        If Bauteilaufbau.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Klima_XML_Speichern(Bauteilaufbau.FileName, Nr)
+        Dim Dateidialog As SaveFileDialog
+        Dateidialog = New SaveFileDialog
+        Dateidialog.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Speichern
+        Dateidialog.AddExtension = True
+        Dateidialog.CheckPathExists = True
+        Dateidialog.CreatePrompt = False
+        Dateidialog.OverwritePrompt = True
+        Dateidialog.ValidateNames = True
+        Dateidialog.ShowHelp = False
+        Dateidialog.DefaultExt = "NWBC"
+        Dateidialog.FileName = (VB_Klima(Nr).Bezeichnung & ".NWBC").ToString
+        Dateidialog.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.NWBC"
+        Dateidialog.FilterIndex = 1
+        Dateidialog.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
+        If Dateidialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Klima_XML_Speichern(Dateidialog.FileName, Nr)
         End If
     End Sub
     ''' <summary>
     ''' Loads a .NWBC file into slot Nr and overwrites it without asking.
     ''' </summary>
     Public Sub Anlage_Laden_Klima(ByVal Nr As Single)
-        Dim Bauteilaufbau As OpenFileDialog
-        Bauteilaufbau = New OpenFileDialog
-        Bauteilaufbau.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Laden
-        Bauteilaufbau.AddExtension = True
-        Bauteilaufbau.CheckPathExists = True
-        Bauteilaufbau.ValidateNames = True
-        Bauteilaufbau.ShowHelp = False
-        Bauteilaufbau.DefaultExt = "NWBC"
-        Bauteilaufbau.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.NWBC"
-        Bauteilaufbau.FilterIndex = 1
-        Bauteilaufbau.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
-        If Bauteilaufbau.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Klima_XML_Laden(Bauteilaufbau.FileName, Nr)
+        Dim Dateidialog As OpenFileDialog
+        Dateidialog = New OpenFileDialog
+        Dateidialog.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Laden
+        Dateidialog.AddExtension = True
+        Dateidialog.CheckPathExists = True
+        Dateidialog.ValidateNames = True
+        Dateidialog.ShowHelp = False
+        Dateidialog.DefaultExt = "NWBC"
+        Dateidialog.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.NWBC"
+        Dateidialog.FilterIndex = 1
+        Dateidialog.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
+        If Dateidialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Klima_XML_Laden(Dateidialog.FileName, Nr)
         End If
     End Sub
 #End Region
@@ -2417,41 +2417,41 @@ Module Modul_Bauteilaktionen
     ''' Saves one ventilation system to a .WBWL file.
     ''' </summary>
     Public Sub Anlage_Speichern_Wohnungslueftung(ByVal Nr As Single)
-        Dim Bauteilaufbau As SaveFileDialog
-        Bauteilaufbau = New SaveFileDialog
-        Bauteilaufbau.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Speichern
-        Bauteilaufbau.AddExtension = True
-        Bauteilaufbau.CheckPathExists = True
-        Bauteilaufbau.CreatePrompt = False
-        Bauteilaufbau.OverwritePrompt = True
-        Bauteilaufbau.ValidateNames = True
-        Bauteilaufbau.ShowHelp = False
-        Bauteilaufbau.DefaultExt = "WBWL"
-        Bauteilaufbau.FileName = (VB_Wohnungslueftung(Nr).Bezeichnung & ".WBWL").ToString
-        Bauteilaufbau.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.WBWL"
-        Bauteilaufbau.FilterIndex = 1
-        Bauteilaufbau.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
-        If Bauteilaufbau.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Wohnungslueftung_XML_Speichern(Bauteilaufbau.FileName, Nr)
+        Dim Dateidialog As SaveFileDialog
+        Dateidialog = New SaveFileDialog
+        Dateidialog.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Speichern
+        Dateidialog.AddExtension = True
+        Dateidialog.CheckPathExists = True
+        Dateidialog.CreatePrompt = False
+        Dateidialog.OverwritePrompt = True
+        Dateidialog.ValidateNames = True
+        Dateidialog.ShowHelp = False
+        Dateidialog.DefaultExt = "WBWL"
+        Dateidialog.FileName = (VB_Wohnungslueftung(Nr).Bezeichnung & ".WBWL").ToString
+        Dateidialog.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.WBWL"
+        Dateidialog.FilterIndex = 1
+        Dateidialog.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
+        If Dateidialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Wohnungslueftung_XML_Speichern(Dateidialog.FileName, Nr)
         End If
     End Sub
     ''' <summary>
     ''' Loads a .WBWL file into slot Nr and overwrites it without asking.
     ''' </summary>
     Public Sub Anlage_Laden_Wohnungslueftung(ByVal Nr As Single)
-        Dim Bauteilaufbau As OpenFileDialog
-        Bauteilaufbau = New OpenFileDialog
-        Bauteilaufbau.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Laden
-        Bauteilaufbau.AddExtension = True
-        Bauteilaufbau.CheckPathExists = True
-        Bauteilaufbau.ValidateNames = True
-        Bauteilaufbau.ShowHelp = False
-        Bauteilaufbau.DefaultExt = "WBWL"
-        Bauteilaufbau.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.WBWL"
-        Bauteilaufbau.FilterIndex = 1
-        Bauteilaufbau.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
-        If Bauteilaufbau.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Wohnungslueftung_XML_Laden(Bauteilaufbau.FileName, Nr)
+        Dim Dateidialog As OpenFileDialog
+        Dateidialog = New OpenFileDialog
+        Dateidialog.InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Laden
+        Dateidialog.AddExtension = True
+        Dateidialog.CheckPathExists = True
+        Dateidialog.ValidateNames = True
+        Dateidialog.ShowHelp = False
+        Dateidialog.DefaultExt = "WBWL"
+        Dateidialog.Filter = MySprache(My.Settings.Meldung_Dateibezeichnung) & "|*.WBWL"
+        Dateidialog.FilterIndex = 1
+        Dateidialog.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
+        If Dateidialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Wohnungslueftung_XML_Laden(Dateidialog.FileName, Nr)
         End If
     End Sub
 #End Region

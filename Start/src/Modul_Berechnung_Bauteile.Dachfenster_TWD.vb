@@ -16,9 +16,9 @@ Partial Module Modul_Berechnung_Bauteile
 
                 ' A new calculator is created for every element, so no values carry over from the
                 ' previous roof window.
-                Dim CSV_NWB_Dachfenster As New Class_NWB_Bauteil_Dachfenster
+                Dim Berechnung As New Class_NWB_Bauteil_Dachfenster
 
-                CSV_NWB_Dachfenster.Konstante = VB_Konstante
+                Berechnung.Konstante = VB_Konstante
 
                 With VB_BT_Dachfenster(Zaehler)
 
@@ -27,7 +27,7 @@ Partial Module Modul_Berechnung_Bauteile
                     If .Bezeichnung <> "" And .Aktiv = True Then
 
 
-                        CSV_NWB_Dachfenster.Clear()
+                        Berechnung.Clear()
 
                         'Referenzfenster
                         .UWert_Referenzfenster = VB_Referenzfenster(.Referenzfenster).UWert
@@ -42,25 +42,25 @@ Partial Module Modul_Berechnung_Bauteile
 
 
                         'Allgemein
-                        CSV_NWB_Dachfenster.DLL_Energieeinsparverordnung = VB_Allgemein.Nichtwohnbau_Allgemein.Energiegesetzgebung
-                        CSV_NWB_Dachfenster.DLL_UWB = VB_Allgemein.Nichtwohnbau.Waermebrueckenfaktor_Wert
+                        Berechnung.DLL_Energieeinsparverordnung = VB_Allgemein.Nichtwohnbau_Allgemein.Energiegesetzgebung
+                        Berechnung.DLL_UWB = VB_Allgemein.Nichtwohnbau.Waermebrueckenfaktor_Wert
 
                         ' Only values 0, 1 and 3 set a target temperature here; any other value
                         ' leaves DLL_Gebaeude_Solltemperatur untouched by this code.
                         Select Case VB_Allgemein.Nichtwohnbau.Randbedingung_Berechnungsart
                             Case 0  '1-Zonen
-                                CSV_NWB_Dachfenster.DLL_Gebaeude_Solltemperatur = VB_Zonen(.Zone1).Raum_Solltemperatur
+                                Berechnung.DLL_Gebaeude_Solltemperatur = VB_Zonen(.Zone1).Raum_Solltemperatur
                             Case 1  'Einzonengebäudemodell
-                                CSV_NWB_Dachfenster.DLL_Gebaeude_Solltemperatur = VB_Einzonengebaeude.Raum_Solltemperatur
+                                Berechnung.DLL_Gebaeude_Solltemperatur = VB_Einzonengebaeude.Raum_Solltemperatur
                             Case 3  'Anbau nach DIN V 18599
-                                CSV_NWB_Dachfenster.DLL_Gebaeude_Solltemperatur = VB_Anbau.Raum_Solltemperatur
+                                Berechnung.DLL_Gebaeude_Solltemperatur = VB_Anbau.Raum_Solltemperatur
                         End Select
 
                         ' DLL_Anbau is only ever set to True here, never back to False. The fresh
                         ' calculator per element keeps one element's setting from reaching the
                         ' next.
                         If VB_Allgemein.Nichtwohnbau.Anbau_P9_A4 = True Then
-                            CSV_NWB_Dachfenster.DLL_Anbau = True
+                            Berechnung.DLL_Anbau = True
                         End If
 
 
@@ -75,13 +75,13 @@ Partial Module Modul_Berechnung_Bauteile
 
 
                         'Berechnung
-                        CSV_NWB_Dachfenster.DLL_Bauteil = VB_BT_Dachfenster(Zaehler)
+                        Berechnung.DLL_Bauteil = VB_BT_Dachfenster(Zaehler)
 
-                        CSV_NWB_Dachfenster.Berechnung()
+                        Berechnung.Berechnung()
 
                         ' The array entry is replaced by what the calculator holds after
                         ' Berechnung, so the results are stored only through this assignment.
-                        VB_BT_Dachfenster(Zaehler) = CSV_NWB_Dachfenster.DLL_Bauteil
+                        VB_BT_Dachfenster(Zaehler) = Berechnung.DLL_Bauteil
 
                     End If
 
@@ -109,16 +109,16 @@ Partial Module Modul_Berechnung_Bauteile
 
             For Zaehler = 1 To VB_Anzahl_BT_Dachfenster
 
-                Dim CSV_Dachfenster As New DLL_4108.Class_Dachfenster
+                Dim Berechnung As New DLL_4108.Class_Dachfenster
 
-                CSV_Dachfenster.Konstante = VB_Konstante
+                Berechnung.Konstante = VB_Konstante
 
                 With VB_BT_Dachfenster(Zaehler)
 
                     If .Bezeichnung <> "" And .Aktiv = True Then
 
 
-                        CSV_Dachfenster.Clear()
+                        Berechnung.Clear()
 
                         'Referenzfenster
                         .UWert_Referenzfenster = VB_Referenzfenster(.Referenzfenster).UWert
@@ -132,16 +132,16 @@ Partial Module Modul_Berechnung_Bauteile
                         End If
 
                         'Allgemein
-                        CSV_Dachfenster.DLL_Berechnungsverfahren = VB_Allgemein.Wohnbau.Berechnungsverfahren
-                        CSV_Dachfenster.DLL_GEOLage = VB_Allgemein.Wohnbau.GEOLage
-                        CSV_Dachfenster.DLL_UWB = VB_Allgemein.Wohnbau.Waermebrueckenfaktor_Wert
+                        Berechnung.DLL_Berechnungsverfahren = VB_Allgemein.Wohnbau.Berechnungsverfahren
+                        Berechnung.DLL_GEOLage = VB_Allgemein.Wohnbau.GEOLage
+                        Berechnung.DLL_UWB = VB_Allgemein.Wohnbau.Waermebrueckenfaktor_Wert
 
                         'Berechnung
-                        CSV_Dachfenster.DLL_Bauteil = VB_BT_Dachfenster(Zaehler)
+                        Berechnung.DLL_Bauteil = VB_BT_Dachfenster(Zaehler)
 
-                        CSV_Dachfenster.Berechnung()
+                        Berechnung.Berechnung()
 
-                        VB_BT_Dachfenster(Zaehler) = CSV_Dachfenster.DLL_Bauteil
+                        VB_BT_Dachfenster(Zaehler) = Berechnung.DLL_Bauteil
 
                     End If
 
@@ -166,16 +166,16 @@ Partial Module Modul_Berechnung_Bauteile
 
             For Zaehler = 1 To VB_Anzahl_BT_Dachfenster
 
-                Dim CSV_WB_Dachfenster As New DLL_18599.Class_WB_Bauteil_Dachfenster
+                Dim Berechnung As New DLL_18599.Class_WB_Bauteil_Dachfenster
 
-                CSV_WB_Dachfenster.Konstante = VB_Konstante
+                Berechnung.Konstante = VB_Konstante
 
                 With VB_BT_Dachfenster(Zaehler)
 
                     If .Bezeichnung <> "" And .Aktiv = True Then
 
 
-                        CSV_WB_Dachfenster.Clear()
+                        Berechnung.Clear()
 
                         'Referenzfenster
                         .UWert_Referenzfenster = VB_Referenzfenster(.Referenzfenster).UWert
@@ -190,15 +190,15 @@ Partial Module Modul_Berechnung_Bauteile
 
 
                         'Allgemein
-                        CSV_WB_Dachfenster.DLL_Energieeinsparverordnung = CInt(VB_Allgemein.Wohnbau_Allgemein.Energiegesetz)
-                        CSV_WB_Dachfenster.DLL_UWB = VB_Allgemein.Wohnbau_18599.Waermebrueckenfaktor_Wert
+                        Berechnung.DLL_Energieeinsparverordnung = CInt(VB_Allgemein.Wohnbau_Allgemein.Energiegesetz)
+                        Berechnung.DLL_UWB = VB_Allgemein.Wohnbau_18599.Waermebrueckenfaktor_Wert
 
                         'Berechnung
-                        CSV_WB_Dachfenster.DLL_Bauteil = VB_BT_Dachfenster(Zaehler)
+                        Berechnung.DLL_Bauteil = VB_BT_Dachfenster(Zaehler)
 
-                        CSV_WB_Dachfenster.Berechnung()
+                        Berechnung.Berechnung()
 
-                        VB_BT_Dachfenster(Zaehler) = CSV_WB_Dachfenster.DLL_Bauteil
+                        VB_BT_Dachfenster(Zaehler) = Berechnung.DLL_Bauteil
 
                     End If
 
@@ -381,18 +381,18 @@ Partial Module Modul_Berechnung_Bauteile
 
                     If .Bezeichnung <> "" And .Aktiv = True Then
 
-                        Dim CSV_TWD As New DLL_4108.Class_TWD
+                        Dim Berechnung As New DLL_4108.Class_TWD
 
-                        CSV_TWD.Konstante = VB_Konstante
-                        CSV_TWD.Clear()
+                        Berechnung.Konstante = VB_Konstante
+                        Berechnung.Clear()
 
-                        CSV_TWD.DLL_UWB = VB_Allgemein.Wohnbau.Waermebrueckenfaktor_Wert
+                        Berechnung.DLL_UWB = VB_Allgemein.Wohnbau.Waermebrueckenfaktor_Wert
 
-                        CSV_TWD.DLL_TWD = VB_BT_TWD(Zaehler)
+                        Berechnung.DLL_TWD = VB_BT_TWD(Zaehler)
 
-                        CSV_TWD.Berechnung()
+                        Berechnung.Berechnung()
 
-                        VB_BT_TWD(Zaehler) = CSV_TWD.DLL_TWD
+                        VB_BT_TWD(Zaehler) = Berechnung.DLL_TWD
 
                     End If
                 End With

@@ -357,7 +357,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
     ''' </summary>
     Public Sub Berechnen_NWB_18599_2_2014_Einzonengebaeude()
 
-        Dim i, j, x As Single
+        Dim j, x As Single
 
         ' One instance covers the whole building. The zone number is passed as 0, since no zone
         ' index applies.

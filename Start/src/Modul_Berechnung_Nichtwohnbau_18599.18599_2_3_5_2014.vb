@@ -14,7 +14,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
     ''' </summary>
     Public Sub Berechnen_NWB_18599_2_2014_Einzonengebaeude_Referenzgebaeude()
 
-        Dim Bauteile_Zaehler, Zaehler, Anzahl_Durchlauf As Single
+        Dim Zaehler, Anzahl_Durchlauf As Single
         Dim Class_18599_2_2014 As New DLL_18599.Class_18599_2_2014
 
         Class_18599_2_2014.Konstante = VB_Konstante
@@ -173,7 +173,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
     ''' </summary>
     Public Sub Berechnen_NWB_18599_3_2014()
 
-        Dim Zone, Gruppe As Single
+        Dim Zone As Single
 
         For Zone = 1 To VB_Anzahl_Zonen
 

@@ -14,8 +14,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
 
         ' The counters are Single and are used as array indices through the implicit conversion
         ' allowed by Option Strict Off. Whole numbers up to 16,777,216 are exact in Single.
-        Dim i, j, k, z, z_a, l, m, n As Single
-        Dim h As Single
+        Dim i, j, k, z, z_a As Single
 
         Dim Class_18599_2 As New DLL_18599.Class_18599_2_2018
 
@@ -176,7 +175,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
     Public Sub Berechnen_NWB_18599_2_2018_Anbau()
         ' l counts opaque components, l_Zaehler counts windows and roof windows, and m counts
         ' floor slabs. Each starts at 0 and fills its own array.
-        Dim e, j, k, l_Zaehler, h, h_a, z_a, z, i, m, n As Single
+        Dim e, k, l_Zaehler, m As Single
         Dim l As Single
 
         Dim Class_18599_2 As New DLL_18599.Class_18599_2_2018

@@ -8,8 +8,8 @@ Module Modul_Berechnung_Sommerlicher_Waermeschutz
     Public Sub Sommerliche_Waermeschutz_Berechnen(ByVal EnEV As Integer)
         Dim i, ii As Single
         Dim Verglasungsanteil As Single
-        Dim Flaeche As Single
-        Dim Nord_Fensterflaeche_Gesamt, Nord_Fensterflaeche_Geneigt_Gesamt, Fensterflaeche_Gesamt, Fensterflaeche_Geneigt_Gesamt As Single
+        Dim Speicherfaehigkeit_pro_m2 As Single
+        Dim Nord_Fensterflaeche_Gesamt, Fensterflaeche_Gesamt, Fensterflaeche_Geneigt_Gesamt As Single
 
         If VB_Sommerlicher_Waermeschutz.Aktiv Then
             ' 2007 and 2009 share one branch, and so do 2012 and 2014. Any other value matches no
@@ -165,14 +165,14 @@ Module Modul_Berechnung_Sommerlicher_Waermeschutz
                                         Next
                                         'Qualität der Baukonstruktion
                                         If .Grundflaeche > 0 Then
-                                            Flaeche = .Gesamtspeicherfaehigkeit_Cwirk / .Grundflaeche
+                                            Speicherfaehigkeit_pro_m2 = .Gesamtspeicherfaehigkeit_Cwirk / .Grundflaeche
                                         End If
-                                        ' Flaeche is the effective heat storage per m² of floor.
-                                        ' For example, one 40 m² part with Cwirk 60 on a 20 m²
-                                        ' floor gives 2400 / 20 = 120, which is medium
+                                        ' Speicherfaehigkeit_pro_m2 is the effective heat storage
+                                        ' per m² of floor. For example, one 40 m² part with Cwirk
+                                        ' 60 on a 20 m² floor gives 2400 / 20 = 120, which is medium
                                         ' construction. Exactly 50 and exactly 130 both count as
                                         ' medium. Only values above 130 are heavy.
-                                        Select Case Flaeche
+                                        Select Case Speicherfaehigkeit_pro_m2
                                             Case Is < 50
                                                 .Auswertung_Bauart = "LEICHTE BAUART"
                                                 .Kennwert_Bauart_Text = "leichte Bauart"
@@ -237,26 +237,26 @@ Module Modul_Berechnung_Sommerlicher_Waermeschutz
                                 End If
 
                                 'Neigung der Fenster
-                                Fensterflaeche_Gesamt = 0
+                                Fensterflaeche_Geneigt_Gesamt = 0
                                 For ii = 0 To VB_Anzahl_Sommerlicher_Waermeschutz_Fenster
                                     ' Windows tilted below 60 count as tilted. The orientation
                                     ' loop below takes only windows at 60 or more, so no window
                                     ' falls into both sums.
                                     If .Fenster(ii).Aktiv And .Fenster(ii).Neigung < 60 Then
-                                        Fensterflaeche_Gesamt += .Fenster(ii).Flaeche
+                                        Fensterflaeche_Geneigt_Gesamt += .Fenster(ii).Flaeche
                                     End If
                                 Next
 
                                 ' After this division the value is tilted window area per m² of
                                 ' floor.
                                 If .Grundflaeche > 0 Then
-                                    Fensterflaeche_Gesamt = Fensterflaeche_Gesamt / .Grundflaeche
+                                    Fensterflaeche_Geneigt_Gesamt = Fensterflaeche_Geneigt_Gesamt / .Grundflaeche
                                 End If
 
                                 ' In this edition, tilt reduces the limit by 0.12 times the tilted
                                 ' window area per m² of floor. For example, 2 m² tilted on a 20 m²
                                 ' floor gives -0.12 × 0.1 = -0.012.
-                                .Kennwert_Neigung_Wert = (-0.12) * Fensterflaeche_Gesamt
+                                .Kennwert_Neigung_Wert = (-0.12) * Fensterflaeche_Geneigt_Gesamt
 
                                 'Himmelsrichtung der Fenster
                                 Nord_Fensterflaeche_Gesamt = 0
@@ -271,21 +271,21 @@ Module Modul_Berechnung_Sommerlicher_Waermeschutz
                                     End If
                                 Next
 
-                                Nord_Fensterflaeche_Geneigt_Gesamt = 0
+                                Fensterflaeche_Gesamt = 0
                                 ' Total active area of windows 0 to 4, used as the denominator for
                                 ' the north share. If it is 0, the north area stays unscaled.
-                                If .Fenster(0).Aktiv Then Nord_Fensterflaeche_Geneigt_Gesamt += .Fenster(0).Flaeche
-                                If .Fenster(1).Aktiv Then Nord_Fensterflaeche_Geneigt_Gesamt += .Fenster(1).Flaeche
-                                If .Fenster(2).Aktiv Then Nord_Fensterflaeche_Geneigt_Gesamt += .Fenster(2).Flaeche
-                                If .Fenster(3).Aktiv Then Nord_Fensterflaeche_Geneigt_Gesamt += .Fenster(3).Flaeche
-                                If .Fenster(4).Aktiv Then Nord_Fensterflaeche_Geneigt_Gesamt += .Fenster(4).Flaeche
+                                If .Fenster(0).Aktiv Then Fensterflaeche_Gesamt += .Fenster(0).Flaeche
+                                If .Fenster(1).Aktiv Then Fensterflaeche_Gesamt += .Fenster(1).Flaeche
+                                If .Fenster(2).Aktiv Then Fensterflaeche_Gesamt += .Fenster(2).Flaeche
+                                If .Fenster(3).Aktiv Then Fensterflaeche_Gesamt += .Fenster(3).Flaeche
+                                If .Fenster(4).Aktiv Then Fensterflaeche_Gesamt += .Fenster(4).Flaeche
 
-                                If Nord_Fensterflaeche_Geneigt_Gesamt > 0 Then
+                                If Fensterflaeche_Gesamt > 0 Then
                                     ' After this division the value is the north share of the
                                     ' window area of windows 0 to 4, not a number of m². For
                                     ' example, 2 m² north out of 5 m² gives 0.4, and 0.1 × 0.4 =
                                     ' 0.04.
-                                    Nord_Fensterflaeche_Gesamt = Nord_Fensterflaeche_Gesamt / Nord_Fensterflaeche_Geneigt_Gesamt
+                                    Nord_Fensterflaeche_Gesamt = Nord_Fensterflaeche_Gesamt / Fensterflaeche_Gesamt
                                 End If
                                 .Kennwert_Orientierung_Wert = 0.1 * Nord_Fensterflaeche_Gesamt
 

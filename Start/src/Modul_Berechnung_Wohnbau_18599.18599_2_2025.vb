@@ -196,20 +196,20 @@ Partial Module Modul_Berechnung_Wohnbau_18599
                     ' and dwelling ventilation.
                     Q_tot_h_g_8(Durchlauf) = VB_Warmwasser_Wohnbau_18599.Q_w_p.Jahr + VB_Warmwasser_Wohnbau_18599.Q_w_p_aux.Jahr + VB_Heizung_Wohnbau_18599.Q_h_p.Jahr + VB_Heizung_Wohnbau_18599.Q_h_p_aux.Jahr + VB_Wohnungslueftung_Wohnbau_18599.Q_v_p.Jahr + VB_Wohnungslueftung_Wohnbau_18599.Q_v_p_aux.Jahr
 
-                    Dim xy As Single
+                    Dim Abweichung As Single
                     ' Relative change against the previous stored total. For example, 10500 after
                     ' 10400 gives 0.0096, which is inside the 1 % band and ends the loop.
-                    xy = (Q_tot_h_g_8(Durchlauf) / Q_tot_h_g_8(Durchlauf - 1)) - 1
+                    Abweichung = (Q_tot_h_g_8(Durchlauf) / Q_tot_h_g_8(Durchlauf - 1)) - 1
 
                     ' This overwrites the 0 set earlier in the same pass. After the loop,
                     ' Anzahl_Iteration and Abweichung describe the last checked pass.
                     VB_Allgemein.Anzahl_Iteration = Durchlauf
-                    VB_Allgemein.Abweichung = xy
+                    VB_Allgemein.Abweichung = Abweichung
 
                     ' The band is ±1 % and includes its edges, so exactly 0.01 stops the loop. A
                     ' zero previous total makes the quotient infinite and the loop continues. If
                     ' both totals are zero the result is NaN, both tests fail and the loop ends.
-                    If xy > 0.01 Or xy < -0.01 Then 'Explizit, wird so in der Original 18599 gemacht
+                    If Abweichung > 0.01 Or Abweichung < -0.01 Then 'Explizit, wird so in der Original 18599 gemacht
                     Else
                         Exit For
                     End If
@@ -456,12 +456,12 @@ Partial Module Modul_Berechnung_Wohnbau_18599
                 If Durchlauf > 5 Then
                     Q_tot_h_g_8(Durchlauf) = VB_Warmwasser_Wohnbau_18599.Q_w_p.Jahr + VB_Warmwasser_Wohnbau_18599.Q_w_p_aux.Jahr + VB_Heizung_Wohnbau_18599.Q_h_p.Jahr + VB_Heizung_Wohnbau_18599.Q_h_p_aux.Jahr + VB_Wohnungslueftung_Wohnbau_18599.Q_v_p.Jahr + VB_Wohnungslueftung_Wohnbau_18599.Q_v_p_aux.Jahr
 
-                    Dim xy As Single
-                    xy = (Q_tot_h_g_8(Durchlauf) / Q_tot_h_g_8(Durchlauf - 1)) - 1
+                    Dim Abweichung As Single
+                    Abweichung = (Q_tot_h_g_8(Durchlauf) / Q_tot_h_g_8(Durchlauf - 1)) - 1
 
                     ' Same ±1 % band as the planned building, but the pass count and the deviation
                     ' are not recorded here.
-                    If xy > 0.01 Or xy < -0.01 Then 'Explizit, wird so in der Original 18599 gemacht
+                    If Abweichung > 0.01 Or Abweichung < -0.01 Then 'Explizit, wird so in der Original 18599 gemacht
                     Else
                         Exit For
                     End If

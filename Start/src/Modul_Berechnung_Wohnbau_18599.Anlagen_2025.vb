@@ -62,7 +62,7 @@ Partial Module Modul_Berechnung_Wohnbau_18599
       .Berechnung(2)
 
       ' Übergabe der Ergebniswerte
-      VB_Zonen_Eingaben_Heizung(1, 0) = .DLL_Zone.Heizung(CLng(0))
+      VB_Zonen_Eingaben_Heizung(1, 0) = .DLL_Zone.Heizung(0)
       VB_Zonen_Ergebnisse_Heizung(1, 0) = .DLL_Zone_Ergebnisse
       ' The zone is written back so later calculations read it as it stands after both runs.
       VB_Wohnbau_18599 = .DLL_Zone
@@ -118,7 +118,7 @@ Partial Module Modul_Berechnung_Wohnbau_18599
       .Berechnung(2)
 
       ' Übergabe der Ergebniswerte
-      VB_Zonen_Referenzgebaeude_Eingaben_Heizung(1, 0) = .DLL_Zone.Heizung(CLng(0))
+      VB_Zonen_Referenzgebaeude_Eingaben_Heizung(1, 0) = .DLL_Zone.Heizung(0)
       VB_Zonen_Referenzgebaeude_Ergebnisse_Heizung(1, 0) = .DLL_Zone_Ergebnisse
       VB_Wohnbau_18599_Referenzgebaeude = .DLL_Zone
 
@@ -279,7 +279,7 @@ Partial Module Modul_Berechnung_Wohnbau_18599
       .Berechnung(2)
 
       ' Übergabe der Ergebniswerte
-      VB_Zonen_Eingaben_Warmwasser(1, 0) = .DLL_Zone.Warmwasser(CLng(0))
+      VB_Zonen_Eingaben_Warmwasser(1, 0) = .DLL_Zone.Warmwasser(0)
       VB_Zonen_Ergebnisse_Warmwasser(1, 0) = .DLL_Zone_Ergebnisse
       VB_Wohnbau_18599 = .DLL_Zone
 
@@ -323,7 +323,7 @@ Partial Module Modul_Berechnung_Wohnbau_18599
       .Berechnung(2)
 
       ' Übergabe der Ergebniswerte
-      VB_Zonen_Referenzgebaeude_Eingaben_Warmwasser(1, 0) = .DLL_Zone.Warmwasser(CLng(0))
+      VB_Zonen_Referenzgebaeude_Eingaben_Warmwasser(1, 0) = .DLL_Zone.Warmwasser(0)
       VB_Zonen_Referenzgebaeude_Ergebnisse_Warmwasser(1, 0) = .DLL_Zone_Ergebnisse
       VB_Wohnbau_18599_Referenzgebaeude = .DLL_Zone
 

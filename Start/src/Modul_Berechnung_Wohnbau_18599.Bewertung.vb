@@ -14,8 +14,8 @@ Partial Module Modul_Berechnung_Wohnbau_18599
     Sub Berechnen_WB_18599_Bewertung()
         ' The loop counters are Single. When used as array indexes they are converted to Integer
         ' under Option Strict Off, and whole-number steps from 0 keep them exact.
-        Dim AW_Z_Hinzu As Single
-        Dim Wb_Z_Hinzu As Single
+        Dim i_EE2024_Erzeuger As Single
+        Dim i_EE2024_Energietraeger As Single
         ' Starts at 1 so a law value not listed in the Faktor Select keeps the full reference
         ' demand as the limit.
         Dim Faktor As Single = 1
@@ -1153,23 +1153,23 @@ Partial Module Modul_Berechnung_Wohnbau_18599
 
             ' Writes an explicit 0 into every cell of the freshly sized arrays. The copy branch
             ' below overwrites all of them again when it runs.
-            For AW_Z_Hinzu = 0 To VB_Anzahl_EE2024_Erzeuger
-                For Wb_Z_Hinzu = 0 To VB_Anzahl_EE2024_Energietraeger
-                    .Bewertung.EE2024.EE2024_Q_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = 0
-                    .Bewertung.EE2024.EE2024_Q_w_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = 0
-                    .Bewertung.EE2024.EE2024_Q_h_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = 0
+            For i_EE2024_Erzeuger = 0 To VB_Anzahl_EE2024_Erzeuger
+                For i_EE2024_Energietraeger = 0 To VB_Anzahl_EE2024_Energietraeger
+                    .Bewertung.EE2024.EE2024_Q_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0
+                    .Bewertung.EE2024.EE2024_Q_w_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0
+                    .Bewertung.EE2024.EE2024_Q_h_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0
                     'Solarthermie
-                    .Bewertung.EE2024.EE2024_Anteil_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = 0
-                    .Bewertung.EE2024.EE2024_Anteil_w_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = 0
-                    .Bewertung.EE2024.EE2024_Anteil_h_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = 0
-                    .Bewertung.EE2024.EE2024_Q_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = 0
-                    .Bewertung.EE2024.EE2024_Q_w_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = 0
-                    .Bewertung.EE2024.EE2024_Q_h_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = 0
-                    .Bewertung.EE2024.EE2024_Anteil_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = 0
-                    .Bewertung.EE2024.EE2024_Anteil_w_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = 0
-                    .Bewertung.EE2024.EE2024_Anteil_h_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = 0
-                Next Wb_Z_Hinzu
-            Next AW_Z_Hinzu
+                    .Bewertung.EE2024.EE2024_Anteil_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0
+                    .Bewertung.EE2024.EE2024_Anteil_w_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0
+                    .Bewertung.EE2024.EE2024_Anteil_h_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0
+                    .Bewertung.EE2024.EE2024_Q_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0
+                    .Bewertung.EE2024.EE2024_Q_w_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0
+                    .Bewertung.EE2024.EE2024_Q_h_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0
+                    .Bewertung.EE2024.EE2024_Anteil_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0
+                    .Bewertung.EE2024.EE2024_Anteil_w_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0
+                    .Bewertung.EE2024.EE2024_Anteil_h_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0
+                Next i_EE2024_Energietraeger
+            Next i_EE2024_Erzeuger
 
             ' The renewable-heat breakdown is copied only for law 14 with code 11 and for law 12
             ' with codes 9 to 11. Any other combination keeps the zeros set above.
@@ -1215,23 +1215,23 @@ Partial Module Modul_Berechnung_Wohnbau_18599
                             ' Copies per generator and energy carrier. In the h arrays the cooling
                             ' value is added to the heating value here too. The share arrays are
                             ' copied as they are, without adding cooling.
-                            For AW_Z_Hinzu = 0 To VB_Anzahl_EE2024_Erzeuger
-                                For Wb_Z_Hinzu = 0 To VB_Anzahl_EE2024_Energietraeger
-                                    .Bewertung.EE2024.EE2024_Q_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Q_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                    .Bewertung.EE2024.EE2024_Q_w_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Q_w_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                    .Bewertung.EE2024.EE2024_Q_h_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Q_h_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) + .Wohnbau_18599.EE2024_Q_c_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
+                            For i_EE2024_Erzeuger = 0 To VB_Anzahl_EE2024_Erzeuger
+                                For i_EE2024_Energietraeger = 0 To VB_Anzahl_EE2024_Energietraeger
+                                    .Bewertung.EE2024.EE2024_Q_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Q_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                    .Bewertung.EE2024.EE2024_Q_w_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Q_w_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                    .Bewertung.EE2024.EE2024_Q_h_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Q_h_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) + .Wohnbau_18599.EE2024_Q_c_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                     'Solarthermie
-                                    .Bewertung.EE2024.EE2024_Anteil_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Anteil_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                    .Bewertung.EE2024.EE2024_Anteil_w_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Anteil_w_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                    .Bewertung.EE2024.EE2024_Anteil_h_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Anteil_h_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                    .Bewertung.EE2024.EE2024_Q_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Q_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                    .Bewertung.EE2024.EE2024_Q_w_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Q_w_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                    .Bewertung.EE2024.EE2024_Q_h_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Q_h_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) + .Wohnbau_18599.EE2024_Q_c_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                    .Bewertung.EE2024.EE2024_Anteil_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Anteil_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                    .Bewertung.EE2024.EE2024_Anteil_w_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Anteil_w_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                    .Bewertung.EE2024.EE2024_Anteil_h_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Anteil_h_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                Next Wb_Z_Hinzu
-                            Next AW_Z_Hinzu
+                                    .Bewertung.EE2024.EE2024_Anteil_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Anteil_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                    .Bewertung.EE2024.EE2024_Anteil_w_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Anteil_w_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                    .Bewertung.EE2024.EE2024_Anteil_h_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Anteil_h_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                    .Bewertung.EE2024.EE2024_Q_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Q_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                    .Bewertung.EE2024.EE2024_Q_w_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Q_w_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                    .Bewertung.EE2024.EE2024_Q_h_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Q_h_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) + .Wohnbau_18599.EE2024_Q_c_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                    .Bewertung.EE2024.EE2024_Anteil_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Anteil_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                    .Bewertung.EE2024.EE2024_Anteil_w_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Anteil_w_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                    .Bewertung.EE2024.EE2024_Anteil_h_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Anteil_h_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                Next i_EE2024_Energietraeger
+                            Next i_EE2024_Erzeuger
 
                             ' The shares are computed only when total output is positive;
                             ' otherwise they stay at the zeros set above. Worked number: solar
@@ -1283,13 +1283,13 @@ Partial Module Modul_Berechnung_Wohnbau_18599
                             ' both fuer_Heizung and fuer_Warmwasser are false, no rows are
                             ' written.
                             If .ErneuerbareEnergien_ab_2024.fuer_Heizung = True And .ErneuerbareEnergien_ab_2024.fuer_Warmwasser = True Then
-                                For AW_Z_Hinzu = 0 To VB_Anzahl_EE2024_Erzeuger
-                                    For Wb_Z_Hinzu = 0 To VB_Anzahl_EE2024_Energietraeger
+                                For i_EE2024_Erzeuger = 0 To VB_Anzahl_EE2024_Erzeuger
+                                    For i_EE2024_Energietraeger = 0 To VB_Anzahl_EE2024_Energietraeger
                                         ' The Then branch is left empty on purpose. Only cells
                                         ' with non-zero output produce a row, so generator and
                                         ' energy-carrier combinations that are not present never
                                         ' appear in the report.
-                                        If .Bewertung.EE2024.EE2024_Q_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = 0 Then
+                                        If .Bewertung.EE2024.EE2024_Q_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0 Then
                                         Else
                                             ' The first index picks the generator name from
                                             ' VB_Konstante.EE2024_Erzeuger, and the second picks
@@ -1297,102 +1297,102 @@ Partial Module Modul_Berechnung_Wohnbau_18599
                                             ' VB_Konstante.EE2024_Energietraeger. Both lookup
                                             ' arrays need entries up to the same upper bounds as
                                             ' the loops.
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(AW_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(i_EE2024_Erzeuger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             ' Each listed system counts as 100 percent of its own
                                             ' obligation share. Its overall share equals its
                                             ' coverage share, so all three figures repeat the same
                                             ' Anteil value.
                                             .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Anlage = 100
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             WGRZ = WGRZ + 1
                                         End If
-                                    Next Wb_Z_Hinzu
-                                Next AW_Z_Hinzu
+                                    Next i_EE2024_Energietraeger
+                                Next i_EE2024_Erzeuger
                                 ' Solar thermal gets rows of its own after all heat generators. A
                                 ' cell can therefore appear twice if it has both generator and
                                 ' solar output.
-                                For AW_Z_Hinzu = 0 To VB_Anzahl_EE2024_Erzeuger
-                                    For Wb_Z_Hinzu = 0 To VB_Anzahl_EE2024_Energietraeger
-                                        If .Bewertung.EE2024.EE2024_Q_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = 0 Then
+                                For i_EE2024_Erzeuger = 0 To VB_Anzahl_EE2024_Erzeuger
+                                    For i_EE2024_Energietraeger = 0 To VB_Anzahl_EE2024_Energietraeger
+                                        If .Bewertung.EE2024.EE2024_Q_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0 Then
                                         Else
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(AW_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(i_EE2024_Erzeuger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Anlage = 100
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             WGRZ = WGRZ + 1
                                         End If
-                                    Next Wb_Z_Hinzu
-                                Next AW_Z_Hinzu
+                                    Next i_EE2024_Energietraeger
+                                Next i_EE2024_Erzeuger
                             End If
                             ' Heating only: rows are selected by the h output and filled from the
                             ' h shares. Because of the cooling addition above, this includes
                             ' cooling output.
                             If .ErneuerbareEnergien_ab_2024.fuer_Heizung = True And .ErneuerbareEnergien_ab_2024.fuer_Warmwasser = False Then
-                                For AW_Z_Hinzu = 0 To VB_Anzahl_EE2024_Erzeuger
-                                    For Wb_Z_Hinzu = 0 To VB_Anzahl_EE2024_Energietraeger
-                                        If .Bewertung.EE2024.EE2024_Q_h_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = 0 Then
+                                For i_EE2024_Erzeuger = 0 To VB_Anzahl_EE2024_Erzeuger
+                                    For i_EE2024_Energietraeger = 0 To VB_Anzahl_EE2024_Energietraeger
+                                        If .Bewertung.EE2024.EE2024_Q_h_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0 Then
                                         Else
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(AW_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_h_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(i_EE2024_Erzeuger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_h_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Anlage = 100
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_h_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_h_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_h_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_h_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             WGRZ = WGRZ + 1
                                         End If
-                                    Next Wb_Z_Hinzu
-                                Next AW_Z_Hinzu
-                                For AW_Z_Hinzu = 0 To VB_Anzahl_EE2024_Erzeuger
-                                    For Wb_Z_Hinzu = 0 To VB_Anzahl_EE2024_Energietraeger
-                                        If .Bewertung.EE2024.EE2024_Q_h_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = 0 Then
+                                    Next i_EE2024_Energietraeger
+                                Next i_EE2024_Erzeuger
+                                For i_EE2024_Erzeuger = 0 To VB_Anzahl_EE2024_Erzeuger
+                                    For i_EE2024_Energietraeger = 0 To VB_Anzahl_EE2024_Energietraeger
+                                        If .Bewertung.EE2024.EE2024_Q_h_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0 Then
                                         Else
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(AW_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_h_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(i_EE2024_Erzeuger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_h_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Anlage = 100
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_h_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_h_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_h_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_h_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             WGRZ = WGRZ + 1
                                         End If
-                                    Next Wb_Z_Hinzu
-                                Next AW_Z_Hinzu
+                                    Next i_EE2024_Energietraeger
+                                Next i_EE2024_Erzeuger
                             End If
                             ' Hot water only: rows are selected by the w output and filled from
                             ' the w shares.
                             If .ErneuerbareEnergien_ab_2024.fuer_Heizung = False And .ErneuerbareEnergien_ab_2024.fuer_Warmwasser = True Then
-                                For AW_Z_Hinzu = 0 To VB_Anzahl_EE2024_Erzeuger
-                                    For Wb_Z_Hinzu = 0 To VB_Anzahl_EE2024_Energietraeger
-                                        If .Bewertung.EE2024.EE2024_Q_w_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = 0 Then
+                                For i_EE2024_Erzeuger = 0 To VB_Anzahl_EE2024_Erzeuger
+                                    For i_EE2024_Energietraeger = 0 To VB_Anzahl_EE2024_Energietraeger
+                                        If .Bewertung.EE2024.EE2024_Q_w_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0 Then
                                         Else
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(AW_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_w_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(i_EE2024_Erzeuger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_w_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Anlage = 100
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_w_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_w_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_w_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_w_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             WGRZ = WGRZ + 1
                                         End If
-                                    Next Wb_Z_Hinzu
-                                Next AW_Z_Hinzu
-                                For AW_Z_Hinzu = 0 To VB_Anzahl_EE2024_Erzeuger
-                                    For Wb_Z_Hinzu = 0 To VB_Anzahl_EE2024_Energietraeger
-                                        If .Bewertung.EE2024.EE2024_Q_w_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = 0 Then
+                                    Next i_EE2024_Energietraeger
+                                Next i_EE2024_Erzeuger
+                                For i_EE2024_Erzeuger = 0 To VB_Anzahl_EE2024_Erzeuger
+                                    For i_EE2024_Energietraeger = 0 To VB_Anzahl_EE2024_Energietraeger
+                                        If .Bewertung.EE2024.EE2024_Q_w_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0 Then
                                         Else
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(AW_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_w_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(i_EE2024_Erzeuger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_w_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Anlage = 100
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_w_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_w_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_w_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_w_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             WGRZ = WGRZ + 1
                                         End If
-                                    Next Wb_Z_Hinzu
-                                Next AW_Z_Hinzu
+                                    Next i_EE2024_Energietraeger
+                                Next i_EE2024_Erzeuger
                             End If
                     End Select
 
@@ -1436,23 +1436,23 @@ Partial Module Modul_Berechnung_Wohnbau_18599
 
                             ' Same copy as under law 14: each h cell adds the cooling value, and
                             ' the share arrays are copied unchanged.
-                            For AW_Z_Hinzu = 0 To VB_Anzahl_EE2024_Erzeuger
-                                For Wb_Z_Hinzu = 0 To VB_Anzahl_EE2024_Energietraeger
-                                    .Bewertung.EE2024.EE2024_Q_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Q_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                    .Bewertung.EE2024.EE2024_Q_w_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Q_w_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                    .Bewertung.EE2024.EE2024_Q_h_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Q_h_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) + .Wohnbau_18599.EE2024_Q_c_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
+                            For i_EE2024_Erzeuger = 0 To VB_Anzahl_EE2024_Erzeuger
+                                For i_EE2024_Energietraeger = 0 To VB_Anzahl_EE2024_Energietraeger
+                                    .Bewertung.EE2024.EE2024_Q_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Q_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                    .Bewertung.EE2024.EE2024_Q_w_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Q_w_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                    .Bewertung.EE2024.EE2024_Q_h_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Q_h_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) + .Wohnbau_18599.EE2024_Q_c_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                     'Solarthermie
-                                    .Bewertung.EE2024.EE2024_Anteil_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Anteil_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                    .Bewertung.EE2024.EE2024_Anteil_w_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Anteil_w_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                    .Bewertung.EE2024.EE2024_Anteil_h_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Anteil_h_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                    .Bewertung.EE2024.EE2024_Q_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Q_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                    .Bewertung.EE2024.EE2024_Q_w_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Q_w_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                    .Bewertung.EE2024.EE2024_Q_h_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Q_h_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) + .Wohnbau_18599.EE2024_Q_c_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                    .Bewertung.EE2024.EE2024_Anteil_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Anteil_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                    .Bewertung.EE2024.EE2024_Anteil_w_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Anteil_w_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                    .Bewertung.EE2024.EE2024_Anteil_h_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = .Wohnbau_18599.EE2024_Anteil_h_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                Next Wb_Z_Hinzu
-                            Next AW_Z_Hinzu
+                                    .Bewertung.EE2024.EE2024_Anteil_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Anteil_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                    .Bewertung.EE2024.EE2024_Anteil_w_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Anteil_w_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                    .Bewertung.EE2024.EE2024_Anteil_h_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Anteil_h_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                    .Bewertung.EE2024.EE2024_Q_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Q_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                    .Bewertung.EE2024.EE2024_Q_w_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Q_w_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                    .Bewertung.EE2024.EE2024_Q_h_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Q_h_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) + .Wohnbau_18599.EE2024_Q_c_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                    .Bewertung.EE2024.EE2024_Anteil_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Anteil_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                    .Bewertung.EE2024.EE2024_Anteil_w_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Anteil_w_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                    .Bewertung.EE2024.EE2024_Anteil_h_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = .Wohnbau_18599.EE2024_Anteil_h_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                Next i_EE2024_Energietraeger
+                            Next i_EE2024_Erzeuger
 
                             ' Percentages are only computed when total output is positive, as
                             ' under law 14. Each group divides by its own total.
@@ -1496,96 +1496,96 @@ Partial Module Modul_Berechnung_Wohnbau_18599
                             ' solar-thermal rows, one per non-zero cell, filtered by the heating
                             ' and hot-water flags.
                             If .ErneuerbareEnergien_ab_2024.fuer_Heizung = True And .ErneuerbareEnergien_ab_2024.fuer_Warmwasser = True Then
-                                For AW_Z_Hinzu = 0 To VB_Anzahl_EE2024_Erzeuger
-                                    For Wb_Z_Hinzu = 0 To VB_Anzahl_EE2024_Energietraeger
-                                        If .Bewertung.EE2024.EE2024_Q_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = 0 Then
+                                For i_EE2024_Erzeuger = 0 To VB_Anzahl_EE2024_Erzeuger
+                                    For i_EE2024_Energietraeger = 0 To VB_Anzahl_EE2024_Energietraeger
+                                        If .Bewertung.EE2024.EE2024_Q_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0 Then
                                         Else
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(AW_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(i_EE2024_Erzeuger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Anlage = 100
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             WGRZ = WGRZ + 1
                                         End If
-                                    Next Wb_Z_Hinzu
-                                Next AW_Z_Hinzu
-                                For AW_Z_Hinzu = 0 To VB_Anzahl_EE2024_Erzeuger
-                                    For Wb_Z_Hinzu = 0 To VB_Anzahl_EE2024_Energietraeger
-                                        If .Bewertung.EE2024.EE2024_Q_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = 0 Then
+                                    Next i_EE2024_Energietraeger
+                                Next i_EE2024_Erzeuger
+                                For i_EE2024_Erzeuger = 0 To VB_Anzahl_EE2024_Erzeuger
+                                    For i_EE2024_Energietraeger = 0 To VB_Anzahl_EE2024_Energietraeger
+                                        If .Bewertung.EE2024.EE2024_Q_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0 Then
                                         Else
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(AW_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(i_EE2024_Erzeuger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Anlage = 100
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             WGRZ = WGRZ + 1
                                         End If
-                                    Next Wb_Z_Hinzu
-                                Next AW_Z_Hinzu
+                                    Next i_EE2024_Energietraeger
+                                Next i_EE2024_Erzeuger
                             End If
                             ' Heating only, selected by the h values that include cooling.
                             If .ErneuerbareEnergien_ab_2024.fuer_Heizung = True And .ErneuerbareEnergien_ab_2024.fuer_Warmwasser = False Then
-                                For AW_Z_Hinzu = 0 To VB_Anzahl_EE2024_Erzeuger
-                                    For Wb_Z_Hinzu = 0 To VB_Anzahl_EE2024_Energietraeger
-                                        If .Bewertung.EE2024.EE2024_Q_h_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = 0 Then
+                                For i_EE2024_Erzeuger = 0 To VB_Anzahl_EE2024_Erzeuger
+                                    For i_EE2024_Energietraeger = 0 To VB_Anzahl_EE2024_Energietraeger
+                                        If .Bewertung.EE2024.EE2024_Q_h_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0 Then
                                         Else
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(AW_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_h_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(i_EE2024_Erzeuger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_h_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Anlage = 100
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_h_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_h_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_h_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_h_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             WGRZ = WGRZ + 1
                                         End If
-                                    Next Wb_Z_Hinzu
-                                Next AW_Z_Hinzu
-                                For AW_Z_Hinzu = 0 To VB_Anzahl_EE2024_Erzeuger
-                                    For Wb_Z_Hinzu = 0 To VB_Anzahl_EE2024_Energietraeger
-                                        If .Bewertung.EE2024.EE2024_Q_h_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = 0 Then
+                                    Next i_EE2024_Energietraeger
+                                Next i_EE2024_Erzeuger
+                                For i_EE2024_Erzeuger = 0 To VB_Anzahl_EE2024_Erzeuger
+                                    For i_EE2024_Energietraeger = 0 To VB_Anzahl_EE2024_Energietraeger
+                                        If .Bewertung.EE2024.EE2024_Q_h_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0 Then
                                         Else
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(AW_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_h_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(i_EE2024_Erzeuger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_h_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Anlage = 100
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_h_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_h_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_h_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_h_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             WGRZ = WGRZ + 1
                                         End If
-                                    Next Wb_Z_Hinzu
-                                Next AW_Z_Hinzu
+                                    Next i_EE2024_Energietraeger
+                                Next i_EE2024_Erzeuger
                             End If
                             ' Hot water only, selected by the w values.
                             If .ErneuerbareEnergien_ab_2024.fuer_Heizung = False And .ErneuerbareEnergien_ab_2024.fuer_Warmwasser = True Then
-                                For AW_Z_Hinzu = 0 To VB_Anzahl_EE2024_Erzeuger
-                                    For Wb_Z_Hinzu = 0 To VB_Anzahl_EE2024_Energietraeger
-                                        If .Bewertung.EE2024.EE2024_Q_w_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu) = 0 Then
+                                For i_EE2024_Erzeuger = 0 To VB_Anzahl_EE2024_Erzeuger
+                                    For i_EE2024_Energietraeger = 0 To VB_Anzahl_EE2024_Energietraeger
+                                        If .Bewertung.EE2024.EE2024_Q_w_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0 Then
                                         Else
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(AW_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_w_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(i_EE2024_Erzeuger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_w_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Anlage = 100
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_w_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_w_Waermeerzeuger(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_w_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_w_Waermeerzeuger(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             WGRZ = WGRZ + 1
                                         End If
-                                    Next Wb_Z_Hinzu
-                                Next AW_Z_Hinzu
-                                For AW_Z_Hinzu = 0 To VB_Anzahl_EE2024_Erzeuger
-                                    For Wb_Z_Hinzu = 0 To VB_Anzahl_EE2024_Energietraeger
-                                        If .Bewertung.EE2024.EE2024_Q_w_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu) = 0 Then
+                                    Next i_EE2024_Energietraeger
+                                Next i_EE2024_Erzeuger
+                                For i_EE2024_Erzeuger = 0 To VB_Anzahl_EE2024_Erzeuger
+                                    For i_EE2024_Energietraeger = 0 To VB_Anzahl_EE2024_Energietraeger
+                                        If .Bewertung.EE2024.EE2024_Q_w_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger) = 0 Then
                                         Else
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(AW_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_w_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Waermeerzeuger_Bauweise_18599_Text = VB_Konstante.EE2024_Erzeuger(i_EE2024_Erzeuger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Art_der_Nutzung_erneuerbaren_Energie_Text = VB_Konstante.EE2024_Energietraeger(i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Deckungsanteil = .Bewertung.EE2024.EE2024_Anteil_w_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Anlage = 100
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_w_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
-                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_w_Solarthermie(AW_Z_Hinzu, Wb_Z_Hinzu)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_der_Pflichterfuellung_Gesamt = .Bewertung.EE2024.EE2024_Anteil_w_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
+                                            .ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(WGRZ).Anteil_EE_Anlage = .Bewertung.EE2024.EE2024_Anteil_w_Solarthermie(i_EE2024_Erzeuger, i_EE2024_Energietraeger)
                                             WGRZ = WGRZ + 1
                                         End If
-                                    Next Wb_Z_Hinzu
-                                Next AW_Z_Hinzu
+                                    Next i_EE2024_Energietraeger
+                                Next i_EE2024_Erzeuger
                             End If
                     End Select
             End Select

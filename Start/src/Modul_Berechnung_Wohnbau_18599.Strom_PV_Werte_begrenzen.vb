@@ -176,23 +176,23 @@ Partial Module Modul_Berechnung_Wohnbau_18599
 
                             ' Both extras start at zero, so below the peak-power threshold only
                             ' the per-kWp part counts.
-                            Dim Rundungsfehler_Q_e_maximal_Einfamilienhaus_ohne_Speicher As Single = 0
-                            Dim Rundungsfehler_Q_e_maximal_Einfamilienhaus_mit_Speicher As Single = 0
+                            Dim Zuschlag_Q_e_maximal_Einfamilienhaus_ohne_Speicher As Single = 0
+                            Dim Zuschlag_Q_e_maximal_Einfamilienhaus_mit_Speicher As Single = 0
                             ' Threshold is 0.03 × usable area per storey. Example: 300 / 2 storeys
                             ' gives 4.5, so P_peak 5 adds 0.7 × Q_e_AT.
-                            If VB_Allgemein.Photovoltaikanlage.P_peak >= 0.03 * VB_Allgemein.Wohnbau_18599.Gesamtnutzflaeche / VB_Allgemein.Photovoltaikanlage.Anzahl_Geschosse Then Rundungsfehler_Q_e_maximal_Einfamilienhaus_ohne_Speicher = 0.7 * VB_Allgemein.Photovoltaikanlage.Q_e_AT
+                            If VB_Allgemein.Photovoltaikanlage.P_peak >= 0.03 * VB_Allgemein.Wohnbau_18599.Gesamtnutzflaeche / VB_Allgemein.Photovoltaikanlage.Anzahl_Geschosse Then Zuschlag_Q_e_maximal_Einfamilienhaus_ohne_Speicher = 0.7 * VB_Allgemein.Photovoltaikanlage.Q_e_AT
 
                             ' Example without storage: P_peak 5 gives 750 + extra, capped at 0.3 ×
                             ' 9000 = 2700.
-                            Dim Q_e_maximal_Einfamilienhaus_ohne_Speicher As Single = CSng(Math.Min(150 * VB_Allgemein.Photovoltaikanlage.P_peak + Rundungsfehler_Q_e_maximal_Einfamilienhaus_ohne_Speicher, 0.3 * VB_Allgemein.Photovoltaikanlage.Q_p_ref))
+                            Dim Q_e_maximal_Einfamilienhaus_ohne_Speicher As Single = CSng(Math.Min(150 * VB_Allgemein.Photovoltaikanlage.P_peak + Zuschlag_Q_e_maximal_Einfamilienhaus_ohne_Speicher, 0.3 * VB_Allgemein.Photovoltaikanlage.Q_p_ref))
 
 
                             'Wohngebäude (bis zu 2 Wohneinheiten) mit vorhandenem Stromspeicher
-                            If VB_Allgemein.Photovoltaikanlage.P_peak >= 0.03 * VB_Allgemein.Wohnbau_18599.Gesamtnutzflaeche / VB_Allgemein.Photovoltaikanlage.Anzahl_Geschosse Then Rundungsfehler_Q_e_maximal_Einfamilienhaus_mit_Speicher = VB_Allgemein.Photovoltaikanlage.Q_e_AT
+                            If VB_Allgemein.Photovoltaikanlage.P_peak >= 0.03 * VB_Allgemein.Wohnbau_18599.Gesamtnutzflaeche / VB_Allgemein.Photovoltaikanlage.Anzahl_Geschosse Then Zuschlag_Q_e_maximal_Einfamilienhaus_mit_Speicher = VB_Allgemein.Photovoltaikanlage.Q_e_AT
 
                             ' With storage the rate is 200 per kWp, the full Q_e_AT is added and
                             ' the cap is 0.45 × Q_p_ref. Example: 1000 + extra, capped at 4050.
-                            Dim Q_e_maximal_Einfamilienhaus_mit_Speicher As Single = CSng(Math.Min(200 * VB_Allgemein.Photovoltaikanlage.P_peak + Rundungsfehler_Q_e_maximal_Einfamilienhaus_mit_Speicher, 0.45 * VB_Allgemein.Photovoltaikanlage.Q_p_ref))
+                            Dim Q_e_maximal_Einfamilienhaus_mit_Speicher As Single = CSng(Math.Min(200 * VB_Allgemein.Photovoltaikanlage.P_peak + Zuschlag_Q_e_maximal_Einfamilienhaus_mit_Speicher, 0.45 * VB_Allgemein.Photovoltaikanlage.Q_p_ref))
 
 
                             If VB_Allgemein.Photovoltaikanlage.Speicher_vorhanden = True Then

@@ -175,21 +175,21 @@ Partial Module Modul_Berechnung_Wohnbau_4108
     ''' cooling.
     ''' </summary>
     Public Sub Berechnen_WB_4108_MAX_2007()
-        Dim N_Taeglich_pro_m2_max As Single
+        Dim A_VE_begrenzt As Single
 
-        N_Taeglich_pro_m2_max = VB_Allgemein.Wohnbau.Ergebnisse_Projekt.A_VE
+        A_VE_begrenzt = VB_Allgemein.Wohnbau.Ergebnisse_Projekt.A_VE
         ' A_VE is clamped to the range 0.2 to 1.05, so values outside that range give the limit of
         ' the nearest bound.
-        If N_Taeglich_pro_m2_max < 0.2 Then N_Taeglich_pro_m2_max = 0.2
-        If N_Taeglich_pro_m2_max > 1.05 Then N_Taeglich_pro_m2_max = 1.05
+        If A_VE_begrenzt < 0.2 Then A_VE_begrenzt = 0.2
+        If A_VE_begrenzt > 1.05 Then A_VE_begrenzt = 1.05
 
         If VB_Allgemein.Wohnbau.Warmwasserbereitung_Strom = False Then
             ' Example: A_VE 0.5 and ANutz 150 give 50.94 + 37.645 + 2600 / 250 = 98.985 per m²,
             ' which becomes 14847.75 after scaling. With electric hot water the area term drops
             ' out and the constant is 68.74.
-            VB_Allgemein.Wohnbau.Ergebnisse_Referenzgebaeude.Q_p = 50.94 + 75.29 * N_Taeglich_pro_m2_max + 2600 / (100 + VB_Allgemein.Wohnbau.ANutz)
+            VB_Allgemein.Wohnbau.Ergebnisse_Referenzgebaeude.Q_p = 50.94 + 75.29 * A_VE_begrenzt + 2600 / (100 + VB_Allgemein.Wohnbau.ANutz)
         Else
-            VB_Allgemein.Wohnbau.Ergebnisse_Referenzgebaeude.Q_p = 68.74 + 75.29 * N_Taeglich_pro_m2_max
+            VB_Allgemein.Wohnbau.Ergebnisse_Referenzgebaeude.Q_p = 68.74 + 75.29 * A_VE_begrenzt
         End If
 
         Select Case VB_Allgemein.Wohnbau.Klima(0).Klimaanlage_Art

@@ -6,9 +6,6 @@ Imports DLL_Structure.Class_Structure
 Partial Module Modul_Berechnung_Wohnbau_4108
 
     Public Sub Berechnen_WB_4108_Strom_PV_2018()
-        ' PA1 is never assigned and stays 0, so every Q_W, Q_H and Q_V read below uses the first
-        ' entry.
-        Dim PA1 As Integer
         Try
             '*************************************************************************************************************
             ' Strom der Photovoltaikanlage 2018
@@ -30,44 +27,44 @@ Partial Module Modul_Berechnung_Wohnbau_4108
                 ' term below is counted.
                 Case 0, 1, 2
                     'In KfW-40+/PN/ 4108 wurden die Varianten 0 (standardisiert - nicht üblich), 1 (genau) und 2 (mittel) zusammengefasst - 17.11.2017
-                    If VB_Allgemein.Wohnbau.Warmwasser(0).q_tw_g_Energietraeger_1 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_TWW.Jahr += .Q_W(PA1).q_TW_E_1_a
-                    If VB_Allgemein.Wohnbau.Warmwasser(0).q_tw_g_Energietraeger_2 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_TWW.Jahr += .Q_W(PA1).q_TW_E_2_a
-                    If VB_Allgemein.Wohnbau.Warmwasser(0).q_tw_g_Energietraeger_3 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_TWW.Jahr += .Q_W(PA1).q_TW_E_3_a
+                    If VB_Allgemein.Wohnbau.Warmwasser(0).q_tw_g_Energietraeger_1 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_TWW.Jahr += .Q_W(0).q_TW_E_1_a
+                    If VB_Allgemein.Wohnbau.Warmwasser(0).q_tw_g_Energietraeger_2 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_TWW.Jahr += .Q_W(0).q_TW_E_2_a
+                    If VB_Allgemein.Wohnbau.Warmwasser(0).q_tw_g_Energietraeger_3 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_TWW.Jahr += .Q_W(0).q_TW_E_3_a
                 Case 3
-                    If VB_Allgemein.Wohnbau.Warmwasser(0).q_tw_g_Hersteller_Energietraeger_1 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_TWW.Jahr += .Q_W(PA1).q_TW_E_1_a
-                    If VB_Allgemein.Wohnbau.Warmwasser(0).q_tw_g_Hersteller_Energietraeger_2 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_TWW.Jahr += .Q_W(PA1).q_TW_E_2_a
-                    If VB_Allgemein.Wohnbau.Warmwasser(0).q_tw_g_Hersteller_Energietraeger_3 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_TWW.Jahr += .Q_W(PA1).q_TW_E_3_a
+                    If VB_Allgemein.Wohnbau.Warmwasser(0).q_tw_g_Hersteller_Energietraeger_1 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_TWW.Jahr += .Q_W(0).q_TW_E_1_a
+                    If VB_Allgemein.Wohnbau.Warmwasser(0).q_tw_g_Hersteller_Energietraeger_2 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_TWW.Jahr += .Q_W(0).q_TW_E_2_a
+                    If VB_Allgemein.Wohnbau.Warmwasser(0).q_tw_g_Hersteller_Energietraeger_3 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_TWW.Jahr += .Q_W(0).q_TW_E_3_a
                 End Select
                 ' Auxiliary electricity is added whatever the carrier.
-                VB_Allgemein.Bewertung.Strom_PV_TWW.Jahr += .Q_W(PA1).q_TW_HE_E_a
+                VB_Allgemein.Bewertung.Strom_PV_TWW.Jahr += .Q_W(0).q_TW_HE_E_a
             End With
 
             With VB_Allgemein.Wohnbau.Ergebnisse_Projekt
                 Select Case VB_Allgemein.Wohnbau.Heizung(0).q_h_g_verfahren
                 Case 0, 1, 2
                     'In KfW-40+/PN/ 4108 wurden die Varianten 0 (standardisiert - nicht üblich), 1 (genau) und 2 (mittel) zusammengefasst - 17.11.2017
-                    If VB_Allgemein.Wohnbau.Heizung(0).q_h_g_Energietraeger_1 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_HZ.Jahr += .Q_H(PA1).q_H_E_1_a
-                    If VB_Allgemein.Wohnbau.Heizung(0).q_h_g_Energietraeger_2 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_HZ.Jahr += .Q_H(PA1).q_H_E_2_a
-                    If VB_Allgemein.Wohnbau.Heizung(0).q_h_g_Energietraeger_3 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_HZ.Jahr += .Q_H(PA1).q_H_E_3_a
+                    If VB_Allgemein.Wohnbau.Heizung(0).q_h_g_Energietraeger_1 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_HZ.Jahr += .Q_H(0).q_H_E_1_a
+                    If VB_Allgemein.Wohnbau.Heizung(0).q_h_g_Energietraeger_2 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_HZ.Jahr += .Q_H(0).q_H_E_2_a
+                    If VB_Allgemein.Wohnbau.Heizung(0).q_h_g_Energietraeger_3 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_HZ.Jahr += .Q_H(0).q_H_E_3_a
                 Case 3
-                    If VB_Allgemein.Wohnbau.Heizung(0).q_h_g_Hersteller_Energietraeger_1 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_HZ.Jahr += .Q_H(PA1).q_H_E_1_a
-                    If VB_Allgemein.Wohnbau.Heizung(0).q_h_g_Hersteller_Energietraeger_2 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_HZ.Jahr += .Q_H(PA1).q_H_E_2_a
-                    If VB_Allgemein.Wohnbau.Heizung(0).q_h_g_Hersteller_Energietraeger_3 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_HZ.Jahr += .Q_H(PA1).q_H_E_3_a
+                    If VB_Allgemein.Wohnbau.Heizung(0).q_h_g_Hersteller_Energietraeger_1 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_HZ.Jahr += .Q_H(0).q_H_E_1_a
+                    If VB_Allgemein.Wohnbau.Heizung(0).q_h_g_Hersteller_Energietraeger_2 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_HZ.Jahr += .Q_H(0).q_H_E_2_a
+                    If VB_Allgemein.Wohnbau.Heizung(0).q_h_g_Hersteller_Energietraeger_3 = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_HZ.Jahr += .Q_H(0).q_H_E_3_a
                 End Select
-                VB_Allgemein.Bewertung.Strom_PV_HZ.Jahr += .Q_H(PA1).q_H_HE_E_a
+                VB_Allgemein.Bewertung.Strom_PV_HZ.Jahr += .Q_H(0).q_H_HE_E_a
             End With
 
             With VB_Allgemein.Wohnbau.Ergebnisse_Projekt
                 Select Case VB_Allgemein.Wohnbau.Lueftung(0).q_l_verfahren
                 Case 0, 1, 2
                     'In KfW-40+/PN/ 4108 wurden die Varianten 0 (standardisiert - nicht üblich), 1 (genau) und 2 (mittel) zusammengefasst - 17.11.2017
-                    If VB_Allgemein.Wohnbau.Lueftung(0).q_L_g_Energietraeger_WP = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_LT.Jahr += .Q_V(PA1).q_L_E_WP_a
-                    If VB_Allgemein.Wohnbau.Lueftung(0).q_L_g_Energietraeger_HR = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_LT.Jahr += .Q_V(PA1).q_L_E_HR_a
+                    If VB_Allgemein.Wohnbau.Lueftung(0).q_L_g_Energietraeger_WP = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_LT.Jahr += .Q_V(0).q_L_E_WP_a
+                    If VB_Allgemein.Wohnbau.Lueftung(0).q_L_g_Energietraeger_HR = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_LT.Jahr += .Q_V(0).q_L_E_HR_a
                 Case 3
-                    If VB_Allgemein.Wohnbau.Lueftung(0).q_L_g_Hersteller_Energietraeger_WP = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_LT.Jahr += .Q_V(PA1).q_L_E_WP_a
-                    If VB_Allgemein.Wohnbau.Lueftung(0).q_L_g_Hersteller_Energietraeger_HR = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_LT.Jahr += .Q_V(PA1).q_L_E_HR_a
+                    If VB_Allgemein.Wohnbau.Lueftung(0).q_L_g_Hersteller_Energietraeger_WP = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_LT.Jahr += .Q_V(0).q_L_E_WP_a
+                    If VB_Allgemein.Wohnbau.Lueftung(0).q_L_g_Hersteller_Energietraeger_HR = CInt(EN_Energietraeger.Strom) Then VB_Allgemein.Bewertung.Strom_PV_LT.Jahr += .Q_V(0).q_L_E_HR_a
                 End Select
-                VB_Allgemein.Bewertung.Strom_PV_LT.Jahr += .Q_V(PA1).q_l_HE_E_a
+                VB_Allgemein.Bewertung.Strom_PV_LT.Jahr += .Q_V(0).q_l_HE_E_a
             End With
 
             With VB_Allgemein.Wohnbau.Ergebnisse_Projekt
@@ -106,8 +103,8 @@ Partial Module Modul_Berechnung_Wohnbau_4108
             'Strom der als anteilige Nutzung aufgenommen wird - siehe oben
 
             'Berechnung der EE-Klasse - einzelnen Nutzungsarten
-            VB_Allgemein.Bewertung.Strom_EE_TWW.Jahr = VB_Allgemein.Wohnbau.Ergebnisse_Projekt.Q_W(PA1).EE_Klasse_Q_p_Strom_fuer_PV
-            VB_Allgemein.Bewertung.Strom_EE_HZ.Jahr = VB_Allgemein.Wohnbau.Ergebnisse_Projekt.Q_H(PA1).EE_Klasse_Q_p_Strom_fuer_PV
+            VB_Allgemein.Bewertung.Strom_EE_TWW.Jahr = VB_Allgemein.Wohnbau.Ergebnisse_Projekt.Q_W(0).EE_Klasse_Q_p_Strom_fuer_PV
+            VB_Allgemein.Bewertung.Strom_EE_HZ.Jahr = VB_Allgemein.Wohnbau.Ergebnisse_Projekt.Q_H(0).EE_Klasse_Q_p_Strom_fuer_PV
 
             'PV Strom für alle Verbraucher (außer Beleuchtung)
             VB_Allgemein.Bewertung.Strom_EE_max = Nullnummer() 'erst einmal beim Strombedarf Null
@@ -214,7 +211,7 @@ Partial Module Modul_Berechnung_Wohnbau_4108
                 VB_Allgemein.Bewertung.Strom_PV_Q_p_vorh_KfW = Werte_WB_4108_Q_p_begrenzen(VB_Allgemein.Photovoltaikanlage.Strom_PV, VB_Allgemein.Bewertung.Strom_PV_max)
 
                 'Berechnung der EE-Klasse (noch unbekannte Höhe) - Halber Strombedarf
-                'Daten aus VB_Allgemein.Wohnbau.Ergebnisse_Projekt.Q_W(PA1).EE_Klasse_Q_p_Strom_fuer_PV
+                'Daten aus VB_Allgemein.Wohnbau.Ergebnisse_Projekt.Q_W(0).EE_Klasse_Q_p_Strom_fuer_PV
 
                 'Energiebedarf
                 VB_Allgemein.Bewertung.Strom_Q_p_vorh_EE_Klasse = Nullnummer()

@@ -1222,11 +1222,11 @@ Module Modul_Chart_Listview
         ' up to that point stay in the list and nothing is reported to the caller.
         Try
 
-            ' Colour roles in the list: Black marks group totals, Blue (which holds green) marks
-            ' sub-totals, Blue2 marks the breakdown rows under a sub-total, and Red marks the
-            ' normal and weekend shares of a demand.
+            ' Colour roles in the list: Black marks group totals, Green marks sub-totals, Blue2
+            ' marks the breakdown rows under a sub-total, and Red marks the normal and weekend
+            ' shares of a demand.
             Dim Black As Color = Color.Black
-            Dim Blue As Color = Color.Green
+            Dim Green As Color = Color.Green
             Dim Blue2 As Color = Color.SteelBlue
             Dim Red As Color = Color.DarkRed
 
@@ -1270,26 +1270,26 @@ Module Modul_Chart_Listview
                         ' block should be added to the others so the groups keep the same shape.
                         With Zone.Q_sink_Normal
                             Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Waermesenken), "Qsink", "A1", .Value, Black, Gruppe))
-                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Transmissionswaermesenken), "Q_T", "A2", .Q_T.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Transmissionswaermesenken), "Q_T", "A2", .Q_T.Value, Green, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Aussenbauteile), "Q_T,e", "A3", .Q_T.Q_T_e, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_unbeheizte_Zonen), "Q_T,u", "A4", .Q_T.Q_T_u, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_angrenzende_Zonen), "Q_T,z", "A5", .Q_T.Q_T_z, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_das_Erdreich), "Q_T,s", "A6", .Q_T.Q_T_s, Blue2, Gruppe))
-                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Lueftungswaermesenken), "Q_V", "A7", .Q_V.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Lueftungswaermesenken), "Q_V", "A7", .Q_V.Value, Green, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Infiltration), "Q_V,inf", "A8", .Q_V.Q_V_inf, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Fensterlueftung), "Q_V,win", "A9", .Q_V.Q_V_win, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_mech_Lueftung), "Q_V,mech", "A10", .Q_V.Q_V_mech, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Luftaustausch_Zonen), "Q_V,z", "A11", .Q_V.Q_V_z, Blue2, Gruppe))
 
-                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Interne_Waermesenken), "Q_I,sink", "A12", .Q_L_sink.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Interne_Waermesenken), "Q_I,sink", "A12", .Q_L_sink.Value, Green, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Kaelteeintrag_Kuehlsystem), "Q_I,sink,c", "A13", .Q_L_sink.Q_L_c, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Kaelteeintrag_Geraete), "Q_I,sink,fac", "A14", .Q_L_sink.Q_L_fac, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Kaelteeintrag_Gueter), "Q_I,sink,goods", "A15", .Q_L_sink.Q_L_goods, Blue2, Gruppe))
 
-                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Abstrahlungswaermesenken), "Q_S", "A16", .Q_S.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Abstrahlungswaermesenken), "Q_S", "A16", .Q_S.Value, Green, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_opake_Bauteile), "Q_S,op", "A17", .Q_S.Q_S_op, Blue2, Gruppe))
 
-                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Waermespeicherung), "Q_c,sink", "A18", .Q_C_sink.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Waermespeicherung), "Q_c,sink", "A18", .Q_C_sink.Value, Green, Gruppe))
 
                         End With
 
@@ -1301,27 +1301,27 @@ Module Modul_Chart_Listview
 
                             With Zone.Q_sink_WE
                                 Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Waermesenken), "Qsink", "A1", .Value, Black, Gruppe))
-                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Transmissionswaermesenken), "Q_T", "A2", .Q_T.Value, Blue, Gruppe))
+                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Transmissionswaermesenken), "Q_T", "A2", .Q_T.Value, Green, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Aussenbauteile), "Q_T,e", "A3", .Q_T.Q_T_e, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_unbeheizte_Zonen), "Q_T,u", "A4", .Q_T.Q_T_u, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_angrenzende_Zonen), "Q_T,z", "A5", .Q_T.Q_T_z, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_das_Erdreich), "Q_T,s", "A6", .Q_T.Q_T_s, Blue2, Gruppe))
 
-                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Lueftungswaermesenken), "Q_V", "A7", .Q_V.Value, Blue, Gruppe))
+                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Lueftungswaermesenken), "Q_V", "A7", .Q_V.Value, Green, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Infiltration), "Q_V,inf", "A8", .Q_V.Q_V_inf, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Fensterlueftung), "Q_V,win", "A9", .Q_V.Q_V_win, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_mech_Lueftung), "Q_V,mech", "A10", .Q_V.Q_V_mech, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Luftaustausch_Zonen), "Q_V,z", "A11", .Q_V.Q_V_z, Blue2, Gruppe))
 
-                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Interne_Waermesenken), "Q_I,sink", "A12", .Q_L_sink.Value, Blue, Gruppe))
+                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Interne_Waermesenken), "Q_I,sink", "A12", .Q_L_sink.Value, Green, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Kaelteeintrag_Kuehlsystem), "Q_I,sink,c", "A13", .Q_L_sink.Q_L_c, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Kaelteeintrag_Geraete), "Q_I,sink,fac", "A14", .Q_L_sink.Q_L_fac, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Kaelteeintrag_Gueter), "Q_I,sink,goods", "A15", .Q_L_sink.Q_L_goods, Blue2, Gruppe))
 
-                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Abstrahlungswaermesenken), "Q_S", "A16", .Q_S.Value, Blue, Gruppe))
+                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Abstrahlungswaermesenken), "Q_S", "A16", .Q_S.Value, Green, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_opake_Bauteile), "Q_S,op", "A17", .Q_S.Q_S_op, Blue2, Gruppe))
 
-                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Waermespeicherung), "Q_c,sink", "A18", .Q_C_sink.Value, Blue, Gruppe))
+                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Waermespeicherung), "Q_c,sink", "A18", .Q_C_sink.Value, Green, Gruppe))
                             End With
 
                         End If
@@ -1330,24 +1330,24 @@ Module Modul_Chart_Listview
 
                         With Zone.Q_source_Normal
                             Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Waermequellen), "Qsource", "A19", .Value, Black, Gruppe))
-                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Solare_Einstrahlung), "Q_S", "A20", .Q_S.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Solare_Einstrahlung), "Q_S", "A20", .Q_S.Value, Green, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_transparente_Bauteile), "Q_S,tr", "A21", .Q_S.Q_S_tr, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_opake_Bauteile), "Q_S,op", "A22", .Q_S.Q_S_op, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_transparente_WD), "Q_S,op,TI", "A22", .Q_S.Q_S_ti, Blue2, Gruppe))
 
-                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Transmissionswaermequellen), "Q_T", "A23", .Q_T.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Transmissionswaermequellen), "Q_T", "A23", .Q_T.Value, Green, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Aussenbauteile), "Q_T,e", "A24", .Q_T.Q_T_e, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_unbeheizte_Zonen), "Q_T,u", "A25", .Q_T.Q_T_u, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_angrenzende_Zonen), "Q_T,z", "A26", .Q_T.Q_T_z, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_das_Erdreich), "Q_T,s", "A27", .Q_T.Q_T_s, Blue2, Gruppe))
 
-                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Lueftungswaermequellen), "Q_V", "A28", .Q_V.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Lueftungswaermequellen), "Q_V", "A28", .Q_V.Value, Green, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Infiltration), "Q_V,inf", "A29", .Q_V.Q_V_inf, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Fensterlueftung), "Q_V,win", "A30", .Q_V.Q_V_win, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_mech_Lueftung), "Q_V,mech", "A31", .Q_V.Q_V_mech, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Luftaustausch_Zonen), "Q_V,z", "A32", .Q_V.Q_V_z, Blue2, Gruppe))
 
-                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_Interne_Waermequellen), "Q_L,source", "A33", .Q_L_source.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_Interne_Waermequellen), "Q_L,source", "A33", .Q_L_source.Value, Green, Gruppe))
                             ' With Typ 0 the internal sources are split into persons, lighting,
                             ' machines and goods. With Typ 1 only the Q_L_WB row on the next lines
                             ' is shown instead. The Q_L_h row after that appears for both.
@@ -1370,24 +1370,24 @@ Module Modul_Chart_Listview
 
                             With Zone.Q_source_WE
                                 Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Waermequellen), "Qsource", "A19", .Value, Black, Gruppe))
-                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Solare_Einstrahlung), "Q_S", "A20", .Q_S.Value, Blue, Gruppe))
+                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Solare_Einstrahlung), "Q_S", "A20", .Q_S.Value, Green, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_transparente_Bauteile), "Q_S,tr", "A21", .Q_S.Q_S_tr, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_opake_Bauteile), "Q_S,op", "A22", .Q_S.Q_S_op, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_transparente_WD), "Q_S,op,TI", "A22", .Q_S.Q_S_ti, Blue2, Gruppe))
 
-                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Transmissionswaermequellen), "Q_T", "A23", .Q_T.Value, Blue, Gruppe))
+                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Transmissionswaermequellen), "Q_T", "A23", .Q_T.Value, Green, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Aussenbauteile), "Q_T,e", "A24", .Q_T.Q_T_e, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_unbeheizte_Zonen), "Q_T,u", "A25", .Q_T.Q_T_u, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_angrenzende_Zonen), "Q_T,z", "A26", .Q_T.Q_T_z, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_das_Erdreich), "Q_T,s", "A27", .Q_T.Q_T_s, Blue2, Gruppe))
 
-                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Lueftungswaermequellen), "Q_V", "A28", .Q_V.Value, Blue, Gruppe))
+                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Lueftungswaermequellen), "Q_V", "A28", .Q_V.Value, Green, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Infiltration), "Q_V,inf", "A29", .Q_V.Q_V_inf, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Fensterlueftung), "Q_V,win", "A30", .Q_V.Q_V_win, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_mech_Lueftung), "Q_V,mech", "A31", .Q_V.Q_V_mech, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Luftaustausch_Zonen), "Q_V,z", "A32", .Q_V.Q_V_z, Blue2, Gruppe))
 
-                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_Interne_Waermequellen), "Q_L,source", "A33", .Q_L_source.Value, Blue, Gruppe))
+                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_Interne_Waermequellen), "Q_L,source", "A33", .Q_L_source.Value, Green, Gruppe))
                                 If Typ = 0 Then
                                     If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Personen), "Q_L,source,p", "A34", .Q_L_source.Q_L_p, Blue2, Gruppe))
                                     If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Beleuchtung), "Q_L,source,L", "A35", .Q_L_source.Q_L_L, Blue2, Gruppe))
@@ -1427,27 +1427,27 @@ Module Modul_Chart_Listview
 
                         With Zone.Q_sink_Kuehl_Normal
                             Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Waermesenken), "Qsink", "A1", .Value, Black, Gruppe))
-                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Transmissionswaermesenken), "Q_T", "A2", .Q_T.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Transmissionswaermesenken), "Q_T", "A2", .Q_T.Value, Green, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Aussenbauteile), "Q_T,e", "A3", .Q_T.Q_T_e, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_unbeheizte_Zonen), "Q_T,u", "A4", .Q_T.Q_T_u, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_angrenzende_Zonen), "Q_T,z", "A5", .Q_T.Q_T_z, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_das_Erdreich), "Q_T,s", "A6", .Q_T.Q_T_s, Blue2, Gruppe))
 
-                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Lueftungswaermesenken), "Q_V", "A7", .Q_V.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Lueftungswaermesenken), "Q_V", "A7", .Q_V.Value, Green, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Infiltration), "Q_V,inf", "A8", .Q_V.Q_V_inf, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Fensterlueftung), "Q_V,win", "A9", .Q_V.Q_V_win, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_mech_Lueftung), "Q_V,mech", "A10", .Q_V.Q_V_mech, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Luftaustausch_Zonen), "Q_V,z", "A11", .Q_V.Q_V_z, Blue2, Gruppe))
 
-                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Interne_Waermesenken), "Q_I,sink", "A12", .Q_L_sink.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Interne_Waermesenken), "Q_I,sink", "A12", .Q_L_sink.Value, Green, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Kaelteeintrag_Kuehlsystem), "Q_I,sink,c", "A13", .Q_L_sink.Q_L_c, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Kaelteeintrag_Geraete), "Q_I,sink,fac", "A14", .Q_L_sink.Q_L_fac, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Kaelteeintrag_Gueter), "Q_I,sink,goods", "A15", .Q_L_sink.Q_L_goods, Blue2, Gruppe))
 
-                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Abstrahlungswaermesenken), "Q_S", "A16", .Q_S.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Abstrahlungswaermesenken), "Q_S", "A16", .Q_S.Value, Green, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_opake_Bauteile), "Q_S,op", "A17", .Q_S.Q_S_op, Blue2, Gruppe))
 
-                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Waermespeicherung), "Q_c,sink", "A18", .Q_C_sink.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Waermespeicherung), "Q_c,sink", "A18", .Q_C_sink.Value, Green, Gruppe))
 
                         End With
 
@@ -1458,24 +1458,24 @@ Module Modul_Chart_Listview
 
                         With Zone.Q_source_Kuehl_Normal
                             Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Waermequellen), "Qsource", "A19", .Value, Black, Gruppe))
-                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Solare_Einstrahlung), "Q_S", "A20", .Q_S.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Solare_Einstrahlung), "Q_S", "A20", .Q_S.Value, Green, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_transparente_Bauteile), "Q_S,tr", "A21", .Q_S.Q_S_tr, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_opake_Bauteile), "Q_S,op", "A22", .Q_S.Q_S_op, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_transparente_WD), "Q_S,op,TI", "A22", .Q_S.Q_S_ti, Blue2, Gruppe))
 
-                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Transmissionswaermequellen), "Q_T", "A23", .Q_T.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Transmissionswaermequellen), "Q_T", "A23", .Q_T.Value, Green, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Aussenbauteile), "Q_T,e", "A24", .Q_T.Q_T_e, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_unbeheizte_Zonen), "Q_T,u", "A25", .Q_T.Q_T_u, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_angrenzende_Zonen), "Q_T,z", "A26", .Q_T.Q_T_z, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_das_Erdreich), "Q_T,s", "A27", .Q_T.Q_T_s, Blue2, Gruppe))
 
-                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Lueftungswaermequellen), "Q_V", "A28", .Q_V.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Lueftungswaermequellen), "Q_V", "A28", .Q_V.Value, Green, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Infiltration), "Q_V,inf", "A29", .Q_V.Q_V_inf, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Fensterlueftung), "Q_V,win", "A30", .Q_V.Q_V_win, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_mech_Lueftung), "Q_V,mech", "A31", .Q_V.Q_V_mech, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Luftaustausch_Zonen), "Q_V,z", "A32", .Q_V.Q_V_z, Blue2, Gruppe))
 
-                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_Interne_Waermequellen), "Q_L,source", "A33", .Q_L_source.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_Interne_Waermequellen), "Q_L,source", "A33", .Q_L_source.Value, Green, Gruppe))
                             If Typ = 0 Then
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Personen), "Q_L,source,p", "A34", .Q_L_source.Q_L_p, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Beleuchtung), "Q_L,source,L", "A35", .Q_L_source.Q_L_L, Blue2, Gruppe))
@@ -1495,51 +1495,51 @@ Module Modul_Chart_Listview
 
                             With Zone.Q_sink_Kuehl_WE
                                 Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Waermesenken), "Qsink", "A1", .Value, Black, Gruppe))
-                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Transmissionswaermesenken), "Q_T", "A2", .Q_T.Value, Blue, Gruppe))
+                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Transmissionswaermesenken), "Q_T", "A2", .Q_T.Value, Green, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Aussenbauteile), "Q_T,e", "A3", .Q_T.Q_T_e, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_unbeheizte_Zonen), "Q_T,u", "A4", .Q_T.Q_T_u, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_angrenzende_Zonen), "Q_T,z", "A5", .Q_T.Q_T_z, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_das_Erdreich), "Q_T,s", "A6", .Q_T.Q_T_s, Blue2, Gruppe))
 
-                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Lueftungswaermesenken), "Q_V", "A7", .Q_V.Value, Blue, Gruppe))
+                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Lueftungswaermesenken), "Q_V", "A7", .Q_V.Value, Green, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Infiltration), "Q_V,inf", "A8", .Q_V.Q_V_inf, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Fensterlueftung), "Q_V,win", "A9", .Q_V.Q_V_win, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_mech_Lueftung), "Q_V,mech", "A10", .Q_V.Q_V_mech, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Luftaustausch_Zonen), "Q_V,z", "A11", .Q_V.Q_V_z, Blue2, Gruppe))
 
-                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Interne_Waermesenken), "Q_I,sink", "A12", .Q_L_sink.Value, Blue, Gruppe))
+                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Interne_Waermesenken), "Q_I,sink", "A12", .Q_L_sink.Value, Green, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Kaelteeintrag_Kuehlsystem), "Q_I,sink,c", "A13", .Q_L_sink.Q_L_c, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Kaelteeintrag_Geraete), "Q_I,sink,fac", "A14", .Q_L_sink.Q_L_fac, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Kaelteeintrag_Gueter), "Q_I,sink,goods", "A15", .Q_L_sink.Q_L_goods, Blue2, Gruppe))
 
-                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Abstrahlungswaermesenken), "Q_S", "A16", .Q_S.Value, Blue, Gruppe))
+                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Abstrahlungswaermesenken), "Q_S", "A16", .Q_S.Value, Green, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_opake_Bauteile), "Q_S,op", "A17", .Q_S.Q_S_op, Blue2, Gruppe))
 
-                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Waermespeicherung), "Q_c,sink", "A18", .Q_C_sink.Value, Blue, Gruppe))
+                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Waermespeicherung), "Q_c,sink", "A18", .Q_C_sink.Value, Green, Gruppe))
                             End With
 
                             Gruppe = 11
 
                             With Zone.Q_source_Kuehl_WE
                                 Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Waermequellen), "Qsource", "A19", .Value, Black, Gruppe))
-                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Solare_Einstrahlung), "Q_S", "A20", .Q_S.Value, Blue, Gruppe))
+                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Solare_Einstrahlung), "Q_S", "A20", .Q_S.Value, Green, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_transparente_Bauteile), "Q_S,tr", "A21", .Q_S.Q_S_tr, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_opake_Bauteile), "Q_S,op", "A22", .Q_S.Q_S_op, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_transparente_WD), "Q_S,op,TI", "A22", .Q_S.Q_S_ti, Blue2, Gruppe))
 
-                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Transmissionswaermequellen), "Q_T", "A23", .Q_T.Value, Blue, Gruppe))
+                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Transmissionswaermequellen), "Q_T", "A23", .Q_T.Value, Green, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Aussenbauteile), "Q_T,e", "A24", .Q_T.Q_T_e, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_unbeheizte_Zonen), "Q_T,u", "A25", .Q_T.Q_T_u, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_angrenzende_Zonen), "Q_T,z", "A26", .Q_T.Q_T_z, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_das_Erdreich), "Q_T,s", "A27", .Q_T.Q_T_s, Blue2, Gruppe))
 
-                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Lueftungswaermequellen), "Q_V", "A28", .Q_V.Value, Blue, Gruppe))
+                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_Lueftungswaermequellen), "Q_V", "A28", .Q_V.Value, Green, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Infiltration), "Q_V,inf", "A29", .Q_V.Q_V_inf, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Fensterlueftung), "Q_V,win", "A30", .Q_V.Q_V_win, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_mech_Lueftung), "Q_V,mech", "A31", .Q_V.Q_V_mech, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Luftaustausch_Zonen), "Q_V,z", "A32", .Q_V.Q_V_z, Blue2, Gruppe))
 
-                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_Interne_Waermequellen), "Q_L,source", "A33", .Q_L_source.Value, Blue, Gruppe))
+                                Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_Interne_Waermequellen), "Q_L,source", "A33", .Q_L_source.Value, Green, Gruppe))
                                 If Typ = 0 Then
                                     If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Personen), "Q_L,source,p", "A34", .Q_L_source.Q_L_p, Blue2, Gruppe))
                                     If Optionale_Werte Then Listview.Items.Add(ListViewItem(Listview, MySprache(My.Settings.Beschriftung_View_durch_Beleuchtung), "Q_L,source,L", "A35", .Q_L_source.Q_L_L, Blue2, Gruppe))
@@ -1579,13 +1579,13 @@ Module Modul_Chart_Listview
                         ' value alone.
                         With Zone.Q_sink_Heiz
 
-                            Listview.Items.Add(ListViewItem6(Listview, MySprache(My.Settings.Beschriftung_View_Transmissionswaermesenken), "Q_T", "A2", .Q_T.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem6(Listview, MySprache(My.Settings.Beschriftung_View_Transmissionswaermesenken), "Q_T", "A2", .Q_T.Value, Green, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem6(Listview, MySprache(My.Settings.Beschriftung_View_durch_Aussenbauteile), "Q_T,e", "A3", .Q_T.Q_T_e, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem6(Listview, MySprache(My.Settings.Beschriftung_View_durch_unbeheizte_Zonen), "Q_T,u", "A4", .Q_T.Q_T_u, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem6(Listview, MySprache(My.Settings.Beschriftung_View_durch_angrenzende_Zonen), "Q_T,z", "A5", .Q_T.Q_T_z, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem6(Listview, MySprache(My.Settings.Beschriftung_View_durch_das_Erdreich), "Q_T,s", "A6", .Q_T.Q_T_s, Blue2, Gruppe))
 
-                            Listview.Items.Add(ListViewItem6(Listview, MySprache(My.Settings.Beschriftung_View_Lueftungswaermesenken), "Q_V", "A7", .Q_V.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem6(Listview, MySprache(My.Settings.Beschriftung_View_Lueftungswaermesenken), "Q_V", "A7", .Q_V.Value, Green, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem6(Listview, MySprache(My.Settings.Beschriftung_View_durch_Infiltration), "Q_V,inf", "A8", .Q_V.Q_V_inf, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem6(Listview, MySprache(My.Settings.Beschriftung_View_durch_Fensterlueftung), "Q_V,win", "A9", .Q_V.Q_V_win, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem6(Listview, MySprache(My.Settings.Beschriftung_View_durch_mech_Lueftung), "Q_V,mech,min", "A11", .Q_V.Q_V_mech, Blue2, Gruppe))
@@ -1611,18 +1611,18 @@ Module Modul_Chart_Listview
                         With Zone.Q_sink_Klima
 
                             Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_Waermesenken), "Qsink", "A1", .Value, Black, Gruppe))
-                            Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_Transmissionswaermesenken), "Q_T", "A2", .Q_T.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_Transmissionswaermesenken), "Q_T", "A2", .Q_T.Value, Green, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_durch_Aussenbauteile), "Q_T,e", "A3", .Q_T.Q_T_e, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_durch_unbeheizte_Zonen), "Q_T,u", "A4", .Q_T.Q_T_u, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_durch_angrenzende_Zonen), "Q_T,z", "A5", .Q_T.Q_T_z, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_durch_das_Erdreich), "Q_T,s", "A6", .Q_T.Q_T_s, Blue2, Gruppe))
 
-                            Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_Lueftungswaermesenken), "Q_V", "A7", .Q_V.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_Lueftungswaermesenken), "Q_V", "A7", .Q_V.Value, Green, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_durch_Infiltration), "Q_V,inf", "A8", .Q_V.Q_V_inf, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_durch_Fensterlueftung), "Q_V,win", "A9", .Q_V.Q_V_win, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_durch_Luftaustausch_Zonen), "Q_V,z", "A11", .Q_V.Q_V_z, Blue2, Gruppe))
 
-                            Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_Interne_Waermesenken), "Q_I,sink", "A12", .Q_L_sink.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_Interne_Waermesenken), "Q_I,sink", "A12", .Q_L_sink.Value, Green, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_durch_Kaelteeintrag_Geraete), "Q_I,sink,fac", "A14", .Q_L_sink.Q_L_fac, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_durch_Kaelteeintrag_Gueter), "Q_I,sink,goods", "A15", .Q_L_sink.Q_L_goods, Blue2, Gruppe))
 
@@ -1635,22 +1635,22 @@ Module Modul_Chart_Listview
                         With Zone.Q_source_Klima
 
                             Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_Waermequellen), "Qsource", "A19", .Value, Black, Gruppe))
-                            Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_Solare_Einstrahlung), "Q_S", "A20", .Q_S.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_Solare_Einstrahlung), "Q_S", "A20", .Q_S.Value, Green, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_durch_transparente_Bauteile), "Q_S,tr", "A21", .Q_S.Q_S_tr, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_durch_opake_Bauteile), "Q_S,op", "A22", .Q_S.Q_S_op, Blue2, Gruppe))
 
-                            Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_Transmissionswaermequellen), "Q_T", "A23", .Q_T.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_Transmissionswaermequellen), "Q_T", "A23", .Q_T.Value, Green, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_durch_Aussenbauteile), "Q_T,e", "A24", .Q_T.Q_T_e, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_durch_unbeheizte_Zonen), "Q_T,u", "A25", .Q_T.Q_T_u, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_durch_angrenzende_Zonen), "Q_T,z", "A26", .Q_T.Q_T_z, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_durch_das_Erdreich), "Q_T,s", "A27", .Q_T.Q_T_s, Blue2, Gruppe))
 
-                            Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_Lueftungswaermequellen), "Q_V", "A28", .Q_V.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_Lueftungswaermequellen), "Q_V", "A28", .Q_V.Value, Green, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_durch_Infiltration), "Q_V,inf", "A29", .Q_V.Q_V_inf, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_durch_Fensterlueftung), "Q_V,win", "A30", .Q_V.Q_V_win, Blue2, Gruppe))
                             If Optionale_Werte Then Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_durch_Luftaustausch_Zonen), "Q_V,z", "A32", .Q_V.Q_V_z, Blue2, Gruppe))
 
-                            Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_Interne_Waermequellen), "Q_L,source", "A33", .Q_L_source.Value, Blue, Gruppe))
+                            Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_Interne_Waermequellen), "Q_L,source", "A33", .Q_L_source.Value, Green, Gruppe))
                             If Typ = 0 Then
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_durch_Personen), "Q_L,source,p", "A34", .Q_L_source.Q_L_p, Blue2, Gruppe))
                                 If Optionale_Werte Then Listview.Items.Add(ListViewItem3(Listview, MySprache(My.Settings.Beschriftung_View_durch_Beleuchtung), "Q_L,source,L", "A35", .Q_L_source.Q_L_L, Blue2, Gruppe))
@@ -1669,14 +1669,14 @@ Module Modul_Chart_Listview
 
                 Select Case Zone.Konditonierung
                     Case 1, 3
-                        .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Heizen) & " (" & MySprache(My.Settings.Beschriftung_Normalbetrieb) & ")", "", "A46", Zone.Bilanzinnentemperatur_Heiz_Normal, Blue, Gruppe))
-                        If Zone.Wochenendnutzung Then .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Heizen) & " (" & MySprache(My.Settings.Beschriftung_Wochenende) & ")", "", "A47", Zone.Bilanzinnentemperatur_Heiz_WE, Blue, Gruppe))
+                        .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Heizen) & " (" & MySprache(My.Settings.Beschriftung_Normalbetrieb) & ")", "", "A46", Zone.Bilanzinnentemperatur_Heiz_Normal, Green, Gruppe))
+                        If Zone.Wochenendnutzung Then .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Heizen) & " (" & MySprache(My.Settings.Beschriftung_Wochenende) & ")", "", "A47", Zone.Bilanzinnentemperatur_Heiz_WE, Green, Gruppe))
                 End Select
 
                 Select Case Zone.Konditonierung
                     Case 2, 3
-                        .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Kuehlen) & " (" & MySprache(My.Settings.Beschriftung_Normalbetrieb) & ")", "", "A48", Zone.Bilanzinnentemperatur_Kuehl_Normal, Blue, Gruppe))
-                        If Zone.Wochenendnutzung Then .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Kuehlen) & " (" & MySprache(My.Settings.Beschriftung_Wochenende) & ")", "", "A49", Zone.Bilanzinnentemperatur_Kuehl_WE, Blue, Gruppe))
+                        .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Kuehlen) & " (" & MySprache(My.Settings.Beschriftung_Normalbetrieb) & ")", "", "A48", Zone.Bilanzinnentemperatur_Kuehl_Normal, Green, Gruppe))
+                        If Zone.Wochenendnutzung Then .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Kuehlen) & " (" & MySprache(My.Settings.Beschriftung_Wochenende) & ")", "", "A49", Zone.Bilanzinnentemperatur_Kuehl_WE, Green, Gruppe))
                 End Select
 
                 Select Case Zone.Konditonierung
@@ -1685,14 +1685,14 @@ Module Modul_Chart_Listview
                         ' The outside value comes from
                         ' VB_Konstante.Strahlungsintensitaet.Temperatur. The cooling rows below
                         ' read the same record but show July and September instead.
-                        .Items.Add(ListViewItem5(Listview, MySprache(My.Settings.Beschriftung_View_max_Heizleistung_Innen), "", "A49", Zone.Bilanzinnentemperatur_Heiz, Blue, Gruppe))
-                        .Items.Add(ListViewItem5(Listview, MySprache(My.Settings.Beschriftung_View_max_Heizleistung_Aussen), "", "A49", VB_Konstante.Strahlungsintensitaet.Temperatur, Blue, Gruppe))
+                        .Items.Add(ListViewItem5(Listview, MySprache(My.Settings.Beschriftung_View_max_Heizleistung_Innen), "", "A49", Zone.Bilanzinnentemperatur_Heiz, Green, Gruppe))
+                        .Items.Add(ListViewItem5(Listview, MySprache(My.Settings.Beschriftung_View_max_Heizleistung_Aussen), "", "A49", VB_Konstante.Strahlungsintensitaet.Temperatur, Green, Gruppe))
                 End Select
 
                 Select Case Zone.Konditonierung
                     Case 2, 3
-                        .Items.Add(ListViewItem4(Listview, MySprache(My.Settings.Beschriftung_View_max_Kuehlleistung_Innen), "", "A49", Zone.Bilanzinnentemperatur_Klima, Blue, Gruppe))
-                        .Items.Add(ListViewItem4(Listview, MySprache(My.Settings.Beschriftung_View_max_Kuehlleistung_Aussen), "", "A49", VB_Konstante.Strahlungsintensitaet.Temperatur, Blue, Gruppe))
+                        .Items.Add(ListViewItem4(Listview, MySprache(My.Settings.Beschriftung_View_max_Kuehlleistung_Innen), "", "A49", Zone.Bilanzinnentemperatur_Klima, Green, Gruppe))
+                        .Items.Add(ListViewItem4(Listview, MySprache(My.Settings.Beschriftung_View_max_Kuehlleistung_Aussen), "", "A49", VB_Konstante.Strahlungsintensitaet.Temperatur, Green, Gruppe))
                 End Select
 
                 ' Group 18 holds heating and cooling times, operating days and running hours, all
@@ -1701,26 +1701,26 @@ Module Modul_Chart_Listview
 
                 Select Case Zone.Konditonierung
                     Case 1, 3
-                        .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Heizzeit) & " (" & MySprache(My.Settings.Beschriftung_Normalbetrieb) & ")", "", "A49", Zone.Heizzeit_Normal, Blue, Gruppe))
-                        If Zone.Wochenendnutzung Then .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Heizzeit) & " (" & MySprache(My.Settings.Beschriftung_Wochenende) & ")", "", "A49", Zone.Heizzeit_WE, Blue, Gruppe))
+                        .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Heizzeit) & " (" & MySprache(My.Settings.Beschriftung_Normalbetrieb) & ")", "", "A49", Zone.Heizzeit_Normal, Green, Gruppe))
+                        If Zone.Wochenendnutzung Then .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Heizzeit) & " (" & MySprache(My.Settings.Beschriftung_Wochenende) & ")", "", "A49", Zone.Heizzeit_WE, Green, Gruppe))
 
-                        .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Betriebstage) & " (" & MySprache(My.Settings.Beschriftung_Normalbetrieb) & ")", "", "A49", Zone.d_h_rB_Normal, Blue, Gruppe))
-                        If Zone.Wochenendnutzung Then .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Betriebstage) & " (" & MySprache(My.Settings.Beschriftung_Wochenende) & ")", "", "A49", Zone.d_h_rB_WE, Blue, Gruppe))
+                        .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Betriebstage) & " (" & MySprache(My.Settings.Beschriftung_Normalbetrieb) & ")", "", "A49", Zone.d_h_rB_Normal, Green, Gruppe))
+                        If Zone.Wochenendnutzung Then .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Betriebstage) & " (" & MySprache(My.Settings.Beschriftung_Wochenende) & ")", "", "A49", Zone.d_h_rB_WE, Green, Gruppe))
 
-                        .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Laufzeit) & " (" & MySprache(My.Settings.Beschriftung_Normalbetrieb) & ")", "", "A49", Zone.t_h_rL_T_Normal, Blue, Gruppe))
-                        If Zone.Wochenendnutzung Then .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Laufzeit) & " (" & MySprache(My.Settings.Beschriftung_Wochenende) & ")", "", "A49", Zone.t_h_rL_T_WE, Blue, Gruppe))
+                        .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Laufzeit) & " (" & MySprache(My.Settings.Beschriftung_Normalbetrieb) & ")", "", "A49", Zone.t_h_rL_T_Normal, Green, Gruppe))
+                        If Zone.Wochenendnutzung Then .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Laufzeit) & " (" & MySprache(My.Settings.Beschriftung_Wochenende) & ")", "", "A49", Zone.t_h_rL_T_WE, Green, Gruppe))
 
-                        .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Betriebsstunden) & " (" & MySprache(My.Settings.Beschriftung_Normalbetrieb) & ")", "", "A49", Zone.Betriebsstunden_Normal, Blue, Gruppe))
-                        If Zone.Wochenendnutzung Then .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Betriebsstunden) & " (" & MySprache(My.Settings.Beschriftung_Wochenende) & ")", "", "A49", Zone.Betriebsstunden_WE, Blue, Gruppe))
+                        .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Betriebsstunden) & " (" & MySprache(My.Settings.Beschriftung_Normalbetrieb) & ")", "", "A49", Zone.Betriebsstunden_Normal, Green, Gruppe))
+                        If Zone.Wochenendnutzung Then .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Betriebsstunden) & " (" & MySprache(My.Settings.Beschriftung_Wochenende) & ")", "", "A49", Zone.Betriebsstunden_WE, Green, Gruppe))
 
-                        .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Betriebstage) & " Lüftung (" & MySprache(My.Settings.Beschriftung_Normalbetrieb) & ")", "", "A49", Zone.d_rv_mech_Normal, Blue, Gruppe))
-                        If Zone.Wochenendnutzung Then .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Betriebstage) & " Lüftung (" & MySprache(My.Settings.Beschriftung_Wochenende) & ")", "", "A49", Zone.d_rv_mech_WE, Blue, Gruppe))
+                        .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Betriebstage) & " Lüftung (" & MySprache(My.Settings.Beschriftung_Normalbetrieb) & ")", "", "A49", Zone.d_rv_mech_Normal, Green, Gruppe))
+                        If Zone.Wochenendnutzung Then .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Betriebstage) & " Lüftung (" & MySprache(My.Settings.Beschriftung_Wochenende) & ")", "", "A49", Zone.d_rv_mech_WE, Green, Gruppe))
                 End Select
 
                 Select Case Zone.Konditonierung
                     Case 2, 3
-                        .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Kuehlzeit) & " (" & MySprache(My.Settings.Beschriftung_Normalbetrieb) & ")", "", "A49", Zone.Kuehlzeit_Normal, Blue, Gruppe))
-                        If Zone.Wochenendnutzung Then .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Kuehlzeit) & " (" & MySprache(My.Settings.Beschriftung_Wochenende) & ")", "", "A49", Zone.Kuehlzeit_WE, Blue, Gruppe))
+                        .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Kuehlzeit) & " (" & MySprache(My.Settings.Beschriftung_Normalbetrieb) & ")", "", "A49", Zone.Kuehlzeit_Normal, Green, Gruppe))
+                        If Zone.Wochenendnutzung Then .Items.Add(ListViewItem2(Listview, MySprache(My.Settings.Beschriftung_View_Kuehlzeit) & " (" & MySprache(My.Settings.Beschriftung_Wochenende) & ")", "", "A49", Zone.Kuehlzeit_WE, Green, Gruppe))
                 End Select
 
                 ' Group 19 holds single values such as the time constant and the H_T coefficients.

@@ -7,7 +7,7 @@ Partial Module Modul_Speichern_Laden
     Public Sub Daten_Laden_Neu(ByVal Datei As String)
         'Diese Prozedur lädt die komplette xml-datei in das intern für das programm verwendete Arrays
 
-        Dim XLM_Bezeichnung As String = ""
+        Dim XML_Bezeichnung As String = ""
         Dim XML_Wert As String = ""
 
         Try
@@ -27,7 +27,7 @@ Partial Module Modul_Speichern_Laden
                             Case XmlNodeType.Element 'Die NodeTypeEigenschaft des Elements
 
                                 If .Name <> "" Then
-                                    XLM_Bezeichnung = .Name 'Name des Knotens speichern
+                                    XML_Bezeichnung = .Name 'Name des Knotens speichern
                                 End If
 
                             Case XmlNodeType.Text   'weiter lesen - NodeType ist jetzt Text - Elementinhalt 
@@ -36,7 +36,7 @@ Partial Module Modul_Speichern_Laden
                                     ' Records that come before this identification element in the
                                     ' file have already been handed to the readers when the check
                                     ' runs.
-                                    If XLM_Bezeichnung = "VS-00-00-00-01-x" Then
+                                    If XML_Bezeichnung = "VS-00-00-00-01-x" Then
                                         If XML_Wert <> VB_Version.Kennung Then
                                             ' Either button leads to the abort below, because the
                                             ' answer is not evaluated.
@@ -47,7 +47,7 @@ Partial Module Modul_Speichern_Laden
                                             Exit Sub
                                         End If
                                     Else
-                                        Datensatz_Lesen_Neu(XLM_Bezeichnung, XML_Wert)
+                                        Datensatz_Lesen_Neu(XML_Bezeichnung, XML_Wert)
                                     End If
                                 End If
 

@@ -16,8 +16,6 @@ Partial Module Modul_Speichern_Laden
     Private Sub Daten_Speichern_Heizung(ByVal WertZZ As Single, ByVal Xw As XmlTextWriter)
 
         Dim ReadWriteString As String
-        Dim TempString As String
-        Dim h1 As Integer
 
 
         ReadWriteString = "HZ"' erste Komponente !!!

@@ -9,8 +9,6 @@ Partial Module Modul_Speichern_Laden
     ''' </summary>
     Public Sub XML_2020_2023_2024_Erneuerbare_Energien_Schreiben(ByVal Xw As XmlWriter, ByVal Typ As Integer, ByVal GEG As Integer)
 
-        Dim Tester As Boolean = True
-
         Select Case GEG
 
             Case Is >= 2024
@@ -26,10 +24,10 @@ Partial Module Modul_Speichern_Laden
                 Else
                     XML_Schreiben(Xw, "n1:Weitere-Eintraege-und-Erlaeuterungen-in-der-Anlage", "false")
                 End If
-                ' Tester is always True, so this Select Case acts as an If on the flag; a False or
+                ' With only Case True, this Select Case acts as an If on the flag; a False or
                 ' unset flag writes no 65EE entries.
                 Select Case VB_Allgemein.ErneuerbareEnergien_ab_2024.Erfuellung_Berechnung
-                    Case Tester
+                    Case True
                         ' Entries are read from index 1 through VB_Anzahl_EE_Regel. Any entry
                         ' whose heat generator text is empty is skipped, so the element count can
                         ' be lower than VB_Anzahl_EE_Regel.
@@ -52,7 +50,7 @@ Partial Module Modul_Speichern_Laden
                 ' This block does not depend on the one above. When both flags are set, both the
                 ' 65EE and the keine-65EE elements are written, one after the other.
                 Select Case VB_Allgemein.ErneuerbareEnergien_ab_2024.Erfuellung_ohne_65_EE_Regel
-                    Case Tester
+                    Case True
                         For Zaehler_1 As Integer = 1 To VB_Anzahl_EE_Regel
                             If VB_Allgemein.ErneuerbareEnergien_ab_2024.Angaben_erneuerbare_Energien_65EE_Regel(Zaehler_1).Waermeerzeuger_Bauweise_18599_Text <> "" Then
 

@@ -126,7 +126,6 @@ Partial Module Modul_Speichern_Laden
                                                               ByVal Typ As Integer)
 
         ' Kapitel 3.1.3
-        Dim bitTester As Boolean = True
 
         ' Child order follows the statement order: demand, transmission loss, savings, thermal
         ' bridges, solar, power generation, renewable shares.
@@ -192,9 +191,8 @@ Partial Module Modul_Speichern_Laden
                 Select Case VB_Allgemein.KfW.Solarthermischeanlage_Heizungsunterstuetzung_Simulation
 
                     Case False : XML_Schreiben(Xw, "simulation", "false")
-                    ' bitTester is always True, so this branch takes every True value. Together
-                    ' with Case False, this writes "simulation" for either state.
-                    Case bitTester : XML_Schreiben(Xw, "simulation", "true")
+                    ' Together with Case False, this writes "simulation" for either state.
+                    Case True : XML_Schreiben(Xw, "simulation", "true")
                 End Select
                 Xw.WriteEndElement()
             End If
@@ -235,9 +233,8 @@ Partial Module Modul_Speichern_Laden
             Select Case VB_Allgemein.KfW.Anlagenstromerzeugung_Photovoltaikanlage_Simulation
 
                 Case False : XML_Schreiben(Xw, "simulation", "false")
-                ' As above, bitTester stands for True, so "simulation" is written for both states
-                ' of the flag.
-                Case bitTester : XML_Schreiben(Xw, "simulation", "true")
+                ' As above, "simulation" is written for both states of the flag.
+                Case True : XML_Schreiben(Xw, "simulation", "true")
             End Select
             XML_Schreiben(Xw, "jahresertrag", Wert_Schreiben(VB_Allgemein.KfW.Anlagenstromerzeugung_Photovoltaikanlage_Jahresertrag, 3))
             XML_Schreiben(Xw, "flaeche", Wert_Schreiben(VB_Allgemein.KfW.Anlagenstromerzeugung_Photovoltaikanlage_Flaeche, 3))

@@ -3,10 +3,6 @@ Partial Module Modul_Speichern_Laden
 
     Sub XML_2020_2023_2024_Nichtwohngebaeude_Schreiben(ByVal Xw As XmlWriter, GEG As Integer)
 
-
-        Dim Check_01 As Boolean = True
-
-
         Xw.WriteStartElement("n1:Nichtwohngebaeude")
 
 
@@ -52,10 +48,8 @@ Partial Module Modul_Speichern_Laden
 
             Case False
                 XML_Schreiben(Xw, "n1:mittlere-Waermedurchgangskoeffizienten", "false")
-            ' Check_01 is set to True and never changed here, so this case matches when
-            ' U_Durchschnitt_Erfuellt is True. Since a Boolean has only these two values, exactly
-            ' one element is always written.
-            Case Check_01
+            ' Since a Boolean has only these two values, exactly one element is always written.
+            Case True
                 XML_Schreiben(Xw, "n1:mittlere-Waermedurchgangskoeffizienten", "true")
 
         End Select

@@ -20,15 +20,15 @@ Partial Module Modul_Speichern_Laden
             Select Case VB_Allgemein.Energieausweis.Randbedingung_Gebaeudetyp_WB
 
                 Case 0
-                    Call XML_Schreiben(Xw, "n1:Gebaeudetyp", CStr("Einfamilienhaus"))
+                    Call XML_Schreiben(Xw, "n1:Gebaeudetyp", "Einfamilienhaus")
                 Case 1
-                    Call XML_Schreiben(Xw, "n1:Gebaeudetyp", CStr("Zweifamilienhaus"))
+                    Call XML_Schreiben(Xw, "n1:Gebaeudetyp", "Zweifamilienhaus")
                 Case 2
-                    Call XML_Schreiben(Xw, "n1:Gebaeudetyp", CStr("Mehrfamilienhaus"))
+                    Call XML_Schreiben(Xw, "n1:Gebaeudetyp", "Mehrfamilienhaus")
                 Case 3
-                    Call XML_Schreiben(Xw, "n1:Gebaeudetyp", CStr("Wohnteil gemischt genutztes Gebäude"))
+                    Call XML_Schreiben(Xw, "n1:Gebaeudetyp", "Wohnteil gemischt genutztes Gebäude")
                 Case 4
-                    Call XML_Schreiben(Xw, "n1:Gebaeudetyp", CStr("Sonstiges"))
+                    Call XML_Schreiben(Xw, "n1:Gebaeudetyp", "Sonstiges")
                 Case 5
 
                     ' Types 5 and 6 are written as "Sonstiges" only for GEG 2020 and under their
@@ -37,9 +37,9 @@ Partial Module Modul_Speichern_Laden
                     Select Case GEG
 
                         Case 2020
-                            Call XML_Schreiben(Xw, "n1:Gebaeudetyp", CStr("Sonstiges"))
+                            Call XML_Schreiben(Xw, "n1:Gebaeudetyp", "Sonstiges")
                         Case Is >= 2023
-                            Call XML_Schreiben(Xw, "n1:Gebaeudetyp", CStr("Beidseitig angebautes Gebäude"))
+                            Call XML_Schreiben(Xw, "n1:Gebaeudetyp", "Beidseitig angebautes Gebäude")
 
                     End Select
 
@@ -48,9 +48,9 @@ Partial Module Modul_Speichern_Laden
                     Select Case GEG
 
                         Case 2020
-                            Call XML_Schreiben(Xw, "n1:Gebaeudetyp", CStr("Sonstiges"))
+                            Call XML_Schreiben(Xw, "n1:Gebaeudetyp", "Sonstiges")
                         Case Is >= 2023
-                            Call XML_Schreiben(Xw, "n1:Gebaeudetyp", CStr("Einseitig angebautes Gebäude"))
+                            Call XML_Schreiben(Xw, "n1:Gebaeudetyp", "Einseitig angebautes Gebäude")
 
                     End Select
 
@@ -67,11 +67,11 @@ Partial Module Modul_Speichern_Laden
                 ' Attachment degree: 0 is detached, 1 is attached on one side, 2 is attached on
                 ' two sides.
                 Case 0
-                    Call XML_Schreiben(Xw, "n1:Wohngebaeude-Anbaugrad", CStr("freistehend"))
+                    Call XML_Schreiben(Xw, "n1:Wohngebaeude-Anbaugrad", "freistehend")
                 Case 1
-                    Call XML_Schreiben(Xw, "n1:Wohngebaeude-Anbaugrad", CStr("einseitig angebaut"))
+                    Call XML_Schreiben(Xw, "n1:Wohngebaeude-Anbaugrad", "einseitig angebaut")
                 Case 2
-                    Call XML_Schreiben(Xw, "n1:Wohngebaeude-Anbaugrad", CStr("zweiseitig angebaut"))
+                    Call XML_Schreiben(Xw, "n1:Wohngebaeude-Anbaugrad", "zweiseitig angebaut")
 
             End Select
             Call XML_Schreiben(Xw, "n1:Bruttovolumen", CStr(Wert_Schreiben(VB_Allgemein.Wohnbau.Bruttovolumen, 0)))
@@ -90,11 +90,11 @@ Partial Module Modul_Speichern_Laden
             Select Case VB_Allgemein.Wohnbau.Dichtheitspruefung
 
                 Case 0
-                    Call XML_Schreiben(Xw, "n1:Luftdichtheit", CStr("geprüft"))
+                    Call XML_Schreiben(Xw, "n1:Luftdichtheit", "geprüft")
                 Case 1
-                    Call XML_Schreiben(Xw, "n1:Luftdichtheit", CStr("normal"))
+                    Call XML_Schreiben(Xw, "n1:Luftdichtheit", "normal")
                 Case 2
-                    Call XML_Schreiben(Xw, "n1:Luftdichtheit", CStr("undicht"))
+                    Call XML_Schreiben(Xw, "n1:Luftdichtheit", "undicht")
 
             End Select
 
@@ -173,15 +173,15 @@ Partial Module Modul_Speichern_Laden
             Select Case VB_Allgemein.Energieausweis.Randbedingung_Gebaeudetyp_WB
 
                 Case 0
-                    Call XML_Schreiben(Xw, "n1:Gebaeudetyp", CStr("Einfamilienhaus"))
+                    Call XML_Schreiben(Xw, "n1:Gebaeudetyp", "Einfamilienhaus")
                 Case 1
-                    Call XML_Schreiben(Xw, "n1:Gebaeudetyp", CStr("Zweifamilienhaus"))
+                    Call XML_Schreiben(Xw, "n1:Gebaeudetyp", "Zweifamilienhaus")
                 Case 2
-                    Call XML_Schreiben(Xw, "n1:Gebaeudetyp", CStr("Mehrfamilienhaus"))
+                    Call XML_Schreiben(Xw, "n1:Gebaeudetyp", "Mehrfamilienhaus")
                 Case 3
-                    Call XML_Schreiben(Xw, "n1:Gebaeudetyp", CStr("Wohnteil gemischt genutztes Gebäude"))
+                    Call XML_Schreiben(Xw, "n1:Gebaeudetyp", "Wohnteil gemischt genutztes Gebäude")
                 Case 4
-                    Call XML_Schreiben(Xw, "n1:Gebaeudetyp", CStr("Sonstiges"))
+                    Call XML_Schreiben(Xw, "n1:Gebaeudetyp", "Sonstiges")
                 Case 5
 
                     ' Same GEG rule as the 4108/4701 branch: an exact match on 2020, and 2023 or
@@ -189,9 +189,9 @@ Partial Module Modul_Speichern_Laden
                     Select Case GEG
 
                         Case 2020
-                            Call XML_Schreiben(Xw, "n1:Gebaeudetyp", CStr("Sonstiges"))
+                            Call XML_Schreiben(Xw, "n1:Gebaeudetyp", "Sonstiges")
                         Case Is >= 2023
-                            Call XML_Schreiben(Xw, "n1:Gebaeudetyp", CStr("Beidseitig angebautes Gebäude"))
+                            Call XML_Schreiben(Xw, "n1:Gebaeudetyp", "Beidseitig angebautes Gebäude")
 
                     End Select
 
@@ -200,9 +200,9 @@ Partial Module Modul_Speichern_Laden
                     Select Case GEG
 
                         Case 2020
-                            Call XML_Schreiben(Xw, "n1:Gebaeudetyp", CStr("Sonstiges"))
+                            Call XML_Schreiben(Xw, "n1:Gebaeudetyp", "Sonstiges")
                         Case Is >= 2023
-                            Call XML_Schreiben(Xw, "n1:Gebaeudetyp", CStr("Einseitig angebautes Gebäude"))
+                            Call XML_Schreiben(Xw, "n1:Gebaeudetyp", "Einseitig angebautes Gebäude")
 
                     End Select
 
@@ -219,11 +219,11 @@ Partial Module Modul_Speichern_Laden
             Select Case VB_Allgemein.Energieausweis.Randbedingung_Anbaugrad
 
                 Case 0
-                    Call XML_Schreiben(Xw, "n1:Wohngebaeude-Anbaugrad", CStr("freistehend"))
+                    Call XML_Schreiben(Xw, "n1:Wohngebaeude-Anbaugrad", "freistehend")
                 Case 1
-                    Call XML_Schreiben(Xw, "n1:Wohngebaeude-Anbaugrad", CStr("einseitig angebaut"))
+                    Call XML_Schreiben(Xw, "n1:Wohngebaeude-Anbaugrad", "einseitig angebaut")
                 Case 2
-                    Call XML_Schreiben(Xw, "n1:Wohngebaeude-Anbaugrad", CStr("zweiseitig angebaut"))
+                    Call XML_Schreiben(Xw, "n1:Wohngebaeude-Anbaugrad", "zweiseitig angebaut")
 
             End Select
             Call XML_Schreiben(Xw, "n1:Bruttovolumen", CStr(Wert_Schreiben(VB_Allgemein.Wohnbau_18599.Gesamtbruttovolumen, 0)))
@@ -238,13 +238,13 @@ Partial Module Modul_Speichern_Laden
             Select Case VB_Wohnbau_18599.Einstufung_der_Dichtheit
 
                 Case 0
-                    Call XML_Schreiben(Xw, "n1:Luftdichtheit", CStr("Gebäudekategorie I"))
+                    Call XML_Schreiben(Xw, "n1:Luftdichtheit", "Gebäudekategorie I")
                 Case 1
-                    Call XML_Schreiben(Xw, "n1:Luftdichtheit", CStr("Gebäudekategorie II"))
+                    Call XML_Schreiben(Xw, "n1:Luftdichtheit", "Gebäudekategorie II")
                 Case 2
-                    Call XML_Schreiben(Xw, "n1:Luftdichtheit", CStr("Gebäudekategorie III"))
+                    Call XML_Schreiben(Xw, "n1:Luftdichtheit", "Gebäudekategorie III")
                 Case 3
-                    Call XML_Schreiben(Xw, "n1:Luftdichtheit", CStr("Gebäudekategorie IV"))
+                    Call XML_Schreiben(Xw, "n1:Luftdichtheit", "Gebäudekategorie IV")
 
             End Select
             Call XML_Schreiben(Xw, "n1:Lueftungswaermesenken", CStr(Wert_Schreiben(VB_Wohnbau_18599.Q_sink_Normal.Q_V.Value.Jahr, 0)))

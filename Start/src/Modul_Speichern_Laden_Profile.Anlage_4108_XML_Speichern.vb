@@ -6,12 +6,11 @@ Partial Module Modul_Speichern_Laden_Profile
     ''' each of the three lists forms one profile and the lists must stay aligned by index.
     ''' </summary>
     Public Sub Anlage_4108_XML_Speichern(ByVal Datei As String, ByVal Nummer As Single)
-        Dim Datei_neu As String = Datei
         ' Opening the writer on a path creates the file or overwrites an existing one.
         ' Encoding.Default is the ANSI code page of the machine doing the save, so umlauts in
         ' names and labels are stored as that code page's bytes. Characters the code page lacks
         ' cannot be kept as written.
-        Dim XMLWriter As New System.Xml.XmlTextWriter(Datei_neu, System.Text.Encoding.Default)
+        Dim XMLWriter As New System.Xml.XmlTextWriter(Datei, System.Text.Encoding.Default)
         ' The declaration written here names the writer's encoding, which lets an XML reader that
         ' honours the declaration decode the ANSI bytes correctly on another machine.
         XMLWriter.WriteStartDocument()

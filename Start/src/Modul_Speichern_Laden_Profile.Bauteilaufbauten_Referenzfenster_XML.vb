@@ -22,7 +22,7 @@ Partial Module Modul_Speichern_Laden_Profile
     ''' </summary>
     Public Sub Bauteilaufbauten_XML_Laden(ByVal Datei As String, ByVal Nummer As Single)
 
-        Dim xr, xw As System.Xml.XmlReader
+        Dim xr As System.Xml.XmlReader
         Dim SchluesselZeiger As String = ""
         Dim WertZeiger As String = ""
 
@@ -35,19 +35,17 @@ Partial Module Modul_Speichern_Laden_Profile
                 ' entities that the file refers to.
                 xr = New XmlTextReader(Datei) With {.XmlResolver = Nothing}
 
-                xw = xr
+                While xr.Read
 
-                While xw.Read
-
-                    Select Case xw.NodeType
+                    Select Case xr.NodeType
                         Case XmlNodeType.Element
-                            If xw.Name <> "" Then
-                                SchluesselZeiger = xw.Name
+                            If xr.Name <> "" Then
+                                SchluesselZeiger = xr.Name
                             End If
 
                         Case XmlNodeType.Text
-                            If xw.Value <> "" Then
-                                WertZeiger = xw.Value
+                            If xr.Value <> "" Then
+                                WertZeiger = xr.Value
                                 ' An exception raised while decoding a record ends the loop and
                                 ' goes to the Catch, so records after a bad key or value are not
                                 ' loaded.
@@ -57,8 +55,8 @@ Partial Module Modul_Speichern_Laden_Profile
 
                 End While
 
-                xw.Close()
-                xw = Nothing
+                xr.Close()
+                xr = Nothing
             Else
                 ' A missing file only shows a warning, and the target slot keeps what it held
                 ' before.
@@ -82,11 +80,9 @@ Partial Module Modul_Speichern_Laden_Profile
         '****************************************************************************
         Dim Pruefen As Single
         Dim eTemp As String
-        Dim LaufendeNummerString, UnterTypString, SchichtNummerString, BauteilNummerString, TypString, PositionString As String
+        Dim LaufendeNummerString, UnterTypString, SchichtNummerString, BauteilNummerString, TypString As String
         Dim LaufendeNummer As Single
-        Dim SchichtNummer, BauteilNummer, Position As Single
-        Dim Typ As String
-        Dim Polygon As Single
+        Dim SchichtNummer, BauteilNummer As Single
         '****************************************************************************
 
         eTemp = Schluessel
@@ -337,7 +333,7 @@ Partial Module Modul_Speichern_Laden_Profile
     ''' </summary>
     Public Sub Referenzfenster_XML_Laden(ByVal Datei As String, ByVal Nummer As Single)
 
-        Dim xr, xw As System.Xml.XmlReader
+        Dim xr As System.Xml.XmlReader
         Dim SchluesselZeiger As String = ""
         Dim WertZeiger As String = ""
 
@@ -348,27 +344,25 @@ Partial Module Modul_Speichern_Laden_Profile
 
                 xr = New XmlTextReader(Datei) With {.XmlResolver = Nothing}
 
-                xw = xr
+                While xr.Read
 
-                While xw.Read
-
-                    Select Case xw.NodeType
+                    Select Case xr.NodeType
                         Case XmlNodeType.Element
-                            If xw.Name <> "" Then
-                                SchluesselZeiger = xw.Name
+                            If xr.Name <> "" Then
+                                SchluesselZeiger = xr.Name
                             End If
 
                         Case XmlNodeType.Text
-                            If xw.Value <> "" Then
-                                WertZeiger = xw.Value
+                            If xr.Value <> "" Then
+                                WertZeiger = xr.Value
                                 Datensatz_Referenzfenster_Lesen_Neu(SchluesselZeiger, WertZeiger, Nummer)
                             End If
                     End Select
 
                 End While
 
-                xw.Close()
-                xw = Nothing
+                xr.Close()
+                xr = Nothing
             Else
                 MessageBox.Show("Die Datei konnte nicht gefunden werden.", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
@@ -389,11 +383,9 @@ Partial Module Modul_Speichern_Laden_Profile
         '****************************************************************************
         Dim Pruefen As Single
         Dim eTemp As String
-        Dim LaufendeNummerString, UnterTypString, SchichtNummerString, BauteilNummerString, TypString, PositionString As String
+        Dim LaufendeNummerString, UnterTypString, SchichtNummerString, BauteilNummerString, TypString As String
         Dim LaufendeNummer As Single
-        Dim SchichtNummer, BauteilNummer, Position As Single
-        Dim Typ As String
-        Dim Polygon As Single
+        Dim SchichtNummer, BauteilNummer As Single
         '****************************************************************************
 
         eTemp = Schluessel
@@ -463,7 +455,6 @@ Partial Module Modul_Speichern_Laden_Profile
     ''' 0 written for Nr.
     ''' </summary>
     Private Sub Datensatz_Lesen_Referenzfenster(ByVal Wert As String, ByVal LaufendeNr As Single, ByVal SchichtNr As Single, ByVal UnterTyp As String, ByVal BauteilNr As Single)
-        Dim Position As Single
         With VB_Referenzfenster(BauteilNr)
             Select Case UnterTyp
                 Case "00"
@@ -500,13 +491,11 @@ Partial Module Modul_Speichern_Laden_Profile
     ''' "a&lt;b" is stored as "a'b" and read back as "a&lt;b".
     ''' </summary>
     Public Function ReplaceX(ByVal Wert As String, ByVal Richtung As Boolean)
-        Dim False1 As Boolean = False
-        Dim True1 As Boolean = True
         Select Case Richtung
-            Case False1
+            Case False
                 Wert = Replace(Wert, "'", "<")
                 Wert = Replace(Wert, "´", ">")
-            Case True1
+            Case True
                 Wert = Replace(Wert, "<", "'")
                 Wert = Replace(Wert, ">", "´")
         End Select

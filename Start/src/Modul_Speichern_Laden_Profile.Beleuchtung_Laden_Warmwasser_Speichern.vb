@@ -11,10 +11,9 @@ Partial Module Modul_Speichern_Laden_Profile
         Dim Eintrag As String = ""
         Dim Wert As String = ""
         Dim xmlDoc As System.Xml.XmlReader
-        Dim xmlfilename As String = Datei
 
         ' With no resolver, DTDs and external entities named in the file are not fetched.
-        xmlDoc = New System.Xml.XmlTextReader(xmlfilename) With {.XmlResolver = Nothing}
+        xmlDoc = New System.Xml.XmlTextReader(Datei) With {.XmlResolver = Nothing}
 
         With xmlDoc
             Do While .Read
@@ -88,9 +87,8 @@ Partial Module Modul_Speichern_Laden_Profile
         Dim Eintrag As String = ""
         Dim Wert As String = ""
         Dim xmlDoc As System.Xml.XmlReader
-        Dim xmlfilename As String = Datei
 
-        xmlDoc = New System.Xml.XmlTextReader(xmlfilename) With {.XmlResolver = Nothing}
+        xmlDoc = New System.Xml.XmlTextReader(Datei) With {.XmlResolver = Nothing}
 
         With xmlDoc
             Do While .Read
@@ -151,11 +149,10 @@ Partial Module Modul_Speichern_Laden_Profile
     Sub Warmwasser_XML_Speichern(ByVal Datei As String, ByVal Nummer As Single)
         Dim Nr As Single
         Dim xtw As System.Xml.XmlTextWriter
-        Dim xmlpath As String = Datei
         ' Encoding.Default is the system ANSI code page. WriteStartDocument names it in the
         ' declaration, which is where readers take the encoding from. An existing file at the path
         ' is overwritten.
-        xtw = New System.Xml.XmlTextWriter(xmlpath, System.Text.Encoding.Default)
+        xtw = New System.Xml.XmlTextWriter(Datei, System.Text.Encoding.Default)
 
         xtw.WriteStartDocument()
         xtw.WriteStartElement("Versorgung")

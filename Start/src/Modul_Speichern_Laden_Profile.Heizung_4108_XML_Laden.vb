@@ -16,10 +16,9 @@ Partial Module Modul_Speichern_Laden_Profile
             Dim Typ As Single = -1
             Dim Name As String = ""
             Dim Bezeichnung As String = ""
-            Dim filename As String = Datei
             ' Setting the resolver to Nothing stops the reader from fetching external DTDs or
             ' entities while parsing.
-            Dim reader As XmlReader = New XmlTextReader(filename) With {.XmlResolver = Nothing}
+            Dim reader As XmlReader = New XmlTextReader(Datei) With {.XmlResolver = Nothing}
 
             ' Parse the file.
             With reader

@@ -20,28 +20,20 @@ Partial Module Modul_Speichern_Laden_Profile
         Dim ElementName As String = ""
         Dim ElementText As String = ""
 
-        Dim Datei1 As String
-        Datei1 = Datei
-
         Dim reader As System.Xml.XmlReader
-        Dim textReader As New System.Xml.XmlTextReader(Datei1)
+        Dim textReader As New System.Xml.XmlTextReader(Datei)
         ' With no resolver, the reader does not fetch external DTDs or entities that the file
         ' refers to.
         textReader.XmlResolver = Nothing
         reader = textReader
 
         ' Auslesen der Werte und überschreiben
-        Dim r As System.Xml.XmlReader
-        Dim node As System.Xml.XmlNodeType
-
         With reader
             ' Reads the file node by node. The order of the coded elements in the file does not
             ' matter, since each text is sent to a setting by the name of the element it follows.
             Do While .Read()
 
-                node = .NodeType
-
-                Select Case node
+                Select Case .NodeType
                     Case System.Xml.XmlNodeType.Element
 
                         ' Not binds looser than =, so this reads as Not (.Name = heading). The
@@ -235,7 +227,6 @@ Partial Module Modul_Speichern_Laden_Profile
             .Close()
         End With
 
-        r = Nothing
         reader = Nothing
 
     End Sub

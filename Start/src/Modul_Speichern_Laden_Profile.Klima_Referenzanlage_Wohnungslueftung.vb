@@ -14,10 +14,8 @@ Partial Module Modul_Speichern_Laden_Profile
         Dim strwert As String = ""
 
         ' No external resources are resolved while the file is read.
-        Dim Note_Laden As String = (Datei)
-
         'Erstellen eines XmlTextReader-Objekts
-        Dim xmlread As XmlReader = New XmlTextReader(Note_Laden) With {.XmlResolver = Nothing}
+        Dim xmlread As XmlReader = New XmlTextReader(Datei) With {.XmlResolver = Nothing}
 
         'Einlesen der Daten
         With xmlread
@@ -172,10 +170,8 @@ Partial Module Modul_Speichern_Laden_Profile
     Sub Wohnungslueftung_XML_Speichern(ByVal Datei As String, ByVal Nummer As Single)
         Dim intNr As Single
 
-        Dim Note_Speichern As String = (Datei)
-
         'Anlegen eines Textwriters
-        Dim xmlwrite As XmlTextWriter = New XmlTextWriter(Note_Speichern, Encoding.Default)
+        Dim xmlwrite As XmlTextWriter = New XmlTextWriter(Datei, Encoding.Default)
 
         'XML-Datei erstellen
         With xmlwrite
@@ -238,10 +234,8 @@ Partial Module Modul_Speichern_Laden_Profile
         Dim strbez As String = ""
         Dim strwert As String = ""
 
-        Dim Note_Laden As String = (Datei)
-
         'Erstellen eines XmlTextReader-Objekts
-        Dim xmlread As XmlReader = New XmlTextReader(Note_Laden) With {.XmlResolver = Nothing}
+        Dim xmlread As XmlReader = New XmlTextReader(Datei) With {.XmlResolver = Nothing}
 
         'Einlesen der Daten
         With xmlread

@@ -16,8 +16,7 @@ Partial Module Modul_Speichern_Laden_Profile
         Dim Var As String = ""
         Dim Val As String = ""
 
-        Dim strFile As String = Datei
-        Dim xmlR As XmlReader = New XmlTextReader(strFile)
+        Dim xmlR As XmlReader = New XmlTextReader(Datei)
 
         ' Durchlauf des Dokumentes
         With xmlR

@@ -19,12 +19,11 @@ Partial Module Modul_Speichern_Laden_Profile
 			Dim ElementValueAttributStrahlungsint As Single = -1
 			Dim Elementname As String = ""
 			Dim ElementValue As String = ""
-			Dim XML_File As String = Datei
 
 			Dim XmlRw_File As XmlReader
 
 			' With no resolver, external DTDs and entities referenced by the file are not fetched.
-			XmlRw_File = New XmlTextReader(XML_File) With {.XmlResolver = Nothing}
+			XmlRw_File = New XmlTextReader(Datei) With {.XmlResolver = Nothing}
 			With XmlRw_File
 				While .Read()
 					Select Case .NodeType

@@ -105,13 +105,12 @@ Partial Module Modul_Speichern_Laden_Profile
     Public Sub Lueftung_4108_XML_Laden(ByVal Datei As String, ByVal Nummer As Single)
         Try
             Dim value As Single = -1
-            Dim att As String = ""
+            Dim Wert As String = ""
             Dim ElementID As String = ""
 
-            Dim fileName As String = (Datei)
             ' XmlTextReader decodes entities such as &amp; in text nodes. Names containing such
             ' characters come back exactly as they were written.
-            Dim reader As XmlReader = New XmlTextReader(fileName)
+            Dim reader As XmlReader = New XmlTextReader(Datei)
             With reader
                 ' Parse the file and read each of the nodes.
                 While (.Read())
@@ -143,7 +142,7 @@ Partial Module Modul_Speichern_Laden_Profile
                             ' never reached for it. A blank Bezeichnung saved to the file
                             ' therefore does not blank the loaded one.
                             If .Value <> "" Then
-                                att = .Value
+                                Wert = .Value
                                 ' Values are written straight into the existing
                                 ' Wohnbau.Lueftung(Nummer) entry, and nothing is cleared first. A
                                 ' key missing from the file, an unknown key, or an empty element
@@ -156,114 +155,114 @@ Partial Module Modul_Speichern_Laden_Profile
                                     ' routine writes it.
                                     Select Case ElementID
                                         Case "L00"
-                                            .Bezeichnung = att
+                                            .Bezeichnung = Wert
                                         Case "L01"
                                             ' CSng parses with the current culture, so the decimal
                                             ' separator must match the one the value was written
                                             ' with. Text that is not a number throws, and the load
                                             ' stops at the catch below.
-                                            .q_l_Anteil = CSng(att)
+                                            .q_l_Anteil = CSng(Wert)
                                         Case "L10"
-                                            .q_l_verfahren = CSng(att)
+                                            .q_l_verfahren = CSng(Wert)
                                         Case "L11"
                                             ' CBool accepts "True"/"False" in any letter case and
                                             ' also numeric text, where any nonzero number gives
                                             ' True. Any other text throws.
-                                            .q_l_Abluftanlage = CBool(att)
+                                            .q_l_Abluftanlage = CBool(Wert)
                                         Case "L12"
-                                            .q_l_WRG = CBool(att)
+                                            .q_l_WRG = CBool(Wert)
                                         Case "L13"
-                                            .q_l_WP = CBool(att)
+                                            .q_l_WP = CBool(Wert)
                                         Case "L14"
-                                            .q_l_HR = CBool(att)
+                                            .q_l_HR = CBool(Wert)
                                         Case "L15"
-                                            .q_l_Anlagenluftwechsel = CSng(att)
+                                            .q_l_Anlagenluftwechsel = CSng(Wert)
                                         Case "L16"
-                                            .q_l_Waermebereitstellungsgrad = CSng(att)
+                                            .q_l_Waermebereitstellungsgrad = CSng(Wert)
                                         Case "L17"
-                                            .q_l_Versorgung = CSng(att)
+                                            .q_l_Versorgung = CSng(Wert)
                                         Case "L18"
-                                            .q_l_Ventilator = CSng(att)
+                                            .q_l_Ventilator = CSng(Wert)
                                         Case "L19"
-                                            .q_l_Auslegungstemperatur = CSng(att)
+                                            .q_l_Auslegungstemperatur = CSng(Wert)
                                         Case "L20"
-                                            .q_l_Waermeverlust = CSng(att)
+                                            .q_l_Waermeverlust = CSng(Wert)
                                         Case "L21"
-                                            .q_l_Anordnung = CSng(att)
+                                            .q_l_Anordnung = CSng(Wert)
                                         Case "L22"
-                                            .q_l_Regelung = CSng(att)
+                                            .q_l_Regelung = CSng(Wert)
                                         Case "L23"
-                                            .q_l_WP_Typ = CSng(att)
+                                            .q_l_WP_Typ = CSng(Wert)
                                         Case "L24"
-                                            .q_L_g_Energietraeger_WP = CSng(att) 'Energieaufwand Stromerzeugung Wärmepumpe 
+                                            .q_L_g_Energietraeger_WP = CSng(Wert) 'Energieaufwand Stromerzeugung Wärmepumpe 
                                         Case "L25"
-                                            .q_L_g_Energietraeger_HR = CSng(att) 'Energieaufwand Stromerzeugung für Heizregister (H.eizstab)
+                                            .q_L_g_Energietraeger_HR = CSng(Wert) 'Energieaufwand Stromerzeugung für Heizregister (H.eizstab)
                                         Case "L50"
-                                            .FGT_Hersteller = CSng(att) 'In der Raumluft direkt verbrauchte Energie 
+                                            .FGT_Hersteller = CSng(Wert) 'In der Raumluft direkt verbrauchte Energie 
                                         Case "L51"
-                                            .nA_Hersteller = CSng(att) 'In der Raumluft direkt verbrauchte Energie - WP
+                                            .nA_Hersteller = CSng(Wert) 'In der Raumluft direkt verbrauchte Energie - WP
                                         Case "L52"
-                                            .fG_Hersteller = CSng(att) 'In der Raumluft direkt verbrauchte Energie - HR
+                                            .fG_Hersteller = CSng(Wert) 'In der Raumluft direkt verbrauchte Energie - HR
                                         Case "L53"
-                                            .q_L_g_Hersteller_WRG = CSng(att) 'Leistungscharakteristik Wärmebereitstellung - WRG
+                                            .q_L_g_Hersteller_WRG = CSng(Wert) 'Leistungscharakteristik Wärmebereitstellung - WRG
                                         Case "L54"
-                                            .e_L_g_Hersteller_WRG = CSng(att) 'Stromaufwand - WRG
+                                            .e_L_g_Hersteller_WRG = CSng(Wert) 'Stromaufwand - WRG
                                         Case "L55"
-                                            .q_L_g_Hersteller_HE_WRG = CSng(att) 'In der Raumluft direkt verbrauchte Energie - WRG
+                                            .q_L_g_Hersteller_HE_WRG = CSng(Wert) 'In der Raumluft direkt verbrauchte Energie - WRG
                                         Case "L56"
-                                            .q_L_g_Hersteller_WP = CSng(att) 'Leistungscharakteristik Wärmebereitstellung - WP
+                                            .q_L_g_Hersteller_WP = CSng(Wert) 'Leistungscharakteristik Wärmebereitstellung - WP
                                         Case "L57"
-                                            .e_L_g_Hersteller_WP = CSng(att) 'Stromaufwand - WP
+                                            .e_L_g_Hersteller_WP = CSng(Wert) 'Stromaufwand - WP
                                         Case "L58"
-                                            .q_L_g_Hersteller_HE_WP = CSng(att) 'In der Raumluft direkt verbrauchte Energie - WP
+                                            .q_L_g_Hersteller_HE_WP = CSng(Wert) 'In der Raumluft direkt verbrauchte Energie - WP
                                         Case "L59"
-                                            .q_L_g_Hersteller_Energietraeger_WP = CSng(att) 'Energieträger-Energieaufwand - WP
+                                            .q_L_g_Hersteller_Energietraeger_WP = CSng(Wert) 'Energieträger-Energieaufwand - WP
                                         Case "L60"
-                                            .q_L_g_Hersteller_HR = CSng(att) 'Leistungscharakteristik Wärmebereitstellung - HR
+                                            .q_L_g_Hersteller_HR = CSng(Wert) 'Leistungscharakteristik Wärmebereitstellung - HR
                                         Case "L61"
-                                            .e_L_g_Hersteller_HR = CSng(att) 'Stromaufwand - HR
+                                            .e_L_g_Hersteller_HR = CSng(Wert) 'Stromaufwand - HR
                                         Case "L62"
-                                            .q_L_g_Hersteller_HE_HR = CSng(att) 'In der Raumluft direkt verbrauchte Energie - HR
+                                            .q_L_g_Hersteller_HE_HR = CSng(Wert) 'In der Raumluft direkt verbrauchte Energie - HR
                                         Case "L63"
-                                            .q_L_g_Hersteller_Energietraeger_HR = CSng(att) 'Energieträger-Energieaufwand - HR
+                                            .q_L_g_Hersteller_Energietraeger_HR = CSng(Wert) 'Energieträger-Energieaufwand - HR
                                         Case "L64"
-                                            .q_L_d_Hersteller = CSng(att) 'Leistungsbedarf Ventilator - Luftbewegung
+                                            .q_L_d_Hersteller = CSng(Wert) 'Leistungsbedarf Ventilator - Luftbewegung
                                         Case "L65"
-                                            .q_L_d_Hersteller_HE = CSng(att) 'In der Raumluft direkt verbrauchte Energie - Ventilator
+                                            .q_L_d_Hersteller_HE = CSng(Wert) 'In der Raumluft direkt verbrauchte Energie - Ventilator
                                         Case "L66"
-                                            .q_L_ce_Hersteller = CSng(att) 'Leistungsbedarf Anlagentechnik in Wh pro täglicher Volllaststunde
+                                            .q_L_ce_Hersteller = CSng(Wert) 'Leistungsbedarf Anlagentechnik in Wh pro täglicher Volllaststunde
                                         Case "L67"
-                                            .q_L_ce_Hersteller_HE = CSng(att) 'In der Raumluft direkt verbrauchte Energie - Anlagtetechnik
+                                            .q_L_ce_Hersteller_HE = CSng(Wert) 'In der Raumluft direkt verbrauchte Energie - Anlagtetechnik
                                         Case "L68"
-                                            .q_h_n_Hersteller = CSng(att) '---Tägliche Volllaststunden---
+                                            .q_h_n_Hersteller = CSng(Wert) '---Tägliche Volllaststunden---
                                         Case "L69"
-                                            .q_l_Anlagenluftwechsel_Detailliert = CSng(att) 'Feldname: q_L_Detail_Anlagenluftwechsel FormelZuordnungBezeichnung: "Anlagenluftwechsel"
+                                            .q_l_Anlagenluftwechsel_Detailliert = CSng(Wert) 'Feldname: q_L_Detail_Anlagenluftwechsel FormelZuordnungBezeichnung: "Anlagenluftwechsel"
                                         Case "L70"
-                                            .q_l_Waermebereitstellungsgrad_Detailliert = CSng(att) 'Feldname: q_l_Detail_Wärmebereitstellungsgrad FormelZuordnungBezeichnung: "Wärmebereitstellungsgrad"
+                                            .q_l_Waermebereitstellungsgrad_Detailliert = CSng(Wert) 'Feldname: q_l_Detail_Wärmebereitstellungsgrad FormelZuordnungBezeichnung: "Wärmebereitstellungsgrad"
                                         Case "L71"
-                                            .q_l_Detail_Frostbetrieb_beruecksichtigt = CBool(att) 'Feldname: q_l_Detail_Frostbetrieb_beruecksichtigt
+                                            .q_l_Detail_Frostbetrieb_beruecksichtigt = CBool(Wert) 'Feldname: q_l_Detail_Frostbetrieb_beruecksichtigt
                                         Case "L72"
-                                            .q_l_Detail_Schutz_Einfrieren = CSng(att) 'Feldname: q_l_Detail_Schutz_Einfrieren FormelZuordnungBezeichnung: "Schutz_Einfrieren"
+                                            .q_l_Detail_Schutz_Einfrieren = CSng(Wert) 'Feldname: q_l_Detail_Schutz_Einfrieren FormelZuordnungBezeichnung: "Schutz_Einfrieren"
                                         Case "L73"
-                                            .q_l_Detail_Grenz_Temperatur = CSng(att) 'Feldname: q_l_Detail_Grenz_Temperatur FormelZuordnungBezeichnung: "Temperatur"
+                                            .q_l_Detail_Grenz_Temperatur = CSng(Wert) 'Feldname: q_l_Detail_Grenz_Temperatur FormelZuordnungBezeichnung: "Temperatur"
                                         Case "L74"
-                                            .q_l_Detail_Korrekturfaktor_Laufzeit_Ventilator = CSng(att) 'Feldname: q_l_Detail_Korrekturfaktor_Laufzeit_Ventilator FormelZuordnungBezeichnung: "Laufzeit"
+                                            .q_l_Detail_Korrekturfaktor_Laufzeit_Ventilator = CSng(Wert) 'Feldname: q_l_Detail_Korrekturfaktor_Laufzeit_Ventilator FormelZuordnungBezeichnung: "Laufzeit"
                                         Case "L75"
-                                            .q_l_Detail_Volumenbezogene_Ventilatorleistung = CSng(att) 'Feldname: q_l_Detail_Volumenbezogene_Ventilatorleistung
+                                            .q_l_Detail_Volumenbezogene_Ventilatorleistung = CSng(Wert) 'Feldname: q_l_Detail_Volumenbezogene_Ventilatorleistung
                                         Case "L76"
-                                            .q_l_Detail_Volumenbezogene_Ventilatorleistung_Check = CBool(att) 'Feldname: q_l_Detail_Volumenbezogene_Ventilatorleistung_Check FormelZuordnungBezeichnung: "Check"
+                                            .q_l_Detail_Volumenbezogene_Ventilatorleistung_Check = CBool(Wert) 'Feldname: q_l_Detail_Volumenbezogene_Ventilatorleistung_Check FormelZuordnungBezeichnung: "Check"
                                         Case "L77"
-                                            .q_l_Detail_Leistungsbedarf_Regelung_beruecksichtigt = CBool(att) 'Feldname: q_l_Detail_Leistungsbedarf_Regelung_beruecksichtigt FormelZuordnungBezeichnung: "Regelung berücksichtigt"
+                                            .q_l_Detail_Leistungsbedarf_Regelung_beruecksichtigt = CBool(Wert) 'Feldname: q_l_Detail_Leistungsbedarf_Regelung_beruecksichtigt FormelZuordnungBezeichnung: "Regelung berücksichtigt"
                                         Case "L78"
-                                            .q_l_Detail_Leistungsbedarf_Regelung = CSng(att) 'Feldname: q_l_Detail_Leistungsbedarf_Regelung FormelZuordnungBezeichnung: "Leistungsbedarf"
+                                            .q_l_Detail_Leistungsbedarf_Regelung = CSng(Wert) 'Feldname: q_l_Detail_Leistungsbedarf_Regelung FormelZuordnungBezeichnung: "Leistungsbedarf"
                                         Case "L79"
                                         Case "L80"
-                                            .q_l_Detail_Grenz_Temperatur_Check = CBool(att) 'Feldname: q_l_Detail_Grenz_Temperatur_Check FormelZuordnungBezeichnung: "Temperatur"
+                                            .q_l_Detail_Grenz_Temperatur_Check = CBool(Wert) 'Feldname: q_l_Detail_Grenz_Temperatur_Check FormelZuordnungBezeichnung: "Temperatur"
                                         Case "L81"
                                             ' The text is taken as is with no conversion, so
                                             ' leading or trailing spaces inside the element are
                                             ' kept in the name.
-                                            .q_l_Detail_Bezeichnung = att 'Feldname: q_l_Detail_Bezeichnung FormelZuordnungBezeichnung: "BezeichnungText"
+                                            .q_l_Detail_Bezeichnung = Wert 'Feldname: q_l_Detail_Bezeichnung FormelZuordnungBezeichnung: "BezeichnungText"
                                     End Select
                                 End With
                             End If

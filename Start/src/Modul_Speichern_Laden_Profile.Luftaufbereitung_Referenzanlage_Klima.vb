@@ -18,10 +18,9 @@ Partial Module Modul_Speichern_Laden_Profile
     ''' </summary>
     Public Sub Luftaufbereitung_XML_Laden_als_Referenzanlage(ByVal Datei As String, ByVal Nummer As Single)
         Dim Nr As Single = 0
-        Dim NMaxen As String = ""
-        Dim Neu As String = ""
-        Dim datei_ort As String = Datei
-        Dim DokumentLesen As XmlReader = New Xml.XmlTextReader(datei_ort)
+        Dim Elementname As String = ""
+        Dim Wert As String = ""
+        Dim DokumentLesen As XmlReader = New Xml.XmlTextReader(Datei)
         Do While (DokumentLesen.Read())
             Select Case DokumentLesen.NodeType
                 Case Xml.XmlNodeType.Element
@@ -38,59 +37,59 @@ Partial Module Modul_Speichern_Laden_Profile
                         End If
                     Else
                         If DokumentLesen.Name <> "" Then
-                            NMaxen = DokumentLesen.Name    ' Beschriftung
+                            Elementname = DokumentLesen.Name    ' Beschriftung
                         End If
                     End If
                 Case Xml.XmlNodeType.Text
                     ' Empty text leaves the field with the value it already had.
                     If DokumentLesen.Value <> "" Then
-                        Neu = DokumentLesen.Value
+                        Wert = DokumentLesen.Value
                         ' Nummer is a Single used as an index, and Option Strict Off rounds it to
                         ' an Integer with round-half-to-even. For example, 2.5 selects entry 2 and
                         ' 3.5 selects entry 4.
                         With VB_Luftaufbereitung_Referenzgebaeude(Nummer)
-                            ' NMaxen holds the name of the most recent start element other than
-                            ' the plant element. Each text node is therefore assigned by the tag
-                            ' that opened just before it. Tags not listed here, such as L13, L16
+                            ' Elementname holds the name of the most recent start element other
+                            ' than the plant element. Each text node is therefore assigned by the
+                            ' tag that opened just before it. Tags not listed here, such as L13, L16
                             ' and L17, are read and ignored.
-                            Select Case NMaxen
+                            Select Case Elementname
                                 ' With Option Strict Off, each assignment converts the text to the
                                 ' field's type at run time. Text that cannot be converted raises
                                 ' an exception that leaves this Sub before Close.
-                                Case "L00" : .Aktiv = Neu
-                                Case "L01" : .Bezeichnung = Neu
-                                Case "L02" : .RLT_Anlagentyp = Neu
-                                Case "L03" : .RLT_Deckung_Kuehlleistung = Neu
-                                Case "L04" : .Waermerueckgewinnung_vorhanden = Neu
-                                Case "L05" : .WRG_Typ = Neu
-                                Case "L06" : .WRG_Groesse = Neu
-                                Case "L07" : .Heizregister_vorhanden = Neu
-                                Case "L08" : .Auslegungstemperaturen = Neu
-                                Case "L09" : .Vorlauftemperatur = Neu
-                                Case "L10" : .Ruecklauftemperatur = Neu
-                                Case "L11" : .Kuehlregister_vorhanden = Neu
-                                Case "L12" : .Befeuchter_vorhanden = Neu
-                                Case "L14" : .Befeuchter_Typ = Neu
-                                Case "L15" : .Feuchteanforderung = Neu
-                                Case "L18" : .Zuluftventilator_vorhanden = Neu
-                                Case "L19" : .Gesamtdruckverlust_Zuluft = Neu
-                                Case "L20" : .Gesamtwirkungsgrad_Zuluft = Neu
-                                Case "L21" : .Leistungsaufnahme_Zuluft_vorhanden = Neu
-                                Case "L22" : .Leistungsaufnahme_Zuluft = Neu
-                                Case "L23" : .Anlagenspezifische_Zulufttemperatur = Neu
-                                Case "L24" : .Abluftventilator_vorhanden = Neu
-                                Case "L25" : .Gesamtdruckverlust_Abluft = Neu
-                                Case "L26" : .Gesamtwirkungsgrad_Abluft = Neu
-                                Case "L27" : .Leistungsaufnahme_Abluft_vorhanden = Neu
-                                Case "L28" : .Leistungsaufnahme_Abluft = Neu
-                                Case "L29" : .Referenzanlage = Neu
-                                Case "L30" : .Energietraeger_h = Neu
-                                Case "L31" : .Energietraeger_c = Neu
-                                Case "L32" : .Energietraeger_m = Neu
-                                Case "L33" : .Nutzungsgrad_Uebergabe_Heizen = Neu
-                                Case "L34" : .Nutzungsgrad_Uebergabe_Kuehlen = Neu
-                                Case "L35" : .Verteilung_Lage = Neu
-                                Case "L36" : .Verteilung_Oberflaeche = Neu
+                                Case "L00" : .Aktiv = Wert
+                                Case "L01" : .Bezeichnung = Wert
+                                Case "L02" : .RLT_Anlagentyp = Wert
+                                Case "L03" : .RLT_Deckung_Kuehlleistung = Wert
+                                Case "L04" : .Waermerueckgewinnung_vorhanden = Wert
+                                Case "L05" : .WRG_Typ = Wert
+                                Case "L06" : .WRG_Groesse = Wert
+                                Case "L07" : .Heizregister_vorhanden = Wert
+                                Case "L08" : .Auslegungstemperaturen = Wert
+                                Case "L09" : .Vorlauftemperatur = Wert
+                                Case "L10" : .Ruecklauftemperatur = Wert
+                                Case "L11" : .Kuehlregister_vorhanden = Wert
+                                Case "L12" : .Befeuchter_vorhanden = Wert
+                                Case "L14" : .Befeuchter_Typ = Wert
+                                Case "L15" : .Feuchteanforderung = Wert
+                                Case "L18" : .Zuluftventilator_vorhanden = Wert
+                                Case "L19" : .Gesamtdruckverlust_Zuluft = Wert
+                                Case "L20" : .Gesamtwirkungsgrad_Zuluft = Wert
+                                Case "L21" : .Leistungsaufnahme_Zuluft_vorhanden = Wert
+                                Case "L22" : .Leistungsaufnahme_Zuluft = Wert
+                                Case "L23" : .Anlagenspezifische_Zulufttemperatur = Wert
+                                Case "L24" : .Abluftventilator_vorhanden = Wert
+                                Case "L25" : .Gesamtdruckverlust_Abluft = Wert
+                                Case "L26" : .Gesamtwirkungsgrad_Abluft = Wert
+                                Case "L27" : .Leistungsaufnahme_Abluft_vorhanden = Wert
+                                Case "L28" : .Leistungsaufnahme_Abluft = Wert
+                                Case "L29" : .Referenzanlage = Wert
+                                Case "L30" : .Energietraeger_h = Wert
+                                Case "L31" : .Energietraeger_c = Wert
+                                Case "L32" : .Energietraeger_m = Wert
+                                Case "L33" : .Nutzungsgrad_Uebergabe_Heizen = Wert
+                                Case "L34" : .Nutzungsgrad_Uebergabe_Kuehlen = Wert
+                                Case "L35" : .Verteilung_Lage = Wert
+                                Case "L36" : .Verteilung_Oberflaeche = Wert
 
                             End Select
                         End With

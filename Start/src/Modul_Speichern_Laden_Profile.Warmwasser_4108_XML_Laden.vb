@@ -20,19 +20,16 @@ Partial Module Modul_Speichern_Laden_Profile
             Dim Lesen4108 As System.Xml.XmlReader
 
             ' Starts at -1 so a root element without attributes leaves a recognisable value.
-            Dim q_tw_d_Speicherinhalt As Single = -1.0F
+            Dim Attributwert As Single = -1.0F
             ' Key is not cleared when an element closes. A text node is always assigned to the
             ' most recently opened element, whatever the nesting.
             Dim Key As String = ""
             Dim Value As String = ""
 
 
-            Dim Datei_Analyse As String
-
             '#############################################################################################################
-            Datei_Analyse = Datei
             ' With no XmlResolver, DTD or external entity references in the file are not fetched.
-            Lesen4108 = New System.Xml.XmlTextReader(Datei_Analyse) With {.XmlResolver = Nothing}
+            Lesen4108 = New System.Xml.XmlTextReader(Datei) With {.XmlResolver = Nothing}
 
             With Lesen4108
                 Do While .Read
@@ -45,7 +42,7 @@ Partial Module Modul_Speichern_Laden_Profile
                                     While .MoveToNextAttribute()
                                         ' Each attribute overwrites the previous one, so with
                                         ' several attributes only the last value remains.
-                                        q_tw_d_Speicherinhalt = .Value
+                                        Attributwert = .Value
                                     End While
                                 End If
                             Else

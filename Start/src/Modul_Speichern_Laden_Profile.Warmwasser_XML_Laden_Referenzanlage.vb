@@ -29,8 +29,7 @@ Partial Module Modul_Speichern_Laden_Profile
         Dim XML_Wert_String As String = ""
 
 
-        Dim name As String = Datei
-        Dim xmlreader = New Xml.XmlTextReader(name)
+        Dim xmlreader = New Xml.XmlTextReader(Datei)
         ' With no resolver, DTDs and external entities referenced by the file are not fetched.
         xmlreader.XmlResolver = Nothing
         Dim xmlrdr As Xml.XmlReader = xmlreader
