@@ -133,7 +133,7 @@ Public Class Form_Allgemeines_Abstandshalter
 
     End Sub
 
-    Private Sub ListView1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView_Abstandshalter.SelectedIndexChanged
+    Private Sub ListView_Abstandshalter_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView_Abstandshalter.SelectedIndexChanged
 
         Dim Zeile As ListViewItem
 

@@ -179,7 +179,7 @@ Public Class Form_Allgemeines_Energiefaktoren
 
     End Sub
 
-    Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView_PE_Faktor.SelectedIndexChanged
+    Private Sub ListView_PE_Faktor_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView_PE_Faktor.SelectedIndexChanged
 
         Dim ListViewItem As ListViewItem
 
@@ -357,7 +357,7 @@ Public Class Form_Allgemeines_Energiefaktoren
     ''' <summary>
     ''' Bound to Button_GEG. Same flow as Button_DIN_Click, with the GEG value set.
     ''' </summary>
-    Private Sub Button_UBA_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_GEG.Click
+    Private Sub Button_GEG_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_GEG.Click
         PE_Faktoren_Konstante_GEG_Laden()
         Tabellen_Abmessung()
 

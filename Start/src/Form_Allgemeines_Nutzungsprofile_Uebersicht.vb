@@ -31,16 +31,16 @@ Public Class Form_Allgemeines_Nutzungsprofile_Uebersicht
 
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Allgemeines_Nutzungsprofile_Uebersicht_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
     End Sub
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub Form_Allgemeines_Nutzungsprofile_Uebersicht_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         ' Timer2 refreshes the texts each time the form is activated, so changes made in detail
         ' windows appear.
         Timer1.Start()
         Timer2.Start()
     End Sub
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub Form_Allgemeines_Nutzungsprofile_Uebersicht_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
 
     End Sub
 
@@ -71,11 +71,11 @@ Public Class Form_Allgemeines_Nutzungsprofile_Uebersicht
         Me.Cursor = Cursors.WaitCursor
         Alles_Berechnen()
 
-        Dim errRow As Single
+        Dim Zeile_Merken As Single
         Dim Z As Single
 
         'Angeklickte Zeile Merken
-        errRow = FlexGrid.Row
+        Zeile_Merken = FlexGrid.Row
 
 
         For Z = 1 To VB_Anzahl_Nutzungsprofil
@@ -93,8 +93,8 @@ Public Class Form_Allgemeines_Nutzungsprofile_Uebersicht
         'altgeklickte Zelle setzen
         If FlexGrid.Row > 0 Then
             ' The remembered row is restored only while it still lies inside the grid.
-            If errRow < FlexGrid.Rows Then
-                FlexGrid.Row = CInt(errRow)
+            If Zeile_Merken < FlexGrid.Rows Then
+                FlexGrid.Row = CInt(Zeile_Merken)
             End If
         End If
         Cursor = Cursors.Default
@@ -167,7 +167,7 @@ Public Class Form_Allgemeines_Nutzungsprofile_Uebersicht
     End Sub
     'Menüstrukturpunkt Speichern-Menü Button
     '---------------------------------------
-    Private Sub MenuRandbedingungen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuNutzungsprofile.Click
+    Private Sub MenuNutzungsprofile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuNutzungsprofile.Click
         Nutzungsprofile_XML_Speichern()
     End Sub
     'Löschen
@@ -176,11 +176,11 @@ Public Class Form_Allgemeines_Nutzungsprofile_Uebersicht
         ' removed here.
         If FlexGrid.Row > 43 Then
 
-            Dim errbtzID As Single
+            Dim Nummer As Single
 
             'Angeklickte Zeile Merken für löschen
-            errbtzID = CSng(FlexGrid.get_TextMatrix(FlexGrid.Row, 1))
-            Loeschen_Nutzungsprofile(errbtzID)
+            Nummer = CSng(FlexGrid.get_TextMatrix(FlexGrid.Row, 1))
+            Loeschen_Nutzungsprofile(Nummer)
             Tabelle_Aktualisieren()
 
         End If
@@ -190,11 +190,11 @@ Public Class Form_Allgemeines_Nutzungsprofile_Uebersicht
         ' Copying is allowed from any data row, including rows 1 to 43.
         If FlexGrid.Row > 0 Then
 
-            Dim errbtzID As Single
+            Dim Nummer As Single
 
             'Angeklickte Zeile Merken für kopieren
-            errbtzID = CSng(FlexGrid.get_TextMatrix(FlexGrid.Row, 1))
-            Kopieren_Nutzungsprofile(errbtzID)
+            Nummer = CSng(FlexGrid.get_TextMatrix(FlexGrid.Row, 1))
+            Kopieren_Nutzungsprofile(Nummer)
             ' Paste starts disabled in the designer and becomes available only after a copy.
             MenuEinfuegen.Enabled = True
         End If
@@ -204,11 +204,11 @@ Public Class Form_Allgemeines_Nutzungsprofile_Uebersicht
         ' Pasting follows the same rule as deleting, so rows 1 to 43 are never overwritten.
         If FlexGrid.Row > 43 Then
 
-            Dim errbtzID As Single
+            Dim Nummer As Single
 
             'Angeklickte Zeile Merken für einfügen
-            errbtzID = CSng(FlexGrid.get_TextMatrix(FlexGrid.Row, 1))
-            Einfuegen_Nutzungsprofile(errbtzID)
+            Nummer = CSng(FlexGrid.get_TextMatrix(FlexGrid.Row, 1))
+            Einfuegen_Nutzungsprofile(Nummer)
             Tabelle_Aktualisieren()
 
         End If

@@ -132,7 +132,7 @@ Public Class Form_Allgemeines_Rahmen
         ListView_Rahmen_Faktor.EndUpdate()
     End Sub
 
-    Private Sub ListView1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView_Rahmen_Faktor.SelectedIndexChanged
+    Private Sub ListView_Rahmen_Faktor_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView_Rahmen_Faktor.SelectedIndexChanged
 
         Dim item As ListViewItem
 

@@ -13,13 +13,13 @@ Public Class Form_Allgemeines_Richtwerte_Warmwasser_Uebersicht
 
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Form_Allgemeines_Richtwerte_Warmwasser_Uebersicht_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         Timer1.Start()
 
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub Form_Allgemeines_Richtwerte_Warmwasser_Uebersicht_Activated(sender As Object, e As EventArgs) Handles Me.Activated
 
         Timer1.Start()
         ' Every activation reloads the table after 200 ms.
@@ -27,7 +27,7 @@ Public Class Form_Allgemeines_Richtwerte_Warmwasser_Uebersicht
 
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub Form_Allgemeines_Richtwerte_Warmwasser_Uebersicht_Resize(sender As Object, e As EventArgs) Handles Me.Resize
 
     End Sub
 

@@ -216,7 +216,7 @@ Public Class Form_Allgemeines_Verglasung
 		ListView_Verglasung_Faktor.EndUpdate()
 	End Sub
 
-	Private Sub ListView1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView_Verglasung_Faktor.SelectedIndexChanged
+	Private Sub ListView_Verglasung_Faktor_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView_Verglasung_Faktor.SelectedIndexChanged
 		Dim i As Integer
 		If ListView_Verglasung_Faktor.SelectedItems IsNot Nothing AndAlso ListView_Verglasung_Faktor.SelectedItems.Count > 0 Then
 			For Each Eintrag As ListViewItem In ListView_Verglasung_Faktor.SelectedItems

@@ -44,7 +44,7 @@ Public NotInheritable Class Form_Allgemeines_Versionsinfo
 
     End Sub
 
-    Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_OK.Click
+    Private Sub Button_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_OK.Click
         Me.Close()
     End Sub
 

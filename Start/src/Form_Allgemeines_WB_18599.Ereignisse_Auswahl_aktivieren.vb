@@ -67,8 +67,8 @@ Partial Public Class Form_Allgemeines_WB_18599
     ''' </summary>
     Private Sub Auswahl_Teil5_Detailwerte_Click(sender As Object, e As EventArgs) Handles Auswahl_Teil5_Detailwerte.Click
 
-        Dim Form_DIN_EN_15316_4_3 As New Form_Anlage_Heizung_Detailwerte(100000)
-        Form_DIN_EN_15316_4_3.ShowDialog()
+        Dim Heizung_Detailwerte As New Form_Anlage_Heizung_Detailwerte(100000)
+        Heizung_Detailwerte.ShowDialog()
 
     End Sub
 
@@ -328,9 +328,9 @@ Partial Public Class Form_Allgemeines_WB_18599
     ''' thermal conductance. Nothing on the form is read or changed.
     ''' </summary>
     Private Sub Button_Test_DIN13370_Click(sender As Object, e As EventArgs) Handles Button_Test_DIN13370.Click
-        Dim DIN_V_18599_10 As New Class_13370
+        Dim DIN_EN_ISO_13370 As New Class_13370
 
-        With DIN_V_18599_10
+        With DIN_EN_ISO_13370
             .Clear()
 
             .Konstante = VB_Konstante

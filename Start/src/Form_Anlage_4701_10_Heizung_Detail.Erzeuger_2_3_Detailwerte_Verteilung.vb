@@ -15,9 +15,6 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
 
         Dim Position As Single
         Dim Position2 As Single
-        Dim Merkmal As Single
-        Dim Wert As Single
-        Dim Anzahl As Single
 
         Erzeugerart = GetItemData(Auswahl_Erzeugung_Erzeuger_2, Auswahl_Erzeugung_Erzeuger_2.SelectedIndex)
         ' The calculation method comes from the shared method list. The same generator can
@@ -248,12 +245,6 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
         Dim Erzeugerart As Single
         Dim Berechnungsverfahren As Single
 
-        Dim Position As Single
-        Dim Position2 As Single
-        Dim Merkmal As Single
-        Dim Wert As Single
-        Dim Anzahl As Single
-
         Erzeugerart = GetItemData(Auswahl_Erzeugung_Erzeuger_3, Auswahl_Erzeugung_Erzeuger_3.SelectedIndex)
         Berechnungsverfahren = GetItemData(Auswahl_Erzeugung_Berechnungsverfahren, Auswahl_Erzeugung_Berechnungsverfahren.SelectedIndex)
         Try
@@ -331,9 +322,6 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
     ''' </summary>
     Private Sub Check_Detailwert_Verteilung_Leistungsaufnahme_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Detailwert_Verteilung_Leistungsaufnahme.CheckedChanged
 
-        Dim b_Check As Boolean
-        Dim b_Disposed As Boolean
-
         Select Case Check_Detailwert_Verteilung_Leistungsaufnahme.Checked
             Case False
                 Text_Detailwert_Verteilung_Leistungsaufnahme.Enabled = False
@@ -349,8 +337,6 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
     ''' Same tick-to-unlock rule for the distribution run time field.
     ''' </summary>
     Private Sub Check_Detailwert_Verteilung_Laufzeit_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Detailwert_Verteilung_Laufzeit.CheckedChanged
-        Dim b_Check As Boolean
-        Dim b_Disposed As Boolean
 
         Select Case Check_Detailwert_Verteilung_Laufzeit.Checked
             Case False
@@ -366,8 +352,6 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
     ''' same way: length, heat transfer coefficient, mean ambient temperature and heat loss factor.
     ''' </summary>
     Private Sub Check_Detailwert_Verteilung_Horizontal_Laenge_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Detailwert_Verteilung_Horizontal_Laenge.CheckedChanged
-        Dim b_Check As Boolean
-        Dim b_Disposed As Boolean
 
         Select Case Check_Detailwert_Verteilung_Horizontal_Laenge.Checked
             Case False
@@ -378,8 +362,6 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
     End Sub
 
     Private Sub Check_Detailwert_Verteilung_Horizontal_Waermedurchgangskoeffizient_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Detailwert_Verteilung_Horizontal_Waermedurchgangskoeffizient.CheckedChanged
-        Dim b_Check As Boolean
-        Dim b_Disposed As Boolean
 
         Select Case Check_Detailwert_Verteilung_Horizontal_Waermedurchgangskoeffizient.Checked
             Case False
@@ -391,8 +373,6 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
     End Sub
 
     Private Sub Check_Detailwert_Verteilung_Horizontal_mittl_Umgebungstemperatur_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Detailwert_Verteilung_Horizontal_mittl_Umgebungstemperatur.CheckedChanged
-        Dim b_Check As Boolean
-        Dim b_Disposed As Boolean
 
         Select Case Check_Detailwert_Verteilung_Horizontal_mittl_Umgebungstemperatur.Checked
             Case False
@@ -403,8 +383,6 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
     End Sub
 
     Private Sub Check_Detailwert_Verteilung_Horizontal_Waermeverlustfaktor_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Detailwert_Verteilung_Horizontal_Waermeverlustfaktor.CheckedChanged
-        Dim b_Check As Boolean
-        Dim b_Disposed As Boolean
         Select Case Check_Detailwert_Verteilung_Horizontal_Waermeverlustfaktor.Checked
             Case False
                 Text_Detailwert_Verteilung_Horizontal_Waermeverlustfaktor.Enabled = False
@@ -418,8 +396,6 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
     ''' Riser pipe section, same pairing as the horizontal section.
     ''' </summary>
     Private Sub Check_Detailwert_Verteilung_Strangleitung_Laenge_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Detailwert_Verteilung_Strangleitung_Laenge.CheckedChanged
-        Dim b_Check As Boolean
-        Dim b_Disposed As Boolean
         Select Case Check_Detailwert_Verteilung_Strangleitung_Laenge.Checked
             Case False
                 Text_Detailwert_Verteilung_Strangleitung_Laenge.Enabled = False
@@ -430,8 +406,6 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
     End Sub
 
     Private Sub Check_Detailwert_Verteilung_Strangleitung_Waermedurchgangskoeffizient_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Detailwert_Verteilung_Strangleitung_Waermedurchgangskoeffizient.CheckedChanged
-        Dim b_Check As Boolean
-        Dim b_Disposed As Boolean
         Select Case Check_Detailwert_Verteilung_Strangleitung_Waermedurchgangskoeffizient.Checked
             Case False
                 Text_Detailwert_Verteilung_Strangleitung_Waermedurchgangskoeffizient.Enabled = False
@@ -441,8 +415,6 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
     End Sub
 
     Private Sub Check_Detailwert_Verteilung_Strangleitung_mittl_Umgebungstemperatur_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Detailwert_Verteilung_Strangleitung_mittl_Umgebungstemperatur.CheckedChanged
-        Dim b_Check As Boolean
-        Dim b_Disposed As Boolean
         Select Case Check_Detailwert_Verteilung_Strangleitung_mittl_Umgebungstemperatur.Checked
             Case False
                 Text_Detailwert_Verteilung_Strangleitung_mittl_Umgebungstemperatur.Enabled = False
@@ -453,8 +425,6 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
     End Sub
 
     Private Sub Check_Detailwert_Verteilung_Strangleitung_Waermeverlustfaktor_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Detailwert_Verteilung_Strangleitung_Waermeverlustfaktor.CheckedChanged
-        Dim b_Check As Boolean
-        Dim b_Disposed As Boolean
         Select Case Check_Detailwert_Verteilung_Strangleitung_Waermeverlustfaktor.Checked
             Case False
                 Text_Detailwert_Verteilung_Strangleitung_Waermeverlustfaktor.Enabled = False
@@ -467,8 +437,6 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
     ''' Branch pipe section, same pairing as the horizontal section.
     ''' </summary>
     Private Sub Check_Detailwert_Verteilung_Stichleitung_Laenge_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Detailwert_Verteilung_Stichleitung_Laenge.CheckedChanged
-        Dim b_Check As Boolean
-        Dim b_Disposed As Boolean
         Select Case Check_Detailwert_Verteilung_Stichleitung_Laenge.Checked
             Case False
                 Text_Detailwert_Verteilung_Stichleitung_Laenge.Enabled = False
@@ -478,8 +446,6 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
     End Sub
 
     Private Sub Check_Detailwert_Verteilung_Stichleitung_Waermedurchgangskoeffizient_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Detailwert_Verteilung_Stichleitung_Waermedurchgangskoeffizient.CheckedChanged
-        Dim b_Check As Boolean
-        Dim b_Disposed As Boolean
         Select Case Check_Detailwert_Verteilung_Stichleitung_Waermedurchgangskoeffizient.Checked
             Case False
                 Text_Detailwert_Verteilung_Stichleitung_Waermedurchgangskoeffizient.Enabled = False
@@ -490,8 +456,6 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
     End Sub
 
     Private Sub Check_Detailwert_Verteilung_Stichleitung_mittl_Umgebungstemperatur_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Detailwert_Verteilung_Stichleitung_mittl_Umgebungstemperatur.CheckedChanged
-        Dim b_Check As Boolean
-        Dim b_Disposed As Boolean
         Select Case Check_Detailwert_Verteilung_Stichleitung_mittl_Umgebungstemperatur.Checked
             Case False
                 Text_Detailwert_Verteilung_Stichleitung_mittl_Umgebungstemperatur.Enabled = False
@@ -502,8 +466,6 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
     End Sub
 
     Private Sub Check_Detailwert_Verteilung_Stichleitung_Waermeverlustfaktor_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Detailwert_Verteilung_Stichleitung_Waermeverlustfaktor.CheckedChanged
-        Dim b_Check As Boolean
-        Dim b_Disposed As Boolean
         Select Case Check_Detailwert_Verteilung_Stichleitung_Waermeverlustfaktor.Checked
             Case False
                 Text_Detailwert_Verteilung_Stichleitung_Waermeverlustfaktor.Enabled = False
@@ -518,8 +480,6 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
     ''' it without clearing it.
     ''' </summary>
     Private Sub Check_Detailwert_Speicherung_Bereitschaftswaermeverlust_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Detailwert_Speicherung_Bereitschaftswaermeverlust.CheckedChanged
-        Dim b_Check As Boolean
-        Dim b_Disposed As Boolean
         Select Case Check_Detailwert_Speicherung_Bereitschaftswaermeverlust.Checked
             Case False
                 Text_Detailwert_Speicherung_Bereitschaftswaermeverlust.Enabled = False
@@ -529,8 +489,6 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
     End Sub
 
     Private Sub Check_Detailwert_Speicherung_Speicherinhalt_Hauptteil_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Detailwert_Speicherung_Speicherinhalt_Hauptteil.CheckedChanged
-        Dim b_Check As Boolean
-        Dim b_Disposed As Boolean
         Select Case Check_Detailwert_Speicherung_Speicherinhalt_Hauptteil.Checked
             Case False
                 Text_Detailwert_Speicherung_Speicherinhalt_Hauptteil.Enabled = False

@@ -4,7 +4,7 @@ Partial Class Form_Anlage_4701_10_Heizung_Detail
     Inherits System.Windows.Forms.Form
 
 
-#Region "Vom Windows Form-Designer generierter Code"
+#Region "Load"
 
 	''' <summary>
 	''' Fills every control of the dialog from the first heating system and its computed results

@@ -191,8 +191,8 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
         If Sofortbeenden = 0 Then
 
             ' MsgBox returns a MsgBoxResult, held here as a number. 7 is the value for No.
-            Dim Index_Kosten As Single = MsgBox(MySprache(My.Settings.Meldung_Fenster_beenden), vbYesNo, MySprache(My.Settings.Meldung_Achtung))
-            If Index_Kosten = 7 Then
+            Dim Antwort As Single = MsgBox(MySprache(My.Settings.Meldung_Fenster_beenden), vbYesNo, MySprache(My.Settings.Meldung_Achtung))
+            If Antwort = 7 Then
                 e.Cancel = True 'abbrechen
                 ' Keeps the window shown after the user declines to close.
                 Me.Visible = True

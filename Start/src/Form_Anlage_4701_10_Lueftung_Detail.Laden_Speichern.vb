@@ -256,7 +256,7 @@ Partial Public Class Form_Anlage_4701_10_Lueftung_Detail
     ''' Despite its name, this handles the calculation method combo. Every selection change reruns
     ''' Felder_Aktivieren, including the one made in Load.
     ''' </summary>
-    Private Sub Auswahl_Uebergabe_Berechnungsverfahren_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Auswahl_Lueftung_Berechnungsverfahren.SelectedIndexChanged
+    Private Sub Auswahl_Lueftung_Berechnungsverfahren_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Auswahl_Lueftung_Berechnungsverfahren.SelectedIndexChanged
         Call Felder_Aktivieren()
     End Sub
 

@@ -73,11 +73,8 @@ Partial Public Class Form_Anlage_Heizung_Detail
     ''' second call would add duplicates and overwrite the data of the first items.
     ''' </summary>
     Function Auswahl_Erzeuger_EE2024_fuellen(ByVal Steuerelement As ComboBox, ByVal Solar As Boolean)
-        Dim Wahr As Boolean = True
-
-        ' Wahr is True, so the first case is the solar branch.
         Select Case Solar
-            Case Wahr
+            Case True
                 Steuerelement.Items.Add(VB_Konstante.EE2024_Erzeuger(0))
                 SetItemData(Steuerelement, 0, 0)
                 Steuerelement.Items.Add(VB_Konstante.EE2024_Erzeuger(40))
@@ -205,10 +202,8 @@ Partial Public Class Form_Anlage_Heizung_Detail
     ''' box.
     ''' </summary>
     Function Auswahl_Energietraeger_EE2024_fuellen(ByVal Steuerelement As ComboBox, ByVal Solar As Boolean)
-        Dim Wahr As Boolean = True
-
         Select Case Solar
-            Case Wahr
+            Case True
                 Steuerelement.Items.Add(VB_Konstante.EE2024_Energietraeger(0))
                 SetItemData(Steuerelement, 0, 0)
                 Steuerelement.Items.Add(VB_Konstante.EE2024_Energietraeger(1))
@@ -254,10 +249,8 @@ Partial Public Class Form_Anlage_Heizung_Detail
     ''' solar list. Like the other fill functions, it expects an empty combo box.
     ''' </summary>
     Function Auswahl_Zuordnung_EE2024_fuellen(ByVal Steuerelement As ComboBox, ByVal Solar As Boolean)
-        Dim Wahr As Boolean = True
-
         Select Case Solar
-            Case Wahr
+            Case True
                 Steuerelement.Items.Add("Solaranlage (Q_sol")
                 SetItemData(Steuerelement, 0, 0)
             Case Else

@@ -78,16 +78,16 @@ Partial Public Class Form_Anlage_Klima_Detail
 	Private Sub Felder_Aktivieren()
 		Try
 			
-			Dim RecknungKuehlsystem As Single
-			Dim RecknungDi As Single
-			Dim RecknungIn As Single
+			Dim Kuehlsystem_Art As Single
+			Dim Kaeltemaschine_Art_Direkt As Single
+			Dim Kaeltemaschine_Art_Indirekt As Single
 			
-			RecknungKuehlsystem = GetItemData(Auswahl_Kuehlsystem_Art, Auswahl_Kuehlsystem_Art.SelectedIndex)
-			RecknungDi = GetItemData(Auswahl_Kaeltemaschine_Art_Direkt, Auswahl_Kaeltemaschine_Art_Direkt.SelectedIndex)
-			RecknungIn = GetItemData(Auswahl_Kaeltemaschine_Art_Indirekt, Auswahl_Kaeltemaschine_Art_Indirekt.SelectedIndex)
+			Kuehlsystem_Art = GetItemData(Auswahl_Kuehlsystem_Art, Auswahl_Kuehlsystem_Art.SelectedIndex)
+			Kaeltemaschine_Art_Direkt = GetItemData(Auswahl_Kaeltemaschine_Art_Direkt, Auswahl_Kaeltemaschine_Art_Direkt.SelectedIndex)
+			Kaeltemaschine_Art_Indirekt = GetItemData(Auswahl_Kaeltemaschine_Art_Indirekt, Auswahl_Kaeltemaschine_Art_Indirekt.SelectedIndex)
 			
 			' 0 is direct cooling and 1 is indirect. Any other code changes nothing.
-			Select Case RecknungKuehlsystem
+			Select Case Kuehlsystem_Art
 				Case 0
 					' ----------------------------------------------------------------------------------
 					' *****************    Direktkühlsystem    ***************************
@@ -142,7 +142,7 @@ Partial Public Class Form_Anlage_Klima_Detail
 					' 6. Type 3 gets 14, type 4 gets 14 and 16, type 5 gets 15 and 17, and type 6
 					' gets 17. Types 3 to 6 fill only the list; their pump and hydraulic fields
 					' stay disabled and the Druckverluste tab stays hidden.
-					Select Case RecknungDi
+					Select Case Kaeltemaschine_Art_Direkt
 						Case 1, 2
 							Auswahl_Teillastregelung_Direkt.Items.Add(MySprache(My.Settings.Beschriftung_Teillastregelung_1))
 							SetItemData(Auswahl_Teillastregelung_Direkt, 0, 1)
@@ -206,7 +206,7 @@ Partial Public Class Form_Anlage_Klima_Detail
 					
 					' Only type 1 enables the circuit field, although type 2 shares every other
 					' field with it.
-					Select Case RecknungDi
+					Select Case Kaeltemaschine_Art_Direkt
 						Case 1
 							Label_Kreislauf_Direkt.Enabled = True
 							Auswahl_Kreislauf_Direkt.Enabled = True
@@ -267,7 +267,7 @@ Partial Public Class Form_Anlage_Klima_Detail
 					
 					' Types 7 and 8 get options 1 to 6 and all indirect fields except
 					' Heizmedientemperatur.
-					Select Case RecknungIn
+					Select Case Kaeltemaschine_Art_Indirekt
 						Case 7, 8
 							Auswahl_Teillastregelung_Indirekt.Items.Add(MySprache(My.Settings.Beschriftung_Teillastregelung_1))
 							SetItemData(Auswahl_Teillastregelung_Indirekt, 0, 1)
@@ -388,7 +388,7 @@ Partial Public Class Form_Anlage_Klima_Detail
 					
 					' The circuit field is enabled only for types 7 and 10, not for their partners
 					' 8 and 11.
-					Select Case RecknungIn
+					Select Case Kaeltemaschine_Art_Indirekt
 						Case 7, 10
 							Label_Kreislauf_Indirekt.Enabled = True
 							Auswahl_Kreislauf_Indirekt.Enabled = True

@@ -95,7 +95,7 @@ Public Class Form_Anlage_Klima_Detailwerte
     End Sub
 
     'Steigleitung Länge anwenden
-    Private Sub Check_Steigleitung_Laenge_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Kaltwasserverteilkreis_Laenge.CheckedChanged
+    Private Sub Check_Kaltwasserverteilkreis_Laenge_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Kaltwasserverteilkreis_Laenge.CheckedChanged
         If Check_Kaltwasserverteilkreis_Laenge.Checked = True Then
             Text_Kaltwasserverteilkreis_Laenge.Enabled = True
         Else

@@ -13,12 +13,12 @@ Partial Public Class Form_Anlage_Klima_WB_Detail
     Private Sub Auswahl_Kaeltemaschine_Art_Aktive_Kuehlung_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Auswahl_Kaeltemaschine_Art_Aktive_Kuehlung.SelectedIndexChanged
 
         Try
-            Dim int_Anzahl_Temperatur_Stufen As Single
+            Dim Kaeltemaschine_Art As Single
 
 
             ' The case key is the chosen chiller type's ItemData, not its position, so the type
             ' list may be reordered as long as each entry keeps its ItemData.
-            int_Anzahl_Temperatur_Stufen = VB6.Support.GetItemData(Auswahl_Kaeltemaschine_Art_Aktive_Kuehlung, Auswahl_Kaeltemaschine_Art_Aktive_Kuehlung.SelectedIndex)
+            Kaeltemaschine_Art = VB6.Support.GetItemData(Auswahl_Kaeltemaschine_Art_Aktive_Kuehlung, Auswahl_Kaeltemaschine_Art_Aktive_Kuehlung.SelectedIndex)
 
 
             ' Clear first so the two new entries take positions 0 and 1, which the following
@@ -26,7 +26,7 @@ Partial Public Class Form_Anlage_Klima_WB_Detail
             Auswahl_Regelung_Aktive_Kuehlung.Items.Clear()
 
             ' Für "Kühlung aktiv in Anzahl Regelung befüllen
-            Select Case int_Anzahl_Temperatur_Stufen
+            Select Case Kaeltemaschine_Art
                 Case 0
                     Auswahl_Regelung_Aktive_Kuehlung.Items.Add("taktend")
                     ' Each control mode's ItemData equals its position (0 or 1), so readers of the

@@ -388,10 +388,10 @@ Partial Public Class Form_Anlage_Klima_WB_Detail
 
             With Auswahl_Kaeltemaschine_Art_Passive_Kuehlung
 
-                Dim grenz As Single
-                grenz = GetItemData(Auswahl_Kaeltemaschine_Art_Passive_Kuehlung, Auswahl_Kaeltemaschine_Art_Passive_Kuehlung.SelectedIndex)
+                Dim Kaeltemaschine_Art As Single
+                Kaeltemaschine_Art = GetItemData(Auswahl_Kaeltemaschine_Art_Passive_Kuehlung, Auswahl_Kaeltemaschine_Art_Passive_Kuehlung.SelectedIndex)
 
-                Select Case grenz
+                Select Case Kaeltemaschine_Art
                     Case 0    '-----------------------------------------------------------------
                         'Absorptionskältemaschine
                     Case 1     '-----------------------------------------------------------------
@@ -408,7 +408,7 @@ Partial Public Class Form_Anlage_Klima_WB_Detail
 
                 ' Only codes 2 to 5 allow a passive ventilator. For example, code 1 disables the
                 ' box and clears it, while code 4 enables it again but leaves it unticked.
-                Select Case grenz
+                Select Case Kaeltemaschine_Art
                     Case 2, 3, 4, 5
                         Label_Erzeuger_Passiv_Ventilator_vorhanden.Enabled = True
                         Check_Erzeuger_Passiv_Ventilator_vorhanden.Enabled = True

@@ -37,19 +37,19 @@ Public Class Form_Anlage_NWB_Beleuchtung_Uebersicht
 
     'Tabelle wird erst hier freigeschaltet, sobald das Formular geladen ist
     '(sonst Darstellung der Tabelle zunächst kleiner, da Schiebebalken beim Formular laden deaktivert ist)
-    Private Sub Form_Leistungsbereicheuebersicht_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Form_Anlage_NWB_Beleuchtung_Uebersicht_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Timer1 fires once, 50 ms after Load. It sizes the columns, makes the grid visible, then
         ' starts Timer3 for a list refresh.
         Timer1.Start()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub Form_Anlage_NWB_Beleuchtung_Uebersicht_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         ' Each activation restarts Timer2. About 200 ms later it recalculates and refreshes the
         ' grid and both lists, so results changed elsewhere appear here.
         Timer2.Start()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub Form_Anlage_NWB_Beleuchtung_Uebersicht_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         ' Timer.Start on a running timer does not restart its countdown. A burst of Resize events
         ' therefore yields one list refresh after at most 200 ms, not one refresh per event.
         Timer3.Start()
@@ -434,7 +434,6 @@ Public Class Form_Anlage_NWB_Beleuchtung_Uebersicht
             ID = FlexGrid.TextMatrix(FlexGrid.Row, 1)
 
             Dim Color_Black As Color = Black
-            Dim Color_Green As Color = Green
             Dim Color_Blue As Color = SteelBlue
             Dim Hinweis_KfW_Relevanz As Boolean = False
             Dim Zaehler As Single

@@ -33,7 +33,7 @@ Public Class Form_Anlage_NWB_Heizung_Uebersicht
     ''' <summary>
     ''' Column widths are set again once Load has returned, through Timer1 (50 ms).
     ''' </summary>
-    Private Sub Form_Leistungsbereicheuebersicht_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Anlage_NWB_Heizung_Uebersicht_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Timer1.Start()
 
@@ -43,7 +43,7 @@ Public Class Form_Anlage_NWB_Heizung_Uebersicht
     ''' Every activation, for example on returning from a detail form, recalculates everything.
     ''' Timer2 runs this after the Activated handler has finished.
     ''' </summary>
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub Form_Anlage_NWB_Heizung_Uebersicht_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
 
         Timer2.Start()
 
@@ -53,7 +53,7 @@ Public Class Form_Anlage_NWB_Heizung_Uebersicht
     ''' Starting an already running timer does not queue a second tick, so a burst of Resize events
     ''' within 200 ms leads to one ListView refresh.
     ''' </summary>
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub Form_Anlage_NWB_Heizung_Uebersicht_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
 
         Timer3.Start()
 

@@ -40,18 +40,18 @@ Public Class Form_Anlage_NWB_KWK_Uebersicht
 
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Anlage_NWB_KWK_Uebersicht_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Zeitverzögerung setzen
         Timer1.Start()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub Form_Anlage_NWB_KWK_Uebersicht_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Zeitverzögerung setzen
         Timer2.Start()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub Form_Anlage_NWB_KWK_Uebersicht_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Calling Start while Timer3 is already running does not restart it, so a burst of resize
         ' events within 200 ms leads to a single list refresh.
         Timer3.Start()
@@ -365,11 +365,6 @@ Public Class Form_Anlage_NWB_KWK_Uebersicht
 
             ' Aktuelle Definitionen
             Dim AktuelleKWKNummer As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
-
-            ' Farbe festlegen
-            Dim FarbePos As System.Drawing.Color = System.Drawing.Color.Black
-            Dim FarbePos_Boni As System.Drawing.Color = System.Drawing.Color.Green
-            Dim FarbePos_Strom As System.Drawing.Color = System.Drawing.Color.SteelBlue
 
             Dim Gruppe As Single
 

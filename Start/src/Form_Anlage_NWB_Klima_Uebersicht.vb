@@ -29,19 +29,19 @@ Public Class Form_Anlage_NWB_Klima_Uebersicht
         ListView_Abmessung()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub Form_Anlage_NWB_Klima_Uebersicht_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         ' Widths are applied again 50 ms after Load, once the form exists on screen. Timer1 then
         ' starts Timer3 to rebuild the result lists.
         Timer1.Start()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Activated
+    Private Sub Form_Anlage_NWB_Klima_Uebersicht_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Activated
         ' Each activation, for example returning from a detail window, refreshes the grid and both
         ' lists 200 ms later.
         Timer2.Start()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Resize
+    Private Sub Form_Anlage_NWB_Klima_Uebersicht_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Resize
         ' Start on an already running Timer3 does not restart it, so several Resize events within
         ' 200 ms lead to one list refresh.
         Timer3.Start()

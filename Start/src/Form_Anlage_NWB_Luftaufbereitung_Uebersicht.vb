@@ -40,7 +40,7 @@ Public Class Form_Anlage_NWB_Luftaufbereitung_Uebersicht
 
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form_Anlage_NWB_Luftaufbereitung_Uebersicht_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' The widths are set again one short timer tick after Load. Timer3 then refreshes the
         ' lists.
@@ -48,14 +48,14 @@ Public Class Form_Anlage_NWB_Luftaufbereitung_Uebersicht
 
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
+    Private Sub Form_Anlage_NWB_Luftaufbereitung_Uebersicht_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
 
         ' On every activation the grid and both lists are rebuilt from current data after 200 ms.
         Timer2.Start()
 
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
+    Private Sub Form_Anlage_NWB_Luftaufbereitung_Uebersicht_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
 
         ' Resizing only starts Timer3. The list refresh then runs on its tick rather than inside
         ' the Resize event.

@@ -30,15 +30,15 @@ Public Class Form_Anlage_NWB_Warmwasser_Uebersicht
         Call ListView_Abmessung()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub Form_Anlage_NWB_Warmwasser_Uebersicht_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Timer1.Start()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub Form_Anlage_NWB_Warmwasser_Uebersicht_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         Timer2.Start()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Resize
+    Private Sub Form_Anlage_NWB_Warmwasser_Uebersicht_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Resize
         ' Start on a running timer does not restart its interval. A burst of resize events
         ' therefore gives one ListView refresh, at most 200 ms after the first.
         Timer3.Start()
@@ -201,32 +201,32 @@ Public Class Form_Anlage_NWB_Warmwasser_Uebersicht
     End Sub
 
     Private Sub Button_Loeschen_Click(sender As Object, e As EventArgs) Handles MenuLoeschen.Click, CMenuLoeschen.Click
-        Dim Knotenzahl As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+        Dim Anlage As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
 
-        Call Loeschen_Warmwasser(Knotenzahl)
+        Call Loeschen_Warmwasser(Anlage)
         Call Tabelle_Aktualisieren()
     End Sub
 
     Private Sub Button_Hochschieben_Click(sender As Object, e As EventArgs) Handles MenuHochschieben.Click, CMenuHochschieben.Click
         If FlexGrid.Row > 0 Then
-            Dim Knotenzahl As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
-            Call Hochschieben_Warmwasser(Knotenzahl)
+            Dim Anlage As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+            Call Hochschieben_Warmwasser(Anlage)
             Call Tabelle_Aktualisieren()
             ' The selection follows the moved system one row up. When the first row is selected,
             ' the selection is not moved.
-            If FlexGrid.Row > 1 Then FlexGrid.Row = Knotenzahl - 1
+            If FlexGrid.Row > 1 Then FlexGrid.Row = Anlage - 1
         End If
     End Sub
 
     Private Sub Button_Runterschieben_Click(sender As Object, e As EventArgs) Handles MenuRunterschieben.Click, CMenuRunterschieben.Click
         Try
             If FlexGrid.Row > 0 Then
-                Dim Knotenzahl As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
-                Call Runterschieben_Warmwasser(Knotenzahl)
+                Dim Anlage As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+                Call Runterschieben_Warmwasser(Anlage)
                 Call Tabelle_Aktualisieren()
                 ' Setting Row past the last row throws. The Catch then leaves the selection where
                 ' the refresh put it.
-                FlexGrid.Row = Knotenzahl + 1
+                FlexGrid.Row = Anlage + 1
             End If
         Catch ex As Exception
 
@@ -244,15 +244,15 @@ Public Class Form_Anlage_NWB_Warmwasser_Uebersicht
     Private Sub MenuSpeichern_Click(sender As Object, e As EventArgs) Handles MenuSpeichern.Click
         ' Row 0 is the header, so saving and loading run only on a system row.
         If FlexGrid.Row > 0 Then
-            Dim Knotenzahl As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
-            Call Anlage_Speichern_Warmwasser(Knotenzahl)
+            Dim Anlage As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+            Call Anlage_Speichern_Warmwasser(Anlage)
         End If
     End Sub
 
     Private Sub MenuLaden_Click(sender As Object, e As EventArgs) Handles MenuLaden.Click
         If FlexGrid.Row > 0 Then
-            Dim Knotenzahl As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
-            Call Anlage_Laden_Warmwasser(Knotenzahl)
+            Dim Anlage As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+            Call Anlage_Laden_Warmwasser(Anlage)
             Call Tabelle_Aktualisieren()
         End If
     End Sub

@@ -4,19 +4,19 @@ Public Class Form_Anlage_WB_Heizung_Uebersicht
 
     Dim Laden_Fertig As Single
 
-    Private Sub Form_Leistungsbereicheuebersicht_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Form_Anlage_WB_Heizung_Uebersicht_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Load hands the column sizing to Timer1, so it runs 50 ms after Load returns rather than
         ' inside it.
         Timer1.Start()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub Form_Anlage_WB_Heizung_Uebersicht_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         ' Each activation recomputes all results and redraws both the grid and the lists, so
         ' values changed elsewhere while this form was in the background are shown again.
         Timer2.Start()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub Form_Anlage_WB_Heizung_Uebersicht_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         ' Resizing refreshes only the lists. Grid column widths are set only at construction and
         ' on load.
         Timer3.Start()
@@ -162,21 +162,21 @@ Public Class Form_Anlage_WB_Heizung_Uebersicht
     End Sub
 
     Private Sub Bearbeiten_Oeffnen(sender As Object, e As EventArgs) Handles FlexGrid.DoubleClick, CMenuBearbeiten.Click, MenuBearbeiten.Click
-        Dim Therme As Form_Anlage_Heizung_Detail
+        Dim Detailformular As Form_Anlage_Heizung_Detail
         ' The detail form receives the system number as text taken from column 1.
-        Therme = New Form_Anlage_Heizung_Detail(FlexGrid.TextMatrix(FlexGrid.Row, 1))
+        Detailformular = New Form_Anlage_Heizung_Detail(FlexGrid.TextMatrix(FlexGrid.Row, 1))
         ' The window name, made of the label, "-" and the number, is the key that formularoffen
         ' checks. This allows only one open detail form per system.
-        Therme.Name = MySprache(My.Settings.Beschriftung_Heizungsanlage) + "-" + FlexGrid.TextMatrix(FlexGrid.Row, 1)
-        If formularoffen(Therme.Name) = False Then
-            Therme.MdiParent = VB_Version.Masterformular
-            Therme.Text = Therme.Name
-            Therme.Show()
-            formularoeffnen(Therme.Name)
+        Detailformular.Name = MySprache(My.Settings.Beschriftung_Heizungsanlage) + "-" + FlexGrid.TextMatrix(FlexGrid.Row, 1)
+        If formularoffen(Detailformular.Name) = False Then
+            Detailformular.MdiParent = VB_Version.Masterformular
+            Detailformular.Text = Detailformular.Name
+            Detailformular.Show()
+            formularoeffnen(Detailformular.Name)
         Else
             MsgBox("          " + MySprache(My.Settings.Meldung_Anlage_ist_Geoeffnet) + "          ")
             ' The second instance was never shown, so it is disposed here instead.
-            Therme.Dispose()
+            Detailformular.Dispose()
         End If
     End Sub
 

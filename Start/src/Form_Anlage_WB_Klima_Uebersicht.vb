@@ -40,7 +40,7 @@ Public Class Form_Anlage_WB_Klima_Uebersicht
     ''' Sizing waits for Timer1 (50 ms) so that it runs after the form has been shown. Timer1_Tick
     ''' then chains to Timer3 to rebuild the lists.
     ''' </summary>
-    Private Sub Form_Leistungsbereicheuebersicht_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Anlage_WB_Klima_Uebersicht_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Timer1.Start()
     End Sub
 
@@ -48,7 +48,7 @@ Public Class Form_Anlage_WB_Klima_Uebersicht
     ''' Every activation recalculates and refreshes after 200 ms, so the grid and the lists reflect
     ''' data changed while another window had focus.
     ''' </summary>
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub Form_Anlage_WB_Klima_Uebersicht_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         Me.Timer2.Start()
     End Sub
 
@@ -56,7 +56,7 @@ Public Class Form_Anlage_WB_Klima_Uebersicht
     ''' Timer.Start has no effect while the timer is already running. A burst of Resize events
     ''' therefore rebuilds the lists once, 200 ms after the first event, not once per event.
     ''' </summary>
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub Form_Anlage_WB_Klima_Uebersicht_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         Me.Timer3.Start()
     End Sub
 

@@ -51,14 +51,14 @@ Public Class Form_Anlage_WB_Warmwasser_Uebersicht
 
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Anlage_WB_Warmwasser_Uebersicht_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ' Timer1 moves the column sizing out of Load to its first tick, 50 ms later.
         Timer1.Start()
 
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub Form_Anlage_WB_Warmwasser_Uebersicht_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
         ' Every activation recalculates and redraws the table and both lists through Timer2, 200
         ' ms later.
@@ -66,7 +66,7 @@ Public Class Form_Anlage_WB_Warmwasser_Uebersicht
 
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub Form_Anlage_WB_Warmwasser_Uebersicht_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
 
         ' A resize only redraws the lists, not the grid widths, 200 ms after the first resize
         ' event of a burst.
@@ -227,44 +227,44 @@ Public Class Form_Anlage_WB_Warmwasser_Uebersicht
         ' name, e.g. the label plus "-3" for system 3.
         Dim Anlage As  Single = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))     ' Auswahlzeile in einer Variablen speichern
 
-        Dim Neues_Bauteil As New Form_Anlage_Warmwasser_Detail(Anlage)
-        Neues_Bauteil.Name = MySprache(My.Settings.Beschriftung_Tabelle_Warmwasser) & "-" & FlexGrid.TextMatrix(FlexGrid.Row, 1)
+        Dim Detailformular As New Form_Anlage_Warmwasser_Detail(Anlage)
+        Detailformular.Name = MySprache(My.Settings.Beschriftung_Tabelle_Warmwasser) & "-" & FlexGrid.TextMatrix(FlexGrid.Row, 1)
 
         ' The window name is the key for formularoffen and formularoeffnen, so only one detail
         ' window per system is open. A duplicate window is constructed anyway, then disposed
         ' without being shown.
-        If formularoffen(Neues_Bauteil.Name) = False Then
-            Neues_Bauteil.MdiParent = VB_Version.Masterformular
-            Neues_Bauteil.Text = Neues_Bauteil.Name
-            Neues_Bauteil.Show()
-            formularoeffnen(Neues_Bauteil.Name)
+        If formularoffen(Detailformular.Name) = False Then
+            Detailformular.MdiParent = VB_Version.Masterformular
+            Detailformular.Text = Detailformular.Name
+            Detailformular.Show()
+            formularoeffnen(Detailformular.Name)
         Else
             MsgBox("          " & MySprache(My.Settings.Meldung_Anlage_ist_Geoeffnet) & "          ")
-            Neues_Bauteil.Dispose()
+            Detailformular.Dispose()
         End If
 
 
     End Sub
 
     Private Sub Button_Loeschen_Click(byval sender As Object, e As System.EventArgs) Handles MenuLoeschen.Click, CMenuLoeschen.Click
-        Dim Durchgang As Single
+        Dim Anlage As Single
         ' The system number equals the row index, so the number passed here is also the grid row.
         ' After deletion the table is redrawn, and the grid's row count stays unchanged.
-        Durchgang = FlexGrid.TextMatrix(FlexGrid.Row, 1)    ' Anlagen-Nr
-        Loeschen_Warmwasser(Durchgang)
+        Anlage = FlexGrid.TextMatrix(FlexGrid.Row, 1)    ' Anlagen-Nr
+        Loeschen_Warmwasser(Anlage)
         Tabelle_Aktualisieren()
     End Sub
 
     Private Sub Button_Hochschieben_Click(byval sender As Object, e As System.EventArgs) Handles MenuHochschieben.Click, CMenuHochschieben.Click
         If FlexGrid.Row > 0 Then
-            Dim Durchgang As Single
-            Durchgang = FlexGrid.TextMatrix(FlexGrid.Row, 1)    ' Anlagen-Nr
-            Hochschieben_Warmwasser(Durchgang)
+            Dim Anlage As Single
+            Anlage = FlexGrid.TextMatrix(FlexGrid.Row, 1)    ' Anlagen-Nr
+            Hochschieben_Warmwasser(Anlage)
             Tabelle_Aktualisieren()
             If FlexGrid.Row > 1 Then
                 ' The selection follows the moved system: moving system 3 up selects row 2. On row
                 ' 1 the selection stays where it is.
-                FlexGrid.Row = Durchgang - 1
+                FlexGrid.Row = Anlage - 1
             End If
         Else
         End If
@@ -275,15 +275,15 @@ Public Class Form_Anlage_WB_Warmwasser_Uebersicht
         Try
 
             If FlexGrid.Row > 0 Then
-                Dim Durchgang As Single
-                Durchgang = FlexGrid.TextMatrix(FlexGrid.Row, 1)    ' Anlagen-Nr
+                Dim Anlage As Single
+                Anlage = FlexGrid.TextMatrix(FlexGrid.Row, 1)    ' Anlagen-Nr
 
-                Runterschieben_Warmwasser(Durchgang)
+                Runterschieben_Warmwasser(Anlage)
                 Tabelle_Aktualisieren()
-                ' Moving system 3 down selects row 4. On the last row, Durchgang + 1 lies past the
+                ' Moving system 3 down selects row 4. On the last row, Anlage + 1 lies past the
                 ' grid. Any exception from that step or from the move is dropped by the empty
                 ' Catch, and no message is shown.
-                FlexGrid.Row = Durchgang + 1
+                FlexGrid.Row = Anlage + 1
             Else
             End If
 

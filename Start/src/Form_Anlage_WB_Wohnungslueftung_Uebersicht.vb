@@ -31,13 +31,13 @@ Public Class Form_Anlage_WB_Wohnungslueftung_Uebersicht
     ''' grid once after 50 ms, Timer2 refreshes the data after each activation, and Timer3 refreshes
     ''' the result lists.
     ''' </summary>
-    Private Sub Form_Leistungsbereicheuebersicht_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Form_Anlage_WB_Wohnungslueftung_Uebersicht_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Timer1.Start()
     End Sub
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub Form_Anlage_WB_Wohnungslueftung_Uebersicht_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         Timer2.Start()
     End Sub
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub Form_Anlage_WB_Wohnungslueftung_Uebersicht_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         ' Starting a Windows Forms timer that is already running does not restart it, so a burst
         ' of Resize events within 200 ms leads to a single list refresh.
         Timer3.Start()
@@ -356,11 +356,11 @@ Public Class Form_Anlage_WB_Wohnungslueftung_Uebersicht
         'Referenzanlage EFH auswählen
         If FlexGrid.Row > 0 Then
 
-            Dim HZG As Single
-            HZG = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
+            Dim Anlage As Single
+            Anlage = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
 
             'Referenzanlage übernehmen
-            VB_Wohnungslueftung(HZG) = VB_Wohnungslueftung_Nutzung_Wohnbau_18599(2)
+            VB_Wohnungslueftung(Anlage) = VB_Wohnungslueftung_Nutzung_Wohnbau_18599(2)
 
             'Tabelle aktualisieren
             Tabelle_Aktualisieren()
@@ -371,11 +371,11 @@ Public Class Form_Anlage_WB_Wohnungslueftung_Uebersicht
         'Referenzanlage MFH auswählen
         If FlexGrid.Row > 0 Then
 
-            Dim HZG As Single
-            HZG = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
+            Dim Anlage As Single
+            Anlage = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
 
             'Referenzanlage übernehmen
-            VB_Wohnungslueftung(HZG) = VB_Wohnungslueftung_Nutzung_Wohnbau_18599(3)
+            VB_Wohnungslueftung(Anlage) = VB_Wohnungslueftung_Nutzung_Wohnbau_18599(3)
 
             'Tabelle aktualisieren
             Tabelle_Aktualisieren()
@@ -386,11 +386,11 @@ Public Class Form_Anlage_WB_Wohnungslueftung_Uebersicht
         'Referenzanlage EFH auswählen
         If FlexGrid.Row > 0 Then
 
-            Dim HZG As Single
-            HZG = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
+            Dim Anlage As Single
+            Anlage = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
 
             'Referenzanlage übernehmen
-            VB_Wohnungslueftung(HZG) = VB_Wohnungslueftung_Nutzung_Wohnbau_18599(0)
+            VB_Wohnungslueftung(Anlage) = VB_Wohnungslueftung_Nutzung_Wohnbau_18599(0)
 
             'Tabelle aktualisieren
             Tabelle_Aktualisieren()
@@ -401,11 +401,11 @@ Public Class Form_Anlage_WB_Wohnungslueftung_Uebersicht
         'Referenzanlage MFH auswählen
         If FlexGrid.Row > 0 Then
 
-            Dim HZG As Single
-            HZG = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
+            Dim Anlage As Single
+            Anlage = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
 
             'Referenzanlage übernehmen
-            VB_Wohnungslueftung(HZG) = VB_Wohnungslueftung_Nutzung_Wohnbau_18599(1)
+            VB_Wohnungslueftung(Anlage) = VB_Wohnungslueftung_Nutzung_Wohnbau_18599(1)
 
             'Tabelle aktualisieren
             Tabelle_Aktualisieren()
@@ -545,7 +545,6 @@ Public Class Form_Anlage_WB_Wohnungslueftung_Uebersicht
             AnlagenNr = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
 
             Dim Farbe_Standard As System.Drawing.Color = Drawing.Color.Black
-            Dim Farbe_Zwischenergebnis As System.Drawing.Color = Drawing.Color.Green
             Dim Farbe_Ergebnis As System.Drawing.Color = Drawing.Color.SteelBlue
 
             'eventuell vorhandene Einträge löschen

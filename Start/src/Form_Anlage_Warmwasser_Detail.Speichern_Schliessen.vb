@@ -69,13 +69,13 @@ Partial Public Class Form_Anlage_Warmwasser_Detail
                     ' any value not listed here such as 7 or 9, no heat-pump year field is
                     ' assigned and the stored values stay as they were.
                     Select Case EnEV
-                        Case CInt(1)
-                        Case CInt(2)
-                        Case CInt(3)
-                        Case CInt(4)
-                        Case CInt(5), CInt(6), CInt(8), CInt(10), CInt(12)
+                        Case 1
+                        Case 2
+                        Case 3
+                        Case 4
+                        Case 5, 6, 8, 10, 12
                             .Erzeuger_WP_Baujahr = GetItemData(Auswahl_WP_Baujahr, Auswahl_WP_Baujahr.SelectedIndex)
-                        Case CInt(14)
+                        Case 14
                             ' For 14 the same list as in the other cases fills the "alle_anderen"
                             ' field, and a second list fills the air-to-water field, so both lists
                             ' must be filled for this case.

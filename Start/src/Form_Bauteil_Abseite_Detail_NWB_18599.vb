@@ -29,20 +29,20 @@ Public Class Form_Bauteil_Abseite_Detail_NWB_18599
 
         'Gibt die vorhandenen Zonen in die Listbox aus
         Dim i As Single
-        Dim teiler1 As Single
-        teiler1 = 0
+        Dim Zaehler As Single
+        Zaehler = 0
         For i = 1 To VB_Anzahl_Zonen
             If VB_Zonen(i).Aktiv = True Then
                 Auswahl_Zone1.Items.Add(MySprache(My.Settings.Beschriftung_Zone) & " " & CStr(i) & " (" & VB_Zonen(i).Bezeichnung & ")")
-                ' teiler1 is the list position, not the zone number; inactive zones are skipped,
+                ' Zaehler is the list position, not the zone number; inactive zones are skipped,
                 ' so ItemData carries the zone number, e.g. zones 1 and 3 active give positions 0
                 ' and 1 with data 1 and 3.
-                SetItemData(Auswahl_Zone1, CInt(teiler1), CInt(i))
+                SetItemData(Auswahl_Zone1, CInt(Zaehler), CInt(i))
                 ' Zone2 gets the same entries in the same order as Zone1, so an equal
                 ' SelectedIndex in both lists means the same zone.
                 Auswahl_Zone2.Items.Add(MySprache(My.Settings.Beschriftung_Zone) & " " & CStr(i) & " (" & VB_Zonen(i).Bezeichnung & ")")
-                SetItemData(Auswahl_Zone2, CInt(teiler1), CInt(i))
-                teiler1 = teiler1 + 1
+                SetItemData(Auswahl_Zone2, CInt(Zaehler), CInt(i))
+                Zaehler = Zaehler + 1
             End If
         Next i
 
@@ -50,13 +50,13 @@ Public Class Form_Bauteil_Abseite_Detail_NWB_18599
         SetItemData(Auswahl_Referenzbauteil, 0, 0)
         ' Position 0 is already the "not present" entry with data 0, so construction entries start
         ' at position 1. Only constructions of Typ 0 or 2 are offered.
-        teiler1 = 1
+        Zaehler = 1
         For i = 1 To VB_Anzahl_Bauteilaufbauten
             Select Case VB_Bauteilaufbauten(i).Typ
                 Case 0, 2
                     Auswahl_Referenzbauteil.Items.Add(MySprache(My.Settings.Beschriftung_Bauteil) & " " & CStr(i) & " (" & VB_Bauteilaufbauten(i).Bezeichnung & ")")
-                    SetItemData(Auswahl_Referenzbauteil, CInt(teiler1), CInt(i))
-                    teiler1 = teiler1 + 1
+                    SetItemData(Auswahl_Referenzbauteil, CInt(Zaehler), CInt(i))
+                    Zaehler = Zaehler + 1
             End Select
         Next i
 

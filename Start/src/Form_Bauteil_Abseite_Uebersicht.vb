@@ -20,7 +20,7 @@ Public Class Form_Bauteil_Abseite_Uebersicht
 
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Load(ByVal sender As Object, _
+    Private Sub Form_Bauteil_Abseite_Uebersicht_Load(ByVal sender As Object, _
                                                     ByVal e As System.EventArgs) Handles Me.Load
 
         ' Sizing is repeated 50 ms later, once the form has been shown.
@@ -29,7 +29,7 @@ Public Class Form_Bauteil_Abseite_Uebersicht
     End Sub
 
 
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(ByVal sender As Object, _
+    Private Sub Form_Bauteil_Abseite_Uebersicht_Activated(ByVal sender As Object, _
                                                     ByVal e As System.EventArgs) Handles Me.Activated
 
         Timer1.Start()
@@ -40,7 +40,7 @@ Public Class Form_Bauteil_Abseite_Uebersicht
     End Sub
 
 
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(ByVal sender As Object, _
+    Private Sub Form_Bauteil_Abseite_Uebersicht_Resize(ByVal sender As Object, _
                                                     ByVal e As System.EventArgs) Handles Me.Resize
 
     End Sub

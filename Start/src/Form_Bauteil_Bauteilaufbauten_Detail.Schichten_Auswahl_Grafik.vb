@@ -204,19 +204,19 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
     End Sub
 #End Region
     '**********************************************************************************************************
-#Region "Referenzbauteil Auswahl"
+#Region "Typ Auswahl"
     ''' <summary>
-    ''' This method has no Handles clause. The event is wired to Referenzbauteil_Auswahl, and this
+    ''' This method has no Handles clause. The event is wired to Typ_Auswahl, and this
     ''' method only forwards to it.
     ''' </summary>
     Private Sub Auswahl_Typ_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Referenzbauteil_Auswahl(sender, e)
+        Typ_Auswahl(sender, e)
     End Sub
     ''' <summary>
     ''' Sets the inner (RSI) and outer (RSE) surface resistances for the chosen component type, then
     ''' recalculates.
     ''' </summary>
-    Private Sub Referenzbauteil_Auswahl(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Auswahl_Typ.SelectedIndexChanged
+    Private Sub Typ_Auswahl(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Auswahl_Typ.SelectedIndexChanged
         ' The case numbers come from the item data of the list entry, not from its position, so
         ' reordering the list does not change which values apply.
         Select Case Microsoft.VisualBasic.Compatibility.VB6.GetItemData(Auswahl_Typ, Auswahl_Typ.SelectedIndex)

@@ -14,18 +14,18 @@ Public Class Form_Bauteil_Bauteilaufbauten_Uebersicht
     Dim Laden_Fertig As Single
 
     '---------------------
-    Private Sub Form_Leistungsbereicheuebersicht_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Bauteilaufbauten_Uebersicht_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
     End Sub
     '---------------------
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
+    Private Sub Form_Bauteil_Bauteilaufbauten_Uebersicht_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
         ' Both timers defer work until the form is active; Timer2 refreshes the list so edits made
         ' in detail forms appear on return.
         Timer1.Start()
         Timer2.Start()
     End Sub
     '---------------------
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(sender As Object, e As System.EventArgs) Handles Me.Resize
+    Private Sub Form_Bauteil_Bauteilaufbauten_Uebersicht_Resize(sender As Object, e As System.EventArgs) Handles Me.Resize
     End Sub
     '---------------------
     Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick

@@ -282,30 +282,25 @@ Public Class Form_Bauteil_Dach_Detail_NWB_18599
     End Sub
 
     Private Sub Text_Flaeche_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Text_UWert.LostFocus, Text_Neigung.LostFocus
-        Dim dd = sender
         ' Non-numeric text is reset to 0 and the field keeps focus.
-        If IsNumeric(dd.text) = False Then
-            dd.text = 0
-            dd.select()
+        If IsNumeric(sender.text) = False Then
+            sender.text = 0
+            sender.select()
         Else
         End If
     End Sub
 
     Private Sub Textfelder_pruefen(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        'sender als form feld definieren
-        Dim dd As Object
-        dd = sender
-
         'Punkt und Komma nur in erster Stelle funktion
         Select Case Asc(e.KeyChar)
             Case 44, 46 'Komma und Punkt
-                If InStr(dd.Text, ",") < 1 Then 'wenn Komma noch nicht vorhanden ist
+                If InStr(sender.Text, ",") < 1 Then 'wenn Komma noch nicht vorhanden ist
                     'Wenn Komma zu Beginn, dann 0 davor setzen und Curser positionieren
-                    If dd.textLength = 0 Or dd.Selectionlength = dd.TextLength Then
-                        If dd.Selectionlength > 0 Then
-                            dd.Text = ""
+                    If sender.textLength = 0 Or sender.Selectionlength = sender.TextLength Then
+                        If sender.Selectionlength > 0 Then
+                            sender.Text = ""
                         End If
-                        dd.Appendtext("0,")
+                        sender.Appendtext("0,")
                         e.Handled = True
                     End If
                 Else ' Komma schon vorhanden
@@ -360,10 +355,9 @@ Public Class Form_Bauteil_Dach_Detail_NWB_18599
     End Sub
     Private Sub Text_Markieren(ByVal sender As Object)
         Try
-            Dim dd = sender
             ' Late-bound call. A sender without a matching Select(start, length) raises an
             ' exception, which is ignored.
-            dd.Select(0, dd.Text.Length)
+            sender.Select(0, sender.Text.Length)
         Catch ex As Exception
 
         End Try
@@ -372,7 +366,6 @@ Public Class Form_Bauteil_Dach_Detail_NWB_18599
     Private Sub Return_springen(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Auswahl_Nutzungsart.KeyPress, Auswahl_Himmelsrichtung.KeyPress, Auswahl_Opak.KeyPress, Auswahl_Opak_Material.KeyPress, Auswahl_Zone1.KeyPress, Auswahl_Zone2.KeyPress, Auswahl_Referenzbauteil.KeyPress, _
         Text_Bezeichnung.KeyPress, Text_Neigung.KeyPress, Text_UWert.KeyPress, FormelControl_Flaeche.KeyPress, _
          Button_Zone_Bauteillage1.KeyPress, Button_Zone_Bauteillage2.KeyPress, UltraTabControl.KeyPress
-        Dim dd = sender
         Select Case Asc(e.KeyChar)
             Case 13
                 ' Return moves focus to the next control in tab order, wrapping at the end,

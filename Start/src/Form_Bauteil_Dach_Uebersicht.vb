@@ -20,11 +20,11 @@ Public Class Form_Bauteil_Dach_Uebersicht
         Tabelle_Aktualisieren()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Dach_Uebersicht_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Timer1.Start()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Activated
+    Private Sub Form_Bauteil_Dach_Uebersicht_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Activated
         ' Activation happens again when a detail form closes or loses focus, so widths and the
         ' table are refreshed then; each timer stops itself, giving one tick per start.
         Timer1.Start()
@@ -33,7 +33,7 @@ Public Class Form_Bauteil_Dach_Uebersicht
         Timer2.Start()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Resize
+    Private Sub Form_Bauteil_Dach_Uebersicht_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Resize
 
     End Sub
 

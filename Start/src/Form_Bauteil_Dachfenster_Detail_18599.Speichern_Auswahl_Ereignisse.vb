@@ -34,10 +34,10 @@ Partial Public Class Form_Bauteil_Dachfenster_Detail_18599
 				' below replaces non-numeric text with 0, so normally only numbers reach this
 				' check. Or evaluates both sides, and a zero width or depth is enough to warn.
 				If Text_Tageslichtbereich_Breite.Text = 0 Or Text_Tageslichtbereich_Tiefe.Text = 0 Then
-					Dim MsgText As Single = MsgBox(MySprache(My.Settings.Meldung_Achtung_Tageslichtversorgter_Bereich), MsgBoxStyle.YesNo, MySprache(My.Settings.Meldung_Achtung))
+					Dim Antwort As Single = MsgBox(MySprache(My.Settings.Meldung_Achtung_Tageslichtversorgter_Bereich), MsgBoxStyle.YesNo, MySprache(My.Settings.Meldung_Achtung))
 					' Yes saves anyway. No opens the second tab so the daylit area can be
 					' corrected.
-					If MsgText = MsgBoxResult.No Then
+					If Antwort = MsgBoxResult.No Then
 						UltraTabControl1.Tabs(1).Selected = True
 						Text_Tageslichtbereich_Tiefe.Select()
 						Exit Sub
@@ -171,8 +171,8 @@ Partial Public Class Form_Bauteil_Dachfenster_Detail_18599
 		MyBase.OnClosing(e)
 		' Sofortbeenden is 0 only when neither button handler ran.
 		If Sofortbeenden = 0 Then
-			Dim MsgText As Single = MsgBox(MySprache(My.Settings.Meldung_Fenster_beenden), MsgBoxStyle.YesNo, MySprache(My.Settings.Meldung_Achtung))
-			If MsgText = MsgBoxResult.No Then
+			Dim Antwort As Single = MsgBox(MySprache(My.Settings.Meldung_Fenster_beenden), MsgBoxStyle.YesNo, MySprache(My.Settings.Meldung_Achtung))
+			If Antwort = MsgBoxResult.No Then
 				e.Cancel = True
 				' Declining to close cancels the close and shows the dialog again.
 				Visible = True
@@ -264,55 +264,55 @@ Partial Public Class Form_Bauteil_Dachfenster_Detail_18599
 	Private Sub Auswahl_Verglasung_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Auswahl_Verglasung.SelectedIndexChanged
 		' The item data is used as the index into VB_Konstante.Verglasung, so it must match the
 		' table position. Changing the glazing overwrites every value the user entered below.
-		Dim TEST As Single = VB6.GetItemData(Auswahl_Verglasung, Auswahl_Verglasung.SelectedIndex)
+		Dim id_Verglasung As Single = VB6.GetItemData(Auswahl_Verglasung, Auswahl_Verglasung.SelectedIndex)
 		Dim i As Integer = 0
 		
-		Text_UWert_Verglasung.Text = FormatNumber(VB_Konstante.Verglasung(TEST).UWert)
-		Text_GWert.Text = FormatNumber(VB_Konstante.Verglasung(TEST).GWert)
+		Text_UWert_Verglasung.Text = FormatNumber(VB_Konstante.Verglasung(id_Verglasung).UWert)
+		Text_GWert.Text = FormatNumber(VB_Konstante.Verglasung(id_Verglasung).GWert)
 		
-		Text_Te.Text = FormatNumber(VB_Konstante.Verglasung(TEST).Teta_e)
-		Text_TD65.Text = FormatNumber(VB_Konstante.Verglasung(TEST).Teta_D65)
+		Text_Te.Text = FormatNumber(VB_Konstante.Verglasung(id_Verglasung).Teta_e)
+		Text_TD65.Text = FormatNumber(VB_Konstante.Verglasung(id_Verglasung).Teta_D65)
 		' The last list entry whose item data equals the table's glass type is selected. With no
 		' match, the selection stays unchanged.
 		For i = 0 To Auswahl_Glastyp.Items.Count - 1
-			If VB6.GetItemData(Auswahl_Glastyp, i) = VB_Konstante.Verglasung(TEST).Glastyp Then Auswahl_Glastyp.SelectedIndex = i
+			If VB6.GetItemData(Auswahl_Glastyp, i) = VB_Konstante.Verglasung(id_Verglasung).Glastyp Then Auswahl_Glastyp.SelectedIndex = i
 		Next 
 		' GWert_tot uses indices 1 to 17, one per text box.
-		Text_gtot_1.Text = FormatNumber(VB_Konstante.Verglasung(TEST).GWert_tot(1))
-		Text_gtot_2.Text = FormatNumber(VB_Konstante.Verglasung(TEST).GWert_tot(2))
-		Text_gtot_3.Text = FormatNumber(VB_Konstante.Verglasung(TEST).GWert_tot(3))
-		Text_gtot_4.Text = FormatNumber(VB_Konstante.Verglasung(TEST).GWert_tot(4))
-		Text_gtot_5.Text = FormatNumber(VB_Konstante.Verglasung(TEST).GWert_tot(5))
-		Text_gtot_6.Text = FormatNumber(VB_Konstante.Verglasung(TEST).GWert_tot(6))
-		Text_gtot_7.Text = FormatNumber(VB_Konstante.Verglasung(TEST).GWert_tot(7))
-		Text_gtot_8.Text = FormatNumber(VB_Konstante.Verglasung(TEST).GWert_tot(8))
-		Text_gtot_9.Text = FormatNumber(VB_Konstante.Verglasung(TEST).GWert_tot(9))
-		Text_gtot_10.Text = FormatNumber(VB_Konstante.Verglasung(TEST).GWert_tot(10))
-		Text_gtot_11.Text = FormatNumber(VB_Konstante.Verglasung(TEST).GWert_tot(11))
-		Text_gtot_12.Text = FormatNumber(VB_Konstante.Verglasung(TEST).GWert_tot(12))
-		Text_gtot_13.Text = FormatNumber(VB_Konstante.Verglasung(TEST).GWert_tot(13))
-		Text_gtot_14.Text = FormatNumber(VB_Konstante.Verglasung(TEST).GWert_tot(14))
-		Text_gtot_15.Text = FormatNumber(VB_Konstante.Verglasung(TEST).GWert_tot(15))
-		Text_gtot_16.Text = FormatNumber(VB_Konstante.Verglasung(TEST).GWert_tot(16))
-		Text_gtot_17.Text = FormatNumber(VB_Konstante.Verglasung(TEST).GWert_tot(17))
+		Text_gtot_1.Text = FormatNumber(VB_Konstante.Verglasung(id_Verglasung).GWert_tot(1))
+		Text_gtot_2.Text = FormatNumber(VB_Konstante.Verglasung(id_Verglasung).GWert_tot(2))
+		Text_gtot_3.Text = FormatNumber(VB_Konstante.Verglasung(id_Verglasung).GWert_tot(3))
+		Text_gtot_4.Text = FormatNumber(VB_Konstante.Verglasung(id_Verglasung).GWert_tot(4))
+		Text_gtot_5.Text = FormatNumber(VB_Konstante.Verglasung(id_Verglasung).GWert_tot(5))
+		Text_gtot_6.Text = FormatNumber(VB_Konstante.Verglasung(id_Verglasung).GWert_tot(6))
+		Text_gtot_7.Text = FormatNumber(VB_Konstante.Verglasung(id_Verglasung).GWert_tot(7))
+		Text_gtot_8.Text = FormatNumber(VB_Konstante.Verglasung(id_Verglasung).GWert_tot(8))
+		Text_gtot_9.Text = FormatNumber(VB_Konstante.Verglasung(id_Verglasung).GWert_tot(9))
+		Text_gtot_10.Text = FormatNumber(VB_Konstante.Verglasung(id_Verglasung).GWert_tot(10))
+		Text_gtot_11.Text = FormatNumber(VB_Konstante.Verglasung(id_Verglasung).GWert_tot(11))
+		Text_gtot_12.Text = FormatNumber(VB_Konstante.Verglasung(id_Verglasung).GWert_tot(12))
+		Text_gtot_13.Text = FormatNumber(VB_Konstante.Verglasung(id_Verglasung).GWert_tot(13))
+		Text_gtot_14.Text = FormatNumber(VB_Konstante.Verglasung(id_Verglasung).GWert_tot(14))
+		Text_gtot_15.Text = FormatNumber(VB_Konstante.Verglasung(id_Verglasung).GWert_tot(15))
+		Text_gtot_16.Text = FormatNumber(VB_Konstante.Verglasung(id_Verglasung).GWert_tot(16))
+		Text_gtot_17.Text = FormatNumber(VB_Konstante.Verglasung(id_Verglasung).GWert_tot(17))
 		
 		
 	End Sub
 	
 	Private Sub Auswahl_Rahmen_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Auswahl_Rahmen.SelectedIndexChanged
-		Dim TEST As Single = VB6.GetItemData(Auswahl_Rahmen, Auswahl_Rahmen.SelectedIndex)
-		Text_UWert_Rahmen.Text = FormatNumber(VB_Konstante.Rahmen(TEST).UWert)
+		Dim id_Rahmen As Single = VB6.GetItemData(Auswahl_Rahmen, Auswahl_Rahmen.SelectedIndex)
+		Text_UWert_Rahmen.Text = FormatNumber(VB_Konstante.Rahmen(id_Rahmen).UWert)
 	End Sub
 	
 	Private Sub Auswahl_Abstandshalter_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Auswahl_Abstandshalter.SelectedIndexChanged
-		Dim TEST As Single = VB6.GetItemData(Auswahl_Abstandshalter, Auswahl_Abstandshalter.SelectedIndex)
-		Text_UWert_Abstandshalter.Text = FormatNumber(VB_Konstante.Abstandshalter(TEST).UWert)
+		Dim id_Abstandshalter As Single = VB6.GetItemData(Auswahl_Abstandshalter, Auswahl_Abstandshalter.SelectedIndex)
+		Text_UWert_Abstandshalter.Text = FormatNumber(VB_Konstante.Abstandshalter(id_Abstandshalter).UWert)
 	End Sub
 	
 	Private Sub Auswahl_Sonnenschutz_Art_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Auswahl_Sonnenschutz_Art.SelectedIndexChanged
-		Dim TEST As Single = VB6.GetItemData(Auswahl_Sonnenschutz_Art, Auswahl_Sonnenschutz_Art.SelectedIndex)
+		Dim id_Sonnenschutz_Art As Single = VB6.GetItemData(Auswahl_Sonnenschutz_Art, Auswahl_Sonnenschutz_Art.SelectedIndex)
 		' Item data 0 disables the shading type list.
-		If TEST = 0 Then
+		If id_Sonnenschutz_Art = 0 Then
 			Auswahl_Sonnenschutz_Typ.Enabled = False
 		Else
 			Auswahl_Sonnenschutz_Typ.Enabled = True
@@ -321,8 +321,8 @@ Partial Public Class Form_Bauteil_Dachfenster_Detail_18599
 	End Sub
 	
 	Private Sub Auswahl_Berechnungsart_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Auswahl_Berechnungsart.SelectedIndexChanged
-		Dim TEST As Single = VB6.GetItemData(Auswahl_Berechnungsart, Auswahl_Berechnungsart.SelectedIndex)
-		Select Case TEST
+		Dim id_Berechnungsart As Single = VB6.GetItemData(Auswahl_Berechnungsart, Auswahl_Berechnungsart.SelectedIndex)
+		Select Case id_Berechnungsart
 			Case 0 'DIN 10077-1
 				Frame_Herstellerwerte.Visible = False
 				Frame_DIN10077.Visible = True

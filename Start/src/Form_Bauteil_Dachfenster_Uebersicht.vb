@@ -13,18 +13,18 @@ Public Class Form_Bauteil_Dachfenster_Uebersicht
         Tabellen_Abmessung()
         Tabelle_Aktualisieren()
     End Sub
-    Private Sub Form_Leistungsbereicheuebersicht_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Dachfenster_Uebersicht_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub Form_Bauteil_Dachfenster_Uebersicht_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Timer1 resizes the columns after 50 ms. Timer2 refreshes the values after 200 ms, so
         ' edits made in other windows show when this one is activated again.
         Timer1.Start()
         Timer2.Start()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub Form_Bauteil_Dachfenster_Uebersicht_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
 
     End Sub
 

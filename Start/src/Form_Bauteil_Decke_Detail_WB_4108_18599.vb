@@ -58,10 +58,8 @@ Public Class Form_Bauteil_Decke_Detail_WB_4108_18599
         ' and 2 with item data 2 and 5.
         Dim VB1 As Single
         Dim VB2 As Single = 1
-        Dim Typ As Single
         For VB1 = 1 To VB_Anzahl_Bauteilaufbauten
-            Typ = VB_Bauteilaufbauten(VB1).Typ
-            Select Case Typ
+            Select Case VB_Bauteilaufbauten(VB1).Typ
                 ' Only constructions of these types can be offered as a reference.
                 Case 5, 6, 7, 8, 9, 0
                     Auswahl_Referenzbauteil.Items.Add(MySprache(My.Settings.Beschriftung_Bauteil) & " " & VB1 & " (" & VB_Bauteilaufbauten(VB1).Bezeichnung & ")")
@@ -185,10 +183,10 @@ Public Class Form_Bauteil_Decke_Detail_WB_4108_18599
     Protected Overrides Sub OnClosing(ByVal e As System.ComponentModel.CancelEventArgs)
         MyBase.OnClosing(e)
         If Sofortbeenden = 0 Then
-            Dim XXX As Single
-            XXX = MsgBox(MySprache(My.Settings.Meldung_Fenster_beenden), MsgBoxStyle.YesNo, MySprache(My.Settings.Meldung_Achtung))
+            Dim Antwort As Single
+            Antwort = MsgBox(MySprache(My.Settings.Meldung_Fenster_beenden), MsgBoxStyle.YesNo, MySprache(My.Settings.Meldung_Achtung))
             ' 7 is the No answer: closing is cancelled and the hidden dialog is shown again.
-            If XXX = 7 Then
+            If Antwort = 7 Then
                 e.Cancel = True
                 Me.Visible = True
             Else

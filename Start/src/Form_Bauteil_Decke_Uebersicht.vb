@@ -18,15 +18,15 @@ Public Class Form_Bauteil_Decke_Uebersicht
 
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Form_Bauteil_Decke_Uebersicht_Load(sender As Object, e As EventArgs) Handles Me.Load
         Timer1.Start()
 
     End Sub
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub Form_Bauteil_Decke_Uebersicht_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         Timer1.Start()
         Timer2.Start()
     End Sub
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
+    Private Sub Form_Bauteil_Decke_Uebersicht_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
     End Sub
 
     ''' <summary>

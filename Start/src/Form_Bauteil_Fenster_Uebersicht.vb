@@ -25,18 +25,18 @@ Public Class Form_Bauteil_Fenster_Uebersicht
         Tabelle_Aktualisieren()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Fenster_Uebersicht_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Activated
+    Private Sub Form_Bauteil_Fenster_Uebersicht_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Activated
         ' Both timers are restarted on each activation so that changes made in other windows
         ' appear when this overview gets focus again.
         Timer1.Start()
         Timer2.Start()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Resize
+    Private Sub Form_Bauteil_Fenster_Uebersicht_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Resize
 
     End Sub
 

@@ -139,7 +139,7 @@ Public Class Form_Bauteil_Fenster_Uebertragen
             item.Remove()
         Next
 
-        Dim Typ_neu As Single, Gruppe As Single
+        Dim Typ_neu As Single
 
         Select Case VB_Typ
             Case 0
@@ -280,7 +280,7 @@ Public Class Form_Bauteil_Fenster_Uebertragen
     End Sub
 
 
-    Private Sub ListView1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView_Bauteile.SelectedIndexChanged
+    Private Sub ListView_Bauteile_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView_Bauteile.SelectedIndexChanged
 
         If Not ListView_Bauteile.SelectedItems Is Nothing Then
             If ListView_Bauteile.SelectedItems.Count > 0 Then

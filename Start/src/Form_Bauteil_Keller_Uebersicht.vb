@@ -19,17 +19,17 @@ Public Class Form_Bauteil_Keller_Uebersicht
     End Sub
 
  
-    Private Sub Form_Leistungsbereicheuebersicht_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Keller_Uebersicht_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
 
     End Sub
 
     
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub Form_Bauteil_Keller_Uebersicht_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         Timer1.Start()
         Timer2.Start()
     End Sub
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub Form_Bauteil_Keller_Uebersicht_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
     End Sub
 
     ''' <summary>
@@ -188,35 +188,35 @@ Public Class Form_Bauteil_Keller_Uebersicht
     End Sub
 
     Private Sub Bearbeiten_Oeffnen(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuBearbeiten.Click, CMenuBearbeiten.Click, FlexGrid.DoubleClick
-        Dim Dateiname As Form_Bauteil_Keller_Detail_NWB_18599
-        Dim Dateiname_SWB As Form_Bauteil_Keller_Detail_WB_4108_18599
+        Dim Detailformular As Form_Bauteil_Keller_Detail_NWB_18599
+        Dim Detailformular_SWB As Form_Bauteil_Keller_Detail_WB_4108_18599
         ' Only types 6 and 7 open a detail form; any other type does nothing.
         Select Case VB_Version.Typ
             Case 6
-                Dateiname = New Form_Bauteil_Keller_Detail_NWB_18599(FlexGrid.TextMatrix(FlexGrid.Row, 1))
+                Detailformular = New Form_Bauteil_Keller_Detail_NWB_18599(FlexGrid.TextMatrix(FlexGrid.Row, 1))
                 ' The name is the key checked by formularoffen, so the same component cannot be
                 ' opened twice.
-                Dateiname.Name = MySprache(My.Settings.Beschriftung_Kellerbauteil) & "-" & FlexGrid.TextMatrix(FlexGrid.Row, 1)
-                If formularoffen(Dateiname.Name) = False Then
-                    Dateiname.MdiParent = VB_Version.Masterformular
-                    Dateiname.Text = Dateiname.Name
-                    Dateiname.Show()
-                    formularoeffnen(Dateiname.Name)
+                Detailformular.Name = MySprache(My.Settings.Beschriftung_Kellerbauteil) & "-" & FlexGrid.TextMatrix(FlexGrid.Row, 1)
+                If formularoffen(Detailformular.Name) = False Then
+                    Detailformular.MdiParent = VB_Version.Masterformular
+                    Detailformular.Text = Detailformular.Name
+                    Detailformular.Show()
+                    formularoeffnen(Detailformular.Name)
                 Else : MsgBox("          " & MySprache(My.Settings.Meldung_Bauteil_ist_Geoeffnet) & "          ")
                     ' The already-open form stays; the new instance is discarded.
-                    Dateiname.Dispose()
+                    Detailformular.Dispose()
                 End If
 
             Case 7
-                Dateiname_SWB = New Form_Bauteil_Keller_Detail_WB_4108_18599(FlexGrid.TextMatrix(FlexGrid.Row, 1))
-                Dateiname_SWB.Name = MySprache(My.Settings.Beschriftung_Kellerbauteil) & "-" & FlexGrid.TextMatrix(FlexGrid.Row, 1)
-                If formularoffen(Dateiname_SWB.Name) = False Then
-                    Dateiname_SWB.MdiParent = VB_Version.Masterformular
-                    Dateiname_SWB.Text = Dateiname_SWB.Name
-                    Dateiname_SWB.Show()
-                    formularoeffnen(Dateiname_SWB.Name)
+                Detailformular_SWB = New Form_Bauteil_Keller_Detail_WB_4108_18599(FlexGrid.TextMatrix(FlexGrid.Row, 1))
+                Detailformular_SWB.Name = MySprache(My.Settings.Beschriftung_Kellerbauteil) & "-" & FlexGrid.TextMatrix(FlexGrid.Row, 1)
+                If formularoffen(Detailformular_SWB.Name) = False Then
+                    Detailformular_SWB.MdiParent = VB_Version.Masterformular
+                    Detailformular_SWB.Text = Detailformular_SWB.Name
+                    Detailformular_SWB.Show()
+                    formularoeffnen(Detailformular_SWB.Name)
                 Else : MsgBox("          " & MySprache(My.Settings.Meldung_Bauteil_ist_Geoeffnet) & "          ")
-                    Dateiname_SWB.Dispose()
+                    Detailformular_SWB.Dispose()
                 End If
         End Select
 

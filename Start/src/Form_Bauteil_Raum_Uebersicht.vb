@@ -10,16 +10,16 @@ Public Class Form_Bauteil_Raum_Uebersicht
         Tabellen_Abmessung()
         Tabelle_Aktualisieren()
     End Sub
-    Private Sub Form_Leistungsbereicheuebersicht_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Raum_Uebersicht_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
     End Sub
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub Form_Bauteil_Raum_Uebersicht_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         ' Each activation re-sizes the columns after 50 ms and reloads the values after 200 ms, so
         ' changes made in other windows appear when this one regains focus.
         Timer1.Start()
         Timer2.Start()
     End Sub
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub Form_Bauteil_Raum_Uebersicht_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
     End Sub
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Stopping first makes each timer fire once per start.

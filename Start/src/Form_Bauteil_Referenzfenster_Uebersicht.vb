@@ -20,14 +20,14 @@ Public Class Form_Bauteil_Referenzfenster_Uebersicht
     End Sub
 
 
-    Private Sub Form_Leistungsbereicheuebersicht_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Referenzfenster_Uebersicht_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The 50 ms timer repeats the sizing after the form has loaded.
         Me.Timer1.Start()
 
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub Form_Bauteil_Referenzfenster_Uebersicht_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
         Me.Timer1.Start()
         ' Timer2 refills the table 200 ms after each activation, so values changed in another
@@ -36,7 +36,7 @@ Public Class Form_Bauteil_Referenzfenster_Uebersicht
 
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub Form_Bauteil_Referenzfenster_Uebersicht_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
 
     End Sub
 

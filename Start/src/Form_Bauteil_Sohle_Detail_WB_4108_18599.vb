@@ -33,7 +33,7 @@ Public Class Form_Bauteil_Sohle_Detail_WB_4108_18599
         VB_Nummer_Bauteil = Nummer_Bauteil
         '-------------------------------------------------------------------------------
         '-------------------------------------------------------------------------------
-        Dim q, l, Z_Wintergarten, Z_Bauteilaufbau As Single
+        Dim q, l, Z_Wintergarten As Single
         '-------------------------------------------------------------------------------
         Select Case VB_Version.Typ
             ' Only Typ 6 and 7 set Gesetz; any other value leaves it at 0, and then no usage items
@@ -103,8 +103,7 @@ Public Class Form_Bauteil_Sohle_Detail_WB_4108_18599
         l = 1
         For q = 1 To VB_Anzahl_Bauteilaufbauten
 
-            Z_Bauteilaufbau = VB_Bauteilaufbauten(q).Typ
-            Select Case Z_Bauteilaufbau
+            Select Case VB_Bauteilaufbauten(q).Typ
                 Case 3, 4, 0
                     Auswahl_Referenzbauteil.Items.Add(MySprache(My.Settings.Beschriftung_Bauteil) & " " & CStr(q) & " (" & VB_Bauteilaufbauten(q).Bezeichnung & ")")
                     SetItemData(Auswahl_Referenzbauteil, l, q)

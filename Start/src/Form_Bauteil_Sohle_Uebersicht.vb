@@ -23,19 +23,19 @@ Public Class Form_Bauteil_Sohle_Uebersicht
 
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Sohle_Uebersicht_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Timer1.Start()
     End Sub
     ''' <summary>
     ''' The timers restart on every activation, so the table picks up changes made in detail
     ''' windows.
     ''' </summary>
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
+    Private Sub Form_Bauteil_Sohle_Uebersicht_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
         Timer1.Start()
         Timer2.Start()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
+    Private Sub Form_Bauteil_Sohle_Uebersicht_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
 
     End Sub
 

@@ -21,13 +21,13 @@ Public Class Form_Bauteil_TWD_Uebersicht
 
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+    Private Sub Form_Bauteil_TWD_Uebersicht_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
 
         Timer1.Start()
 
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Activated
+    Private Sub Form_Bauteil_TWD_Uebersicht_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Activated
 
         Timer1.Start()
 
@@ -35,7 +35,7 @@ Public Class Form_Bauteil_TWD_Uebersicht
 
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Resize
+    Private Sub Form_Bauteil_TWD_Uebersicht_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Resize
 
 
     End Sub

@@ -72,8 +72,6 @@ Public Class Form_Bauteil_Uebersicht
 
     Private Sub ListView_Tabellen_Abmessung()
 
-        Dim Font_Objekt As New Font("Arial", 7, FontStyle.Regular)
-
         With ListView_Bauteile
 
             With .Columns
@@ -397,56 +395,56 @@ Public Class Form_Bauteil_Uebersicht
         Series1.Name = "FXUA"
         Dim FXUA_Wand As New Element()
         FXUA_Wand.Name = "Wand"
-        FXUA_Wand.Color = Color.FromArgb(CInt(49), CInt(255), CInt(49))
+        FXUA_Wand.Color = Color.FromArgb(49, 255, 49)
         'Wand
         FXUA_Wand.YValue = VB_Allgemein.BauteilErgebnisse.Wand.FXUA
         Series1.Elements.Add(FXUA_Wand)
 
         Dim FXUA_Fenster As New Element()
         FXUA_Fenster.Name = "Fenster"
-        FXUA_Fenster.Color = Color.FromArgb(CInt(255), CInt(49), CInt(49))
+        FXUA_Fenster.Color = Color.FromArgb(255, 49, 49)
         'Fenster
         FXUA_Fenster.YValue = VB_Allgemein.BauteilErgebnisse.Fenster.FXUA
         Series1.Elements.Add(FXUA_Fenster)
 
         Dim FXUA_Sohle As New Element()
         FXUA_Sohle.Name = "Sohle"
-        FXUA_Sohle.Color = Color.FromArgb(CInt(49), CInt(49), CInt(255))
+        FXUA_Sohle.Color = Color.FromArgb(49, 49, 255)
         'Sohle
         FXUA_Sohle.YValue = VB_Allgemein.BauteilErgebnisse.Sohle.FXUA
         Series1.Elements.Add(FXUA_Sohle)
 
         Dim FXUA_Decke As New Element()
         FXUA_Decke.Name = "Decke"
-        FXUA_Decke.Color = Color.FromArgb(CInt(255), CInt(49), CInt(255))
+        FXUA_Decke.Color = Color.FromArgb(255, 49, 255)
         'Decke
         FXUA_Decke.YValue = VB_Allgemein.BauteilErgebnisse.Decke.FXUA
         Series1.Elements.Add(FXUA_Decke)
 
         Dim FXUA_Dach As New Element()
         FXUA_Dach.Name = "Dach"
-        FXUA_Dach.Color = Color.FromArgb(CInt(255), CInt(255), CInt(49))
+        FXUA_Dach.Color = Color.FromArgb(255, 255, 49)
         'Dach
         FXUA_Dach.YValue = VB_Allgemein.BauteilErgebnisse.Dach.FXUA
         Series1.Elements.Add(FXUA_Dach)
 
         Dim FXUA_Dachfenster As New Element()
         FXUA_Dachfenster.Name = "Dachfenster"
-        FXUA_Dachfenster.Color = Color.FromArgb(CInt(49), CInt(255), CInt(255))
+        FXUA_Dachfenster.Color = Color.FromArgb(49, 255, 255)
         'Dachfenster
         FXUA_Dachfenster.YValue = VB_Allgemein.BauteilErgebnisse.Dachfenster.FXUA
         Series1.Elements.Add(FXUA_Dachfenster)
 
         Dim FXUA_Abseite As New Element()
         FXUA_Abseite.Name = "Abseite"
-        FXUA_Abseite.Color = Color.FromArgb(CInt(149), CInt(255), CInt(149))
+        FXUA_Abseite.Color = Color.FromArgb(149, 255, 149)
         'Abseitenwand
         FXUA_Abseite.YValue = VB_Allgemein.BauteilErgebnisse.Abseite.FXUA
         Series1.Elements.Add(FXUA_Abseite)
 
         Dim FXUA_Kellerbauteil As New Element()
         FXUA_Kellerbauteil.Name = "Kellerbauteil"
-        FXUA_Kellerbauteil.Color = Color.FromArgb(CInt(255), CInt(149), CInt(149))
+        FXUA_Kellerbauteil.Color = Color.FromArgb(255, 149, 149)
         'Kellerbauteil
         FXUA_Kellerbauteil.YValue = VB_Allgemein.BauteilErgebnisse.Keller.FXUA
         Series1.Elements.Add(FXUA_Kellerbauteil)
@@ -460,7 +458,7 @@ Public Class Form_Bauteil_Uebersicht
                 'TWD
                 Dim FXUA_TWD As New Element()
                 FXUA_TWD.Name = "TWD"
-                FXUA_TWD.Color = Color.FromArgb(CInt(149), CInt(149), CInt(255))
+                FXUA_TWD.Color = Color.FromArgb(149, 149, 255)
                 FXUA_TWD.YValue = VB_Allgemein.BauteilErgebnisse.TWD.FXUA
                 Series1.Elements.Add(FXUA_TWD)
 

@@ -22,11 +22,11 @@ Public Class Form_Bauteil_Wand_Uebersicht
 
 
     ' Handles **************************************************************************************************
-    Private Sub Form_Leistungsbereicheuebersicht_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Wand_Uebersicht_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Timer1.Start()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub Form_Bauteil_Wand_Uebersicht_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         ' Each activation gives one resize tick after 50 ms and one table refresh after 200 ms.
         ' This way values changed in a detail form show up on returning.
         Timer1.Start()

@@ -13,16 +13,16 @@ Public Class Form_Bauteil_Wintergarten_Uebersicht
         Call Tabelle_Aktualisieren()
 
     End Sub
-    Private Sub Form_Leistungsbereicheuebersicht_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Wintergarten_Uebersicht_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Timer1.Start()
     End Sub
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
+    Private Sub Form_Bauteil_Wintergarten_Uebersicht_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
         ' The short timers run sizing and refresh after activation, so names changed elsewhere
         ' appear on return.
         Timer1.Start()
         Timer2.Start()
     End Sub
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
+    Private Sub Form_Bauteil_Wintergarten_Uebersicht_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
     End Sub
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Timer1.Stop()
