@@ -518,13 +518,12 @@ Partial Public Class Form_Arcon_XML_Import
         Dim BauteilNr As Single = KeyF
         KeyF = Microsoft.VisualBasic.Left(KeyE, 2)
 
-        Dim xxx As String = KeyF
         ' Values are mapped back with ReplaceX before being stored, turning "'" into "<" and "´"
         ' into ">".
         Wert = ReplaceX(Wert, False)
 
         ' Only records with the "RB" prefix are read. All other elements are ignored.
-        Select Case xxx
+        Select Case KeyF
             Case "RB" 'Bauteile
                 ' The record goes to slot Nummer, not to the BauteilNr in the element name, so a
                 ' file always loads into the slot the caller picked.

@@ -99,7 +99,6 @@ Partial Public Class Form_Arcon_XML_Import
                     VB_BT_Wand(VL_Zaehler).Zone1 = .Zone_1
                     VB_BT_Wand(VL_Zaehler).Zone2 = .Zone_2
 
-                    Dim Zaehler2 As Integer = 0
                     For Self2 As Single = 1 To VB_Importbauteil_Anzahl Step 1
                         ' The first build-up whose Bauteil_ID equals the wall's Bauteilaufbau
                         ' wins. The stored link is the position in the import list, Self2, not the
@@ -190,7 +189,6 @@ Partial Public Class Form_Arcon_XML_Import
                     VB_BT_Sohle(VL_Zaehler).Zone1 = .Zone_1
                     VB_BT_Sohle(VL_Zaehler).Zone2 = .Zone_2
 
-                    Dim Zaehler2 As Integer = 0
                     For Self2 As Single = 1 To VB_Importbauteil_Anzahl Step 1
                         If VB_Importbauteil_Bauteil(Self2).Bauteil_ID = .Bauteilaufbau Then
                             VB_BT_Sohle(VL_Zaehler).Bauteilaufbauten = Self2
@@ -224,7 +222,6 @@ Partial Public Class Form_Arcon_XML_Import
                     VB_BT_Decke(VL_Zaehler).Zone1 = .Zone_1
                     VB_BT_Decke(VL_Zaehler).Zone2 = .Zone_2
 
-                    Dim Zaehler2 As Integer = 0
                     For Self2 As Single = 1 To VB_Importbauteil_Anzahl Step 1
                         If VB_Importbauteil_Bauteil(Self2).Bauteil_ID = .Bauteilaufbau Then
                             VB_BT_Decke(VL_Zaehler).Bauteilaufbauten = Self2
@@ -259,7 +256,6 @@ Partial Public Class Form_Arcon_XML_Import
                     VB_BT_Dach(VL_Zaehler).Zone_Bauteillage = 1
                     VB_BT_Dach(VL_Zaehler).Zone1 = .Zone
 
-                    Dim Zaehler2 As Integer = 0
                     For Self2 As Single = 1 To VB_Importbauteil_Anzahl Step 1
                         If VB_Importbauteil_Bauteil(Self2).Bauteil_ID = .Bauteilaufbau Then
                             VB_BT_Dach(VL_Zaehler).Bauteilaufbauten = Self2
@@ -332,7 +328,6 @@ Partial Public Class Form_Arcon_XML_Import
                     VB_BT_Abseite(VL_Zaehler).Zone1 = .Zone_1
                     VB_BT_Abseite(VL_Zaehler).Zone2 = .Zone_2
 
-                    Dim Zaehler2 As Integer = 0
                     For Self2 As Single = 1 To VB_Importbauteil_Anzahl Step 1
                         If VB_Importbauteil_Bauteil(Self2).Bauteil_ID = .Bauteilaufbau Then
                             VB_BT_Abseite(VL_Zaehler).Bauteilaufbauten = Self2
@@ -366,7 +361,6 @@ Partial Public Class Form_Arcon_XML_Import
                     VB_BT_Keller(VL_Zaehler).Zone1 = .Zone_1
                     VB_BT_Keller(VL_Zaehler).Zone2 = .Zone_2
 
-                    Dim Zaehler2 As Integer = 0
                     For Self2 As Single = 1 To VB_Importbauteil_Anzahl Step 1
                         If VB_Importbauteil_Bauteil(Self2).Bauteil_ID = .Bauteilaufbau Then
                             VB_BT_Keller(VL_Zaehler).Bauteilaufbauten = Self2

@@ -208,7 +208,7 @@ Public Class Form_EE2024
 	''' two boxes for heating and hot water. If neither box is ticked, no row is added at all.
 	''' </summary>
 	Private Sub ListView_Rahmen_fuellen()
-		Dim zeile As Single
+		Dim Gruppe As Single
 		Dim Zaehler_Erzeuger As Single
 		Dim Zaehler_EnergieTraeger As Single
 
@@ -222,25 +222,25 @@ Public Class Form_EE2024
 
 		'EE-Allgemein
 		'--------------------------------------------------------------------
-		zeile = 0
+		Gruppe = 0
 		' With both heating and hot water ticked, the total is the reference, so its share is
 		' fixed at 100.
 		If Check_EE_ab_2024_fuer_Heizung.Checked And Check_EE_ab_2024_fuer_Warmwasser.Checked Then
-            ListView_Liste_erneuerbare_Energien.Items.Add(ListViewItem_Eintraege(0, "Q_outg (Gesamt)", "", VB_Allgemein.Bewertung.EE2024.EE2024_Q_outg, 100, CInt(zeile)))
+            ListView_Liste_erneuerbare_Energien.Items.Add(ListViewItem_Eintraege(0, "Q_outg (Gesamt)", "", VB_Allgemein.Bewertung.EE2024.EE2024_Q_outg, 100, CInt(Gruppe)))
         End If
 		If Check_EE_ab_2024_fuer_Heizung.Checked And Not Check_EE_ab_2024_fuer_Warmwasser.Checked Then
             ' The share is relative to the total, for example 6000 / 8000 * 100 = 75.0. The
             ' division is in Single, so a total of zero gives Infinity or NaN instead of an
             ' exception.
-            ListView_Liste_erneuerbare_Energien.Items.Add(ListViewItem_Eintraege(0, "Q_h_outg", "", VB_Allgemein.Bewertung.EE2024.EE2024_Q_h_outg, VB_Allgemein.Bewertung.EE2024.EE2024_Q_h_outg / VB_Allgemein.Bewertung.EE2024.EE2024_Q_outg * 100, CInt(zeile)))
+            ListView_Liste_erneuerbare_Energien.Items.Add(ListViewItem_Eintraege(0, "Q_h_outg", "", VB_Allgemein.Bewertung.EE2024.EE2024_Q_h_outg, VB_Allgemein.Bewertung.EE2024.EE2024_Q_h_outg / VB_Allgemein.Bewertung.EE2024.EE2024_Q_outg * 100, CInt(Gruppe)))
         End If
 		If Not Check_EE_ab_2024_fuer_Heizung.Checked And Check_EE_ab_2024_fuer_Warmwasser.Checked Then
-            ListView_Liste_erneuerbare_Energien.Items.Add(ListViewItem_Eintraege(0, "Q_w_outg", "", VB_Allgemein.Bewertung.EE2024.EE2024_Q_w_outg, VB_Allgemein.Bewertung.EE2024.EE2024_Q_w_outg / VB_Allgemein.Bewertung.EE2024.EE2024_Q_outg * 100, CInt(zeile)))
+            ListView_Liste_erneuerbare_Energien.Items.Add(ListViewItem_Eintraege(0, "Q_w_outg", "", VB_Allgemein.Bewertung.EE2024.EE2024_Q_w_outg, VB_Allgemein.Bewertung.EE2024.EE2024_Q_w_outg / VB_Allgemein.Bewertung.EE2024.EE2024_Q_outg * 100, CInt(Gruppe)))
         End If
 
 		'Wärmeerzeuger
 		'--------------------------------------------------------------------
-		zeile = 1
+		Gruppe = 1
 		' Both bounds are inclusive. The arrays must therefore reach index
 		' VB_Anzahl_EE2024_Erzeuger and VB_Anzahl_EE2024_Energietraeger.
 		For Zaehler_Erzeuger = 0 To VB_Anzahl_EE2024_Erzeuger
@@ -249,17 +249,17 @@ Public Class Form_EE2024
                 ' heating-only and hot-water-only arrays are used for the single-box cases.
                 If VB_Allgemein.Bewertung.EE2024.EE2024_Q_Waermeerzeuger(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)) <> 0 Then
                     If Check_EE_ab_2024_fuer_Heizung.Checked And Check_EE_ab_2024_fuer_Warmwasser.Checked Then
-                        ListView_Liste_erneuerbare_Energien.Items.Add(ListViewItem_Eintraege(CInt(Zaehler_Erzeuger), VB_Konstante.EE2024_Erzeuger(CInt(Zaehler_Erzeuger)), VB_Konstante.EE2024_Energietraeger(CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Q_Waermeerzeuger(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Anteil_Waermeerzeuger(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), CInt(zeile)))
+                        ListView_Liste_erneuerbare_Energien.Items.Add(ListViewItem_Eintraege(CInt(Zaehler_Erzeuger), VB_Konstante.EE2024_Erzeuger(CInt(Zaehler_Erzeuger)), VB_Konstante.EE2024_Energietraeger(CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Q_Waermeerzeuger(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Anteil_Waermeerzeuger(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), CInt(Gruppe)))
                     End If
                 End If
                 If VB_Allgemein.Bewertung.EE2024.EE2024_Q_h_Waermeerzeuger(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)) <> 0 Then
                     If Check_EE_ab_2024_fuer_Heizung.Checked And Not Check_EE_ab_2024_fuer_Warmwasser.Checked Then
-                        ListView_Liste_erneuerbare_Energien.Items.Add(ListViewItem_Eintraege(CInt(Zaehler_Erzeuger), VB_Konstante.EE2024_Erzeuger(CInt(Zaehler_Erzeuger)), VB_Konstante.EE2024_Energietraeger(CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Q_h_Waermeerzeuger(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Anteil_h_Waermeerzeuger(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), CInt(zeile)))
+                        ListView_Liste_erneuerbare_Energien.Items.Add(ListViewItem_Eintraege(CInt(Zaehler_Erzeuger), VB_Konstante.EE2024_Erzeuger(CInt(Zaehler_Erzeuger)), VB_Konstante.EE2024_Energietraeger(CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Q_h_Waermeerzeuger(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Anteil_h_Waermeerzeuger(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), CInt(Gruppe)))
                     End If
                 End If
                 If VB_Allgemein.Bewertung.EE2024.EE2024_Q_w_Waermeerzeuger(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)) <> 0 Then
                     If Not Check_EE_ab_2024_fuer_Heizung.Checked And Check_EE_ab_2024_fuer_Warmwasser.Checked Then
-                        ListView_Liste_erneuerbare_Energien.Items.Add(ListViewItem_Eintraege(CInt(Zaehler_Erzeuger), VB_Konstante.EE2024_Erzeuger(CInt(Zaehler_Erzeuger)), VB_Konstante.EE2024_Energietraeger(CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Q_w_Waermeerzeuger(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Anteil_w_Waermeerzeuger(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), CInt(zeile)))
+                        ListView_Liste_erneuerbare_Energien.Items.Add(ListViewItem_Eintraege(CInt(Zaehler_Erzeuger), VB_Konstante.EE2024_Erzeuger(CInt(Zaehler_Erzeuger)), VB_Konstante.EE2024_Energietraeger(CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Q_w_Waermeerzeuger(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Anteil_w_Waermeerzeuger(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), CInt(Gruppe)))
                     End If
                 End If
 			Next
@@ -267,22 +267,22 @@ Public Class Form_EE2024
 
 		'Solarthermie
 		'--------------------------------------------------------------------
-		zeile = 2
+		Gruppe = 2
 		For Zaehler_Erzeuger = 0 To VB_Anzahl_EE2024_Erzeuger
 			For Zaehler_EnergieTraeger = 0 To VB_Anzahl_EE2024_Energietraeger
                 If VB_Allgemein.Bewertung.EE2024.EE2024_Q_Solarthermie(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)) <> 0 Then
                     If Check_EE_ab_2024_fuer_Heizung.Checked And Check_EE_ab_2024_fuer_Warmwasser.Checked Then
-                        ListView_Liste_erneuerbare_Energien.Items.Add(ListViewItem_Eintraege(CInt(Zaehler_Erzeuger), VB_Konstante.EE2024_Erzeuger(CInt(Zaehler_Erzeuger)), VB_Konstante.EE2024_Energietraeger(CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Q_Solarthermie(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Anteil_Solarthermie(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), CInt(zeile)))
+                        ListView_Liste_erneuerbare_Energien.Items.Add(ListViewItem_Eintraege(CInt(Zaehler_Erzeuger), VB_Konstante.EE2024_Erzeuger(CInt(Zaehler_Erzeuger)), VB_Konstante.EE2024_Energietraeger(CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Q_Solarthermie(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Anteil_Solarthermie(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), CInt(Gruppe)))
                     End If
                 End If
                 If VB_Allgemein.Bewertung.EE2024.EE2024_Q_h_Solarthermie(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)) <> 0 Then
                     If Check_EE_ab_2024_fuer_Heizung.Checked And Not Check_EE_ab_2024_fuer_Warmwasser.Checked Then
-                        ListView_Liste_erneuerbare_Energien.Items.Add(ListViewItem_Eintraege(CInt(Zaehler_Erzeuger), VB_Konstante.EE2024_Erzeuger(CInt(Zaehler_Erzeuger)), VB_Konstante.EE2024_Energietraeger(CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Q_h_Solarthermie(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Anteil_h_Solarthermie(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), CInt(zeile)))
+                        ListView_Liste_erneuerbare_Energien.Items.Add(ListViewItem_Eintraege(CInt(Zaehler_Erzeuger), VB_Konstante.EE2024_Erzeuger(CInt(Zaehler_Erzeuger)), VB_Konstante.EE2024_Energietraeger(CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Q_h_Solarthermie(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Anteil_h_Solarthermie(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), CInt(Gruppe)))
                     End If
                 End If
                 If VB_Allgemein.Bewertung.EE2024.EE2024_Q_w_Solarthermie(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)) <> 0 Then
                     If Not Check_EE_ab_2024_fuer_Heizung.Checked And Check_EE_ab_2024_fuer_Warmwasser.Checked Then
-                        ListView_Liste_erneuerbare_Energien.Items.Add(ListViewItem_Eintraege(CInt(Zaehler_Erzeuger), VB_Konstante.EE2024_Erzeuger(CInt(Zaehler_Erzeuger)), VB_Konstante.EE2024_Energietraeger(CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Q_w_Solarthermie(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Anteil_w_Solarthermie(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), CInt(zeile)))
+                        ListView_Liste_erneuerbare_Energien.Items.Add(ListViewItem_Eintraege(CInt(Zaehler_Erzeuger), VB_Konstante.EE2024_Erzeuger(CInt(Zaehler_Erzeuger)), VB_Konstante.EE2024_Energietraeger(CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Q_w_Solarthermie(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), VB_Allgemein.Bewertung.EE2024.EE2024_Anteil_w_Solarthermie(CInt(Zaehler_Erzeuger), CInt(Zaehler_EnergieTraeger)), CInt(Gruppe)))
                     End If
                 End If
 			Next

@@ -85,7 +85,7 @@ Public Class Form_EEWaermeG
         End Try
     End Sub
 
-    Private Sub Button_Import_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_OK.Click
+    Private Sub Button_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_OK.Click
         Try
             With VB_Allgemein.EEWaermeG
                 ' Auswahl_Art is not visible, so the user cannot change the mode here; the value

@@ -349,8 +349,8 @@ Public Class Form_Energieberatung_Investitionskosten_Detail
     Private Sub TreeView_Datenbank_Bereich_NodeMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles TreeView_Datenbank_Bereich.NodeMouseClick
         Try
             ' A node name that is not a number raises here, and the click is then ignored.
-            Dim RaumNr As Single = CInt(e.Node.Name)
-            Call Auswahl_Datenbank_fuellen(RaumNr)
+            Dim LB_Nummer As Single = CInt(e.Node.Name)
+            Call Auswahl_Datenbank_fuellen(LB_Nummer)
         Catch ex As Exception
 
         End Try

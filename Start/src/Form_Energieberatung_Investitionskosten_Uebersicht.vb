@@ -32,7 +32,7 @@ Public Class Form_Energieberatung_Investitionskosten_Uebersicht
     End Sub
 
 
-    Private Sub Form_Bauteil_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub Form_Energieberatung_Investitionskosten_Uebersicht_Resize(sender As Object, e As EventArgs) Handles Me.Resize
     End Sub
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick

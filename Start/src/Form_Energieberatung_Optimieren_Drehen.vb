@@ -125,9 +125,9 @@ Public Class Form_Energieberatung_Optimieren_Drehen
 
         With ListView_Bauteile
             .BeginUpdate()
-            Dim foo As System.Collections.IEnumerator = .Items().Cast(Of ListViewItem)().ToArray().GetEnumerator
-            While foo.MoveNext
-                CType(foo.Current, ListViewItem).Remove()
+            Dim Eintraege As System.Collections.IEnumerator = .Items().Cast(Of ListViewItem)().ToArray().GetEnumerator
+            While Eintraege.MoveNext
+                CType(Eintraege.Current, ListViewItem).Remove()
             End While
             Gruppe = 1
             'Bauteilliste Wand
@@ -407,7 +407,7 @@ Public Class Form_Energieberatung_Optimieren_Drehen
                 End Select
         End Select
     End Function
-    Private Sub ListView1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView_Bauteile.SelectedIndexChanged
+    Private Sub ListView_Bauteile_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView_Bauteile.SelectedIndexChanged
         If ListView_Bauteile.SelectedItems IsNot Nothing AndAlso ListView_Bauteile.SelectedItems.Count > 0 Then
             For Each liste As ListViewItem In ListView_Bauteile.SelectedItems
 

@@ -297,7 +297,7 @@ Public Class Form_Energieberatung_Optimieren_Spiegeln
 
     End Function
 
-    Private Sub ListView1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView_Bauteile.SelectedIndexChanged
+    Private Sub ListView_Bauteile_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView_Bauteile.SelectedIndexChanged
         If (ListView_Bauteile.SelectedItems IsNot Nothing) AndAlso (ListView_Bauteile.SelectedItems.Count > 0) Then
             For Each Item As ListViewItem In ListView_Bauteile.SelectedItems
             Next

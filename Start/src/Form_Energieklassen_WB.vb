@@ -12,9 +12,8 @@ Public Class Form_Energieklassen_WB
         Steuerelement_WB_Label.Wert_PE = VB_Allgemein.Bewertung.Q_p_vorh_Jahr
 
         ' Anzeige nur, wenn EnEV
-        Dim Energiegesetz As Single = VB_Allgemein.Wohnbau_Allgemein.Energiegesetz
         ' EnEV is set only for these codes. Any other code, such as 1 or 4, leaves it as it is.
-        Select Case Energiegesetz
+        Select Case VB_Allgemein.Wohnbau_Allgemein.Energiegesetz
             Case 2, 3, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14
                 Steuerelement_WB_Label.EnEV = 1
 

@@ -83,7 +83,7 @@ Public Class Form_ErneuerbareEnergien2020
         End Try
     End Sub
 
-    Private Sub Button_Import_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_OK.Click
+    Private Sub Button_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_OK.Click
         Try
 
             With VB_Allgemein.ErneuerbareEnergien
@@ -136,7 +136,7 @@ Public Class Form_ErneuerbareEnergien2020
     ''' <summary>
     ''' The §35 sub-boxes can only be edited while §35 itself is checked.
     ''' </summary>
-    Private Sub Check_Anforderung_erfuellt_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Anforderung_erfuellt_Para_35.CheckedChanged
+    Private Sub Check_Anforderung_erfuellt_Para_35_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Anforderung_erfuellt_Para_35.CheckedChanged
         Select Case Check_Anforderung_erfuellt_Para_35.Checked
             Case True
                 Check_Anforderung_erfuellt_Para_35_1.Enabled = True
@@ -149,21 +149,21 @@ Public Class Form_ErneuerbareEnergien2020
         End Select
     End Sub
 
-    Private Sub Check_Anforderung_erfuellt_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Anforderung_erfuellt_Para_38.CheckedChanged
+    Private Sub Check_Anforderung_erfuellt_Para_38_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Anforderung_erfuellt_Para_38.CheckedChanged
         Select Case Check_Anforderung_erfuellt_Para_38.Checked
             Case True
             Case False
         End Select
     End Sub
 
-    Private Sub Check_Anforderung_erfuellt_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Anforderung_erfuellt_Para_37.CheckedChanged
+    Private Sub Check_Anforderung_erfuellt_Para_37_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Anforderung_erfuellt_Para_37.CheckedChanged
         Select Case Check_Anforderung_erfuellt_Para_37.Checked
             Case True
             Case False
         End Select
     End Sub
 
-    Private Sub Check_Anforderung_erfuellt_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Anforderung_erfuellt_Para_42.CheckedChanged
+    Private Sub Check_Anforderung_erfuellt_Para_42_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Anforderung_erfuellt_Para_42.CheckedChanged
         Select Case Check_Anforderung_erfuellt_Para_42.Checked
             Case True
             Case False
@@ -175,7 +175,7 @@ Public Class Form_ErneuerbareEnergien2020
     ''' The designer also sets §45_1 invisible, and nothing in this form shows it. This handler only
     ''' switches whether it can be edited.
     ''' </summary>
-    Private Sub Check_Anforderung_erfuellt_6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Anforderung_erfuellt_Para_45.CheckedChanged
+    Private Sub Check_Anforderung_erfuellt_Para_45_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check_Anforderung_erfuellt_Para_45.CheckedChanged
         Select Case Check_Anforderung_erfuellt_Para_45.Checked
             Case True
                 Check_Anforderung_erfuellt_Para_45_1.Enabled = True

@@ -9,106 +9,106 @@ Partial Class Form_Export_KfW
     Private Sub Form_Allgemeines_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Dim i As Single
-            Dim t_VB1 = VB_Allgemein.KfW
+            Dim KfW_Daten = VB_Allgemein.KfW
 
-            Text_StrasseHausnummer.Text = t_VB1.Strasseundhausnummer
-            Text_PLZ.Text = t_VB1.PLZ
-            Text_Ort.Text = t_VB1.Ort
+            Text_StrasseHausnummer.Text = KfW_Daten.Strasseundhausnummer
+            Text_PLZ.Text = KfW_Daten.PLZ
+            Text_Ort.Text = KfW_Daten.Ort
 
             ' The loop does not stop at a match. With duplicate item data, the last matching entry
             ' is the one selected.
             For i = 0 To Combo_Anrede.Items.Count - 1
-                If VB6.GetItemData(Combo_Anrede, i) = t_VB1.Antragstellerangaben_Anrede Then Combo_Anrede.SelectedIndex = i
+                If VB6.GetItemData(Combo_Anrede, i) = KfW_Daten.Antragstellerangaben_Anrede Then Combo_Anrede.SelectedIndex = i
             Next
 
-            Text_Vorname.Text = t_VB1.Antragstellerangaben_Vorname
-            Text_Name.Text = t_VB1.Antragstellerangaben_Name
+            Text_Vorname.Text = KfW_Daten.Antragstellerangaben_Vorname
+            Text_Name.Text = KfW_Daten.Antragstellerangaben_Name
 
             For i = 0 To Combo_Art_Antragsteller.Items.Count - 1
-                If VB6.GetItemData(Combo_Art_Antragsteller, i) = t_VB1.Antragstellerangaben_Antragstellertyp Then Combo_Art_Antragsteller.SelectedIndex = i
+                If VB6.GetItemData(Combo_Art_Antragsteller, i) = KfW_Daten.Antragstellerangaben_Antragstellertyp Then Combo_Art_Antragsteller.SelectedIndex = i
             Next
 
-            Text_Anzahl_Wohnungen.Text = t_VB1.Antragstellerangaben_Anzahlwohnungen
+            Text_Anzahl_Wohnungen.Text = KfW_Daten.Antragstellerangaben_Anzahlwohnungen
 
 
             For i = 0 To Combo_Wohnungsbestand.Items.Count - 1
-                If VB6.GetItemData(Combo_Wohnungsbestand, i) = t_VB1.Antragstellerangaben_Wohnungsbestand Then Combo_Wohnungsbestand.SelectedIndex = i
+                If VB6.GetItemData(Combo_Wohnungsbestand, i) = KfW_Daten.Antragstellerangaben_Wohnungsbestand Then Combo_Wohnungsbestand.SelectedIndex = i
             Next
 
 
             For i = 0 To Combo_Effizienzhaus.Items.Count - 1
-                If VB6.GetItemData(Combo_Effizienzhaus, i) = t_VB1.Effizienzhausniveau Then Combo_Effizienzhaus.SelectedIndex = i
+                If VB6.GetItemData(Combo_Effizienzhaus, i) = KfW_Daten.Effizienzhausniveau Then Combo_Effizienzhaus.SelectedIndex = i
             Next
             For i = 0 To Combo_Berechnungsart.Items.Count - 1
-                If VB6.GetItemData(Combo_Berechnungsart, i) = t_VB1.Berechnungsart Then Combo_Berechnungsart.SelectedIndex = i
+                If VB6.GetItemData(Combo_Berechnungsart, i) = KfW_Daten.Berechnungsart Then Combo_Berechnungsart.SelectedIndex = i
             Next
 
             For i = 0 To Combo_Bauart.Items.Count - 1
-                If VB6.GetItemData(Combo_Bauart, i) = t_VB1.Bauart Then Combo_Bauart.SelectedIndex = i
+                If VB6.GetItemData(Combo_Bauart, i) = KfW_Daten.Bauart Then Combo_Bauart.SelectedIndex = i
             Next
 
             For i = 0 To Combo_Gebaeudetyp.Items.Count - 1
-                If VB6.GetItemData(Combo_Gebaeudetyp, i) = t_VB1.Gebaeudetyp Then Combo_Gebaeudetyp.SelectedIndex = i
+                If VB6.GetItemData(Combo_Gebaeudetyp, i) = KfW_Daten.Gebaeudetyp Then Combo_Gebaeudetyp.SelectedIndex = i
             Next
 
-            Text_Gebaeudevolumen.Text = t_VB1.Gebaeudevolumen
-            Text_Gebaeudenutzflaeche.Text = t_VB1.Gebaeudenutzflaeche
-            Text_Umfassungsflaeche.Text = t_VB1.Umfassungsflaeche
-            Text_Fensterflaeche.Text = t_VB1.Fensterflaeche
-            Text_Aussentuerflaeche.Text = t_VB1.Aussentuerflaeche
+            Text_Gebaeudevolumen.Text = KfW_Daten.Gebaeudevolumen
+            Text_Gebaeudenutzflaeche.Text = KfW_Daten.Gebaeudenutzflaeche
+            Text_Umfassungsflaeche.Text = KfW_Daten.Umfassungsflaeche
+            Text_Fensterflaeche.Text = KfW_Daten.Fensterflaeche
+            Text_Aussentuerflaeche.Text = KfW_Daten.Aussentuerflaeche
 
-            Text_PE_Projekt.Text = t_VB1.Jahresprimaerenergiebedarf_Objekt
-            Text_PE_Referenz.Text = t_VB1.Jahresprimaerenergiebedarf_Referenz
-            Text_HT_Projekt.Text = t_VB1.Transmissionswaermeverlust_Objekt
-            Text_HT_Referenz.Text = t_VB1.Transmissionswaermeverlust_Referenz
-            Text_Einsparungen_Endenergie.Text = t_VB1.Einsparungen_Endenergie
-            Text_Einsparungen_Primaerenergie.Text = t_VB1.Einsparungen_Primaerenergie
-            Text_Einsparungen_CO2.Text = t_VB1.Einsparungen_CO2
+            Text_PE_Projekt.Text = KfW_Daten.Jahresprimaerenergiebedarf_Objekt
+            Text_PE_Referenz.Text = KfW_Daten.Jahresprimaerenergiebedarf_Referenz
+            Text_HT_Projekt.Text = KfW_Daten.Transmissionswaermeverlust_Objekt
+            Text_HT_Referenz.Text = KfW_Daten.Transmissionswaermeverlust_Referenz
+            Text_Einsparungen_Endenergie.Text = KfW_Daten.Einsparungen_Endenergie
+            Text_Einsparungen_Primaerenergie.Text = KfW_Daten.Einsparungen_Primaerenergie
+            Text_Einsparungen_CO2.Text = KfW_Daten.Einsparungen_CO2
 
             For i = 0 To Combo_Waermebrueckenansatz_Pauschalerwert.Items.Count - 1
-                If VB6.GetItemData(Combo_Waermebrueckenansatz_Pauschalerwert, i) = t_VB1.Waermebrueckenansatz_Pauschalerwert Then Combo_Waermebrueckenansatz_Pauschalerwert.SelectedIndex = i
+                If VB6.GetItemData(Combo_Waermebrueckenansatz_Pauschalerwert, i) = KfW_Daten.Waermebrueckenansatz_Pauschalerwert Then Combo_Waermebrueckenansatz_Pauschalerwert.SelectedIndex = i
             Next
 
-            Text_Waermebrueckenansatz_Differenzierterwert.Text = t_VB1.Waermebrueckenansatz_Differenzierterwert
+            Text_Waermebrueckenansatz_Differenzierterwert.Text = KfW_Daten.Waermebrueckenansatz_Differenzierterwert
 
-            Check_Solarthermischeanlage_Trinkwasserbereitung_vorhanden.Checked = t_VB1.Solarthermischeanlage_Trinkwasserbereitung_vorhanden
-            Text_Solarthermischeanlage_Trinkwasserbereitung_Deckungsanteil.Text = t_VB1.Solarthermischeanlage_Trinkwasserbereitung_Deckungsanteil
+            Check_Solarthermischeanlage_Trinkwasserbereitung_vorhanden.Checked = KfW_Daten.Solarthermischeanlage_Trinkwasserbereitung_vorhanden
+            Text_Solarthermischeanlage_Trinkwasserbereitung_Deckungsanteil.Text = KfW_Daten.Solarthermischeanlage_Trinkwasserbereitung_Deckungsanteil
 
-            Check_Solarthermischeanlage_Heizungsunterstuetzung_vorhanden.Checked = t_VB1.Solarthermischeanlage_Heizungsunterstuetzung_vorhanden
-            Text_Solarthermischeanlage_Heizungsunterstuetzung_Deckungsanteil.Text = t_VB1.Solarthermischeanlage_Heizungsunterstuetzung_Deckungsanteil
-            Check_Solarthermischeanlage_Heizungsunterstuetzung_Simulation.Checked = t_VB1.Solarthermischeanlage_Heizungsunterstuetzung_Simulation
+            Check_Solarthermischeanlage_Heizungsunterstuetzung_vorhanden.Checked = KfW_Daten.Solarthermischeanlage_Heizungsunterstuetzung_vorhanden
+            Text_Solarthermischeanlage_Heizungsunterstuetzung_Deckungsanteil.Text = KfW_Daten.Solarthermischeanlage_Heizungsunterstuetzung_Deckungsanteil
+            Check_Solarthermischeanlage_Heizungsunterstuetzung_Simulation.Checked = KfW_Daten.Solarthermischeanlage_Heizungsunterstuetzung_Simulation
 
             For i = 0 To Combo_Solarthermischeanlage_Kollektoren_Kollektorenart.Items.Count - 1
-                If VB6.GetItemData(Combo_Solarthermischeanlage_Kollektoren_Kollektorenart, i) = t_VB1.Solarthermischeanlage_Kollektoren_Kollektorenart Then Combo_Solarthermischeanlage_Kollektoren_Kollektorenart.SelectedIndex = i
+                If VB6.GetItemData(Combo_Solarthermischeanlage_Kollektoren_Kollektorenart, i) = KfW_Daten.Solarthermischeanlage_Kollektoren_Kollektorenart Then Combo_Solarthermischeanlage_Kollektoren_Kollektorenart.SelectedIndex = i
             Next
-            Text_Solarthermischeanlage_Kollektoren_Kollektorengroesse.Text = t_VB1.Solarthermischeanlage_Kollektoren_Kollektorengroesse
-            Text_Solarthermischeanlage_Waermeabgabe.Text = t_VB1.Solarthermischeanlage_Waermeabgabe
+            Text_Solarthermischeanlage_Kollektoren_Kollektorengroesse.Text = KfW_Daten.Solarthermischeanlage_Kollektoren_Kollektorengroesse
+            Text_Solarthermischeanlage_Waermeabgabe.Text = KfW_Daten.Solarthermischeanlage_Waermeabgabe
 
             For i = 0 To Combo_Solarthermischeanlage_Heizkreistemperatur.Items.Count - 1
-                If VB6.GetItemData(Combo_Solarthermischeanlage_Heizkreistemperatur, i) = t_VB1.Solarthermischeanlage_Heizkreistemperatur Then Combo_Solarthermischeanlage_Heizkreistemperatur.SelectedIndex = i
+                If VB6.GetItemData(Combo_Solarthermischeanlage_Heizkreistemperatur, i) = KfW_Daten.Solarthermischeanlage_Heizkreistemperatur Then Combo_Solarthermischeanlage_Heizkreistemperatur.SelectedIndex = i
             Next
 
-            Check_Anlagenstromerzeugung_Photovoltaikanlage_vorhanden.Checked = t_VB1.Anlagenstromerzeugung_Photovoltaikanlage_vorhanden
-            Check_Anlagenstromerzeugung_Photovoltaikanlage_Simulation.Checked = t_VB1.Anlagenstromerzeugung_Photovoltaikanlage_Simulation
-            Text_Anlagenstromerzeugung_Photovoltaikanlage_Jahresertrag.Text = t_VB1.Anlagenstromerzeugung_Photovoltaikanlage_Jahresertrag
-            Text_Anlagenstromerzeugung_Photovoltaikanlage_Flaeche.Text = t_VB1.Anlagenstromerzeugung_Photovoltaikanlage_Flaeche
-            Text_Anlagenstromerzeugung_Photovoltaikanlage_Peakleistung.Text = t_VB1.Anlagenstromerzeugung_Photovoltaikanlage_Peakleistung
+            Check_Anlagenstromerzeugung_Photovoltaikanlage_vorhanden.Checked = KfW_Daten.Anlagenstromerzeugung_Photovoltaikanlage_vorhanden
+            Check_Anlagenstromerzeugung_Photovoltaikanlage_Simulation.Checked = KfW_Daten.Anlagenstromerzeugung_Photovoltaikanlage_Simulation
+            Text_Anlagenstromerzeugung_Photovoltaikanlage_Jahresertrag.Text = KfW_Daten.Anlagenstromerzeugung_Photovoltaikanlage_Jahresertrag
+            Text_Anlagenstromerzeugung_Photovoltaikanlage_Flaeche.Text = KfW_Daten.Anlagenstromerzeugung_Photovoltaikanlage_Flaeche
+            Text_Anlagenstromerzeugung_Photovoltaikanlage_Peakleistung.Text = KfW_Daten.Anlagenstromerzeugung_Photovoltaikanlage_Peakleistung
 
-            Check_Anlagenstromerzeugung_Windkraftanlage_vorhanden.Checked = t_VB1.Anlagenstromerzeugung_Windkraftanlage_vorhanden
-            Text_Anlagenstromerzeugung_Windkraftanlage_Jahresertrag.Text = t_VB1.Anlagenstromerzeugung_Windkraftanlage_Jahresertrag
+            Check_Anlagenstromerzeugung_Windkraftanlage_vorhanden.Checked = KfW_Daten.Anlagenstromerzeugung_Windkraftanlage_vorhanden
+            Text_Anlagenstromerzeugung_Windkraftanlage_Jahresertrag.Text = KfW_Daten.Anlagenstromerzeugung_Windkraftanlage_Jahresertrag
 
-            Check_Anlagenstromerzeugung_KWKanlage_vorhanden.Checked = t_VB1.Anlagenstromerzeugung_KWKanlage_vorhanden
-            Text_Anlagenstromerzeugung_KWKanlage_Jahresertrag.Text = t_VB1.Anlagenstromerzeugung_KWKanlage_Jahresertrag
-            Text_Anlagenstromerzeugung_Stromspeicherkapazitaet.Text = t_VB1.Anlagenstromerzeugung_Stromspeicherkapazitaet
+            Check_Anlagenstromerzeugung_KWKanlage_vorhanden.Checked = KfW_Daten.Anlagenstromerzeugung_KWKanlage_vorhanden
+            Text_Anlagenstromerzeugung_KWKanlage_Jahresertrag.Text = KfW_Daten.Anlagenstromerzeugung_KWKanlage_Jahresertrag
+            Text_Anlagenstromerzeugung_Stromspeicherkapazitaet.Text = KfW_Daten.Anlagenstromerzeugung_Stromspeicherkapazitaet
 
-            Text_EEdeckungsanteile_Solarthermie.Text = t_VB1.EEdeckungsanteile_Solarthermie
-            Text_EEdeckungsanteile_Eigenerzeugungstrom.Text = t_VB1.EEdeckungsanteile_Eigenerzeugungstrom
-            Text_EEdeckungsanteile_Geothermie.Text = t_VB1.EEdeckungsanteile_Geothermie
-            Text_EEdeckungsanteile_Umweltwaerme.Text = t_VB1.EEdeckungsanteile_Umweltwaerme
-            Text_EEdeckungsanteile_Abwaermeabwasser.Text = t_VB1.EEdeckungsanteile_Abwaermeabwasser
-            Text_EEdeckungsanteile_Verfeuerungfesterbiomasse.Text = t_VB1.EEdeckungsanteile_Verfeuerungfesterbiomasse
-            Text_EEdeckungsanteile_Verfeuerunggasfoermigebiomasse.Text = t_VB1.EEdeckungsanteile_Verfeuerunggasfoermigebiomasse
-            Text_EEdeckungsanteile_Fernwaerme.Text = t_VB1.EEdeckungsanteile_Fernwaerme
+            Text_EEdeckungsanteile_Solarthermie.Text = KfW_Daten.EEdeckungsanteile_Solarthermie
+            Text_EEdeckungsanteile_Eigenerzeugungstrom.Text = KfW_Daten.EEdeckungsanteile_Eigenerzeugungstrom
+            Text_EEdeckungsanteile_Geothermie.Text = KfW_Daten.EEdeckungsanteile_Geothermie
+            Text_EEdeckungsanteile_Umweltwaerme.Text = KfW_Daten.EEdeckungsanteile_Umweltwaerme
+            Text_EEdeckungsanteile_Abwaermeabwasser.Text = KfW_Daten.EEdeckungsanteile_Abwaermeabwasser
+            Text_EEdeckungsanteile_Verfeuerungfesterbiomasse.Text = KfW_Daten.EEdeckungsanteile_Verfeuerungfesterbiomasse
+            Text_EEdeckungsanteile_Verfeuerunggasfoermigebiomasse.Text = KfW_Daten.EEdeckungsanteile_Verfeuerunggasfoermigebiomasse
+            Text_EEdeckungsanteile_Fernwaerme.Text = KfW_Daten.EEdeckungsanteile_Fernwaerme
 
             ' The timer defers the import check until Load has finished, so its prompts appear
             ' after the filled form instead of during loading. If an earlier line throws, the
@@ -128,15 +128,15 @@ Partial Class Form_Export_KfW
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Timer1.Stop()
         Dim ref_kfw As DLL_Structure.Class_Structure.VarKfW = VB_Allgemein.KfW
-        Dim t_vb As Single
+        Dim Antwort As Single
 
         ' A zero primary energy demand is taken to mean no project results have been imported yet,
         ' so the first prompt offers an initial import rather than an update.
         If ref_kfw.Jahresprimaerenergiebedarf_Objekt = 0 Then
 
-            t_vb = MsgBox("Sie haben bislang noch keine Projektdaten in das KfW-XML Export Fenster übernommen, wollen Sie die aktuellen Projektdaten jetzt einlesen?", MsgBoxStyle.YesNo, MySprache(My.MySettings.Default.Meldung_Achtung))
-            If t_vb = MsgBoxResult.Yes Then Daten_einlesen()
-            If t_vb = MsgBoxResult.No Then
+            Antwort = MsgBox("Sie haben bislang noch keine Projektdaten in das KfW-XML Export Fenster übernommen, wollen Sie die aktuellen Projektdaten jetzt einlesen?", MsgBoxStyle.YesNo, MySprache(My.MySettings.Default.Meldung_Achtung))
+            If Antwort = MsgBoxResult.Yes Then Daten_einlesen()
+            If Antwort = MsgBoxResult.No Then
 
             End If
 
@@ -145,9 +145,9 @@ Partial Class Form_Export_KfW
             ' trigger a prompt. For example, 85.04 and 85.01 both become 85.0 and no prompt
             ' appears, while 85.06 and 85.04 become 85.1 and 85.0 and the user is asked to update.
             If Math.Round(VB_Allgemein.Bewertung.KfW.Q_p_vorh_Jahr, 1) <> Math.Round(ref_kfw.Jahresprimaerenergiebedarf_Objekt, 1) Then
-                t_vb = MsgBox("Die Berechnungsergebnisse haben sich geändert, wollen Sie die aktuellen Projektdaten jetzt aktualisieren?", MsgBoxStyle.YesNo, MySprache(My.MySettings.Default.Meldung_Achtung))
-                If t_vb = MsgBoxResult.Yes Then Daten_einlesen()
-                If t_vb = MsgBoxResult.No Then
+                Antwort = MsgBox("Die Berechnungsergebnisse haben sich geändert, wollen Sie die aktuellen Projektdaten jetzt aktualisieren?", MsgBoxStyle.YesNo, MySprache(My.MySettings.Default.Meldung_Achtung))
+                If Antwort = MsgBoxResult.Yes Then Daten_einlesen()
+                If Antwort = MsgBoxResult.No Then
 
                 End If
             End If
@@ -304,10 +304,10 @@ Partial Class Form_Export_KfW
     ''' Re-reading the project replaces the entries in the dialog, so the user is asked first.
     ''' </summary>
     Private Sub Button_Projekt_auslesen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Projekt_auslesen.Click
-        Dim t_VB As Single
-        t_VB = MsgBox("Möchten Sie die vorhandenen Daten überschreiben?", MsgBoxStyle.YesNo, MySprache(My.MySettings.Default.Meldung_Achtung))
-        If t_VB = MsgBoxResult.Yes Then Daten_einlesen()
-        If t_VB = MsgBoxResult.No Then
+        Dim Antwort As Single
+        Antwort = MsgBox("Möchten Sie die vorhandenen Daten überschreiben?", MsgBoxStyle.YesNo, MySprache(My.MySettings.Default.Meldung_Achtung))
+        If Antwort = MsgBoxResult.Yes Then Daten_einlesen()
+        If Antwort = MsgBoxResult.No Then
 
         End If
     End Sub

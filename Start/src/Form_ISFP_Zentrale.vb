@@ -166,7 +166,7 @@ Public Class Form_ISFP_Zentrale
         Return objX1
     End Function
 
-    Private Sub ListView1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView_Fahrplan.SelectedIndexChanged
+    Private Sub ListView_Fahrplan_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView_Fahrplan.SelectedIndexChanged
 
         If ListView_Fahrplan.SelectedItems IsNot Nothing AndAlso ListView_Fahrplan.SelectedItems.Count > 0 Then
 

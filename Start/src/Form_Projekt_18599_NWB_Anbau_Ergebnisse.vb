@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class Form_Projekt_18599_NWB_Anbau_Ergebnisse
 
-#Region "Klasse Form_Allgemeines"
+#Region "Konstruktor"
     ''' <summary>
     ''' Styling and captions are applied after InitializeComponent, so they override the designer
     ''' values. The tab and the group box use the same caption.
@@ -59,7 +59,6 @@ Public Class Form_Projekt_18599_NWB_Anbau_Ergebnisse
     ''' For example, the designer width of 632 gives 632 - 550 = 82 px.
     ''' </summary>
     Private Sub ListView_Tabellen_Abmessung()
-        Dim Schrift As New Font("Arial", 8, FontStyle.Regular)
         'ListView-Tabelle
         'Spaltenköpfe in ListView-Tabelle erzeugen
         With ListView_Ergebnisse

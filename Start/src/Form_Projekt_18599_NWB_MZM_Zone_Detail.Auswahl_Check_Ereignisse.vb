@@ -325,7 +325,6 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Zone_Detail
     End Sub
 
     Private Sub Check_Wochenendnutzung_CheckedChanged(sender As Object, e As EventArgs) Handles Check_Wochenendnutzung.CheckedChanged
-        Dim Fehlerpruefung As Boolean = True
         Try
             Select Case Check_Wochenendnutzung.Checked
                 Case False
@@ -344,8 +343,7 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Zone_Detail
                     Check_WE_Klima.Checked = False
                     Check_WE_Warmwasser.Checked = False
                     Check_WE_KWK.Checked = False
-                ' Fehlerpruefung is always True, so this branch is simply the Checked = True case.
-                Case Fehlerpruefung
+                Case True
                     Check_WE_Luftaufbereitung.Enabled = True
                     Check_WE_Beleuchtung.Enabled = True
                     Check_WE_Heizung.Enabled = True

@@ -31,10 +31,6 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
 
         Try
 
-            Dim index As Integer = 0
-            Dim liste(100) As String
-            Dim li(100) As Single
-            Dim f(100) As Boolean
             Dim liste2 As New List(Of Class_Druck_18599_WB)
 
             ' Druck_18599_WB must already hold index 0. The returned list always holds exactly

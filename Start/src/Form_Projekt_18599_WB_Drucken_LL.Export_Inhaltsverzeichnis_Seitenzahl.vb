@@ -25,7 +25,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
     End Sub
 #End Region
 
-#Region "Translator - Verwaltung"
+#Region "Inhaltsverzeichnis"
     Private Sub Print_Inhaltsverzeichnis_18599_WB(Vorlagedatei As String, Ausgabedatei As String)
 
         Dim myData = GetGeneric_Druck_18599_WB_Inhaltsverzeichnis()

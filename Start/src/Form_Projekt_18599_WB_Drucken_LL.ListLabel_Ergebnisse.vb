@@ -54,13 +54,6 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
 
                 '****************************
 
-                Dim _Anlass_der_Berechnung As String
-                If VB_Allgemein.Wohnbau_18599.Anlass_der_Berechnung = 0 Then
-                    _Anlass_der_Berechnung = " - [" & MySprache(My.Settings.Beschriftung_Gebaeudetyp_0) & "]"
-                Else
-                    _Anlass_der_Berechnung = " - [" & MySprache(My.Settings.Beschriftung_Gebaeudetyp_1) & "]"
-                End If
-
                 .Variables.Add("Ergebnisse.Bewertung.Q_p_vorh", VB_Allgemein.Bewertung.Q_p_vorh_Jahr)
                 .Variables.Add("Ergebnisse.Bewertung.Q_p_zul", VB_Allgemein.Bewertung.Q_p_zul_Jahr)
                 .Variables.Add("Ergebnisse.Bewertung.Q_p_Text", VB_Allgemein.Bewertung.Q_p_Bewertung_Text)

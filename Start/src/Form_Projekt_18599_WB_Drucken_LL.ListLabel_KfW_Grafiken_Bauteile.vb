@@ -11,8 +11,6 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub ListLabel_KfW_anmelden()
-        Dim Option_True As Boolean = True
-
         Try
 
             With ListLabel
@@ -84,46 +82,46 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                 ' apart without parsing the caption.
                 .Variables.Add("Ergebnisse.KfW.Foerderbedingungen_Nummer", VB_Allgemein.Wohnbau_18599.Foerderbedingungen)
                 ' These selects only mirror each Boolean flag. For a Boolean, exactly one of the
-                ' False and Option_True branches runs, so every class flag is always registered.
+                ' False and True branches runs, so every class flag is always registered.
                 Select Case VB_Allgemein.Wohnbau_18599.Foerderbedingungen_KFN_Klasse
                     Case False
                         .Variables.Add("Ergebnisse.KfW.KFN_Klasse.Aktiv", False)
-                    Case Option_True
+                    Case True
                         .Variables.Add("Ergebnisse.KfW.KFN_Klasse.Aktiv", True)
                 End Select
 
                 Select Case VB_Allgemein.Wohnbau_18599.Foerderbedingungen_KNN_Klasse
                     Case False
                         .Variables.Add("Ergebnisse.KfW.KNN_Klasse.Aktiv", False)
-                    Case Option_True
+                    Case True
                         .Variables.Add("Ergebnisse.KfW.KNN_Klasse.Aktiv", True)
                 End Select
 
                 Select Case VB_Allgemein.Wohnbau_18599.Foerderbedingungen_EE_Klasse
                     Case False
                         .Variables.Add("Ergebnisse.KfW.EE_Klasse.Aktiv", False)
-                    Case Option_True
+                    Case True
                         .Variables.Add("Ergebnisse.KfW.EE_Klasse.Aktiv", True)
                 End Select
 
                 Select Case VB_Allgemein.Wohnbau_18599.Foerderbedingungen_NH_Klasse
                     Case False
                         .Variables.Add("Ergebnisse.KfW.NH_Klasse.Aktiv", False)
-                    Case Option_True
+                    Case True
                         .Variables.Add("Ergebnisse.KfW.NH_Klasse.Aktiv", True)
                 End Select
 
                 Select Case VB_Allgemein.Wohnbau_18599.Foerderbedingungen_Plus_Klasse
                     Case False
                         .Variables.Add("Ergebnisse.KfW.Plus_Klasse.Aktiv", False)
-                    Case Option_True
+                    Case True
                         .Variables.Add("Ergebnisse.KfW.Plus_Klasse.Aktiv", True)
                 End Select
 
                 Select Case VB_Allgemein.Wohnbau_18599.Foerderbedingungen_WPB_Klasse
                     Case False
                         .Variables.Add("Ergebnisse.KfW.WPB_Klasse.Aktiv", False)
-                    Case Option_True
+                    Case True
                         .Variables.Add("Ergebnisse.KfW.WPB_Klasse.Aktiv", True)
                 End Select
                 .Variables.Add("Ergebnisse.KfW.Q_p_Text", VB_Allgemein.Bewertung.KfW.Gesamt_Bewertung_Text)

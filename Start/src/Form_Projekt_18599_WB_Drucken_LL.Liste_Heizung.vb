@@ -9,10 +9,8 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
 
     Private Sub Liste_Heizung_anmelden()
         Try
-            Dim Heiz_Index As Integer = 0
             Dim Bezeichnung_Heiz(100) As String
             Dim Flaeche(100) As Single
-            Dim Anz_Geschoss(100) As Boolean
 
             ' Cleared first so repeated calls do not pile up entries from earlier runs.
             Druck_18599_WB(0).HeizungList.Clear()

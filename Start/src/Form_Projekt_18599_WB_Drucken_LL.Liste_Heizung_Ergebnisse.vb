@@ -7,9 +7,6 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
     Private Sub Liste_Heizung_Ergebnisse_18599_WB_anmelden(ByVal Zone As Integer, ByVal Nummer As Integer)
         Try
             Dim Key As Integer = 0
-            Dim Beschriftung_Heizung(100) As String
-            Dim Einheit(100) As Single
-            Dim Limit(100) As Boolean
 
             Dim i1 As Integer = Druck_18599_WB(0).HeizungList.Count
 
@@ -17,7 +14,6 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
             Dim Beschriftung As String = ""
             Dim Einheit1 As String = ""
             Dim Wert As VarErgebnisse = Nullnummer()
-            Dim ersteZeile As Boolean = True
             ' All rows go into the first print record, Druck_18599_WB(0), whatever Zone is passed.
             With Druck_18599_WB(0)
 

@@ -11,10 +11,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
     Private Sub Liste_Klima_anmelden()
         Try
 
-            Dim Klimaanzahl As Integer = 0    'Anzahl der Klimastandard
             Dim Klimatext(100) As String   'Strings für die Beschreibung im Bericht
-            Dim CopKlima(100) As Single
-            Dim KlimaErstellt(100) As Boolean
 
             ' Clear first so printing again does not add a second cooling entry; the input method
             ' below finds its entry through the list count.

@@ -14,10 +14,6 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
     Private Sub Liste_Klima_Ergebnisse_18599_WB_anmelden(Zone As Integer)
         Try
             Dim Nachkommastellen, Zähler As Integer
-            Dim Texte(100) As String
-            Dim Werte(100) As Single
-            Dim Wohneinheit As Boolean
-            Dim Merker(100) As Boolean
             Dim Anzahl_Typen As Integer
             Dim Rubrik As String
             Dim Berechnung As String
@@ -30,7 +26,6 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
             Rubrik = ""
             Berechnung = ""
             Ergebnisse = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
-            Wohneinheit = True
             Zähler = 0
             Rubrik = MySprache(My.Settings.Beschriftung_Kuehlung)
             Berechnung = ""

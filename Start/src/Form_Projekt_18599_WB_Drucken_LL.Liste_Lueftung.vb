@@ -13,10 +13,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
     ''' <remarks></remarks>
     Private Sub Liste_Lueftung_anmelden()
         Try
-            Dim Zaehler_8_3 As Integer = Nothing
             Dim Kennzeichnung(100) As String
-            Dim n_nF_Zone_s(100) As Single
-            Dim Kennzeichen_Seitenumbruch(100) As Boolean
             ' Clearing first keeps repeated calls from adding rows twice. When no ventilation
             ' system exists, the list stays empty.
             Druck_18599_WB(0).LueftungList.Clear()
@@ -175,9 +172,6 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
 #Region "Lüftung Ergebnis"
     Private Sub Liste_Lueftung_Ergebnisse_18599_WB_anmelden(ByVal Zone As Integer)
         Try
-            Dim Kennzeichnung(100) As String
-            Dim n_nF_Zone_s(100) As Single
-            Dim Kennzeichen_Seitenumbruch(100) As Boolean
             ' Number of decimals passed to FormatNumber for every results row. For example,
             ' 12345.6 prints as 12,346, with the group and decimal separators of the current
             ' culture.
@@ -186,7 +180,6 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
             Dim enableBedingung As Integer = Nothing
             Dim Name_Bezeichnung_Ergebnis As String = ""
             Dim Einheit_Ergebnis As String = ""
-            Dim Jahresergebnis As Boolean = True
             ' Header rows do not read this value. It is reset before each row only so that no
             ' earlier result is carried along.
             Dim Ergebnisse_Rechts_Zone As Class_Structure.VarErgebnisse = Nullnummer(0)

@@ -21,8 +21,6 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
             ' Rows always go to entry Anzahl - 1, so the caller must add the component entry
             ' first. On an empty list Item(-1) throws, and the handler below reports it.
             Dim Anzahl As Integer = Druck_18599_WB(0).BauteilListBauteilaufbauten.Count
-            Dim Wert As Single
-            Dim WertS As String
 
             With VB_Bauteilaufbauten(Bauteil)
                 ' The four cases differ only in the target list, so a change to one case has to be
@@ -127,12 +125,9 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
     ''' Rebuilds WarmwasserList for printing. Only the zone entry at index (1, 0) is read.
     ''' </summary>
     Private Sub Liste_Warmwasser_anmelden()
-        Dim i As Integer
         Try
-            Dim Anzahl As Integer = 0
             Dim Bez_Warmwasser(100) As String
             Dim F_Warmwasser(100) As Single
-            Dim Belegt(100) As Boolean
             ' The list is cleared first, so repeated calls do not duplicate rows. When
             ' Warmwasser_Nr(0) is not positive, the list stays empty.
             Druck_18599_WB(0).WarmwasserList.Clear()

@@ -40,11 +40,6 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                     Energiegesetzgebung = CInt(VB_Allgemein.Wohnbau_Allgemein.Energiegesetz)
             End Select
 
-            Dim Zeile As Integer = 0
-            Dim Bauteil_Texte(100) As String
-            Dim Bauteil_U_Werte(100) As Single
-            Dim Bauteil_Temperaturkorrektur_F_x(100) As Boolean
-
             ' Clearing first means a repeated call replaces the list instead of appending a second
             ' copy of every entry.
             Druck_18599_WB(0).BauteilListNormen.Clear()

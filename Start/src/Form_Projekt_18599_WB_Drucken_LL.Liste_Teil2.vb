@@ -22,9 +22,6 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
         Try
             ' Ergebnisswerte in Liste ablegen
             Dim i As Integer = 0 ' Anzahl der Dezimalstellen
-            Dim S_Wert(100) As String ' Feld für String-Wert
-            Dim W_Wert(100) As Single ' Feld für Nummer-Wert
-            Dim Monatsweise(100) As Boolean
 
             ' i holds the number of decimal places for the month columns only. The year columns
             ' below are formatted with a fixed 0.

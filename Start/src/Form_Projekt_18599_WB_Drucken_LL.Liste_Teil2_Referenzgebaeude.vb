@@ -27,10 +27,6 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
             ' a row across one of those assignments changes how many decimals its months show.
             Dim Nachkomma_sprache As Integer = 0
 
-            Dim SpraErg(100) As String
-            Dim Spraerg_einheit(100) As Single
-            Dim EinheitGK(100) As Boolean
-
             Nachkomma_sprache = 0
 
 

@@ -34,12 +34,8 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
             'Für Formatierung
             Dim Format As Integer = 0
 
-            'Definition der rechts zu positionierenden Beschriftungen
-            Dim Werte_Rechts(100) As String
             ' Format is the digit count passed to FormatNumber. With 0, a value of 1234.6 prints
             ' as "1,235" or "1.235", depending on the current culture.
-            Dim Werte_Rechts_Numerisch(100) As Single
-            Dim Werte_Rechts_Sichtbar(100) As Boolean
 
             'Für die Zonenbezeichnung
             Dim Letzte As Integer = Druck_18599_WB(0).WarmwasserList.Count
@@ -51,9 +47,6 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
 
             'Nullnummer
             Dim Nullnummer As VarErgebnisse = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
-
-            'ob sichtbar 
-            Dim Sichtbar As Boolean = True
 
 
             'Methode: Class_Druck_Ergebnisse_Zone 

@@ -11,11 +11,8 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
     ''' </summary>
     Private Sub Liste_Wand_anmelden()
         Try
-            Dim Anzahl_Bauteile As Integer
-            Dim k As Integer = 0
             Dim Text(100) As String
             Dim Wert(100) As Single
-            Dim Status(100) As Boolean
             ' Clearing first keeps a repeated print run from listing the walls twice.
             Druck_18599_WB(0).BauteilListWand.Clear()
 
@@ -84,11 +81,8 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
     ''' </summary>
     Private Sub Liste_Sohle_anmelden()
         Try
-            Dim Anzahl_Bauteile As Integer
-            Dim k As Integer = 0
             Dim Text(100) As String
             Dim Wert(100) As Single
-            Dim Status(100) As Boolean
             Druck_18599_WB(0).BauteilListSohle.Clear()
 
             For i As Integer = 1 To VB_Anzahl_BT_Sohle
@@ -147,11 +141,8 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
     ''' </summary>
     Private Sub Liste_Decke_anmelden()
         Try
-            Dim Anzahl_Bauteile As Integer
-            Dim k As Integer = 0
             Dim Text(100) As String
             Dim Wert(100) As Single
-            Dim Status(100) As Boolean
             Druck_18599_WB(0).BauteilListDecke.Clear()
 
             For i As Integer = 1 To VB_Anzahl_BT_Decke
@@ -207,11 +198,8 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
     ''' </summary>
     Private Sub Liste_Dach_anmelden()
         Try
-            Dim Anzahl_Bauteile As Integer
-            Dim k As Integer = 0
             Dim Text(100) As String
             Dim Wert(100) As Single
-            Dim Status(100) As Boolean
             Druck_18599_WB(0).BauteilListDach.Clear()
 
             For i As Integer = 1 To VB_Anzahl_BT_Dach
@@ -267,11 +255,8 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
     ''' </summary>
     Private Sub Liste_Keller_anmelden()
         Try
-            Dim Anzahl_Bauteile As Integer
-            Dim k As Integer = 0
             Dim Text(100) As String
             Dim Wert(100) As Single
-            Dim Status(100) As Boolean
             Druck_18599_WB(0).BauteilListKeller.Clear()
 
             For i As Integer = 1 To VB_Anzahl_BT_Keller
@@ -327,11 +312,8 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
     ''' </summary>
     Private Sub Liste_Abseite_anmelden()
         Try
-            Dim Anzahl_Bauteile As Integer
-            Dim k As Integer = 0
             Dim Text(100) As String
             Dim Wert(100) As Single
-            Dim Status(100) As Boolean
             Druck_18599_WB(0).BauteilListAbseite.Clear()
 
             For i As Integer = 1 To VB_Anzahl_BT_Abseite
@@ -386,11 +368,8 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
     ''' </summary>
     Private Sub Liste_Fenster_anmelden()
         Try
-            Dim Anzahl_Bauteile As Integer
-            Dim k As Integer = 0
             Dim Text(100) As String
             Dim Wert(100) As Single
-            Dim Status(100) As Boolean
             Druck_18599_WB(0).BauteilListFenster.Clear()
 
 
@@ -438,11 +417,8 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
     ''' </summary>
     Private Sub Liste_Dachfenster_anmelden()
         Try
-            Dim Anzahl_Bauteile As Integer
-            Dim k As Integer = 0
             Dim Text(100) As String
             Dim Wert(100) As Single
-            Dim Status(100) As Boolean
             Druck_18599_WB(0).BauteilListDachfenster.Clear()
 
             For i As Integer = 1 To VB_Anzahl_BT_Dachfenster
@@ -487,11 +463,8 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
     ''' </summary>
     Private Sub Liste_Raum_anmelden()
         Try
-            Dim Anzahl_Bauteile As Integer
-            Dim k As Integer = 0
             Dim Text(100) As String
             Dim Wert(100) As Single
-            Dim Status(100) As Boolean
             Druck_18599_WB(0).BauteilListRaum.Clear()
 
             For i As Integer = 1 To VB_Anzahl_BT_Raum
@@ -536,16 +509,11 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
     Private Sub Liste_Bauteilaufbauten_anmelden()
         Try
             Dim k As Integer = 0
-            Dim Anzahl_Bauteile As Integer
             Dim i As Integer = 0
-            Dim Text(100) As String
-            Dim Wert(100) As Single
-            Dim Status(100) As Boolean
 
             ' This is the scale factor passed to Scale_Bitmap. A value of 1 keeps each chart at
             ' its generated size, e.g. 600 x 400 px stays 600 x 400 px.
             Dim Transparente As Single = 1
-            Dim Temperatur_Transparente As Single = 0.3
             For k = 1 To VB_Anzahl_Bauteilaufbauten
                 With VB_Bauteilaufbauten(k)
 

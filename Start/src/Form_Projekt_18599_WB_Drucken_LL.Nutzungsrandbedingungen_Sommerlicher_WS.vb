@@ -11,11 +11,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
     ''' </summary>
     Private Sub Liste_Nutzungsrandbedingungen_anmelden()
         Try
-            Dim Zeile As Integer = 0
             Dim Text(100) As String
-            Dim Wert(100) As Single
-            Dim WertBool(100) As Boolean
-            Dim Ueberschrift As Boolean = False
 
             'Liste leeren
             Druck_18599_WB(0).NutzungsrandbedingungenList.Clear()
@@ -351,14 +347,11 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
     Private Sub Liste_SommerlicherWaermeschutz_anmelden()
         Try
             Dim i As Integer
-            Dim j As Integer = 0
             Dim Text(100) As String
             Dim Wert(100) As Single
-            Dim WertBool(100) As Boolean
 
             Dim TextFenster(100) As String
             Dim WertFenster(100) As Single
-            Dim WertBoolFenster(100) As Boolean
 
             'Liste leeren
             Druck_18599_WB(0).BauteilListSommerlicherWaermeschutz.Clear()

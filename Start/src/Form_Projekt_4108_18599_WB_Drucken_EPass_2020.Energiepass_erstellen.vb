@@ -282,7 +282,6 @@ Partial Public Class Form_Projekt_4108_18599_WB_Drucken_EPass_2020
                         ' DtdProcessing.Ignore skips a DOCTYPE instead of failing on it.
                         Dim xmlr As XmlReader = New XmlTextReader(Pfad_XML) With {.DtdProcessing = DtdProcessing.Ignore}
                         Dim knotenname As String
-                        Dim ua As String
 
                         While xmlr.Read
                             Select Case xmlr.NodeType
@@ -512,7 +511,6 @@ Partial Public Class Form_Projekt_4108_18599_WB_Drucken_EPass_2020
                     'Auslesen der Daten
                     Dim xmlr As XmlReader = New XmlTextReader(Pfad_Steuerdatei_XML) With {.DtdProcessing = DtdProcessing.Ignore}
                     Dim knotenname As String
-                    Dim ua As String
 
                     While xmlr.Read
                         Select Case xmlr.NodeType

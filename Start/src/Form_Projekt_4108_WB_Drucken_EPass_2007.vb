@@ -191,7 +191,7 @@ Public Class Form_Projekt_4108_WB_Drucken_EPass_2007
     ''' </summary>
     Public Sub Energiepass_erstellen(ByVal Datei As String)
 
-        Dim dummy, dummy2 As Single
+        Dim Energietraeger, Nummer As Single
         Dim INI As Modul_INI
 
         Try
@@ -375,24 +375,24 @@ Public Class Form_Projekt_4108_WB_Drucken_EPass_2007
                     INI.Write("Energiebedarf", "Lueftungskonzept_LueftungsanlageMitWRG", 1.ToString)
             End Select
 
-            dummy2 = 1
-            ' The loop runs from 0 to VB_Anzahl_Primaerenergiefaktoren inclusive. dummy2 numbers
+            Nummer = 1
+            ' The loop runs from 0 to VB_Anzahl_Primaerenergiefaktoren inclusive. Nummer numbers
             ' only the written energy carriers, counting up from 1 with no gaps. If carriers 0 and
             ' 2 have a nonzero annual total, they become keys _1 and _2.
-            For dummy = 0 To VB_Anzahl_Primaerenergiefaktoren
-                With VB_Konstante.Primaerenergiefaktor(dummy)
+            For Energietraeger = 0 To VB_Anzahl_Primaerenergiefaktoren
+                With VB_Konstante.Primaerenergiefaktor(Energietraeger)
                     ' Carriers with a zero annual total get no keys at all.
                     If Not .EE_HW_Ergebnis.Jahr = 0 Then
-                        INI.Write("Energiebedarf", "Endenergiebedarf_Energietraeger_" & dummy2, .Name.ToString)
+                        INI.Write("Energiebedarf", "Endenergiebedarf_Energietraeger_" & Nummer, .Name.ToString)
                         ' Each value is per unit of ANutz, rounded to one decimal without digit
                         ' grouping. For example, 12000 / 150 gives 80 and is written as 80,0 under
                         ' a German culture.
-                        INI.Write("Energiebedarf", "Endenergiebedarf_Heizung_" & dummy2, FormatNumber(.EE_HW_h_Ergebnis / VB_Allgemein.Wohnbau.ANutz, 1, , , TriState.False).ToString)
-                        INI.Write("Energiebedarf", "Endenergiebedarf_Warmwasser_" & dummy2, FormatNumber(.EE_HW_w_Ergebnis / VB_Allgemein.Wohnbau.ANutz, 1, , , TriState.False).ToString)
+                        INI.Write("Energiebedarf", "Endenergiebedarf_Heizung_" & Nummer, FormatNumber(.EE_HW_h_Ergebnis / VB_Allgemein.Wohnbau.ANutz, 1, , , TriState.False).ToString)
+                        INI.Write("Energiebedarf", "Endenergiebedarf_Warmwasser_" & Nummer, FormatNumber(.EE_HW_w_Ergebnis / VB_Allgemein.Wohnbau.ANutz, 1, , , TriState.False).ToString)
                         ' The auxiliary-equipment figure is the sum of the v and c results.
-                        INI.Write("Energiebedarf", "Endenergiebedarf_Hilfsgeraete_" & dummy2, FormatNumber((.EE_HW_v_Ergebnis + .EE_HW_c_Ergebnis) / VB_Allgemein.Wohnbau.ANutz, 1, , , TriState.False).ToString)
-                        INI.Write("Energiebedarf", "Endenergiebedarf_Gesamt_" & dummy2, FormatNumber(.EE_HW_Ergebnis.Jahr / VB_Allgemein.Wohnbau.ANutz, 1, , , TriState.False).ToString)
-                        dummy2 = dummy2 + 1
+                        INI.Write("Energiebedarf", "Endenergiebedarf_Hilfsgeraete_" & Nummer, FormatNumber((.EE_HW_v_Ergebnis + .EE_HW_c_Ergebnis) / VB_Allgemein.Wohnbau.ANutz, 1, , , TriState.False).ToString)
+                        INI.Write("Energiebedarf", "Endenergiebedarf_Gesamt_" & Nummer, FormatNumber(.EE_HW_Ergebnis.Jahr / VB_Allgemein.Wohnbau.ANutz, 1, , , TriState.False).ToString)
+                        Nummer = Nummer + 1
                     End If
                 End With
             Next

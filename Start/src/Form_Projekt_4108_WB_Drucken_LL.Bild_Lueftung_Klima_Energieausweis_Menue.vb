@@ -14,7 +14,7 @@ Imports Infragistics.Win
 Partial Public Class Form_Projekt_4108_WB_Drucken_LL
     Inherits System.Windows.Forms.Form
 
-#Region "Bilddatei Raumklima zuweisen Referenzgebäude"
+#Region "Bilddatei Lüftung Referenzgebäude"
     ''' <summary>
     ''' Builds the ventilation diagram for one system of the reference building and saves it as a
     ''' single PNG in the temp folder. Anlagennummer picks the entry in Q_V; Bildnummer sets the

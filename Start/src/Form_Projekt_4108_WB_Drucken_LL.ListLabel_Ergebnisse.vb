@@ -93,18 +93,6 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
                 End Select
 
-                Dim txt As String
-
-                If VB_Allgemein.Wohnbau.Anlass_der_Berechnung = 0 Then
-
-                    txt = " - [" + MySprache(My.Settings.Beschriftung_Gebaeudetyp_0) + "]"
-
-                Else
-
-                    txt = " - [" + MySprache(My.Settings.Beschriftung_Gebaeudetyp_1) + "]"
-
-                End If
-
                 ' Q_p_vorh_Jahr is also passed to the efficiency label as Wert_vorh and Wert_PE,
                 ' so the rating and the label show the same figure.
                 .Variables.Add("Ergebnisse.Bewertung.Q_p_vorh", VB_Allgemein.Bewertung.Q_p_vorh_Jahr)

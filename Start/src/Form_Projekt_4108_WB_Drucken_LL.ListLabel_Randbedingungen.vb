@@ -18,8 +18,6 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
     ''' </summary>
     Private Sub ListLabel_Randbedingungen_anmelden()
 
-        ' Used as a Case label for the Boolean settings below.
-        Dim An As Boolean = True
         ' Start empty so an unlisted law code still registers both variables, with empty text.
         Dim Energiegesetz_string As String = ""
         Dim Jahr_string As String = ""
@@ -206,19 +204,18 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                 .Variables.Add("Randbedingungen.Waermebrueckenfaktor_Wert", VB_Allgemein.Wohnbau.Ergebnisse_Projekt.UWB_Wert)
                 .Variables.Add("Randbedingungen.Waermebrueckenfaktor_Wert_Referenzgebaeude", VB_Allgemein.Wohnbau.Ergebnisse_Referenzgebaeude.UWB_Wert)
 
-                ' An is True, so False and An cover both Boolean values and exactly one label is
-                ' always added.
+                ' False and True cover both Boolean values, so exactly one label is always added.
                 Select Case VB_Allgemein.Wohnbau.Warmwasserbereitung_Strom
                     Case False
                         .Variables.Add("Randbedingungen.Warmwasserbereitung_Strom", MySprache(My.Settings.Beschriftung_Nein))
-                    Case An
+                    Case True
                         .Variables.Add("Randbedingungen.Warmwasserbereitung_Strom", MySprache(My.Settings.Beschriftung_Ja))
                 End Select
 
                 Select Case VB_Allgemein.Wohnbau.Nachtabschaltung
                     Case False
                         .Variables.Add("Randbedingungen.Nachtabschaltung", MySprache(My.Settings.Beschriftung_Nein))
-                    Case An
+                    Case True
                         ' The hours are shown with one decimal after the yes label, for example 7
                         ' hours gives "label (7.0 h)".
                         .Variables.Add("Randbedingungen.Nachtabschaltung", MySprache(My.Settings.Beschriftung_Ja) & " (" & FormatNumber(VB_Allgemein.Wohnbau.Nachtabschaltung_Stunden, 1) & " h)")
@@ -227,7 +224,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                 ' When inactive, the value is still added as 0, so the layout always finds the
                 ' variable with a number in it.
                 Select Case VB_Allgemein.Wohnbau.CWirk_NA
-                    Case Is = An
+                    Case Is = True
                         .Variables.Add("Randbedingungen.CWirk_NA_Aktiv", True)
                         .Variables.Add("Randbedingungen.CWirk_NA_Wert", VB_Allgemein.Wohnbau.CWirk_NA_Wert)
                     Case Else
@@ -243,7 +240,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                 End Select
 
                 Select Case VB_Allgemein.Wohnbau.CWirk
-                    Case Is = An
+                    Case Is = True
                         .Variables.Add("Randbedingungen.CWirk_Aktiv", True)
                         .Variables.Add("Randbedingungen.CWirk_Wert", VB_Allgemein.Wohnbau.CWirk_Wert)
                     Case Else
@@ -252,7 +249,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                 End Select
 
                 Select Case VB_Allgemein.Wohnbau.Gebaeude_Vollgeschosse
-                    Case Is = An
+                    Case Is = True
                         .Variables.Add("Randbedingungen.Gebaeude_Vollgeschosse_Aktiv", True)
                         .Variables.Add("Randbedingungen.Gebaeude_Vollgeschosse", MySprache(My.Settings.Beschriftung_Gebaeude_Vollgeschosse))
                     Case Else

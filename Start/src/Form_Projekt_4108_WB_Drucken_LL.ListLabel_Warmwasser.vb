@@ -11,7 +11,6 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
     ''' of names for one system only.
     ''' </summary>
     Private Sub ListLabel_Warmwasser_anmelden(ByVal Anlagennummer As Integer)
-        Dim Tab As Boolean = True
         ' x counts the headed groups already written into a detail text, so every later group
         ' starts on a new line (vbCr). y counts the values inside the current group, so each value
         ' after the first gets a separator. y is reset to 0 before each new group, and x only when

@@ -118,13 +118,10 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
         Try
             Dim Raum_Zaehler As Integer
             Dim Fenster_Zaehler As Single
-            Dim Zaehler_Raum As Integer = 0
             Dim CStringFenster(100) As String
             Dim CSingleFenster(100) As Single
-            Dim CBooleanFenster(100) As Boolean
             Dim CStringSSW(100) As String
             Dim CSingleSSW(100) As Single
-            Dim CBooleanSSW(100) As Boolean
             ' Cleared first so that repeated calls do not duplicate rooms.
             Druck_4108(0).BauteilListSommerlicherWaermeschutz.Clear()
             For Raum_Zaehler = 1 To VB_Anzahl_Sommerlicher_Waermeschutz_Raum
@@ -258,10 +255,6 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
     ''' </summary>
     Private Sub Liste_Normen_anmelden()
         Try
-            Dim Zaehler_Raum As Integer = 0
-            Dim CStringNorm(100) As String
-            Dim CSingleNorm(100) As Single
-            Dim CBooleanNorm(100) As Boolean
             ' Cleared first so that repeated calls do not duplicate entries.
             Druck_4108(0).BauteilListNormen.Clear()
             ' An Energiegesetz code with no case adds no law row; the fixed standards below are

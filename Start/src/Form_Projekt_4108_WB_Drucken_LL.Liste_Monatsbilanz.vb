@@ -25,11 +25,6 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
         Try
 
 
-            Dim Index As Integer = 0
-            Dim ReDim_Kopfzeile(100) As String
-            Dim ReDim_Spaltenbreite(100) As Single
-            Dim ReDim_Autogewichtung(100) As Boolean
-
             ' Clearing first keeps a second call from appending a duplicate set of rows to the
             ' shared list. Because this runs before everything else, an error further down leaves
             ' a partial list rather than the rows of an earlier run.

@@ -23,12 +23,6 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
         Try
 
 
-            Dim index_LV = 0
-
-
-            Dim variable(100) As String
-            Dim Wert(100) As Single
-
             Dim Dez_vorhanden As Boolean()
             ReDim Dez_vorhanden(100)
 

@@ -6,10 +6,9 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
     Private Sub Liste_Wand_anmelden()
         Try
-            Dim i As Integer, Spalte As Integer = 0
+            Dim i As Integer
             Dim j_T(100) As String
             Dim j_N(100) As Single
-            Dim j_L(100) As Boolean
             ' Cleared first, so running the registration again replaces the wall rows instead of
             ' appending duplicates.
             Druck_4108(0).BauteilListWand.Clear()
@@ -89,10 +88,9 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
     Private Sub Liste_Sohle_anmelden()
         Try
-            Dim i As Integer, Spalte As Integer = 0
+            Dim i As Integer
             Dim j_T(100) As String
             Dim j_N(100) As Single
-            Dim j_L(100) As Boolean
             Druck_4108(0).BauteilListSohle.Clear()
             For i = 1 To VB_Anzahl_BT_Sohle
                 With VB_BT_Sohle(i)
@@ -159,10 +157,9 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
     Private Sub Liste_Decke_anmelden()
         Try
-            Dim i As Integer, Spalte As Integer = 0
+            Dim i As Integer
             Dim j_T(100) As String
             Dim j_N(100) As Single
-            Dim j_L(100) As Boolean
             Druck_4108(0).BauteilListDecke.Clear()
             For i = 1 To VB_Anzahl_BT_Decke
                 With VB_BT_Decke(i)
@@ -220,10 +217,9 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
     Private Sub Liste_Dach_anmelden()
         Try
-            Dim i As Integer, Spalte As Integer = 0
+            Dim i As Integer
             Dim j_T(100) As String
             Dim j_N(100) As Single
-            Dim j_L(100) As Boolean
             Druck_4108(0).BauteilListDach.Clear()
             For i = 1 To VB_Anzahl_BT_Dach
                 With VB_BT_Dach(i)
@@ -287,10 +283,9 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
     Private Sub Liste_Keller_anmelden()
         Try
-            Dim i As Integer, Spalte As Integer = 0
+            Dim i As Integer
             Dim j_T(100) As String
             Dim j_N(100) As Single
-            Dim j_L(100) As Boolean
             Druck_4108(0).BauteilListKeller.Clear()
             For i = 1 To VB_Anzahl_BT_Keller
                 With VB_BT_Keller(i)
@@ -354,10 +349,9 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
     Private Sub Liste_Abseite_anmelden()
         Try
-            Dim i As Integer, Spalte As Integer = 0
+            Dim i As Integer
             Dim j_T(100) As String
             Dim j_N(100) As Single
-            Dim j_L(100) As Boolean
             Druck_4108(0).BauteilListAbseite.Clear()
             For i = 1 To VB_Anzahl_BT_Abseite
                 With VB_BT_Abseite(i)
@@ -413,10 +407,9 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
     Private Sub Liste_TWD_anmelden()
         Try
-            Dim i As Integer, Spalte As Integer = 0
+            Dim i As Integer
             Dim j_T(100) As String
             Dim j_N(100) As Single
-            Dim j_L(100) As Boolean
             Druck_4108(0).BauteilListTWD.Clear()
             For i = 1 To VB_Anzahl_BT_TWD
                 With VB_BT_TWD(i)
@@ -450,10 +443,9 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
     End Sub
 
     Private Sub Liste_Fenster_anmelden()
-        Dim i As Integer, Spalte As Integer = 0
+        Dim i As Integer
         Dim j_T(100) As String
         Dim j_N(100) As Single
-        Dim j_L(100) As Boolean
         Try
             Druck_4108(0).BauteilListFenster.Clear()
             For i = 1 To VB_Anzahl_BT_Fenster
@@ -500,10 +492,9 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
     End Sub
 
     Private Sub Liste_Dachfenster_anmelden()
-        Dim i As Integer, Spalte As Integer = 0
+        Dim i As Integer
         Dim j_T(100) As String
         Dim j_N(100) As Single
-        Dim j_L(100) As Boolean
         Try
             Druck_4108(0).BauteilListDachfenster.Clear()
             For i = 1 To VB_Anzahl_BT_Dachfenster
@@ -550,10 +541,9 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
     End Sub
 
     Private Sub Liste_Raum_anmelden()
-        Dim i As Integer, Spalte As Integer = 0
+        Dim i As Integer
         Dim j_T(100) As String
         Dim j_N(100) As Single
-        Dim j_L(100) As Boolean
         Try
             Druck_4108(0).BauteilListRaum.Clear()
             For i = 1 To VB_Anzahl_BT_Raum
@@ -596,10 +586,8 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
     End Sub
 
     Private Sub Liste_Wintergarten_anmelden()
-        Dim i As Integer, Spalte As Integer = 0
+        Dim i As Integer
         Dim j_T(100) As String
-        Dim j_N(100) As Single
-        Dim j_L(100) As Boolean
         Try
             Druck_4108(0).BauteilListWintergarten.Clear()
             For i = 1 To VB_Anzahl_BT_Wintergarten
@@ -621,11 +609,8 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
     Private Sub Liste_Bauteilaufbauten_anmelden()
 
         Try
-            Dim j_00_T(100) As String
-            Dim i As Integer, Spalte As Integer = 0
+            Dim i As Integer
             Dim Z As Integer = 0
-            Dim x2(100) As Single
-            Dim j_L(100) As Boolean
             ' At 1, Scale_Bitmap makes a same-size copy, so the report gets a bitmap drawn from
             ' the file rather than the loaded image itself.
             Dim Scale As Single = 1

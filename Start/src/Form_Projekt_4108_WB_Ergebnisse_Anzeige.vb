@@ -143,7 +143,6 @@ Partial Public Class Form_Projekt_4108_WB_Ergebnisse
 
         Dim Font_Listview_8 As New System.Drawing.Font("Arial", 8)
         Dim Font_Listview_9 As New System.Drawing.Font("Arial", 9)
-        Dim Font_Listview_7 As System.Drawing.Font
 
         '17.04.2023
         With ListView_Monatsbilanz_Projekt
@@ -162,8 +161,6 @@ Partial Public Class Form_Projekt_4108_WB_Ergebnisse
                 .Font = Font_Listview_9
             End If
         End With
-
-        Font_Listview_7 = New System.Drawing.Font("Arial", 7, FontStyle.Regular)
 
         With ListView_Ergebnisse
             With .Columns

@@ -147,8 +147,7 @@ Partial Public Class Form_Zentrale_2
             For Each Datei As String In Environment.GetCommandLineArgs
                 If Zaehler = 1 Then
                     Dim Dateiinfo As New IO.FileInfo(Datei)
-                    Dim Dateityp As String = Dateiinfo.Extension
-                    Select Case Dateityp
+                    Select Case Dateiinfo.Extension
                         ' String Select Case compares case-sensitively, so only all-upper or
                         ' all-lower extensions match; ".Nwb" or ".E18" opens nothing.
                         Case ".NWB", ".WB1", ".WB2", ".nwb", ".wb1", ".wb2"

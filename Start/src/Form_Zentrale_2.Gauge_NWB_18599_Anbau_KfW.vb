@@ -34,14 +34,14 @@ Partial Public Class Form_Zentrale_2
 
             Dim s7 As New dotnetCHARTING.WinForms.Series
             Dim e8 As New dotnetCHARTING.WinForms.Element(MySprache(My.Settings.Beschriftung_Anforderung))
-            Dim helpluft As Single = VB_Allgemein.Bewertung.Q_p_Prozent
-            e8.YValue = helpluft
+            Dim Q_p_Prozent As Single = VB_Allgemein.Bewertung.Q_p_Prozent
+            e8.YValue = Q_p_Prozent
             ' FormatNumber follows the current culture, so 112.345 shows as "112,3 %" under German
             ' settings.
-            e8.ToolTip = FormatNumber(helpluft, 1) & " %"
+            e8.ToolTip = FormatNumber(Q_p_Prozent, 1) & " %"
             ' This is the percentage of the requirement. Above 100 turns the gauge red, and
             ' exactly 100 stays green.
-            If helpluft > 100 Then
+            If Q_p_Prozent > 100 Then
                 e8.Color = Drawing.Color.FromArgb(255, 99, 49)
             Else
                 e8.Color = Drawing.Color.FromArgb(49, 255, 49)
@@ -68,10 +68,10 @@ Partial Public Class Form_Zentrale_2
 
             Dim s9 As New dotnetCHARTING.WinForms.Series
             Dim e11 As New dotnetCHARTING.WinForms.Element(MySprache(My.Settings.Beschriftung_Anforderung))
-            Dim help As Single = VB_Allgemein.Bewertung.U_Durchschnitt_Solltemp_1_Opak_Prozent
-            e11.YValue = help
-            e11.ToolTip = FormatNumber(help, 1) & " %"
-            If help > 100 Then
+            Dim Opak_Prozent As Single = VB_Allgemein.Bewertung.U_Durchschnitt_Solltemp_1_Opak_Prozent
+            e11.YValue = Opak_Prozent
+            e11.ToolTip = FormatNumber(Opak_Prozent, 1) & " %"
+            If Opak_Prozent > 100 Then
                 e11.Color = Drawing.Color.FromArgb(255, 99, 49)
             Else
                 e11.Color = Drawing.Color.FromArgb(49, 255, 49)
@@ -98,10 +98,10 @@ Partial Public Class Form_Zentrale_2
 
             Dim s11 As New dotnetCHARTING.WinForms.Series
             Dim e14 As New dotnetCHARTING.WinForms.Element(MySprache(My.Settings.Beschriftung_Anforderung))
-            Dim help3 As Single = VB_Allgemein.Bewertung.U_Durchschnitt_Solltemp_1_Transparent_Prozent
-            e14.YValue = help3
-            e14.ToolTip = FormatNumber(help3, 1) & " %"
-            If help3 > 100 Then
+            Dim Transparent_Prozent As Single = VB_Allgemein.Bewertung.U_Durchschnitt_Solltemp_1_Transparent_Prozent
+            e14.YValue = Transparent_Prozent
+            e14.ToolTip = FormatNumber(Transparent_Prozent, 1) & " %"
+            If Transparent_Prozent > 100 Then
                 e14.Color = Drawing.Color.FromArgb(255, 99, 49)
             Else
                 e14.Color = Drawing.Color.FromArgb(49, 255, 49)
@@ -186,75 +186,75 @@ Partial Public Class Form_Zentrale_2
         ' transparent pair, 3 its percentage, 4 skylight pair, 5 its percentage. All six series
         ' must be present.
         col = getGaugeData18599Anbau()
-        Dim Int_Int As Integer = 0
+        Dim Serie As Integer = 0
         ' Each series gets its own axis, so U-values and percentages are scaled independently.
-        col(Int_Int).YAxis = New dotnetCHARTING.WinForms.Axis()
-        col(Int_Int).YAxis.FormatString = "0.00"
-        col(Int_Int).DefaultElement.SmartLabel.Font = New Font("Arial", 12)
-        col(Int_Int).Name = "mittl. U-Wert Opak"
-        col(Int_Int).GaugeType = dotnetCHARTING.WinForms.GaugeType.Value
-        Int_Int = 1
-        col(Int_Int).YAxis = New dotnetCHARTING.WinForms.Axis()
-        col(Int_Int).YAxis.FormatString = "0.0"
-        col(Int_Int).DefaultElement.ShowValue = True
+        col(Serie).YAxis = New dotnetCHARTING.WinForms.Axis()
+        col(Serie).YAxis.FormatString = "0.00"
+        col(Serie).DefaultElement.SmartLabel.Font = New Font("Arial", 12)
+        col(Serie).Name = "mittl. U-Wert Opak"
+        col(Serie).GaugeType = dotnetCHARTING.WinForms.GaugeType.Value
+        Serie = 1
+        col(Serie).YAxis = New dotnetCHARTING.WinForms.Axis()
+        col(Serie).YAxis.FormatString = "0.0"
+        col(Serie).DefaultElement.ShowValue = True
         ' A value of exactly 100 is caught by the first case, so the middle case only takes values
         ' above 100 up to 200. For example, 150 % gives ticks every 50 and 250 % gives ticks every
         ' 100.
         Select Case VB_Allgemein.Bewertung.U_Durchschnitt_Solltemp_1_Opak_Prozent
             Case Is <= 100
-                col(Int_Int).YAxis.Interval = 50
+                col(Serie).YAxis.Interval = 50
             Case 100 To 200
-                col(Int_Int).YAxis.Interval = 50
+                col(Serie).YAxis.Interval = 50
             Case Is > 200
-                col(Int_Int).YAxis.Interval = 100
+                col(Serie).YAxis.Interval = 100
         End Select
-        col(Int_Int).DefaultElement.SmartLabel.Font = New Font("Arial", 8)
+        col(Serie).DefaultElement.SmartLabel.Font = New Font("Arial", 8)
         ' All three range gauges carry this same name, so the name does not identify a series.
-        col(Int_Int).Name = "Raumsolltemperatur >19°C"
-        col(Int_Int).GaugeType = dotnetCHARTING.WinForms.GaugeType.Range
-        Int_Int = 2
-        col(Int_Int).YAxis = New dotnetCHARTING.WinForms.Axis()
-        col(Int_Int).YAxis.FormatString = "0.00"
-        col(Int_Int).DefaultElement.SmartLabel.Font = New Font("Arial", 12)
-        col(Int_Int).Name = "mittl. U-Wert Transp."
-        col(Int_Int).GaugeType = dotnetCHARTING.WinForms.GaugeType.Value
-        Int_Int = 3
-        col(Int_Int).YAxis = New dotnetCHARTING.WinForms.Axis()
-        col(Int_Int).YAxis.FormatString = "0.0"
-        col(Int_Int).DefaultElement.ShowValue = True
+        col(Serie).Name = "Raumsolltemperatur >19°C"
+        col(Serie).GaugeType = dotnetCHARTING.WinForms.GaugeType.Range
+        Serie = 2
+        col(Serie).YAxis = New dotnetCHARTING.WinForms.Axis()
+        col(Serie).YAxis.FormatString = "0.00"
+        col(Serie).DefaultElement.SmartLabel.Font = New Font("Arial", 12)
+        col(Serie).Name = "mittl. U-Wert Transp."
+        col(Serie).GaugeType = dotnetCHARTING.WinForms.GaugeType.Value
+        Serie = 3
+        col(Serie).YAxis = New dotnetCHARTING.WinForms.Axis()
+        col(Serie).YAxis.FormatString = "0.0"
+        col(Serie).DefaultElement.ShowValue = True
         Select Case VB_Allgemein.Bewertung.U_Durchschnitt_Solltemp_1_Transparent_Prozent
             Case Is <= 100
-                col(Int_Int).YAxis.Interval = 50
+                col(Serie).YAxis.Interval = 50
             Case 100 To 200
-                col(Int_Int).YAxis.Interval = 50
+                col(Serie).YAxis.Interval = 50
             Case Is > 200
-                col(Int_Int).YAxis.Interval = 100
+                col(Serie).YAxis.Interval = 100
         End Select
-        col(Int_Int).DefaultElement.SmartLabel.Font = New Font("Arial", 8)
-        col(Int_Int).Name = "Raumsolltemperatur >19°C"
-        col(Int_Int).GaugeType = dotnetCHARTING.WinForms.GaugeType.Range
-        Int_Int = 4
-        col(Int_Int).YAxis = New dotnetCHARTING.WinForms.Axis()
-        col(Int_Int).YAxis.FormatString = "0.00"
-        col(Int_Int).DefaultElement.SmartLabel.Font = New Font("Arial", 12)
-        col(Int_Int).Name = "mittl. U-Wert Lichtband"
-        col(Int_Int).GaugeType = dotnetCHARTING.WinForms.GaugeType.Value
-        Int_Int = 5
-        col(Int_Int).YAxis = New dotnetCHARTING.WinForms.Axis()
-        col(Int_Int).YAxis.FormatString = "0.0"
-        col(Int_Int).DefaultElement.ShowValue = True
+        col(Serie).DefaultElement.SmartLabel.Font = New Font("Arial", 8)
+        col(Serie).Name = "Raumsolltemperatur >19°C"
+        col(Serie).GaugeType = dotnetCHARTING.WinForms.GaugeType.Range
+        Serie = 4
+        col(Serie).YAxis = New dotnetCHARTING.WinForms.Axis()
+        col(Serie).YAxis.FormatString = "0.00"
+        col(Serie).DefaultElement.SmartLabel.Font = New Font("Arial", 12)
+        col(Serie).Name = "mittl. U-Wert Lichtband"
+        col(Serie).GaugeType = dotnetCHARTING.WinForms.GaugeType.Value
+        Serie = 5
+        col(Serie).YAxis = New dotnetCHARTING.WinForms.Axis()
+        col(Serie).YAxis.FormatString = "0.0"
+        col(Serie).DefaultElement.ShowValue = True
         Select Case VB_Allgemein.Bewertung.U_Durchschnitt_Solltemp_1_Lichtband_Prozent
             Case Is <= 100
-                col(Int_Int).YAxis.Interval = 50
+                col(Serie).YAxis.Interval = 50
             Case 100 To 200
-                ' Int_Int is 5 here, so col(5) and col(Int_Int) are the same series.
+                ' Serie is 5 here, so col(5) and col(Serie) are the same series.
                 col(5).YAxis.Interval = 50
             Case Is > 200
                 col(5).YAxis.Interval = 100
         End Select
-        col(Int_Int).DefaultElement.SmartLabel.Font = New Font("Arial", 8)
-        col(Int_Int).Name = "Raumsolltemperatur >19°C"
-        col(Int_Int).GaugeType = dotnetCHARTING.WinForms.GaugeType.Range
+        col(Serie).DefaultElement.SmartLabel.Font = New Font("Arial", 8)
+        col(Serie).Name = "Raumsolltemperatur >19°C"
+        col(Serie).GaugeType = dotnetCHARTING.WinForms.GaugeType.Range
 
         ' Das muss sein. Sonst geht es nicht.
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
@@ -304,10 +304,10 @@ Partial Public Class Form_Zentrale_2
 
             Dim s1 As New dotnetCHARTING.WinForms.Series
             Dim e1G As New dotnetCHARTING.WinForms.Element(MySprache(My.Settings.Beschriftung_Anforderung))
-            Dim help3 As Single = VB_Allgemein.Bewertung.U_Durchschnitt_Solltemp_1_Opak_Prozent
-            e1G.YValue = help3
-            e1G.ToolTip = FormatNumber(help3, 1) & " %"
-            If help3 > 100 Then
+            Dim Opak_Prozent As Single = VB_Allgemein.Bewertung.U_Durchschnitt_Solltemp_1_Opak_Prozent
+            e1G.YValue = Opak_Prozent
+            e1G.ToolTip = FormatNumber(Opak_Prozent, 1) & " %"
+            If Opak_Prozent > 100 Then
                 e1G.Color = Drawing.Color.FromArgb(255, 99, 49)
             Else
                 e1G.Color = Drawing.Color.FromArgb(49, 255, 49)
@@ -336,10 +336,10 @@ Partial Public Class Form_Zentrale_2
 
             Dim s000 As New dotnetCHARTING.WinForms.Series
             Dim e199 As New dotnetCHARTING.WinForms.Element(MySprache(My.Settings.Beschriftung_Anforderung))
-            Dim help33 As Single = VB_Allgemein.Bewertung.U_Durchschnitt_Solltemp_1_Transparent_Prozent
-            e199.YValue = help33
-            e199.ToolTip = FormatNumber(help33, 1) & " %"
-            If help33 > 100 Then
+            Dim Transparent_Prozent As Single = VB_Allgemein.Bewertung.U_Durchschnitt_Solltemp_1_Transparent_Prozent
+            e199.YValue = Transparent_Prozent
+            e199.ToolTip = FormatNumber(Transparent_Prozent, 1) & " %"
+            If Transparent_Prozent > 100 Then
                 e199.Color = Drawing.Color.FromArgb(255, 99, 49)
             Else
                 e199.Color = Drawing.Color.FromArgb(49, 255, 49)
@@ -371,10 +371,10 @@ Partial Public Class Form_Zentrale_2
 
             Dim s21 As New dotnetCHARTING.WinForms.Series
             Dim e64 As New dotnetCHARTING.WinForms.Element(MySprache(My.Settings.Beschriftung_Anforderung))
-            Dim help As Single = VB_Allgemein.Bewertung.U_Durchschnitt_Solltemp_1_Lichtband_Prozent
-            e64.YValue = help
-            e64.ToolTip = FormatNumber(help, 1) & " %"
-            If help > 100 Then
+            Dim Lichtband_Prozent As Single = VB_Allgemein.Bewertung.U_Durchschnitt_Solltemp_1_Lichtband_Prozent
+            e64.YValue = Lichtband_Prozent
+            e64.ToolTip = FormatNumber(Lichtband_Prozent, 1) & " %"
+            If Lichtband_Prozent > 100 Then
                 e64.Color = Drawing.Color.FromArgb(255, 99, 49)
             Else
                 e64.Color = Drawing.Color.FromArgb(49, 255, 49)
@@ -431,26 +431,26 @@ Partial Public Class Form_Zentrale_2
         Dim col As dotnetCHARTING.WinForms.SeriesCollection
         col = New dotnetCHARTING.WinForms.SeriesCollection
         col = getGaugeData18599_KfW()
-        Dim Int_Int As Integer = 0
-        col(Int_Int).YAxis = New dotnetCHARTING.WinForms.Axis()
-        col(Int_Int).YAxis.FormatString = "0.0"
-        col(Int_Int).DefaultElement.SmartLabel.Font = New Font("Arial", 12)
-        col(Int_Int).GaugeType = dotnetCHARTING.WinForms.GaugeType.Value
-        Int_Int = 1
-        col(Int_Int).YAxis = New dotnetCHARTING.WinForms.Axis()
-        col(Int_Int).YAxis.FormatString = "0.0"
-        col(Int_Int).DefaultElement.ShowValue = True
+        Dim Serie As Integer = 0
+        col(Serie).YAxis = New dotnetCHARTING.WinForms.Axis()
+        col(Serie).YAxis.FormatString = "0.0"
+        col(Serie).DefaultElement.SmartLabel.Font = New Font("Arial", 12)
+        col(Serie).GaugeType = dotnetCHARTING.WinForms.GaugeType.Value
+        Serie = 1
+        col(Serie).YAxis = New dotnetCHARTING.WinForms.Axis()
+        col(Serie).YAxis.FormatString = "0.0"
+        col(Serie).DefaultElement.ShowValue = True
         Select Case VB_Allgemein.Bewertung.KfW.Q_p_Prozent
             Case Is <= 100
-                col(Int_Int).YAxis.Interval = 50
+                col(Serie).YAxis.Interval = 50
             Case 100 To 200
-                col(Int_Int).YAxis.Interval = 50
+                col(Serie).YAxis.Interval = 50
             Case Is > 200
-                col(Int_Int).YAxis.Interval = 100
+                col(Serie).YAxis.Interval = 100
         End Select
-        col(Int_Int).DefaultElement.SmartLabel.Font = New Font("Arial", 8)
-        col(Int_Int).Name = MySprache(My.Settings.Beschriftung_Primaerenergie) & " " & "[kWh/m²a]"
-        col(Int_Int).GaugeType = dotnetCHARTING.WinForms.GaugeType.Range
+        col(Serie).DefaultElement.SmartLabel.Font = New Font("Arial", 8)
+        col(Serie).Name = MySprache(My.Settings.Beschriftung_Primaerenergie) & " " & "[kWh/m²a]"
+        col(Serie).GaugeType = dotnetCHARTING.WinForms.GaugeType.Range
 
         ' Das muss sein. Sonst geht es nicht.
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''

@@ -148,7 +148,6 @@ Partial Public Class Form_Zentrale_2
             ' GetFiles lists only files directly in the temp subfolder, so subfolders and their
             ' contents stay. Thumbs.db is always skipped.
             Dim aryFi As IO.FileInfo() = di.GetFiles()
-            Dim fi As IO.FileInfo
             Dim I As Integer
 
             ' Dateien im Temp-Ordner löschen

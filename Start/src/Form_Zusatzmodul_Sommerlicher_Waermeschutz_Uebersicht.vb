@@ -366,9 +366,7 @@ Public Class Form_Zusatzmodul_Sommerlicher_Waermeschutz_Uebersicht
             Alles_Berechnen()
 
             Dim Bauteil As Single
-            Dim Farbe As Drawing.Color
             Dim Farbe_Schwarz As System.Drawing.Color = System.Drawing.Color.Black
-            Dim Farbe_Gruen As System.Drawing.Color = System.Drawing.Color.Green
             Dim Farbe_Blau As System.Drawing.Color = System.Drawing.Color.SteelBlue
 
             ' Column 1 holds the room number written in Tabellen_Vorbereiten. Every handler reads
@@ -393,22 +391,22 @@ Public Class Form_Zusatzmodul_Sommerlicher_Waermeschutz_Uebersicht
                         ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Bezeichnung) & ":", .Bezeichnung, Farbe_Schwarz, Gruppe))
 
 
-                        ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Nettogrundflaeche) & ":", CSng(.Grundflaeche), 2, "m²", Farbe_Schwarz, Gruppe))
+                        ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Nettogrundflaeche) & ":", .Grundflaeche, 2, "m²", Farbe_Schwarz, Gruppe))
 
 
-                        ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Aussenwandflaeche) & ":", CSng(.Aussenwandflaeche), 2, "m²", Farbe_Schwarz, Gruppe))
+                        ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Aussenwandflaeche) & ":", .Aussenwandflaeche, 2, "m²", Farbe_Schwarz, Gruppe))
 
-                        ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Boden_Deckenflaeche) & ":", CSng(.Boden_Deckenflaeche), 2, "m²", Farbe_Schwarz, Gruppe))
+                        ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Boden_Deckenflaeche) & ":", .Boden_Deckenflaeche, 2, "m²", Farbe_Schwarz, Gruppe))
                         ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Klimaregion) & ":", VB_Sommerlicher_Waermeschutz.Kennwert_Klimaregion_Text, Farbe_Schwarz, Gruppe))
 
 
                         ' Empty rows act as visual spacers between blocks.
                         ListView.Items.Add(ListViewItem("", "", Farbe_Schwarz, Gruppe))
-                        ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_SWS_vorhanden) & ":", CSng(.S_vorh), 3, "", Farbe_Schwarz, Gruppe))
+                        ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_SWS_vorhanden) & ":", .S_vorh, 3, "", Farbe_Schwarz, Gruppe))
                         ListView.Items.Add(ListViewItem("", "", Farbe_Schwarz, Gruppe))
 
 
-                        ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_SWS_zulaessig) & ":", CSng(.S_zul), 3, "", Farbe_Schwarz, Gruppe))
+                        ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_SWS_zulaessig) & ":", .S_zul, 3, "", Farbe_Schwarz, Gruppe))
 
 
                         ' Blue marks the individual Kennwert rows, setting them apart from the
@@ -436,17 +434,17 @@ Public Class Form_Zusatzmodul_Sommerlicher_Waermeschutz_Uebersicht
 
                         ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Bauart) & ":", .Kennwert_Bauart_Text, Farbe_Schwarz, Gruppe))
 
-                        ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Nettogrundflaeche) & ":", CSng(.Grundflaeche), 2, "m²", Farbe_Schwarz, Gruppe))
+                        ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Nettogrundflaeche) & ":", .Grundflaeche, 2, "m²", Farbe_Schwarz, Gruppe))
 
-                        ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Fensterflaeche_Gesamt) & ":", CSng(.Fensterflaeche_Gesamt), 2, "m²", Farbe_Schwarz, Gruppe))
-                        ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Fensterflaeche_geneigt) & ":", CSng(.Fensterflaeche_Geneigt_Gesamt), 2, "m²", Farbe_Schwarz, Gruppe))
-                        ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Fensterflaeche_Nord) & ":", CSng(.Fensterflaeche_Nord_Gesamt), 2, "m²", Farbe_Schwarz, Gruppe))
-
-                        ListView.Items.Add(ListViewItem("", "", Farbe_Schwarz, Gruppe))
-                        ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_SWS_vorhanden) & ":", CSng(.S_vorh), 4, "", Farbe_Schwarz, Gruppe))
+                        ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Fensterflaeche_Gesamt) & ":", .Fensterflaeche_Gesamt, 2, "m²", Farbe_Schwarz, Gruppe))
+                        ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Fensterflaeche_geneigt) & ":", .Fensterflaeche_Geneigt_Gesamt, 2, "m²", Farbe_Schwarz, Gruppe))
+                        ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Fensterflaeche_Nord) & ":", .Fensterflaeche_Nord_Gesamt, 2, "m²", Farbe_Schwarz, Gruppe))
 
                         ListView.Items.Add(ListViewItem("", "", Farbe_Schwarz, Gruppe))
-                        ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_SWS_zulaessig) & ":", CSng(.S_zul), 4, "", Farbe_Schwarz, Gruppe))
+                        ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_SWS_vorhanden) & ":", .S_vorh, 4, "", Farbe_Schwarz, Gruppe))
+
+                        ListView.Items.Add(ListViewItem("", "", Farbe_Schwarz, Gruppe))
+                        ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_SWS_zulaessig) & ":", .S_zul, 4, "", Farbe_Schwarz, Gruppe))
 
                         ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Nachtlueftung) & ": (" & .Kennwert_Nachtlueftung_Text & ")", .Kennwert_Nachtlueftung_Wert, 4, "", Farbe_Blau, Gruppe))
                         ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Fensterflaechenanteil) & ":", .Kennwert_Fensterflaechenanteil_Wert, 4, "", Farbe_Blau, Gruppe))
