@@ -18,13 +18,13 @@ Public Class Form_Energieberatung_Investitionskosten_Uebersicht
         Tabelle_Aktualisieren()
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Form_Energieberatung_Investitionskosten_Uebersicht_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' One-shot delay of 50 ms; the tick handler stops the timer before resizing.
         Timer1.Start()
 
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub Form_Energieberatung_Investitionskosten_Uebersicht_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         Timer1.Start()
         ' Timer2 reloads the table 200 ms after activation, picking up changes made in detail
         ' windows.

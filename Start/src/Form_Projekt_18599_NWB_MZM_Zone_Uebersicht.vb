@@ -23,7 +23,7 @@ Public Class Form_Projekt_18599_NWB_MZM_Zone_Uebersicht
     ''' written. The ListView columns and groups must exist before ListView_Aktualisieren assigns
     ''' items to groups by index.
     ''' </summary>
-    Private Sub Form_Leistungsbereicheuebersicht_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form_Projekt_18599_NWB_MZM_Zone_Uebersicht_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Call Tabellen_Vorbereiten()
         Call Tabellen_Abmessung()
@@ -35,7 +35,7 @@ Public Class Form_Projekt_18599_NWB_MZM_Zone_Uebersicht
         Timer1.Start()
 
     End Sub
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
+    Private Sub Form_Projekt_18599_NWB_MZM_Zone_Uebersicht_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
 
         ' Recalculation on activation is deferred through Timer2 (200 ms). Start on a running
         ' timer does not restart its countdown, so several activations inside that window give one
@@ -43,7 +43,7 @@ Public Class Form_Projekt_18599_NWB_MZM_Zone_Uebersicht
         Timer2.Start()
 
     End Sub
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
+    Private Sub Form_Projekt_18599_NWB_MZM_Zone_Uebersicht_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
 
         ' Resize events are coalesced the same way through Timer3, so dragging the border does not
         ' recalculate on every event.

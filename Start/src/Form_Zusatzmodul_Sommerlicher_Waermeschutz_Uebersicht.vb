@@ -23,15 +23,15 @@ Public Class Form_Zusatzmodul_Sommerlicher_Waermeschutz_Uebersicht
 
     End Sub
 
-    Private Sub Form_Leistungsbereicheuebersicht_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Form_Zusatzmodul_Sommerlicher_Waermeschutz_Uebersicht_Load(sender As Object, e As EventArgs) Handles Me.Load
         Timer1.Start()
     End Sub
-    Private Sub Form_Leistungsbereicheuebersicht_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub Form_Zusatzmodul_Sommerlicher_Waermeschutz_Uebersicht_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         ' Every time the form is activated, the table and detail list are recomputed after 200 ms.
         ' This picks up changes made in other windows, such as the detail forms.
         Timer2.Start()
     End Sub
-    Private Sub Form_Leistungsbereicheuebersicht_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub Form_Zusatzmodul_Sommerlicher_Waermeschutz_Uebersicht_Resize(sender As Object, e As EventArgs) Handles Me.Resize
 
         ' While Timer3 is running, further Start calls change nothing. A burst of resize events
         ' within 200 ms therefore leads to a single list refresh.
