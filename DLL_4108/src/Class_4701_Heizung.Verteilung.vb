@@ -9,8 +9,7 @@ Partial Public Class Class_4701_Heizung
     ''' Code 3 takes the manufacturer figures as entered. No Select Case here has a Case Else, so a
     ''' code outside the listed cases leaves its field holding whatever it held before. AN is a
     ''' Single, so AN = 0 gives Infinity or NaN rather than an exception. After an exception the
-    ''' message box appears and no Return follows, so the caller receives the default of
-    ''' VarWohnbauErgebnisse.
+    ''' message box appears and the caller receives Ergebnisse as filled up to that point.
     ''' </summary>
     Function Berechnung_q_h_d(ByVal Heizung As Var4701Heizung, Ergebnisse As VarWohnbauErgebnisse, Anlagennummer As Single) As VarWohnbauErgebnisse
         ' This read runs before the Try, so an Anlagennummer that does not index Q_H throws to the
@@ -447,8 +446,9 @@ Partial Public Class Class_4701_Heizung
             Return Ergebnisse
         Catch ex As Exception
             ' ex.Message and ex.StackTrace are joined with "/" into one message. Execution then
-            ' leaves the Try and reaches End Function without a Return.
+            ' returns Ergebnisse as filled so far.
             MsgBox(ex.Message + "/" + ex.StackTrace)
+            Return Ergebnisse
         End Try
 
     End Function
