@@ -164,11 +164,11 @@ Public Class Class_4701_Lueftung
                     .q_l_HE_P_a = .q_L_HE_P * .Nutzflaeche
 
                     '----------------------------------------------------------------------
-                    If Heizung.q_h_g_verfahren <> 3 Then                        'wenn nicht Verfahren 3 ist
+                    If Lueftung.q_l_verfahren <> 3 Then                        'wenn nicht Verfahren 3 ist
 
 
-                        ' This branch is chosen by the heating procedure q_h_g_verfahren, not
-                        ' by q_l_verfahren. Outside procedure 3 the names come from the
+                        ' This branch is chosen by the ventilation procedure q_l_verfahren.
+                        ' Outside procedure 3 the names come from the
                         ' carriers the steps stored in the results. A name is only set for a
                         ' generator with final energy above 0, so unused generators appear
                         ' without a carrier.
@@ -190,7 +190,7 @@ Public Class Class_4701_Lueftung
                     Else
                         '----------------------------------------------------------------------
                         If .q_L_E_WP > 0 Then
-                            ' With heating procedure 3 the manufacturer carriers are named,
+                            ' With ventilation procedure 3 the manufacturer carriers are named,
                             ' and they overwrite the carriers the steps stored in the results.
                             .q_L_fP_Name_WP = Konstante.Primaerenergiefaktor(Lueftung.q_L_g_Hersteller_Energietraeger_WP).Name_Kurz
                         Else
@@ -305,6 +305,7 @@ Public Class Class_4701_Lueftung
             Return Ergebnisse
         Catch ex As Exception
             MsgBox(ex.Message & "/" & ex.StackTrace)
+            Return Ergebnisse
         End Try
     End Function
 
@@ -411,6 +412,7 @@ Public Class Class_4701_Lueftung
             Return Ergebnisse
         Catch ex As Exception
             MsgBox(ex.Message & "/" & ex.StackTrace)
+            Return Ergebnisse
         End Try
     End Function
 
@@ -498,6 +500,7 @@ Public Class Class_4701_Lueftung
             Return Ergebnisse
         Catch ex As Exception
             MsgBox(ex.Message & "/" & ex.StackTrace)
+            Return Ergebnisse
         End Try
     End Function
 
@@ -1765,6 +1768,7 @@ Public Class Class_4701_Lueftung
             Return Ergebnisse
         Catch ex As Exception
             MsgBox(ex.Message & "/" & ex.StackTrace)
+            Return Ergebnisse
         End Try
     End Function
 
@@ -2555,6 +2559,7 @@ Public Class Class_4701_Lueftung
 
         Catch ex As Exception
             MsgBox(ex.Message & "/" & ex.StackTrace)
+            Return Ergebnisse
         End Try
     End Function
 
@@ -2566,10 +2571,6 @@ Public Class Class_4701_Lueftung
     Function Berechnung_q_L_Gradtagszahl(Aussentemperatur As Single) As Single
         Dim Gradtagszahl As Single = 0
         Select Case Aussentemperatur
-
-            Case 1
-
-                Gradtagszahl = 5.52
 
             Case 1 To 2
 
@@ -2618,6 +2619,10 @@ Public Class Class_4701_Lueftung
             Case -10 To -9
 
                 Gradtagszahl = 0.13
+
+            Case 1
+
+                Gradtagszahl = 5.52
 
         End Select
 
@@ -3262,7 +3267,7 @@ Public Class Class_4701_Lueftung
 
                     ' In procedure 3 the factor comes from the manufacturer carrier. The
                     ' carrier index in the results is written by Berechnung only when the
-                    ' heating procedure is 3.
+                    ' ventilation procedure is 3.
                     Ergebnisse.Q_V(Anlagennummer).q_L_g_fP_WP = Konstante.Primaerenergiefaktor(Lueftung.q_L_g_Hersteller_Energietraeger_WP).PE_Faktor_Erneuerbarer_Anteil
 
             End Select
@@ -3270,6 +3275,7 @@ Public Class Class_4701_Lueftung
             Return Ergebnisse
         Catch ex As Exception
             MsgBox(ex.Message & "/" & ex.StackTrace)
+            Return Ergebnisse
         End Try
     End Function
 
@@ -3332,10 +3338,9 @@ Public Class Class_4701_Lueftung
                     End If
 
 
-                    ' The carrier is always read from heating system 0 of the project data,
-                    ' whatever Anlagennummer or reference mode is active, while e_L_g_HR above
-                    ' uses the Heizung passed in.
-                    Lueftung.q_L_g_Energietraeger_HR = DLL_Wohnbau.Heizung(0).q_h_g_Energietraeger_1
+                    ' The carrier is read from the Heizung passed in, the same one e_L_g_HR
+                    ' above uses.
+                    Lueftung.q_L_g_Energietraeger_HR = Heizung.q_h_g_Energietraeger_1
                     Ergebnisse.Q_V(Anlagennummer).q_L_g_fP_HR = Konstante.Primaerenergiefaktor(Lueftung.q_L_g_Energietraeger_HR).PE_Faktor_Erneuerbarer_Anteil
                     Ergebnisse.Q_V(Anlagennummer).q_L_g_Energietraeger_HR = Lueftung.q_L_g_Energietraeger_HR
 
@@ -4319,6 +4324,7 @@ Public Class Class_4701_Lueftung
             Return Ergebnisse
         Catch ex As Exception
             MsgBox(ex.Message & "/" & ex.StackTrace)
+            Return Ergebnisse
         End Try
     End Function
 
