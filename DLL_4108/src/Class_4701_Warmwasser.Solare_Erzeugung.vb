@@ -371,9 +371,9 @@ Partial Public Class Class_4701_Warmwasser
 
         Catch ex As Exception
             ' On any exception a blocking message box shows the message and stack trace. The
-            ' function then ends without Return, so the caller gets the default value of
-            ' VarWohnbauErgebnisse.
+            ' function then returns Ergebnisse with the values computed so far.
             MsgBox((ex.Message & ("/" & ex.StackTrace)))
+            Return Ergebnisse
         End Try
 
     End Function
