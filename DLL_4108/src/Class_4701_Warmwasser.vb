@@ -205,6 +205,7 @@ Partial Public Class Class_4701_Warmwasser
                 Else
                     ' Names are blanked as well as numbers, so a system without area shows no
                     ' carrier.
+                    .q_TW = 0
                     .q_TW_ce = 0
                     .q_TW_ce_HE = 0
                     .q_TW_d = 0
