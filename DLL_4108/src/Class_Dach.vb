@@ -118,11 +118,11 @@ Public Class Class_Dach
                         .OpakErgebnisse_Referenz = Nullnummer(0)
                     Case 1
                         .Opak_Lang = My.Settings.Beschriftung_Opak_Ja
-                        ' The reference gets the same monthly values, which are computed with the
-                        ' actual UWert and not with UWert_Referenz.
+                        ' The reference monthly values are computed with the reference U-value
+                        ' 0.2 instead of the actual UWert.
                         Dim Opak_Ergebnis As VarErgebnisse = OpakBerechnung(.Neigung, .Himmelsrichtung, .UWert, .Flaeche, .Abzugsflaeche, .RSE)
                         .OpakErgebnisse = Opak_Ergebnis
-                        .OpakErgebnisse_Referenz = Opak_Ergebnis
+                        .OpakErgebnisse_Referenz = OpakBerechnung(.Neigung, .Himmelsrichtung, 0.2F, .Flaeche, .Abzugsflaeche, .RSE)
                 End Select
                 '------------------------------------------------------------------------------
                 ' AUSWERTUNG
@@ -230,8 +230,10 @@ Public Class Class_Dach
             Dim Neigung_Oben As VarErgebnisse
             '------------------------------------------------------
             Select Case Himmelsrichtung
-                ' Only the seven orientation codes below load tables. Any other code, including
-                ' -8, leaves Solar at its initial values.
+                ' Only the orientation codes below load tables. Horizontal (-8) loads only
+                ' Solar_0. Any other code leaves Solar at its initial values.
+                Case -8 ' Horizontal
+                    Solar.Solar_0 = Konstante.Klimazone.Solar_0
                 Case -7 ' Nord
                     Solar.Solar_0 = Konstante.Klimazone.Solar_0
                     Solar.Solar_30 = Konstante.Klimazone.N.Solar_30
