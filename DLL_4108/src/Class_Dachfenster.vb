@@ -608,6 +608,8 @@ Public Class Class_Dachfenster
             ' The horizontal value Solar_0 is the same for every direction; only the tilted values
             ' depend on orientation.
             Select Case Himmelsrichtung
+                Case -8 'HOR
+                    SOLAR_WERTE.Solar_0 = Konstante.Klimazone.Solar_0
                 Case -7 'N
                     SOLAR_WERTE.Solar_0 = Konstante.Klimazone.Solar_0
                     SOLAR_WERTE.Solar_30 = Konstante.Klimazone.N.Solar_30
