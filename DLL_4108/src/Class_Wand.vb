@@ -166,9 +166,9 @@ Public Class Class_Wand
                     DLL_Bauteil.Opak_Lang = My.Settings.Beschriftung_Opak_Ja
                     Opak = OpakBerechnung(DLL_Bauteil.Neigung, DLL_Bauteil.Himmelsrichtung, DLL_Bauteil.UWert, DLL_Bauteil.Flaeche, DLL_Bauteil.Abzugsflaeche, DLL_Bauteil.RSE)
                     DLL_Bauteil.OpakErgebnisse = Opak
-                    ' The reference gets the identical values, computed with the actual UWert
-                    ' rather than UWert_Referenz.
-                    DLL_Bauteil.OpakErgebnisse_Referenz = Opak
+                    ' The reference values are computed with the reference U-value 0.28 set
+                    ' below instead of the actual UWert.
+                    DLL_Bauteil.OpakErgebnisse_Referenz = OpakBerechnung(DLL_Bauteil.Neigung, DLL_Bauteil.Himmelsrichtung, 0.28F, DLL_Bauteil.Flaeche, DLL_Bauteil.Abzugsflaeche, DLL_Bauteil.RSE)
             End Select
 
             'Bauteillage Bezeichnung Raum
