@@ -289,7 +289,11 @@ Public Class Steuerelement_Grafik_Anlage_Lueftung
 
             ' The bitmap is assigned only after all drawing is done, so the picture box never
             ' shows a half-drawn schematic.
+            oGraphic.Dispose()
+            Beschriftung_Anlagennummer.Dispose()
+            Dim oAltesImage As Image = Me.PictureBox.Image
             Me.PictureBox.Image = oImage            'Grafik wird in Picture-Objekt dargstellt.
+            If oAltesImage IsNot Nothing Then oAltesImage.Dispose()
 
         Catch ex As Exception
         End Try
