@@ -278,7 +278,13 @@ Public Class Steuerelement_Heizung_4701_Hilfsenergie
             ' decimals here.
             Wert = FormatNumber(Steuerelement.q_H_HE_P, 2).ToString
             Grafik.DrawString(Wert, Schriftart1, Schriftfarbe, 1081 - Grafik.MeasureString(Wert, Schriftart1).Width * 0.5, 704 + Steuerelement.Versatz)
+            Grafik.Dispose()
+            Schriftart1.Dispose()
+            Schriftart2.Dispose()
+            Schriftfarbe.Dispose()
+            Dim AltesBild As Image = PictureBox.Image
             PictureBox.Image = Bitmap  'Weisung zugewiesene Grafik anzuzeigen
+            If AltesBild IsNot Nothing Then AltesBild.Dispose()
             ' Zoom scales the fixed-size bitmap to the control and keeps its aspect ratio, so
             ' coordinates and fonts are in bitmap pixels, not control pixels.
             PictureBox.SizeMode = PictureBoxSizeMode.Zoom
