@@ -180,10 +180,13 @@ Public Class Steuerelement_Lueftung_4701_Grafik
             gr.DrawLine(Pens.Black, 350, 50, 575, 185)
             gr.DrawLine(Pens.Black, 125, 185, 125, 350)
             gr.DrawLine(Pens.Black, 575, 185, 575, 350)
+            gr.Dispose()
 
             ' The image is only replaced once building has succeeded. If any earlier step throws,
             ' the previous image stays visible.
+            Dim altesBild As Image = Me.PictureBox.Image
             Me.PictureBox.Image = bmp
+            If altesBild IsNot Nothing Then altesBild.Dispose()
             Me.PictureBox.SizeMode = PictureBoxSizeMode.Zoom
         Catch ex As Exception
             Exit Sub
