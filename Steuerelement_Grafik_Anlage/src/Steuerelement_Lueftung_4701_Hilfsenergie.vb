@@ -264,7 +264,13 @@ Public Class Steuerelement_Lueftung_4701_Hilfsenergie
 
             ' The image is only replaced after every value has been drawn. A failure above keeps
             ' the old picture.
+            gr.Dispose()
+            Schriftart.Dispose()
+            Schriftart_Legende.Dispose()
+            Schreibfarbe.Dispose()
+            Dim altesBild As Image = Me.PictureBox.Image
             Me.PictureBox.Image = bmp
+            If altesBild IsNot Nothing Then altesBild.Dispose()
             Me.PictureBox.SizeMode = PictureBoxSizeMode.Zoom
         Catch ex As Exception
             Exit Sub
