@@ -431,9 +431,16 @@ Public Class Steuerelement_Lueftung_4701_Waerme
             Y = 201
             Grafik.DrawString(Beschriftung, Schrift_Wert_E, Schrift_Stift, CSng(X - Grafik.MeasureString(Beschriftung, Schrift_Wert_E).Width * 0.5), Y)
 
+            Grafik.Dispose()
+            Schrift_Beschriftung.Dispose()
+            Schrift_Wert_E.Dispose()
+            Schrift_System.Dispose()
+            Schrift_Stift.Dispose()
             ' This assignment comes only after all text is drawn, so a failure part way through
             ' never shows a half-labelled diagram.
+            Dim Altbild As Image = PictureBox.Image
             PictureBox.Image = Bitmapzeichnung
+            If Altbild IsNot Nothing Then Altbild.Dispose()
             ' Zoom scales the fixed-size bitmap to fit the control and keeps its aspect ratio.
             PictureBox.SizeMode = PictureBoxSizeMode.Zoom
         Catch ex As Exception
