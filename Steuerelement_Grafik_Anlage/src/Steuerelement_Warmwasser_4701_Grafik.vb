@@ -318,8 +318,11 @@ Public Class Steuerelement_Warmwasser_4701_Grafik
 
             ' The new bitmap replaces the shown image on every call. Zoom keeps the 700:450 aspect
             ' ratio inside the control.
+            zeichen.Dispose()
+            Dim Altes_Bild As Image = PictureBox.Image
             PictureBox.Image = Bitmap
             PictureBox.SizeMode = PictureBoxSizeMode.Zoom
+            If Altes_Bild IsNot Nothing Then Altes_Bild.Dispose()
 
         Catch ex As Exception
 
