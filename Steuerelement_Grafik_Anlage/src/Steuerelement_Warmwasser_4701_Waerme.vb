@@ -581,7 +581,15 @@ Public Class Steuerelement_Warmwasser_4701_Waerme
             Zeichen_y = 775
             Grafik.DrawString(Text, Schriftart_Normal, Pinsel_Schwarz, Zeichen_x - Grafik.MeasureString(Text, Schriftart_Normal).Width * 0.5, Zeichen_y)
 
+            Grafik.Dispose()
+            Pinsel_Schwarz.Dispose()
+            Schriftart_Ueberschrift.Dispose()
+            Schriftart_Normal.Dispose()
+            Schriftart_Name.Dispose()
+
+            Dim Bild_Alt As Image = PictureBox.Image
             PictureBox.Image = Bitmap
+            If Bild_Alt IsNot Nothing Then Bild_Alt.Dispose()
             ' Zoom scales the fixed bitmap to the control and keeps its aspect ratio, so the
             ' positions below never need to follow the control size.
             PictureBox.SizeMode = PictureBoxSizeMode.Zoom
