@@ -280,6 +280,9 @@ Public Class Chart_Spline_Jahr_3D
             .Debug = True
             .Use3D = True
             .Depth = 6
+            If Not Steuerelement.Hintergrundfarbe.IsEmpty Then
+                .Background.Color = Steuerelement.Hintergrundfarbe
+            End If
 
             ' Stil der Linien
             .DefaultSeries.Type = dotnetCHARTING.WinForms.SeriesType.Spline
