@@ -25,6 +25,7 @@ Partial Public Class Form_Allgemeines_Baustoff
     Private DB_Materialgruppen(20) As String
     Private DB_MaterialgruppenDatei(20) As String
     Private DB_MaterialgruppenAnzahl As Single
+    Private DB_MaterialgruppenGeladen(20) As Boolean
 
     Private VB_BT_Anzahl() As String
     Private VB_BT(,) As VarBaustoff
@@ -174,6 +175,7 @@ Partial Public Class Form_Allgemeines_Baustoff
 
             For A = 0 To DB_MaterialgruppenAnzahl - 1
 
+                DB_MaterialgruppenGeladen(A) = False
                 FileOpen(3, VB_Version.DatenPfadVorlagen & "\Material\" & DB_MaterialgruppenDatei(A), OpenMode.Input)
                 Input(3, Version)
                 FileClose(3)
@@ -202,6 +204,7 @@ Partial Public Class Form_Allgemeines_Baustoff
                     Next
 
                     FileClose(4)
+                    DB_MaterialgruppenGeladen(A) = True
                 End If
             Next
 
@@ -214,10 +217,14 @@ Partial Public Class Form_Allgemeines_Baustoff
 
             ' Setting the index raises SelectedIndexChanged, which fills the view for the first
             ' group.
-            Auswahl_Bereich.SelectedIndex = 0
+            If Auswahl_Bereich.Items.Count > 0 Then
+                Auswahl_Bereich.SelectedIndex = 0
+            End If
 
         Catch ex As Exception
             MsgBox(ex.Message & " / " & ex.StackTrace)
+        Finally
+            FileClose(2, 3, 4)
         End Try
 
     End Sub
@@ -240,6 +247,9 @@ Partial Public Class Form_Allgemeines_Baustoff
             Dim Variable_Index As Integer
 
             For DB_MaterialgruppenIndex = 0 To DB_MaterialgruppenAnzahl - 1
+                If Not DB_MaterialgruppenGeladen(DB_MaterialgruppenIndex) Then
+                    Continue For
+                End If
                 If System.IO.File.Exists(VB_Version.DatenPfadVorlagen & "\Material\" & DB_MaterialgruppenDatei(DB_MaterialgruppenIndex)) Then
                     ' The existing file is deleted first and then rewritten from memory, so each
                     ' group file holds exactly what VB_BT contains now.
