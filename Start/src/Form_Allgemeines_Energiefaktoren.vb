@@ -72,6 +72,12 @@ Public Class Form_Allgemeines_Energiefaktoren
                 Text_PE_Faktor_Heizwert.Text = .Heizwert
                 Label_PE_Faktor_Heizwert_Einheit.Text = "[kWh/" & .Einheit & "]"
                 Check_PE_Faktor_eigene_Werte.Checked = .PE_Faktor_eigener_Wert
+                If .Veraenderbar Then
+                    Check_PE_Faktor_eigene_Werte.Enabled = True
+                Else
+                    Check_PE_Faktor_eigene_Werte.Enabled = False
+                    Check_PE_Faktor_eigene_Werte.Checked = False
+                End If
             End With
 
         Catch ex As Exception
