@@ -190,7 +190,7 @@ Public Class Form_Allgemeines_Firmendaten
     End Sub
 
 
-    Private Sub Text_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label_F_Name_1.Enter, Label_F_Name_2.Enter, Label_F_Strasse.Enter, Label_F_PLZ.Enter, Label_F_Ort.Enter, Label_F_Telefon.Enter, Label_F_Fax.Enter, Label_F_EMail.Enter
+    Private Sub Text_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Text_Name_1.Enter, Text_Name_2.Enter, Text_Strasse.Enter, Text_PLZ.Enter, Text_Ort.Enter, Text_Telefon.Enter, Text_Fax.Enter, Text_EMail.Enter
         Text_Markieren(sender)
     End Sub
 
