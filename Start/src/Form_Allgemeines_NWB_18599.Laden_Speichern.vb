@@ -212,6 +212,12 @@ Partial Public Class Form_Allgemeines_NWB_18599
                 Exit Sub
             End If
 
+            ' The numeric texts are converted before anything is stored.
+            Dim Strom_Werte() As Single = {CSng(Text_Strom_P5_Januar.Text), CSng(Text_Strom_P5_Februar.Text), CSng(Text_Strom_P5_Maerz.Text), CSng(Text_Strom_P5_April.Text), CSng(Text_Strom_P5_Mai.Text), CSng(Text_Strom_P5_Juni.Text), CSng(Text_Strom_P5_Juli.Text), CSng(Text_Strom_P5_August.Text), CSng(Text_Strom_P5_September.Text), CSng(Text_Strom_P5_Oktober.Text), CSng(Text_Strom_P5_November.Text), CSng(Text_Strom_P5_Dezember.Text)}
+            Dim Waermebrueckenfaktor_Wert As Single = CSng(Text_Waermebrueckenfaktor.Text)
+            ' CSng follows the current culture when it parses this text.
+            Dim Nettogrundflaeche As Single = CSng(Text_Nettogrundflaeche.Text)
+
             ' Nothing is stored until all the checks above have passed.
             VB_Allgemein.Nichtwohnbau_Allgemein.Energiegesetzgebung = Microsoft.VisualBasic.Compatibility.VB6.GetItemData(Auswahl_Energieeinsparverordnung, Auswahl_Energieeinsparverordnung.SelectedIndex)
 
@@ -234,7 +240,7 @@ Partial Public Class Form_Allgemeines_NWB_18599
 
                 .Waermebrueckenfaktor = Microsoft.VisualBasic.Compatibility.VB6.GetItemData(Combo_Waermebrueckenfaktor, Combo_Waermebrueckenfaktor.SelectedIndex)
 
-                .Waermebrueckenfaktor_Wert = CSng(Text_Waermebrueckenfaktor.Text)
+                .Waermebrueckenfaktor_Wert = Waermebrueckenfaktor_Wert
 
 
                 .Randbedingung_Berechnungsart = Microsoft.VisualBasic.Compatibility.VB6.GetItemData(Combo_Berechnungsart_NWB, Combo_Berechnungsart_NWB.SelectedIndex)
@@ -252,8 +258,7 @@ Partial Public Class Form_Allgemeines_NWB_18599
                 Else
                     .Randbedingung_Gebaeudetyp_Wert = Combo_Gebaeudetyp_NWB.Text
                 End If
-                ' CSng follows the current culture when it parses this text.
-                .Nettogrundflaeche_NWB = CSng(Text_Nettogrundflaeche.Text)
+                .Nettogrundflaeche_NWB = Nettogrundflaeche
             End With
 
             With VB_Allgemein.Photovoltaikanlage
@@ -261,18 +266,18 @@ Partial Public Class Form_Allgemeines_NWB_18599
             End With
 
             With VB_Allgemein
-                .Strom_PV_Manuell.Januar = CSng(Text_Strom_P5_Januar.Text)
-                .Strom_PV_Manuell.Februar = CSng(Text_Strom_P5_Februar.Text)
-                .Strom_PV_Manuell.Maerz = CSng(Text_Strom_P5_Maerz.Text)
-                .Strom_PV_Manuell.April = CSng(Text_Strom_P5_April.Text)
-                .Strom_PV_Manuell.Mai = CSng(Text_Strom_P5_Mai.Text)
-                .Strom_PV_Manuell.Juni = CSng(Text_Strom_P5_Juni.Text)
-                .Strom_PV_Manuell.Juli = CSng(Text_Strom_P5_Juli.Text)
-                .Strom_PV_Manuell.August = CSng(Text_Strom_P5_August.Text)
-                .Strom_PV_Manuell.September = CSng(Text_Strom_P5_September.Text)
-                .Strom_PV_Manuell.Oktober = CSng(Text_Strom_P5_Oktober.Text)
-                .Strom_PV_Manuell.November = CSng(Text_Strom_P5_November.Text)
-                .Strom_PV_Manuell.Dezember = CSng(Text_Strom_P5_Dezember.Text)
+                .Strom_PV_Manuell.Januar = Strom_Werte(0)
+                .Strom_PV_Manuell.Februar = Strom_Werte(1)
+                .Strom_PV_Manuell.Maerz = Strom_Werte(2)
+                .Strom_PV_Manuell.April = Strom_Werte(3)
+                .Strom_PV_Manuell.Mai = Strom_Werte(4)
+                .Strom_PV_Manuell.Juni = Strom_Werte(5)
+                .Strom_PV_Manuell.Juli = Strom_Werte(6)
+                .Strom_PV_Manuell.August = Strom_Werte(7)
+                .Strom_PV_Manuell.September = Strom_Werte(8)
+                .Strom_PV_Manuell.Oktober = Strom_Werte(9)
+                .Strom_PV_Manuell.November = Strom_Werte(10)
+                .Strom_PV_Manuell.Dezember = Strom_Werte(11)
             End With
 
             ' The menu is reloaded before the recalculation, and only when master form number 1 is
@@ -306,9 +311,10 @@ Partial Public Class Form_Allgemeines_NWB_18599
 
         Catch ex As Exception
             MsgBox(ex.Message & "-" & ex.StackTrace)
+            Exit Sub
         End Try
-        ' Close runs after the Try block, so the form also closes after an exception. Any values
-        ' assigned before the failure stay stored and no recalculation follows.
+        ' Close runs only when the Try block completes; after an exception the form stays open.
+        ' Any values assigned before the failure stay stored and no recalculation follows.
         Me.Close()
     End Sub
 
