@@ -313,14 +313,17 @@ Partial Public Class Form_Allgemeines_NWB_18599
                 ' (2020, 2023 or 2024) differs between the regulation codes.
                 Dim haupt As New Form_Anlage_PV_Detail(1, 2020)
                 haupt.ShowDialog()
+                haupt.Dispose()
 
             Case 10
                 Dim haupt As New Form_Anlage_PV_Detail(1, 2023)
                 haupt.ShowDialog()
+                haupt.Dispose()
 
             Case 12, 14
                 Dim haupt As New Form_Anlage_PV_Detail(1, 2024)
                 haupt.ShowDialog()
+                haupt.Dispose()
 
         End Select
 
