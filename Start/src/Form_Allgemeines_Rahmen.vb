@@ -190,6 +190,7 @@ Public Class Form_Allgemeines_Rahmen
 
 
     Private Sub Button_Standard_Click(sender As Object, e As EventArgs) Handles Button_Standard.Click
+        Call Werte_Speichern()
         Rahmen_XML_Speichern()
     End Sub
 
