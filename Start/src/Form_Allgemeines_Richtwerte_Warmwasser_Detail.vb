@@ -158,9 +158,9 @@ Public Class Form_Allgemeines_Richtwerte_Warmwasser_Detail
         UltraTabPageControl1.Text = MySprache(My.Settings.Beschriftung_Allgemeines)
         Frame_Allgemein.Text = MySprache(My.Settings.Beschriftung_Allgemeines)
         CheckAktiv.Text = MySprache(My.Settings.Beschriftung_Aktiv)
-        ' This replaces the usage unit text set in the Select above for every version, so the
-        ' shown unit is always kWh per localized unit.
-        Einheit_Nutzungsbezogen.Text = "[kWh/" & MySprache(My.Settings.Beschriftung_Einheit) & "]"
+        ' This replaces the usage unit text set in the Select above for every version except 14,
+        ' so the shown unit there is kWh per localized unit.
+        If VB_Allgemein.Nichtwohnbau_Allgemein.Energiegesetzgebung <> 14 Then Einheit_Nutzungsbezogen.Text = "[kWh/" & MySprache(My.Settings.Beschriftung_Einheit) & "]"
         Button_Abbrechen.Text = MySprache(My.Settings.Beschriftung_Abbrechen)
         Button_OK.Text = MySprache(My.Settings.Beschriftung_Speichern)
 
@@ -268,8 +268,8 @@ Public Class Form_Allgemeines_Richtwerte_Warmwasser_Detail
                 Exit Sub
             End If
 
-            ' Any exception while writing the record is discarded by the empty Catch, and the
-            ' dialog still closes. Fields assigned before the exception keep their new values.
+            ' Any exception while writing the record is shown by the Catch, and the dialog stays
+            ' open. Fields assigned before the exception keep their new values.
             Visible = False
 
             Select Case VB_Allgemein.Nichtwohnbau_Allgemein.Energiegesetzgebung
@@ -312,7 +312,9 @@ Public Class Form_Allgemeines_Richtwerte_Warmwasser_Detail
             End Select
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            Visible = True
+            Exit Sub
         End Try
 
         ' Close() raises OnClosing, which calls formschliessen again, so it runs twice on this
