@@ -60,6 +60,7 @@ Public Class Form_Allgemeines_Richtwerte_Warmwasser_Uebersicht
                 ' empty. Code 14 fills both columns. Any other code leaves the cells unchanged.
                 Case 5, 6, 8, 10, 12
                     FlexGrid.TextMatrix(x, 2) = VB_Richtwerte_WW_2018(x).Bezeichnung
+                    FlexGrid.TextMatrix(x, 3) = ""
                 Case 14
                     FlexGrid.TextMatrix(x, 2) = VB_Richtwerte_WW_2023(x).Bezeichnung
                     FlexGrid.TextMatrix(x, 3) = VB_Richtwerte_WW_2023(x).Anwendung
