@@ -8,8 +8,8 @@ Partial Public Class Form_Allgemeines_WB_18599
     ''' <summary>
     ''' Writes every choice back into the building data, adjusts reference factors if the regulation
     ''' changed, recalculates and closes. Any exception is shown in a message box and the dialog
-    ''' still closes, so fields assigned before the failure keep their new values and later ones
-    ''' keep their old values.
+    ''' stays open so the input can be corrected; fields assigned before the failure keep their
+    ''' new values and later ones keep their old values until OK succeeds.
     ''' </summary>
     Private Sub Button_OK_Click(sender As System.Object, e As System.EventArgs) Handles Button_OK.Click
 
@@ -152,8 +152,9 @@ Partial Public Class Form_Allgemeines_WB_18599
             Call Alles_Berechnen()
 
         Catch ex As Exception
-            ' The stack trace is appended to the message. Execution continues to Close.
+            ' The stack trace is appended to the message. The dialog stays open.
             MsgBox(ex.Message & "-" & ex.StackTrace)
+            Exit Sub
         End Try
 
         Close()
