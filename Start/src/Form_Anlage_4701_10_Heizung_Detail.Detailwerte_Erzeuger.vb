@@ -122,7 +122,7 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
 
             Case Is = WertJa
                 Text_Detailwert_Erzeuger_Ruecklauftemperatur_1.Enabled = True
-                Text_Detailwert_Erzeuger_Ruecklauftemperatur_1.Visible = False
+                Text_Detailwert_Erzeuger_Ruecklauftemperatur_1.Visible = True
 
         End Select
 
