@@ -11,7 +11,7 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
     ''' <summary>
     ''' Copies every control into Heizung(0). A failed conversion jumps to the catch, so fields
     ''' after the failing one keep their earlier values while those before it are already
-    ''' overwritten. The form closes either way.
+    ''' overwritten. The form closes only when every conversion succeeds.
     ''' </summary>
     Private Sub Button_OK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button_OK.Click
         Try
@@ -154,9 +154,10 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
             End With
 
         Catch ex As Exception
-            ' Shows the error and falls through to the closing steps below, so a bad entry does
-            ' not keep the window open.
+            ' Shows the error and keeps the window open, so a bad entry can be corrected.
             MsgBox(ex.Message & "/" & ex.StackTrace)
+            Me.Visible = True
+            Exit Sub
         End Try
 
         ' Setting this before Close makes OnClosing skip the confirmation prompt and its own
@@ -208,6 +209,7 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
         ' Opened modally, so this form stays blocked until that dialog is closed.
         Dim neu As New Form_Anlage_4701_10_VDI_3805(1)
         neu.ShowDialog()
+        neu.Dispose()
 
     End Sub
 
