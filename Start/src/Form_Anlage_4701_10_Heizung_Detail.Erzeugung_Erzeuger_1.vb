@@ -39,9 +39,11 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
                             Check_Detailwert_Erzeuger_Teillastwirkungsgrad_1.Enabled = True
                             Check_Detailwert_Erzeuger_Bereitschaftswaermeverlust_1.Enabled = True
                             ' Boilers use only rated output, part-load efficiency and standby
-                            ' loss. The two frame-1_2 checks stay disabled.
+                            ' loss. The two frame-1_2 checks stay disabled and unchecked.
                             Check_Detailwert_Erzeuger_Jahresarbeitszahl_1.Enabled = False
                             Check_Detailwert_Erzeuger_WP_Leistungsaufnahme_1.Enabled = False
+                            Check_Detailwert_Erzeuger_Jahresarbeitszahl_1.Checked = False
+                            Check_Detailwert_Erzeuger_WP_Leistungsaufnahme_1.Checked = False
 
                             '----- Kombikessel -----
                             'Anzeigen der Detailwerte 1
