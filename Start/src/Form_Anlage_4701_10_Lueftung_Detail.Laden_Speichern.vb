@@ -201,10 +201,12 @@ Partial Public Class Form_Anlage_4701_10_Lueftung_Detail
                 .q_L_g_Hersteller_Energietraeger_HR = VB6.GetItemData(Auswahl_Lueftung_Herstellerwerte_HR_Energietraeger, Auswahl_Lueftung_Herstellerwerte_HR_Energietraeger.SelectedIndex)
             End With
         Catch ex As Exception
-            ' After the message, execution carries on to the close steps below. Fields assigned
-            ' before the failing line keep their new values in Lueftung(0), and later ones keep
-            ' their old values.
+            ' After the message, the window is shown again and stays open for correction. Fields
+            ' assigned before the failing line keep their new values in Lueftung(0), and later
+            ' ones keep their old values until OK succeeds.
             MsgBox(ex.Message & "/" & ex.StackTrace)
+            Me.Visible = True
+            Exit Sub
         End Try
         ' Set before Close so OnClosing does not ask whether to leave without saving.
         Sofortbeenden = 1
