@@ -30,8 +30,8 @@ Partial Public Class Form_Anlage_4701_10_Lueftung_Detail
         'Belegen der Variablen
         Berechnungsverfahren = Microsoft.VisualBasic.Compatibility.VB6.Support.GetItemData(Auswahl_Lueftung_Berechnungsverfahren, Auswahl_Lueftung_Berechnungsverfahren.SelectedIndex)
         ' The four flags are read once, before any Checked property is written below. Every later
-        ' test uses these copies. A box this method unticks still counts as ticked for the rest of
-        ' this call.
+        ' test uses these copies. Except where noted, a box this method unticks still counts as
+        ' ticked for the rest of this call.
         Check_AB = Check_Lueftung_Abluftanlage.Checked
         Check_WRG = Check_Lueftung_WRG.Checked
         Check_WP = Check_Lueftung_WP.Checked
@@ -116,11 +116,12 @@ Partial Public Class Form_Anlage_4701_10_Lueftung_Detail
                         Label_Lueftung_HR.Enabled = False
                         Check_Lueftung_WP.Enabled = False
                         Check_Lueftung_HR.Enabled = False
-                        ' Unticking here changes only the boxes. Check_WP and Check_HR keep the
-                        ' values read at the start, so the blocks below still see them as ticked
-                        ' in this call.
+                        ' Unticking here also clears Check_WP and Check_HR, so the blocks below
+                        ' see them as unticked in this call.
                         Check_Lueftung_WP.Checked = False
                         Check_Lueftung_HR.Checked = False
+                        Check_WP = False
+                        Check_HR = False
 
                 End Select
                 '--------------------------------------------------------------------------------------------
@@ -291,8 +292,8 @@ Partial Public Class Form_Anlage_4701_10_Lueftung_Detail
 
         Select Case Berechnungsverfahren
             ' Runs after the first Select Case. That order lets it show the Detailwerte tab again
-            ' after the shared setup hid it. The tab appears only when at least one component flag
-            ' from the start of the call is set.
+            ' after the shared setup hid it. The tab appears only when at least one component flag is
+            ' still set.
             Case 1 'Bilanzbereich
 
                 '--------------------------------------------------------------------------------------------
@@ -452,6 +453,7 @@ Partial Public Class Form_Anlage_4701_10_Lueftung_Detail
 
         ' Modal call. This form stays blocked until the product data dialog closes.
         obj_Anlage_4701_10_VDI3805.ShowDialog()
+        obj_Anlage_4701_10_VDI3805.Dispose()
 
     End Sub
 
