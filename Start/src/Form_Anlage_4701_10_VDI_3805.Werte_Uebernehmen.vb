@@ -20,6 +20,7 @@ Partial Public Class Form_Anlage_4701_10_VDI_3805
 
         ' VB_Quelle picks the target form: 1 for heating, 2 for hot water, 3 for ventilation. Any
         ' other value copies nothing and only closes the dialog.
+        Try
         Select Case VB_Quelle
 
             Case 1
@@ -623,10 +624,9 @@ Partial Public Class Form_Anlage_4701_10_VDI_3805
         End Select
 
 
-        Try
-
         Catch ex As Exception
             MsgBox(ex.Message & "/" & ex.StackTrace)
+            Exit Sub
         End Try
 
 
