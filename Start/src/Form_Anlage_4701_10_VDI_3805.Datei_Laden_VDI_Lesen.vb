@@ -124,6 +124,7 @@ Partial Public Class Form_Anlage_4701_10_VDI_3805
         ' No external DTD or entity is fetched while reading the file.
         Reader.XmlResolver = Nothing
 
+        Try
         With Reader
             While .Read
                 Select Case .NodeType
@@ -147,6 +148,9 @@ Partial Public Class Form_Anlage_4701_10_VDI_3805
             End While
             .Close()
         End With
+        Finally
+            Reader.Close()
+        End Try
         ' The tree is built only after the whole file is read, because it walks all records.
         Eintrag_Auswerten()
     End Sub
@@ -297,8 +301,8 @@ Partial Public Class Form_Anlage_4701_10_VDI_3805
 
             End With
         Next i
-        ' Requires at least one type 10 record, otherwise there is no root to expand.
-        TreeNodes_Level(0).Expand()
+        ' Without a type 10 record there is no root to expand.
+        If TreeNodes_Level(0) IsNot Nothing Then TreeNodes_Level(0).Expand()
         System.Windows.Forms.Cursor.Current = Cursors.Default
         Group_Auswahl.Visible = False
         ' Ende der Schleife alles durchlaufen
@@ -307,7 +311,7 @@ Partial Public Class Form_Anlage_4701_10_VDI_3805
     Private Sub TreeView_Detail_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TreeView_Detail.KeyUp, TreeView_Detail.KeyDown
 
         ' Both KeyDown and KeyUp are handled, so one key press passes the selection twice.
-        Call TreeViewAuswahl(CInt(TreeView_Detail.SelectedNode.Tag))
+        If TreeView_Detail.SelectedNode IsNot Nothing Then Call TreeViewAuswahl(CInt(TreeView_Detail.SelectedNode.Tag))
 
     End Sub
 
