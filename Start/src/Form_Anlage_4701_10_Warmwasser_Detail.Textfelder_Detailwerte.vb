@@ -98,8 +98,9 @@ Partial Public Class Form_Anlage_4701_10_Warmwasser_Detail
         ' The constructor argument is passed through unchanged and not interpreted here.
         ' ShowDialog is modal, so this dialog is blocked until the picker closes. Nothing is read
         ' back from the picker in this method.
-        Dim Form_VDI As New Form_Anlage_4701_10_VDI_3805(2)
-        Form_VDI.ShowDialog()
+        Using Form_VDI As New Form_Anlage_4701_10_VDI_3805(2)
+            Form_VDI.ShowDialog()
+        End Using
     End Sub
 #End Region
 
