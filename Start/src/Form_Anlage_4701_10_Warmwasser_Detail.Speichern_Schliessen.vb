@@ -5,8 +5,8 @@ Partial Class Form_Anlage_4701_10_Warmwasser_Detail
 
     Private Sub Button_OK_Click(sender As System.Object, e As System.EventArgs) Handles Button_OK.Click
         ' Any failed conversion below stops the copy at that field. Fields already written keep
-        ' their new values, later ones keep their old values, and the dialog still closes, because
-        ' the closing steps come after End Try.
+        ' their new values, later ones keep their old values, and the dialog is shown again and
+        ' stays open, so the input can be corrected.
         Try
             ' The dialog is hidden before the fields are written, so an error message from the
             ' Catch block appears with the dialog already gone.
@@ -160,6 +160,8 @@ Partial Class Form_Anlage_4701_10_Warmwasser_Detail
             ' Text and stack trace are joined with "/" in one box. No field is validated
             ' beforehand, so this is the only feedback for bad input.
             MsgBox(ex.Message & "/" & ex.StackTrace)
+            Visible = True
+            Exit Sub
         End Try
 
         ' Must be set before Close. OnClosing skips the confirmation prompt when it is nonzero, so
