@@ -6,6 +6,7 @@ Partial Public Class Form_Anlage_4701_10_Warmwasser_Detail
     Private Sub Button_Herstellerdaten_Speicher_Uebernehmen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Speicher_Herstellerdaten_Uebernehmen.Click
         Dim Feldinhalt As Single
         Dim Hersteller_Angabe As String = ""
+        If TreeView_Speicher_Herstellerdatenbank_Detail.SelectedNode Is Nothing Then Exit Sub
         ' The selected node's Tag must hold a numeric catalogue id, because it is converted
         ' implicitly to Single here.
         Dim Hersteller_Kennung As Single = TreeView_Speicher_Herstellerdatenbank_Detail.SelectedNode.Tag
