@@ -312,7 +312,7 @@ Public Class Form_Anlage_Beleuchtung_Detail
             End If
 
 
-            ' The form is hidden before the record is written and stays hidden until Close.
+            ' The form is hidden before the record is written; it is shown again if writing fails.
             Me.Visible = False
 
             With VB_Beleuchtung(VB_Nummer_Anlage)
@@ -345,6 +345,9 @@ Public Class Form_Anlage_Beleuchtung_Detail
             End With
 
         Catch ex As Exception
+            MsgBox(ex.Message)
+            Me.Visible = True
+            Exit Sub
         End Try
 
         ' Setting the flag before Close makes OnClosing skip the confirmation prompt. OnClosing
