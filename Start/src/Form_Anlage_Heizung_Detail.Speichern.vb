@@ -10,14 +10,15 @@ Partial Public Class Form_Anlage_Heizung_Detail
 
     ''' <summary>
     ''' Copies every control on the dialog into the heating record VB_Heizung(VB_Nummer_Anlage). Two
-    ''' checks run first and return with the dialog still open. Once they pass, the form is hidden,
-    ''' all values are written and, in development mode, logged. The dialog then closes whether or
-    ''' not writing succeeded.
+    ''' checks run first and return with the dialog still open. Once they pass, all values are
+    ''' written and, in development mode, logged, and the form is hidden. If writing fails, the
+    ''' record is restored and the dialog stays open.
     ''' </summary>
     Private Sub Button_OK_Click(sender As Object, e As EventArgs) Handles Button_OK.Click
         ' Stays 0 when VB_Version.Typ is neither 6 nor 7. In that case none of the Gesetzgebung
         ' branches below match, and every field they guard keeps its earlier value.
         Dim Gesetzgebung As Integer
+        Dim Heizung_vorher As Object
 
         Try
 
@@ -49,8 +50,8 @@ Partial Public Class Form_Anlage_Heizung_Detail
                 Case 125 To 149
                     ' The limit is strict: 55 passes, 55.5 is rejected. CDbl uses the current
                     ' culture, so with a German culture "55,5" parses as 55.5. Empty or
-                    ' non-numeric text throws and goes to the Catch below, which then closes the
-                    ' dialog.
+                    ' non-numeric text throws and goes to the Catch below, which keeps the
+                    ' dialog open.
                     If CDbl(Text_Vorlauftemperatur.Text) > 55 Then
                         MsgBox(MySprache(My.Settings.Meldung_Temperatur_zu_hoch))
                         Auswahl_Auslegungstemperaturen.Select()
@@ -58,10 +59,9 @@ Partial Public Class Form_Anlage_Heizung_Detail
                     End If
             End Select
 
-            ' Hidden only after both checks pass, so the early exits above leave the dialog on
-            ' screen for correction. From here on, a failing conversion shows its message while
-            ' the form is already hidden.
-            Me.Visible = False
+            ' The record is saved before writing so that a failing conversion below can restore
+            ' it.
+            Heizung_vorher = VB_Heizung(VB_Nummer_Anlage)
 
             ' All writes below go to this one element, so VB_Nummer_Anlage must be a valid index
             ' into VB_Heizung when OK is pressed.
@@ -454,18 +454,22 @@ Partial Public Class Form_Anlage_Heizung_Detail
 
             End With
 
+            ' Hidden only after all values are written, so a failure leaves the dialog on screen
+            ' for correction.
+            Me.Visible = False
 
         Catch ex As Exception
             ' Any conversion or lookup error in the block lands here and is shown as message plus
-            ' stack trace. Execution then carries on to the closing steps below, so the dialog
-            ' closes even when writing stopped partway. Fields assigned before the failing line
-            ' keep their new values, and later ones keep their old ones.
+            ' stack trace. The record is restored to its state before writing and the dialog stays
+            ' open for correction.
             MsgBox(ex.Message + ex.StackTrace)
+            If Heizung_vorher IsNot Nothing Then VB_Heizung(VB_Nummer_Anlage) = Heizung_vorher
+            Exit Sub
         End Try
 
 
-        ' Reached both on success and after a caught exception, but not after the two validation
-        ' exits above. Keep this flag set before formschliessen runs.
+        ' Reached only on success, not after the two validation exits or a caught exception
+        ' above. Keep this flag set before formschliessen runs.
         Sofortbeenden = 1
         formschliessen(Me.Name)
         Me.Close()
