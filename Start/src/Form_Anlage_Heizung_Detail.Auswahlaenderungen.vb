@@ -192,10 +192,11 @@ Partial Public Class Form_Anlage_Heizung_Detail
         Auswahl_Erzeuger_Zone.Enabled = False
 
         ' The presence check boxes are unlocked again here because some generator types below
-        ' uncheck and lock them.
+        ' uncheck and lock them. The solar box only where the constructor unlocked its label.
         Check_Uebergabe_vorhanden.Enabled = True
         Check_Verteilung_vorhanden.Enabled = True
         Check_Speicher_vorhanden.Enabled = True
+        Check_Solaranlage_vorhanden.Enabled = Label_Solaranlage_vorhanden.Enabled
 
         ' Both extra tabs start hidden. Only the district heating and heat pump ranges show one of
         ' them again.
