@@ -220,17 +220,16 @@ Partial Public Class Form_Anlage_Klima_Detail
     ''' accepted.
     ''' </summary>
     Private Sub Button_OK_Click(sender As Object, e As System.EventArgs) Handles Button_OK.Click
-        ' Any exception while copying values is caught and ignored, and the dialog still closes.
-        ' Fields assigned before the failure keep their new values and the rest keep their old
-        ' ones.
+        ' Any exception while copying values restores the old record, shows the error and keeps
+        ' the dialog open.
+        Dim VA_Alt = VB_Klima(VB_Nummer_Anlage)
         Try
             If Text_Bezeichnung.Text = "" Then
                 MsgBox(MySprache(My.Settings.Meldung_Bezeichnung_fehlt))
                 Text_Bezeichnung.Select()
                 Exit Sub
             Else
-                ' Hiding comes before copying, so an error while saving does not leave a
-                ' half-updated dialog on screen before it closes.
+                ' Hiding comes before copying; the dialog is shown again if saving fails.
                 Me.Visible = False
                 With VB_Klima(VB_Nummer_Anlage)
                     .Bezeichnung = Text_Bezeichnung.Text
@@ -286,7 +285,10 @@ Partial Public Class Form_Anlage_Klima_Detail
                 End With
             End If
         Catch ex As Exception
-
+            VB_Klima(VB_Nummer_Anlage) = VA_Alt
+            Me.Visible = True
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
 
         ' Setting this to 1 before Close makes OnClosing skip the confirmation question. Nothing
