@@ -13,7 +13,7 @@ Partial Public Class Form_Anlage_Klima_WB_Detail
             End If
 
             ' The dialog is hidden before the record is written. The closing steps further down
-            ' still run after the Try block.
+            ' run after the Try block once every assignment has succeeded.
             Me.Visible = False
 
 
@@ -133,9 +133,11 @@ Partial Public Class Form_Anlage_Klima_WB_Detail
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message & "/" & ex.StackTrace)
+            Me.Visible = True
+            Exit Sub
         End Try
-        ' This runs after the Try block, so the dialog also closes when an assignment throws.
+        ' This runs after the Try block only when no assignment threw, so the dialog stays open on errors.
         ' Setting the flag to 1 before Close makes OnClosing skip the unsaved-changes question.
         Sofortbeenden = 1
         Modul_Form_geoeffnet.formschliessen(Me.Name)
