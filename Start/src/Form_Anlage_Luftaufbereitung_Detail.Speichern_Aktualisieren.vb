@@ -88,7 +88,9 @@ Partial Public Class Form_Anlage_Luftaufbereitung_Detail
             End With
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            Me.Visible = True
+            Exit Sub
         End Try
 
         Sofortbeenden = 1
