@@ -5,6 +5,8 @@ Imports DLL_Structure.Class_Structure
 
 Public Class Form_Anlage_NWB_Beleuchtung_Uebersicht
     Dim Laden_Fertig As Single
+    Dim FontNormal As Font = New Font("Arial", 8)
+    Dim FontGross As Font = New Font("Arial", 9)
 
     ''' <summary>
     ''' The order of the calls matters. Tabellen_Vorbereiten sets the row count and headers that
@@ -153,7 +155,7 @@ Public Class Form_Anlage_NWB_Beleuchtung_Uebersicht
         MenuRunterschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Plus)
         MenuHochschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Minus)
         MenuSpeichern.Text = MySprache(My.Settings.Beschriftung_Speichern)
-        CMenu.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
+        CMenuBearbeiten.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
         CMenuLoeschen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Loeschen)
         CMenuHochschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Minus)
         CMenuRunterschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Plus)
@@ -195,6 +197,7 @@ Public Class Form_Anlage_NWB_Beleuchtung_Uebersicht
     ''' text of the current row as its system number.
     ''' </summary>
     Private Sub Bearbeiten_Oeffnen(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlexGrid.DoubleClick, MenuBearbeiten.Click, CMenuBearbeiten.Click
+        If FlexGrid.Row <= 0 Then Exit Sub
         'Neues Objekt erzeugen
         Dim Detailformular As Form_Anlage_Beleuchtung_Detail = New Form_Anlage_Beleuchtung_Detail(FlexGrid.TextMatrix(FlexGrid.Row, 1)) 'Detailformular aufrufen
         'Namen definieren
@@ -410,10 +413,9 @@ Public Class Form_Anlage_NWB_Beleuchtung_Uebersicht
     ''' </summary>
     Private Sub ListView_Aktualisieren()
         Dim i As Single
+        Dim Offen As ListView = Nothing
 
         Try
-            Dim FontNormal As Font = New Font("Arial", 8)
-            Dim FontGross As Font = New Font("Arial", 9)
             With ListView
                 ' Widths up to 1000 use 8 pt and wider windows 9 pt. This overrides the 6.75 pt
                 ' set in the designer.
@@ -444,6 +446,7 @@ Public Class Form_Anlage_NWB_Beleuchtung_Uebersicht
 
                 'Projekt-Beleuchtung - Energiedaten
                 ListView.BeginUpdate()
+                Offen = ListView
                 ' Removes the items only; the groups from ListView_Abmessung stay.
                 For Each item As ListViewItem In ListView.Items.Cast(Of ListViewItem)().ToArray()
                     item.Remove()
@@ -524,6 +527,7 @@ Public Class Form_Anlage_NWB_Beleuchtung_Uebersicht
 
                 'Referenz-Beleuchtung - Energiedaten
                 ListView_Ref.BeginUpdate()
+                Offen = ListView_Ref
                 For Each item As ListViewItem In ListView_Ref.Items.Cast(Of ListViewItem)().ToArray()
                     item.Remove()
                 Next
@@ -587,6 +591,7 @@ Public Class Form_Anlage_NWB_Beleuchtung_Uebersicht
                     End With
                 Next
                 ListView_Ref.EndUpdate()
+                Offen = Nothing
             End If
 
             ' In single-zone mode the totals come from the single-zone building, not from
@@ -596,6 +601,7 @@ Public Class Form_Anlage_NWB_Beleuchtung_Uebersicht
 
                 'Projekt-Beleuchtung - Energiedaten
                 ListView.BeginUpdate()
+                Offen = ListView
                 For Each item As ListViewItem In ListView.Items.Cast(Of ListViewItem)().ToArray()
                     item.Remove()
                 Next
@@ -660,6 +666,7 @@ Public Class Form_Anlage_NWB_Beleuchtung_Uebersicht
 
                 'Referenz-Beleuchtung - Energiedaten
                 ListView_Ref.BeginUpdate()
+                Offen = ListView_Ref
                 For Each item As ListViewItem In ListView_Ref.Items.Cast(Of ListViewItem)().ToArray()
                     item.Remove()
                 Next
@@ -720,10 +727,12 @@ Public Class Form_Anlage_NWB_Beleuchtung_Uebersicht
 
                 End With
                 ListView_Ref.EndUpdate()
+                Offen = Nothing
             End If
 
 
         Catch ex As Exception
+            If Offen IsNot Nothing Then Offen.EndUpdate()
 
         End Try
     End Sub
