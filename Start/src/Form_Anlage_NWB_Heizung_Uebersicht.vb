@@ -139,7 +139,7 @@ Public Class Form_Anlage_NWB_Heizung_Uebersicht
         MenuRunterschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Plus)
         MenuHochschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Minus)
         MenuSpeichern.Text = MySprache(My.Settings.Beschriftung_Speichern)
-        CMenu.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
+        CMenuBearbeiten.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
         CMenuLoeschen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Loeschen)
         CMenuHochschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Minus)
         CMenuRunterschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Plus)
@@ -220,6 +220,7 @@ Public Class Form_Anlage_NWB_Heizung_Uebersicht
 
         ' Deletes the system whose number is in column 1 of the selected row, then redraws the
         ' grid.
+        If FlexGrid.Row <= 0 Then Exit Sub
         Dim VB_Nummer As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
         Call Loeschen_Heizung(VB_Nummer)
         Call Tabelle_Aktualisieren()
@@ -694,6 +695,7 @@ Public Class Form_Anlage_NWB_Heizung_Uebersicht
     ''' silently, as in the sibling overviews.
     ''' </summary>
     Private Sub ListView_Aktualisieren()
+        Dim Offen As ListView = Nothing
         Try
             Dim Schrift As Font = New System.Drawing.Font("Arial", If(VB_Version.MDI_Breite <= 1000, 8, 9))
             ListView.Font = Schrift
@@ -703,6 +705,7 @@ Public Class Form_Anlage_NWB_Heizung_Uebersicht
             If VB_Allgemein.Nichtwohnbau.Randbedingung_Berechnungsart <> 0 Then Exit Sub
 
             ListView.BeginUpdate()
+            Offen = ListView
             ListView.Items.Clear()
             With VB_Heizung(Nummer)
                 ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", "Q_h_f", "a", .Q_h_f_BW, Color.SteelBlue, 0))
@@ -741,6 +744,7 @@ Public Class Form_Anlage_NWB_Heizung_Uebersicht
             ListView.EndUpdate()
 
             ListView_Ref.BeginUpdate()
+            Offen = ListView_Ref
             ListView_Ref.Items.Clear()
             With VB_Heizung(Nummer)
                 ListView_Ref.Items.Add(ListViewItem_Ref(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", "Q_h_f", "a", .Q_h_f_BW_Referenzgebaeude, Color.SteelBlue, 0))
@@ -777,8 +781,10 @@ Public Class Form_Anlage_NWB_Heizung_Uebersicht
                 Next
             Next
             ListView_Ref.EndUpdate()
+            Offen = Nothing
 
         Catch ex As Exception
+            If Offen IsNot Nothing Then Offen.EndUpdate()
         End Try
     End Sub
 
