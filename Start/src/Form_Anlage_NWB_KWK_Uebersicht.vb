@@ -160,7 +160,7 @@ Public Class Form_Anlage_NWB_KWK_Uebersicht
         MenuLoeschen.Text = mySprache(My.Settings.Beschriftung_Tabelle_Schalter_Loeschen)
         MenuRunterschieben.Text = mySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Plus)
         MenuHochschieben.Text = mySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Minus)
-        CMenu.Text = mySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
+        CMenuBearbeiten.Text = mySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
         CMenuLoeschen.Text = mySprache(My.Settings.Beschriftung_Tabelle_Schalter_Loeschen)
         CMenuHochschieben.Text = mySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Minus)
         CMenuRunterschieben.Text = mySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Plus)
@@ -218,9 +218,11 @@ Public Class Form_Anlage_NWB_KWK_Uebersicht
     Private Sub Button_Loeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuLoeschen.Click, CMenuLoeschen.Click
 
         ' Aktuelle Bauteilnummer ermitteln (Ausgewählte Zeile in Tabelle ermitteln)
-        Dim Bauteil_Aktuell As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
-        ' Löschen Aufrufen
-        Loeschen_KWK(Bauteil_Aktuell)
+        If FlexGrid.Row > 0 Then
+            Dim Bauteil_Aktuell As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+            ' Löschen Aufrufen
+            Loeschen_KWK(Bauteil_Aktuell)
+        End If
 
         ' Tabelle aktualisieren
         Call Tabelle_Aktualisieren()
@@ -337,8 +339,8 @@ Public Class Form_Anlage_NWB_KWK_Uebersicht
     Private Sub ListView_Aktualisieren()
         'Hier wird eine ListView erzeugt, in der die Bemessungsergebnisse der Bauteile angezeigt werden
         Dim counter As Single
-        Dim Schriftart_Normal As New Font("Arial", 8)
-        Dim Schriftart_Gross As New Font("Arial", 9)
+        Static Schriftart_Normal As New Font("Arial", 8)
+        Static Schriftart_Gross As New Font("Arial", 9)
 
         With ListView
             ' A width of up to 1000 uses 8 pt, anything wider uses 9 pt. This replaces the 6.75 pt
