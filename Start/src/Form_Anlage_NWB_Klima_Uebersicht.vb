@@ -131,7 +131,7 @@ Public Class Form_Anlage_NWB_Klima_Uebersicht
         MenuRunterschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Plus)
         MenuHochschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Minus)
 
-        CMenu.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
+        CMenuBearbeiten.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
         CMenuLoeschen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Loeschen)
         CMenuHochschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Minus)
         CMenuRunterschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Plus)
@@ -164,6 +164,7 @@ Public Class Form_Anlage_NWB_Klima_Uebersicht
     ''' Shared by the context menu, the toolbar button and a double-click on the grid.
     ''' </summary>
     Private Sub Bearbeiten_Oeffnen(sender As Object, e As EventArgs) Handles CMenuBearbeiten.Click, MenuBearbeiten.Click, FlexGrid.DoubleClick
+        If FlexGrid.Row <= 0 Then Exit Sub
         Dim form As New Form_Anlage_Klima_Detail(CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1)))
         ' The window name, made from the caption and the system number, is the key for
         ' formularoffen and formularoeffnen. This allows only one detail window per system.
@@ -182,6 +183,7 @@ Public Class Form_Anlage_NWB_Klima_Uebersicht
     End Sub
 
     Private Sub Button_Loeschen_Click(sender As Object, e As EventArgs) Handles CMenuLoeschen.Click, MenuLoeschen.Click
+        If FlexGrid.Row <= 0 Then Exit Sub
         Dim Nummer As Single
         Nummer = FlexGrid.TextMatrix(FlexGrid.Row, 1)
 
@@ -370,10 +372,11 @@ Public Class Form_Anlage_NWB_Klima_Uebersicht
 
         ' Every exception in the refresh is swallowed. A failure leaves the lists as far as they
         ' got, without a message.
+        Dim Offen As ListView = Nothing
         Try
             Dim index As Single
-            Dim Font9 As Font = New System.Drawing.Font("Arial", 8)
-            Dim Font12 As Font = New System.Drawing.Font("Arial", 9)
+            Static Font9 As Font = New System.Drawing.Font("Arial", 8)
+            Static Font12 As Font = New System.Drawing.Font("Arial", 9)
 
             With ListView
 
@@ -416,6 +419,7 @@ Public Class Form_Anlage_NWB_Klima_Uebersicht
             If VB_Allgemein.Nichtwohnbau.Randbedingung_Berechnungsart = 0 Then
 
                 ListView.BeginUpdate()
+                Offen = ListView
 
                 ' Old rows are removed so each refresh shows only the selected system.
                 For Each lvItem As ListViewItem In ListView.Items.Cast(Of ListViewItem)().ToArray()
@@ -512,6 +516,7 @@ Public Class Form_Anlage_NWB_Klima_Uebersicht
                 ' Rebuilt in the same way as the project list, from the reference-building
                 ' results.
                 ListView_Ref.BeginUpdate()
+                Offen = ListView_Ref
 
                 For Each lvItem As ListViewItem In ListView_Ref.Items.Cast(Of ListViewItem)().ToArray()
                     lvItem.Remove()
@@ -598,10 +603,12 @@ Public Class Form_Anlage_NWB_Klima_Uebersicht
                 Next
 
                 ListView_Ref.EndUpdate()
+                Offen = Nothing
 
             End If
 
         Catch ex As Exception
+            If Offen IsNot Nothing Then Offen.EndUpdate()
 
         End Try
 
