@@ -164,7 +164,7 @@ Public Class Form_Anlage_NWB_Luftaufbereitung_Uebersicht
 
         MenuSpeichern.Text = MySprache(My.Settings.Beschriftung_Speichern)
 
-        CMenu.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
+        CMenuBearbeiten.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
         CMenuLoeschen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Loeschen)
         ' Hochschieben uses the minus label and Runterschieben the plus label, the same pairing as
         ' on the toolbar.
@@ -208,6 +208,7 @@ Public Class Form_Anlage_NWB_Luftaufbereitung_Uebersicht
         Dim ID As Single
         Dim _Form_Anlage_Luftaufbereitung_detail As Form_Anlage_Luftaufbereitung_Detail
 
+        If FlexGrid.Row < 1 Then Exit Sub
         ID = FlexGrid.TextMatrix(FlexGrid.Row, 1)
         _Form_Anlage_Luftaufbereitung_detail = New Form_Anlage_Luftaufbereitung_Detail(ID)
 
@@ -233,9 +234,11 @@ Public Class Form_Anlage_NWB_Luftaufbereitung_Uebersicht
 
         Dim ID As Single
 
-        ID = FlexGrid.TextMatrix(FlexGrid.Row, 1)
-        Loeschen_Luftaufbereitung(ID)
-        Tabelle_Aktualisieren()
+        If FlexGrid.Row > 0 Then
+            ID = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+            Loeschen_Luftaufbereitung(ID)
+            Tabelle_Aktualisieren()
+        End If
 
     End Sub
 
