@@ -130,7 +130,7 @@ Public Class Form_Anlage_WB_Heizung_Uebersicht
         MenuHochschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Minus)
         MenuSpeichern.Text = MySprache(My.Settings.Beschriftung_Speichern)
         ' CMenu Suchen
-        CMenu.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
+        CMenuBearbeiten.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
         CMenuLoeschen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Loeschen)
         CMenuHochschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Minus)
         CMenuRunterschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Plus)
@@ -184,9 +184,11 @@ Public Class Form_Anlage_WB_Heizung_Uebersicht
         Dim index As Single
         ' The index comes from column 1 of the current row and is passed straight to
         ' Loeschen_Heizung.
-        index = FlexGrid.TextMatrix(FlexGrid.Row, 1)
-        Loeschen_Heizung(index)
-        Tabelle_Aktualisieren()
+        If FlexGrid.Row > 0 Then
+            index = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+            Loeschen_Heizung(index)
+            Tabelle_Aktualisieren()
+        End If
     End Sub
 
     Private Sub Button_Hochschieben_Click(sender As Object, e As EventArgs) Handles MenuHochschieben.Click, CMenuHochschieben.Click
