@@ -151,7 +151,7 @@ Public Class Form_Anlage_WB_Klima_Uebersicht
         ' caption.
         MenuHochschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Minus)
 
-        CMenu.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
+        CMenuBearbeiten.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
         CMenuLoeschen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Loeschen)
         CMenuHochschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Minus)
         CMenuRunterschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Plus)
@@ -388,8 +388,8 @@ Public Class Form_Anlage_WB_Klima_Uebersicht
 
         Try
 
-            Dim Schriftart As New Drawing.Font("Arial", 8)
-            Dim Schriftart_gross As New Drawing.Font("Arial", 9)
+            Static Schriftart As New Drawing.Font("Arial", 8)
+            Static Schriftart_gross As New Drawing.Font("Arial", 9)
 
             With ListView
                 ' The font switches at an MDI width of 1000. Up to 1000 it uses Arial 8; above
@@ -508,7 +508,7 @@ Public Class Form_Anlage_WB_Klima_Uebersicht
                             ' WE - Zeile 13
                             ListView.Items.Add(ListViewItem2(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Heizwert) & ")", "Q_c_f", "a", .Q_c_f_HW_WE, Farbe_Schwarz, 2))
                             ' WE - Zeile 14
-                            ListView.Items.Add(ListViewItem2(MySprache(My.Settings.Beschriftung_Primaerenergie), "Q_c_p", "a", .Q_c_p_Normal, Farbe_Schwarz, 2))
+                            ListView.Items.Add(ListViewItem2(MySprache(My.Settings.Beschriftung_Primaerenergie), "Q_c_p", "a", .Q_c_p_WE, Farbe_Schwarz, 2))
                             ' WE - Zeile 15 - Hilfsenergie
                             ListView.Items.Add(ListViewItem2(MySprache(My.Settings.Beschriftung_Hilfsenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", "Q_c_f_aux", "a", .Q_c_f_BW_aux_WE, Farbe_Schwarz, 2))
                             ' WE - Zeile 16 - Hilfsenergie
@@ -610,7 +610,7 @@ Public Class Form_Anlage_WB_Klima_Uebersicht
                             ' WE - Zeile 13
                             ListView_Ref.Items.Add(ListViewItem_Ref2(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Heizwert) & ")", "Q_c_f", "a", .Q_c_f_HW_WE, Farbe_Schwarz, 2))
                             ' WE - Zeile 14
-                            ListView_Ref.Items.Add(ListViewItem_Ref2(MySprache(My.Settings.Beschriftung_Primaerenergie), "Q_c_p", "a", .Q_c_p_Normal, Farbe_Schwarz, 2))
+                            ListView_Ref.Items.Add(ListViewItem_Ref2(MySprache(My.Settings.Beschriftung_Primaerenergie), "Q_c_p", "a", .Q_c_p_WE, Farbe_Schwarz, 2))
                             ' WE - Zeile 15 - Hilfsenergie
                             ListView_Ref.Items.Add(ListViewItem_Ref2(MySprache(My.Settings.Beschriftung_Hilfsenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", "Q_c_f_aux", "a", .Q_c_f_BW_aux_WE, Farbe_Schwarz, 2))
                             ' WE - Zeile 16 - Hilfsenergie
