@@ -22,6 +22,9 @@ Public Class Form_Anlage_WB_Wohnungslueftung_Uebersicht
 
     Private Laden_Fertig As Single
 
+    Private ReadOnly dFont As New Font("Arial", 8)
+    Private ReadOnly gFont As New Font("Arial", 9)
+
 #End Region
 
 #Region "Laden und beenden"
@@ -108,6 +111,11 @@ Public Class Form_Anlage_WB_Wohnungslueftung_Uebersicht
 
     End Sub
 
+    Private Sub Form_Anlage_WB_Wohnungslueftung_Uebersicht_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        dFont.Dispose()
+        gFont.Dispose()
+    End Sub
+
 #End Region
 
 #Region "Arbeiten mit Tabellen"
@@ -182,7 +190,7 @@ Public Class Form_Anlage_WB_Wohnungslueftung_Uebersicht
         MenuRunterschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Plus)
         MenuHochschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Minus)
 
-        CMenu.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
+        CMenuBearbeiten.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
         CMenuLoeschen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Loeschen)
         CMenuHochschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Minus)
         CMenuRunterschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Plus)
@@ -223,6 +231,7 @@ Public Class Form_Anlage_WB_Wohnungslueftung_Uebersicht
     ''' </summary>
     Private Sub Bearbeiten_Oeffnen(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMenuBearbeiten.Click, MenuBearbeiten.Click, FlexGrid.DoubleClick
         'Bearbeitungsfenster öffnen:
+        If FlexGrid.Row <= 0 Then Exit Sub
 
         Dim _Form As New Form_Anlage_Wohnungslueftung_Detail(CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1)))
         _Form.Name = MySprache(My.Settings.Beschriftung_Tabelle_Wohnungslueftung) & "-" & FlexGrid.TextMatrix(FlexGrid.Row, 1)
@@ -245,6 +254,7 @@ Public Class Form_Anlage_WB_Wohnungslueftung_Uebersicht
     Private Sub Button_Loeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMenuLoeschen.Click, MenuLoeschen.Click
         'Button Löschen:
         'Wohnungslueftung löschen und folgende verschieben
+        If FlexGrid.Row <= 0 Then Exit Sub
         Dim l As Single
         l = FlexGrid.TextMatrix(FlexGrid.Row, 1)
 
@@ -514,9 +524,6 @@ Public Class Form_Anlage_WB_Wohnungslueftung_Uebersicht
 
         ' Any exception while filling is swallowed, leaving the lists as far as they were filled.
         Try
-            Dim dFont As New Font("Arial", 8)
-            Dim gFont As New Font("Arial", 9)
-
             Dim AnlagenNr As Single
 
             'Schriftgröße anpassen:
@@ -542,7 +549,7 @@ Public Class Form_Anlage_WB_Wohnungslueftung_Uebersicht
             'Alle Rechnungen vorsichtshalber aktualisieren (Stichwort Kopieren)
             Alles_Berechnen()
 
-            AnlagenNr = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
+            If FlexGrid.Row > 0 Then AnlagenNr = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
 
             Dim Farbe_Standard As System.Drawing.Color = Drawing.Color.Black
             Dim Farbe_Ergebnis As System.Drawing.Color = Drawing.Color.SteelBlue
