@@ -13,13 +13,20 @@ Partial Public Class Form_Anlage_Warmwasser_Detail
                 Text_Bezeichnung.Select()
                 Exit Sub
             Else
+                ' The numeric texts are converted with the current culture before anything is
+                ' written. Text that cannot be converted throws and ends in the Catch below, so the
+                ' project data stays untouched and the dialog is shown again.
+                Dim Eingabe_WP_Heizleistung As Single = CSng(Text_WP_Heizleistung.Text)
+                Dim Eingabe_Kollektorflaeche As Single = CSng(Wert_Solar_Manuell_Kollektorflaeche.Text)
+                Dim Eingabe_Bereitschaftsteil As Single = CSng(Wert_Solar_Manuell_Speichervolumen_Bereitschaftsteil.Text)
+                Dim Eingabe_Solarteil As Single = CSng(Wert_Solar_Manuell_Speichervolumen_Solarteil.Text)
+                Dim Eingabe_EE_Anteil_2 As Single = CSng(Text_Erneuerbare_Energie_Energietraeger_Anteil_2.Text)
+
                 ' From here on the dialog stays hidden. Every path below ends in closing it,
-                ' including the path through an exception.
+                ' except the path through an exception.
                 Me.Visible = False
 
-                ' Writes go straight into the project's entry, with nothing to roll back. If a
-                ' conversion below throws, the fields assigned before it keep their new values and
-                ' the later ones keep their old values.
+                ' Writes go straight into the project's entry, with nothing to roll back.
                 With VB_Warmwasser(VB_Nummer_Anlage)
                     .Bezeichnung = Text_Bezeichnung.Text
                     .Aktiv = CheckAktiv.Checked
@@ -85,10 +92,8 @@ Partial Public Class Form_Anlage_Warmwasser_Detail
                     ' The output flag and the output value are stored independently, as with the
                     ' manual solar values.
                     .Erzeuger_WP_Heizleistung_Aktiv = Check_WP_Heizleistung.Checked
-                    ' The NumericUpDown text is converted with the current culture. Text that
-                    ' cannot be converted throws and ends in the Catch below, so the fields after
-                    ' this one are not written.
-                    .Erzeuger_WP_Heizleistung = CSng(Text_WP_Heizleistung.Text)
+                    ' The NumericUpDown text was converted above with the current culture.
+                    .Erzeuger_WP_Heizleistung = Eingabe_WP_Heizleistung
 
                     .Solar_Anlagentyp = GetItemData(Auswahl_Solar_Anlagentyp, Auswahl_Solar_Anlagentyp.SelectedIndex)
                     .Solar_Kollektortyp = GetItemData(Auswahl_Solar_Kollektortyp, Auswahl_Solar_Kollektortyp.SelectedIndex)
@@ -97,10 +102,9 @@ Partial Public Class Form_Anlage_Warmwasser_Detail
                     .Solar_Neigung = GetItemData(Auswahl_Solar_Neigung, Auswahl_Solar_Neigung.SelectedIndex)
                     .Solar_Ausrichtung = GetItemData(Auswahl_Solar_Ausrichtung, Auswahl_Solar_Ausrichtung.SelectedIndex)
                     ' The manual solar values are converted the same way as the heat-pump output.
-                    ' A failure here leaves the solar flags and all EE2024 fields unwritten.
-                    .Solar_Manuell_Kollektorflaeche = CSng(Wert_Solar_Manuell_Kollektorflaeche.Text)
-                    .Solar_Manuell_Speichervolumen_Bereitschaftsteil = CSng(Wert_Solar_Manuell_Speichervolumen_Bereitschaftsteil.Text)
-                    .Solar_Manuell_Speichervolumen_Solarteil = CSng(Wert_Solar_Manuell_Speichervolumen_Solarteil.Text)
+                    .Solar_Manuell_Kollektorflaeche = Eingabe_Kollektorflaeche
+                    .Solar_Manuell_Speichervolumen_Bereitschaftsteil = Eingabe_Bereitschaftsteil
+                    .Solar_Manuell_Speichervolumen_Solarteil = Eingabe_Solarteil
                     ' A manual value and its _Aktiv flag are stored separately. The value is kept
                     ' even while its flag is off.
                     .Solar_Manuell_Kollektorflaeche_Aktiv = Check_Solar_Manuell_Kollektorflaeche.Checked
@@ -116,7 +120,7 @@ Partial Public Class Form_Anlage_Warmwasser_Detail
                     .EE2024_Heizwaermeerzeuger_Waermeerzeuger = GetItemData(Auswahl_Erneuerbare_Energie_Heizwaermeerzeuger_2, Auswahl_Erneuerbare_Energie_Heizwaermeerzeuger_2.SelectedIndex)
                     .EE2024_Energietraeger_Waermeerzeuger = GetItemData(Auswahl_Erneuerbare_Energie_Energietraeger_2, Auswahl_Erneuerbare_Energie_Energietraeger_2.SelectedIndex)
                     .EE2024_Zuordnung_Waermeerzeuger = GetItemData(Auswahl_Erneuerbare_Energie_Zuordnung_2, Auswahl_Erneuerbare_Energie_Zuordnung_2.SelectedIndex)
-                    .EE2024_Energietraeger_Anteil_Waermeerzeuger = CSng(Text_Erneuerbare_Energie_Energietraeger_Anteil_2.Text)
+                    .EE2024_Energietraeger_Anteil_Waermeerzeuger = Eingabe_EE_Anteil_2
                     .Referenzanlage = GetItemData(Auswahl_Referenzanlage, Auswahl_Referenzanlage.SelectedIndex)
 
                     ' The logged values are read back from the project entry, so they show what
@@ -215,9 +219,10 @@ Partial Public Class Form_Anlage_Warmwasser_Detail
                 End With
             End If
         Catch ex As Exception
-            ' After the message, execution continues below: the dialog closes without the prompt
-            ' and keeps whatever was already written.
+            ' After the message, the dialog is shown again and stays open.
             MsgBox(ex.Message & ex.StackTrace)
+            Me.Visible = True
+            Exit Sub
         End Try
 
         ' This is set before Close so OnClosing does not ask. The missing-name path leaves through
