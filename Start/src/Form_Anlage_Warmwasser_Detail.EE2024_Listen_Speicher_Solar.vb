@@ -232,11 +232,12 @@ Partial Public Class Form_Anlage_Warmwasser_Detail
                 Auswahl_Speicher_Baujahr_3.Visible = False
                 Auswahl_Speicher_Aufstellung.Enabled = True
                 Auswahl_Speicher_Elektrospeichertyp.Enabled = False
-            ' Type 1 shows box 1 but disables it. It does not change the visibility of boxes 2 and
-            ' 3.
+            ' Type 1 shows box 1 but disables it. It hides boxes 2 and 3.
             Case 1
                 Auswahl_Speicher_Baujahr_1.Visible = True
                 Auswahl_Speicher_Baujahr_1.Enabled = False
+                Auswahl_Speicher_Baujahr_2.Visible = False
+                Auswahl_Speicher_Baujahr_3.Visible = False
                 Auswahl_Speicher_Aufstellung.Enabled = True
                 Auswahl_Speicher_Elektrospeichertyp.Enabled = False
             Case 2
