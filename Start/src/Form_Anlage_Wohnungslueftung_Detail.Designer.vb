@@ -95,6 +95,7 @@ Partial Class Form_Anlage_Wohnungslueftung_Detail
         '
         'Anteil_Gesamtvolumen
         '
+        Me.Anteil_Gesamtvolumen.DecimalPlaces = 2
         Me.Anteil_Gesamtvolumen.Increment = New Decimal(New Integer() {1, 0, 0, 131072})
         Me.Anteil_Gesamtvolumen.Location = New System.Drawing.Point(239, 143)
         Me.Anteil_Gesamtvolumen.Name = "Anteil_Gesamtvolumen"
