@@ -134,11 +134,11 @@ Public Class Form_Anlage_Wohnungslueftung_Detail
             With VB_Wohnungslueftung(VB_Nummer_Anlage)
                 .Bezeichnung = Text_Bezeichnung.Text
                 .Aktiv = CheckAktiv.Checked
-                .WLA_Anlagentyp = GetItemData(Auswahl_WLA_Anlagentyp, Auswahl_WLA_Anlagentyp.SelectedIndex)
+                If Auswahl_WLA_Anlagentyp.SelectedIndex >= 0 Then .WLA_Anlagentyp = GetItemData(Auswahl_WLA_Anlagentyp, Auswahl_WLA_Anlagentyp.SelectedIndex)
 
-                .WLA_1_Ventilatortyp = GetItemData(Auswahl_WLA_1_Ventilatortyp, Auswahl_WLA_1_Ventilatortyp.SelectedIndex)
-                .WLA_1_Betriebsart = GetItemData(Auswahl_WLA_1_Betriebsart, Auswahl_WLA_1_Betriebsart.SelectedIndex)
-                .WLA_1_Baujahr = GetItemData(Auswahl_WLA_1_Baujahr, Auswahl_WLA_1_Baujahr.SelectedIndex)
+                If Auswahl_WLA_1_Ventilatortyp.SelectedIndex >= 0 Then .WLA_1_Ventilatortyp = GetItemData(Auswahl_WLA_1_Ventilatortyp, Auswahl_WLA_1_Ventilatortyp.SelectedIndex)
+                If Auswahl_WLA_1_Betriebsart.SelectedIndex >= 0 Then .WLA_1_Betriebsart = GetItemData(Auswahl_WLA_1_Betriebsart, Auswahl_WLA_1_Betriebsart.SelectedIndex)
+                If Auswahl_WLA_1_Baujahr.SelectedIndex >= 0 Then .WLA_1_Baujahr = GetItemData(Auswahl_WLA_1_Baujahr, Auswahl_WLA_1_Baujahr.SelectedIndex)
 
                 .n_exch_mth = n_exch_mth.Text
                 .Anteil_Gesamtvolumen = Anteil_Gesamtvolumen.Text
