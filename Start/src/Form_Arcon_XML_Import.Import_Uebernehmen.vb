@@ -99,13 +99,16 @@ Partial Public Class Form_Arcon_XML_Import
                     VB_BT_Wand(VL_Zaehler).Zone1 = .Zone_1
                     VB_BT_Wand(VL_Zaehler).Zone2 = .Zone_2
 
+                    Dim Zaehler2 As Integer = 0
                     For Self2 As Single = 1 To VB_Importbauteil_Anzahl Step 1
                         ' The first build-up whose Bauteil_ID equals the wall's Bauteilaufbau
-                        ' wins. The stored link is the position in the import list, Self2, not the
-                        ' packed VL_Zaehler position. If nothing matches, Bauteilaufbauten is left
+                        ' wins. The stored link is the packed position, Zaehler2, counted the same
+                        ' way as VL_Zaehler above. If nothing matches, Bauteilaufbauten is left
                         ' unchanged.
+                        If VB_Importbauteil_Bauteil(Self2).Bauteil_ID = 0 Then Continue For
+                        Zaehler2 += 1
                         If VB_Importbauteil_Bauteil(Self2).Bauteil_ID = .Bauteilaufbau Then
-                            VB_BT_Wand(VL_Zaehler).Bauteilaufbauten = Self2
+                            VB_BT_Wand(VL_Zaehler).Bauteilaufbauten = Zaehler2
                             Exit For
                         End If
                     Next
@@ -189,9 +192,12 @@ Partial Public Class Form_Arcon_XML_Import
                     VB_BT_Sohle(VL_Zaehler).Zone1 = .Zone_1
                     VB_BT_Sohle(VL_Zaehler).Zone2 = .Zone_2
 
+                    Dim Zaehler2 As Integer = 0
                     For Self2 As Single = 1 To VB_Importbauteil_Anzahl Step 1
+                        If VB_Importbauteil_Bauteil(Self2).Bauteil_ID = 0 Then Continue For
+                        Zaehler2 += 1
                         If VB_Importbauteil_Bauteil(Self2).Bauteil_ID = .Bauteilaufbau Then
-                            VB_BT_Sohle(VL_Zaehler).Bauteilaufbauten = Self2
+                            VB_BT_Sohle(VL_Zaehler).Bauteilaufbauten = Zaehler2
                             Exit For
                         End If
                     Next
@@ -222,9 +228,12 @@ Partial Public Class Form_Arcon_XML_Import
                     VB_BT_Decke(VL_Zaehler).Zone1 = .Zone_1
                     VB_BT_Decke(VL_Zaehler).Zone2 = .Zone_2
 
+                    Dim Zaehler2 As Integer = 0
                     For Self2 As Single = 1 To VB_Importbauteil_Anzahl Step 1
+                        If VB_Importbauteil_Bauteil(Self2).Bauteil_ID = 0 Then Continue For
+                        Zaehler2 += 1
                         If VB_Importbauteil_Bauteil(Self2).Bauteil_ID = .Bauteilaufbau Then
-                            VB_BT_Decke(VL_Zaehler).Bauteilaufbauten = Self2
+                            VB_BT_Decke(VL_Zaehler).Bauteilaufbauten = Zaehler2
                             Exit For
                         End If
                     Next
@@ -256,9 +265,12 @@ Partial Public Class Form_Arcon_XML_Import
                     VB_BT_Dach(VL_Zaehler).Zone_Bauteillage = 1
                     VB_BT_Dach(VL_Zaehler).Zone1 = .Zone
 
+                    Dim Zaehler2 As Integer = 0
                     For Self2 As Single = 1 To VB_Importbauteil_Anzahl Step 1
+                        If VB_Importbauteil_Bauteil(Self2).Bauteil_ID = 0 Then Continue For
+                        Zaehler2 += 1
                         If VB_Importbauteil_Bauteil(Self2).Bauteil_ID = .Bauteilaufbau Then
-                            VB_BT_Dach(VL_Zaehler).Bauteilaufbauten = Self2
+                            VB_BT_Dach(VL_Zaehler).Bauteilaufbauten = Zaehler2
                             Exit For
                         End If
                     Next
@@ -328,9 +340,12 @@ Partial Public Class Form_Arcon_XML_Import
                     VB_BT_Abseite(VL_Zaehler).Zone1 = .Zone_1
                     VB_BT_Abseite(VL_Zaehler).Zone2 = .Zone_2
 
+                    Dim Zaehler2 As Integer = 0
                     For Self2 As Single = 1 To VB_Importbauteil_Anzahl Step 1
+                        If VB_Importbauteil_Bauteil(Self2).Bauteil_ID = 0 Then Continue For
+                        Zaehler2 += 1
                         If VB_Importbauteil_Bauteil(Self2).Bauteil_ID = .Bauteilaufbau Then
-                            VB_BT_Abseite(VL_Zaehler).Bauteilaufbauten = Self2
+                            VB_BT_Abseite(VL_Zaehler).Bauteilaufbauten = Zaehler2
                             Exit For
                         End If
                     Next
@@ -361,9 +376,12 @@ Partial Public Class Form_Arcon_XML_Import
                     VB_BT_Keller(VL_Zaehler).Zone1 = .Zone_1
                     VB_BT_Keller(VL_Zaehler).Zone2 = .Zone_2
 
+                    Dim Zaehler2 As Integer = 0
                     For Self2 As Single = 1 To VB_Importbauteil_Anzahl Step 1
+                        If VB_Importbauteil_Bauteil(Self2).Bauteil_ID = 0 Then Continue For
+                        Zaehler2 += 1
                         If VB_Importbauteil_Bauteil(Self2).Bauteil_ID = .Bauteilaufbau Then
-                            VB_BT_Keller(VL_Zaehler).Bauteilaufbauten = Self2
+                            VB_BT_Keller(VL_Zaehler).Bauteilaufbauten = Zaehler2
                             Exit For
                         End If
                     Next
