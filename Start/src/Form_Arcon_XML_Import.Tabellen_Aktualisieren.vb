@@ -296,7 +296,7 @@ Partial Public Class Form_Arcon_XML_Import
             End With
             With .Groups
                 .Clear()
-                .Add("Key2", MySprache(My.Settings.Beschriftung_Decke))
+                .Add("Key2", MySprache(My.Settings.Beschriftung_Sohle))
             End With
         End With
 
