@@ -30,7 +30,7 @@ Partial Public Class Form_Arcon_XML_Import
         Dim Schicht_ID As Single = 16
         Try
             If File.Exists(Datei) Then
-                Dim reader As XmlReader = New XmlTextReader(Datei)
+                Using reader As XmlReader = New XmlTextReader(Datei)
                 ' With no resolver, external DTDs and entities named in the file are not fetched
                 ' while reading.
                 DirectCast(reader, XmlTextReader).XmlResolver = Nothing
@@ -159,6 +159,7 @@ Partial Public Class Form_Arcon_XML_Import
                     End While
                     .Close()
                 End With
+                End Using
             Else
                 MessageBox.Show("Die Datei konnte nicht gefunden werden.", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
@@ -312,6 +313,7 @@ Partial Public Class Form_Arcon_XML_Import
                     ' combo is rebuilt on each selection, so changes to zone names appear here.
                     Raum_Aktiv = item.Name
                     Auswahl_Raum_Zone.Items.Clear()
+                    Raumzaehler = 0
                     For R As Integer = 0 To VB_Importbauteil_Anzahl
                         With VB_Importbauteil_Zone(R)
                             If .Zone_ID <> 0 Then
