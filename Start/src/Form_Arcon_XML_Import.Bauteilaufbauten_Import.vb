@@ -431,6 +431,7 @@ Partial Public Class Form_Arcon_XML_Import
 
                 ' With no resolver, external resources referenced by the file are not fetched.
                 rdr = New XmlTextReader(Datei) With {.XmlResolver = Nothing}
+                Try
                 With rdr
                     Do While .Read()
                         Select Case .NodeType
@@ -448,6 +449,9 @@ Partial Public Class Form_Arcon_XML_Import
                     Loop
                     .Close()
                 End With
+                Finally
+                    rdr.Close()
+                End Try
 
             Else
                 MessageBox.Show("Die Datei konnte nicht gefunden werden.", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
