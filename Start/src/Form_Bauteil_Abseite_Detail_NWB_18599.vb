@@ -131,6 +131,7 @@ Public Class Form_Bauteil_Abseite_Detail_NWB_18599
                 Auswahl_Zone1.Select()
                 Exit Sub
             End If
+            Dim UWert_Neu As Single = CSng(Text_UWert.Text)
             ' The form is hidden before the record is written.
             Visible = False
 
@@ -140,7 +141,7 @@ Public Class Form_Bauteil_Abseite_Detail_NWB_18599
                 .Flaeche = FormelControl_Flaeche.Wert
                 .Flaeche_Formel = FormelControl_Flaeche.Formel
 
-                .UWert = CSng(Text_UWert.Text)
+                .UWert = UWert_Neu
 
                 .Nutzungsart = GetItemData(Auswahl_Nutzungsart, Auswahl_Nutzungsart.SelectedIndex)
 
@@ -159,8 +160,11 @@ Public Class Form_Bauteil_Abseite_Detail_NWB_18599
                 .Berechnung_Fensterflaechenanteil = Check_Berechnung_Fensterflaechenanteil.Checked
             End With
         Catch ex As Exception
+            Visible = True
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
-        ' Also reached after an exception above, so the dialog closes either way.
+        ' Reached only when the record was written without an exception.
         Sofortbeenden = 1
         formschliessen(Name)
         Close()
