@@ -142,7 +142,9 @@ Public Class Form_Bauteil_Abseite_Detail_WB_4108_18599
             End With
 
         Catch ex As Exception
-
+            MsgBox(ex.Message & "-" & ex.StackTrace)
+            Me.Visible = True
+            Exit Sub
         End Try
 
         ' Setting this flag stops OnClosing from asking for confirmation when the dialog is closed
