@@ -252,11 +252,14 @@ Public Class Form_Bauteil_Abseite_Uebersicht
 
     Private Sub Button_Loeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuLoeschen.Click, CMenuLoeschen.Click
 
-        Dim Kennung As Single = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
+        If FlexGrid.Row > 1 Then
 
-        Loeschen_Abseite(Kennung)
+            Dim Kennung As Single = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
 
-        Tabelle_Aktualisieren()
+            Loeschen_Abseite(Kennung)
+
+            Tabelle_Aktualisieren()
+        End If
 
     End Sub
 
