@@ -57,6 +57,7 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
         If VB_Bauteilaufbauten(VB_Nummer_Bauteil).Typ = 0 Then
             Dim Form_Bauteil_Bauteilaufbauten_Typ As New Form_Bauteil_Bauteilaufbauten_Typ(Me.VB_Nummer_Bauteil)
             Form_Bauteil_Bauteilaufbauten_Typ.ShowDialog()
+            Form_Bauteil_Bauteilaufbauten_Typ.Dispose()
         End If
 
         Bauteilaufbau = VB_Bauteilaufbauten(VB_Nummer_Bauteil)
