@@ -4,6 +4,8 @@ Imports DLL_Structure
 Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
     Inherits System.Windows.Forms.Form
 
+    Private Felder_Fehler As String = ""
+
 #Region "Form und Textboxen"
     Private Sub Form_Bauteil_Bauteilaufbauten_Detail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
@@ -54,6 +56,10 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
             ' the loaded flag is false.
             Alles_Aktualisieren()
             Felder_Auslesen()
+            If Felder_Fehler <> "" Then
+                MsgBox(Felder_Fehler)
+                Exit Sub
+            End If
             ' A Typ of 0 counts as no type chosen. Type is checked before the name, so one click
             ' reports only one missing field.
             If Me.Bauteilaufbau.Typ = 0 Then
@@ -114,10 +120,11 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
     End Sub
 
     ''' <summary>
-    ''' Any failing conversion ends the read silently. Fields before it hold the new values and
+    ''' Any failing conversion ends the read and its message is kept in Felder_Fehler. Fields before it hold the new values and
     ''' later ones keep the old ones.
     ''' </summary>
     Private Sub Felder_Auslesen()
+        Felder_Fehler = ""
         Try
             With Me.Bauteilaufbau
                 .Bezeichnung = Text_Bezeichnung.Text
@@ -136,7 +143,7 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
                 .Prozent(4) = System.Convert.ToSingle(TextBox_Prozent_4.Value)
             End With
         Catch ex As Exception
-
+            Felder_Fehler = ex.Message
         End Try
     End Sub
 
