@@ -152,7 +152,8 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
 
                 ' Entries with an empty Gruppe are skipped and the rest are packed upward. With
                 ' entries 1 and 3 filled, Rows goes to 2 and then 3, and the entries land in rows
-                ' 1 and 2. If no entry is filled, Rows is left as it was.
+                ' 1 and 2. If no entry is filled, only the header row remains.
+                GridZuweisung.Rows = CInt(VB_Anzahl_Zeilen_Zugewiesen)
                 For Zaehler = 1 To VB_Anzahl_Zuweisungen
 
                     If .Zuweisung(CInt(Zaehler)).Gruppe <> "" Then
@@ -206,13 +207,15 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
                 Case 44, 46
 
                     ' Only a comma counts as an existing separator. When the box already has text
-                    ' but no comma, the key is not handled and goes in as typed.
+                    ' but no comma, the key goes in as a comma.
                     If InStr(.Text, ",") < 1 Then
 
                         If .textLength = 0 Or .Selectionlength = .TextLength Then
                             If .Selectionlength > 0 Then .Text = ""
                             .Appendtext("0,")
                             e.Handled = True
+                        Else
+                            e.KeyChar = ","c
                         End If
 
                     Else
