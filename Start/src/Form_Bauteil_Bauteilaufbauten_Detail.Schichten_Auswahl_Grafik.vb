@@ -71,10 +71,9 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
             Select Case aktueller_bereich
                 Case 1
                     runter = Me.Schichtentabelle_Schichtbereich_1.Row + 1
-                    ' The swap partner is runter + 1, so the deepest swap allowed is slot 13 with
-                    ' slot 14. Slot 15 is read by Grafik_Aktualisieren but is never reached by
-                    ' this swap.
-                    If runter < 14 Then
+                    ' The swap partner is runter + 1, so the deepest swap allowed is slot 14 with
+                    ' slot 15. Slot 15 is the last slot read by Grafik_Aktualisieren.
+                    If runter < 15 Then
                         .Schichtaufbau(1, 0) = .Schichtaufbau(1, runter)
                         .Schichtaufbau(1, runter) = .Schichtaufbau(1, runter + 1)
                         .Schichtaufbau(1, runter + 1) = .Schichtaufbau(1, 0)
@@ -85,7 +84,7 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
                     End If
                 Case 2
                     runter = Me.Schichtentabelle_Schichtbereich_2.Row + 1
-                    If runter < 14 Then
+                    If runter < 15 Then
                         .Schichtaufbau(2, 0) = .Schichtaufbau(2, runter)
                         .Schichtaufbau(2, runter) = .Schichtaufbau(2, runter + 1)
                         .Schichtaufbau(2, runter + 1) = .Schichtaufbau(2, 0)
@@ -94,7 +93,7 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
                     End If
                 Case 3
                     runter = Me.Schichtentabelle_Schichtbereich_3.Row + 1
-                    If runter < 14 Then
+                    If runter < 15 Then
                         .Schichtaufbau(3, 0) = .Schichtaufbau(3, runter)
                         .Schichtaufbau(3, runter) = .Schichtaufbau(3, runter + 1)
                         .Schichtaufbau(3, runter + 1) = .Schichtaufbau(3, 0)
@@ -103,7 +102,7 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
                     End If
                 Case 4
                     runter = Me.Schichtentabelle_Schichtbereich_4.Row + 1
-                    If runter < 14 Then
+                    If runter < 15 Then
                         .Schichtaufbau(4, 0) = .Schichtaufbau(4, runter)
                         .Schichtaufbau(4, runter) = .Schichtaufbau(4, runter + 1)
                         .Schichtaufbau(4, runter + 1) = .Schichtaufbau(4, 0)
