@@ -67,9 +67,9 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
                 .Prozent(1) = 100 - .Prozent(2) - .Prozent(3) - .Prozent(4)
                 TextBox_Prozent_1.Text = .Prozent(1)
 
-                ' A negative remainder exits before Button_OK is touched, so the button keeps the
-                ' state it had before.
+                ' A negative remainder disables Button_OK and exits.
                 If .Prozent(1) < 0 Then
+                    Button_OK.Enabled = False
                     Label_Meldung.Text = MySprache(My.Settings.Meldung_Prozent_Schichtbereiche)
                     Label_Meldung_UWert.Text = MySprache(My.Settings.Beschriftung_UWert) & ": " & FormatNumber(0, 3) & " [W/(m²K)]"
                     Exit Sub
@@ -111,8 +111,8 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
                     End If
 
                 ElseIf Dicke_1 = Dicke_2 Or .Prozent(2) = 0 Then
-                    If Dicke_2 = Dicke_3 Or .Prozent(3) = 0 Then
-                        If Dicke_3 = Dicke_4 Or .Prozent(4) = 0 Then
+                    If Dicke_1 = Dicke_3 Or .Prozent(3) = 0 Then
+                        If Dicke_1 = Dicke_4 Or .Prozent(4) = 0 Then
                             U_Wert_Aktualisieren()
                             Button_OK.Enabled = True
                         Else
@@ -267,8 +267,8 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
     ''' </summary>
     Private Sub Button_Schichtbereich_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Schichtbereich_1.Click
 
-        ' Left and Top are read through late binding on sender.
-        ContextMenuStrip1.Show(sender, sender.Left, sender.Top)
+        ' The position is relative to sender, so 0, 0 is the button's top-left corner.
+        ContextMenuStrip1.Show(sender, 0, 0)
 
         ' The entry for the button's own section is disabled and the other three are enabled.
         Kopie_Schicht_1.Enabled = False
@@ -280,7 +280,7 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
 
     Private Sub Button_Schichtbereich_2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Schichtbereich_2.Click
 
-        ContextMenuStrip1.Show(sender, sender.Left, sender.Top)
+        ContextMenuStrip1.Show(sender, 0, 0)
 
         Kopie_Schicht_1.Enabled = True
         Kopie_Schicht_2.Enabled = False
@@ -291,7 +291,7 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
 
     Private Sub Button_Schichtbereich_3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Schichtbereich_3.Click
 
-        ContextMenuStrip1.Show(sender, sender.Left, sender.Top)
+        ContextMenuStrip1.Show(sender, 0, 0)
 
         Kopie_Schicht_1.Enabled = True
         Kopie_Schicht_2.Enabled = True
@@ -302,7 +302,7 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
 
     Private Sub Button_Schichtbereich_4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Schichtbereich_4.Click
 
-        ContextMenuStrip1.Show(sender, sender.Left, sender.Top)
+        ContextMenuStrip1.Show(sender, 0, 0)
 
         Kopie_Schicht_1.Enabled = True
         Kopie_Schicht_2.Enabled = True
