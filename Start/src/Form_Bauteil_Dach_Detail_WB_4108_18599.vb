@@ -162,6 +162,13 @@ Public Class Form_Bauteil_Dach_Detail_WB_4108_18599
                 Text_Bezeichnung.Select()
                 Exit Sub
             Else
+                Dim Wert_UWert As Single = CSng(Text_UWert.Text)
+                Dim Wert_Nutzungsart As Single = GetItemData(Auswahl_Nutzungsart, Auswahl_Nutzungsart.SelectedIndex)
+                Dim Wert_Himmelsrichtung As Single = GetItemData(Auswahl_Himmelsrichtung, Auswahl_Himmelsrichtung.SelectedIndex)
+                Dim Wert_Opak As Single = GetItemData(Auswahl_Opak, Auswahl_Opak.SelectedIndex)
+                Dim Wert_Opak_Material As Single = GetItemData(Auswahl_Opak_Material, Auswahl_Opak_Material.SelectedIndex)
+                Dim Wert_Bauteilaufbauten As Single = GetItemData(Auswahl_Referenzbauteil, Auswahl_Referenzbauteil.SelectedIndex)
+                Dim Wert_Bauteilverfahren As Single = GetItemData(Auswahl_Bauteilnachweis, Auswahl_Bauteilnachweis.SelectedIndex)
                 'Eingaben im Form sichbar ausblenden
                 Me.Visible = False
 
@@ -170,19 +177,21 @@ Public Class Form_Bauteil_Dach_Detail_WB_4108_18599
                     .Aktiv = CheckAktiv.Checked
                     .Flaeche = FormelControl_Flaeche.Wert
                     .Flaeche_Formel = FormelControl_Flaeche.Formel
-                    .UWert = CSng(Text_UWert.Text)
+                    .UWert = Wert_UWert
                     .Neigung = Text_Neigung.Value
-                    .Nutzungsart = GetItemData(Auswahl_Nutzungsart, Auswahl_Nutzungsart.SelectedIndex)
-                    .Himmelsrichtung = GetItemData(Auswahl_Himmelsrichtung, Auswahl_Himmelsrichtung.SelectedIndex)
-                    .Opak = GetItemData(Auswahl_Opak, Auswahl_Opak.SelectedIndex)
-                    .Opak_Material = GetItemData(Auswahl_Opak_Material, Auswahl_Opak_Material.SelectedIndex)
-                    .Bauteilaufbauten = GetItemData(Auswahl_Referenzbauteil, Auswahl_Referenzbauteil.SelectedIndex)
+                    .Nutzungsart = Wert_Nutzungsart
+                    .Himmelsrichtung = Wert_Himmelsrichtung
+                    .Opak = Wert_Opak
+                    .Opak_Material = Wert_Opak_Material
+                    .Bauteilaufbauten = Wert_Bauteilaufbauten
                     .Berechnung_Fensterflaechenanteil = Check_Berechnung_Fensterflaechenanteil.Checked
-                    .Bauteilverfahren = GetItemData(Auswahl_Bauteilnachweis, Auswahl_Bauteilnachweis.SelectedIndex)
+                    .Bauteilverfahren = Wert_Bauteilverfahren
                 End With
             End If
         Catch ex As Exception
-
+            Me.Visible = True
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
 
         ' Setting this before Close makes OnClosing skip the confirmation question.
