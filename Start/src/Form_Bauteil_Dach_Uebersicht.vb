@@ -197,10 +197,13 @@ Public Class Form_Bauteil_Dach_Uebersicht
     End Sub
 
     Private Sub Button_Loeschen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuLoeschen.Click, CMenuLoeschen.Click
-        Dim a As Single
-        a = FlexGrid.TextMatrix(FlexGrid.Row, 1)
-        Loeschen_Dach(a)
-        Tabelle_Aktualisieren()
+        ' Rows 0 and 1 are headers; only data rows are deleted.
+        If FlexGrid.Row > 1 Then
+            Dim a As Single
+            a = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+            Loeschen_Dach(a)
+            Tabelle_Aktualisieren()
+        End If
     End Sub
 
     Private Sub Button_Hochschieben_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuHochschieben.Click, CMenuHochschieben.Click
