@@ -148,6 +148,9 @@ Partial Public Class Form_Bauteil_Dachfenster_Detail_18599
 			
 			
 		Catch ex As Exception
+			MsgBox(ex.Message)
+			Visible = True
+			Exit Sub
 		End Try
 		
 		' Setting this flag before closing makes OnClosing skip the "really close?" prompt. Both
