@@ -227,7 +227,7 @@ Partial Public Class Form_Bauteil_Dachfenster_Detail_18599_ALT
                 Exit Sub
             End If
 
-            ' Once the checks pass, the form closes even if a later assignment throws. Fields
+            ' If a later assignment throws, the error is shown and the form stays open. Fields
             ' written before the exception keep their new values.
             Me.Visible = False
 
@@ -330,7 +330,9 @@ Partial Public Class Form_Bauteil_Dachfenster_Detail_18599_ALT
             End With
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            Me.Visible = True
+            Exit Sub
         End Try
 
         ' Set before Close so that OnClosing skips the unsaved-changes prompt.
