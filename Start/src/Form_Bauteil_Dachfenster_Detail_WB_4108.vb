@@ -450,9 +450,9 @@ Public Class Form_Bauteil_Dachfenster_Detail_WB_4108
     End Sub
 
     ''' <summary>
-    ''' An empty name blocks saving and keeps the dialog open. Otherwise the fields are written one
-    ''' by one; if one throws, the fields already written stay changed, the rest keep their old
-    ''' values, and the dialog still closes.
+    ''' An empty name blocks saving and keeps the dialog open. Otherwise the numeric fields are
+    ''' converted first; if one cannot be converted, nothing is written, the error is shown and the
+    ''' dialog stays open.
     ''' </summary>
     Private Sub Button_OK_Click(sender As System.Object, e As System.EventArgs) Handles Button_OK.Click
         Try
@@ -462,6 +462,8 @@ Public Class Form_Bauteil_Dachfenster_Detail_WB_4108
                 Text_Bezeichnung.Select()
                 Exit Sub
             Else
+                ' Every numeric field is converted once before anything is written.
+                Dim Zahlenpruefung As Single = CSng(Text_Herstellerwerte_UWert.Text) + CSng(Text_Herstellerwerte_GWert.Text) + CSng(Text_Breite.Text) + CSng(Text_Hoehe.Text) + CSng(Text_Rahmendicke.Text) + CSng(Text_Anzahl.Text) + CSng(Text_UWert_Verglasung.Text) + CSng(Text_GWert.Text) + CSng(Text_UWert_Rahmen.Text) + CSng(Text_UWert_Abstandshalter.Text) + CSng(Text_Neigung.Text)
                 ' The form is hidden before writing, so the user cannot edit while the data is
                 ' copied back.
                 Me.Visible = False
@@ -501,10 +503,12 @@ Public Class Form_Bauteil_Dachfenster_Detail_WB_4108
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            Me.Visible = True
+            Exit Sub
         End Try
-        ' Set before Close so OnClosing skips the discard prompt. This line runs even when writing
-        ' failed.
+        ' Set before Close so OnClosing skips the discard prompt. This line runs only after the
+        ' values were written.
         Sofortbeenden = 1
         formschliessen(Me.Name)
 
