@@ -215,10 +215,12 @@ Public Class Form_Bauteil_Dachfenster_Uebersicht
         End Select
     End Sub
     Private Sub Button_Loeschen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMenuLoeschen.Click, MenuLoeschen.Click
-        ' The index text is converted to Single. A non-numeric cell throws here.
-        Dim Name As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
-        Loeschen_Dachfenster(Name)
-        Tabelle_Aktualisieren()
+        ' Rows 0 and 1 are headers; only a data row's index text is converted to Single.
+        If FlexGrid.Row > 1 Then
+            Dim Name As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+            Loeschen_Dachfenster(Name)
+            Tabelle_Aktualisieren()
+        End If
     End Sub
 
     Private Sub Button_Hochschieben_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMenuHochschieben.Click, MenuHochschieben.Click
