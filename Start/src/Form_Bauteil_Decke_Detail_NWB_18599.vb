@@ -189,8 +189,8 @@ Public Class Form_Bauteil_Decke_Detail_NWB_18599
                 Exit Sub
             End If
 
-            ' Exceptions while writing are caught without a message. The steps after End Try run
-            ' either way, so the dialog closes in both cases.
+            ' Exceptions while writing are reported and the dialog stays open. Only a complete
+            ' write reaches the steps after End Try and closes the dialog.
             Me.Visible = False
             With Modul_Variablen.VB_BT_Decke(VB_Nummer_Bauteil)
 
@@ -221,7 +221,9 @@ Public Class Form_Bauteil_Decke_Detail_NWB_18599
 
             End With
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            Me.Visible = True
+            Exit Sub
         End Try
 
         Sofortbeenden = 1
