@@ -167,6 +167,9 @@ Public Class Form_Bauteil_Decke_Detail_WB_4108_18599
             End With
 
         Catch ex As Exception
+            MsgBox(ex.Message & "-" & ex.StackTrace)
+            Me.Visible = True
+            Exit Sub
         End Try
         Sofortbeenden = 1
         formschliessen(Me.Name)
