@@ -136,8 +136,8 @@ Partial Public Class Form_Bauteil_Fenster_Detail_NWB_WB_18599
     ''' localized captions and units.
     ''' </summary>
     Private Sub Aktualisieren()
-        ' Any conversion failure, such as an empty or non-numeric field, is swallowed. Both labels
-        ' then keep their previous text and the frame share field is not overwritten.
+        ' Any conversion failure, such as an empty or non-numeric field, is shown in a message box.
+        ' Both labels then keep their previous text and the frame share field is not overwritten.
         Try
             ' The area is computed from the displayed text, not from the stored record, so it
             ' reflects values rounded by FormatNumber. Example: width 1.2, height 1.5, count 2
@@ -172,6 +172,7 @@ Partial Public Class Form_Bauteil_Fenster_Detail_NWB_WB_18599
             Label_Flaeche.Text = MySprache(My.Settings.Beschriftung_Flaeche) & ": " & FormatNumber(VB_Flaeche) & " [m²]"
             Label_UWert.Text = MySprache(My.Settings.Beschriftung_UWert) & ": " & FormatNumber(VB_U_Wert) & " [W/(m²K)]"
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
