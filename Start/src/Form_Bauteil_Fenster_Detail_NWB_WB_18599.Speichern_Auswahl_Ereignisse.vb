@@ -38,7 +38,7 @@ Partial Public Class Form_Bauteil_Fenster_Detail_NWB_WB_18599
                 End If
             End If
 
-            ' Hidden before storing. Nothing after this point shows the form again, so every check
+            ' Hidden before storing. Only a failed write below shows the form again, so every check
             ' has to come before it.
             Me.Visible = False
 
@@ -129,11 +129,13 @@ Partial Public Class Form_Bauteil_Fenster_Detail_NWB_WB_18599
 
             End With
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            Me.Visible = True
+            Exit Sub
         End Try
 
-        ' Set before Close so OnClosing skips the unsaved-changes prompt. This runs whether or not
-        ' the assignments above finished.
+        ' Set before Close so OnClosing skips the unsaved-changes prompt. This runs only when the
+        ' assignments above finished.
         Sofortbeenden = 1
         ' On this path formschliessen is called here. OnClosing calls it only after its own
         ' prompt, so each way out calls it once.
