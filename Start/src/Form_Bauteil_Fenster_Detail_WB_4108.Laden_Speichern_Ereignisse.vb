@@ -152,8 +152,8 @@ Partial Public Class Form_Bauteil_Fenster_Detail_WB_4108
         Dim Flaeche As Single
         Dim UWert As Single
 
-        ' Any text that is not a number makes a conversion throw. The empty catch then leaves both
-        ' labels showing their previous text.
+        ' Any text that is not a number makes a conversion throw. The catch then shows a message
+        ' and leaves both labels showing their previous text.
         Try
             ' Total area is width times height times count, for example 1.2 m by 1.5 m by 2
             ' windows gives 3.6 m². The count is used only here. The U-value below is computed per
@@ -179,7 +179,7 @@ Partial Public Class Form_Bauteil_Fenster_Detail_WB_4108
             Me.Label_Flaeche.Text = MySprache(My.Settings.Beschriftung_Flaeche) & ": " & FormatNumber(Flaeche) & " [m" & ChrW(178) & "]"
             Me.Label_UWert.Text = MySprache(My.Settings.Beschriftung_UWert) & ": " & FormatNumber(UWert) & " [W/(m" & ChrW(178) & "K)]"
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -198,7 +198,7 @@ Partial Public Class Form_Bauteil_Fenster_Detail_WB_4108
             Me.Visible = False
 
             ' Fields are written in order. If a conversion fails, the catch stops at that field,
-            ' the fields already assigned stay changed, and the dialog still closes below.
+            ' the fields already assigned stay changed, and the dialog is shown again with a message.
             With VB_BT_Fenster(VB_Nummer_Bauteil)
                 .Bezeichnung = Me.Text_Bezeichnung.Text
                 .Aktiv = Me.CheckAktiv.Checked
@@ -251,7 +251,9 @@ Partial Public Class Form_Bauteil_Fenster_Detail_WB_4108
                 .Bauteilverfahren = Microsoft.VisualBasic.Compatibility.VB6.Support.GetItemData(Me.Auswahl_Bauteilnachweis, Me.Auswahl_Bauteilnachweis.SelectedIndex)
             End With
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            Me.Visible = True
+            Exit Sub
         End Try
 
         ' This flag is set before Close so that OnClosing skips the discard question for OK and
@@ -430,7 +432,7 @@ Partial Public Class Form_Bauteil_Fenster_Detail_WB_4108
             ' code copies the U-value and g-value from VB_Referenzfenster and locks both fields.
             If Referenzbauteil = 0 Then
                 Me.Text_Herstellerwerte_UWert.Enabled = True
-                Me.Text_Herstellerwerte_GWert.Enabled = True
+                Me.Text_Herstellerwerte_GWert.Enabled = (Me.Auswahl_Nutzungsart.SelectedIndex < 0 OrElse Microsoft.VisualBasic.Compatibility.VB6.Support.GetItemData(Me.Auswahl_Nutzungsart, Me.Auswahl_Nutzungsart.SelectedIndex) <> 4)
             Else
                 Me.Text_Herstellerwerte_UWert.Enabled = False
                 Me.Text_Herstellerwerte_UWert.Text = FormatNumber(VB_Referenzfenster(Referenzbauteil).UWert)
