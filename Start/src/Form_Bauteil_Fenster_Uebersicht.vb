@@ -145,7 +145,7 @@ Public Class Form_Bauteil_Fenster_Uebersicht
         MenuEinfuegen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Einfuegen)
         MenuUebertragen.Text = MySprache(My.Settings.Beschriftung_Uebertragen)
 
-        CMenu.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
+        CMenuBearbeiten.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
         CMenuLoeschen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Loeschen)
         CMenuHochschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Minus)
         CMenuRunterschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Plus)
@@ -234,11 +234,13 @@ Public Class Form_Bauteil_Fenster_Uebersicht
     End Sub
 
     Private Sub Button_Loeschen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuLoeschen.Click, CMenuLoeschen.Click
-        Dim Zeilennr As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+        If FlexGrid.Row > 1 Then
+            Dim Zeilennr As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
 
-        Loeschen_Fenster(Zeilennr)
+            Loeschen_Fenster(Zeilennr)
 
-        Tabelle_Aktualisieren()
+            Tabelle_Aktualisieren()
+        End If
     End Sub
 
     Private Sub Button_Hochschieben_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuHochschieben.Click, CMenuHochschieben.Click
