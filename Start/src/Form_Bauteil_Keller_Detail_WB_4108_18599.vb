@@ -183,8 +183,8 @@ Public Class Form_Bauteil_Keller_Detail_WB_4108_18599
                 Call Text_Bezeichnung.Select()
                 Exit Sub
             End If
-            ' The form is hidden before the record is written, so the user never sees a half-saved
-            ' state.
+            ' The form is hidden while the record is written and is shown again only if writing
+            ' fails.
             Me.Visible = False
             With VB_BT_Keller(VB_Nummer_Bauteil)
                 .Bezeichnung = Text_Bezeichnung.Text
@@ -192,7 +192,8 @@ Public Class Form_Bauteil_Keller_Detail_WB_4108_18599
                 .Flaeche = FormelControl_Flaeche.Wert
                 .Flaeche_Formel = FormelControl_Flaeche.Formel
                 .UWert = Text_UWert.Text
-                .Nutzungsart = GetItemData(Auswahl_Nutzungsart, Auswahl_Nutzungsart.SelectedIndex)
+                ' Laws without a usage list leave it empty; the stored value is kept then.
+                If Auswahl_Nutzungsart.SelectedIndex <> -1 Then .Nutzungsart = GetItemData(Auswahl_Nutzungsart, Auswahl_Nutzungsart.SelectedIndex)
                 .Waermedurchlasswiderstand_Randdaemmung = GetItemData(Auswahl_Waermedurchlasswiderstand_Randdaemmung, Auswahl_Waermedurchlasswiderstand_Randdaemmung.SelectedIndex)
                 .Waermedurchlasswiderstand_erdberuehrter_Waende = GetItemData(Auswahl_Waermedurchlasswiderstand_erdberuehrter_Waende, Auswahl_Waermedurchlasswiderstand_erdberuehrter_Waende.SelectedIndex)
                 .Bauteilaufbauten = GetItemData(Auswahl_Referenzbauteil, Auswahl_Referenzbauteil.SelectedIndex)
@@ -204,6 +205,9 @@ Public Class Form_Bauteil_Keller_Detail_WB_4108_18599
                 .Bodenplattenmass_Umfang_Formel = FormelControl_Umfang_Bodenplattenmass.Formel
             End With
         Catch ex As Exception
+            MsgBox(ex.Message & "-" & ex.StackTrace)
+            Me.Visible = True
+            Exit Sub
         End Try
         ' Setting this flag makes OnClosing skip the confirmation prompt. OK and Cancel both close
         ' without asking.
