@@ -144,7 +144,7 @@ Public Class Form_Bauteil_Keller_Uebersicht
         MenuEinfuegen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Einfuegen)
 
 
-        CMenu.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
+        CMenuBearbeiten.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
         CMenuLoeschen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Loeschen)
         CMenuHochschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Minus)
         CMenuRunterschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Plus)
@@ -224,11 +224,13 @@ Public Class Form_Bauteil_Keller_Uebersicht
 
     Private Sub Button_Loeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuLoeschen.Click, CMenuLoeschen.Click
 
-        Dim Nummer_eingabe As Single
-        Nummer_eingabe = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+        If FlexGrid.Row > 1 Then
+            Dim Nummer_eingabe As Single
+            Nummer_eingabe = FlexGrid.TextMatrix(FlexGrid.Row, 1)
 
-        Loeschen_Keller(Nummer_eingabe)
-        Tabelle_Aktualisieren()
+            Loeschen_Keller(Nummer_eingabe)
+            Tabelle_Aktualisieren()
+        End If
     End Sub
 
     Private Sub Button_Hochschieben_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuHochschieben.Click, CMenuHochschieben.Click
