@@ -127,7 +127,7 @@ Public Class Form_Bauteil_Raum_NWB_Detail
                 .Lueftungsvolumen = FormelControl_Lueftungsvolumen.Wert
                 .Lueftungsvolumen_Formel = FormelControl_Lueftungsvolumen.Formel
                 ' Zone1 stores the zone number taken from ItemData, not the position in the list.
-                .Zone1 = VB6.GetItemData(Auswahl_Zone1, Auswahl_Zone1.SelectedIndex)
+                If Auswahl_Zone1.SelectedIndex >= 0 Then .Zone1 = VB6.GetItemData(Auswahl_Zone1, Auswahl_Zone1.SelectedIndex)
             End With
         Catch ex As Exception
 
@@ -221,7 +221,7 @@ Public Class Form_Bauteil_Raum_NWB_Detail
         End Try
     End Sub
 
-    Private Sub Return_springen(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles Text_Bezeichnung.KeyPress, FormelControl_Bruttovolumen.KeyPress, FormelControl_Bruttoflaeche.KeyPress, FormelControl_Lueftungsvolumen.KeyPress, Auswahl_Zone1.KeyPress, UltraTabControl.KeyPress
+    Private Sub Return_springen(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles Text_Bezeichnung.KeyPress, FormelControl_Bruttovolumen.KeyPress, FormelControl_Bruttoflaeche.KeyPress, FormelControl_Nettoflaeche.KeyPress, FormelControl_Nutzflaeche.KeyPress, FormelControl_Lueftungsvolumen.KeyPress, Auswahl_Zone1.KeyPress, UltraTabControl.KeyPress
 
         With sender
             Select Case (Asc(e.KeyChar))
