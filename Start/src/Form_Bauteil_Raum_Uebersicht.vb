@@ -85,7 +85,7 @@ Public Class Form_Bauteil_Raum_Uebersicht
         MenuKopieren.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Kopieren)
         MenuEinfuegen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Einfuegen)
 
-        CMenu.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
+        CMenuBearbeiten.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
         CMenuLoeschen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Loeschen)
         CMenuHochschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Minus)
         CMenuRunterschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Plus)
@@ -127,11 +127,13 @@ Public Class Form_Bauteil_Raum_Uebersicht
         End If
     End Sub
     Private Sub Button_Loeschen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuLoeschen.Click, CMenuLoeschen.Click
-        Dim VB_ID As Single
-        VB_ID = FlexGrid.TextMatrix(FlexGrid.Row, 1)
-        Loeschen_Raum(VB_ID)
+        If FlexGrid.Row > 1 Then
+            Dim VB_ID As Single
+            VB_ID = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+            Loeschen_Raum(VB_ID)
 
-        Tabelle_Aktualisieren()
+            Tabelle_Aktualisieren()
+        End If
     End Sub
     Private Sub Button_Hochschieben_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuHochschieben.Click, CMenuHochschieben.Click
         If FlexGrid.Row > 1 Then
