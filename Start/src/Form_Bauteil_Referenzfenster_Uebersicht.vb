@@ -174,11 +174,15 @@ Public Class Form_Bauteil_Referenzfenster_Uebersicht
 
     Private Sub Button_Loeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuLoeschen.Click, CMenuLoeschen.Click
 
-        Dim Bauteilnummer As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+        If FlexGrid.Row > 1 Then
 
-        Loeschen_Referenzfenster(Bauteilnummer)
+            Dim Bauteilnummer As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
 
-        Tabelle_Aktualisieren()
+            Loeschen_Referenzfenster(Bauteilnummer)
+
+            Tabelle_Aktualisieren()
+
+        End If
 
     End Sub
 
