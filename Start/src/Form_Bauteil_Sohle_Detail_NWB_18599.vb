@@ -241,10 +241,10 @@ Public Class Form_Bauteil_Sohle_Detail_NWB_18599
                 .Flaeche = FormelControl_Flaeche.Wert
                 .Flaeche_Formel = FormelControl_Flaeche.Formel
                 .UWert = Text_UWert.Text
-                ' When a list has no selection, the index passed here is -1.
-                .Nutzungsart = VB6.GetItemData(Auswahl_Nutzungsart, Auswahl_Nutzungsart.SelectedIndex)
-                .Waermedurchlasswiderstand_Randdaemmung = VB6.GetItemData(Auswahl_Waermedurchlasswiderstand_Randdaemmung, Auswahl_Waermedurchlasswiderstand_Randdaemmung.SelectedIndex)
-                .Waermedurchlasswiderstand_erdberuehrter_Waende = VB6.GetItemData(Auswahl_Waermedurchlasswiderstand_erdberuehrter_Waende, Auswahl_Waermedurchlasswiderstand_erdberuehrter_Waende.SelectedIndex)
+                ' When a list has no selection, the stored value is kept.
+                If Auswahl_Nutzungsart.SelectedIndex <> -1 Then .Nutzungsart = VB6.GetItemData(Auswahl_Nutzungsart, Auswahl_Nutzungsart.SelectedIndex)
+                If Auswahl_Waermedurchlasswiderstand_Randdaemmung.SelectedIndex <> -1 Then .Waermedurchlasswiderstand_Randdaemmung = VB6.GetItemData(Auswahl_Waermedurchlasswiderstand_Randdaemmung, Auswahl_Waermedurchlasswiderstand_Randdaemmung.SelectedIndex)
+                If Auswahl_Waermedurchlasswiderstand_erdberuehrter_Waende.SelectedIndex <> -1 Then .Waermedurchlasswiderstand_erdberuehrter_Waende = VB6.GetItemData(Auswahl_Waermedurchlasswiderstand_erdberuehrter_Waende, Auswahl_Waermedurchlasswiderstand_erdberuehrter_Waende.SelectedIndex)
                 .Korrekturwerte_anwenden = Check_Korrekturwerte_anwenden.Checked
                 .Korrektur_UWert = Text_Korrektur_UWert.Text
                 ' Lowering Maximum below the current value pulls the value down to it, so the
@@ -264,7 +264,7 @@ Public Class Form_Bauteil_Sohle_Detail_NWB_18599
                 If Button_Zone_Bauteillage2.Checked Then
                     .Zone_Bauteillage = 2
                 End If
-                .Zone1 = VB6.GetItemData(Auswahl_Zone1, Auswahl_Zone1.SelectedIndex)
+                If Auswahl_Zone1.SelectedIndex <> -1 Then .Zone1 = VB6.GetItemData(Auswahl_Zone1, Auswahl_Zone1.SelectedIndex)
                 ' An exterior component has no second zone, and its list was cleared to -1, so 0
                 ' is stored.
                 If Auswahl_Zone2.SelectedIndex = -1 Then
@@ -272,7 +272,7 @@ Public Class Form_Bauteil_Sohle_Detail_NWB_18599
                 Else
                     .Zone2 = VB6.GetItemData(Auswahl_Zone2, Auswahl_Zone2.SelectedIndex)
                 End If
-                .Bauteilaufbauten = VB6.GetItemData(Auswahl_Referenzbauteil, Auswahl_Referenzbauteil.SelectedIndex)
+                If Auswahl_Referenzbauteil.SelectedIndex <> -1 Then .Bauteilaufbauten = VB6.GetItemData(Auswahl_Referenzbauteil, Auswahl_Referenzbauteil.SelectedIndex)
                 .Berechnung_Fensterflaechenanteil = Check_Berechnung_Fensterflaechenanteil.Checked
             End With
 
