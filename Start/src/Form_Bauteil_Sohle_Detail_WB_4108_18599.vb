@@ -264,7 +264,7 @@ Public Class Form_Bauteil_Sohle_Detail_WB_4108_18599
 
 
             ' Writes straight into the shared project array; if any line throws, later fields keep
-            ' their old values and the dialog still closes.
+            ' their old values, a message is shown and the dialog stays open.
             With VB_BT_Sohle(VB_Nummer_Bauteil)
                 .Bezeichnung = Text_Bezeichnung.Text
                 .Aktiv = CheckAktiv.Checked
@@ -277,7 +277,8 @@ Public Class Form_Bauteil_Sohle_Detail_WB_4108_18599
                 .UWert = CSng(Text_UWert.Text)
 
                 'Allgemeines------------------------------------------------------------------
-                .Nutzungsart = GetItemData(Auswahl_Nutzungsart, Auswahl_Nutzungsart.SelectedIndex)
+                ' Laws without a usage list leave it empty; the stored value is kept then.
+                If Auswahl_Nutzungsart.SelectedIndex <> -1 Then .Nutzungsart = GetItemData(Auswahl_Nutzungsart, Auswahl_Nutzungsart.SelectedIndex)
 
                 .Waermedurchlasswiderstand_Randdaemmung = GetItemData(Auswahl_Waermedurchlasswiderstand_Randdaemmung, Auswahl_Waermedurchlasswiderstand_Randdaemmung.SelectedIndex)
                 .Waermedurchlasswiderstand_erdberuehrter_Waende = GetItemData(Auswahl_Waermedurchlasswiderstand_erdberuehrter_Waende, Auswahl_Waermedurchlasswiderstand_erdberuehrter_Waende.SelectedIndex)
@@ -296,7 +297,9 @@ Public Class Form_Bauteil_Sohle_Detail_WB_4108_18599
                 .Bodenplattenmass_Umfang_Formel = FormelControl_Umfang_Bodenplattenmass.Formel
             End With
         Catch ex As Exception
-
+            Me.Visible = True
+            MsgBox(ex.Message & "-" & ex.StackTrace)
+            Exit Sub
         End Try
 
         ' Suppresses the confirmation in OnClosing, since the values are already written.
