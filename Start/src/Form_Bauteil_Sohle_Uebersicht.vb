@@ -139,7 +139,7 @@ Public Class Form_Bauteil_Sohle_Uebersicht
         MenuKopieren.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Kopieren)
         MenuEinfuegen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Einfuegen)
 
-        CMenu.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
+        CMenuBearbeiten.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
         CMenuLoeschen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Loeschen)
         CMenuHochschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Minus)
         CMenuRunterschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Plus)
@@ -208,6 +208,10 @@ Public Class Form_Bauteil_Sohle_Uebersicht
     End Sub
 
     Private Sub Button_Loeschen_Click(sender As System.Object, e As EventArgs) Handles MenuLoeschen.Click, CMenuLoeschen.Click
+
+        If FlexGrid.Row <= 1 Then
+            Exit Sub
+        End If
 
         Dim Form As Single
 
