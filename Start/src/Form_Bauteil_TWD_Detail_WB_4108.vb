@@ -153,6 +153,8 @@ Public Class Form_Bauteil_TWD_Detail_WB_4108
 
     Private Sub Button_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_OK.Click
 
+        Dim Sicherung As Object = VB_BT_TWD(VB_Nummer_Bauteil)
+
         Try
 
             ' The name is checked before the form is hidden, so the user can still correct it.
@@ -171,7 +173,7 @@ Public Class Form_Bauteil_TWD_Detail_WB_4108
                 .Flaeche_Formel = FormelControl_Flaeche.Formel
                 .UWert = Text_UWert.Text
                 .UeWert = Text_UeWert.Text
-                ' With nothing selected, the item data for index -1 is what gets saved.
+                ' With nothing selected, the lookup for index -1 throws and nothing is saved.
                 .Himmelsrichtung = GetItemData(Auswahl_Himmelsrichtung, Auswahl_Himmelsrichtung.SelectedIndex)
                 .RSI = Text_RSI.Text
                 .RSE = Text_RSE.Text
@@ -189,7 +191,10 @@ Public Class Form_Bauteil_TWD_Detail_WB_4108
                 .Berechnung_Fensterflaechenanteil = Check_Berechnung_Fensterflaechenanteil.Checked
             End With
         Catch ex As Exception
-
+            VB_BT_TWD(VB_Nummer_Bauteil) = Sicherung
+            MsgBox(ex.Message)
+            Me.Visible = True
+            Exit Sub
         End Try
 
         Sofortbeenden = 1
