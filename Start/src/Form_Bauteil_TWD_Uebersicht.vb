@@ -176,7 +176,7 @@ Public Class Form_Bauteil_TWD_Uebersicht
 
         MenuLoeschen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Loeschen)
 
-        CMenu.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
+        CMenuBearbeiten.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
 
         CMenuLoeschen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Loeschen)
 
@@ -248,9 +248,13 @@ Public Class Form_Bauteil_TWD_Uebersicht
     End Sub
     Private Sub Button_Loeschen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuLoeschen.Click, CMenuLoeschen.Click
 
-        Loeschen_TWD(FlexGrid.TextMatrix(FlexGrid.Row, 1))
+        If FlexGrid.Row > 1 Then
 
-        Tabelle_Aktualisieren()
+            Loeschen_TWD(FlexGrid.TextMatrix(FlexGrid.Row, 1))
+
+            Tabelle_Aktualisieren()
+
+        End If
 
     End Sub
 
