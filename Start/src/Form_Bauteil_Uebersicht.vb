@@ -4,6 +4,8 @@ Public Class Form_Bauteil_Uebersicht
 
 #Region " Declarations "
 
+    Private ReadOnly Font_Gesamt As New Font("Arial", 10, FontStyle.Bold)
+
 #End Region
 
 #Region " Start/End "
@@ -64,6 +66,10 @@ Public Class Form_Bauteil_Uebersicht
         ' The results are recalculated once more so they are up to date when the window closes.
         Alles_Berechnen()
         Close()
+    End Sub
+
+    Private Sub Form_Bauteil_Uebersicht_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        Font_Gesamt.Dispose()
     End Sub
 
 #End Region
@@ -321,7 +327,7 @@ Public Class Form_Bauteil_Uebersicht
     ''' Fx cells stay empty.
     ''' </summary>
     Public Function ListViewItem_Bauteile_Gesamt(ByVal Text As String, ByVal Flaeche As Single, ByVal FxUA As Single, ByVal Gruppe As Integer) As ListViewItem
-        Dim Font_Objekt As New Font("Arial", 10, FontStyle.Bold)
+        Dim Font_Objekt As Font = Font_Gesamt
 
         Dim Eintrag As New ListViewItem
 
