@@ -207,8 +207,8 @@ Public Class Form_Bauteil_Wand_Detail_NWB_18599
                 Exit Sub
             End If
 
-            ' Any exception while copying is swallowed. Fields assigned before it keep their new
-            ' values, and the dialog closes anyway.
+            ' If copying fails, the error is shown and the dialog stays open. Fields assigned
+            ' before it keep their new values.
             Me.Visible = False
 
             With VB_BT_Wand(VB_Nummer_Bauteil)
@@ -247,7 +247,9 @@ Public Class Form_Bauteil_Wand_Detail_NWB_18599
                 .Berechnung_Fensterflaechenanteil = Me.Check_Berechnung_Fensterflaechenanteil.Checked
             End With
         Catch ex As Exception
-            ' Nichts zu tun. 
+            Me.Visible = True
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
         ' Must be set before Close so that OnClosing does not ask again.
         Sofortbeenden = 1
