@@ -290,6 +290,9 @@ Public Class Form_Bauteil_Wand_Detail_WB_4108_18599
             End With
 
         Catch ex As System.Exception
+            MsgBox(ex.Message + "-" + ex.StackTrace)
+            Me.Visible = True
+            Exit Sub
         End Try
 
         ' This flag must be set before Close so OnClosing skips the discard question after a save.
