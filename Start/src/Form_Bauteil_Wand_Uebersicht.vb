@@ -136,7 +136,7 @@ Public Class Form_Bauteil_Wand_Uebersicht
         MenuKopieren.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Kopieren)
         MenuEinfuegen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Einfuegen)
 
-        CMenu.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
+        CMenuBearbeiten.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
         CMenuLoeschen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Loeschen)
         CMenuHochschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Minus)
         CMenuRunterschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Plus)
@@ -222,9 +222,11 @@ Public Class Form_Bauteil_Wand_Uebersicht
         Dim Bauteil_Nummer As Single
 
         ' The wall number is taken from column 1 of the selected row.
-        Bauteil_Nummer = FlexGrid.TextMatrix(FlexGrid.Row, 1)
-        Loeschen_Wand(Bauteil_Nummer)
-        Tabelle_Aktualisieren()
+        If FlexGrid.Row > 1 Then
+            Bauteil_Nummer = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+            Loeschen_Wand(Bauteil_Nummer)
+            Tabelle_Aktualisieren()
+        End If
 
     End Sub
     Private Sub Button_Hochschieben_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CMenuHochschieben.Click, MenuHochschieben.Click
