@@ -150,9 +150,9 @@ Partial Public Class Form_Export_KfW
                         Case 2022, 2023, 2024, 2025
                             Select Case VB_Typ
                                 Case 1, 2
-                                    Combo_Effizienzhaus.Items.Add("Effizenzhaus 40 mit NH-Klasse") : SetItemData(Combo_Effizienzhaus, 0, 12)
+                                    Combo_Effizienzhaus.Items.Add("Effizenzhaus 40 mit NH-Klasse") : SetItemData(Combo_Effizienzhaus, 0, 13)
                                 Case 3, 4
-                                    Combo_Effizienzhaus.Items.Add("Effizenzhaus 40 mit NH-Klasse") : SetItemData(Combo_Effizienzhaus, 0, 12)
+                                    Combo_Effizienzhaus.Items.Add("Effizenzhaus 40 mit NH-Klasse") : SetItemData(Combo_Effizienzhaus, 0, 13)
                             End Select
                     End Select
                     ' Preselects the first level, so the list always starts with a value when it
