@@ -163,10 +163,12 @@ Partial Class Form_Export_KfW
     ''' </summary>
     Private Sub Button_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_OK.Click
         Daten_speichern()
-        Me.Close()
+        If Not Daten_speichern_fehlgeschlagen Then Me.Close()
     End Sub
 
 
+
+    Private Daten_speichern_fehlgeschlagen As Boolean
 
     ''' <summary>
     ''' Writes every control back into the shared VB_Allgemein.KfW record, field by field in this
@@ -175,6 +177,7 @@ Partial Class Form_Export_KfW
     ''' their old ones.
     ''' </summary>
     Private Sub Daten_speichern()
+        Daten_speichern_fehlgeschlagen = False
         Try
             With VB_Allgemein.KfW
 
@@ -258,6 +261,7 @@ Partial Class Form_Export_KfW
 
             End With
         Catch ex As Exception
+            Daten_speichern_fehlgeschlagen = True
             MsgBox(ex.Message & "-" & ex.StackTrace)
         End Try
     End Sub
@@ -296,7 +300,7 @@ Partial Class Form_Export_KfW
             ' record, not the controls. Without this step the file would hold the values from
             ' before this session's edits.
             Daten_speichern()
-            Modul_Speichern_Laden.Daten_KfW_XML_2025_speichern(SaveFile_Dialog.FileName, 0)
+            If Not Daten_speichern_fehlgeschlagen Then Modul_Speichern_Laden.Daten_KfW_XML_2025_speichern(SaveFile_Dialog.FileName, 0)
         End If
     End Sub
 
