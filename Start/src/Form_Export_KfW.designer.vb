@@ -1542,7 +1542,7 @@ Partial Class Form_Export_KfW
         Me.Einheit_EEdeckungsanteile_Fernwaerme.Name = "Einheit_EEdeckungsanteile_Fernwaerme"
         Me.Einheit_EEdeckungsanteile_Fernwaerme.Size = New System.Drawing.Size(21, 13)
         Me.Einheit_EEdeckungsanteile_Fernwaerme.TabIndex = 253
-        Me.Einheit_EEdeckungsanteile_Fernwaerme.Text = "[%]"
+        Me.Einheit_EEdeckungsanteile_Fernwaerme.Text = "[-]"
         '
         'Text_EEdeckungsanteile_Fernwaerme
         '
@@ -1576,7 +1576,7 @@ Partial Class Form_Export_KfW
         Me.Einheit_EEdeckungsanteile_Verfeuerunggasfoermigebiomasse.Name = "Einheit_EEdeckungsanteile_Verfeuerunggasfoermigebiomasse"
         Me.Einheit_EEdeckungsanteile_Verfeuerunggasfoermigebiomasse.Size = New System.Drawing.Size(21, 13)
         Me.Einheit_EEdeckungsanteile_Verfeuerunggasfoermigebiomasse.TabIndex = 250
-        Me.Einheit_EEdeckungsanteile_Verfeuerunggasfoermigebiomasse.Text = "[%]"
+        Me.Einheit_EEdeckungsanteile_Verfeuerunggasfoermigebiomasse.Text = "[-]"
         '
         'Text_EEdeckungsanteile_Verfeuerunggasfoermigebiomasse
         '
@@ -1610,7 +1610,7 @@ Partial Class Form_Export_KfW
         Me.Einheit_EEdeckungsanteile_Verfeuerungfesterbiomasse.Name = "Einheit_EEdeckungsanteile_Verfeuerungfesterbiomasse"
         Me.Einheit_EEdeckungsanteile_Verfeuerungfesterbiomasse.Size = New System.Drawing.Size(21, 13)
         Me.Einheit_EEdeckungsanteile_Verfeuerungfesterbiomasse.TabIndex = 247
-        Me.Einheit_EEdeckungsanteile_Verfeuerungfesterbiomasse.Text = "[%]"
+        Me.Einheit_EEdeckungsanteile_Verfeuerungfesterbiomasse.Text = "[-]"
         '
         'Text_EEdeckungsanteile_Verfeuerungfesterbiomasse
         '
@@ -1644,7 +1644,7 @@ Partial Class Form_Export_KfW
         Me.Einheit_EEdeckungsanteile_Abwaermeabwasser.Name = "Einheit_EEdeckungsanteile_Abwaermeabwasser"
         Me.Einheit_EEdeckungsanteile_Abwaermeabwasser.Size = New System.Drawing.Size(21, 13)
         Me.Einheit_EEdeckungsanteile_Abwaermeabwasser.TabIndex = 244
-        Me.Einheit_EEdeckungsanteile_Abwaermeabwasser.Text = "[%]"
+        Me.Einheit_EEdeckungsanteile_Abwaermeabwasser.Text = "[-]"
         '
         'Text_EEdeckungsanteile_Abwaermeabwasser
         '
@@ -1678,7 +1678,7 @@ Partial Class Form_Export_KfW
         Me.Einheit_EEdeckungsanteile_Umweltwaerme.Name = "Einheit_EEdeckungsanteile_Umweltwaerme"
         Me.Einheit_EEdeckungsanteile_Umweltwaerme.Size = New System.Drawing.Size(21, 13)
         Me.Einheit_EEdeckungsanteile_Umweltwaerme.TabIndex = 241
-        Me.Einheit_EEdeckungsanteile_Umweltwaerme.Text = "[%]"
+        Me.Einheit_EEdeckungsanteile_Umweltwaerme.Text = "[-]"
         '
         'Text_EEdeckungsanteile_Umweltwaerme
         '
@@ -1712,7 +1712,7 @@ Partial Class Form_Export_KfW
         Me.Einheit_EEdeckungsanteile_Geothermie.Name = "Einheit_EEdeckungsanteile_Geothermie"
         Me.Einheit_EEdeckungsanteile_Geothermie.Size = New System.Drawing.Size(21, 13)
         Me.Einheit_EEdeckungsanteile_Geothermie.TabIndex = 238
-        Me.Einheit_EEdeckungsanteile_Geothermie.Text = "[%]"
+        Me.Einheit_EEdeckungsanteile_Geothermie.Text = "[-]"
         '
         'Text_EEdeckungsanteile_Geothermie
         '
@@ -1746,7 +1746,7 @@ Partial Class Form_Export_KfW
         Me.Einheit__EEdeckungsanteile_Eigenerzeugungstrom.Name = "Einheit__EEdeckungsanteile_Eigenerzeugungstrom"
         Me.Einheit__EEdeckungsanteile_Eigenerzeugungstrom.Size = New System.Drawing.Size(21, 13)
         Me.Einheit__EEdeckungsanteile_Eigenerzeugungstrom.TabIndex = 235
-        Me.Einheit__EEdeckungsanteile_Eigenerzeugungstrom.Text = "[%]"
+        Me.Einheit__EEdeckungsanteile_Eigenerzeugungstrom.Text = "[-]"
         '
         'Text_EEdeckungsanteile_Eigenerzeugungstrom
         '
@@ -1780,7 +1780,7 @@ Partial Class Form_Export_KfW
         Me.Einheit_EEdeckungsanteile_Solarthermie.Name = "Einheit_EEdeckungsanteile_Solarthermie"
         Me.Einheit_EEdeckungsanteile_Solarthermie.Size = New System.Drawing.Size(21, 13)
         Me.Einheit_EEdeckungsanteile_Solarthermie.TabIndex = 232
-        Me.Einheit_EEdeckungsanteile_Solarthermie.Text = "[%]"
+        Me.Einheit_EEdeckungsanteile_Solarthermie.Text = "[-]"
         '
         'Text_EEdeckungsanteile_Solarthermie
         '
