@@ -197,7 +197,7 @@ Partial Public Class Form_Export_KfW
                         Combo_Gebaeudetyp.SelectedIndex = 2
                 End Select
                 'Anlass der Berechnung
-                Select Case VB_Allgemein.Wohnbau.Anlass_der_Berechnung
+                Select Case VB_Allgemein.Wohnbau_18599.Anlass_der_Berechnung
                     Case 0
                         Text_Einsparungen_Endenergie.Text = VB_Allgemein.Bewertung.KfW.Q_f_zul - VB_Allgemein.Bewertung.KfW.Q_f_vorh
                         Text_Einsparungen_Primaerenergie.Text = VB_Allgemein.Bewertung.KfW.Q_p_zul - VB_Allgemein.Bewertung.KfW.Q_p_vorh
