@@ -141,7 +141,7 @@ Partial Class Form_Projekt_18599_NWB_Anbau_Daten
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(24, 13)
         Me.Label3.TabIndex = 202
-        Me.Label3.Text = "[m³]"
+        Me.Label3.Text = "[m]"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.BottomLeft
         '
         'Text_Nutzflaeche
