@@ -112,10 +112,12 @@ Public Class Form_Projekt_18599_NWB_Anbau_Daten
 
         Catch ex As Exception
             MsgBox(ex.Message & "-" & ex.StackTrace)
+            Me.Visible = True
+            Exit Sub
         End Try
 
-        ' Runs outside the Try, so the recalculation also happens after a failed store, but not
-        ' after a validation exit above.
+        ' Runs outside the Try, but is not reached after a failed store or after a validation
+        ' exit above.
         Alles_Berechnen()
 
         formschliessen(Me.Name)
@@ -142,10 +144,10 @@ Public Class Form_Projekt_18599_NWB_Anbau_Daten
     End Sub
 
     ''' <summary>
-    ''' Any non-numeric text in these four fields is replaced by 0 and focus is returned to the
+    ''' Any non-numeric text in these fields is replaced by 0 and focus is returned to the
     ''' field.
     ''' </summary>
-    Private Sub Text_Flaeche_LostFocus(sender As Object, e As System.EventArgs) Handles Text_Bruttovolumen.LostFocus, Text_Bruttoflaeche.LostFocus, Text_Lueftungsvolumen.LostFocus, Text_Sohlenumfang.LostFocus
+    Private Sub Text_Flaeche_LostFocus(sender As Object, e As System.EventArgs) Handles Text_Bruttovolumen.LostFocus, Text_Bruttoflaeche.LostFocus, Text_Lueftungsvolumen.LostFocus, Text_Sohlenumfang.LostFocus, Text_Nettoflaeche.LostFocus, Text_Nutzflaeche.LostFocus
         If IsNumeric(sender.Text) = False Then
             sender.text = 0
             sender.select()
