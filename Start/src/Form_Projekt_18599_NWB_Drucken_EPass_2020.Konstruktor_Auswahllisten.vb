@@ -470,10 +470,10 @@ Partial Public Class Form_Projekt_18599_NWB_Drucken_EPass_2020
         Button_Abbrechen.Text = MySprache(My.Settings.Beschriftung_Abbrechen)
         Button_OK.Text = MySprache(My.Settings.Beschriftung_Speichern)
 
-        ' Values below 2023 show the older renewables tab and hide the newer one. This includes 0,
+        ' Values up to 2023 show the older renewables tab and hide the newer one. This includes 0,
         ' when no edition matched. 2024 and 2025 do the reverse.
         Select Case VB_GEG
-            Case Is < 2023
+            Case Is <= 2023
                 TabControl.Tabs("EE_bis_2023").Visible = True
                 TabControl.Tabs("EE_ab_2024").Visible = False
             Case Is >= 2024
