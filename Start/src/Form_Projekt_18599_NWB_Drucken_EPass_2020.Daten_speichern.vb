@@ -147,6 +147,25 @@ Partial Public Class Form_Projekt_18599_NWB_Drucken_EPass_2020
             End If
         End If
 
+        If Not IsNumeric(Text_Anzahl_Klimaanlagen.Text) Then
+            MsgBox("Bitte geben Sie eine gültige Anzahl der Klimaanlagen ein.")
+            TabControl.Tabs("Energetische_Daten").Selected = True
+            Text_Anzahl_Klimaanlagen.Select()
+            Exit Sub
+        End If
+        If Not IsNumeric(Text_Baujahr_Gebaeude.Text) Then
+            MsgBox("Bitte geben Sie ein gültiges Baujahr des Gebäudes ein.")
+            TabControl.Tabs("Projekt_Daten").Selected = True
+            Text_Baujahr_Gebaeude.Select()
+            Exit Sub
+        End If
+        If Not IsNumeric(Text_Baujahr_Anlage.Text) Then
+            MsgBox("Bitte geben Sie ein gültiges Baujahr der Anlage ein.")
+            TabControl.Tabs("Projekt_Daten").Selected = True
+            Text_Baujahr_Anlage.Select()
+            Exit Sub
+        End If
+
         VB_Allgemein.Energieausweis.Registriernummer = Leerzeichen_entfernen(Text_Registriernummer.Text)
 
         'Grunddaten
@@ -232,14 +251,14 @@ Partial Public Class Form_Projekt_18599_NWB_Drucken_EPass_2020
         'ErneuerbareEnergien
         VB_Allgemein.ErneuerbareEnergien.Energieausweis_Art_1 = CStr(GetItemData(Combo_EE_Art_1, Combo_EE_Art_1.SelectedIndex))
         VB_Allgemein.ErneuerbareEnergien.Energieausweis_Art_2 = CStr(GetItemData(Combo_EE_Art_2, Combo_EE_Art_2.SelectedIndex))
-        VB_Allgemein.ErneuerbareEnergien.Energieausweis_Anteil_1 = CSng(Text_EE_Deckungsanteil_1.Text)
-        VB_Allgemein.ErneuerbareEnergien.Energieausweis_Anteil_2 = CSng(Text_EE_Deckungsanteil_2.Text)
-        VB_Allgemein.ErneuerbareEnergien.Energieausweis_Pflichterfuellung_1 = CSng(Text_EE_Pflichterfuellung_1.Text)
-        VB_Allgemein.ErneuerbareEnergien.Energieausweis_Pflichterfuellung_2 = CSng(Text_EE_Pflichterfuellung_2.Text)
+        VB_Allgemein.ErneuerbareEnergien.Energieausweis_Anteil_1 = CSng(Leer_als_Null(Text_EE_Deckungsanteil_1.Text))
+        VB_Allgemein.ErneuerbareEnergien.Energieausweis_Anteil_2 = CSng(Leer_als_Null(Text_EE_Deckungsanteil_2.Text))
+        VB_Allgemein.ErneuerbareEnergien.Energieausweis_Pflichterfuellung_1 = CSng(Leer_als_Null(Text_EE_Pflichterfuellung_1.Text))
+        VB_Allgemein.ErneuerbareEnergien.Energieausweis_Pflichterfuellung_2 = CSng(Leer_als_Null(Text_EE_Pflichterfuellung_2.Text))
         VB_Allgemein.ErneuerbareEnergien.Energieausweis_verschaerft_nach_GEG_45_eingehalten = Check_verschaerft_nach_GEG_45_eingehalten.Checked
         VB_Allgemein.ErneuerbareEnergien.Energieausweis_verschaerft_nach_GEG_34_nicht_eingehalten = Check_verschaerft_nach_GEG_34_nicht_eingehalten.Checked
-        VB_Allgemein.ErneuerbareEnergien.Energieausweis_Anforderung_nach_GEG_16_unterschritten = CSng(Text_Anforderung_nach_GEG_19_unterschritten.Text)
-        VB_Allgemein.ErneuerbareEnergien.Energieausweis_verschaerft_nach_GEG_34 = CSng(Text_verschaerft_nach_GEG_34.Text)
+        VB_Allgemein.ErneuerbareEnergien.Energieausweis_Anforderung_nach_GEG_16_unterschritten = CSng(Leer_als_Null(Text_Anforderung_nach_GEG_19_unterschritten.Text))
+        VB_Allgemein.ErneuerbareEnergien.Energieausweis_verschaerft_nach_GEG_34 = CSng(Leer_als_Null(Text_verschaerft_nach_GEG_34.Text))
         VB_Allgemein.ErneuerbareEnergien.Energieausweis_Anforderung_nach_GEG_52_Renovierung_eingehalten = Check_Anforderung_nach_GEG_52_Renovierung_eingehalten.Checked
 
 
@@ -299,27 +318,27 @@ Partial Public Class Form_Projekt_18599_NWB_Drucken_EPass_2020
         VB_Allgemein.Modernisierungsempfehlungen(9).Durchfuehrung_Text = Auswahl_Massnahme_Text(VB_Allgemein.Modernisierungsempfehlungen(9).Durchfuehrung)
         VB_Allgemein.Modernisierungsempfehlungen(10).Durchfuehrung_Text = Auswahl_Massnahme_Text(VB_Allgemein.Modernisierungsempfehlungen(10).Durchfuehrung)
 
-        VB_Allgemein.Modernisierungsempfehlungen(1).Amortisierung = CInt(Text_Modernisierung_Amortisation_1.Text)
-        VB_Allgemein.Modernisierungsempfehlungen(2).Amortisierung = CInt(Text_Modernisierung_Amortisation_2.Text)
-        VB_Allgemein.Modernisierungsempfehlungen(3).Amortisierung = CInt(Text_Modernisierung_Amortisation_3.Text)
-        VB_Allgemein.Modernisierungsempfehlungen(4).Amortisierung = CInt(Text_Modernisierung_Amortisation_4.Text)
-        VB_Allgemein.Modernisierungsempfehlungen(5).Amortisierung = CInt(Text_Modernisierung_Amortisation_5.Text)
-        VB_Allgemein.Modernisierungsempfehlungen(6).Amortisierung = CInt(Text_Modernisierung_Amortisation_6.Text)
-        VB_Allgemein.Modernisierungsempfehlungen(7).Amortisierung = CInt(Text_Modernisierung_Amortisation_7.Text)
-        VB_Allgemein.Modernisierungsempfehlungen(8).Amortisierung = CInt(Text_Modernisierung_Amortisation_8.Text)
-        VB_Allgemein.Modernisierungsempfehlungen(9).Amortisierung = CInt(Text_Modernisierung_Amortisation_9.Text)
-        VB_Allgemein.Modernisierungsempfehlungen(10).Amortisierung = CInt(Text_Modernisierung_Amortisation_10.Text)
+        VB_Allgemein.Modernisierungsempfehlungen(1).Amortisierung = CInt(Leer_als_Null(Text_Modernisierung_Amortisation_1.Text))
+        VB_Allgemein.Modernisierungsempfehlungen(2).Amortisierung = CInt(Leer_als_Null(Text_Modernisierung_Amortisation_2.Text))
+        VB_Allgemein.Modernisierungsempfehlungen(3).Amortisierung = CInt(Leer_als_Null(Text_Modernisierung_Amortisation_3.Text))
+        VB_Allgemein.Modernisierungsempfehlungen(4).Amortisierung = CInt(Leer_als_Null(Text_Modernisierung_Amortisation_4.Text))
+        VB_Allgemein.Modernisierungsempfehlungen(5).Amortisierung = CInt(Leer_als_Null(Text_Modernisierung_Amortisation_5.Text))
+        VB_Allgemein.Modernisierungsempfehlungen(6).Amortisierung = CInt(Leer_als_Null(Text_Modernisierung_Amortisation_6.Text))
+        VB_Allgemein.Modernisierungsempfehlungen(7).Amortisierung = CInt(Leer_als_Null(Text_Modernisierung_Amortisation_7.Text))
+        VB_Allgemein.Modernisierungsempfehlungen(8).Amortisierung = CInt(Leer_als_Null(Text_Modernisierung_Amortisation_8.Text))
+        VB_Allgemein.Modernisierungsempfehlungen(9).Amortisierung = CInt(Leer_als_Null(Text_Modernisierung_Amortisation_9.Text))
+        VB_Allgemein.Modernisierungsempfehlungen(10).Amortisierung = CInt(Leer_als_Null(Text_Modernisierung_Amortisation_10.Text))
 
-        VB_Allgemein.Modernisierungsempfehlungen(1).Kosten = CInt(Text_Modernisierung_Kosten_1.Text)
-        VB_Allgemein.Modernisierungsempfehlungen(2).Kosten = CInt(Text_Modernisierung_Kosten_2.Text)
-        VB_Allgemein.Modernisierungsempfehlungen(3).Kosten = CInt(Text_Modernisierung_Kosten_3.Text)
-        VB_Allgemein.Modernisierungsempfehlungen(4).Kosten = CInt(Text_Modernisierung_Kosten_4.Text)
-        VB_Allgemein.Modernisierungsempfehlungen(5).Kosten = CInt(Text_Modernisierung_Kosten_5.Text)
-        VB_Allgemein.Modernisierungsempfehlungen(6).Kosten = CInt(Text_Modernisierung_Kosten_6.Text)
-        VB_Allgemein.Modernisierungsempfehlungen(7).Kosten = CInt(Text_Modernisierung_Kosten_7.Text)
-        VB_Allgemein.Modernisierungsempfehlungen(8).Kosten = CInt(Text_Modernisierung_Kosten_8.Text)
-        VB_Allgemein.Modernisierungsempfehlungen(9).Kosten = CInt(Text_Modernisierung_Kosten_9.Text)
-        VB_Allgemein.Modernisierungsempfehlungen(10).Kosten = CInt(Text_Modernisierung_Kosten_10.Text)
+        VB_Allgemein.Modernisierungsempfehlungen(1).Kosten = CInt(Leer_als_Null(Text_Modernisierung_Kosten_1.Text))
+        VB_Allgemein.Modernisierungsempfehlungen(2).Kosten = CInt(Leer_als_Null(Text_Modernisierung_Kosten_2.Text))
+        VB_Allgemein.Modernisierungsempfehlungen(3).Kosten = CInt(Leer_als_Null(Text_Modernisierung_Kosten_3.Text))
+        VB_Allgemein.Modernisierungsempfehlungen(4).Kosten = CInt(Leer_als_Null(Text_Modernisierung_Kosten_4.Text))
+        VB_Allgemein.Modernisierungsempfehlungen(5).Kosten = CInt(Leer_als_Null(Text_Modernisierung_Kosten_5.Text))
+        VB_Allgemein.Modernisierungsempfehlungen(6).Kosten = CInt(Leer_als_Null(Text_Modernisierung_Kosten_6.Text))
+        VB_Allgemein.Modernisierungsempfehlungen(7).Kosten = CInt(Leer_als_Null(Text_Modernisierung_Kosten_7.Text))
+        VB_Allgemein.Modernisierungsempfehlungen(8).Kosten = CInt(Leer_als_Null(Text_Modernisierung_Kosten_8.Text))
+        VB_Allgemein.Modernisierungsempfehlungen(9).Kosten = CInt(Leer_als_Null(Text_Modernisierung_Kosten_9.Text))
+        VB_Allgemein.Modernisierungsempfehlungen(10).Kosten = CInt(Leer_als_Null(Text_Modernisierung_Kosten_10.Text))
 
         'Hausfoto und Unterschrift
         VB_Allgemein.Projektadressen.Objekt_Foto = Text_Hausfoto.Text
@@ -360,5 +379,10 @@ Partial Public Class Form_Projekt_18599_NWB_Drucken_EPass_2020
 
 
     End Sub
+
+    Private Function Leer_als_Null(ByVal Eingabe As String) As String
+        If Eingabe Is Nothing OrElse Eingabe.Trim = "" Then Return "0"
+        Return Eingabe
+    End Function
 
 End Class
