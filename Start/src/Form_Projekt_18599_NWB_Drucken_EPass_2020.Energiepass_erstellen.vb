@@ -150,8 +150,8 @@ Partial Public Class Form_Projekt_18599_NWB_Drucken_EPass_2020
                     Datei_Bild_Foto = Modul_Variablen.VB_Version.DatenPfadEnergieausweis & Modul_Variablen.VB_Allgemein.Projektadressen.ProjektNr.ToString & "-Hausfoto.jpg"
                     Datei_Bild_Unterschrift = Modul_Variablen.VB_Version.DatenPfadEnergieausweis & Modul_Variablen.VB_Allgemein.Projektadressen.ProjektNr.ToString & "-Unterschrift.jpg"
 
-                    ' Only 2020, 2023 and 2024 assign a print application path. 2025 only shows a
-                    ' message.
+                    ' Only 2020, 2023 and 2024 assign a print application path. 2025 shows a
+                    ' message and ends the run.
                     Select Case VB_GEG
                         Case 2020
                             Druckapplikation_Pfad = Modul_Variablen.VB_Version.DatenPfadDruckapplikation2020 & "Druckapplikation2020Console.exe"
@@ -161,6 +161,7 @@ Partial Public Class Form_Projekt_18599_NWB_Drucken_EPass_2020
                             Druckapplikation_Pfad = Modul_Variablen.VB_Version.DatenPfadDruckapplikation2024 & "Druckapplikation2024Console.exe"
                         Case 2025
                             MsgBox("Für diese GEG gibt es noch kein Drucktool")
+                            Exit Sub
                     End Select
 
                     Druckapplikation_Parameter = "-application de.lmis.enev.headless.application"
@@ -170,17 +171,17 @@ Partial Public Class Form_Projekt_18599_NWB_Drucken_EPass_2020
                     ' source file exists.
                     If Not Modul_Variablen.VB_Allgemein.Projektadressen.Objekt_Foto = "" And File.Exists(Modul_Variablen.VB_Allgemein.Projektadressen.Objekt_Foto) = True Then
                         My.Computer.FileSystem.CopyFile(Modul_Variablen.VB_Allgemein.Projektadressen.Objekt_Foto, Datei_Bild_Foto, True)
-                        Druckapplikation_Parameter = Druckapplikation_Parameter & " -i " & Datei_Bild_Foto
+                        Druckapplikation_Parameter = Druckapplikation_Parameter & " -i " & Chr(34) & Datei_Bild_Foto & Chr(34)
                     End If
 
                     If Not Modul_Variablen.VB_Allgemein.Projektadressen.Bild_Unterschrift = "" And File.Exists(Modul_Variablen.VB_Allgemein.Projektadressen.Bild_Unterschrift) = True Then
                         My.Computer.FileSystem.CopyFile(Modul_Variablen.VB_Allgemein.Projektadressen.Bild_Unterschrift, Datei_Bild_Unterschrift, True)
-                        Druckapplikation_Parameter = Druckapplikation_Parameter & " -s " & Datei_Bild_Unterschrift
+                        Druckapplikation_Parameter = Druckapplikation_Parameter & " -s " & Chr(34) & Datei_Bild_Unterschrift & Chr(34)
                     End If
 
                     ' Preview arguments carry no -c, -b, -pw or -us, so no credentials are passed
                     ' for a preview.
-                    Druckapplikation_Parameter = Druckapplikation_Parameter & " -d -o " & Datei_Steuer2 & " -dr " & Datei_Steuer1
+                    Druckapplikation_Parameter = Druckapplikation_Parameter & " -d -o " & Chr(34) & Datei_Steuer2 & Chr(34) & " -dr " & Chr(34) & Datei_Steuer1 & Chr(34)
 
                 Else
 
@@ -199,23 +200,24 @@ Partial Public Class Form_Projekt_18599_NWB_Drucken_EPass_2020
                             Druckapplikation_Pfad = Modul_Variablen.VB_Version.DatenPfadDruckapplikation2024 & "Druckapplikation2024Console.exe"
                         Case 2025
                             MsgBox("Für diese GEG gibt es noch kein Drucktool")
+                            Exit Sub
                     End Select
 
                     Druckapplikation_Parameter = "-application de.lmis.enev.headless.application"
 
                     If Not Modul_Variablen.VB_Allgemein.Projektadressen.Objekt_Foto = "" And File.Exists(Modul_Variablen.VB_Allgemein.Projektadressen.Objekt_Foto) = True Then
                         My.Computer.FileSystem.CopyFile(Modul_Variablen.VB_Allgemein.Projektadressen.Objekt_Foto, Datei_Bild_Foto, True)
-                        Druckapplikation_Parameter = Druckapplikation_Parameter & " -i " & Datei_Bild_Foto
+                        Druckapplikation_Parameter = Druckapplikation_Parameter & " -i " & Chr(34) & Datei_Bild_Foto & Chr(34)
                     End If
 
                     If Not Modul_Variablen.VB_Allgemein.Projektadressen.Bild_Unterschrift = "" And File.Exists(Modul_Variablen.VB_Allgemein.Projektadressen.Bild_Unterschrift) = True Then
                         My.Computer.FileSystem.CopyFile(Modul_Variablen.VB_Allgemein.Projektadressen.Bild_Unterschrift, Datei_Bild_Unterschrift, True)
-                        Druckapplikation_Parameter = Druckapplikation_Parameter & " -s " & Datei_Bild_Unterschrift
+                        Druckapplikation_Parameter = Druckapplikation_Parameter & " -s " & Chr(34) & Datei_Bild_Unterschrift & Chr(34)
                     End If
 
                     ' The final run adds -c -b and the hashed password and access identifier to
                     ' the same base arguments.
-                    Druckapplikation_Parameter = Druckapplikation_Parameter & " -d -o " & Datei_Steuer2 & " -c -b -pw " & Passwort_MD5 & " -us " & Zugangskennung_string & " -dr " & Datei_Steuer1
+                    Druckapplikation_Parameter = Druckapplikation_Parameter & " -d -o " & Chr(34) & Datei_Steuer2 & Chr(34) & " -c -b -pw " & Passwort_MD5 & " -us " & Zugangskennung_string & " -dr " & Chr(34) & Datei_Steuer1 & Chr(34)
 
                     ' An existing XML for this project number is deleted on Yes. On No the user is
                     ' sent back to the project number field, so another number can be entered.
@@ -257,6 +259,7 @@ Partial Public Class Form_Projekt_18599_NWB_Drucken_EPass_2020
                     Loop
 
                     ExitCodeProcess2020(Druckapplikation_2020.ExitCode, Art)
+                    Druckapplikation_2020.Dispose()
 
                     ' After the run only Art 1 reads Datei_Steuer1 back, to take the registration
                     ' number from it.
@@ -516,6 +519,7 @@ Partial Public Class Form_Projekt_18599_NWB_Drucken_EPass_2020
                         Loop
 
                         ExitCodeProcess2025(Druckapplikation_Durchlauf.ExitCode, Art)
+                        Druckapplikation_Durchlauf.Dispose()
 
                         ' Results are read back from the control file Datei_Steuer1, not from the
                         ' certificate XML.
