@@ -341,8 +341,10 @@ Partial Public Class Form_Projekt_18599_NWB_EZM_Zone
 
         Catch ex As Exception
             ' A failed CSng/CDbl conversion lands here. Fields assigned before the failure keep
-            ' their new values, and execution continues to the recalculation and closing below.
+            ' their new values; the dialog is shown again so the entry can be corrected.
             MsgBox(ex.Message & "-" & ex.StackTrace)
+            Me.Visible = True
+            Exit Sub
         End Try
 
         Alles_Berechnen()
