@@ -71,6 +71,8 @@ Partial Public Class Form_Projekt_18599_NWB_EZM_Zone
                             End If
                             .Appendtext("0,")
                             e.Handled = True
+                        Else
+                            e.KeyChar = ","c
                         End If
                     Else
                         e.Handled = True
