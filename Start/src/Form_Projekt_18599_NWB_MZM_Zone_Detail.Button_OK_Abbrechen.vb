@@ -14,8 +14,7 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Zone_Detail
     ''' </summary>
     Private Sub Button_OK_Click(sender As Object, e As EventArgs) Handles Button_OK.Click
         ' Any failed CDbl or CSng conversion, such as empty or non-numeric text, jumps to the
-        ' Catch. Execution then carries on to the close calls below, so the dialog still closes
-        ' after the message.
+        ' Catch. Execution then leaves the handler after the message, so the dialog stays open.
         Try
 
             ' Only an empty string is rejected; a name made of spaces passes.
@@ -199,6 +198,20 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Zone_Detail
                 End If
             End If
 
+            ' Every text value stored below is converted once here, so a bad value stops before
+            ' anything is written.
+            For Each Feld As Control In New Control() {Text_Bruttoflaeche, Text_Nettoflaeche, Text_Nutzflaeche,
+                    Text_Bruttovolumen, Text_Lueftungsvolumen, Text_Anzahl_Personen, Text_Einstufung_der_Dichtheit_Wert,
+                    Text_Zuluftvolumen, Text_Abluftvolumen, Text_Bauart_Wert, Text_Laenge, Text_Breite, Text_Hoehe,
+                    Text_Geschosse, Text_Sohlenumfang, Text_Menge_Nutzungsbezug, Text_Bezugsflaeche_Wert,
+                    Text_Nettogrundflaeche_San, Text_Laenge_San, Text_Hoehe_San, Text_Anzahl_Geschosse_San,
+                    Text_Anteil_Beleuchtung_1, Text_Anteil_Warmwasser_1, Text_Anteil_Warmwasser_2, Text_Anteil_Warmwasser_3,
+                    Text_Anteil_Warmwasser_4, Text_Anteil_Warmwasser_5, Text_Anteil_Heizung_1, Text_Anteil_Heizung_2,
+                    Text_Anteil_Heizung_3, Text_Anteil_Heizung_4, Text_Anteil_Heizung_5, Text_Anteil_Luftaufbereitung_1,
+                    Text_Anteil_Klima_1, Text_Wert_WQ_Personen_WE, Text_Wert_WQ_Geraete_WE, Text_Wert_WQ_Stofftransport_WE}
+                Dim Probe As Single = CSng(Feld.Text)
+            Next
+
             ' The form is hidden before the record is written. All validation has passed at this
             ' point.
             Visible = False
@@ -330,6 +343,8 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Zone_Detail
 
         Catch ex As Exception
             MsgBox(ex.Message & "-" & ex.StackTrace)
+            Visible = True
+            Exit Sub
         End Try
 
         ' Close raises OnClosing, which calls formschliessen again. Any change to formschliessen
