@@ -118,9 +118,10 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Zone_Detail
             Select Case Asc(e.KeyChar)
                 Case 44, 46
                     If InStr(.Text, ",") < 1 Then
+                        If Asc(e.KeyChar) = 46 Then e.KeyChar = ","c
                         ' With an empty field or the whole text selected, a comma or period
                         ' becomes "0,". Example: "130" fully selected, typing "." gives "0,". In
-                        ' other cases the key is not handled and is inserted as typed.
+                        ' other cases the key is not handled and is inserted as a comma.
                         If (.textLength = 0 Or .Selectionlength = .TextLength) Then
                             ' AppendText adds at the end, so a selected text must be cleared first
                             ' or "0," would be appended to it.
@@ -185,8 +186,9 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Zone_Detail
                     ' The 2018 area-related value is shown in Wh, the 2023 value in kWh.
                     Einheit_Flaechenbezogen.Text = "[Wh/m²*d]"
                     Wert_Nutzungsbezogen.Text = FormatNumber(VB_Richtwerte_WW_2018(long_Nutzung_Kennung).Nutzungsbezogen_Wert, 3)
-                    ' A zero reference value is marked red. This handler never resets the colour;
-                    ' only the Bezug handler sets black or gray again.
+                    ' The colours are first set to black or gray by the Bezug handler, then a zero
+                    ' reference value is marked red.
+                    If Auswahl_RichtwerteWW_Bezug.SelectedIndex >= 0 Then Auswahl_RichtwerteWW_Bezug_SelectedIndexChanged(Auswahl_RichtwerteWW_Bezug, EventArgs.Empty)
                     If VB_Richtwerte_WW_2018(long_Nutzung_Kennung).Nutzungsbezogen_Wert = 0 Then
                         Wert_Nutzungsbezogen.ForeColor = Color.Red
                     End If
@@ -227,6 +229,7 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Zone_Detail
                             Einheit_Nutzungsbezogen.Text = "[kWh/" & MySprache(My.Settings.Beschriftung_Nutzung_Art_2023_9) & "*d]"
                     End Select
                     Einheit_Flaechenbezogen.Text = "[kWh/m²*d]"
+                    If Auswahl_RichtwerteWW_Bezug.SelectedIndex >= 0 Then Auswahl_RichtwerteWW_Bezug_SelectedIndexChanged(Auswahl_RichtwerteWW_Bezug, EventArgs.Empty)
                     Wert_Nutzungsbezogen.Text = FormatNumber(VB_Richtwerte_WW_2023(long_Nutzung_Kennung).Nutzungsbezogen_Wert, 3)
                     If VB_Richtwerte_WW_2023(long_Nutzung_Kennung).Nutzungsbezogen_Wert = 0 Then
                         Wert_Nutzungsbezogen.ForeColor = Color.Red
