@@ -135,7 +135,7 @@ Public Class Form_Projekt_18599_NWB_MZM_Zone_Uebersicht
         MenuKopieren.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Kopieren)
         MenuEinfuegen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Einfuegen)
 
-        CMenu.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
+        CMenuBearbeiten.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
         CMenuLoeschen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Loeschen)
         CMenuHochschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Minus)
         CMenuRunterschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Plus)
@@ -233,6 +233,8 @@ Public Class Form_Projekt_18599_NWB_MZM_Zone_Uebersicht
 
     End Sub
     Private Sub Button_Loeschen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuLoeschen.Click, CMenuLoeschen.Click
+
+        If FlexGrid.Row <= 1 Then Exit Sub
 
         Dim Position As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
 
@@ -370,6 +372,8 @@ Public Class Form_Projekt_18599_NWB_MZM_Zone_Uebersicht
 
     Private Sub ListView_Aktualisieren()
 
+        Dim Bauteile_Update As Boolean = False
+
         Try
 
             ' The lists always follow the selected grid row. On a header row the conversion
@@ -382,6 +386,7 @@ Public Class Form_Projekt_18599_NWB_MZM_Zone_Uebersicht
 
             With ListView_Bauteile
                 .BeginUpdate()
+                Bauteile_Update = True
 
                 For Each item As ListViewItem In ListView_Bauteile.Items.Cast(Of ListViewItem)().ToArray()
                     item.Remove()
@@ -632,6 +637,7 @@ Public Class Form_Projekt_18599_NWB_MZM_Zone_Uebersicht
             End With
 
         Catch ex As Exception
+            If Bauteile_Update Then ListView_Bauteile.EndUpdate()
 
         End Try
 
