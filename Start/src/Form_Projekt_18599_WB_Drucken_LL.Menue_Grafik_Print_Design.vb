@@ -164,7 +164,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
 
     Private Sub Menu_Export_Strom_P5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Export_Strom_P5.Click
         Design = True
-        Export_18599_WB(VB_Version.DatenPfadVorlagen & "\Vorlagen\Vorlage_18599_WB_Strom_P5" & ".lst", "EEWaermG", "RTF;PDF;XLS;XPS;PICTURE_JPEG")
+        Export_18599_WB(VB_Version.DatenPfadVorlagen & "\Vorlagen\Vorlage_18599_WB_Strom_P5" & ".lst", "Strom_P5", "RTF;PDF;XLS;XPS;PICTURE_JPEG")
     End Sub
 
     Private Sub Menu_Vorlage_EEWärmG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Vorlage_EEWärmG.Click
@@ -205,7 +205,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
     End Sub
     Private Sub Menu_Export_Bauteile_Mindestwaermeschutz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Export_Bauteile_Mindestwaermeschutz.Click
         Design = True
-        Export_18599_WB(VB_Version.DatenPfadVorlagen & "\Vorlagen\Vorlage_18599_WB_Bauteile_Mindestwaermeschutz" & ".lst", "Bauteile_Detail", "RTF;PDF;XLS;XPS;PICTURE_JPEG")
+        Export_18599_WB(VB_Version.DatenPfadVorlagen & "\Vorlagen\Vorlage_18599_WB_Bauteile_Mindestwaermeschutz" & ".lst", "Bauteile_Mindestwaermeschutz", "RTF;PDF;XLS;XPS;PICTURE_JPEG")
     End Sub
 #Region "Grafik Bauteilaufbauten erzeugen"
     ''' <summary>
