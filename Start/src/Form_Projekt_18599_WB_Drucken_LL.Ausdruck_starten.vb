@@ -318,7 +318,9 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                 ' A section whose output file was not created is left out of the merge. Its slot
                 ' is still counted, and its start page still appears in the contents data.
                 If System.IO.File.Exists(Datei_Ausgabe(i)) = True Then
-                    doc.Append(New PreviewFile(Datei_Ausgabe(i)))
+                    Using teil As New PreviewFile(Datei_Ausgabe(i))
+                        doc.Append(teil)
+                    End Using
                 End If
             Next
             ' Disposing and closing finish writing the merged file before the preview control
