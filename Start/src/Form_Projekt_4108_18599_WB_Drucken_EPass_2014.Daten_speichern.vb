@@ -119,8 +119,8 @@ Partial Public Class Form_Projekt_4108_18599_WB_Drucken_EPass_2014
             VB_Allgemein.Projektadressen.Objekt_Gebaeudeteil = Text_Gebaeudeteil.Text
             VB_Allgemein.Energieausweis.Wesentliche_Energietraeger = Text_Wesentliche_Energietraeger.Text
             VB_Allgemein.Projektadressen.Objekt_Bemerkung = Text_Bemerkung.Text
-            VB_Allgemein.Energieausweis.Randbedingung_Baujahr_Gebaeude = CSng(Text_Baujahr_Gebaeude.Text)
-            VB_Allgemein.Energieausweis.Randbedingung_Baujahr_Anlage = CSng(Text_Baujahr_Anlage.Text)
+            VB_Allgemein.Energieausweis.Randbedingung_Baujahr_Gebaeude = Zahl_aus_Text(Text_Baujahr_Gebaeude.Text)
+            VB_Allgemein.Energieausweis.Randbedingung_Baujahr_Anlage = Zahl_aus_Text(Text_Baujahr_Anlage.Text)
             VB_Allgemein.Energieausweis.Randbedingung_Altersklasse_Gebaeude = VB6.GetItemData(Combo_Altersklasse_Gebaeude, Combo_Altersklasse_Gebaeude.SelectedIndex)
             VB_Allgemein.Energieausweis.Randbedingung_Altersklasse_Gebaeude_Text = Combo_Altersklasse_Gebaeude.Text
             VB_Allgemein.Energieausweis.Randbedingung_Altersklasse_Anlage = VB6.GetItemData(Combo_Altersklasse_Anlage, Combo_Altersklasse_Anlage.SelectedIndex)
@@ -137,13 +137,13 @@ Partial Public Class Form_Projekt_4108_18599_WB_Drucken_EPass_2014
             VB_Allgemein.EEWaermeG.Energieausweis_Art_1 = Text_EEWaermeG_Art_1.Text
             VB_Allgemein.EEWaermeG.Energieausweis_Art_2 = Text_EEWaermeG_Art_2.Text
             VB_Allgemein.EEWaermeG.Energieausweis_Art_3 = Text_EEWaermeG_Art_3.Text
-            VB_Allgemein.EEWaermeG.Energieausweis_Anteil_1 = CSng(Text_EEWaermeG_Anteil_1.Text)
-            VB_Allgemein.EEWaermeG.Energieausweis_Anteil_2 = CSng(Text_EEWaermeG_Anteil_2.Text)
-            VB_Allgemein.EEWaermeG.Energieausweis_Anteil_3 = CSng(Text_EEWaermeG_Anteil_3.Text)
+            VB_Allgemein.EEWaermeG.Energieausweis_Anteil_1 = Zahl_aus_Text(Text_EEWaermeG_Anteil_1.Text)
+            VB_Allgemein.EEWaermeG.Energieausweis_Anteil_2 = Zahl_aus_Text(Text_EEWaermeG_Anteil_2.Text)
+            VB_Allgemein.EEWaermeG.Energieausweis_Anteil_3 = Zahl_aus_Text(Text_EEWaermeG_Anteil_3.Text)
             VB_Allgemein.EEWaermeG.Energieausweis_verschaerft_nach_7_1_2 = Check_verschaerft_nach_EEWaermeG_7_1_2_eingehalten.Checked
-            VB_Allgemein.EEWaermeG.Energieausweis_verschaerft_nach_8 = CSng(Text_verschaerft_nach_EEWaermeG_8.Text)
-            VB_Allgemein.EEWaermeG.Energieausweis_PE_verschaerft = CSng(Text_Primaerenergieanforderungswert_verschaerft.Text)
-            VB_Allgemein.EEWaermeG.Energieausweis_HT_verschaerft = CSng(Text_spezifischer_Transmissionsverlust_verschaerft.Text)
+            VB_Allgemein.EEWaermeG.Energieausweis_verschaerft_nach_8 = Zahl_aus_Text(Text_verschaerft_nach_EEWaermeG_8.Text)
+            VB_Allgemein.EEWaermeG.Energieausweis_PE_verschaerft = Zahl_aus_Text(Text_Primaerenergieanforderungswert_verschaerft.Text)
+            VB_Allgemein.EEWaermeG.Energieausweis_HT_verschaerft = Zahl_aus_Text(Text_spezifischer_Transmissionsverlust_verschaerft.Text)
             VB_Allgemein.Modernisierungsempfehlungen(1).Bauteile = VB6.GetItemData(Auswahl_Modernisierung_Bauteil_1, Auswahl_Modernisierung_Bauteil_1.SelectedIndex)
             VB_Allgemein.Modernisierungsempfehlungen(2).Bauteile = VB6.GetItemData(Auswahl_Modernisierung_Bauteil_2, Auswahl_Modernisierung_Bauteil_2.SelectedIndex)
             VB_Allgemein.Modernisierungsempfehlungen(3).Bauteile = VB6.GetItemData(Auswahl_Modernisierung_Bauteil_3, Auswahl_Modernisierung_Bauteil_3.SelectedIndex)
@@ -194,26 +194,26 @@ Partial Public Class Form_Projekt_4108_18599_WB_Drucken_EPass_2014
             VB_Allgemein.Modernisierungsempfehlungen(8).Durchfuehrung_Text = Auswahl_Massnahme_Text(VB_Allgemein.Modernisierungsempfehlungen(8).Durchfuehrung)
             VB_Allgemein.Modernisierungsempfehlungen(9).Durchfuehrung_Text = Auswahl_Massnahme_Text(VB_Allgemein.Modernisierungsempfehlungen(9).Durchfuehrung)
             VB_Allgemein.Modernisierungsempfehlungen(10).Durchfuehrung_Text = Auswahl_Massnahme_Text(VB_Allgemein.Modernisierungsempfehlungen(10).Durchfuehrung)
-            VB_Allgemein.Modernisierungsempfehlungen(1).Amortisierung = CInt(Text_Modernisierung_Amortisation_1.Text)
-            VB_Allgemein.Modernisierungsempfehlungen(2).Amortisierung = CInt(Text_Modernisierung_Amortisation_2.Text)
-            VB_Allgemein.Modernisierungsempfehlungen(3).Amortisierung = CInt(Text_Modernisierung_Amortisation_3.Text)
-            VB_Allgemein.Modernisierungsempfehlungen(4).Amortisierung = CInt(Text_Modernisierung_Amortisation_4.Text)
-            VB_Allgemein.Modernisierungsempfehlungen(5).Amortisierung = CInt(Text_Modernisierung_Amortisation_5.Text)
-            VB_Allgemein.Modernisierungsempfehlungen(6).Amortisierung = CInt(Text_Modernisierung_Amortisation_6.Text)
-            VB_Allgemein.Modernisierungsempfehlungen(7).Amortisierung = CInt(Text_Modernisierung_Amortisation_7.Text)
-            VB_Allgemein.Modernisierungsempfehlungen(8).Amortisierung = CInt(Text_Modernisierung_Amortisation_8.Text)
-            VB_Allgemein.Modernisierungsempfehlungen(9).Amortisierung = CInt(Text_Modernisierung_Amortisation_9.Text)
-            VB_Allgemein.Modernisierungsempfehlungen(10).Amortisierung = CInt(Text_Modernisierung_Amortisation_10.Text)
-            VB_Allgemein.Modernisierungsempfehlungen(1).Kosten = CInt(Text_Modernisierung_Kosten_1.Text)
-            VB_Allgemein.Modernisierungsempfehlungen(2).Kosten = CInt(Text_Modernisierung_Kosten_2.Text)
-            VB_Allgemein.Modernisierungsempfehlungen(3).Kosten = CInt(Text_Modernisierung_Kosten_3.Text)
-            VB_Allgemein.Modernisierungsempfehlungen(4).Kosten = CInt(Text_Modernisierung_Kosten_4.Text)
-            VB_Allgemein.Modernisierungsempfehlungen(5).Kosten = CInt(Text_Modernisierung_Kosten_5.Text)
-            VB_Allgemein.Modernisierungsempfehlungen(6).Kosten = CInt(Text_Modernisierung_Kosten_6.Text)
-            VB_Allgemein.Modernisierungsempfehlungen(7).Kosten = CInt(Text_Modernisierung_Kosten_7.Text)
-            VB_Allgemein.Modernisierungsempfehlungen(8).Kosten = CInt(Text_Modernisierung_Kosten_8.Text)
-            VB_Allgemein.Modernisierungsempfehlungen(9).Kosten = CInt(Text_Modernisierung_Kosten_9.Text)
-            VB_Allgemein.Modernisierungsempfehlungen(10).Kosten = CInt(Text_Modernisierung_Kosten_10.Text)
+            VB_Allgemein.Modernisierungsempfehlungen(1).Amortisierung = Zahl_aus_Text(Text_Modernisierung_Amortisation_1.Text)
+            VB_Allgemein.Modernisierungsempfehlungen(2).Amortisierung = Zahl_aus_Text(Text_Modernisierung_Amortisation_2.Text)
+            VB_Allgemein.Modernisierungsempfehlungen(3).Amortisierung = Zahl_aus_Text(Text_Modernisierung_Amortisation_3.Text)
+            VB_Allgemein.Modernisierungsempfehlungen(4).Amortisierung = Zahl_aus_Text(Text_Modernisierung_Amortisation_4.Text)
+            VB_Allgemein.Modernisierungsempfehlungen(5).Amortisierung = Zahl_aus_Text(Text_Modernisierung_Amortisation_5.Text)
+            VB_Allgemein.Modernisierungsempfehlungen(6).Amortisierung = Zahl_aus_Text(Text_Modernisierung_Amortisation_6.Text)
+            VB_Allgemein.Modernisierungsempfehlungen(7).Amortisierung = Zahl_aus_Text(Text_Modernisierung_Amortisation_7.Text)
+            VB_Allgemein.Modernisierungsempfehlungen(8).Amortisierung = Zahl_aus_Text(Text_Modernisierung_Amortisation_8.Text)
+            VB_Allgemein.Modernisierungsempfehlungen(9).Amortisierung = Zahl_aus_Text(Text_Modernisierung_Amortisation_9.Text)
+            VB_Allgemein.Modernisierungsempfehlungen(10).Amortisierung = Zahl_aus_Text(Text_Modernisierung_Amortisation_10.Text)
+            VB_Allgemein.Modernisierungsempfehlungen(1).Kosten = Zahl_aus_Text(Text_Modernisierung_Kosten_1.Text)
+            VB_Allgemein.Modernisierungsempfehlungen(2).Kosten = Zahl_aus_Text(Text_Modernisierung_Kosten_2.Text)
+            VB_Allgemein.Modernisierungsempfehlungen(3).Kosten = Zahl_aus_Text(Text_Modernisierung_Kosten_3.Text)
+            VB_Allgemein.Modernisierungsempfehlungen(4).Kosten = Zahl_aus_Text(Text_Modernisierung_Kosten_4.Text)
+            VB_Allgemein.Modernisierungsempfehlungen(5).Kosten = Zahl_aus_Text(Text_Modernisierung_Kosten_5.Text)
+            VB_Allgemein.Modernisierungsempfehlungen(6).Kosten = Zahl_aus_Text(Text_Modernisierung_Kosten_6.Text)
+            VB_Allgemein.Modernisierungsempfehlungen(7).Kosten = Zahl_aus_Text(Text_Modernisierung_Kosten_7.Text)
+            VB_Allgemein.Modernisierungsempfehlungen(8).Kosten = Zahl_aus_Text(Text_Modernisierung_Kosten_8.Text)
+            VB_Allgemein.Modernisierungsempfehlungen(9).Kosten = Zahl_aus_Text(Text_Modernisierung_Kosten_9.Text)
+            VB_Allgemein.Modernisierungsempfehlungen(10).Kosten = Zahl_aus_Text(Text_Modernisierung_Kosten_10.Text)
             VB_Allgemein.Projektadressen.Objekt_Foto = Text_Hausfoto.Text
             VB_Allgemein.Projektadressen.Bild_Unterschrift = Text_Unterschrift.Text
             Dim d As New Modul_INI(VB_Version.Datendatei)
@@ -240,5 +240,10 @@ Partial Public Class Form_Projekt_4108_18599_WB_Drucken_EPass_2014
             Speichern_OK = True
         End If
     End Sub
+
+    Private Function Zahl_aus_Text(ByVal Wert As String) As Single
+        If IsNumeric(Wert) Then Return CSng(Wert)
+        Return 0
+    End Function
 
 End Class
