@@ -59,6 +59,7 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
         ' The node Tag is converted implicitly, so every selectable node needs a numeric Tag.
         Dim Speicherdatenbank_Kennung As Single
 
+        If TreeView_Speicher_Herstellerdatenbank_Detail.SelectedNode Is Nothing Then Exit Sub
         'Bezeichnung des Herstellernetzwerks
         Speicherdatenbank_Kennung = TreeView_Speicher_Herstellerdatenbank_Detail.SelectedNode.Tag
 
