@@ -74,6 +74,16 @@ Public Class Test_Anlagen
         Klick(f, "Button_Erzeuger_Herstellerdaten_Uebernehmen")
         Assert.Equal(8, Code(Feld(Of ComboBox)(f, "Auswahl_Erzeugung_Erzeuger_1")))
         Assert.StartsWith("Sole/Wasser Wärmepumpe 35/28 / Thermia Diplomat / ", Feld(Of TextBox)(f, "Text_Detailwert_Erzeuger_Bezeichnung_1").Text)
+        ' An emptied field is reported and the window stays open for correction.
+        Dim JAZ = Feld(Of NumericUpDown)(f, "Text_Detailwert_Erzeuger_Jahresarbeitszahl_1")
+        Dim JAZ_Text = JAZ.Text
+        JAZ.Controls.OfType(Of TextBox)().First().Text = ""
+        Dim Uhr = Meldungen_schliessen()
+        Klick(f, "Button_OK")
+        Uhr.Stop()
+        Assert.Single(Meldungen)
+        Assert.True(f.Visible)
+        JAZ.Text = JAZ_Text
         Klick(f, "Button_OK")
         Assert.Equal("Erdwärme EG", VB_Allgemein.Wohnbau.Heizung(0).Bezeichnung)
         Assert.Equal(8.0F, VB_Allgemein.Wohnbau.Heizung(0).q_h_g_Erzeuger_1)
