@@ -150,9 +150,11 @@ Public Class Form_Bauteil_Bauteilaufbauten_Uebersicht
     End Sub
     '---------------------
     Private Sub Button_Loeschen_Click(sender As System.Object, e As System.EventArgs) Handles MenuLoeschen.Click, CMenuLoeschen.Click
-        Dim Position As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
-        Loeschen_Bauteilaufbauten(Position)
-        Tabelle_Aktualisieren()
+        If FlexGrid.Row > 1 Then
+            Dim Position As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+            Loeschen_Bauteilaufbauten(Position)
+            Tabelle_Aktualisieren()
+        End If
     End Sub
     '---------------------
     Private Sub Button_Hochschieben_Click(sender As System.Object, e As System.EventArgs) Handles MenuHochschieben.Click, CMenuHochschieben.Click

@@ -138,10 +138,12 @@ Public Class Form_Bauteil_Wintergarten_Uebersicht
         ' Loeschen der Anlage
         Dim Zeile_GW_Nr As Single
         ' Löschen
-        Zeile_GW_Nr = FlexGrid.TextMatrix(FlexGrid.Row, 1)
-        Call Loeschen_Wintergarten(Zeile_GW_Nr)
+        If FlexGrid.Row > 1 Then
+            Zeile_GW_Nr = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+            Call Loeschen_Wintergarten(Zeile_GW_Nr)
 
-        Call Tabelle_Aktualisieren()
+            Call Tabelle_Aktualisieren()
+        End If
     End Sub
 
 End Class
