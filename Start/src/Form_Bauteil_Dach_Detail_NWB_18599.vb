@@ -243,6 +243,9 @@ Public Class Form_Bauteil_Dach_Detail_NWB_18599
                 .Berechnung_Fensterflaechenanteil = Check_Berechnung_Fensterflaechenanteil.Checked
             End With
         Catch ex As Exception
+            Me.Visible = True
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
 
         ' Setting this before Close makes OnClosing skip the discard prompt. OK and Cancel both
