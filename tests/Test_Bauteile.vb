@@ -138,6 +138,23 @@ Public Class Test_Bauteile
             Assert.Equal(-6.0F, .Himmelsrichtung)
             Assert.Equal(0.2F, .UWert)
         End With
+
+        ' The roof's construction has since become a wall type and is no longer listed: OK shows
+        ' the error and keeps the screen open instead of closing with the roof half saved.
+        VB_Bauteilaufbauten(1).Typ = 1
+        VB_BT_Dach(2).Bauteilaufbauten = 1
+        Dim Uhr = Meldungen_beantworten()
+        Try
+            Dim g As New Form_Bauteil_Dach_Detail_NWB_18599(2)
+            g.Show()
+            Warten()
+            g.Button_OK.PerformClick()
+            Warten()
+            Assert.True(g.Visible)
+            g.Button_Abbrechen.PerformClick()
+        Finally
+            Uhr.Stop()
+        End Try
     End Sub
 
     <Fact>
@@ -193,6 +210,25 @@ Public Class Test_Bauteile
             f.Button_1_3.PerformClick()
             Warten()
             Assert.Equal("Putz", f.Schichtentabelle_Schichtbereich_1.TextMatrix(1, 1))
+            Assert.Equal("2,716", f.Text_UWert.Text)
+
+            ' Sections 2 and 4 become copies of section 1. Shares above 100 % in total block OK;
+            ' the empty section 3 without a share does not, and equal sections keep the U-value.
+            Dim Kopieren = Sub(Tab As Integer, Schalter As Button)
+                               f.TabSchichtbereiche.Tabs(Tab).Selected = True
+                               Schalter.PerformClick()
+                               f.Kopie_Schicht_1.PerformClick()
+                               f.ContextMenuStrip1.Close()
+                           End Sub
+            Kopieren(1, f.Button_Schichtbereich_2)
+            f.TextBox_Prozent_2.Value = 60
+            Assert.True(f.Button_OK.Enabled)
+            f.TextBox_Prozent_3.Value = 50
+            Assert.False(f.Button_OK.Enabled)
+            f.TextBox_Prozent_3.Value = 0
+            Kopieren(3, f.Button_Schichtbereich_4)
+            f.TextBox_Prozent_4.Value = 20
+            Assert.True(f.Button_OK.Enabled)
             Assert.Equal("2,716", f.Text_UWert.Text)
 
             f.Button_OK.PerformClick()
