@@ -290,6 +290,8 @@ Partial Public Class GlaserControl
 							' empty or fully selected.
 							.Appendtext("0,")
 							e.Handled = True
+						Else
+							e.KeyChar = ","c
 						End If
 					Else
 						' A comma already in the text blocks a second separator.

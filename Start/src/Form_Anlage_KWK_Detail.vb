@@ -108,6 +108,8 @@ Public Class Form_Anlage_KWK_Detail
                     sender.Appendtext("0,")
 
                     e.Handled = True
+                Else
+                    e.KeyChar = ","c
                 End If
             Else
                 e.Handled = True

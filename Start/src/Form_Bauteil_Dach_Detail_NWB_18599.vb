@@ -305,6 +305,8 @@ Public Class Form_Bauteil_Dach_Detail_NWB_18599
                         End If
                         sender.Appendtext("0,")
                         e.Handled = True
+                    Else
+                        e.KeyChar = ","c
                     End If
                 Else ' Komma schon vorhanden
                     e.Handled = True

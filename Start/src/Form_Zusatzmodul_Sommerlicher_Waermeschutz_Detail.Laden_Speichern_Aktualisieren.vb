@@ -279,7 +279,7 @@ Partial Public Class Form_Zusatzmodul_Sommerlicher_Waermeschutz_Detail
 
                         ' For an empty or fully selected field, the key is replaced by "0,". For
                         ' example, typing "." into an empty field gives "0,". In any other
-                        ' position the key passes through unchanged.
+                        ' position it is written as a comma.
                         If .textLength = 0 Or .Selectionlength = .TextLength Then
 
                             If .Selectionlength > 0 Then .Text = ""
@@ -288,6 +288,8 @@ Partial Public Class Form_Zusatzmodul_Sommerlicher_Waermeschutz_Detail
 
                             e.Handled = True
 
+                        Else
+                            e.KeyChar = ","c
                         End If
 
                     Else

@@ -294,6 +294,8 @@ Partial Public Class Form_Zusatzmodul_Sommerlicher_Waermeschutz_Detail_2014
                         If sender.Selectionlength > 0 Then sender.Text = ""
                         sender.Appendtext("0,")
                         e.Handled = True
+                    Else
+                        e.KeyChar = ","c
                     End If
                 Else
                     e.Handled = True

@@ -349,6 +349,8 @@ Public Class Form_Bauteil_Keller_Detail_NWB_18599
                             If .Selectionlength > 0 Then .Text = ""
                             .Appendtext("0,")
                             e.Handled = True
+                        Else
+                            e.KeyChar = ","c
                         End If
                     Else
                         e.Handled = True
