@@ -69,6 +69,7 @@ Partial Public Class Form_Allgemeines_WB_18599
 
         Dim Heizung_Detailwerte As New Form_Anlage_Heizung_Detailwerte(100000)
         Heizung_Detailwerte.ShowDialog()
+        Heizung_Detailwerte.Dispose()
 
     End Sub
 

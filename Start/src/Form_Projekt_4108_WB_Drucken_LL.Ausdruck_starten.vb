@@ -431,7 +431,9 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
             ' Projektdaten and Normen, slots 0 to 3 are filled and three files are appended. With
             ' no section chosen, only the table of contents is appended.
             For i = 1 To Anzahl_Druckvorlagen
-                f2.Append(New PreviewFile(Datei_Ausgabe(i)))
+                Using Teil As New PreviewFile(Datei_Ausgabe(i))
+                    f2.Append(Teil)
+                End Using
             Next i
             f2.Dispose()
             f2.Close()
