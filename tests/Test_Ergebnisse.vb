@@ -256,6 +256,17 @@ Public Class Test_Ergebnisse
         Assert.Contains(Liste, Function(z) z.Contains(FormatNumber(VB_Allgemein.Bewertung.Q_p_vorh_Jahr, 2)))
         ' With the useful area left 0 the per-m² row still divides by the net floor area.
         Assert.Contains(MySprache(Global.Start.My.MySettingsProperty.Settings.Beschriftung_Primaerenergie) & "||" & FormatNumber(VB_Allgemein.Bewertung.Q_p_vorh_Jahr, 2) & "|kWh/m²a", Liste)
+
+        ' A value that does not convert keeps the zone screen open for correcting.
+        Dim Uhr = Meldungen_schliessen()
+        Dim Erneut As New Form_Projekt_18599_NWB_EZM_Zone()
+        Erneut.Show()
+        Erneut.Text_Bauart_Wert.Text = ""
+        Erneut.Button_OK.PerformClick()
+        Uhr.Stop()
+        Assert.Single(Meldungen)
+        Assert.True(Erneut.Visible)
+        Erneut.Close()
     End Sub
 
     ''' <summary>

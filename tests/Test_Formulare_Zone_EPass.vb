@@ -95,6 +95,18 @@ Public Class Test_Formulare_Zone_EPass
         Assert.Single(Meldungen)
         Assert.False(F.IsDisposed)
         Assert.Equal("", VB_Zonen(2).Bezeichnung)
+
+        ' A value that does not convert stops OK before anything is written; the zone stays open.
+        Wache.Start()
+        CType(C(F, "Check_Flaeche_Volumen"), CheckBox).Checked = True
+        C(F, "Text_Bauart_Wert").Text = ""
+        CType(C(F, "Button_OK"), Button).PerformClick()
+        Warten()
+        Wache.Stop()
+
+        Assert.Equal(2, Meldungen.Count)
+        Assert.True(F.Visible)
+        Assert.Equal("", VB_Zonen(2).Bezeichnung)
         F.Dispose()
     End Sub
 
