@@ -201,10 +201,12 @@ Public Class Form_Anlage_NWB_Warmwasser_Uebersicht
     End Sub
 
     Private Sub Button_Loeschen_Click(sender As Object, e As EventArgs) Handles MenuLoeschen.Click, CMenuLoeschen.Click
-        Dim Anlage As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+        If FlexGrid.Row > 0 Then
+            Dim Anlage As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
 
-        Call Loeschen_Warmwasser(Anlage)
-        Call Tabelle_Aktualisieren()
+            Call Loeschen_Warmwasser(Anlage)
+            Call Tabelle_Aktualisieren()
+        End If
     End Sub
 
     Private Sub Button_Hochschieben_Click(sender As Object, e As EventArgs) Handles MenuHochschieben.Click, CMenuHochschieben.Click

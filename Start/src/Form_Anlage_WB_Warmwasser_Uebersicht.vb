@@ -250,9 +250,11 @@ Public Class Form_Anlage_WB_Warmwasser_Uebersicht
         Dim Anlage As Single
         ' The system number equals the row index, so the number passed here is also the grid row.
         ' After deletion the table is redrawn, and the grid's row count stays unchanged.
-        Anlage = FlexGrid.TextMatrix(FlexGrid.Row, 1)    ' Anlagen-Nr
-        Loeschen_Warmwasser(Anlage)
-        Tabelle_Aktualisieren()
+        If FlexGrid.Row > 0 Then
+            Anlage = FlexGrid.TextMatrix(FlexGrid.Row, 1)    ' Anlagen-Nr
+            Loeschen_Warmwasser(Anlage)
+            Tabelle_Aktualisieren()
+        End If
     End Sub
 
     Private Sub Button_Hochschieben_Click(byval sender As Object, e As System.EventArgs) Handles MenuHochschieben.Click, CMenuHochschieben.Click

@@ -293,9 +293,11 @@ Public Class Form_Zusatzmodul_Sommerlicher_Waermeschutz_Uebersicht
         Dim Bauteil As Single
         ' Deletes the room whose number is in column 1 of the selected row, then rebuilds the
         ' table.
-        Bauteil = FlexGrid.TextMatrix(FlexGrid.Row, 1)
-        Loeschen_Sommerlicher_Waermeschutz(Bauteil)
-        Tabelle_Aktualisieren()
+        If FlexGrid.Row > 0 Then
+            Bauteil = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+            Loeschen_Sommerlicher_Waermeschutz(Bauteil)
+            Tabelle_Aktualisieren()
+        End If
     End Sub
     Private Sub Button_Hochschieben_Click(sender As Object, e As EventArgs) Handles MenuHochschieben.Click, CMenuHochschieben.Click
         ' Row 0 is the header, so a room can be moved only when a data row is selected.
