@@ -52,6 +52,9 @@ Public Class Form_Bauteil_Referenzfenster_Detail
                 .TD65 = Text_TD65.Text
             End With
         Catch ex As Exception
+            MsgBox(ex.Message)
+            Visible = True
+            Exit Sub
         End Try
         Sofortbeenden = 1
         formschliessen(Name) : Close()

@@ -104,7 +104,7 @@ Public Class Form_Bauteil_Wintergarten_Detail_WB_4108
                 Exit Sub
             End If
 
-            ' The form is hidden before writing back, and it still closes afterwards.
+            ' The form is hidden before writing back and shown again only if writing fails.
             Me.Visible = False
 
             'Form Variablen
@@ -121,7 +121,9 @@ Public Class Form_Bauteil_Wintergarten_Detail_WB_4108
                 .Faktor_F_x = Text_Wintergarten_Fx.Text
             End With
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            Me.Visible = True
+            Exit Sub
         End Try
 
         Sofortbeenden = 1
