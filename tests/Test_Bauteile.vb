@@ -115,6 +115,39 @@ Public Class Test_Bauteile
             Assert.Equal("", VB_BT_Wand(1).Bezeichnung)
             Assert.Equal(0.0F, VB_BT_Wand(1).Flaeche)
             Assert.Equal("Außenwand Süd", VB_BT_Wand(3).Bezeichnung)
+
+            ' A basement element under a law without a usage list is saved in full and closes.
+            VB_Allgemein.Wohnbau_Allgemein.Energiegesetz = 2
+            Dim k As New Form_Bauteil_Keller_Detail_WB_4108_18599(1)
+            k.Show()
+            Warten()
+            k.Text_Bezeichnung.Text = "Kellerdecke"
+            Formel_eingeben(k.FormelControl_Flaeche_Bodenplattenmass, "12*10")
+            Meldungen.Clear()
+            k.Button_OK.PerformClick()
+            Warten()
+            Assert.Empty(Meldungen)
+            Assert.False(k.Visible)
+            Assert.Equal(120.0F, VB_BT_Keller(1).Bodenplattenmass_Flaeche)
+
+            ' An inner ceiling whose stored zone is inactive is not saved half: the error is shown,
+            ' the screen stays open, and once a zone is chosen both zones are stored.
+            VB_Zonen(1).Aktiv = False
+            Dim d As New Form_Bauteil_Decke_Detail_NWB_18599(1)
+            d.Show()
+            Warten()
+            d.Text_Bezeichnung.Text = "Zwischendecke"
+            d.Button_Zone_Bauteillage2.PerformClick()
+            d.Button_OK.PerformClick()
+            Warten()
+            Assert.NotEmpty(Meldungen)
+            Assert.True(d.Visible)
+            Eintrag_waehlen(d.Auswahl_Zone1, d.Auswahl_Zone1.Items(1).ToString())
+            d.Button_OK.PerformClick()
+            Warten()
+            Assert.False(d.Visible)
+            Assert.Equal(3.0F, VB_BT_Decke(1).Zone1)
+            Assert.Equal(2.0F, VB_BT_Decke(1).Zone2)
         Finally
             Uhr.Stop()
         End Try
