@@ -141,9 +141,9 @@ Partial Public Class Class_4701_Heizung
             Ergebnisse.Q_H(Anlagennummer).Fehler_q_H_g = False
             Return Ergebnisse
         Catch ex As Exception
-            ' After the message box the function ends without Return, so the caller gets the
-            ' default value of VarWohnbauErgebnisse instead of Ergebnisse.
+            ' After the message box the caller gets Ergebnisse as filled so far.
             MsgBox(ex.Message & "/" & ex.StackTrace)
+            Return Ergebnisse
         End Try
 
     End Function

@@ -445,9 +445,9 @@ Partial Public Class Class_4701_Heizung
             Return Ergebnisse
 
         Catch ex As Exception
-            ' After the message the function ends without Return, so the caller gets the default
-            ' value of VarWohnbauErgebnisse instead of Ergebnisse.
+            ' After the message the caller gets Ergebnisse as filled so far.
             MsgBox(ex.Message & "/" & ex.StackTrace)
+            Return Ergebnisse
         End Try
 
     End Function

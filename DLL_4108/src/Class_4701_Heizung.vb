@@ -334,9 +334,10 @@ Partial Public Class Class_4701_Heizung
             End Select
             Berechnung_q_h_ce = Ergebnisse
         Catch ex As Exception
-            ' On an exception a message box is shown and the function result is never assigned, so
-            ' the caller receives the default value of VarWohnbauErgebnisse instead of Ergebnisse.
+            ' On an exception a message box is shown and the caller receives Ergebnisse as filled
+            ' up to that point.
             MsgBox(ex.Message & "/" & ex.StackTrace)
+            Berechnung_q_h_ce = Ergebnisse
         End Try
     End Function
 

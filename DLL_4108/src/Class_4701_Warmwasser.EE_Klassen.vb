@@ -80,8 +80,8 @@ Partial Public Class Class_4701_Warmwasser
         Return Ergebnisse
     End Function
     ''' <summary>
-    ''' If an exception occurs, a message box is shown and the function returns the default value of
-    ''' the result type.
+    ''' If an exception occurs, a message box is shown and the function returns Ergebnisse as filled
+    ''' so far.
     ''' </summary>
     Public Function Fehler_Warmwasser_Zuruecksetzen(Ergebnisse As DLL_Structure.Class_Structure.VarWohnbauErgebnisse, Anlagennummer As Single) As DLL_Structure.Class_Structure.VarWohnbauErgebnisse
         Try
@@ -95,6 +95,7 @@ Partial Public Class Class_4701_Warmwasser
         Catch ex As Exception
 
             MsgBox(ex.Message & "/" & ex.StackTrace)
+            Return Ergebnisse
         End Try
     End Function
 

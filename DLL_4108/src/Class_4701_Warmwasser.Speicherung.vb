@@ -572,10 +572,10 @@ Partial Public Class Class_4701_Warmwasser
             End If
 
         Catch ex As Exception
-            ' The message box waits for the user. After it closes, execution reaches End Function
-            ' without a Return, so the caller gets the default value of the return type, not the
-            ' partly filled Ergebnisse.
+            ' The message box waits for the user. After it closes, the caller gets the partly
+            ' filled Ergebnisse.
             MsgBox(ex.Message & "/" & ex.StackTrace)
+            Return Ergebnisse
         End Try
     End Function
 End Class

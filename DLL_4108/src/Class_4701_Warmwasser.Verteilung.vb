@@ -744,16 +744,16 @@ Partial Public Class Class_4701_Warmwasser
 
             End Select
 
-            ' This is the only Return. If anything inside the Try throws, the Catch shows a
-            ' message and the function ends without reaching a Return. The caller then receives
-            ' the default value of VarWohnbauErgebnisse instead of the updated results.
+            ' If anything inside the Try throws, the Catch shows a message and returns the
+            ' results as updated so far.
             Return Ergebnisse
 
 
         Catch ex As Exception
             ' Shows the exception text and stack trace and waits for the user. After that the
-            ' function leaves without returning the results.
+            ' function returns the results as updated so far.
             MsgBox(ex.Message & "/" & ex.StackTrace)
+            Return Ergebnisse
         End Try
 
     End Function
