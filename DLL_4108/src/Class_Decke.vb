@@ -104,9 +104,7 @@ Public Class Class_Decke
                         Ergebnisse = OpakBerechnung(.Neigung, .Himmelsrichtung, .UWert, .Flaeche,
                                                     .Abzugsflaeche, .RSE)
                         .OpakErgebnisse = Ergebnisse
-                        ' The reference takes the same monthly values as the actual element,
-                        ' computed with the actual U-value.
-                        .OpakErgebnisse_Referenz = Ergebnisse
+                        ' The reference values follow below, once UWert_Referenz is set.
 
                 End Select
 
@@ -141,6 +139,7 @@ Public Class Class_Decke
                         .UWert_Referenz = 0.2
                 End Select
                 .UA_Referenz = (.Flaeche - .Abzugsflaeche) * .UWert_Referenz
+                If .Opak = 1 Then .OpakErgebnisse_Referenz = OpakBerechnung(.Neigung, .Himmelsrichtung, .UWert_Referenz, .Flaeche, .Abzugsflaeche, .RSE)
                 .FXUA_Referenz = .UA_Referenz * .FX
                 ' The reference uses a fixed 0.05 per m² of net area instead of DLL_UWB, so it
                 ' does not follow the element's own surcharge.
