@@ -294,8 +294,9 @@ Public Class Class_NWB_Bauteil_Dach
 
     ''' <summary>
     ''' Returns the monthly radiation on the surface for a tilt and orientation, plus the January,
-    ''' July and September values. Orientation codes -7 to 0 are handled. Code -8 (horizontal) and
-    ''' any other code match no case, so no table values are loaded for them. Any exception is
+    ''' July and September values. Orientation codes -8 to 0 are handled; -8 (horizontal) loads
+    ''' only the horizontal values. Any other code matches no case, so no table values are loaded
+    ''' for it. Any exception is
     ''' swallowed, and the caller then gets the object created on the next line with whatever was
     ''' filled in before the failure.
     ''' </summary>
@@ -307,6 +308,11 @@ Public Class Class_NWB_Bauteil_Dach
             Dim Heizung_Januar, Kuehlung_Juli, Kuehlung_September As Single
             Dim Heizung_Januar_Senkrecht, Kuehlung_Juli_Senkrecht, Kuehlung_September_Senkrecht As Single
             Select Case Himmelsrichtung
+                Case -8 'Horizontal
+                    Solar.Solar_0 = Konstante.Klimazone.Solar_0
+                    Heizung_Januar = Konstante.Strahlungsintensitaet.Horizontal.Januar
+                    Kuehlung_Juli = Konstante.Strahlungsintensitaet.Horizontal.Juli
+                    Kuehlung_September = Konstante.Strahlungsintensitaet.Horizontal.September
                 Case -7 'Nord
                     Solar.Solar_0 = Konstante.Klimazone.Solar_0
                     Solar.Solar_30 = Konstante.Klimazone.N.Solar_30

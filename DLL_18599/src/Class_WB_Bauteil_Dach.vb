@@ -283,6 +283,11 @@ Public Class Class_WB_Bauteil_Dach
             ' Solar_0 is shared by all directions. Only the 30, 45, 60 and 90 degree rows and the
             ' vertical monthly values depend on direction.
             Select Case Himmelsrichtung
+                Case -8 'HOR
+                    Klimazone_Neigung.Solar_0 = Konstante.Klimazone.Solar_0
+                    HEIZ_Januar = Konstante.Strahlungsintensitaet.Horizontal.Januar
+                    KUEHL_Juli = Konstante.Strahlungsintensitaet.Horizontal.Juli
+                    KUEHL_September = Konstante.Strahlungsintensitaet.Horizontal.September
                 Case -7 'N
                     Klimazone_Neigung.Solar_0 = Konstante.Klimazone.Solar_0
                     Klimazone_Neigung.Solar_30 = Konstante.Klimazone.N.Solar_30
