@@ -796,7 +796,16 @@ Public Class Steuerelement_Anlagenbewertung
             g.DrawString(Str, FontAnlage, PrintBrush, CSng(x - g.MeasureString(Str, FontAnlage).Width * 0.5), y)
 
             ' #############
+            g.Dispose()
+            FontHeader.Dispose()
+            FontAnlage.Dispose()
+            FontSmall.Dispose()
+            FontNormal.Dispose()
+            FontRandbezeichnung.Dispose()
+            PrintBrush.Dispose()
+            Dim Altes_Bild As Image = PictureBox.Image
             PictureBox.Image = Image
+            If Altes_Bild IsNot Nothing Then Altes_Bild.Dispose()
             ' Zoom keeps the 2:3 aspect ratio of the bitmap, so on a control of another shape the
             ' report is letterboxed against the white PictureBox background and never stretched.
             PictureBox.SizeMode = PictureBoxSizeMode.Zoom

@@ -552,7 +552,10 @@ Public Class Steuerelement_Heizung_4701_Grafik
 
             ' Zoom scales the fixed-size bitmap to the control, so the drawing coordinates never
             ' depend on the control size.
+            Zeichenbereich.Dispose()
+            Dim Altes_Bild As Image = PictureBox.Image
             PictureBox.Image = Hintergrundbild
+            If Altes_Bild IsNot Nothing Then Altes_Bild.Dispose()
             PictureBox.SizeMode = PictureBoxSizeMode.Zoom
 
         Catch ex As Exception

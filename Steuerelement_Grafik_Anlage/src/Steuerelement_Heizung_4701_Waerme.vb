@@ -605,8 +605,16 @@ Public Class Steuerelement_Heizung_4701_Waerme
             DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(1081 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(244))
 
 
+            DrawArea.Dispose()
+            Font_Titel.Dispose()
+            Font_Beschreibung.Dispose()
+            Font_Grafik_Beschreibung.Dispose()
+            myBrush.Dispose()
+
             ' Bild zuweisen
+            Dim Altes_Bild As Image = PictureBox.Image
             PictureBox.Image = Hintergrundbild
+            If Altes_Bild IsNot Nothing Then Altes_Bild.Dispose()
 
             ' Attribute zuweisen
             PictureBox.SizeMode = PictureBoxSizeMode.Zoom

@@ -358,8 +358,14 @@ Public Class Steuerelement_Warmwasser_4701_Hilfsenergie
             X = 1081 : Y = 734 + Steuerelement.Versatz
             Grafik.DrawString(Text, myFont, myBrush, X - Grafik.MeasureString(Text, myFont).Width * 0.5 / 1, Y)
 
+            Grafik.Dispose()
+            myFont.Dispose()
+            myFont_Klein.Dispose()
+            myBrush.Dispose()
             ' Zoom scales the fixed-size bitmap to the control while keeping its aspect ratio.
+            Dim Altes_Bild As Image = PictureBox.Image
             PictureBox.Image = Bild_Anlage
+            If Altes_Bild IsNot Nothing Then Altes_Bild.Dispose()
             PictureBox.SizeMode = PictureBoxSizeMode.Zoom
         Catch ex As Exception
         End Try
