@@ -196,6 +196,15 @@ Public Class Test_Anlagen
         With VB_Allgemein.Wohnbau.Ergebnisse_Projekt.Q_V(0)
             Assert.True(.Q_f > 0 And .Q_p > 0 And .q_L_HE_E > 0)
         End With
+
+        ' Manufacturer values (procedure 3) name the manufacturer's carrier while the heating
+        ' keeps its table procedure; a limit temperature of exactly 1 °C lies in the 1 to 2 range.
+        With VB_Allgemein.Wohnbau.Lueftung(0)
+            .q_l_verfahren = 3 : .q_L_g_Hersteller_WP = 10 : .e_L_g_Hersteller_WP = 0.5 : .q_L_g_Hersteller_Energietraeger_WP = 1
+        End With
+        Berechnen_WB_4701()
+        Assert.Equal(VB_Konstante.Primaerenergiefaktor(1).Name_Kurz, VB_Allgemein.Wohnbau.Ergebnisse_Projekt.Q_V(0).q_L_fP_Name_WP)
+        Assert.Equal(4.13F, New DLL_4108.Class_4701_Lueftung().Berechnung_q_L_Gradtagszahl(1))
     End Sub
 
     <Fact>

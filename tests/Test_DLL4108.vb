@@ -52,6 +52,27 @@ Public Class Test_DLL4108
             Assert.Equal(.MBV.HWB.Januar, .Q_h_a, 3)
             Assert.Equal(.Q_h_a / 160, .Q_h_m2, 3)
         End With
+
+        ' A flat roof and a horizontal roof window (-8) take the horizontal radiation Solar_0.
+        ' Opaque roof 100 m², U 0.5, RSE 0.04: 0.5 · 100 · 0.04 · (100 / 2 − 20) · 0.744 = 44.64,
+        ' the reference with its U 0.2: 17.856. Window 2 m², g 0.6, 0.9 · 1 · 0.7 · 0.9 = 0.567.
+        K.Klimazone.Solar_0.Januar = 100
+        Dim Dach As New Class_Dach
+        Dach.Konstante = K
+        With Dach.DLL_Bauteil
+            .Aktiv = True : .Bezeichnung = "Flachdach" : .Flaeche = 100 : .UWert = 0.5 : .Opak = 1 : .Himmelsrichtung = -8
+        End With
+        Dach.Berechnung()
+        Assert.Equal(44.64, Dach.DLL_Bauteil.OpakErgebnisse.Januar, 2)
+        Assert.Equal(17.856, Dach.DLL_Bauteil.OpakErgebnisse_Referenz.Januar, 2)
+        Dim Dachfenster As New Class_Dachfenster
+        Dachfenster.Konstante = K
+        With Dachfenster.DLL_Bauteil
+            .Aktiv = True : .Bezeichnung = "Lichtkuppel" : .Himmelsrichtung = -8 : .Verschattung_Standard = True
+            .Berechnungsart = 2 : .Herstellerwerte_Flaeche = 2 : .Herstellerwerte_UWert = 1.3 : .Herstellerwerte_GWert = 0.6
+        End With
+        Dachfenster.Berechnung()
+        Assert.Equal(100 * 2 * 0.6 * 0.567 * 0.744, Dachfenster.DLL_Bauteil.SolarErgebnisse.Januar, 2)
     End Sub
 
     ' Window U-value per DIN EN ISO 10077-1 through Class_Fenster: 1.2 × 1.4 m, frame 0.1 m,

@@ -293,6 +293,15 @@ Public Class Test_Ergebnisse
         Dim Fenster As New Form_Projekt_4108_WB_Ergebnisse()
         Dim Liste = Zeilen(Fenster, Fenster.ListView_Ergebnisse)
         Assert.Contains(Liste, Function(z) z.Contains(FormatNumber(VB_Allgemein.Bewertung.Q_p_vorh_Jahr, 2)))
+
+        ' With opaque gains the reference walls count theirs with the reference U-value, so a
+        ' worse wall leaves the allowed value as it was.
+        VB_BT_Wand(1).Opak = 1 : VB_BT_Wand(2).Opak = 1
+        Alles_Berechnen()
+        Dim Zulaessig = VB_Allgemein.Bewertung.Q_p_zul_Jahr
+        Aufbau(1, 0.6F)
+        Alles_Berechnen()
+        Assert.Equal(Zulaessig, VB_Allgemein.Bewertung.Q_p_zul_Jahr, 2)
     End Sub
 
     <Fact>
