@@ -578,6 +578,7 @@ Public Class Form_Anlage_NWB_Warmwasser_Uebersicht
     ''' silently, as in the sibling overviews.
     ''' </summary>
     Private Sub ListView_Aktualisieren()
+        Dim Offen As ListView = Nothing
         Try
             Dim Schrift As Font = New System.Drawing.Font("Arial", If(VB_Version.MDI_Breite <= 1000, 8, 9))
             ListView.Font = Schrift
@@ -587,6 +588,7 @@ Public Class Form_Anlage_NWB_Warmwasser_Uebersicht
             If VB_Allgemein.Nichtwohnbau.Randbedingung_Berechnungsart <> 0 Then Exit Sub
 
             ListView.BeginUpdate()
+            Offen = ListView
             ListView.Items.Clear()
             With VB_Warmwasser(Nummer)
                 ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", "Q_w_f", "a", .Q_w_f_BW, Color.SteelBlue, 0))
@@ -625,6 +627,7 @@ Public Class Form_Anlage_NWB_Warmwasser_Uebersicht
             ListView.EndUpdate()
 
             ListView_Ref.BeginUpdate()
+            Offen = ListView_Ref
             ListView_Ref.Items.Clear()
             With VB_Warmwasser(Nummer)
                 ListView_Ref.Items.Add(ListViewItem_Ref(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", "Q_w_f", "a", .Q_w_f_BW_Referenzgebaeude, Color.SteelBlue, 0))
@@ -661,8 +664,10 @@ Public Class Form_Anlage_NWB_Warmwasser_Uebersicht
                 Next
             Next
             ListView_Ref.EndUpdate()
+            Offen = Nothing
 
         Catch ex As Exception
+            If Offen IsNot Nothing Then Offen.EndUpdate()
         End Try
     End Sub
 
