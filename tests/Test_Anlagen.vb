@@ -258,6 +258,43 @@ Public Class Test_Anlagen
         Hochschieben_Heizung(2)
         Assert.Equal("Heizung 2", VB_Heizung(1).Bezeichnung)
         Assert.Equal("Heizung 1", VB_Heizung(2).Bezeichnung)
+
+        ' A list left without a choice stops OK with a message: the dialog stays open and the
+        ' record keeps its old values.
+        Uhr = Meldungen_schliessen()
+        Dim h As New Form_Anlage_Heizung_Detail(1)
+        h.Show()
+        Feld(Of TextBox)(h, "Text_Bezeichnung").Text = "Heizung neu"
+        Feld(Of ComboBox)(h, "Auswahl_Daemmung_Art_2").SelectedIndex = -1
+        Klick(h, "Button_OK")
+        Uhr.Stop()
+        Assert.Single(Meldungen)
+        Assert.True(h.Visible)
+        Assert.Equal("Heizung 2", VB_Heizung(1).Bezeichnung)
+        h.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Klima_18599_ohne_Auswahl_abgewiesen_dann_gespeichert()
+        Dim Uhr = Meldungen_schliessen()
+        Try
+            Dim f As New Form_Anlage_Klima_Detail(1)
+            f.Show()
+            Feld(Of TextBox)(f, "Text_Bezeichnung").Text = "Kälte Nord"
+            Dim Ventile = Feld(Of ComboBox)(f, "Auswahl_Druckverluste_Ventile")
+            Ventile.SelectedIndex = -1
+            Klick(f, "Button_OK")
+            Assert.Single(Meldungen)
+            Assert.True(f.Visible)
+            Assert.NotEqual("Kälte Nord", VB_Klima(1).Bezeichnung)
+
+            Ventile.SelectedIndex = 0
+            Klick(f, "Button_OK")
+            Assert.Single(Meldungen)
+            Assert.Equal("Kälte Nord", VB_Klima(1).Bezeichnung)
+        Finally
+            Uhr.Stop()
+        End Try
     End Sub
 
 End Class
