@@ -311,7 +311,7 @@ Public Class Form_Allgemeines_Verglasung
 	End Sub
 
 	Private Sub Button_Standard_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Standard.Click
-		' Saves the defaults without first writing back the detail fields on screen.
+		Werte_Speichern()
 		Verglasung_XML_Speichern()
 	End Sub
 
