@@ -87,21 +87,25 @@ Partial Public Class Form_Allgemeines_WB_18599
 
                 Formular = New Form_Anlage_PV_Detail(0, 2020)
                 Formular.ShowDialog()
+                Formular.Dispose()
             Case 10
                 Dim Formular As Form_Anlage_PV_Detail
 
                 Formular = New Form_Anlage_PV_Detail(0, 2023)
                 Formular.ShowDialog()
+                Formular.Dispose()
             Case 12
                 Dim Formular As Form_Anlage_PV_Detail
 
                 Formular = New Form_Anlage_PV_Detail(0, 2024)
                 Formular.ShowDialog()
+                Formular.Dispose()
             Case 14
                 Dim Formular As Form_Anlage_PV_Detail
 
                 Formular = New Form_Anlage_PV_Detail(0, 2026)
                 Formular.ShowDialog()
+                Formular.Dispose()
 
         End Select
 

@@ -338,15 +338,19 @@ Partial Public Class Form_Allgemeines_WB_4108
 			Case 7 'G2020
 				Dim Anlagen_Formular As New Form_Anlage_PV_Detail(0, 2020)
 				Anlagen_Formular.ShowDialog()
+				Anlagen_Formular.Dispose()
 			Case 9 'G2023
 				Dim Anlagen_Formular As New Form_Anlage_PV_Detail(0, 2023)
 				Anlagen_Formular.ShowDialog()
+				Anlagen_Formular.Dispose()
 			Case 11 'G2024
 				Dim Anlagen_Formular As New Form_Anlage_PV_Detail(0, 2024)
 				Anlagen_Formular.ShowDialog()
+				Anlagen_Formular.Dispose()
 			Case 13 'GEG
 				Dim Anlagen_Formular As New Form_Anlage_PV_Detail(0, 2024)
 				Anlagen_Formular.ShowDialog()
+				Anlagen_Formular.Dispose()
 		End Select
 		
 		' ShowDialog is modal, so this runs only after the dialog has closed and reads whatever
