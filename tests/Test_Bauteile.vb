@@ -299,6 +299,20 @@ Public Class Test_Bauteile
         Assert.Equal(1.0F, VB_BT_Fenster(1).Himmelsrichtung)
         Assert.Equal("Kalksandstein", VB_Bauteilaufbauten(1).Schichtaufbau(1, 14).Material)
         Assert.Equal("Wohnzimmer", VB_BT_Raum(1).Bezeichnung)
+
+        ' A construction without an id ahead of the walls' one is left out of the packed list, and
+        ' the walls link to the position their construction got there.
+        Dim Datei = Path.Combine(Path.GetTempPath(), "CAD_Import_ohne_ID.e41")
+        File.WriteAllText(Datei, File.ReadAllText(Path.Combine(Ordner(Path.Combine("tests", "Daten")), "CAD_Import.e41")).Replace(
+            "<buildSuperstructure id=""501"">", "<buildSuperstructure><name>Innenwand</name></buildSuperstructure><buildSuperstructure id=""501"">"))
+        f = New Form_Arcon_XML_Import(Datei)
+        f.Show()
+        Warten()
+        f.Button_Import.PerformClick()
+        Warten()
+        File.Delete(Datei)
+        Assert.Equal("Außenwand KS 17,5 + WDVS", VB_Bauteilaufbauten(1).Bezeichnung)
+        Assert.Equal(1.0F, VB_BT_Wand(1).Bauteilaufbauten)
     End Sub
 
     <Fact>

@@ -177,6 +177,8 @@ Public Class Test_Projekt
                 UWert.Text = "1,3"
                 Liste.Items(2).Selected = True
                 P.Warten(100)
+                ' The shown frame's edit goes into the saved standard too.
+                UWert.Text = "1,6"
                 P.Klick(Fm, "Button_Standard")
                 P.Klick(Fm, "Button_OK")
                 Assert.Equal(1.3F, VB_Konstante.Rahmen(1).UWert)
@@ -184,6 +186,7 @@ Public Class Test_Projekt
             VB_Konstante.Rahmen(1).UWert = 0
             Rahmen_XML_Laden()
             Assert.Equal(1.3F, VB_Konstante.Rahmen(1).UWert)
+            Assert.Equal(1.6F, VB_Konstante.Rahmen(2).UWert)
         Finally
             File.WriteAllBytes(Datei, Vorher)
         End Try
