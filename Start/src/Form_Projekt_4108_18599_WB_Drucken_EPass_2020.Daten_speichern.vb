@@ -150,6 +150,24 @@ Partial Public Class Form_Projekt_4108_18599_WB_Drucken_EPass_2020
             Text_Angaben_erhaeltlich.Select()
             Exit Sub
         End If
+        If Not IsNumeric(Text_Anzahl_Klimaanlagen.Text) Then
+            MsgBox("Bitte geben Sie eine gültige Anzahl der Klimaanlagen ein.")
+            TabControl.Tabs("Energetische_Daten").Selected = True
+            Text_Anzahl_Klimaanlagen.Select()
+            Exit Sub
+        End If
+        If Not IsNumeric(Text_Baujahr_Gebaeude.Text) Then
+            MsgBox("Bitte geben Sie ein gültiges Baujahr des Gebäudes ein.")
+            TabControl.Tabs("Projekt_Daten").Selected = True
+            Text_Baujahr_Gebaeude.Select()
+            Exit Sub
+        End If
+        If Not IsNumeric(Text_Baujahr_Anlage.Text) Then
+            MsgBox("Bitte geben Sie ein gültiges Baujahr der Anlage ein.")
+            TabControl.Tabs("Projekt_Daten").Selected = True
+            Text_Baujahr_Anlage.Select()
+            Exit Sub
+        End If
 
 
         '**************************************************
@@ -223,14 +241,14 @@ Partial Public Class Form_Projekt_4108_18599_WB_Drucken_EPass_2020
 
         Modul_Variablen.VB_Allgemein.ErneuerbareEnergien.Energieausweis_Art_1 = CStr(VB6.GetItemData(Combo_EE_Art_1, Combo_EE_Art_1.SelectedIndex))
         Modul_Variablen.VB_Allgemein.ErneuerbareEnergien.Energieausweis_Art_2 = CStr(VB6.GetItemData(Combo_EE_Art_2, Combo_EE_Art_2.SelectedIndex))
-        Modul_Variablen.VB_Allgemein.ErneuerbareEnergien.Energieausweis_Anteil_1 = CSng(Text_EE_Deckungsanteil_1.Text)
-        Modul_Variablen.VB_Allgemein.ErneuerbareEnergien.Energieausweis_Anteil_2 = CSng(Text_EE_Deckungsanteil_2.Text)
-        Modul_Variablen.VB_Allgemein.ErneuerbareEnergien.Energieausweis_Pflichterfuellung_1 = CSng(Text_EE_Pflichterfuellung_1.Text)
-        Modul_Variablen.VB_Allgemein.ErneuerbareEnergien.Energieausweis_Pflichterfuellung_2 = CSng(Text_EE_Pflichterfuellung_2.Text)
+        Modul_Variablen.VB_Allgemein.ErneuerbareEnergien.Energieausweis_Anteil_1 = CSng(Leer_als_Null(Text_EE_Deckungsanteil_1.Text))
+        Modul_Variablen.VB_Allgemein.ErneuerbareEnergien.Energieausweis_Anteil_2 = CSng(Leer_als_Null(Text_EE_Deckungsanteil_2.Text))
+        Modul_Variablen.VB_Allgemein.ErneuerbareEnergien.Energieausweis_Pflichterfuellung_1 = CSng(Leer_als_Null(Text_EE_Pflichterfuellung_1.Text))
+        Modul_Variablen.VB_Allgemein.ErneuerbareEnergien.Energieausweis_Pflichterfuellung_2 = CSng(Leer_als_Null(Text_EE_Pflichterfuellung_2.Text))
         Modul_Variablen.VB_Allgemein.ErneuerbareEnergien.Energieausweis_verschaerft_nach_GEG_45_eingehalten = Check_verschaerft_nach_GEG_45_eingehalten.Checked
         Modul_Variablen.VB_Allgemein.ErneuerbareEnergien.Energieausweis_verschaerft_nach_GEG_34_nicht_eingehalten = Check_verschaerft_nach_GEG_34_nicht_eingehalten.Checked
-        Modul_Variablen.VB_Allgemein.ErneuerbareEnergien.Energieausweis_Anforderung_nach_GEG_16_unterschritten = CSng(Text_Anforderung_nach_GEG_16_unterschritten.Text)
-        Modul_Variablen.VB_Allgemein.ErneuerbareEnergien.Energieausweis_verschaerft_nach_GEG_34 = CSng(Text_verschaerft_nach_GEG_34.Text)
+        Modul_Variablen.VB_Allgemein.ErneuerbareEnergien.Energieausweis_Anforderung_nach_GEG_16_unterschritten = CSng(Leer_als_Null(Text_Anforderung_nach_GEG_16_unterschritten.Text))
+        Modul_Variablen.VB_Allgemein.ErneuerbareEnergien.Energieausweis_verschaerft_nach_GEG_34 = CSng(Leer_als_Null(Text_verschaerft_nach_GEG_34.Text))
 
         Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(1).Bauteile = VB6.GetItemData(Auswahl_Modernisierung_Bauteil_1, Auswahl_Modernisierung_Bauteil_1.SelectedIndex)
         Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(2).Bauteile = VB6.GetItemData(Auswahl_Modernisierung_Bauteil_2, Auswahl_Modernisierung_Bauteil_2.SelectedIndex)
@@ -287,28 +305,28 @@ Partial Public Class Form_Projekt_4108_18599_WB_Drucken_EPass_2020
         Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(9).Durchfuehrung_Text = Auswahl_Massnahme_Text(Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(9).Durchfuehrung)
         Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(10).Durchfuehrung_Text = Auswahl_Massnahme_Text(Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(10).Durchfuehrung)
 
-        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(1).Amortisierung = CInt(Text_Modernisierung_Amortisation_1.Text)
-        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(2).Amortisierung = CInt(Text_Modernisierung_Amortisation_2.Text)
-        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(3).Amortisierung = CInt(Text_Modernisierung_Amortisation_3.Text)
-        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(4).Amortisierung = CInt(Text_Modernisierung_Amortisation_4.Text)
-        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(5).Amortisierung = CInt(Text_Modernisierung_Amortisation_5.Text)
-        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(6).Amortisierung = CInt(Text_Modernisierung_Amortisation_6.Text)
-        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(7).Amortisierung = CInt(Text_Modernisierung_Amortisation_7.Text)
-        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(8).Amortisierung = CInt(Text_Modernisierung_Amortisation_8.Text)
-        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(9).Amortisierung = CInt(Text_Modernisierung_Amortisation_9.Text)
-        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(10).Amortisierung = CInt(Text_Modernisierung_Amortisation_10.Text)
+        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(1).Amortisierung = CInt(Leer_als_Null(Text_Modernisierung_Amortisation_1.Text))
+        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(2).Amortisierung = CInt(Leer_als_Null(Text_Modernisierung_Amortisation_2.Text))
+        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(3).Amortisierung = CInt(Leer_als_Null(Text_Modernisierung_Amortisation_3.Text))
+        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(4).Amortisierung = CInt(Leer_als_Null(Text_Modernisierung_Amortisation_4.Text))
+        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(5).Amortisierung = CInt(Leer_als_Null(Text_Modernisierung_Amortisation_5.Text))
+        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(6).Amortisierung = CInt(Leer_als_Null(Text_Modernisierung_Amortisation_6.Text))
+        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(7).Amortisierung = CInt(Leer_als_Null(Text_Modernisierung_Amortisation_7.Text))
+        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(8).Amortisierung = CInt(Leer_als_Null(Text_Modernisierung_Amortisation_8.Text))
+        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(9).Amortisierung = CInt(Leer_als_Null(Text_Modernisierung_Amortisation_9.Text))
+        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(10).Amortisierung = CInt(Leer_als_Null(Text_Modernisierung_Amortisation_10.Text))
 
 
-        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(1).Kosten = CInt(Text_Modernisierung_Kosten_1.Text)
-        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(2).Kosten = CInt(Text_Modernisierung_Kosten_2.Text)
-        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(3).Kosten = CInt(Text_Modernisierung_Kosten_3.Text)
-        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(4).Kosten = CInt(Text_Modernisierung_Kosten_4.Text)
-        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(5).Kosten = CInt(Text_Modernisierung_Kosten_5.Text)
-        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(6).Kosten = CInt(Text_Modernisierung_Kosten_6.Text)
-        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(7).Kosten = CInt(Text_Modernisierung_Kosten_7.Text)
-        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(8).Kosten = CInt(Text_Modernisierung_Kosten_8.Text)
-        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(9).Kosten = CInt(Text_Modernisierung_Kosten_9.Text)
-        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(10).Kosten = CInt(Text_Modernisierung_Kosten_10.Text)
+        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(1).Kosten = CInt(Leer_als_Null(Text_Modernisierung_Kosten_1.Text))
+        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(2).Kosten = CInt(Leer_als_Null(Text_Modernisierung_Kosten_2.Text))
+        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(3).Kosten = CInt(Leer_als_Null(Text_Modernisierung_Kosten_3.Text))
+        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(4).Kosten = CInt(Leer_als_Null(Text_Modernisierung_Kosten_4.Text))
+        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(5).Kosten = CInt(Leer_als_Null(Text_Modernisierung_Kosten_5.Text))
+        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(6).Kosten = CInt(Leer_als_Null(Text_Modernisierung_Kosten_6.Text))
+        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(7).Kosten = CInt(Leer_als_Null(Text_Modernisierung_Kosten_7.Text))
+        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(8).Kosten = CInt(Leer_als_Null(Text_Modernisierung_Kosten_8.Text))
+        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(9).Kosten = CInt(Leer_als_Null(Text_Modernisierung_Kosten_9.Text))
+        Modul_Variablen.VB_Allgemein.Modernisierungsempfehlungen(10).Kosten = CInt(Leer_als_Null(Text_Modernisierung_Kosten_10.Text))
 
         Modul_Variablen.VB_Allgemein.Projektadressen.Objekt_Foto = Text_Hausfoto.Text
         Modul_Variablen.VB_Allgemein.Projektadressen.Bild_Unterschrift = Text_Unterschrift.Text
@@ -345,4 +363,10 @@ Partial Public Class Form_Projekt_4108_18599_WB_Drucken_EPass_2020
 
 
     End Sub
+
+    Private Function Leer_als_Null(ByVal Eingabe As String) As String
+        If Eingabe Is Nothing OrElse Eingabe.Trim = "" Then Return "0"
+        Return Eingabe
+    End Function
+
 End Class
