@@ -274,6 +274,7 @@ Partial Public Class Form_Projekt_4108_18599_WB_Drucken_EPass_2020
                 Loop Until myProcess.WaitForExit(1000)
 
                 Call ExitCodeProcess2020(myProcess.ExitCode, Art)
+                myProcess.Dispose()
 
                 'Auslesen der Daten
                 Select Case Art
@@ -507,6 +508,7 @@ Partial Public Class Form_Projekt_4108_18599_WB_Drucken_EPass_2020
                     Loop Until myProcess.WaitForExit(1000)
 
                     Call ExitCodeProcess2025(myProcess.ExitCode, Art)
+                    myProcess.Dispose()
 
                     'Auslesen der Daten
                     Dim xmlr As XmlReader = New XmlTextReader(Pfad_Steuerdatei_XML) With {.DtdProcessing = DtdProcessing.Ignore}
