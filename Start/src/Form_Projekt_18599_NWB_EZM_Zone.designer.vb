@@ -238,7 +238,7 @@ Partial Class Form_Projekt_18599_NWB_EZM_Zone
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(24, 13)
         Me.Label5.TabIndex = 202
-        Me.Label5.Text = "[m³]"
+        Me.Label5.Text = "[m]"
         Me.Label5.TextAlign = System.Drawing.ContentAlignment.BottomLeft
         '
         'Text_Nutzflaeche

@@ -704,7 +704,7 @@ Partial Class Form_Projekt_18599_NWB_MZM_Zone_Detail
         Me.Label5.AutoSize = True
         Me.Label5.Location = New System.Drawing.Point(180, 307)
         Me.Label5.Size = New System.Drawing.Size(24, 13)
-        Me.Label5.Text = "[m³]"
+        Me.Label5.Text = "[m]"
         Me.Label_Nettogrundflaeche.Name = "Label_Nettogrundflaeche"
         Me.Label_Nettogrundflaeche.Location = New System.Drawing.Point(23, 51)
         Me.Label_Nettogrundflaeche.Size = New System.Drawing.Size(216, 16)
