@@ -472,6 +472,42 @@ Public Class Test_Ergebnisse
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The funding-bank export of a new residential 18599 building: the savings follow that
+    ''' model's calculation reason, and "Effizienzhaus 40 mit NH-Klasse" is saved as the NH level.
+    ''' </summary>
+    <Fact>
+    Public Sub KfW_Export_uebernimmt_die_Einsparungen_und_speichert_das_NH_Niveau()
+        Dim Uhr = Meldungen_schliessen()
+        Try
+            VB_Allgemein.Wohnbau_18599.Foerderbedingungen = 8
+            VB_Allgemein.Wohnbau_18599.Anlass_der_Berechnung = 0
+            VB_Allgemein.Wohnbau.Anlass_der_Berechnung = 1
+            VB_Allgemein.Bewertung.KfW.Q_f_zul = 100
+            VB_Allgemein.Bewertung.KfW.Q_f_vorh = 60
+            VB_Allgemein.Bewertung.KfW.Q_p_vorh_Jahr = 50
+            Dim f As New Form_Export_KfW(2)
+            f.Show()
+            GetType(Form_Export_KfW).GetMethod("Daten_einlesen", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
+            f.Button_OK.PerformClick()
+            ' A second after opening, the dialog checks whether the results changed; they did not,
+            ' so it asks nothing.
+            Dim Ende = DateTime.Now.AddSeconds(3)
+            While f.Timer1.Enabled And DateTime.Now < Ende
+                Application.DoEvents()
+            End While
+            Assert.Empty(Meldungen)
+            Assert.Equal(40.0F, CSng(VB_Allgemein.KfW.Einsparungen_Endenergie))
+            Dim Export As New IO.StringWriter()
+            Using Xw = Xml.XmlWriter.Create(Export, New Xml.XmlWriterSettings With {.ConformanceLevel = Xml.ConformanceLevel.Fragment})
+                XML_KfW_2020_effizienzhausniveau_Schreiben(Xw, 2)
+            End Using
+            Assert.Contains(">EH_40_NH<", Export.ToString())
+        Finally
+            Uhr.Stop()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Erneuerbare_Energien_2024_eingeben_und_wieder_anzeigen()
         Dim f As New Form_EE2024()

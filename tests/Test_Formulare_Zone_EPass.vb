@@ -147,11 +147,15 @@ Public Class Test_Formulare_Zone_EPass
         Dim F As New Form_Projekt_18599_NWB_Drucken_EPass_2020(0)
         F.Show()
         Warten()
+        ' An unused modernisation row with an empty cost field is saved as 0.
+        VB_Allgemein.Modernisierungsempfehlungen(2).Kosten = 5000
+        C(F, "Text_Modernisierung_Kosten_2").Text = ""
         Erzeugen_und_Speichern(F)
 
         Assert.Equal({"Mit der Demoversion können Sie keinen Energieausweis erstellen."}, Meldungen)
         Assert.Equal("Bürohaus", VB_Allgemein.Projektadressen.Bauvorhaben)
         Assert.Equal("Erdgas", VB_Allgemein.Energieausweis.Wesentliche_Energietraeger_Heizung)
+        Assert.Equal(0, VB_Allgemein.Modernisierungsempfehlungen(2).Kosten)
         Assert.True(F.IsDisposed)
     End Sub
 
@@ -163,11 +167,15 @@ Public Class Test_Formulare_Zone_EPass
         Dim F As New Form_Projekt_4108_18599_WB_Drucken_EPass_2020(18599)
         F.Show()
         Warten()
+        ' An unused modernisation row with an empty cost field is saved as 0.
+        VB_Allgemein.Modernisierungsempfehlungen(2).Kosten = 5000
+        C(F, "Text_Modernisierung_Kosten_2").Text = ""
         Erzeugen_und_Speichern(F)
 
         Assert.Equal({"Mit der Demoversion können Sie keinen Energieausweis erstellen."}, Meldungen)
         Assert.Equal("Bürohaus", VB_Allgemein.Projektadressen.Bauvorhaben)
         Assert.Equal("Erdgas", VB_Allgemein.Energieausweis.Wesentliche_Energietraeger_Warmwasser)
+        Assert.Equal(0, VB_Allgemein.Modernisierungsempfehlungen(2).Kosten)
         Assert.True(F.IsDisposed)
     End Sub
 
