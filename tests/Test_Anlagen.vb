@@ -74,6 +74,16 @@ Public Class Test_Anlagen
         Klick(f, "Button_Erzeuger_Herstellerdaten_Uebernehmen")
         Assert.Equal(8, Code(Feld(Of ComboBox)(f, "Auswahl_Erzeugung_Erzeuger_1")))
         Assert.StartsWith("Sole/Wasser Wärmepumpe 35/28 / Thermia Diplomat / ", Feld(Of TextBox)(f, "Text_Detailwert_Erzeuger_Bezeichnung_1").Text)
+        ' An emptied field is reported and the window stays open for correction.
+        Dim JAZ = Feld(Of NumericUpDown)(f, "Text_Detailwert_Erzeuger_Jahresarbeitszahl_1")
+        Dim JAZ_Text = JAZ.Text
+        JAZ.Controls.OfType(Of TextBox)().First().Text = ""
+        Dim Uhr = Meldungen_schliessen()
+        Klick(f, "Button_OK")
+        Uhr.Stop()
+        Assert.Single(Meldungen)
+        Assert.True(f.Visible)
+        JAZ.Text = JAZ_Text
         Klick(f, "Button_OK")
         Assert.Equal("Erdwärme EG", VB_Allgemein.Wohnbau.Heizung(0).Bezeichnung)
         Assert.Equal(8.0F, VB_Allgemein.Wohnbau.Heizung(0).q_h_g_Erzeuger_1)
@@ -186,6 +196,15 @@ Public Class Test_Anlagen
         With VB_Allgemein.Wohnbau.Ergebnisse_Projekt.Q_V(0)
             Assert.True(.Q_f > 0 And .Q_p > 0 And .q_L_HE_E > 0)
         End With
+
+        ' Manufacturer values (procedure 3) name the manufacturer's carrier while the heating
+        ' keeps its table procedure; a limit temperature of exactly 1 °C lies in the 1 to 2 range.
+        With VB_Allgemein.Wohnbau.Lueftung(0)
+            .q_l_verfahren = 3 : .q_L_g_Hersteller_WP = 10 : .e_L_g_Hersteller_WP = 0.5 : .q_L_g_Hersteller_Energietraeger_WP = 1
+        End With
+        Berechnen_WB_4701()
+        Assert.Equal(VB_Konstante.Primaerenergiefaktor(1).Name_Kurz, VB_Allgemein.Wohnbau.Ergebnisse_Projekt.Q_V(0).q_L_fP_Name_WP)
+        Assert.Equal(4.13F, New DLL_4108.Class_4701_Lueftung().Berechnung_q_L_Gradtagszahl(1))
     End Sub
 
     <Fact>
@@ -239,6 +258,43 @@ Public Class Test_Anlagen
         Hochschieben_Heizung(2)
         Assert.Equal("Heizung 2", VB_Heizung(1).Bezeichnung)
         Assert.Equal("Heizung 1", VB_Heizung(2).Bezeichnung)
+
+        ' A list left without a choice stops OK with a message: the dialog stays open and the
+        ' record keeps its old values.
+        Uhr = Meldungen_schliessen()
+        Dim h As New Form_Anlage_Heizung_Detail(1)
+        h.Show()
+        Feld(Of TextBox)(h, "Text_Bezeichnung").Text = "Heizung neu"
+        Feld(Of ComboBox)(h, "Auswahl_Daemmung_Art_2").SelectedIndex = -1
+        Klick(h, "Button_OK")
+        Uhr.Stop()
+        Assert.Single(Meldungen)
+        Assert.True(h.Visible)
+        Assert.Equal("Heizung 2", VB_Heizung(1).Bezeichnung)
+        h.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Klima_18599_ohne_Auswahl_abgewiesen_dann_gespeichert()
+        Dim Uhr = Meldungen_schliessen()
+        Try
+            Dim f As New Form_Anlage_Klima_Detail(1)
+            f.Show()
+            Feld(Of TextBox)(f, "Text_Bezeichnung").Text = "Kälte Nord"
+            Dim Ventile = Feld(Of ComboBox)(f, "Auswahl_Druckverluste_Ventile")
+            Ventile.SelectedIndex = -1
+            Klick(f, "Button_OK")
+            Assert.Single(Meldungen)
+            Assert.True(f.Visible)
+            Assert.NotEqual("Kälte Nord", VB_Klima(1).Bezeichnung)
+
+            Ventile.SelectedIndex = 0
+            Klick(f, "Button_OK")
+            Assert.Single(Meldungen)
+            Assert.Equal("Kälte Nord", VB_Klima(1).Bezeichnung)
+        Finally
+            Uhr.Stop()
+        End Try
     End Sub
 
 End Class

@@ -115,6 +115,39 @@ Public Class Test_Bauteile
             Assert.Equal("", VB_BT_Wand(1).Bezeichnung)
             Assert.Equal(0.0F, VB_BT_Wand(1).Flaeche)
             Assert.Equal("Außenwand Süd", VB_BT_Wand(3).Bezeichnung)
+
+            ' A basement element under a law without a usage list is saved in full and closes.
+            VB_Allgemein.Wohnbau_Allgemein.Energiegesetz = 2
+            Dim k As New Form_Bauteil_Keller_Detail_WB_4108_18599(1)
+            k.Show()
+            Warten()
+            k.Text_Bezeichnung.Text = "Kellerdecke"
+            Formel_eingeben(k.FormelControl_Flaeche_Bodenplattenmass, "12*10")
+            Meldungen.Clear()
+            k.Button_OK.PerformClick()
+            Warten()
+            Assert.Empty(Meldungen)
+            Assert.False(k.Visible)
+            Assert.Equal(120.0F, VB_BT_Keller(1).Bodenplattenmass_Flaeche)
+
+            ' An inner ceiling whose stored zone is inactive is not saved half: the error is shown,
+            ' the screen stays open, and once a zone is chosen both zones are stored.
+            VB_Zonen(1).Aktiv = False
+            Dim d As New Form_Bauteil_Decke_Detail_NWB_18599(1)
+            d.Show()
+            Warten()
+            d.Text_Bezeichnung.Text = "Zwischendecke"
+            d.Button_Zone_Bauteillage2.PerformClick()
+            d.Button_OK.PerformClick()
+            Warten()
+            Assert.NotEmpty(Meldungen)
+            Assert.True(d.Visible)
+            Eintrag_waehlen(d.Auswahl_Zone1, d.Auswahl_Zone1.Items(1).ToString())
+            d.Button_OK.PerformClick()
+            Warten()
+            Assert.False(d.Visible)
+            Assert.Equal(3.0F, VB_BT_Decke(1).Zone1)
+            Assert.Equal(2.0F, VB_BT_Decke(1).Zone2)
         Finally
             Uhr.Stop()
         End Try
@@ -138,6 +171,23 @@ Public Class Test_Bauteile
             Assert.Equal(-6.0F, .Himmelsrichtung)
             Assert.Equal(0.2F, .UWert)
         End With
+
+        ' The roof's construction has since become a wall type and is no longer listed: OK shows
+        ' the error and keeps the screen open instead of closing with the roof half saved.
+        VB_Bauteilaufbauten(1).Typ = 1
+        VB_BT_Dach(2).Bauteilaufbauten = 1
+        Dim Uhr = Meldungen_beantworten()
+        Try
+            Dim g As New Form_Bauteil_Dach_Detail_NWB_18599(2)
+            g.Show()
+            Warten()
+            g.Button_OK.PerformClick()
+            Warten()
+            Assert.True(g.Visible)
+            g.Button_Abbrechen.PerformClick()
+        Finally
+            Uhr.Stop()
+        End Try
     End Sub
 
     <Fact>
@@ -195,6 +245,25 @@ Public Class Test_Bauteile
             Assert.Equal("Putz", f.Schichtentabelle_Schichtbereich_1.TextMatrix(1, 1))
             Assert.Equal("2,716", f.Text_UWert.Text)
 
+            ' Sections 2 and 4 become copies of section 1. Shares above 100 % in total block OK;
+            ' the empty section 3 without a share does not, and equal sections keep the U-value.
+            Dim Kopieren = Sub(Tab As Integer, Schalter As Button)
+                               f.TabSchichtbereiche.Tabs(Tab).Selected = True
+                               Schalter.PerformClick()
+                               f.Kopie_Schicht_1.PerformClick()
+                               f.ContextMenuStrip1.Close()
+                           End Sub
+            Kopieren(1, f.Button_Schichtbereich_2)
+            f.TextBox_Prozent_2.Value = 60
+            Assert.True(f.Button_OK.Enabled)
+            f.TextBox_Prozent_3.Value = 50
+            Assert.False(f.Button_OK.Enabled)
+            f.TextBox_Prozent_3.Value = 0
+            Kopieren(3, f.Button_Schichtbereich_4)
+            f.TextBox_Prozent_4.Value = 20
+            Assert.True(f.Button_OK.Enabled)
+            Assert.Equal("2,716", f.Text_UWert.Text)
+
             f.Button_OK.PerformClick()
             Warten()
             Assert.Equal("Außenwand", VB_Bauteilaufbauten(1).Bezeichnung)
@@ -230,6 +299,20 @@ Public Class Test_Bauteile
         Assert.Equal(1.0F, VB_BT_Fenster(1).Himmelsrichtung)
         Assert.Equal("Kalksandstein", VB_Bauteilaufbauten(1).Schichtaufbau(1, 14).Material)
         Assert.Equal("Wohnzimmer", VB_BT_Raum(1).Bezeichnung)
+
+        ' A construction without an id ahead of the walls' one is left out of the packed list, and
+        ' the walls link to the position their construction got there.
+        Dim Datei = Path.Combine(Path.GetTempPath(), "CAD_Import_ohne_ID.e41")
+        File.WriteAllText(Datei, File.ReadAllText(Path.Combine(Ordner(Path.Combine("tests", "Daten")), "CAD_Import.e41")).Replace(
+            "<buildSuperstructure id=""501"">", "<buildSuperstructure><name>Innenwand</name></buildSuperstructure><buildSuperstructure id=""501"">"))
+        f = New Form_Arcon_XML_Import(Datei)
+        f.Show()
+        Warten()
+        f.Button_Import.PerformClick()
+        Warten()
+        File.Delete(Datei)
+        Assert.Equal("Außenwand KS 17,5 + WDVS", VB_Bauteilaufbauten(1).Bezeichnung)
+        Assert.Equal(1.0F, VB_BT_Wand(1).Bauteilaufbauten)
     End Sub
 
     <Fact>

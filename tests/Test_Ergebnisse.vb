@@ -256,6 +256,17 @@ Public Class Test_Ergebnisse
         Assert.Contains(Liste, Function(z) z.Contains(FormatNumber(VB_Allgemein.Bewertung.Q_p_vorh_Jahr, 2)))
         ' With the useful area left 0 the per-m² row still divides by the net floor area.
         Assert.Contains(MySprache(Global.Start.My.MySettingsProperty.Settings.Beschriftung_Primaerenergie) & "||" & FormatNumber(VB_Allgemein.Bewertung.Q_p_vorh_Jahr, 2) & "|kWh/m²a", Liste)
+
+        ' A value that does not convert keeps the zone screen open for correcting.
+        Dim Uhr = Meldungen_schliessen()
+        Dim Erneut As New Form_Projekt_18599_NWB_EZM_Zone()
+        Erneut.Show()
+        Erneut.Text_Bauart_Wert.Text = ""
+        Erneut.Button_OK.PerformClick()
+        Uhr.Stop()
+        Assert.Single(Meldungen)
+        Assert.True(Erneut.Visible)
+        Erneut.Close()
     End Sub
 
     ''' <summary>
@@ -282,6 +293,15 @@ Public Class Test_Ergebnisse
         Dim Fenster As New Form_Projekt_4108_WB_Ergebnisse()
         Dim Liste = Zeilen(Fenster, Fenster.ListView_Ergebnisse)
         Assert.Contains(Liste, Function(z) z.Contains(FormatNumber(VB_Allgemein.Bewertung.Q_p_vorh_Jahr, 2)))
+
+        ' With opaque gains the reference walls count theirs with the reference U-value, so a
+        ' worse wall leaves the allowed value as it was.
+        VB_BT_Wand(1).Opak = 1 : VB_BT_Wand(2).Opak = 1
+        Alles_Berechnen()
+        Dim Zulaessig = VB_Allgemein.Bewertung.Q_p_zul_Jahr
+        Aufbau(1, 0.6F)
+        Alles_Berechnen()
+        Assert.Equal(Zulaessig, VB_Allgemein.Bewertung.Q_p_zul_Jahr, 2)
     End Sub
 
     <Fact>
@@ -447,6 +467,42 @@ Public Class Test_Ergebnisse
             Dim Fenster As New Form_Projekt_18599_NWB_Anbau_Ergebnisse()
             Dim Liste = Zeilen(Fenster, Fenster.ListView_Ergebnisse)
             Assert.Contains(Liste, Function(z) z.Contains(FormatNumber(0.24, 2)))
+        Finally
+            Uhr.Stop()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The funding-bank export of a new residential 18599 building: the savings follow that
+    ''' model's calculation reason, and "Effizienzhaus 40 mit NH-Klasse" is saved as the NH level.
+    ''' </summary>
+    <Fact>
+    Public Sub KfW_Export_uebernimmt_die_Einsparungen_und_speichert_das_NH_Niveau()
+        Dim Uhr = Meldungen_schliessen()
+        Try
+            VB_Allgemein.Wohnbau_18599.Foerderbedingungen = 8
+            VB_Allgemein.Wohnbau_18599.Anlass_der_Berechnung = 0
+            VB_Allgemein.Wohnbau.Anlass_der_Berechnung = 1
+            VB_Allgemein.Bewertung.KfW.Q_f_zul = 100
+            VB_Allgemein.Bewertung.KfW.Q_f_vorh = 60
+            VB_Allgemein.Bewertung.KfW.Q_p_vorh_Jahr = 50
+            Dim f As New Form_Export_KfW(2)
+            f.Show()
+            GetType(Form_Export_KfW).GetMethod("Daten_einlesen", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
+            f.Button_OK.PerformClick()
+            ' A second after opening, the dialog checks whether the results changed; they did not,
+            ' so it asks nothing.
+            Dim Ende = DateTime.Now.AddSeconds(3)
+            While f.Timer1.Enabled And DateTime.Now < Ende
+                Application.DoEvents()
+            End While
+            Assert.Empty(Meldungen)
+            Assert.Equal(40.0F, CSng(VB_Allgemein.KfW.Einsparungen_Endenergie))
+            Dim Export As New IO.StringWriter()
+            Using Xw = Xml.XmlWriter.Create(Export, New Xml.XmlWriterSettings With {.ConformanceLevel = Xml.ConformanceLevel.Fragment})
+                XML_KfW_2020_effizienzhausniveau_Schreiben(Xw, 2)
+            End Using
+            Assert.Contains(">EH_40_NH<", Export.ToString())
         Finally
             Uhr.Stop()
         End Try

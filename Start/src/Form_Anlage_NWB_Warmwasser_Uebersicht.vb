@@ -141,7 +141,7 @@ Public Class Form_Anlage_NWB_Warmwasser_Uebersicht
         MenuHochschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Minus)
         MenuSpeichern.Text = MySprache(My.Settings.Beschriftung_Speichern)
 
-        CMenu.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
+        CMenuBearbeiten.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
         CMenuLoeschen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Loeschen)
         CMenuHochschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Minus)
         CMenuRunterschieben.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Schieben_Plus)
@@ -201,10 +201,12 @@ Public Class Form_Anlage_NWB_Warmwasser_Uebersicht
     End Sub
 
     Private Sub Button_Loeschen_Click(sender As Object, e As EventArgs) Handles MenuLoeschen.Click, CMenuLoeschen.Click
-        Dim Anlage As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+        If FlexGrid.Row > 0 Then
+            Dim Anlage As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
 
-        Call Loeschen_Warmwasser(Anlage)
-        Call Tabelle_Aktualisieren()
+            Call Loeschen_Warmwasser(Anlage)
+            Call Tabelle_Aktualisieren()
+        End If
     End Sub
 
     Private Sub Button_Hochschieben_Click(sender As Object, e As EventArgs) Handles MenuHochschieben.Click, CMenuHochschieben.Click
@@ -576,6 +578,7 @@ Public Class Form_Anlage_NWB_Warmwasser_Uebersicht
     ''' silently, as in the sibling overviews.
     ''' </summary>
     Private Sub ListView_Aktualisieren()
+        Dim Offen As ListView = Nothing
         Try
             Dim Schrift As Font = New System.Drawing.Font("Arial", If(VB_Version.MDI_Breite <= 1000, 8, 9))
             ListView.Font = Schrift
@@ -585,6 +588,7 @@ Public Class Form_Anlage_NWB_Warmwasser_Uebersicht
             If VB_Allgemein.Nichtwohnbau.Randbedingung_Berechnungsart <> 0 Then Exit Sub
 
             ListView.BeginUpdate()
+            Offen = ListView
             ListView.Items.Clear()
             With VB_Warmwasser(Nummer)
                 ListView.Items.Add(ListViewItem(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", "Q_w_f", "a", .Q_w_f_BW, Color.SteelBlue, 0))
@@ -623,6 +627,7 @@ Public Class Form_Anlage_NWB_Warmwasser_Uebersicht
             ListView.EndUpdate()
 
             ListView_Ref.BeginUpdate()
+            Offen = ListView_Ref
             ListView_Ref.Items.Clear()
             With VB_Warmwasser(Nummer)
                 ListView_Ref.Items.Add(ListViewItem_Ref(MySprache(My.Settings.Beschriftung_Endenergie) & " (" & MySprache(My.Settings.Beschriftung_Brennwert) & ")", "Q_w_f", "a", .Q_w_f_BW_Referenzgebaeude, Color.SteelBlue, 0))
@@ -659,8 +664,10 @@ Public Class Form_Anlage_NWB_Warmwasser_Uebersicht
                 Next
             Next
             ListView_Ref.EndUpdate()
+            Offen = Nothing
 
         Catch ex As Exception
+            If Offen IsNot Nothing Then Offen.EndUpdate()
         End Try
     End Sub
 

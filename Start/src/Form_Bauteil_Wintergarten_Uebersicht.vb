@@ -87,7 +87,7 @@ Public Class Form_Bauteil_Wintergarten_Uebersicht
         MenuBearbeiten.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
         MenuLoeschen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Loeschen)
 
-        CMenu.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
+        CMenuBearbeiten.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Bearbeiten)
         CMenuLoeschen.Text = MySprache(My.Settings.Beschriftung_Tabelle_Schalter_Loeschen)
 
         UltraTabControl.Tabs(0).Text = MySprache(My.Settings.Beschriftung_Wintergarten)
@@ -138,10 +138,12 @@ Public Class Form_Bauteil_Wintergarten_Uebersicht
         ' Loeschen der Anlage
         Dim Zeile_GW_Nr As Single
         ' Löschen
-        Zeile_GW_Nr = FlexGrid.TextMatrix(FlexGrid.Row, 1)
-        Call Loeschen_Wintergarten(Zeile_GW_Nr)
+        If FlexGrid.Row > 1 Then
+            Zeile_GW_Nr = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+            Call Loeschen_Wintergarten(Zeile_GW_Nr)
 
-        Call Tabelle_Aktualisieren()
+            Call Tabelle_Aktualisieren()
+        End If
     End Sub
 
 End Class
