@@ -118,11 +118,9 @@ Public Class Class_Dach
                         .OpakErgebnisse_Referenz = Nullnummer(0)
                     Case 1
                         .Opak_Lang = My.Settings.Beschriftung_Opak_Ja
-                        ' The reference monthly values are computed with the reference U-value
-                        ' 0.2 instead of the actual UWert.
+                        ' The reference values follow below, once UWert_Referenz is set.
                         Dim Opak_Ergebnis As VarErgebnisse = OpakBerechnung(.Neigung, .Himmelsrichtung, .UWert, .Flaeche, .Abzugsflaeche, .RSE)
                         .OpakErgebnisse = Opak_Ergebnis
-                        .OpakErgebnisse_Referenz = OpakBerechnung(.Neigung, .Himmelsrichtung, 0.2F, .Flaeche, .Abzugsflaeche, .RSE)
                 End Select
                 '------------------------------------------------------------------------------
                 ' AUSWERTUNG
@@ -139,6 +137,7 @@ Public Class Class_Dach
                 ' Reference roof with U 0.2 and a surcharge of 0.05 per m². Example: net 100 m²
                 ' and FX 1 give UA_Referenz 20 and FXUA_UWB_Referenz 25.
                 .UA_Referenz = (.Flaeche - .Abzugsflaeche) * .UWert_Referenz
+                If .Opak = 1 Then .OpakErgebnisse_Referenz = OpakBerechnung(.Neigung, .Himmelsrichtung, .UWert_Referenz, .Flaeche, .Abzugsflaeche, .RSE)
                 .FXUA_Referenz = .UA_Referenz * .FX
                 .FXUA_UWB_Referenz = .FXUA_Referenz + (.Flaeche - .Abzugsflaeche) * 0.05
                 .FXUA_UWB_Referenz_EnEV = (.Flaeche - .Abzugsflaeche) * .UWert_Referenz * .FX + (.Flaeche - .Abzugsflaeche) * 0.05

@@ -166,9 +166,7 @@ Public Class Class_Wand
                     DLL_Bauteil.Opak_Lang = My.Settings.Beschriftung_Opak_Ja
                     Opak = OpakBerechnung(DLL_Bauteil.Neigung, DLL_Bauteil.Himmelsrichtung, DLL_Bauteil.UWert, DLL_Bauteil.Flaeche, DLL_Bauteil.Abzugsflaeche, DLL_Bauteil.RSE)
                     DLL_Bauteil.OpakErgebnisse = Opak
-                    ' The reference values are computed with the reference U-value 0.28 set
-                    ' below instead of the actual UWert.
-                    DLL_Bauteil.OpakErgebnisse_Referenz = OpakBerechnung(DLL_Bauteil.Neigung, DLL_Bauteil.Himmelsrichtung, 0.28F, DLL_Bauteil.Flaeche, DLL_Bauteil.Abzugsflaeche, DLL_Bauteil.RSE)
+                    ' The reference values follow below, once UWert_Referenz is set.
             End Select
 
             'Bauteillage Bezeichnung Raum
@@ -192,6 +190,7 @@ Public Class Class_Wand
             ' Net area is Flaeche minus Abzugsflaeche throughout. Example: 20 m² minus 4 m² at the
             ' fixed reference U of 0.28 gives 16 × 0.28 = 4.48.
             DLL_Bauteil.UA_Referenz = (DLL_Bauteil.Flaeche - DLL_Bauteil.Abzugsflaeche) * DLL_Bauteil.UWert_Referenz
+            If DLL_Bauteil.Opak = 1 Then DLL_Bauteil.OpakErgebnisse_Referenz = OpakBerechnung(DLL_Bauteil.Neigung, DLL_Bauteil.Himmelsrichtung, DLL_Bauteil.UWert_Referenz, DLL_Bauteil.Flaeche, DLL_Bauteil.Abzugsflaeche, DLL_Bauteil.RSE)
             '-FX*U*A
             DLL_Bauteil.FXUA_Referenz = DLL_Bauteil.UA_Referenz * DLL_Bauteil.FX
             '-FX*U*A + Summe_Ui*Ai

@@ -120,8 +120,8 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
     End Sub
 
     ''' <summary>
-    ''' Any failing conversion ends the read and its message is kept in Felder_Fehler. Fields before it hold the new values and
-    ''' later ones keep the old ones.
+    ''' Any failing conversion ends the read and its message is kept in Felder_Fehler. Fields
+    ''' before it hold the new values and later ones keep the old ones.
     ''' </summary>
     Private Sub Felder_Auslesen()
         Felder_Fehler = ""

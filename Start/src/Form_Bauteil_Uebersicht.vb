@@ -327,7 +327,6 @@ Public Class Form_Bauteil_Uebersicht
     ''' Fx cells stay empty.
     ''' </summary>
     Public Function ListViewItem_Bauteile_Gesamt(ByVal Text As String, ByVal Flaeche As Single, ByVal FxUA As Single, ByVal Gruppe As Integer) As ListViewItem
-        Dim Font_Objekt As Font = Font_Gesamt
 
         Dim Eintrag As New ListViewItem
 
@@ -342,7 +341,7 @@ Public Class Form_Bauteil_Uebersicht
             .Add(FormatNumber(FxUA, 2))
 
         End With
-        Eintrag.Font = Font_Objekt
+        Eintrag.Font = Font_Gesamt
         Eintrag.Tag = Tag
         Eintrag.Group = ListView_Bauteile.Groups(Gruppe)
         Return Eintrag
