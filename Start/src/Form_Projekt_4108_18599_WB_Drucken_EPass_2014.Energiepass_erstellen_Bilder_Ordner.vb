@@ -182,19 +182,19 @@ Partial Public Class Form_Projekt_4108_18599_WB_Drucken_EPass_2014
                             My.Computer.FileSystem.CopyFile(VB_Allgemein.Projektadressen.Objekt_Foto, DateinameHausfotoJPG, True)
                             ' The photo path is added only when a path is set and the file exists,
                             ' so a missing photo simply leaves it off the certificate.
-                            Befehl = Befehl & " -i " & DateinameHausfotoJPG
+                            Befehl = Befehl & " -i """ & DateinameHausfotoJPG & """"
                         End If
 
                         'Die Unterschrift auf dem Energieausweis wird aufgedruckt
                         If Not VB_Allgemein.Projektadressen.Bild_Unterschrift = "" And System.IO.File.Exists(VB_Allgemein.Projektadressen.Bild_Unterschrift) = True Then
                             My.Computer.FileSystem.CopyFile(VB_Allgemein.Projektadressen.Bild_Unterschrift, DateinameUnterschriftJPG, True)
-                            Befehl = Befehl & " -s " & DateinameUnterschriftJPG
+                            Befehl = Befehl & " -s """ & DateinameUnterschriftJPG & """"
                         End If
 
                         ' Zusatz140Regel is inserted directly before the XML path with no
                         ' separator, so any text it returns has to end with a space; an empty
                         ' result puts the XML path right after -dr.
-                        Befehl = Befehl & " -d -o " & DateinameEPassPDF & " -dr " & Zusatz140Regel() & DateinameProjektXML
+                        Befehl = Befehl & " -d -o """ & DateinameEPassPDF & """ -dr " & Zusatz140Regel() & """" & DateinameProjektXML & """"
 
                     Case 1
 
@@ -218,17 +218,17 @@ Partial Public Class Form_Projekt_4108_18599_WB_Drucken_EPass_2014
                         'Die Hausfotografie auf dem Energieausweis wird aufgedruckt
                         If Not VB_Allgemein.Projektadressen.Objekt_Foto = "" And System.IO.File.Exists(VB_Allgemein.Projektadressen.Objekt_Foto) = True Then
                             My.Computer.FileSystem.CopyFile(VB_Allgemein.Projektadressen.Objekt_Foto, DateinameHausfotoJPG, True)
-                            Befehl = Befehl & " -i " & DateinameHausfotoJPG
+                            Befehl = Befehl & " -i """ & DateinameHausfotoJPG & """"
                         End If
 
                         'Die Unterschrift auf dem Energieausweis wird aufgedruckt
                         If Not VB_Allgemein.Projektadressen.Bild_Unterschrift = "" And System.IO.File.Exists(VB_Allgemein.Projektadressen.Bild_Unterschrift) = True Then
                             My.Computer.FileSystem.CopyFile(VB_Allgemein.Projektadressen.Bild_Unterschrift, DateinameUnterschriftJPG, True)
-                            Befehl = Befehl & " -s " & DateinameUnterschriftJPG
+                            Befehl = Befehl & " -s """ & DateinameUnterschriftJPG & """"
                         End If
 
                         ' Only the final certificate adds -c together with the credentials.
-                        Befehl = Befehl & " -d -o " & DateinameEPassPDF & " -c -pw " & strPasswort & " -us " & strZugangskennung & " -dr " & Zusatz140Regel() & DateinameProjektXML
+                        Befehl = Befehl & " -d -o """ & DateinameEPassPDF & """ -c -pw " & strPasswort & " -us " & strZugangskennung & " -dr " & Zusatz140Regel() & """" & DateinameProjektXML & """"
 
                         'Wenn die Datei schon existiert, soll sie überschrieben werden
                         If IO.File.Exists(DateinameProjektXML) = True Then
@@ -269,16 +269,16 @@ Partial Public Class Form_Projekt_4108_18599_WB_Drucken_EPass_2014
                         'Die Hausfotografie auf dem Energieausweis wird aufgedruckt
                         If Not VB_Allgemein.Projektadressen.Objekt_Foto = "" And System.IO.File.Exists(VB_Allgemein.Projektadressen.Objekt_Foto) = True Then
                             My.Computer.FileSystem.CopyFile(VB_Allgemein.Projektadressen.Objekt_Foto, DateinameHausfotoJPG, True)
-                            Befehl = Befehl & " -i " & DateinameHausfotoJPG
+                            Befehl = Befehl & " -i """ & DateinameHausfotoJPG & """"
                         End If
 
                         'Die Unterschrift auf dem Energieausweis wird aufgedruckt
                         If Not VB_Allgemein.Projektadressen.Bild_Unterschrift = "" And System.IO.File.Exists(VB_Allgemein.Projektadressen.Bild_Unterschrift) = True Then
                             My.Computer.FileSystem.CopyFile(VB_Allgemein.Projektadressen.Bild_Unterschrift, DateinameUnterschriftJPG, True)
-                            Befehl = Befehl & " -s " & DateinameUnterschriftJPG
+                            Befehl = Befehl & " -s """ & DateinameUnterschriftJPG & """"
                         End If
 
-                        Befehl = Befehl & " " & DateinameEPassPDF & " -dr " & Zusatz140Regel() & DateinameProjektXML
+                        Befehl = Befehl & " """ & DateinameEPassPDF & """ -dr " & Zusatz140Regel() & """" & DateinameProjektXML & """"
 
                 End Select
 
