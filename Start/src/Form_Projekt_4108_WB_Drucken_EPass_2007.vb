@@ -219,7 +219,7 @@ Public Class Form_Projekt_4108_WB_Drucken_EPass_2007
             INI.Write("Allgemeine_Angaben", "Aussteller_Firma", VB_Konstante.Firmendaten.Name_1.ToString)
             INI.Write("Allgemeine_Angaben", "Aussteller_Vorname_Name", VB_Konstante.Firmendaten.Name_2.ToString & " " & VB_Konstante.Firmendaten.Name_3.ToString)
             INI.Write("Allgemeine_Angaben", "Aussteller_Strasse_Nr", VB_Konstante.Firmendaten.Strasse.ToString)
-            INI.Write("Allgemeine_Angaben", "Aussteller_PLZ_Ort", VB_Konstante.Firmendaten.PLZ.ToString & VB_Konstante.Firmendaten.Ort.ToString)
+            INI.Write("Allgemeine_Angaben", "Aussteller_PLZ_Ort", VB_Konstante.Firmendaten.PLZ.ToString & " " & VB_Konstante.Firmendaten.Ort.ToString)
             INI.Write("Allgemeine_Angaben", "DenaAusstellerNr", VB_Konstante.Firmendaten.dena.ToString)
 
             ' Gebaeudetyp 0 to 4 selects the label written as Objekt_Typ. Other values leave the
@@ -397,9 +397,12 @@ Public Class Form_Projekt_4108_WB_Drucken_EPass_2007
                 End With
             Next
         Catch ex As Exception
-            ' Errors are shown here and not passed on. The caller only notices them through the
-            ' file check.
+            ' Errors are shown here and not passed on. The partly written file is removed, so the
+            ' caller notices them through the file check.
             MsgBox(ex.Message)
+            If System.IO.File.Exists(Datei) Then
+                Kill(Datei)
+            End If
             Exit Sub
         End Try
 
