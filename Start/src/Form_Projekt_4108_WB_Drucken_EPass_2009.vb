@@ -183,8 +183,8 @@ Public Class Form_Projekt_4108_WB_Drucken_EPass_2009
     Public Sub Energiepass_erstellen(ByVal Datei As String)
         Dim i As Single
 
-        ' Any exception shows its message and stops writing at that key. The method then returns
-        ' normally, and the caller opens whatever file was already created.
+        ' Any exception shows its message and stops writing at that key. The method then removes
+        ' the partly written file and returns normally.
         Try
             Dim TextINI As New Modul_INI(Datei)
 
@@ -420,6 +420,9 @@ Public Class Form_Projekt_4108_WB_Drucken_EPass_2009
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            If File.Exists(Datei) = True Then
+                Kill(Datei)
+            End If
         End Try
     End Sub
 
