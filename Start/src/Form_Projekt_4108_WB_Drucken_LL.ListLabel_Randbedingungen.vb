@@ -130,7 +130,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
                 ' Randbedingungen.Wohnflaeche - Tabelle 
                 .Variables.Add("Randbedingungen.Wohnflaeche.Wert", VB_Allgemein.Wohnbau.Wohnflaeche)
-                .Variables.Add("Randbedingungen.Wohnflaeche.Formel_Aktiv", VB_Allgemein.Wohnbau.Nettovolumen_Formelberechnung)
+                .Variables.Add("Randbedingungen.Wohnflaeche.Formel_Aktiv", VB_Allgemein.Wohnbau.Wohnflaeche_Formelberechnung)
                 .Variables.Add("Randbedingungen.Wohnflaeche.Formel_1", VB_Allgemein.Wohnbau.Wohnflaeche_Formel_1)
                 .Variables.Add("Randbedingungen.Wohnflaeche.Formel_2", VB_Allgemein.Wohnbau.Wohnflaeche_Formel_2)
                 .Variables.Add("Randbedingungen.Wohnflaeche.Formel_3", VB_Allgemein.Wohnbau.Wohnflaeche_Formel_3)
