@@ -517,7 +517,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                                 If y > 0 Then
                                     Person = Person & vbCr
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Nennleistungsaufnahme_Pumpe) & " = " & CType(.q_tw_s_Detailwert_Nennleistungsaufnahme_Pumpe, String) & " l"
+                                Person = Person & MySprache(My.Settings.Beschriftung_Nennleistungsaufnahme_Pumpe) & " = " & CType(.q_tw_s_Detailwert_Nennleistungsaufnahme_Pumpe, String) & " W"
                                 y += 1
                             End If
                         End With
