@@ -453,13 +453,14 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                             End If
 
                             'Horizontale Verteilung
+                            s = 0
                             If .q_h_d_Detailwert_Check_Horizontal_Laenge Or .q_h_d_Detailwert_Check_Horizontal_Waermedurchgangskoeffizient Or .q_h_d_Detailwert_Check_Horizontal_Umgebungstemperatur Or .q_h_d_Detailwert_Check_Horizontal_Waermeverlustfaktor Then
                                 If z > 0 Then _Verteilung_Detailbeschreibung += vbCr 'neue Zeile
                                 _Verteilung_Detailbeschreibung += MySprache(My.Settings.Beschriftung_horizontale_Verteilung) + ": "
                                 z += 1
                             End If
-                            ' s carries on from the circulation pump group here. The riser and
-                            ' branch groups below start again from 0.
+                            ' s starts from 0 for this group, as it does for the riser and
+                            ' branch groups below.
                             If .q_h_d_Detailwert_Check_Horizontal_Laenge Then
                                 If s > 0 Then _Verteilung_Detailbeschreibung += ", "
                                 _Verteilung_Detailbeschreibung += MySprache(My.Settings.Beschriftung_Leitungslaenge) + " = " & .q_h_d_Detailwert_Horizontal_Laenge & " m"
@@ -669,7 +670,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                             End If
                             If .q_h_s_Detailwert_Nennleistungsaufnahme_Pumpe = -1 Then
                                 If s > 0 Then _Speicherung_Detailbeschreibung += vbCr 'neue Zeile
-                                _Speicherung_Detailbeschreibung += MySprache(My.Settings.Beschriftung_Nennleistungsaufnahme_Pumpe) + " = " & .q_h_s_Detailwert_Nennleistungsaufnahme_Pumpe & " l"
+                                _Speicherung_Detailbeschreibung += MySprache(My.Settings.Beschriftung_Nennleistungsaufnahme_Pumpe) + " = " & .q_h_s_Detailwert_Nennleistungsaufnahme_Pumpe & " W"
                                 s += 1
                             End If
 
