@@ -21,7 +21,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
     ''' </summary>
     Private Sub Bauteilaufbauten_Grafik_erzeugen(ByVal Bauteilnummer As Single, ByVal Schichtbereich As Single, ByVal Bildnummer As Single)
         Try
-            Dim Glaserdiagramm As New GlaserControl
+            Using Glaserdiagramm As New GlaserControl
             ' Resets the control before any climate values or layers are assigned, so the diagram
             ' starts with no layers.
             Glaserdiagramm.clear()
@@ -168,6 +168,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
             ' from this refreshed state.
             Glaserdiagramm.Aktualisieren()
             Glaserdiagramm.Picture_nur_Temperatur(Bildnummer)
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message & "-" & ex.StackTrace)
