@@ -634,7 +634,9 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                         ' when Prozent(1) is above zero. Zero or a negative value shows the small
                         ' placeholder image instead.
                         If VB_Bauteilaufbauten(i).Prozent(1) > 0 Then
-                            x_1 = Scale_Bitmap(Drawing.Bitmap.FromFile(VB_Version.DatenPfadTemp & "\temp\Temperatur_" & VB_Version.Bildnummer & ".jpg"), Scale)
+                            Using src As Image = Drawing.Bitmap.FromFile(VB_Version.DatenPfadTemp & "\temp\Temperatur_" & VB_Version.Bildnummer & ".jpg")
+                                x_1 = Scale_Bitmap(src, Scale)
+                            End Using
                         Else
                             x_1 = My.Resources.kein_Bild_klein
                         End If
@@ -642,7 +644,9 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                         VB_Version.Bildnummer += 1
                         Bauteilaufbauten_Grafik_erzeugen(i, 2, VB_Version.Bildnummer)
                         If VB_Bauteilaufbauten(i).Prozent(2) > 0 Then
-                            x_2 = Scale_Bitmap(Drawing.Bitmap.FromFile(VB_Version.DatenPfadTemp & "\temp\Temperatur_" & VB_Version.Bildnummer & ".jpg"), Scale)
+                            Using src As Image = Drawing.Bitmap.FromFile(VB_Version.DatenPfadTemp & "\temp\Temperatur_" & VB_Version.Bildnummer & ".jpg")
+                                x_2 = Scale_Bitmap(src, Scale)
+                            End Using
                         Else
                             x_2 = My.Resources.kein_Bild_klein
                         End If
@@ -650,7 +654,9 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                         VB_Version.Bildnummer += 1
                         Bauteilaufbauten_Grafik_erzeugen(i, 3, VB_Version.Bildnummer)
                         If VB_Bauteilaufbauten(i).Prozent(3) > 0 Then
-                            x_3 = Scale_Bitmap(Drawing.Bitmap.FromFile(VB_Version.DatenPfadTemp & "\temp\Temperatur_" & VB_Version.Bildnummer & ".jpg"), Scale)
+                            Using src As Image = Drawing.Bitmap.FromFile(VB_Version.DatenPfadTemp & "\temp\Temperatur_" & VB_Version.Bildnummer & ".jpg")
+                                x_3 = Scale_Bitmap(src, Scale)
+                            End Using
                         Else
                             x_3 = My.Resources.kein_Bild_klein
                         End If
@@ -658,7 +664,9 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                         VB_Version.Bildnummer += 1
                         Bauteilaufbauten_Grafik_erzeugen(i, 4, VB_Version.Bildnummer)
                         If VB_Bauteilaufbauten(i).Prozent(4) > 0 Then
-                            x_4 = Scale_Bitmap(Drawing.Bitmap.FromFile(VB_Version.DatenPfadTemp & "\temp\Temperatur_" & VB_Version.Bildnummer & ".jpg"), Scale)
+                            Using src As Image = Drawing.Bitmap.FromFile(VB_Version.DatenPfadTemp & "\temp\Temperatur_" & VB_Version.Bildnummer & ".jpg")
+                                x_4 = Scale_Bitmap(src, Scale)
+                            End Using
                         Else
                             x_4 = My.Resources.kein_Bild_klein
                         End If
