@@ -163,13 +163,15 @@ Partial Public Class Form_Projekt_4108_WB_Ergebnisse
         Return ListViewItem
     End Function
 
+    Private Shared ReadOnly Schriftart_Monatsbilanz As New System.Drawing.Font("Arial", 7, FontStyle.Regular)
+
     ''' <summary>
     ''' Row layout is text, yearly column, then January to December: 14 columns in all. The column
     ''' headers of the monthly list must follow this order.
     ''' </summary>
     Public Function ListViewItem_Monatsbilanz_Projekt(ByVal Listview As ListView, ByVal Text As String, ByVal Tag As String, ByVal Werte As Class_Structure.VarErgebnisse, ByVal Kommastelle As Integer, ByVal Gruppe As Integer) As ListViewItem
-        ' A new font object is created for each row built.
-        Dim Schriftart_Listview As New System.Drawing.Font("Arial", 7, FontStyle.Regular)
+        ' One shared font object is used for every row built.
+        Dim Schriftart_Listview As System.Drawing.Font = Schriftart_Monatsbilanz
         Dim ListViewItem As New ListViewItem
         ListViewItem.Text = Text
 
