@@ -121,9 +121,10 @@ Partial Public Class Form_Zentrale_2
             col.Add(s21)
 
         Catch ex As Exception
+            Throw
         End Try
-        ' Any exception while building is swallowed. The caller then gets only the series added
-        ' before the error, possibly none.
+        ' Any exception while building is passed on to the caller, so it never gets a partial
+        ' collection.
         getGaugeData18599 = col
     End Function
 
@@ -383,9 +384,10 @@ Partial Public Class Form_Zentrale_2
             col.Add(s21)
 
         Catch ex As Exception
+            Throw
         End Try
-        ' Any exception while building is swallowed. The caller then gets only the series added
-        ' before the error, possibly none.
+        ' Any exception while building is passed on to the caller, so it never gets a partial
+        ' collection.
         getGaugeData18599Anbau = col
     End Function
 #End Region
