@@ -446,8 +446,8 @@ Partial Public Class Form_Zentrale_2
     End Sub
     ''' <summary>
     ''' Returns five series in fixed order: Q_p actual/allowed, Q_p percent, H'T actual/allowed, H'T
-    ''' percent, CO2. If any step throws, the Catch discards the error and only the series added up
-    ''' to that point are returned.
+    ''' percent, CO2. If any step throws, the Catch passes the error on to the caller and no
+    ''' collection is returned.
     ''' </summary>
     Function getGaugeData4108KfW() As dotnetCHARTING.WinForms.SeriesCollection
         Dim Fanswerlist As New dotnetCHARTING.WinForms.SeriesCollection
@@ -505,9 +505,9 @@ Partial Public Class Form_Zentrale_2
             Dim Element1_0 As New dotnetCHARTING.WinForms.Element(MySprache(My.Settings.Beschriftung_vorhanden))
             Series1_0.YAxis = New dotnetCHARTING.WinForms.Axis()
 
-            ' The displayed value and the colour check read different fields, so the colour
-            ' follows KfW.HT_vorh and not the bar value.
-            Element1_0.YValue = VB_Allgemein.Bewertung.HT_vorh
+            ' The displayed value and the colour check both read KfW.HT_vorh, so the colour
+            ' follows the bar value.
+            Element1_0.YValue = VB_Allgemein.Bewertung.KfW.HT_vorh
             'Farbe bestimmen
             If (VB_Allgemein.Bewertung.KfW.HT_vorh > VB_Allgemein.Bewertung.KfW.HT_zul) Then
                 Element1_0.Color = Color.FromArgb(255, 99, 49)
@@ -552,8 +552,8 @@ Partial Public Class Form_Zentrale_2
             Fanswerlist.Add(Series3_0)
 
         Catch ex As Exception
+            Throw
         End Try
-        ' After an exception this list may hold fewer than five series.
         Return Fanswerlist
 
     End Function
