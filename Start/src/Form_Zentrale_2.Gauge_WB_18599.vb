@@ -520,11 +520,11 @@ Partial Public Class Form_Zentrale_2
 
 
         Catch ex As Exception
-
+            Throw
         End Try
 
-        ' If anything in the Try block throws, the series added up to that point are still
-        ' returned. The collection can then hold fewer than five or seven entries.
+        ' If anything in the Try block throws, the exception is passed on to the caller and no
+        ' collection is returned.
         getGaugeDataWB18599 = meineCollection
     End Function
 
