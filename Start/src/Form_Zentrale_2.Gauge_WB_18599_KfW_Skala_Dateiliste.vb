@@ -75,8 +75,7 @@ Partial Public Class Form_Zentrale_2
 
         ' The series indexes 0 to 4 below rely on the order getGaugeDataWB18599KfW adds them:
         ' primary energy existing/permitted, primary energy percent, HT existing/permitted, HT
-        ' percent, CO2. If that function stops early in its Try block, fewer series come back and
-        ' the indexes below fail.
+        ' percent, CO2. If that function fails in its Try block, its exception is passed on here.
         MyColl = getGaugeDataWB18599KfW()
         MyColl(0).YAxis = New Axis
 
@@ -363,7 +362,7 @@ Partial Public Class Form_Zentrale_2
             ' Each series gets its own axis so its gauge is scaled independently from the other
             ' series.
             MySeries2.YAxis = New Axis
-            MyElement4.YValue = VB_Allgemein.Bewertung.HT_vorh
+            MyElement4.YValue = VB_Allgemein.Bewertung.KfW.HT_vorh
 
             If VB_Allgemein.Bewertung.KfW.HT_vorh > VB_Allgemein.Bewertung.KfW.HT_zul Then
                 MyElement4.Color = System.Drawing.Color.FromArgb(255, 99, 49)
@@ -414,9 +413,10 @@ Partial Public Class Form_Zentrale_2
             MyColl.Add(MySeries6)
 
         Catch ex As Exception
+            Throw
         End Try
-        ' When anything inside the Try fails, the exception is swallowed and only the series added
-        ' up to that point are returned.
+        ' When anything inside the Try fails, the exception is passed on to the caller and no
+        ' collection is returned.
         Return MyColl
     End Function
 
