@@ -112,6 +112,9 @@ Partial Public Class Form_Zentrale_2
 
         Alle_MDI_Formulare_Zentrale_Schliessen()
         Variablen_Alle_Neu()
+        UltraToolbarsManager1.Tools("Menue_Daten_Speichern").SharedProps.Enabled = False
+        VB_Allgemein.Dateiname = ""
+        Me.Text = VB_Version.Programmname
 
         Daten_Laden_Neu(Dateiname)
         VB_Allgemein.Dateiname = Dateiname
