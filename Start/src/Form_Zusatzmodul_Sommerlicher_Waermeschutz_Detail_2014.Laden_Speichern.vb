@@ -18,9 +18,8 @@ Partial Public Class Form_Zusatzmodul_Sommerlicher_Waermeschutz_Detail_2014
             'Sonstiges
             Text_Bezeichnung.Text = .Bezeichnung
             CheckAktiv.Checked = .Aktiv
-            ' Only the floor area goes through FormatNumber, which rounds the shown text to two
-            ' decimals. The window areas below are passed unformatted.
-            FormelControl_Grundflaeche.Wert = FormatNumber(.Grundflaeche)
+            ' The floor area, like the window areas below, is passed unformatted.
+            FormelControl_Grundflaeche.Wert = .Grundflaeche
             FormelControl_Grundflaeche.Formel = .Formel_Grundflaeche
             Check_passive_Kuehlung.Checked = .Passive_Kuehlung_Aktiv
 
