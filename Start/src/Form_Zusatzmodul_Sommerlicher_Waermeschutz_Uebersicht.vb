@@ -17,9 +17,9 @@ Public Class Form_Zusatzmodul_Sommerlicher_Waermeschutz_Uebersicht
 
         Tabellen_Abmessung()
 
-        Tabelle_Aktualisieren()
-
         ListView_Abmessung()
+
+        Tabelle_Aktualisieren()
 
     End Sub
 
@@ -362,6 +362,7 @@ Public Class Form_Zusatzmodul_Sommerlicher_Waermeschutz_Uebersicht
         ListView_Aktualisieren()
     End Sub
     Private Sub ListView_Aktualisieren()
+        ListView.BeginUpdate()
         Try
 
             ' Recomputes so the detail values match what the table shows.
@@ -374,8 +375,6 @@ Public Class Form_Zusatzmodul_Sommerlicher_Waermeschutz_Uebersicht
             ' Column 1 holds the room number written in Tabellen_Vorbereiten. Every handler reads
             ' it back as the index into Raum, so that column must keep showing the plain number.
             Bauteil = FlexGrid.TextMatrix(FlexGrid.Row, 1)
-
-            ListView.BeginUpdate()
 
             'Alle bisherigen Einträge löschen
             For Each Element As ListViewItem In ListView.Items.Cast(Of ListViewItem)().ToArray()
@@ -464,10 +463,10 @@ Public Class Form_Zusatzmodul_Sommerlicher_Waermeschutz_Uebersicht
             End With
 
 
-            ListView.EndUpdate()
-
         Catch ex As Exception
-
+            System.Diagnostics.Debug.WriteLine(ex.ToString())
+        Finally
+            ListView.EndUpdate()
         End Try
 
     End Sub
