@@ -363,7 +363,14 @@ Public Class Grafik_KfW_WB_4108
             grfx.DrawLine(BP2, 100, 100, 900, 100)
             grfx.DrawLine(BP1, 95, 900, 905, 900)
 
+            grfx.Dispose()
+            Font_32.Dispose() : Font_34.Dispose() : Font_45.Dispose() : Font_35.Dispose()
+            S2.Dispose() : S3.Dispose() : S5.Dispose() : S6.Dispose()
+            BP1.Dispose() : BP2.Dispose() : BP3.Dispose()
+
+            Dim Bild_Alt As Image = Grafik_Temp.Image
             Grafik_Temp.Image = Bild
+            If Bild_Alt IsNot Nothing Then Bild_Alt.Dispose()
         Catch ex As Exception
 
         End Try
@@ -411,6 +418,7 @@ Public Class Grafik_KfW_WB_4108
         gr.DrawString(s, fnt, br, 0.0F, 0.0F, strFmt)
 
         gr.Transform = mt
+        mt.Dispose()
         strFmt.Dispose()
     End Sub
 #End Region
