@@ -245,8 +245,8 @@ Module Modul_Bauteilaktionen
         End If
     End Sub
     ''' <summary>
-    ''' Points every wall, window, floor, ceiling, roof, skylight, basement and Abseite reference to
-    ''' the deleted zone at AusweichNr. The caller passes 1, so these elements fall back to the
+    ''' Points every wall, window, floor, ceiling, roof, skylight, basement, Abseite and room
+    ''' reference to the deleted zone at AusweichNr. The caller passes 1, so these elements fall back to the
     ''' first zone rather than to an empty slot. When zone 1 itself is deleted, its references stay
     ''' at 1, which then holds the reset record.
     ''' </summary>
@@ -309,6 +309,12 @@ Module Modul_Bauteilaktionen
             With VB_BT_Abseite(i)
                 If .Zone1 = Nr Then .Zone1 = AusweichNr
                 If .Zone2 = Nr Then .Zone2 = AusweichNr
+            End With
+        Next
+        'Raum
+        For i = 1 To VB_Anzahl_BT_Raum
+            With VB_BT_Raum(i)
+                If .Zone1 = Nr Then .Zone1 = AusweichNr
             End With
         Next
     End Sub
