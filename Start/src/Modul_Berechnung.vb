@@ -99,7 +99,7 @@ Module Modul_Berechnung
                             Scrollbalken_setzen(0)
                         Case 14
                             Scrollbalken_setzen(1)
-                            Primaerenergie_setzen(2025)
+                            Primaerenergie_setzen(2026)
                             Verlustkonstante_Klima_berechnen()
                             Bauteile_NWB_18599_Berechnen()
                             Berechnen_NWB_18599_2025() 'NWG_Monat 18599 wird im Berechnungsverfahren NWG_Monat 18599 auch berücksichtigt.
@@ -282,10 +282,10 @@ Module Modul_Berechnung
                             Innentemperatur_WB_setzen()
                             Verlustkonstante_Klima_berechnen()
                             Bauteile_WB_4108_Berechnen()
-                            ' Unlike Primaerenergie_setzen, this assignment does not test
+                            ' Like Primaerenergie_setzen, this assignment tests
                             ' PE_Faktor_eigener_Wert. In this case the renewable share of entry 10
-                            ' is always 1.8 from here on, even when a user value was entered.
-                            VB_Konstante.Primaerenergiefaktor(10).PE_Faktor_Erneuerbarer_Anteil = 1.8
+                            ' is 1.8 from here on, unless a user value was entered.
+                            If Not VB_Konstante.Primaerenergiefaktor(10).PE_Faktor_eigener_Wert Then VB_Konstante.Primaerenergiefaktor(10).PE_Faktor_Erneuerbarer_Anteil = 1.8
                             Berechnen_WB_4108()
                             Berechnen_WB_4108_2009_Referenzgebaeude()
                             Berechnen_WB_4701()
@@ -484,7 +484,7 @@ Module Modul_Berechnung
                     End If
                 End With
 
-            ' Only residential laws 13 and 14 call this year.
+            ' Residential laws 13 and 14 and non-residential law 14 call this year.
             Case 2026
                 With VB_Konstante.Primaerenergiefaktor(10) '"Strom aus Netz"
                     If Not .PE_Faktor_eigener_Wert Then
