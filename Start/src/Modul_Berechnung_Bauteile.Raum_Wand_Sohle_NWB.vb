@@ -7,11 +7,12 @@ Partial Module Modul_Berechnung_Bauteile
 
     ''' <summary>
     ''' Sums area and volume of all active, named rooms into BauteilErgebnisse.Raum. Nutzflaeche is
-    ''' added to but not reset here, unlike the four totals above.
+    ''' reset here together with the other totals.
     ''' </summary>
     Sub Bauteil_Raum_NWB_18599_Berechnen()
         Try
             VB_Allgemein.BauteilErgebnisse.Raum.Flaeche = 0
+            VB_Allgemein.BauteilErgebnisse.Raum.Nutzflaeche = 0
             VB_Allgemein.BauteilErgebnisse.Raum.Nettoflaeche = 0
             VB_Allgemein.BauteilErgebnisse.Raum.Bruttovolumen = 0
             VB_Allgemein.BauteilErgebnisse.Raum.Nettovolumen = 0
@@ -47,6 +48,7 @@ Partial Module Modul_Berechnung_Bauteile
     Sub Bauteil_Raum_WB_4108_Berechnen()
         Try
             VB_Allgemein.BauteilErgebnisse.Raum.Flaeche = 0
+            VB_Allgemein.BauteilErgebnisse.Raum.Nutzflaeche = 0
             VB_Allgemein.BauteilErgebnisse.Raum.Nettoflaeche = 0
             VB_Allgemein.BauteilErgebnisse.Raum.Bruttovolumen = 0
             VB_Allgemein.BauteilErgebnisse.Raum.Nettovolumen = 0
@@ -76,6 +78,7 @@ Partial Module Modul_Berechnung_Bauteile
     Sub Bauteil_Raum_WB_18599_Berechnen()
         Try
             VB_Allgemein.BauteilErgebnisse.Raum.Flaeche = 0
+            VB_Allgemein.BauteilErgebnisse.Raum.Nutzflaeche = 0
             VB_Allgemein.BauteilErgebnisse.Raum.Nettoflaeche = 0
             VB_Allgemein.BauteilErgebnisse.Raum.Bruttovolumen = 0
             VB_Allgemein.BauteilErgebnisse.Raum.Nettovolumen = 0
