@@ -177,10 +177,11 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
 
             'PE-Bedarf (Anforderung) bestimmen
             If VB_Allgemein.Nichtwohnbau.Anlass_der_Berechnung = 0 Then
-                ' Unlike the multi-zone variant, Q_f_zul_Jahr is not assigned here and keeps the 0
-                ' from the reset.
+                ' As in the multi-zone variant, Q_f_zul_Jahr is taken from the reference building.
+                VB_Allgemein.Bewertung.Q_f_zul_Jahr = VB_Allgemein.Nichtwohnbau_Einzonengebaeude_Referenzgebaeude.Q_f_HW.Jahr / VB_Allgemein.Nichtwohnbau_Einzonengebaeude.Gesamtnettoflaeche
                 VB_Allgemein.Bewertung.Q_p_zul_Jahr = VB_Allgemein.Nichtwohnbau_Einzonengebaeude_Referenzgebaeude.Q_p.Jahr / VB_Allgemein.Nichtwohnbau_Einzonengebaeude.Gesamtnettoflaeche
             Else
+                VB_Allgemein.Bewertung.Q_f_zul_Jahr = 1.4 * (VB_Allgemein.Nichtwohnbau_Einzonengebaeude_Referenzgebaeude.Q_f_HW.Jahr / VB_Allgemein.Nichtwohnbau_Einzonengebaeude.Gesamtnettoflaeche)
                 VB_Allgemein.Bewertung.Q_p_zul_Jahr = 1.4 * (VB_Allgemein.Nichtwohnbau_Einzonengebaeude_Referenzgebaeude.Q_p.Jahr / VB_Allgemein.Nichtwohnbau_Einzonengebaeude.Gesamtnettoflaeche)
             End If
             VB_Allgemein.Bewertung.Q_p_Prozent = (VB_Allgemein.Bewertung.Q_p_vorh_Jahr / VB_Allgemein.Bewertung.Q_p_zul_Jahr) * 100
