@@ -154,14 +154,14 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
 
                 .Bewertung.U_Durchschnitt_Zonen_vorh = .Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Zonen_vorh
                 .Bewertung.U_Durchschnitt_Zonen_Opake_erfuellt = .Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Zonen_Opake_erfuellt
-                ' Percentages are zones present divided by zones that meet the requirement, times
+                ' Percentages are zones that meet the requirement divided by zones present, times
                 ' 100. For example, 4 zones with 4 met gives 100, and 4 zones with 2 met gives
-                ' 200. The result equals 100 only when both counts are equal.
-                .Bewertung.U_Durchschnitt_Zonen_Opake_Prozent = .Bewertung.U_Durchschnitt_Zonen_vorh / .Bewertung.U_Durchschnitt_Zonen_Opake_erfuellt * 100
+                ' 50. The result equals 100 only when both counts are equal.
+                .Bewertung.U_Durchschnitt_Zonen_Opake_Prozent = .Bewertung.U_Durchschnitt_Zonen_Opake_erfuellt / .Bewertung.U_Durchschnitt_Zonen_vorh * 100
                 .Bewertung.U_Durchschnitt_Zonen_Transparent_erfuellt = .Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Zonen_Transparent_erfuellt
-                .Bewertung.U_Durchschnitt_Zonen_Transparent_Prozent = .Bewertung.U_Durchschnitt_Zonen_vorh / .Bewertung.U_Durchschnitt_Zonen_Transparent_erfuellt * 100
+                .Bewertung.U_Durchschnitt_Zonen_Transparent_Prozent = .Bewertung.U_Durchschnitt_Zonen_Transparent_erfuellt / .Bewertung.U_Durchschnitt_Zonen_vorh * 100
                 .Bewertung.U_Durchschnitt_Zonen_Lichtband_erfuellt = .Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Zonen_Lichtband_erfuellt
-                .Bewertung.U_Durchschnitt_Zonen_Lichtband_Prozent = .Bewertung.U_Durchschnitt_Zonen_vorh / .Bewertung.U_Durchschnitt_Zonen_Lichtband_erfuellt * 100
+                .Bewertung.U_Durchschnitt_Zonen_Lichtband_Prozent = .Bewertung.U_Durchschnitt_Zonen_Lichtband_erfuellt / .Bewertung.U_Durchschnitt_Zonen_vorh * 100
 
                 ' This carries over a failure already found in Nichtwohnbau_U_Durchschnitt. A True
                 ' value there does not overwrite a False set earlier.
