@@ -103,6 +103,9 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                         If VB_Allgemein.Nichtwohnbau.Foerderbedingungen_KFN_Klasse Then
                             .Gesamt_Bewertung_Text = MySprache(My.Settings.Beschriftung_EH_40_KFN_Neubau)
                             .Anforderung_erfuellt = True
+                        Else
+                            .Gesamt_Bewertung_Text = MySprache(My.Settings.Beschriftung_EH_nicht_erfuellt)
+                            .Anforderung_erfuellt = False
                         End If
                     Else
                         If VB_Allgemein.Nichtwohnbau.Foerderbedingungen_KNN_Klasse Or VB_Allgemein.Nichtwohnbau.Foerderbedingungen_KFN_Klasse Then
