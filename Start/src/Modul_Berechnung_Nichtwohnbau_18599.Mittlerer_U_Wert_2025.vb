@@ -576,6 +576,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                     Else
                         .U_Durchschnitt_Opake_Prozent = .U_Durchschnitt_Opake_vorh / .U_Durchschnitt_Opake_zul * 100
                         .U_Durchschnitt_Opake_Text = MySprache(My.Settings.Beschriftung_Bewertung_Anforderung_nicht_erfuellt)
+                        VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Erfuellt = False
                     End If
 
                     If .U_Durchschnitt_Transparent_vorh / .U_Durchschnitt_Transparent_zul * 100 <= 100 Then
@@ -585,6 +586,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                     Else
                         .U_Durchschnitt_Transparent_Prozent = .U_Durchschnitt_Transparent_vorh / .U_Durchschnitt_Transparent_zul * 100
                         .U_Durchschnitt_Transparent_Text = MySprache(My.Settings.Beschriftung_Bewertung_Anforderung_nicht_erfuellt)
+                        VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Erfuellt = False
                     End If
 
                     If .U_Durchschnitt_Lichtband_vorh / .U_Durchschnitt_Lichtband_zul * 100 <= 100 Then
@@ -594,6 +596,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                     Else
                         .U_Durchschnitt_Lichtband_Prozent = .U_Durchschnitt_Lichtband_vorh / .U_Durchschnitt_Lichtband_zul * 100
                         .U_Durchschnitt_Lichtband_Text = MySprache(My.Settings.Beschriftung_Bewertung_Anforderung_nicht_erfuellt)
+                        VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Erfuellt = False
                     End If
 
                     ' Same per-level BEG tests as in the zone loop, applied to the single record.
@@ -945,6 +948,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                     Else
                         .U_Durchschnitt_Opake_Prozent = .U_Durchschnitt_Opake_vorh / .U_Durchschnitt_Opake_zul * 100
                         .U_Durchschnitt_Opake_Text = MySprache(My.Settings.Beschriftung_Bewertung_Anforderung_nicht_erfuellt)
+                        VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Erfuellt = False
                     End If
 
                     If .U_Durchschnitt_Transparent_vorh / .U_Durchschnitt_Transparent_zul * 100 <= 100 Then
@@ -954,6 +958,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                     Else
                         .U_Durchschnitt_Transparent_Prozent = .U_Durchschnitt_Transparent_vorh / .U_Durchschnitt_Transparent_zul * 100
                         .U_Durchschnitt_Transparent_Text = MySprache(My.Settings.Beschriftung_Bewertung_Anforderung_nicht_erfuellt)
+                        VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Erfuellt = False
                     End If
 
                     If .U_Durchschnitt_Lichtband_vorh / .U_Durchschnitt_Lichtband_zul * 100 <= 100 Then
@@ -963,6 +968,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                     Else
                         .U_Durchschnitt_Lichtband_Prozent = .U_Durchschnitt_Lichtband_vorh / .U_Durchschnitt_Lichtband_zul * 100
                         .U_Durchschnitt_Lichtband_Text = MySprache(My.Settings.Beschriftung_Bewertung_Anforderung_nicht_erfuellt)
+                        VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Erfuellt = False
                     End If
                     ' Only the actual and statutory values are weighted here, so the later
                     ' division touches only these two sums per component kind.
