@@ -36,6 +36,8 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
             ' the report rows in ErneuerbareEnergien_ab_2024, so rows past the last one written
             ' here keep their earlier contents.
             VB_Allgemein.Bewertung.EE2024.EE2024_Q_outg = 0
+            VB_Allgemein.Bewertung.EE2024.EE2024_Q_w_outg = 0
+            VB_Allgemein.Bewertung.EE2024.EE2024_Q_h_outg = 0
             VB_Allgemein.Bewertung.EE2024.EE2024_Q_outg_Sol = 0
             VB_Allgemein.Bewertung.EE2024.EE2024_Q_outg_Kessel = 0
             VB_Allgemein.Bewertung.EE2024.EE2024_Q_outg_WP_el = 0
