@@ -233,6 +233,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                     Else
                         .U_Durchschnitt_Opake_Prozent = .U_Durchschnitt_Opake_vorh / .U_Durchschnitt_Opake_zul * 100
                         .U_Durchschnitt_Opake_Text = MySprache(My.Settings.Beschriftung_Bewertung_Anforderung_nicht_erfuellt)
+                        VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Erfuellt = False
                     End If
                     ' --- Calc: U-Durchschnitt (transparent) ---
                     If .U_Durchschnitt_Transparent_vorh / .U_Durchschnitt_Transparent_zul * 100 <= 100 Then
@@ -244,6 +245,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                     Else
                         .U_Durchschnitt_Transparent_Prozent = .U_Durchschnitt_Transparent_vorh / .U_Durchschnitt_Transparent_zul * 100
                         .U_Durchschnitt_Transparent_Text = MySprache(My.Settings.Beschriftung_Bewertung_Anforderung_nicht_erfuellt)
+                        VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Erfuellt = False
                     End If
                     ' ### Ermitteln der Temperaturen ###
                     Select Case .Raum_Solltemperatur
