@@ -101,7 +101,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
 
         ' Beleuchtung
         If VB_Einzonengebaeude.Beleuchtung_Nr > 0 Then
-            VB_Einzonengebaeude.Beleuchtung.Flaeche += VB_Einzonengebaeude.Nettoflaeche
+            VB_Einzonengebaeude.Beleuchtung.Flaeche = VB_Einzonengebaeude.Nettoflaeche
         Else
             VB_Einzonengebaeude.Beleuchtung.Flaeche = 0
         End If
@@ -110,7 +110,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
         If VB_Einzonengebaeude.Warmwasser_Nr(0) > 0 Then
             ' For the single-zone building only slot 0 is checked. The whole net area goes to
             ' entry (1, 0) without a percentage share, unlike the multi-zone split.
-            VB_Zonen_Eingaben_Warmwasser(1, 0).Flaeche += VB_Einzonengebaeude.Nettoflaeche
+            VB_Zonen_Eingaben_Warmwasser(1, 0).Flaeche = VB_Einzonengebaeude.Nettoflaeche
         Else
             VB_Zonen_Eingaben_Warmwasser(1, 0).Flaeche = 0
         End If
@@ -119,7 +119,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
         If VB_Einzonengebaeude.Heizung_Nr(0) > 0 Then
             ' Heating follows the same rule as hot water: only slot 0 is checked, and the full net
             ' area goes to entry (1, 0).
-            VB_Zonen_Eingaben_Heizung(1, 0).Flaeche += VB_Einzonengebaeude.Nettoflaeche
+            VB_Zonen_Eingaben_Heizung(1, 0).Flaeche = VB_Einzonengebaeude.Nettoflaeche
         Else
             VB_Zonen_Eingaben_Heizung(1, 0).Flaeche = 0
         End If
