@@ -27,8 +27,10 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
             .Q_f_HW = Nullnummer(0)
             .Q_p = Nullnummer(0)
             .Q_p_ohne_Abschlag = Nullnummer(0)
+            .Q_w_b = Nullnummer(0)
             .Q_w_outg = Nullnummer(0)
             .Q_w_Solar = Nullnummer(0)
+            .Q_h_b = Nullnummer(0)
             .Q_h_outg = Nullnummer(0)
             .Q_h_Solar = Nullnummer(0)
 
