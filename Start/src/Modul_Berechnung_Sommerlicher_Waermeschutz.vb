@@ -230,7 +230,7 @@ Module Modul_Berechnung_Sommerlicher_Waermeschutz
                                     ' is set and no window qualifies. For example, 2 m² of 5 m²
                                     ' gives 0.03 × 0.4 = 0.012.
                                     If Sonnenschutzverglasung_Vorhanden Then
-                                        .Kennwert_Sonnenschutzverglasung_Wert = 0.03 * summe_Fensterflaeche_Sonnenschutz / summe_Fensterflaeche
+                                        .Kennwert_Sonnenschutzverglasung_Wert = If(summe_Fensterflaeche > 0, 0.03 * summe_Fensterflaeche_Sonnenschutz / summe_Fensterflaeche, 0)
                                     Else
                                         .Kennwert_Sonnenschutzverglasung_Wert = 0.03
                                     End If
@@ -456,7 +456,7 @@ Module Modul_Berechnung_Sommerlicher_Waermeschutz
                                 Else
                                     If mit_Sonnenschutzvorrichtung Then
                                         .Kennwert_Sonnenschutzverglasung_Text = "durch Sonnenschutzvorrichtung"
-                                        .Kennwert_Sonnenschutzverglasung_Wert = 0.03 * Fensterflaeche_Sonnenschutz / Fensterflaech_Gesamt
+                                        .Kennwert_Sonnenschutzverglasung_Wert = If(Fensterflaech_Gesamt > 0, 0.03 * Fensterflaeche_Sonnenschutz / Fensterflaech_Gesamt, 0)
                                     Else
                                         .Kennwert_Sonnenschutzverglasung_Text = "keine Sonnenschutzverglasung"
                                         .Kennwert_Sonnenschutzverglasung_Wert = 0
@@ -620,7 +620,7 @@ Module Modul_Berechnung_Sommerlicher_Waermeschutz
                                 Else
                                     If mit_Sonnenschutzvorrichtung Then
                                         .Kennwert_Sonnenschutzverglasung_Text = "durch Sonnenschutzvorrichtung"
-                                        .Kennwert_Sonnenschutzverglasung_Wert = 0.03 * Fensterflaeche_Sonnenschutz / Fensterflaech_Gesamt
+                                        .Kennwert_Sonnenschutzverglasung_Wert = If(Fensterflaech_Gesamt > 0, 0.03 * Fensterflaeche_Sonnenschutz / Fensterflaech_Gesamt, 0)
                                     Else
                                         .Kennwert_Sonnenschutzverglasung_Text = "keine Sonnenschutzverglasung"
                                         .Kennwert_Sonnenschutzverglasung_Wert = 0
