@@ -482,12 +482,13 @@ Label_Next_Sohle:
                 ' Ergebnisstrukturen sind bereits zurückkopiert
                 Berechnen_WB_18599_Zwischenergebnisse()
 
+                ' The total covers hot water, heating and ventilation, each with its auxiliary
+                ' energy. It is read only after Berechnen_WB_18599_Zwischenergebnisse has
+                ' written this pass's results.
+                Q_Summe_alt(CInt(x)) = VB_Warmwasser_Wohnbau_18599.Q_w_p.Jahr + VB_Warmwasser_Wohnbau_18599.Q_w_p_aux.Jahr + VB_Heizung_Wohnbau_18599.Q_h_p.Jahr + VB_Heizung_Wohnbau_18599.Q_h_p_aux.Jahr + VB_Wohnungslueftung_Wohnbau_18599.Q_v_p.Jahr + VB_Wohnungslueftung_Wohnbau_18599.Q_v_p_aux.Jahr
+
                 ' Konvergenz erreicht?
                 If x > 1 Then
-                    ' The total covers hot water, heating and ventilation, each with its auxiliary
-                    ' energy. It is read only after Berechnen_WB_18599_Zwischenergebnisse has
-                    ' written this pass's results.
-                    Q_Summe_alt(CInt(x)) = VB_Warmwasser_Wohnbau_18599.Q_w_p.Jahr + VB_Warmwasser_Wohnbau_18599.Q_w_p_aux.Jahr + VB_Heizung_Wohnbau_18599.Q_h_p.Jahr + VB_Heizung_Wohnbau_18599.Q_h_p_aux.Jahr + VB_Wohnungslueftung_Wohnbau_18599.Q_v_p.Jahr + VB_Wohnungslueftung_Wohnbau_18599.Q_v_p_aux.Jahr
                     ' Relative change of total primary energy against the previous pass. Example:
                     ' 10500 after 10000 gives 0.05, so iteration continues; 10080 after 10000
                     ' gives 0.008 and the loop ends.
