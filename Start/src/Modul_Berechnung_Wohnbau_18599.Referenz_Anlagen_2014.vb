@@ -396,6 +396,7 @@ Partial Module Modul_Berechnung_Wohnbau_18599
 
             .Clear()
             .DLL_Referenzgebaeude = True '  Option Referenzgebäude   Ja (true) / Nein (false) 
+            .DLL_Wohnbau = True '  Option Wohnbau   Ja (true) / Nein (false) 
 
             .DLL_Zone = VB_Wohnbau_18599_Referenzgebaeude '  DLL Datensatz Zone 
             .DLL_Nutzungsrandbedingung_Normal = VB_Wohnbau_18599.Nutzungsprofil_Normal_Nr '  [1:"Büro- und Verwaltungsgebäude" / 4:"Bildung" / 7:"Versammlungsstätten" / 8:"Gaststätte" / 11:"Beherbergung" / 14:"Veranstaltungsbauten" / 17:"Sport- und Freizeiteinrichtungen" / 0,5:"Wohnbauten" / 3: "Krankenhäuser und Pflegeeinrichtungen" / 6:"Produktion" / 9:"Großmarkt" / 12:"Groß- und Einzelhandel" / 15:"Messebauten" / 18:"Bäder/Hallenbäder" / 1,5:"eigene Nutzung"] 
