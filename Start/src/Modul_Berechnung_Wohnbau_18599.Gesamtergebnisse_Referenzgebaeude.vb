@@ -19,9 +19,11 @@ Partial Module Modul_Berechnung_Wohnbau_18599
             .Q_f_BW = Nullnummer(0)
             .Q_f_HW = Nullnummer(0)
             .Q_p = Nullnummer(0)
+            .Q_w_b = Nullnummer(0)
             .Q_w_outg = Nullnummer(0)
             .Q_w_Solar = Nullnummer(0)
 
+            .Q_h_b = Nullnummer(0)
             .Q_h_outg = Nullnummer(0)
             .Q_h_Solar = Nullnummer(0)
 
@@ -369,6 +371,9 @@ Partial Module Modul_Berechnung_Wohnbau_18599
             VB_Konstante.Primaerenergiefaktor(10).EE_BW_Ergebnis_Referenzgebaeude = Addition(.Q_c_f_BW, VB_Konstante.Primaerenergiefaktor(10).EE_BW_Ergebnis_Referenzgebaeude)
             VB_Konstante.Primaerenergiefaktor(10).EE_HW_Ergebnis_Referenzgebaeude = Addition(.Q_c_f_HW, VB_Konstante.Primaerenergiefaktor(10).EE_HW_Ergebnis_Referenzgebaeude)
             VB_Konstante.Primaerenergiefaktor(10).PE_Ergebnis_Referenzgebaeude = Addition(.Q_c_p, VB_Konstante.Primaerenergiefaktor(10).PE_Ergebnis_Referenzgebaeude)
+            VB_Konstante.Primaerenergiefaktor(10).EE_BW_Ergebnis_Referenzgebaeude = Addition(.Q_c_f_BW_aux, VB_Konstante.Primaerenergiefaktor(10).EE_BW_Ergebnis_Referenzgebaeude)
+            VB_Konstante.Primaerenergiefaktor(10).EE_HW_Ergebnis_Referenzgebaeude = Addition(.Q_c_f_HW_aux, VB_Konstante.Primaerenergiefaktor(10).EE_HW_Ergebnis_Referenzgebaeude)
+            VB_Konstante.Primaerenergiefaktor(10).PE_Ergebnis_Referenzgebaeude = Addition(.Q_c_p_aux, VB_Konstante.Primaerenergiefaktor(10).PE_Ergebnis_Referenzgebaeude)
 
         End With
 
