@@ -1251,25 +1251,29 @@ Partial Module Modul_Berechnung_Wohnbau_18599
                                 ' The hot-water shares divide by the hot-water total Q_w_outg, not
                                 ' by Q_outg. The same holds for the heating shares and Q_h_outg
                                 ' below.
-                                .Bewertung.EE2024.EE2024_Q_w_outg_Sol_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Sol / .Bewertung.EE2024.EE2024_Q_w_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_w_outg_Kessel_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Kessel / .Bewertung.EE2024.EE2024_Q_w_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_w_outg_WP_el_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_WP_el / .Bewertung.EE2024.EE2024_Q_w_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_w_outg_Biomasse_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Biomasse / .Bewertung.EE2024.EE2024_Q_w_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_w_outg_Waermenetz_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Waermenetz / .Bewertung.EE2024.EE2024_Q_w_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_w_outg_Strom_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Strom / .Bewertung.EE2024.EE2024_Q_w_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_w_outg_Abwaerme_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Abwaerme / .Bewertung.EE2024.EE2024_Q_w_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_w_outg_WP_Gas_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_WP_Gas / .Bewertung.EE2024.EE2024_Q_w_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_w_outg_WP_RLT_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_WP_RLT / .Bewertung.EE2024.EE2024_Q_w_outg * 100
+                                If .Bewertung.EE2024.EE2024_Q_w_outg > 0 Then
+                                    .Bewertung.EE2024.EE2024_Q_w_outg_Sol_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Sol / .Bewertung.EE2024.EE2024_Q_w_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_w_outg_Kessel_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Kessel / .Bewertung.EE2024.EE2024_Q_w_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_w_outg_WP_el_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_WP_el / .Bewertung.EE2024.EE2024_Q_w_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_w_outg_Biomasse_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Biomasse / .Bewertung.EE2024.EE2024_Q_w_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_w_outg_Waermenetz_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Waermenetz / .Bewertung.EE2024.EE2024_Q_w_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_w_outg_Strom_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Strom / .Bewertung.EE2024.EE2024_Q_w_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_w_outg_Abwaerme_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Abwaerme / .Bewertung.EE2024.EE2024_Q_w_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_w_outg_WP_Gas_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_WP_Gas / .Bewertung.EE2024.EE2024_Q_w_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_w_outg_WP_RLT_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_WP_RLT / .Bewertung.EE2024.EE2024_Q_w_outg * 100
+                                End If
 
-                                .Bewertung.EE2024.EE2024_Q_h_outg_Sol_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Sol / .Bewertung.EE2024.EE2024_Q_h_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_h_outg_Kessel_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Kessel / .Bewertung.EE2024.EE2024_Q_h_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_h_outg_WP_el_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_WP_el / .Bewertung.EE2024.EE2024_Q_h_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_h_outg_Biomasse_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Biomasse / .Bewertung.EE2024.EE2024_Q_h_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_h_outg_Waermenetz_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Waermenetz / .Bewertung.EE2024.EE2024_Q_h_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_h_outg_Strom_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Strom / .Bewertung.EE2024.EE2024_Q_h_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_h_outg_Abwaerme_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Abwaerme / .Bewertung.EE2024.EE2024_Q_h_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_h_outg_WP_Gas_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_WP_Gas / .Bewertung.EE2024.EE2024_Q_h_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_h_outg_WP_RLT_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_WP_RLT / .Bewertung.EE2024.EE2024_Q_h_outg * 100
+                                If .Bewertung.EE2024.EE2024_Q_h_outg > 0 Then
+                                    .Bewertung.EE2024.EE2024_Q_h_outg_Sol_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Sol / .Bewertung.EE2024.EE2024_Q_h_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_h_outg_Kessel_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Kessel / .Bewertung.EE2024.EE2024_Q_h_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_h_outg_WP_el_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_WP_el / .Bewertung.EE2024.EE2024_Q_h_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_h_outg_Biomasse_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Biomasse / .Bewertung.EE2024.EE2024_Q_h_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_h_outg_Waermenetz_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Waermenetz / .Bewertung.EE2024.EE2024_Q_h_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_h_outg_Strom_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Strom / .Bewertung.EE2024.EE2024_Q_h_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_h_outg_Abwaerme_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Abwaerme / .Bewertung.EE2024.EE2024_Q_h_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_h_outg_WP_Gas_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_WP_Gas / .Bewertung.EE2024.EE2024_Q_h_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_h_outg_WP_RLT_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_WP_RLT / .Bewertung.EE2024.EE2024_Q_h_outg * 100
+                                End If
                             End If
 
                             ' WGRZ is the next row of the 65-percent report list. Rows start at 1
@@ -1467,25 +1471,29 @@ Partial Module Modul_Berechnung_Wohnbau_18599
                                 .Bewertung.EE2024.EE2024_Q_outg_WP_Gas_Prozent = .Bewertung.EE2024.EE2024_Q_outg_WP_Gas / .Bewertung.EE2024.EE2024_Q_outg * 100
                                 .Bewertung.EE2024.EE2024_Q_outg_WP_RLT_Prozent = .Bewertung.EE2024.EE2024_Q_outg_WP_RLT / .Bewertung.EE2024.EE2024_Q_outg * 100
 
-                                .Bewertung.EE2024.EE2024_Q_w_outg_Sol_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Sol / .Bewertung.EE2024.EE2024_Q_w_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_w_outg_Kessel_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Kessel / .Bewertung.EE2024.EE2024_Q_w_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_w_outg_WP_el_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_WP_el / .Bewertung.EE2024.EE2024_Q_w_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_w_outg_Biomasse_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Biomasse / .Bewertung.EE2024.EE2024_Q_w_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_w_outg_Waermenetz_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Waermenetz / .Bewertung.EE2024.EE2024_Q_w_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_w_outg_Strom_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Strom / .Bewertung.EE2024.EE2024_Q_w_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_w_outg_Abwaerme_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Abwaerme / .Bewertung.EE2024.EE2024_Q_w_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_w_outg_WP_Gas_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_WP_Gas / .Bewertung.EE2024.EE2024_Q_w_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_w_outg_WP_RLT_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_WP_RLT / .Bewertung.EE2024.EE2024_Q_w_outg * 100
+                                If .Bewertung.EE2024.EE2024_Q_w_outg > 0 Then
+                                    .Bewertung.EE2024.EE2024_Q_w_outg_Sol_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Sol / .Bewertung.EE2024.EE2024_Q_w_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_w_outg_Kessel_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Kessel / .Bewertung.EE2024.EE2024_Q_w_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_w_outg_WP_el_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_WP_el / .Bewertung.EE2024.EE2024_Q_w_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_w_outg_Biomasse_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Biomasse / .Bewertung.EE2024.EE2024_Q_w_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_w_outg_Waermenetz_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Waermenetz / .Bewertung.EE2024.EE2024_Q_w_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_w_outg_Strom_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Strom / .Bewertung.EE2024.EE2024_Q_w_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_w_outg_Abwaerme_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_Abwaerme / .Bewertung.EE2024.EE2024_Q_w_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_w_outg_WP_Gas_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_WP_Gas / .Bewertung.EE2024.EE2024_Q_w_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_w_outg_WP_RLT_Prozent = .Bewertung.EE2024.EE2024_Q_w_outg_WP_RLT / .Bewertung.EE2024.EE2024_Q_w_outg * 100
+                                End If
 
-                                .Bewertung.EE2024.EE2024_Q_h_outg_Sol_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Sol / .Bewertung.EE2024.EE2024_Q_h_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_h_outg_Kessel_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Kessel / .Bewertung.EE2024.EE2024_Q_h_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_h_outg_WP_el_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_WP_el / .Bewertung.EE2024.EE2024_Q_h_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_h_outg_Biomasse_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Biomasse / .Bewertung.EE2024.EE2024_Q_h_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_h_outg_Waermenetz_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Waermenetz / .Bewertung.EE2024.EE2024_Q_h_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_h_outg_Strom_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Strom / .Bewertung.EE2024.EE2024_Q_h_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_h_outg_Abwaerme_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Abwaerme / .Bewertung.EE2024.EE2024_Q_h_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_h_outg_WP_Gas_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_WP_Gas / .Bewertung.EE2024.EE2024_Q_h_outg * 100
-                                .Bewertung.EE2024.EE2024_Q_h_outg_WP_RLT_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_WP_RLT / .Bewertung.EE2024.EE2024_Q_h_outg * 100
+                                If .Bewertung.EE2024.EE2024_Q_h_outg > 0 Then
+                                    .Bewertung.EE2024.EE2024_Q_h_outg_Sol_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Sol / .Bewertung.EE2024.EE2024_Q_h_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_h_outg_Kessel_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Kessel / .Bewertung.EE2024.EE2024_Q_h_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_h_outg_WP_el_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_WP_el / .Bewertung.EE2024.EE2024_Q_h_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_h_outg_Biomasse_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Biomasse / .Bewertung.EE2024.EE2024_Q_h_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_h_outg_Waermenetz_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Waermenetz / .Bewertung.EE2024.EE2024_Q_h_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_h_outg_Strom_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Strom / .Bewertung.EE2024.EE2024_Q_h_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_h_outg_Abwaerme_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_Abwaerme / .Bewertung.EE2024.EE2024_Q_h_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_h_outg_WP_Gas_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_WP_Gas / .Bewertung.EE2024.EE2024_Q_h_outg * 100
+                                    .Bewertung.EE2024.EE2024_Q_h_outg_WP_RLT_Prozent = .Bewertung.EE2024.EE2024_Q_h_outg_WP_RLT / .Bewertung.EE2024.EE2024_Q_h_outg * 100
+                                End If
                             End If
 
                             ' This WGRZ is a separate variable from the one in the law 14 block,
