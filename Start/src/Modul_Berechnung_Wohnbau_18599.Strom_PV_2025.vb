@@ -132,10 +132,10 @@ Partial Module Modul_Berechnung_Wohnbau_18599
                             delta_Q_P_gros = Math.Min(200 * VB_Allgemein.Photovoltaikanlage.P_peak + delta_Q_p_extra, 0.45 * VB_Allgemein.Photovoltaikanlage.Q_p_ref)
 
                             If VB_Allgemein.Photovoltaikanlage.Speicher_vorhanden = True Then
-                                ' The larger credit applies only when the store exceeds P_peak.
-                                ' Equal values fall to the small credit, and the text then reports
-                                ' the store as not considered.
-                                If VB_Allgemein.Photovoltaikanlage.Speicherleistung > VB_Allgemein.Photovoltaikanlage.P_peak Then
+                                ' The larger credit applies only when the store is at least
+                                ' P_peak. Smaller values fall to the small credit, and the text
+                                ' then reports the store as not considered.
+                                If VB_Allgemein.Photovoltaikanlage.Speicherleistung >= VB_Allgemein.Photovoltaikanlage.P_peak Then
                                     VB_Allgemein.Photovoltaikanlage.delta_Q_P = delta_Q_P_gros
                                     VB_Allgemein.Photovoltaikanlage.C_nenn = VB_Allgemein.Photovoltaikanlage.Speicherleistung
                                     VB_Allgemein.Photovoltaikanlage.Speichernutzung_Lang = "Ein Stromspeicher (" & FormatNumber(VB_Allgemein.Photovoltaikanlage.C_nenn, 1, , , TriState.False).ToString & " kWh) wurde in der Berechnung berücksichtigt."
