@@ -197,10 +197,10 @@ Partial Module Modul_Berechnung_Wohnbau_18599
 
                             If VB_Allgemein.Photovoltaikanlage.Speicher_vorhanden = True Then
 
-                                ' Storage counts only if its capacity is strictly greater than
-                                ' P_peak. An equal value falls back to the lower no-storage
+                                ' Storage counts only if its capacity is at least P_peak. A
+                                ' smaller value falls back to the lower no-storage
                                 ' credit.
-                                If VB_Allgemein.Photovoltaikanlage.Speicherleistung > VB_Allgemein.Photovoltaikanlage.P_peak Then
+                                If VB_Allgemein.Photovoltaikanlage.Speicherleistung >= VB_Allgemein.Photovoltaikanlage.P_peak Then
                                     VB_Allgemein.Photovoltaikanlage.delta_Q_P = Q_e_maximal_Einfamilienhaus_mit_Speicher
                                     VB_Allgemein.Photovoltaikanlage.C_nenn = VB_Allgemein.Photovoltaikanlage.Speicherleistung
                                     VB_Allgemein.Photovoltaikanlage.Speichernutzung_Lang = "Ein Stromspeicher (" & FormatNumber(VB_Allgemein.Photovoltaikanlage.C_nenn, 1, , , TriState.False).ToString & " kWh) wurde in der Berechnung berücksichtigt."
