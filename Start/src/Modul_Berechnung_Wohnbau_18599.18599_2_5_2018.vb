@@ -167,8 +167,8 @@ Partial Module Modul_Berechnung_Wohnbau_18599
                 ' within ±1 % ends the loop. Example: 10400 then 10500 gives 10500 / 10400 - 1 =
                 ' 0.0096, so the loop stops; 10400 then 10600 gives 0.0192, so it runs another
                 ' pass.
+                Vari_Jahresenergiebedarf(Anz_Iter) = VB_Warmwasser_Wohnbau_18599.Q_w_p.Jahr + VB_Warmwasser_Wohnbau_18599.Q_w_p_aux.Jahr + VB_Heizung_Wohnbau_18599.Q_h_p.Jahr + VB_Heizung_Wohnbau_18599.Q_h_p_aux.Jahr + VB_Wohnungslueftung_Wohnbau_18599.Q_v_p.Jahr + VB_Wohnungslueftung_Wohnbau_18599.Q_v_p_aux.Jahr
                 If Anz_Iter > 5 Then
-                    Vari_Jahresenergiebedarf(Anz_Iter) = VB_Warmwasser_Wohnbau_18599.Q_w_p.Jahr + VB_Warmwasser_Wohnbau_18599.Q_w_p_aux.Jahr + VB_Heizung_Wohnbau_18599.Q_h_p.Jahr + VB_Heizung_Wohnbau_18599.Q_h_p_aux.Jahr + VB_Wohnungslueftung_Wohnbau_18599.Q_v_p.Jahr + VB_Wohnungslueftung_Wohnbau_18599.Q_v_p_aux.Jahr
                     Vari_Abweichung = (Vari_Jahresenergiebedarf(Anz_Iter) / Vari_Jahresenergiebedarf(Anz_Iter - 1)) - 1
                     ' The pass number and the deviation are left in VB_Allgemein after the loop.
                     ' Anzahl_Iteration stays 0 if the loop ends before pass 6.
