@@ -153,10 +153,10 @@ Partial Module Modul_Berechnung_Wohnbau_4108
                     Dim delta_Q_p_1_0 As Single = Min(200 * VB_Allgemein.Photovoltaikanlage.P_peak + (delta_Q_p_f), 0.45 * VB_Allgemein.Photovoltaikanlage.Q_p_ref)
 
                     If VB_Allgemein.Photovoltaikanlage.Speicher_vorhanden = True Then
-                        ' Storage raises the credit only when Speicherleistung is strictly greater
-                        ' than P_peak. When they are equal, the 0.7 variant is used. C_nenn is
+                        ' Storage raises the credit only when Speicherleistung is at least
+                        ' P_peak. When it is smaller, the 0.7 variant is used. C_nenn is
                         ' filled in both branches; only the message differs.
-                        If VB_Allgemein.Photovoltaikanlage.Speicherleistung > VB_Allgemein.Photovoltaikanlage.P_peak Then
+                        If VB_Allgemein.Photovoltaikanlage.Speicherleistung >= VB_Allgemein.Photovoltaikanlage.P_peak Then
                             VB_Allgemein.Photovoltaikanlage.delta_Q_P = delta_Q_p_1_0
                             VB_Allgemein.Photovoltaikanlage.C_nenn = VB_Allgemein.Photovoltaikanlage.Speicherleistung
                             VB_Allgemein.Photovoltaikanlage.Speichernutzung_Lang = "Ein Stromspeicher (" & FormatNumber(VB_Allgemein.Photovoltaikanlage.C_nenn, 1, , , TriState.False).ToString & " kWh) wurde in der Berechnung berücksichtigt."
