@@ -155,9 +155,9 @@ Partial Module Modul_Berechnung_Wohnbau_4108
                     Q_P_Anteil2 = Math.Min((200.0F * VB_Allgemein.Photovoltaikanlage.P_peak) + PV_Anteil1, 0.45 * VB_Allgemein.Photovoltaikanlage.Q_p_ref)
 
                     If VB_Allgemein.Photovoltaikanlage.Speicher_vorhanden Then
-                        ' Storage is credited only when Speicherleistung is strictly greater than
-                        ' P_peak. Equal values fall back to row 1.
-                        If VB_Allgemein.Photovoltaikanlage.Speicherleistung > VB_Allgemein.Photovoltaikanlage.P_peak Then
+                        ' Storage is credited when Speicherleistung is at least P_peak. Smaller
+                        ' values fall back to row 1.
+                        If VB_Allgemein.Photovoltaikanlage.Speicherleistung >= VB_Allgemein.Photovoltaikanlage.P_peak Then
                             'Tabelle 1 Zeile 2 (Anteil 2)
                             VB_Allgemein.Photovoltaikanlage.delta_Q_P = Q_P_Anteil2
                             VB_Allgemein.Photovoltaikanlage.C_nenn = VB_Allgemein.Photovoltaikanlage.Speicherleistung
