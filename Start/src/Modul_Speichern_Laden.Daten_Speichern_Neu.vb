@@ -14,9 +14,10 @@ Partial Module Modul_Speichern_Laden
         ' The counter is a Single and goes into both the array index and the key strings. Whole
         ' numbers format without decimals, so index 3 gives "3" in "NP-3-...".
         Dim Zähler As Single
-        ' The file is written in UTF-16. The writer holds the file open until Close at the end, so
-        ' any exception raised by a section call leaves it open with incomplete content.
+        ' The file is written in UTF-16. The writer holds the file open until Close, which runs
+        ' even when a section call raises an exception, so the file is always released.
         Dim Xw = New Xml.XmlTextWriter(Datei, System.Text.Encoding.Unicode)
+        Try
         Xw.WriteStartDocument()
 
         'Anfangs-Schlüsselwort
@@ -179,7 +180,9 @@ Partial Module Modul_Speichern_Laden
         ' WriteEndDocument also closes any element still open. Close then flushes the content and
         ' releases the file.
         Xw.WriteEndDocument()
+        Finally
         Xw.Close()
+        End Try
 
     End Sub
 
