@@ -9,13 +9,14 @@ Partial Module Modul_Speichern_Laden
 
         Dim XML_Bezeichnung As String = ""
         Dim XML_Wert As String = ""
+        Dim reader_XML As XmlTextReader = Nothing
 
         Try
 
             If System.IO.File.Exists(Datei) = True Then
 
 
-                Dim reader_XML As XmlTextReader = New XmlTextReader(Datei)
+                reader_XML = New XmlTextReader(Datei)
                 ' This keeps the reader from fetching external resources that the file refers to.
                 reader_XML.XmlResolver = Nothing
                 With reader_XML
@@ -69,6 +70,7 @@ Partial Module Modul_Speichern_Laden
         Catch ex As Exception
             ' A key segment that is not numeric makes CSng throw, which ends the whole load here;
             ' values read up to that point stay applied.
+            If reader_XML IsNot Nothing Then reader_XML.Close()
             MsgBox(ex.Message + "-" + ex.StackTrace)
         End Try
 
