@@ -5,7 +5,7 @@ Partial Module Modul_Speichern_Laden
     ''' <summary>
     ''' Applies one saved entry to heating component BauteilNr. Each call sets at most one property
     ''' and leaves all others as they were. Only UnterTyp "00" is read; any other subtype changes
-    ''' nothing. Conversion errors from CBool, CInt or CSng on malformed text are not caught here
+    ''' nothing. Conversion errors from CBool or CInt on malformed text are not caught here
     ''' and reach the caller.
     ''' </summary>
     Private Sub Datensatz_Lesen_Heizung(ByVal Wert As String,
@@ -197,7 +197,7 @@ Partial Module Modul_Speichern_Laden
                         Case 145 : .EE2024_Aktiv_Waermeerzeuger = CBool(Wert)
                         Case 146 : .EE2024_Heizwaermeerzeuger_Waermeerzeuger = CInt(Wert)
                         Case 147 : .EE2024_Energietraeger_Waermeerzeuger = CInt(Wert)
-                        Case 148 : .EE2024_Energietraeger_Anteil_Waermeerzeuger = CSng(Wert)
+                        Case 148 : .EE2024_Energietraeger_Anteil_Waermeerzeuger = XML_Laden_Single(Wert)
                         Case 149 : .EE2024_Zuordnung_Waermeerzeuger = CInt(Wert)
 
                         Case 150 'frei:
