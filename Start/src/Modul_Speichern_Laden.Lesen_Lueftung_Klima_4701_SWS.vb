@@ -149,7 +149,7 @@ Partial Module Modul_Speichern_Laden
                         Case 60
                             .q_l_Detail_Grenz_Temperatur_Check = CBool(Wert)
                         Case 61
-                            .q_l_Detail_Bezeichnung = XML_Laden_Single(Wert)
+                            .q_l_Detail_Bezeichnung = Wert
                     End Select
 
             End Select
