@@ -163,11 +163,11 @@ Partial Module Modul_Speichern_Laden
 
   Public Function XML_Laden_Single(ByVal Wert As String) As Single
 
-    ' CSng parses with the current culture, so this expects a comma decimal separator; an empty
+    ' A comma is read as the decimal separator too, and parsing uses the invariant culture; an empty
     ' string throws.
-    Wert = Replace(Wert, ".", ",")
+    Wert = Replace(Wert, ",", ".")
 
-    XML_Laden_Single = CSng(Wert)
+    XML_Laden_Single = Single.Parse(Wert, System.Globalization.CultureInfo.InvariantCulture)
 
   End Function
 
