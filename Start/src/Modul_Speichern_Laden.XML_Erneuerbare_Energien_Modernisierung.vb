@@ -284,9 +284,9 @@ Partial Module Modul_Speichern_Laden
         For Zaehler_1 As Integer = 1 To 10
             With VB_Allgemein.Modernisierungsempfehlungen(Zaehler_1)
                 If .Bauteile > 0 Then
-                    ' Nummer is the slot index, not a running count. If only slots 2 and 5 are
-                    ' filled, the numbers written are 2 and 5, with the gap kept.
-                    XML_2020_2023_2024_Modernisierung_Schreiben(Xw, Zaehler_1, .Bauteile_Text, .Beschreibung, .Durchfuehrung_Text, Wert_Schreiben(.Amortisierung, 0), Wert_Schreiben(.Kosten, 0))
+                    ' Nummer is a running count, not the slot index. If only slots 2 and 5 are
+                    ' filled, the numbers written are 1 and 2, without a gap.
+                    XML_2020_2023_2024_Modernisierung_Schreiben(Xw, Zaehler_6, .Bauteile_Text, .Beschreibung, .Durchfuehrung_Text, Wert_Schreiben(.Amortisierung, 0), Wert_Schreiben(.Kosten, 0))
                     Zaehler_6 += 1
                 End If
             End With
