@@ -72,7 +72,7 @@ Partial Module Modul_Speichern_Laden
         XML_Schreiben(Datei_schreiben, "n1:Endenergiebedarf-Hilfsenergie-AN", Wert_Schreiben(VB_Allgemein.Bewertung.Q_f_Hilfe_Jahr, 1))
         XML_Schreiben(Datei_schreiben, "n1:Primaerenergiebedarf", Wert_Schreiben(VB_Allgemein.Bewertung.Q_p_vorh_Jahr, 1))
         XML_Schreiben(Datei_schreiben, "n1:Primaerenergiebedarf-Hoechstwert-Neubau", Wert_Schreiben(VB_Allgemein.Bewertung.Q_p_zul_Jahr, 1))
-        XML_Schreiben(Datei_schreiben, "n1:Primaerenergiebedarf-Hoechstwert-Bestand", Wert_Schreiben((VB_Allgemein.Bewertung.Q_p_zul_Jahr / 1.4), 1))
+        XML_Schreiben(Datei_schreiben, "n1:Primaerenergiebedarf-Hoechstwert-Bestand", Wert_Schreiben(VB_Allgemein.Bewertung.Q_p_Altbau_Jahr, 1))
         XML_Schreiben(Datei_schreiben, "n1:Energieeffizienzklasse", VB_Allgemein.Bewertung.Energieeffizienzklasse)
         XML_2016_EEWaermeG_Schreiben(Datei_schreiben)
 
@@ -168,7 +168,7 @@ Partial Module Modul_Speichern_Laden
         XML_Schreiben(Datei_schreiben, "n1:Endenergiebedarf-Hilfsenergie-AN", Wert_Schreiben(VB_Allgemein.Bewertung.Q_f_Hilfe_Jahr, 1))
         XML_Schreiben(Datei_schreiben, "n1:Primaerenergiebedarf-AN", Wert_Schreiben(VB_Allgemein.Bewertung.Q_p_vorh_Jahr, 1))
         XML_Schreiben(Datei_schreiben, "n1:Primaerenergiebedarf-Hoechstwert-Neubau", Wert_Schreiben(VB_Allgemein.Bewertung.Q_p_zul_Jahr, 1))
-        XML_Schreiben(Datei_schreiben, "n1:Primaerenergiebedarf-Hoechstwert-Bestand", Wert_Schreiben((VB_Allgemein.Bewertung.Q_p_zul_Jahr / 1.4), 1))
+        XML_Schreiben(Datei_schreiben, "n1:Primaerenergiebedarf-Hoechstwert-Bestand", Wert_Schreiben(VB_Allgemein.Bewertung.Q_p_Altbau_Jahr, 1))
         XML_Schreiben(Datei_schreiben, "n1:Energieeffizienzklasse", VB_Allgemein.Bewertung.Energieeffizienzklasse)
 
         XML_2016_EEWaermeG_Schreiben(Datei_schreiben)
