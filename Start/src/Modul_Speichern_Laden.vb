@@ -27,7 +27,7 @@ Partial Module Modul_Speichern_Laden
         Dim Unterschrift_Aussteller_Filename_alt As String = ""
 
         ' Encoding.UTF8 writes a byte order mark ahead of the declaration.
-        Dim XmlWrt = New XmlTextWriter(Datei, Encoding.UTF8)
+        Using XmlWrt = New XmlTextWriter(Datei, Encoding.UTF8)
 
         XmlWrt.WriteStartDocument() 'XML-declaration
         XmlWrt.WriteStartElement("root")
@@ -210,6 +210,7 @@ Partial Module Modul_Speichern_Laden
         XmlWrt.WriteEndDocument()
 
         XmlWrt.Close()
+        End Using
 
     End Sub
 
