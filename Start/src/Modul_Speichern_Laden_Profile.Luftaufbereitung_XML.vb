@@ -95,6 +95,7 @@ Partial Module Modul_Speichern_Laden_Profile
         thisXmlReader = New XmlTextReader(Datei) With {.DtdProcessing = DtdProcessing.Ignore}
 
 
+        Try
         With thisXmlReader
             Do While .Read()
 
@@ -175,6 +176,9 @@ Partial Module Modul_Speichern_Laden_Profile
             Loop
             .Close()
         End With
+        Finally
+            thisXmlReader.Close()
+        End Try
 
     End Sub
 
