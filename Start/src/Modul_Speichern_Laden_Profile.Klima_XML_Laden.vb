@@ -19,6 +19,7 @@ Partial Module Modul_Speichern_Laden_Profile
         Dim xmlR As XmlReader = New XmlTextReader(Datei)
 
         ' Durchlauf des Dokumentes
+        Try
         With xmlR
 
             Do While .Read()
@@ -112,10 +113,11 @@ Partial Module Modul_Speichern_Laden_Profile
 
             Loop
 
-            ' Verbindung zu XmlReader schließen
-            .Close()
-
         End With
+        Finally
+            ' Verbindung zu XmlReader schließen
+            xmlR.Close()
+        End Try
 
     End Sub
 
