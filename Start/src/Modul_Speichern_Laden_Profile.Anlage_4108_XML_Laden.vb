@@ -39,6 +39,8 @@ Partial Module Modul_Speichern_Laden_Profile
             ' from the file's own content.
             objReader = New System.Xml.XmlTextReader(Datei) With {.XmlResolver = Nothing}
 
+            Try
+
             With objReader
                 ' Read throws an XmlException at the first malformed spot in the file. All values
                 ' before that spot have already been written to the slot.
@@ -735,6 +737,9 @@ Partial Module Modul_Speichern_Laden_Profile
                 .Close()
 
             End With
+            Finally
+                objReader.Close()
+            End Try
         Catch ex As Exception
         End Try
     End Sub
