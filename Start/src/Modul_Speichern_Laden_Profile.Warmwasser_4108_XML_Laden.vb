@@ -16,8 +16,8 @@ Partial Module Modul_Speichern_Laden_Profile
         ' XML, a value that does not convert, or an out-of-range Nummer. Values are written as
         ' they are read. A failure therefore leaves the fields read before it loaded and all later
         ' fields unchanged.
+        Dim Lesen4108 As System.Xml.XmlReader = Nothing
         Try
-            Dim Lesen4108 As System.Xml.XmlReader
 
             ' Starts at -1 so a root element without attributes leaves a recognisable value.
             Dim Attributwert As Single = -1.0F
@@ -363,6 +363,10 @@ Partial Module Modul_Speichern_Laden_Profile
 
         Catch ex As Exception
 
+        Finally
+            If Lesen4108 IsNot Nothing Then
+                Lesen4108.Close()
+            End If
         End Try
 
     End Sub
