@@ -78,6 +78,7 @@ Partial Module Modul_Speichern_Laden_Profile
     ''' Entries read before that point keep their new values, and the rest keep their previous ones.
     ''' </summary>
     Public Sub PE_Faktoren_XML_Laden()
+        Dim reader As XmlReader = Nothing
         Try
             Dim XML_Datei_Anfang As String = VB_Version.DatenPfadVorlagen & "\Daten\PE_Faktoren.xml"
 
@@ -86,7 +87,7 @@ Partial Module Modul_Speichern_Laden_Profile
             ' g stays -1 until an entry with an attribute is reached.
             Dim g As Single = -1
             Dim ElementText As String = ""
-            Dim reader As XmlReader = New XmlTextReader(XML_Datei_Anfang) With {.XmlResolver = Nothing}
+            reader = New XmlTextReader(XML_Datei_Anfang) With {.XmlResolver = Nothing}
             While reader.Read()
                 Select Case reader.NodeType
                     Case XmlNodeType.Element
@@ -138,6 +139,7 @@ Partial Module Modul_Speichern_Laden_Profile
 
             reader.Close() : reader = Nothing
         Catch exp As Exception
+            If reader IsNot Nothing Then reader.Close()
         End Try
     End Sub
     ''' <summary>
@@ -198,17 +200,18 @@ Partial Module Modul_Speichern_Laden_Profile
     End Sub
     ''' <summary>
     ''' Reads glazing entries with the same rules as PE_Faktoren_XML_Laden. This method reads from
-    ''' the application folder.
+    ''' the template data folder.
     ''' </summary>
     Public Sub Verglasung_XML_Laden()
+        Dim reader As XmlReader = Nothing
         Try
-            Dim XML_Datei_Anfang As String = My.Application.Info.DirectoryPath & "\Daten\Verglasung.xml"
+            Dim XML_Datei_Anfang As String = VB_Version.DatenPfadVorlagen & "\Daten\Verglasung.xml"
 
 
             Dim CurElement As String = ""
             Dim g As Single = -1
             Dim ElementText As String = ""
-            Dim reader As XmlReader = New XmlTextReader(XML_Datei_Anfang) With {.XmlResolver = Nothing}
+            reader = New XmlTextReader(XML_Datei_Anfang) With {.XmlResolver = Nothing}
             While reader.Read()
                 Select Case reader.NodeType
                     Case XmlNodeType.Element
@@ -265,6 +268,7 @@ Partial Module Modul_Speichern_Laden_Profile
 
             reader.Close() : reader = Nothing
         Catch exp As Exception
+            If reader IsNot Nothing Then reader.Close()
         End Try
     End Sub
     ''' <summary>
@@ -304,6 +308,7 @@ Partial Module Modul_Speichern_Laden_Profile
     ''' Reads frame entries with the same rules as PE_Faktoren_XML_Laden.
     ''' </summary>
     Public Sub Rahmen_XML_Laden()
+        Dim reader As XmlReader = Nothing
         Try
             Dim XML_Datei_Anfang As String = My.Application.Info.DirectoryPath & "\Daten\Rahmen.xml"
 
@@ -311,7 +316,7 @@ Partial Module Modul_Speichern_Laden_Profile
             Dim CurElement As String = ""
             Dim g As Single = -1
             Dim ElementText As String = ""
-            Dim reader As XmlReader = New XmlTextReader(XML_Datei_Anfang) With {.XmlResolver = Nothing}
+            reader = New XmlTextReader(XML_Datei_Anfang) With {.XmlResolver = Nothing}
             While reader.Read()
                 Select Case reader.NodeType
                     Case XmlNodeType.Element
@@ -346,6 +351,7 @@ Partial Module Modul_Speichern_Laden_Profile
 
             reader.Close() : reader = Nothing
         Catch exp As Exception
+            If reader IsNot Nothing Then reader.Close()
         End Try
     End Sub
     ''' <summary>
