@@ -10,7 +10,7 @@ Partial Module Modul_Speichern_Laden_Profile
             Dim NodeInnerText As String = ""
             Dim sDatei As String = My.Application.Info.DirectoryPath & "\Daten\Abstandshalter.xml"
 
-            Dim reader As Xml.XmlReader = New Xml.XmlTextReader(sDatei)
+            Using reader As Xml.XmlReader = New Xml.XmlTextReader(sDatei)
             With reader
                 Do While .Read()
                     Select Case .NodeType
@@ -49,6 +49,7 @@ Partial Module Modul_Speichern_Laden_Profile
                 Loop
                 .Close()
             End With
+            End Using
         Catch ex As Exception
         End Try
     End Sub
