@@ -22,8 +22,10 @@ Partial Module Modul_Speichern_Laden_Profile
         '------------------------------------------------------------------------
 
         Dim myXmlTextReader As System.Xml.XmlTextReader = New System.Xml.XmlTextReader(Datei)
+        myXmlTextReader.XmlResolver = Nothing
         Dim myXmlReader As System.Xml.XmlReader = myXmlTextReader
         With myXmlReader
+            Try
 
             ' Parse the file node by node.
             Do While .Read
@@ -345,9 +347,10 @@ Partial Module Modul_Speichern_Laden_Profile
                 End Select
             Loop
 
-            ' Releases the file. This is reached only after the whole document has been read
-            ' without an exception.
+            ' Releases the file, whether or not the document was read without an exception.
+            Finally
             .Close()
+            End Try
 
         End With
 
