@@ -33,6 +33,7 @@ Partial Module Modul_Speichern_Laden_Profile
         ' With no resolver, DTDs and external entities referenced by the file are not fetched.
         xmlreader.XmlResolver = Nothing
         Dim xmlrdr As Xml.XmlReader = xmlreader
+        Try
         While xmlrdr.Read
             If xmlrdr.NodeType = Xml.XmlNodeType.Element Then
                 ' The element named by the localized hot-water label carries its data in
@@ -215,9 +216,11 @@ Partial Module Modul_Speichern_Laden_Profile
 
 
         End While
+        Finally
         ' Closing releases the file handle held by the reader.
         xmlrdr.Close()
         xmlrdr = Nothing
+        End Try
 
 
     End Sub
