@@ -29,6 +29,7 @@ Partial Module Modul_Speichern_Laden_Profile
 
         ' Auslesen der Werte und überschreiben
         With reader
+            Try
             ' Reads the file node by node. The order of the coded elements in the file does not
             ' matter, since each text is sent to a setting by the name of the element it follows.
             Do While .Read()
@@ -223,8 +224,10 @@ Partial Module Modul_Speichern_Laden_Profile
 
                 End Select
             Loop
+            Finally
             ' Releases the file handle that the reader opened on Datei.
             .Close()
+            End Try
         End With
 
         reader = Nothing
