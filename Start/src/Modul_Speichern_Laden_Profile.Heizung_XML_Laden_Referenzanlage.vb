@@ -22,6 +22,7 @@ Partial Module Modul_Speichern_Laden_Profile
         Dim Reader As System.Xml.XmlReader = New System.Xml.XmlTextReader(Datei) With {.XmlResolver = Nothing}
 
         With Reader
+            Try
 
             ' Elementname holds the most recent start tag and is not cleared at end tags. A text
             ' node is therefore always assigned to the last field element opened before it.
@@ -218,8 +219,10 @@ Partial Module Modul_Speichern_Laden_Profile
                         End If
                 End Select
             Loop
-            ' The reader is closed only after the loop reaches the end of the file.
+            Finally
+            ' The reader is closed when the loop ends, also when a conversion throws.
             .Close()
+            End Try
         End With
     End Sub
 
