@@ -425,7 +425,7 @@ Partial Module Modul_Variablen
         Next i
 
         For i = von To bis
-            With VB_Allgemein.Wohnbau.Lueftung_Referenzgebaeude(i)
+            With VB_Allgemein.Wohnbau.Lueftung_Referenzgebaeude(0)
                 .Bezeichnung = "Referenzvariante"
                 .q_l_Anteil = 100
                 .q_l_verfahren = Enum_Lueftung_Verfahren.Standard_Verfahren
