@@ -513,6 +513,8 @@ Module Modul_Version
     ''' every Wohnbau edition registers the same class whatever its Programmname.
     ''' </summary>
     Public Sub Verknuepfung_WB_Setzen()
+        Dim subKey As RegistryKey = Nothing
+        Dim baseKey As RegistryKey = Nothing
         Try
             Dim classAndDescription As String = "GEG-PRO Wohnbau"
             Dim Openwith As String = My.Application.Info.DirectoryPath & "\Start.exe %1"
@@ -521,11 +523,10 @@ Module Modul_Version
             Dim DefaultIconNr As String = "0"
             Dim Dateiendung As String = "wb1"
 
-            Dim subKey As RegistryKey
             ' Writing below HKEY_CLASSES_ROOT can require administrator rights. Any exception,
             ' including a refused write, is caught below and the method returns, so start-up
             ' continues without that file association.
-            Dim baseKey As RegistryKey = Registry.ClassesRoot.CreateSubKey(IconPath)
+            baseKey = Registry.ClassesRoot.CreateSubKey(IconPath)
             baseKey.SetValue(Nothing, classAndDescription)
 
             ' Both strings are fixed and non-empty here, so the DefaultIcon key is always written.
@@ -533,6 +534,7 @@ Module Modul_Version
             If DefaultIcon <> "" And DefaultIconNr <> "" Then
                 subKey = baseKey.CreateSubKey("DefaultIcon")
                 subKey.SetValue(Nothing, DefaultIcon & "," & DefaultIconNr)
+                subKey.Close()
             End If
 
             ' Explorer runs this open command when a file of the type is opened, replacing %1 with
@@ -543,10 +545,14 @@ Module Modul_Version
             ' The extension key is written last and only names the class. It is therefore linked
             ' after the class keys exist, and if an earlier step throws, the extension is left
             ' unchanged.
+            baseKey.Close()
             baseKey = Registry.ClassesRoot.CreateSubKey("." & Dateiendung)
             baseKey.SetValue(Nothing, IconPath)
         Catch ex As Exception
             Exit Sub
+        Finally
+            If subKey IsNot Nothing Then subKey.Close()
+            If baseKey IsNot Nothing Then baseKey.Close()
         End Try
     End Sub
 
@@ -556,6 +562,8 @@ Module Modul_Version
     ''' open command.
     ''' </summary>
     Public Sub Verknuepfung_WB_Import_Setzen()
+        Dim subKey As RegistryKey = Nothing
+        Dim baseKey As RegistryKey = Nothing
         Try
             Dim classAndDescription As String = "GEG-PRO Wohnbau"
             Dim Openwith As String = My.Application.Info.DirectoryPath & "\Start.exe %1"
@@ -564,22 +572,26 @@ Module Modul_Version
             Dim DefaultIconNr As String = "0"
             Dim Dateiendung As String = "e41"
 
-            Dim subKey As RegistryKey
-            Dim baseKey As RegistryKey = Registry.ClassesRoot.CreateSubKey(IconPath)
+            baseKey = Registry.ClassesRoot.CreateSubKey(IconPath)
             baseKey.SetValue(Nothing, classAndDescription)
 
             If DefaultIcon <> "" And DefaultIconNr <> "" Then
                 subKey = baseKey.CreateSubKey("DefaultIcon")
                 subKey.SetValue(Nothing, DefaultIcon & "," & DefaultIconNr)
+                subKey.Close()
             End If
 
             subKey = baseKey.CreateSubKey("shell\open\command")
             subKey.SetValue(Nothing, Openwith)
 
+            baseKey.Close()
             baseKey = Registry.ClassesRoot.CreateSubKey("." & Dateiendung)
             baseKey.SetValue(Nothing, IconPath)
         Catch ex As Exception
             Exit Sub
+        Finally
+            If subKey IsNot Nothing Then subKey.Close()
+            If baseKey IsNot Nothing Then baseKey.Close()
         End Try
     End Sub
 
@@ -588,6 +600,8 @@ Module Modul_Version
     ''' for every Typ 6 edition, including the MITARO-18599 ones.
     ''' </summary>
     Public Sub Verknuepfung_NWB_Setzen()
+        Dim subKey As RegistryKey = Nothing
+        Dim baseKey As RegistryKey = Nothing
         Try
             Dim classAndDescription As String = "GEG-PRO Nichtwohnbau"
             Dim Openwith As String = My.Application.Info.DirectoryPath & "\Start.exe %1"
@@ -596,22 +610,26 @@ Module Modul_Version
             Dim DefaultIconNr As String = "0"
             Dim Dateiendung As String = "NWB"
 
-            Dim subKey As RegistryKey
-            Dim baseKey As RegistryKey = Registry.ClassesRoot.CreateSubKey(IconPath)
+            baseKey = Registry.ClassesRoot.CreateSubKey(IconPath)
             baseKey.SetValue(Nothing, classAndDescription)
 
             If DefaultIcon <> "" And DefaultIconNr <> "" Then
                 subKey = baseKey.CreateSubKey("DefaultIcon")
                 subKey.SetValue(Nothing, DefaultIcon & "," & DefaultIconNr)
+                subKey.Close()
             End If
 
             subKey = baseKey.CreateSubKey("shell\open\command")
             subKey.SetValue(Nothing, Openwith)
 
+            baseKey.Close()
             baseKey = Registry.ClassesRoot.CreateSubKey("." & Dateiendung)
             baseKey.SetValue(Nothing, IconPath)
         Catch ex As Exception
             Exit Sub
+        Finally
+            If subKey IsNot Nothing Then subKey.Close()
+            If baseKey IsNot Nothing Then baseKey.Close()
         End Try
     End Sub
 
@@ -620,6 +638,8 @@ Module Modul_Version
     ''' same way.
     ''' </summary>
     Public Sub Verknuepfung_NWB_Import_Setzen()
+        Dim subKey As RegistryKey = Nothing
+        Dim baseKey As RegistryKey = Nothing
         Try
             Dim classAndDescription As String = "GEG-PRO Nichtwohnbau"
             Dim Openwith As String = My.Application.Info.DirectoryPath & "\Start.exe %1"
@@ -628,22 +648,26 @@ Module Modul_Version
             Dim DefaultIconNr As String = "0"
             Dim Dateiendung As String = "e18"
 
-            Dim subKey As RegistryKey
-            Dim baseKey As RegistryKey = Registry.ClassesRoot.CreateSubKey(IconPath)
+            baseKey = Registry.ClassesRoot.CreateSubKey(IconPath)
             baseKey.SetValue(Nothing, classAndDescription)
 
             If DefaultIcon <> "" And DefaultIconNr <> "" Then
                 subKey = baseKey.CreateSubKey("DefaultIcon")
                 subKey.SetValue(Nothing, DefaultIcon & "," & DefaultIconNr)
+                subKey.Close()
             End If
 
             subKey = baseKey.CreateSubKey("shell\open\command")
             subKey.SetValue(Nothing, Openwith)
 
+            baseKey.Close()
             baseKey = Registry.ClassesRoot.CreateSubKey("." & Dateiendung)
             baseKey.SetValue(Nothing, IconPath)
         Catch ex As Exception
             Exit Sub
+        Finally
+            If subKey IsNot Nothing Then subKey.Close()
+            If baseKey IsNot Nothing Then baseKey.Close()
         End Try
     End Sub
 
