@@ -541,7 +541,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("1990-1994|1990 till 1994|3|4|5|6|7|8|")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("1990-1998|1990 till 1998|3|4|5|6|7|8|")>  _
         Public Property Beschriftung_Zeit_1990_bis_1998() As String
             Get
                 Return CType(Me("Beschriftung_Zeit_1990_bis_1998"),String)
