@@ -419,7 +419,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("je Bett und Tag|An employee per diem|3|4|5|6|7|8|")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("je Bett und Tag|Per bed per diem|3|4|5|6|7|8|")>  _
         Public Property Beschriftung_Nutzung_Art_3() As String
             Get
                 Return CType(Me("Beschriftung_Nutzung_Art_3"),String)
