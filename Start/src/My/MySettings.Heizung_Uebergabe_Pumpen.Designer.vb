@@ -667,7 +667,7 @@ Namespace My
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("mit integriertem Pumpenmanagement (raumtemperaturgeführt)|With integrated pumps m" & _ 
-            "anagement (ambient temperature controlled)|3|4|5|6|7|8|")>  _
+            "anagement (room temperature controlled)|3|4|5|6|7|8|")>  _
         Public Property Beschriftung_Pumpenmanagement_3() As String
             Get
                 Return CType(Me("Beschriftung_Pumpenmanagement_3"),String)
