@@ -234,8 +234,8 @@ Public Class Form_Bauteil_Keller_Detail_NWB_18599
                 Exit Sub
             End If
 
-            ' The form is hidden before the record is written and is closed afterwards even if the
-            ' Try block catches an exception.
+            ' The form is hidden before the record is written and is closed afterwards. If the
+            ' Try block catches an exception, the form is shown again and stays open.
             Me.Visible = False
 
             With VB_BT_Keller(VB_Nummer_Bauteil)
@@ -278,7 +278,9 @@ Public Class Form_Bauteil_Keller_Detail_NWB_18599
             End With
 
         Catch ex As Exception
-
+            Me.Visible = True
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
 
         ' Must be set before Close so that OnClosing skips the confirmation prompt.
@@ -392,7 +394,7 @@ Public Class Form_Bauteil_Keller_Detail_NWB_18599
     End Sub
 
     'Nur wenn Eintrag Nicht vorhanden (Index=0) ist, soll U-Wert änderbar sein
-    Private Sub Auswahl_Referenzbauteil_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Auswahl_Referenzbauteil_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Auswahl_Referenzbauteil.SelectedIndexChanged
         Referenzbauteil_Auswahl(sender, e)
         Referenzbauteil_Auswahl(sender, e)
     End Sub
