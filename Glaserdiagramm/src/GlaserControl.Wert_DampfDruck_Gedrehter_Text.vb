@@ -360,6 +360,7 @@ Partial Public Class GlaserControl
         gr.DrawString(s, fnt, br, 0, 0, sf)
         ' The saved transform is restored here, so later drawing on gr is not shifted or rotated.
         gr.Transform = matrix
+        matrix.Dispose()
         sf.Dispose()
 
     End Sub
