@@ -223,21 +223,27 @@ Partial Public Class GlaserControl
         Dim Picture_1 As Image
         Dim Picture_2 As Image
 
-        ' The first save that fails ends the Try, so the remaining files are not written and no
-        ' error is reported. The temp folder under DatenPfad must already exist.
+        ' A save that fails is skipped and the remaining files are still written. The temp
+        ' folder under DatenPfad must already exist.
         Try
             Picture_1 = Grafik_Temp.Image
-            Picture_1.Save(Bauteil.DatenPfad & "\temp\Temperatur.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            Bild_Speichern(Picture_1, Bauteil.DatenPfad & "\temp\Temperatur.jpg")
             Picture_1 = Grafik_Tau.Image
-            Picture_1.Save(Bauteil.DatenPfad & "\temp\Tauperiode.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            Bild_Speichern(Picture_1, Bauteil.DatenPfad & "\temp\Tauperiode.jpg")
             Picture_1 = Grafik_Dunst.Image
-            Picture_1.Save(Bauteil.DatenPfad & "\temp\Verdunstungsperiode.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            Bild_Speichern(Picture_1, Bauteil.DatenPfad & "\temp\Verdunstungsperiode.jpg")
             Picture_1 = Grafik_Tabelle.Image
-            Picture_1.Save(Bauteil.DatenPfad & "\temp\Tabelle.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            Bild_Speichern(Picture_1, Bauteil.DatenPfad & "\temp\Tabelle.jpg")
             Picture_1 = Tabelle_Berechnung_links.Picture
-            Picture_1.Save(Bauteil.DatenPfad & "\temp\Tabelle_1.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            Bild_Speichern(Picture_1, Bauteil.DatenPfad & "\temp\Tabelle_1.jpg")
             Picture_2 = Tabelle_Berechnung_rechts.Picture
-            Picture_2.Save(Bauteil.DatenPfad & "\temp\Tabelle_2.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            Bild_Speichern(Picture_2, Bauteil.DatenPfad & "\temp\Tabelle_2.jpg")
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Sub Bild_Speichern(ByVal Bild As Image, ByVal Datei As String)
+        Try
+            Bild.Save(Datei, System.Drawing.Imaging.ImageFormat.Jpeg)
         Catch ex As Exception
         End Try
     End Sub
@@ -250,17 +256,17 @@ Partial Public Class GlaserControl
             Picture_1 = Grafik_Temp.Image
             ' Zusatz is turned into text with the current culture, so 1.5 gives Temperatur_1.5.jpg
             ' or Temperatur_1,5.jpg depending on the decimal separator.
-            Picture_1.Save(Bauteil.DatenPfad & "\temp\Temperatur_" & Zusatz & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            Bild_Speichern(Picture_1, Bauteil.DatenPfad & "\temp\Temperatur_" & Zusatz & ".jpg")
             Picture_2 = Grafik_Tau.Image
-            Picture_2.Save(Bauteil.DatenPfad & "\temp\Tauperiode_" & Zusatz & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            Bild_Speichern(Picture_2, Bauteil.DatenPfad & "\temp\Tauperiode_" & Zusatz & ".jpg")
             Picture_3 = Grafik_Dunst.Image
-            Picture_3.Save(Bauteil.DatenPfad & "\temp\Verdunstungsperiode_" & Zusatz & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            Bild_Speichern(Picture_3, Bauteil.DatenPfad & "\temp\Verdunstungsperiode_" & Zusatz & ".jpg")
             Picture_1 = Grafik_Tabelle.Image
-            Picture_1.Save(Bauteil.DatenPfad & "\temp\Tabelle_" & Zusatz & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            Bild_Speichern(Picture_1, Bauteil.DatenPfad & "\temp\Tabelle_" & Zusatz & ".jpg")
             Picture_1 = Tabelle_Berechnung_links.Picture
-            Picture_1.Save(Bauteil.DatenPfad & "\temp\Tabelle_1_" & Zusatz & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            Bild_Speichern(Picture_1, Bauteil.DatenPfad & "\temp\Tabelle_1_" & Zusatz & ".jpg")
             Picture_2 = Tabelle_Berechnung_rechts.Picture
-            Picture_2.Save(Bauteil.DatenPfad & "\temp\Tabelle_2_" & Zusatz & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            Bild_Speichern(Picture_2, Bauteil.DatenPfad & "\temp\Tabelle_2_" & Zusatz & ".jpg")
         Catch ex As Exception
         End Try
     End Sub
@@ -358,30 +364,33 @@ Partial Public Class GlaserControl
     End Sub
     Public Sub Felder_Lesen()
         ' Each box is converted to a number with the current culture. Empty or non-numeric text
-        ' throws here, and because Aktualisieren runs on Resize and tab clicks, the exception
-        ' reaches those handlers.
-        Bauteil.RSI = Text_RSI.Text
-        Bauteil.RSE = Text_RSE.Text
-        Bauteil.Tau_Temp_Innen = Text_Tau_Temp_Innen.Text
-        Bauteil.Tau_Temp_Aussen = Text_Tau_Temp_Aussen.Text
-        Bauteil.Tau_Feucht_Innen = Text_Tau_Feucht_Innen.Text
-        Bauteil.Tau_Feucht_Aussen = Text_Tau_Feucht_Aussen.Text
-        Bauteil.Tau_Dauer = Text_Tau_Stunden.Text
-        Bauteil.Tau_Wasserdampfteildruck_Innen = Text_Tau_Wasserdampfteildruck_Innen.Text
-        Bauteil.Tau_Wasserdampfteildruck_Aussen = Text_Tau_Wasserdampfteildruck_Aussen.Text
-        Bauteil.Dunst_Temp_Innen = Text_Dunst_Temp_Innen.Text
-        Bauteil.Dunst_Temp_Aussen = Text_Dunst_Temp_Aussen.Text
-        Bauteil.Dunst_Feucht_Innen = Text_Dunst_Feucht_Innen.Text
-        Bauteil.Dunst_Feucht_Aussen = Text_Dunst_Feucht_Aussen.Text
-        Bauteil.Dunst_Dauer = Text_Dunst_Stunden.Text
-        Bauteil.Dunst_Temp_Dach = Text_Dunst_Temp_Dach.Text
+        ' keeps the value stored before, so Resize and tab clicks that run Aktualisieren go on.
+        Bauteil.RSI = Zahl_Lesen(Text_RSI.Text, Bauteil.RSI)
+        Bauteil.RSE = Zahl_Lesen(Text_RSE.Text, Bauteil.RSE)
+        Bauteil.Tau_Temp_Innen = Zahl_Lesen(Text_Tau_Temp_Innen.Text, Bauteil.Tau_Temp_Innen)
+        Bauteil.Tau_Temp_Aussen = Zahl_Lesen(Text_Tau_Temp_Aussen.Text, Bauteil.Tau_Temp_Aussen)
+        Bauteil.Tau_Feucht_Innen = Zahl_Lesen(Text_Tau_Feucht_Innen.Text, Bauteil.Tau_Feucht_Innen)
+        Bauteil.Tau_Feucht_Aussen = Zahl_Lesen(Text_Tau_Feucht_Aussen.Text, Bauteil.Tau_Feucht_Aussen)
+        Bauteil.Tau_Dauer = Zahl_Lesen(Text_Tau_Stunden.Text, Bauteil.Tau_Dauer)
+        Bauteil.Tau_Wasserdampfteildruck_Innen = Zahl_Lesen(Text_Tau_Wasserdampfteildruck_Innen.Text, Bauteil.Tau_Wasserdampfteildruck_Innen)
+        Bauteil.Tau_Wasserdampfteildruck_Aussen = Zahl_Lesen(Text_Tau_Wasserdampfteildruck_Aussen.Text, Bauteil.Tau_Wasserdampfteildruck_Aussen)
+        Bauteil.Dunst_Temp_Innen = Zahl_Lesen(Text_Dunst_Temp_Innen.Text, Bauteil.Dunst_Temp_Innen)
+        Bauteil.Dunst_Temp_Aussen = Zahl_Lesen(Text_Dunst_Temp_Aussen.Text, Bauteil.Dunst_Temp_Aussen)
+        Bauteil.Dunst_Feucht_Innen = Zahl_Lesen(Text_Dunst_Feucht_Innen.Text, Bauteil.Dunst_Feucht_Innen)
+        Bauteil.Dunst_Feucht_Aussen = Zahl_Lesen(Text_Dunst_Feucht_Aussen.Text, Bauteil.Dunst_Feucht_Aussen)
+        Bauteil.Dunst_Dauer = Zahl_Lesen(Text_Dunst_Stunden.Text, Bauteil.Dunst_Dauer)
+        Bauteil.Dunst_Temp_Dach = Zahl_Lesen(Text_Dunst_Temp_Dach.Text, Bauteil.Dunst_Temp_Dach)
         ' The checkbox state is stored in the same field that Felder_Schreiben tests against 0.
         Bauteil.Dunst_Temp_Dach_Ja = Check_Dunst_Temp_Dach_Ja.Checked
-        Bauteil.Dunst_Wasserdampfteildruck_Innen = Text_Dunst_Wasserdampfteildruck_Innen.Text
-        Bauteil.Dunst_Wasserdampfteildruck_Aussen = Text_Dunst_Wasserdampfteildruck_Aussen.Text
-        Bauteil.Dunst_Saettigungsdampfdruck_Taubereich_Wand = Text_Dunst_Saettigungsdampfdruck_Taubereich_Wand.Text
-        Bauteil.Dunst_Saettigungsdampfdruck_Taubereich_Dach = Text_Dunst_Saettigungsdampfdruck_Taubereich_Dach.Text
+        Bauteil.Dunst_Wasserdampfteildruck_Innen = Zahl_Lesen(Text_Dunst_Wasserdampfteildruck_Innen.Text, Bauteil.Dunst_Wasserdampfteildruck_Innen)
+        Bauteil.Dunst_Wasserdampfteildruck_Aussen = Zahl_Lesen(Text_Dunst_Wasserdampfteildruck_Aussen.Text, Bauteil.Dunst_Wasserdampfteildruck_Aussen)
+        Bauteil.Dunst_Saettigungsdampfdruck_Taubereich_Wand = Zahl_Lesen(Text_Dunst_Saettigungsdampfdruck_Taubereich_Wand.Text, Bauteil.Dunst_Saettigungsdampfdruck_Taubereich_Wand)
+        Bauteil.Dunst_Saettigungsdampfdruck_Taubereich_Dach = Zahl_Lesen(Text_Dunst_Saettigungsdampfdruck_Taubereich_Dach.Text, Bauteil.Dunst_Saettigungsdampfdruck_Taubereich_Dach)
     End Sub
+    Private Function Zahl_Lesen(ByVal Text As String, ByVal Bisher As Single) As Single
+        If IsNumeric(Text) Then Return CSng(Text)
+        Return Bisher
+    End Function
     Public Sub Aktualisieren()
         '----------------------------------------------------------------------------
         ' Dies ist die Routine, die eigentlich die gesamte Grafik neu aufbaut
