@@ -14,6 +14,9 @@ Partial Public Class GlaserControl
     ''' updated.
     ''' </summary>
     Private Sub Grafik_Temp_Aktualisieren()
+        Dim GrafikFlaeche As Graphics = Nothing
+        Dim Schrift12 As Font = Nothing, Schrift9B As Font = Nothing, Schrift8 As Font = Nothing, Schrift7 As Font = Nothing, Schrift7b As Font = Nothing, Schrift6 As Font = Nothing, Schrift10b As Font = Nothing
+        Dim Stift1 As Pen = Nothing, Stift2b As Pen = Nothing, Stift1b As Pen = Nothing, Stift2s As Pen = Nothing, Stift2g As Pen = Nothing
         Try
             ' The picture keeps a 20 px margin in width and 38 px in height to the control, and
             ' all positions below derive from these sizes.
@@ -21,13 +24,15 @@ Partial Public Class GlaserControl
             Grafik_Temp.Height = Me.Height - 38
 
             Dim myPicture As Bitmap = New Bitmap(Grafik_Temp.Width, Grafik_Temp.Height, Imaging.PixelFormat.Format32bppArgb)
-            Dim GrafikFlaeche As Graphics = Graphics.FromImage(myPicture)
+            GrafikFlaeche = Graphics.FromImage(myPicture)
 
             GrafikFlaeche.Clear(Color.White)
 
             ' Assigning the bitmap before drawing means the control shows at least the white
             ' surface, even if a later step throws and the empty Catch ends the method.
+            Dim AltesBild As Image = Grafik_Temp.Image
             Grafik_Temp.Image = myPicture
+            If AltesBild IsNot Nothing AndAlso AltesBild IsNot myPicture Then AltesBild.Dispose()
 
             ' 0 favours speed, 1 gives anti-aliased lines and ClearType text, and other values
             ' keep the GDI+ defaults.
@@ -57,19 +62,19 @@ Partial Public Class GlaserControl
             ' Shows the type followed by the inner and outer surface resistances to two decimals.
             Dim Beschriftung11 As String = Typ & " (" & FormatNumber(RSI, 2) & "/" & FormatNumber(RSE, 2) & ")"
 
-            Dim Schrift12 As New Font("Arial", 12.0!, FontStyle.Bold)
-            Dim Schrift9B As New Font("Arial", 9.0!, FontStyle.Bold)
-            Dim Schrift8 As New Font("Arial Narrow", 8.0!)
-            Dim Schrift7 As New Font("Arial", 7.0!)
-            Dim Schrift7b As New Font("Arial", 7.0!, FontStyle.Bold)
-            Dim Schrift6 As New Font("Arial", 6.0!)
-            Dim Schrift10b As New Font("Arial Narrow", 10.0!, FontStyle.Bold)
+            Schrift12 = New Font("Arial", 12.0!, FontStyle.Bold)
+            Schrift9B = New Font("Arial", 9.0!, FontStyle.Bold)
+            Schrift8 = New Font("Arial Narrow", 8.0!)
+            Schrift7 = New Font("Arial", 7.0!)
+            Schrift7b = New Font("Arial", 7.0!, FontStyle.Bold)
+            Schrift6 = New Font("Arial", 6.0!)
+            Schrift10b = New Font("Arial Narrow", 10.0!, FontStyle.Bold)
 
-            Dim Stift1 As New Pen(Color.Gray, 1)
-            Dim Stift2b As New Pen(Color.Blue, 2)
-            Dim Stift1b As New Pen(Color.Blue, 1)
-            Dim Stift2s As New Pen(Color.Black, 2)
-            Dim Stift2g As New Pen(Color.Green, 2)
+            Stift1 = New Pen(Color.Gray, 1)
+            Stift2b = New Pen(Color.Blue, 2)
+            Stift1b = New Pen(Color.Blue, 1)
+            Stift2s = New Pen(Color.Black, 2)
+            Stift2g = New Pen(Color.Green, 2)
 
             Dim Schicht(16, 1) As Single
             Dim Flaeche(3, 1) As Single
@@ -1049,7 +1054,15 @@ Partial Public Class GlaserControl
 
         Catch ex As Exception
 
+        Finally
+            Freigeben(GrafikFlaeche, Schrift12, Schrift9B, Schrift8, Schrift7, Schrift7b, Schrift6, Schrift10b, Stift1, Stift2b, Stift1b, Stift2s, Stift2g)
         End Try
+    End Sub
+
+    Private Shared Sub Freigeben(ParamArray Objekte() As IDisposable)
+        For Each Objekt As IDisposable In Objekte
+            If Objekt IsNot Nothing Then Objekt.Dispose()
+        Next
     End Sub
 
 #End Region
