@@ -11,6 +11,7 @@ Partial Public Class GlaserControl
     ''' 15; index 0 of Dicke is never read.
     ''' </summary>
     Private Sub Grafik_Temp_2010_Aktualisieren()
+        Dim Grafikressourcen As New List(Of IDisposable)
         Try
 
             '#Schritt_1a: Hilfsvariablen und Grafikgrösse/Grafikfläche definieren #################################################################################
@@ -22,11 +23,14 @@ Partial Public Class GlaserControl
 
             Dim grafikfläche_temp As New Bitmap(Grafik_Temp.Width, Grafik_Temp.Height, Imaging.PixelFormat.Format32bppArgb) 'Gesamte Grafikfläche aufziehen
             Dim grafikobjekt_temp As Graphics = Graphics.FromImage(grafikfläche_temp)                                       'Grafikfunktion mit Grafikfläche verknüpfen
+            Grafikressourcen.Add(grafikobjekt_temp)
             grafikobjekt_temp.Clear(Color.White)                                'Grafikhintergrund auf weiss setzen
             ' The bitmap is shown before anything is drawn on it. If an exception stops the
             ' method, whatever was drawn so far stays visible, and the Catch ends the update
             ' without a message.
+            Dim grafikfläche_alt As Image = Grafik_Temp.Image
             Grafik_Temp.Image = grafikfläche_temp                               'Grafikfläche zuweisen
+            If grafikfläche_alt IsNot Nothing Then grafikfläche_alt.Dispose()
 
             ' Any value other than 0 or 1 keeps the Graphics defaults.
             Select Case VB_Grafik_Qualitaet                                     'Einstellung 0 = Aus, 1 = Ein
@@ -71,6 +75,7 @@ Partial Public Class GlaserControl
             Dim StiftBlau_schmal As New Pen(Color.Blue, 1)
             Dim StiftSchwarz_breit As New Pen(Color.Black, 2)                       'Stiftfarbe und -stärke für Rahmenaussenlinie
             Dim StiftGrün_breit As New Pen(Color.Green, 2)                          'Farbe und Linienstärke für Verdunstungsperiodelinien
+            Grafikressourcen.AddRange(New IDisposable() {Font_Temp1, Font_Temp2, FONT_Legende, FONT_Skala, FONT_Nummer, Font_Temp_Werte, Font_Temp_Beschriftung_unten_Bauteil_Beschriftung_unten, StiftBraun_breit, StiftBlau_breit, StiftBlau_schmal, StiftSchwarz_breit, StiftGrün_breit})
 
 
             'Hilfsvariablen leeren/deklarieren/
@@ -1019,6 +1024,10 @@ Skalenende:
 
         Catch ex As Exception
 
+        Finally
+            For Each Ressource As IDisposable In Grafikressourcen
+                Ressource.Dispose()
+            Next
         End Try
 
     End Sub
