@@ -27,7 +27,9 @@ Partial Public Class GlaserControl
 
             ' The bitmap is shown before anything is drawn on it, and the same object is assigned
             ' again at the end once drawing is done.
+            Dim Bild_Tau_Alt As Image = Grafik_Tau.Image
             Grafik_Tau.Image = Bild_Tau
+            If Bild_Tau_Alt IsNot Nothing Then Bild_Tau_Alt.Dispose()
 
             'Grafikqualitaet
             Select Case VB_Grafik_Qualitaet
@@ -1827,6 +1829,19 @@ Partial Public Class GlaserControl
 
             'Virtuelle Kopie ausblenden und Kopie in der Picturebox einfügen
             Grafik_Tau.Image = Bild_Tau
+            Zeichne_Tau.Dispose()
+            Schrift_Titel.Dispose()
+            Schrift_U_Wert.Dispose()
+            Schrift_Text_oben.Dispose()
+            Schrift_Dicke_Legende.Dispose()
+            Schrift_Dicke_Zahl.Dispose()
+            Schrift_Temp.Dispose()
+            Stift_Schwarz.Dispose()
+            Stift_Rot_Dick.Dispose()
+            Stift_Rot_Duenn.Dispose()
+            Stift_Gruen_Dick.Dispose()
+            Stift_rot_gerissen.Dispose()
+            Stift_grau_gerissen.Dispose()
 
         Catch ex As Exception
 
