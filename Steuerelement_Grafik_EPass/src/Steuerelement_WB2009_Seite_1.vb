@@ -333,15 +333,16 @@ Public Class Steuerelement_WB2009_Seite_1
 
             If Steuerelement.EPASS_Bildname = "" Then
                 MsgBox("Bitte einen Dateinamen definieren.")
-
+                Exit Sub
             End If
 
             ' The file name is DatenPfad, then "\temp\", then the image name, then ".Png". A name
             ' "Seite1" ends as "...\temp\Seite1.Png". If the save fails, for example because the
-            ' temp folder does not exist, the error is caught and no file is written.
+            ' temp folder does not exist, the error is caught and shown, and no file is written.
             Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad + "\temp\" + Steuerelement.EPASS_Bildname + ".Png", System.Drawing.Imaging.ImageFormat.Png)
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -351,7 +352,7 @@ Public Class Steuerelement_WB2009_Seite_1
 
             If Steuerelement.EPASS_Bildname = "" Then
                 MsgBox("Bitte einen Dateinamen definieren.")
-
+                Exit Sub
             End If
 
             ' CStr uses the current culture. Zusatz 2 gives "Seite1_2.Png", and 1.5 gives
@@ -359,6 +360,7 @@ Public Class Steuerelement_WB2009_Seite_1
             Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad + "\temp\" + Steuerelement.EPASS_Bildname + "_" + CStr(Zusatz) + ".Png", System.Drawing.Imaging.ImageFormat.Png)
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -398,7 +400,9 @@ Public Class Steuerelement_WB2009_Seite_1
                 If IO.File.Exists(Steuerelement.EPASS_Foto) Then
                     ' The photo is stretched into a 448 x 448 square whatever its aspect ratio. An
                     ' empty or missing path leaves the photo area as in the template.
-                    g.DrawImage(Drawing.Image.FromFile(Steuerelement.EPASS_Foto), 1113, 489, 448, 448)
+                    Using Foto As Drawing.Image = Drawing.Image.FromFile(Steuerelement.EPASS_Foto)
+                        g.DrawImage(Foto, 1113, 489, 448, 448)
+                    End Using
                 End If
             End If
             Zeile = Steuerelement.EPASS_Text_1
@@ -483,7 +487,10 @@ Public Class Steuerelement_WB2009_Seite_1
 
             ' This replaces the previous image. Zoom keeps the page's aspect ratio while fitting
             ' it to the control.
+            g.Dispose() : Font_17.Dispose() : Font_19.Dispose() : Brush_Schwarz.Dispose() : Stift_Schwarz2.Dispose()
+            Dim Bild_Alt As Drawing.Image = PictureBox.Image
             PictureBox.Image = b
+            If Bild_Alt IsNot Nothing Then Bild_Alt.Dispose()
             PictureBox.SizeMode = PictureBoxSizeMode.Zoom
         Catch ex As Exception
         End Try
