@@ -77,6 +77,7 @@ Public Class Steuerelement_WB2009_Seite_4
       ' Nothing compares equal to "" in VB, so an unset name triggers the message too.
       If Me.Steuerelement.EPASS_Bildname = "" Then
         MsgBox("Bitte einen Dateinamen definieren.")
+        Exit Sub
       End If
       ' The temp subfolder under DatenPfad has to exist beforehand.
       Bild_speichern(Me.PictureBox.Image, Me.Steuerelement.DatenPfad & "\temp\" & Me.Steuerelement.EPASS_Bildname & ".Png", System.Drawing.Imaging.ImageFormat.Png)
@@ -88,6 +89,7 @@ Public Class Steuerelement_WB2009_Seite_4
     Try
       If Me.Steuerelement.EPASS_Bildname = "" Then
         MsgBox("Bitte einen Dateinamen definieren.")
+        Exit Sub
       End If
       ' CStr uses the current culture; Zusatz 2 gives Bildname_2.Png, while 1.5 may give
       ' Bildname_1,5.Png.
@@ -115,7 +117,11 @@ Public Class Steuerelement_WB2009_Seite_4
         g.DrawImage(My.Resources.Logo_Calnetra_60x60_4c, 1282 + 134, 120, 122, 122)
       End If
 
+      g.Dispose()
+
+      Dim AltesBild As Image = Me.PictureBox.Image
       Me.PictureBox.Image = Bild
+      If AltesBild IsNot Nothing Then AltesBild.Dispose()
       Me.PictureBox.SizeMode = PictureBoxSizeMode.Zoom
 
     Catch ex As Exception
