@@ -310,7 +310,7 @@ Public Class Class_13370
     End Sub
 
     ''' <summary>
-    ''' Same steps as the horizontal case, with the insulation depth in place of its width in the
+    ''' Same steps as the horizontal case, with twice the insulation depth in place of its width in the
     ''' edge formula.
     ''' </summary>
     Public Sub Berechnung_Bodenplatte_mit_senkrechter_Randdaemmung()
@@ -378,7 +378,7 @@ Public Class Class_13370
             '-----------------------
 
             'Randeinfluss senkrechte Randdämmung, Formel 9.3
-            DLL_Psi_g_Berechnet = -DLL_Lambda_Erdreich / PI * (Log(DLL_Tiefe_Randdaemmung / DLL_wirksame_Gesamtdicke_Sohle + 1) - Log(DLL_Tiefe_Randdaemmung / (DLL_wirksame_Gesamtdicke_Sohle + DLL_D_Strich_Randdaemmung) + 1))
+            DLL_Psi_g_Berechnet = -DLL_Lambda_Erdreich / PI * (Log(2 * DLL_Tiefe_Randdaemmung / DLL_wirksame_Gesamtdicke_Sohle + 1) - Log(2 * DLL_Tiefe_Randdaemmung / (DLL_wirksame_Gesamtdicke_Sohle + DLL_D_Strich_Randdaemmung) + 1))
             '-----------------------
 
             'bei Bodenplatte muss der psi g - Wert multipliziert mit zwei genommen werden. Bei der frostfreien Gründung muss drei genommen werden.
