@@ -155,6 +155,10 @@ Public Class Class_15316_4_6
             DLL_Ergebnis.Oktober = DLL_Strahlungsintensitaet_h.Oktober * (DLL_Peakleistung_Modul * DLL_Anzahl_Modul / 1000) * DLL_Gebaeudeintegrationsfaktor
             DLL_Ergebnis.November = DLL_Strahlungsintensitaet_h.November * (DLL_Peakleistung_Modul * DLL_Anzahl_Modul / 1000) * DLL_Gebaeudeintegrationsfaktor
             DLL_Ergebnis.Dezember = DLL_Strahlungsintensitaet_h.Dezember * (DLL_Peakleistung_Modul * DLL_Anzahl_Modul / 1000) * DLL_Gebaeudeintegrationsfaktor
+            DLL_Ergebnis.Jahr = DLL_Ergebnis.Januar + DLL_Ergebnis.Februar + DLL_Ergebnis.Maerz + _
+            DLL_Ergebnis.April + DLL_Ergebnis.Mai + DLL_Ergebnis.Juni + _
+            DLL_Ergebnis.Juli + DLL_Ergebnis.August + DLL_Ergebnis.September + _
+            DLL_Ergebnis.Oktober + DLL_Ergebnis.November + DLL_Ergebnis.Dezember
 
         Catch ex As Exception
 
