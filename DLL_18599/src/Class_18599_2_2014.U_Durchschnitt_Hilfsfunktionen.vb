@@ -97,7 +97,7 @@ Partial Public Class Class_18599_2_2014
             Next
 
             For Laufindex = 0 To Anzahl_Bauteil_Sohle
-                If DLL_Bauteil_Sohle(Laufindex).Berechnung_Fensterflaechenanteil = True Then Flaeche_Fenster += DLL_Bauteil_Sohle(Laufindex).Flaeche ' brutto = netto Fläche
+                If DLL_Bauteil_Sohle(Laufindex).Berechnung_Fensterflaechenanteil = True Then Flaeche_Gesamt += DLL_Bauteil_Sohle(Laufindex).Flaeche ' brutto = netto Fläche
             Next
 
             ' Share = window area / (window area + counted opaque area), e.g. 30 m² of windows and
