@@ -111,7 +111,7 @@ Partial Public Class Class_18599_2_2018
                 .H_V_mech_Normal_Monatswerte = Berechnung_H_V_mech(VarNutzung.Nutz).H_V_mech_v
 
                 .H_V_inf_WE = Berechnung_H_V_inf(VarNutzung.WE)
-                .H_V_inf_WE_Monatswerte = Berechnung_H_V_inf_Monatswerte(VarNutzung.Nutz)
+                .H_V_inf_WE_Monatswerte = Berechnung_H_V_inf_Monatswerte(VarNutzung.WE)
                 .H_V_win_WE = Berechnung_H_V_win(VarNutzung.WE)
                 .H_V_win_WE_Monatswerte = Berechnung_H_V_win_Monatswerte(VarNutzung.WE)
                 .H_V_win_seasonal_WE = Berechnung_H_V_win_seasonal(VarNutzung.WE)
