@@ -162,9 +162,9 @@ Partial Public Class Class_18599_2_2018
             Next i
 
             For i = 0 To Anzahl_Bauteil_Sohle
-                ' Flagged floor-list elements are added to the window side of the ratio, not to
-                ' the wall side.
-                If DLL_Bauteil_Sohle(i).Berechnung_Fensterflaechenanteil Then Hilfsvariable_Fenster += DLL_Bauteil_Sohle(i).Flaeche
+                ' Flagged floor-list elements are added to the opaque side of the ratio, not to
+                ' the window side.
+                If DLL_Bauteil_Sohle(i).Berechnung_Fensterflaechenanteil Then Hilfsvariable_Außenwand += DLL_Bauteil_Sohle(i).Flaeche
             Next i
 
             ' With no window area the share is 0, even when wall area exists. Example: 30 m²
