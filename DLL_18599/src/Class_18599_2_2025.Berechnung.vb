@@ -132,7 +132,7 @@ Partial Public Class Class_18599_2_2025
                 ' The weekend values are computed with VarNutzung.WE. They feed the weekend sinks
                 ' and sources through the called functions.
                 .H_V_inf_WE = Berechnung_H_V_inf(VarNutzung.WE)
-                .H_V_inf_WE_Monatswerte = Berechnung_H_V_inf_Monatswerte(VarNutzung.Nutz)
+                .H_V_inf_WE_Monatswerte = Berechnung_H_V_inf_Monatswerte(VarNutzung.WE)
                 .H_V_win_WE = Berechnung_H_V_win(VarNutzung.WE)
                 .H_V_win_WE_Monatswerte = Berechnung_H_V_win_Monatswerte(VarNutzung.WE)
                 .H_V_win_seasonal_WE = Berechnung_H_V_win_seasonal(VarNutzung.WE)
