@@ -182,7 +182,7 @@ Partial Public Class Class_18599_2_2025
 
             For i = 0 To Me.Anzahl_Bauteil_Sohle
                 If Me.DLL_Bauteil_Sohle(i).Berechnung_Fensterflaechenanteil = True Then
-                    Transparente_Flaechen = Transparente_Flaechen + Me.DLL_Bauteil_Sohle(i).Flaeche
+                    Opake_Flaechen = Opake_Flaechen + Me.DLL_Bauteil_Sohle(i).Flaeche
                 End If
             Next
 
