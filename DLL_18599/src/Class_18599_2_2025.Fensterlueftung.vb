@@ -956,7 +956,7 @@ Partial Public Class Class_18599_2_2025
 
                     ' When RLT runs at least as long as the usage time, only the RLT operating
                     ' hours weight n_win_RLT_neu.
-                    Berechnung_n_win_NWB = 0.1 + n_win_RLT_neu * t_BNutz_Monat / 24
+                    Berechnung_n_win_NWB = n_win_pump + n_win_RLT_neu * t_BNutz_Monat / 24
                     ' Otherwise the day is split: usage hours without RLT take
                     ' Lueftungsvolumen_m, and RLT hours take n_win_RLT_neu. Example: usage 12,
                     ' RLT 8 gives n_win_pump + Lueftungsvolumen_m × 4 / 24 + n_win_RLT_neu × 8
