@@ -764,7 +764,7 @@ Partial Public Class Class_18599_3_2014
                     ' results, whichever Nutzung was passed in. A later call for the other case
                     ' zeroes them again, so the two stay consistent.
                     DLL_Zone_Ergebnisse.q_h_Normal = Nullnummer(0)
-                    .Q_vh_b_Normal = Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vh_b_Normal = Nullnummer(0)
                     DLL_Zone_Ergebnisse.Q_vh_ce_Normal = Nullnummer(0)
                     DLL_Zone_Ergebnisse.Q_vh_d_Normal = Nullnummer(0)
                     DLL_Zone_Ergebnisse.Q_vh_f_BW_Normal = Nullnummer(0)
@@ -772,7 +772,7 @@ Partial Public Class Class_18599_3_2014
                     DLL_Zone_Ergebnisse.Q_vh_p_Normal = Nullnummer(0)
 
                     DLL_Zone_Ergebnisse.q_h_WE = Nullnummer(0)
-                    .Q_vh_b_WE = Nullnummer(0)
+                    DLL_Zone_Ergebnisse.Q_vh_b_WE = Nullnummer(0)
                     DLL_Zone_Ergebnisse.Q_vh_ce_WE = Nullnummer(0)
                     DLL_Zone_Ergebnisse.Q_vh_d_WE = Nullnummer(0)
                     DLL_Zone_Ergebnisse.Q_vh_f_BW_WE = Nullnummer(0)
