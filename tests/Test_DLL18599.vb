@@ -116,4 +116,61 @@ Public Class Test_DLL18599
         Assert.Equal(100 * 10 * 31 / 1000, Teil3.DLL_Zone_Ergebnisse.Q_v_f_BW_aux_Normal.Januar, 2)
     End Sub
 
+    <Fact>
+    Public Sub Bodenplatte_mit_senkrechter_Randdaemmung_Randeinfluss_aus_doppelter_Tiefe()
+        Dim Sohle As New Class_13370
+        With Sohle
+            .Clear()
+            .DLL_Typ = Class_13370.VarTyp.Bodenplatte_mit_senkrechter_Randdaemmung
+            .DLL_Flaeche_Sohle = 100
+            .DLL_Umfang_Sohle = 40
+            .DLL_UWert_Sohle = 0.5
+            .DLL_Wanddicke = 0.3
+            .DLL_Tiefe_Randdaemmung = 1
+            .DLL_Dicke_Randdaemmung = 0.1
+            .DLL_Lambda_Randdaemmung = 0.04
+            .Berechnung()
+
+            ' ISO 13370, vertical edge insulation of depth D = 1 m: 2D takes the place of the width.
+            Dim dt As Double = .DLL_wirksame_Gesamtdicke_Sohle
+            Dim Psi As Double = -.DLL_Lambda_Erdreich / Math.PI * (Math.Log(2 / dt + 1) - Math.Log(2 / (dt + .DLL_D_Strich_Randdaemmung) + 1))
+            Assert.Equal(Psi, .DLL_Psi_g_Berechnet, 4)
+            Assert.Equal(.DLL_Uo_Sohle + 2 * Psi / 5, .DLL_U, 4)
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub Transmissionssenke_2014_Fenster_bei_waermerer_Aussenluft_ohne_Beitrag()
+        Dim Teil2 As New Class_18599_2_2014
+        Dim K As VarKonstante = Konstante()
+        K.Anzahl_Tage.Juli = 31
+        K.Klimazone.Aussentemperatur.Juli = 25
+        Teil2.Konstante = K
+        Teil2.Clear()
+        Teil2.DLL_Bauteil_Fenster(0).Zone_Bauteillage = 1
+        Teil2.DLL_Bauteil_Fenster(0).UA_UWB = 10
+        Dim v_i_h As VarErgebnisse = Monate(20)
+        v_i_h.Juli = 20
+
+        Dim Q_T_e = Teil2.Berechnung_Sink_Q_T_e(Class_18599_2_2014.VarNutzung.Nutz, 1, v_i_h)
+
+        ' January loses 10 W/K * 20 K * 0.024 * 31 d; July, 5 K warmer outside, adds nothing.
+        Assert.Equal(0, Q_T_e.Juli, 2)
+        Assert.Equal(10 * 20 * 0.024 * 31, Q_T_e.Jahr, 1)
+    End Sub
+
+    <Fact>
+    Public Sub Fensterflaechenanteil_2014_zaehlt_Sohle_zur_opaken_Flaeche()
+        Dim Teil2 As New Class_18599_2_2014
+        Teil2.Clear()
+        Teil2.DLL_Bauteil(0).Berechnung_Fensterflaechenanteil = True
+        Teil2.DLL_Bauteil(0).Flaeche = 70
+        Teil2.DLL_Bauteil_Fenster(0).Berechnung_Fensterflaechenanteil = True
+        Teil2.DLL_Bauteil_Fenster(0).Flaeche = 30
+        Teil2.DLL_Bauteil_Sohle(0).Berechnung_Fensterflaechenanteil = True
+        Teil2.DLL_Bauteil_Sohle(0).Flaeche = 50
+
+        Assert.Equal(30 / (30 + 70 + 50), Teil2.Berechnung_Fensterflaechenanteil(), 4)
+    End Sub
+
 End Class
