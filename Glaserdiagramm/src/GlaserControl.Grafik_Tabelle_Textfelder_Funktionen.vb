@@ -24,7 +24,9 @@ Partial Public Class GlaserControl
             Dim DrawArea As Graphics = Graphics.FromImage(MyBitmap)
             DrawArea.Clear(Color.White)
 
+            Dim Altes_Bild As Image = Grafik_Tabelle.Image
             Grafik_Tabelle.Image = MyBitmap
+            If Altes_Bild IsNot Nothing Then Altes_Bild.Dispose()
 
             ' Grafikqualität/Performance festlegen
             Select Case VB_Grafik_Qualitaet
@@ -226,6 +228,7 @@ Partial Public Class GlaserControl
 
             ' Grafikobjekt zeichnen
             Grafik_Tabelle.Image = MyBitmap
+            DrawArea.Dispose() : Font_Titel.Dispose() : Font_Ueberschrift.Dispose() : Font_Normal.Dispose() : Linienstift.Dispose()
 
         Catch ex As Exception
 
