@@ -218,7 +218,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
         Try
             ' A new control is created for every picture and cleared before use, so no layers from
             ' an earlier component can carry over.
-            Dim GlaserControl As New Glaserdiagramm.GlaserControl
+            Using GlaserControl As New Glaserdiagramm.GlaserControl
             GlaserControl.Clear()
             GlaserControl.Skalentyp = 0
             GlaserControl.Beschriftung = 0
@@ -347,6 +347,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                 GlaserControl.Aktualisieren()
                 GlaserControl.Picture_nur_Temperatur(Bildnummer)
             End With
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message & "-" & ex.StackTrace)
         End Try
