@@ -25,7 +25,9 @@ Partial Public Class GlaserControl
             ' The bitmap is handed to the control before anything is drawn on it. If an exception
             ' stops the drawing partway, whatever was drawn up to that point stays visible, and
             ' the table keeps whichever cells were already written.
+            Dim Bild_Alt As Image = Grafik_Tau.Image
             Grafik_Tau.Image = myBitmap
+            If Bild_Alt IsNot Nothing Then Bild_Alt.Dispose()
 
             ' Only 0 and 1 change the rendering settings. Any other value keeps the defaults of
             ' Graphics.FromImage.
@@ -1374,6 +1376,8 @@ Partial Public Class GlaserControl
 
             ' The finished bitmap is assigned to the control again after drawing.
             Grafik_Tau.Image = myBitmap
+            myGraphics.Dispose() : font001.Dispose() : font002.Dispose() : font003.Dispose() : font003S.Dispose() : font003SF.Dispose() : font004.Dispose()
+            pen0001.Dispose() : pen0002.Dispose() : pen0003.Dispose() : pen0004.Dispose() : pen0006.Dispose() : pen0007.Dispose()
 
         Catch ex As Exception
 

@@ -30,7 +30,9 @@ Partial Public Class GlaserControl
 
             ' The bitmap is attached before any drawing, so even if drawing stops early the
             ' control shows the cleared white image.
+            Dim Bild_Alt As Image = Grafik_Dunst.Image
             Grafik_Dunst.Image = bm
+            If Bild_Alt IsNot Nothing Then Bild_Alt.Dispose()
 
             ' Any value other than 0 or 1 leaves the Graphics defaults in place.
             Select Case VB_Grafik_Qualitaet
@@ -1505,6 +1507,8 @@ Partial Public Class GlaserControl
 
             ' Vorherige Bild aktualisieren.
             Grafik_Dunst.Image = bm
+            gr.Dispose() : TitelFont.Dispose() : SecTitelFont.Dispose() : GlaserbereichBeschriftungFont.Dispose() : SkalaFont.Dispose() : BauteilsBeschriftungsFont.Dispose()
+            DunkelrotPLinie.Dispose() : Saettigung_TD.Dispose() : Saettigung_TD_Fein.Dispose() : Saettigung_TD_Dust.Dispose() : Saettigung_TD_Kritisch.Dispose() : Saettigung_TD_Dust_Kritisch.Dispose() : Begrenzugslinie.Dispose()
 
 
         Catch ex As Exception

@@ -32,7 +32,9 @@ Partial Public Class GlaserControl
 
             ' The bitmap is attached before anything is drawn, so an aborted redraw still shows
             ' whatever part was finished. It is assigned again at the end.
+            Dim Bild_Alt As Image = Grafik_Dunst.Image
             Grafik_Dunst.Image = myBitmap
+            If Bild_Alt IsNot Nothing Then Bild_Alt.Dispose()
 
 
             ' Values other than 0 and 1 leave the Graphics defaults in place.
@@ -1367,6 +1369,8 @@ Partial Public Class GlaserControl
 
             REM ----- Grafik aktualisieren... -----
             Grafik_Dunst.Image = myBitmap
+            myGraphics.Dispose() : Font12B.Dispose() : Font9B.Dispose() : Font8.Dispose() : Font7.Dispose() : Font7B.Dispose()
+            Linie1.Dispose() : Linie2r.Dispose() : Linie1r.Dispose() : Linie2g.Dispose() : Linie1rPunkt.Dispose() : Linie1gPunkt.Dispose() : Linie2s.Dispose()
 
         Catch ex As Exception
 
