@@ -131,10 +131,10 @@ Public Class Steuerelement_NWB_Label
         Try
             If Me.Steuerelement.Bildname = "" Then 'Ausgabe einer Fehlermeldung bei einem fehlenden Namen'
                 MsgBox("Bitte einen Dateinamen definieren.")
+                Exit Sub
             End If
-            ' Saves into the temp subfolder of DatenPfad. The message above does not stop the
-            ' save. Any exception, such as from a missing folder, is dropped, so the caller cannot
-            ' tell whether the file was written.
+            ' Saves into the temp subfolder of DatenPfad. Any exception, such as from a missing
+            ' folder, is dropped, so the caller cannot tell whether the file was written.
             Bild_speichern(PictureBox.Image, Me.Steuerelement.DatenPfad & "\temp\" & Me.Steuerelement.Bildname & ".Png", System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
@@ -144,6 +144,7 @@ Public Class Steuerelement_NWB_Label
         Try
             If Me.Steuerelement.Bildname = "" Then 'Ausgabe einer Fehlermeldung bei einem fehlenden Namen'
                 MsgBox("Bitte einen Dateinamen definieren.")
+                Exit Sub
             End If
             ' Zusatz is turned into text with the current culture, so 2.5 gives "Name_2,5.Png" on
             ' a German system.
@@ -469,7 +470,10 @@ Public Class Steuerelement_NWB_Label
             Position_x = ((100 + 2000 / Skalierung * Me.Steuerelement.Wert_zul_Altbau + (100 + 2000 / Skalierung * Me.Steuerelement.Wert_zul_Neubau)) / 2) - (_graphics.MeasureString(Text, Schriftart_Groß).Width / 2)
             _graphics.DrawString(Text, Schriftart_Groß, Fuellindex_gray, Position_x, 535)
 
+            _graphics.Dispose() : Schriftart_Klein.Dispose() : Schriftart_Groß.Dispose() : Fuellindex_black.Dispose() : Fuellindex_gray.Dispose() : Stift.Dispose()
+            Dim Bild_Alt As Image = PictureBox.Image
             PictureBox.Image = _bitmap
+            If Bild_Alt IsNot Nothing Then Bild_Alt.Dispose()
 
             ' Zoom keeps the 2200 x 600 aspect ratio, so the control's silver background shows in
             ' the margins when its shape differs.

@@ -637,7 +637,10 @@ Public Class Steuerelement_WB2009_Seite_2
             g.DrawString(a, Schrift_17, Schriftfarbe, w1 - (g.MeasureString(a, Schrift_17).Width * 0.5), h1)
 
             ' _______________________________________
+            g.Dispose() : Schrift_15.Dispose() : Schrift_17.Dispose() : Schriftfarbe.Dispose() : Linienfarbe.Dispose()
+            Dim Bild_Alt As Image = PictureBox.Image
             PictureBox.Image = bmp
+            If Bild_Alt IsNot Nothing Then Bild_Alt.Dispose()
             ' This repeats the designer setting. Without Zoom, the 1653 x 2339 page would show
             ' unscaled and cropped.
             PictureBox.SizeMode = PictureBoxSizeMode.Zoom

@@ -76,6 +76,7 @@ Public Class Steuerelement_WB2009_Seite_3
       ' VB treats Nothing as equal to "", so a name that was never set also shows the message.
       If Me.Steuerelement.EPASS_Bildname = "" Then
         MsgBox("Bitte einen Dateinamen definieren.")
+        Exit Sub
       End If
       ' The temp folder must already exist under DatenPfad.
       Bild_speichern(Me.PictureBox.Image, Me.Steuerelement.DatenPfad & "\temp\" & Me.Steuerelement.EPASS_Bildname & ".Png", System.Drawing.Imaging.ImageFormat.Png)
@@ -87,6 +88,7 @@ Public Class Steuerelement_WB2009_Seite_3
     Try
       If Me.Steuerelement.EPASS_Bildname = "" Then
         MsgBox("Bitte einen Dateinamen definieren.")
+        Exit Sub
       End If
       ' CStr follows the current culture, so a Zusatz of 1.5 may appear as "1,5" in the file name.
       Bild_speichern(Me.PictureBox.Image, Me.Steuerelement.DatenPfad & "\temp\" & Me.Steuerelement.EPASS_Bildname & "_" & CStr(Zusatz) & ".Png", System.Drawing.Imaging.ImageFormat.Png)
@@ -115,7 +117,10 @@ Public Class Steuerelement_WB2009_Seite_3
         g.DrawImage(My.Resources.Logo_Calnetra_60x60_4c, 1282 + 134, 120, 122, 122)
       End If
 
+      g.Dispose()
+      Dim Bild_Alt As Image = Me.PictureBox.Image
       Me.PictureBox.Image = Bild
+      If Bild_Alt IsNot Nothing Then Bild_Alt.Dispose()
       Me.PictureBox.SizeMode = PictureBoxSizeMode.Zoom
 
     Catch ex As Exception

@@ -517,7 +517,11 @@ Public Class Steuerelement_WB2014_Seite_1
                 ' The photo is stretched into a fixed 448 × 448 square at (1113, 489), so its
                 ' aspect ratio is not kept. A path that does not exist is skipped, and the rest of
                 ' the page is still drawn.
-                If System.IO.File.Exists(EPASS_Foto) Then g.DrawImage(System.Drawing.Image.FromFile(EPASS_Foto), 1113, 489, 448, 448)
+                If System.IO.File.Exists(EPASS_Foto) Then
+                    Using Foto As System.Drawing.Image = System.Drawing.Image.FromFile(EPASS_Foto)
+                        g.DrawImage(Foto, 1113, 489, 448, 448)
+                    End Using
+                End If
             End If
 
             Dim Position_x As Single
@@ -764,7 +768,10 @@ Public Class Steuerelement_WB2014_Seite_1
 
 
             ' Bild ausgeben
+            g.Dispose() : Schriftart_17.Dispose() : Schriftart_19.Dispose() : Brush.Dispose() : Stift.Dispose()
+            Dim Bild_Alt As Image = Me.PictureBox.Image
             Me.PictureBox.Image = Zeichnungsblatt
+            If Bild_Alt IsNot Nothing Then Bild_Alt.Dispose()
             ' Zoom keeps the sheet's aspect ratio, so the page is fitted into the control with
             ' empty margins on one axis.
             Me.PictureBox.SizeMode = PictureBoxSizeMode.Zoom

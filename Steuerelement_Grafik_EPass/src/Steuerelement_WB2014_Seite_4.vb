@@ -84,6 +84,7 @@ Public Class Steuerelement_WB2014_Seite_4
         Try
             If Steuerelement.EPASS_Bildname = "" Then
                 MsgBox("Bitte einen Dateinamen definieren.")
+                Exit Sub
             End If
             ' The path is DatenPfad\temp\Name.Png, so DatenPfad "C:\App" and name "Seite4" give
             ' "C:\App\temp\Seite4.Png". The temp folder is not created here.
@@ -96,6 +97,7 @@ Public Class Steuerelement_WB2014_Seite_4
         Try
             If Steuerelement.EPASS_Bildname = "" Then
                 MsgBox("Bitte einen Dateinamen definieren.")
+                Exit Sub
             End If
             ' Zusatz is formatted with the current culture: name "Seite4" and Zusatz 2 give
             ' "Seite4_2.Png", while 2.5 under a German culture gives "Seite4_2,5.Png".
@@ -123,7 +125,10 @@ Public Class Steuerelement_WB2014_Seite_4
             ' The page resource is stretched onto the full bitmap whatever its own pixel size.
             _g.DrawImage(My.Resources.WG2014_Seite_4, 0, 0, 1653, 2339)
 
+            _g.Dispose()
+            Dim Bild_Alt As Image = PictureBox.Image
             PictureBox.Image = _bmp
+            If Bild_Alt IsNot Nothing Then Bild_Alt.Dispose()
             ' Zoom keeps the A4 aspect ratio inside the control.
             PictureBox.SizeMode = PictureBoxSizeMode.Zoom
         Catch ex As Exception

@@ -82,6 +82,7 @@ Public Class Steuerelement_WB2014_Seite_5
         Try
             If Steuerelement.EPASS_Bildname = "" Then
                 MsgBox("Bitte einen Dateinamen definieren.")
+                Exit Sub
             End If
             ' The target is DatenPfad\temp\Name.Png, for example "C:\App\temp\Seite5.Png". The
             ' temp folder must already exist.
@@ -94,6 +95,7 @@ Public Class Steuerelement_WB2014_Seite_5
         Try
             If Steuerelement.EPASS_Bildname = "" Then
                 MsgBox("Bitte einen Dateinamen definieren.")
+                Exit Sub
             End If
             ' Zusatz uses current-culture formatting: name "Seite5" with Zusatz 3 gives
             ' "Seite5_3.Png", and 1.5 under a German culture gives "Seite5_1,5.Png".
@@ -122,7 +124,10 @@ Public Class Steuerelement_WB2014_Seite_5
             ' size.
             _g.DrawImage(My.Resources.WG2014_Seite_5, 0, 0, 1653, 2339)
 
+            _g.Dispose()
+            Dim Bild_Alt As Image = PictureBox.Image
             PictureBox.Image = _bmp
+            If Bild_Alt IsNot Nothing Then Bild_Alt.Dispose()
             ' Zoom preserves the page's aspect ratio.
             PictureBox.SizeMode = PictureBoxSizeMode.Zoom
         Catch ex As Exception

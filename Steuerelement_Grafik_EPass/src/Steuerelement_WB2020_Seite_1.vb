@@ -496,6 +496,7 @@ Public Class Steuerelement_WB2020_Seite_1
             ' missing folder, is caught and dropped without notice.
             If Steuerelement.EPASS_Bildname = "" Then
                 MsgBox("Bitte einen Dateinamen definieren.")
+                Exit Sub
             End If
             ' The file name is DatenPfad, then "\temp\", then the name, then ".Png". The name must
             ' not include an extension.
@@ -509,6 +510,7 @@ Public Class Steuerelement_WB2020_Seite_1
         Try
             If Steuerelement.EPASS_Bildname = "" Then
                 MsgBox("Bitte einen Dateinamen definieren.")
+                Exit Sub
             End If
             ' Zusatz is appended after an underscore, so a value of 2 gives "Name_2.Png".
             ' Fractions are written with the current regional decimal separator.
@@ -522,6 +524,7 @@ Public Class Steuerelement_WB2020_Seite_1
         Try
             If Pfad = "" Or Name = "" Then
                 MsgBox("Bitte einen Pfad und Dateinamen definieren.")
+                Exit Sub
             End If
             ' Pfad is joined to the name as is, so it must end with a path separator. Unlike the
             ' other overloads, this one adds no "temp" folder.
@@ -576,7 +579,9 @@ Public Class Steuerelement_WB2020_Seite_1
                     PosY2 = 813
                     ' The photo is scaled into the box 296 × 365 (1561 − 1265 by 813 − 448)
                     ' without keeping its aspect ratio.
-                    gr.DrawImage(Image.FromFile(Steuerelement.EPASS_Foto), PosX1, PosY1, PosX2 - PosX1, PosY2 - PosY1)
+                    Using Foto As Image = Image.FromFile(Steuerelement.EPASS_Foto)
+                        gr.DrawImage(Foto, PosX1, PosY1, PosX2 - PosX1, PosY2 - PosY1)
+                    End Using
                 End If
             End If
 
@@ -884,7 +889,10 @@ Public Class Steuerelement_WB2020_Seite_1
             ' The PictureBox holds the full 1653 × 2339 bitmap. Zoom only scales the view to the
             ' control while keeping the aspect ratio, and Picture saves this full-size bitmap, not
             ' the scaled view.
+            gr.Dispose() : Schriftart_17.Dispose() : Schriftart_21.Dispose() : Schriftfarbe.Dispose() : Linienfarbe.Dispose()
+            Dim Bild_Alt As Image = PictureBox.Image
             PictureBox.Image = img
+            If Bild_Alt IsNot Nothing Then Bild_Alt.Dispose()
             PictureBox.SizeMode = PictureBoxSizeMode.Zoom
 
         Catch ex As Exception

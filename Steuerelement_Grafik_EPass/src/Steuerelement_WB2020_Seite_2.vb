@@ -352,10 +352,10 @@ Public Class Steuerelement_WB2020_Seite_2
 
     Sub Picture()
         Try
-            ' The message does not stop the save. Every exception, such as a missing temp folder
+            ' An empty name stops with a message. Every exception, such as a missing temp folder
             ' or no image yet, is caught and ignored, so the caller gets no sign that saving
             ' failed.
-            If Steuerelement.EPASS_Bildname = "" Then MsgBox("Bitte einen Dateinamen definieren.")
+            If Steuerelement.EPASS_Bildname = "" Then MsgBox("Bitte einen Dateinamen definieren.") : Exit Sub
             Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad + "\temp\" + Steuerelement.EPASS_Bildname + ".Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
@@ -367,7 +367,7 @@ Public Class Steuerelement_WB2020_Seite_2
     ''' </summary>
     Sub Picture(Zusatz As Single)
         Try
-            If Steuerelement.EPASS_Bildname = "" Then MsgBox("Bitte einen Dateinamen definieren.")
+            If Steuerelement.EPASS_Bildname = "" Then MsgBox("Bitte einen Dateinamen definieren.") : Exit Sub
             Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad + "\temp\" + Steuerelement.EPASS_Bildname + "_" + CStr(Zusatz) + ".Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
@@ -379,7 +379,7 @@ Public Class Steuerelement_WB2020_Seite_2
     ''' </summary>
     Sub Picture(Pfad As String, Name As String, Zusatz As Single)
         Try
-            If Pfad = "" Or Name = "" Then MsgBox("Bitte einen Pfad und Dateinamen definieren.")
+            If Pfad = "" Or Name = "" Then MsgBox("Bitte einen Pfad und Dateinamen definieren.") : Exit Sub
             Bild_speichern(PictureBox.Image, Pfad + Name + "_" + CStr(Zusatz) + ".Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
@@ -636,7 +636,10 @@ Public Class Steuerelement_WB2020_Seite_2
             End If
             ' <<< Liegenschaftsinformationen <<<
 
+            GrafikObj.Dispose() : Schriftart_Text_11.Dispose() : Schriftart_Text_15.Dispose() : Schriftart_Text_17.Dispose() : Schriftart_Text_28.Dispose() : Zeichenbrush.Dispose() : Zeichenstift.Dispose()
+            Dim Bild_Alt As Image = PictureBox.Image
             PictureBox.Image = Grafik
+            If Bild_Alt IsNot Nothing Then Bild_Alt.Dispose()
             ' Zoom fits the page into the control while keeping its 1653 : 2339 aspect ratio.
             PictureBox.SizeMode = PictureBoxSizeMode.Zoom
 

@@ -202,7 +202,10 @@ Public Class Steuerelement_WB2020_Seite_3
             g.DrawImage(My.Resources.GEG2020_WB_Seite_3_sw, 0, 0, 1653, 2339)
 
             ' Grafik in Bildbox kopieren
+            g.Dispose()
+            Dim Bild_Alt As Image = PictureBox.Image
             PictureBox.Image = Grafik
+            If Bild_Alt IsNot Nothing Then Bild_Alt.Dispose()
             ' Zoom keeps the page's aspect ratio, leaving blank bands at the sides or top and
             ' bottom when the control's shape differs.
             PictureBox.SizeMode = PictureBoxSizeMode.Zoom

@@ -498,6 +498,7 @@ Public Class Steuerelement_WB2020_Seite_4
             ' this message as well.
             If Steuerelement.EPASS_Bildname = "" Then
                 MsgBox("Bitte einen Dateinamen definieren.")
+                Exit Sub
             End If
 
             Bild_speichern(PictureBox.Image, Steuerelement.DatenPfad & "\temp\" & Steuerelement.EPASS_Bildname & ".Png", System.Drawing.Imaging.ImageFormat.Png)
@@ -516,6 +517,7 @@ Public Class Steuerelement_WB2020_Seite_4
         Try
             If Steuerelement.EPASS_Bildname = "" Then
                 MsgBox("Bitte einen Dateinamen definieren.")
+                Exit Sub
             End If
 
             ' Zusatz is turned into text with the current culture, e.g. 2 gives "_2" and 1.5 gives
@@ -538,6 +540,7 @@ Public Class Steuerelement_WB2020_Seite_4
             ' Or evaluates both comparisons; a Nothing argument counts as "" here.
             If Pfad = "" Or Name = "" Then
                 MsgBox("Bitte einen Pfad und Dateinamen definieren.")
+                Exit Sub
             End If
 
             ' As in the other overloads, an error is caught and ignored, so the caller cannot tell
@@ -1047,7 +1050,10 @@ Public Class Steuerelement_WB2020_Seite_4
 
             ' Assigned only after all drawing succeeded; Zoom is set again so the full page stays
             ' visible whatever the control size.
+            g.Dispose() : NrF_2.Dispose() : NrF_3.Dispose() : SchriftFarbe.Dispose() : Strich.Dispose()
+            Dim Bild_Alt As Image = PictureBox.Image
             PictureBox.Image = bild
+            If Bild_Alt IsNot Nothing Then Bild_Alt.Dispose()
             PictureBox.SizeMode = PictureBoxSizeMode.Zoom
 
         Catch ex As Exception

@@ -64,9 +64,9 @@ Public Class Steuerelement_WB2020_Seite_5
         Try
             If Me.Steuerelement.EPASS_Bildname = "" Then
                 MsgBox("Bitte einen Dateinamen definieren.")
+                Exit Sub
             End If
-            ' The message does not stop the save, so it still runs with the empty name; any
-            ' failure is swallowed by the empty Catch.
+            ' Any failure is swallowed by the empty Catch.
             Bild_speichern(PictureBox.Image, Me.Steuerelement.DatenPfad & "\temp\" & Me.Steuerelement.EPASS_Bildname & ".Png", Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
@@ -76,6 +76,7 @@ Public Class Steuerelement_WB2020_Seite_5
         Try
             If Me.Steuerelement.EPASS_Bildname = "" Then
                 MsgBox("Bitte einen Dateinamen definieren.")
+                Exit Sub
             End If
             ' Zusatz is turned into text with the current culture, so 1.5 may be written as "1,5"
             ' in the file name.
@@ -88,6 +89,7 @@ Public Class Steuerelement_WB2020_Seite_5
         Try
             If Pfad = "" Or Name = "" Then
                 MsgBox("Bitte einen Pfad und Dateinamen definieren.")
+                Exit Sub
             End If
             ' Pfad is joined to Name directly, so it must already end with a path separator.
             Bild_speichern(PictureBox.Image, Pfad & Name & "_" & Zusatz & ".Png", Imaging.ImageFormat.Png)
@@ -127,7 +129,10 @@ Public Class Steuerelement_WB2020_Seite_5
             Y1 = 205 + FZ1
             Grafik.DrawString(tx0, Font3, textBrush0, S1 - (Grafik.MeasureString(tx0, Font3).Width * 0.5), Y1)
 
+            Grafik.Dispose() : Font3.Dispose() : textBrush0.Dispose()
+            Dim Bild_Alt As Image = PictureBox.Image
             PictureBox.Image = Bild
+            If Bild_Alt IsNot Nothing Then Bild_Alt.Dispose()
             PictureBox.SizeMode = PictureBoxSizeMode.Zoom
 
         Catch ex As Exception

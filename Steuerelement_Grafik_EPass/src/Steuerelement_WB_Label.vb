@@ -147,6 +147,7 @@ Public Class Steuerelement_WB_Label
         Try
             If Steuerelement.Bildname = "" Then
                 MsgBox("Bitte einen Dateinamen definieren.")
+                Exit Sub
             End If
             ' The target is DatenPfad\temp\Bildname.Png. Image.Save does not create the temp
             ' folder, and any failure is caught without a message.
@@ -160,6 +161,7 @@ Public Class Steuerelement_WB_Label
         Try
             If Steuerelement.Bildname = "" Then
                 MsgBox("Bitte einen Dateinamen definieren.")
+                Exit Sub
             End If
             ' Zusatz is converted with the current culture: Bildname "Skala" with Zusatz 2.5 gives
             ' "Skala_2,5.Png" under a German culture.
@@ -173,6 +175,7 @@ Public Class Steuerelement_WB_Label
         Try
             If Pfad = "" Or Name = "" Then
                 MsgBox("Bitte einen Pfad und Dateinamen definieren.")
+                Exit Sub
             End If
             ' Pfad is joined without a separator, so it must end with a backslash.
             Bild_speichern(PictureBox.Image, Pfad & Name & "_" & Zusatz & ".Png", Imaging.ImageFormat.Png)
@@ -614,7 +617,10 @@ Public Class Steuerelement_WB_Label
                     formGraphics.DrawString(myString, schriftart_gross, bBrush, x, 535)
             End Select
             'Display the graphic in the PictureBox
+            formGraphics.Dispose() : schriftart_normal.Dispose() : schriftart_gross.Dispose() : aBrush.Dispose() : bBrush.Dispose() : aPen.Dispose()
+            Dim Bild_Alt As Image = PictureBox.Image
             PictureBox.Image = myBitmap_bearb
+            If Bild_Alt IsNot Nothing Then Bild_Alt.Dispose()
             PictureBox.SizeMode = PictureBoxSizeMode.Zoom
         Catch ex As Exception
 
