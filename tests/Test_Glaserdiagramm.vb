@@ -74,4 +74,15 @@ Public Class Test_Glaserdiagramm
         Assert.InRange(CDbl(Feld(Glaser, "Text_Tau_m_W_T")), Hand * 0.99, Hand * 1.01)
     End Sub
 
+    <Fact>
+    Public Sub Leeres_Eingabefeld_haelt_die_Aktualisierung_nicht_an()
+        ' The user empties the RSI box; the next resize or tab click runs Aktualisieren, which
+        ' keeps the value stored before.
+        Dim Glaser = Berechnen(0, Innendaemmung)
+        Dim Vorher = Feld(Glaser, "Text_Tau_m_W_T")
+        Glaser.Controls.Find("Text_RSI", True)(0).Text = ""
+        Glaser.Aktualisieren()
+        Assert.Equal(Vorher, Feld(Glaser, "Text_Tau_m_W_T"))
+    End Sub
+
 End Class
