@@ -22,7 +22,7 @@ Partial Module Modul_Speichern_Laden_Profile
     ''' </summary>
     Public Sub Bauteilaufbauten_XML_Laden(ByVal Datei As String, ByVal Nummer As Single)
 
-        Dim xr As System.Xml.XmlReader
+        Dim xr As System.Xml.XmlReader = Nothing
         Dim SchluesselZeiger As String = ""
         Dim WertZeiger As String = ""
 
@@ -64,6 +64,7 @@ Partial Module Modul_Speichern_Laden_Profile
             End If
 
         Catch ex As Exception
+            If xr IsNot Nothing Then xr.Close()
 
             MsgBox(ex.Message & "-" & ex.StackTrace)
 
@@ -333,7 +334,7 @@ Partial Module Modul_Speichern_Laden_Profile
     ''' </summary>
     Public Sub Referenzfenster_XML_Laden(ByVal Datei As String, ByVal Nummer As Single)
 
-        Dim xr As System.Xml.XmlReader
+        Dim xr As System.Xml.XmlReader = Nothing
         Dim SchluesselZeiger As String = ""
         Dim WertZeiger As String = ""
 
@@ -368,6 +369,7 @@ Partial Module Modul_Speichern_Laden_Profile
             End If
 
         Catch ex As Exception
+            If xr IsNot Nothing Then xr.Close()
 
             MsgBox(ex.Message & "-" & ex.StackTrace)
 

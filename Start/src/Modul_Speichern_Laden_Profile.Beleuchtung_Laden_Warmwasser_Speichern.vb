@@ -16,6 +16,7 @@ Partial Module Modul_Speichern_Laden_Profile
         xmlDoc = New System.Xml.XmlTextReader(Datei) With {.XmlResolver = Nothing}
 
         With xmlDoc
+            Try
             Do While .Read
 
                 Select Case .NodeType
@@ -72,7 +73,9 @@ Partial Module Modul_Speichern_Laden_Profile
                         End If
                 End Select
             Loop
+            Finally
             .Close()
+            End Try
         End With
         xmlDoc = Nothing
     End Sub
@@ -91,6 +94,7 @@ Partial Module Modul_Speichern_Laden_Profile
         xmlDoc = New System.Xml.XmlTextReader(Datei) With {.XmlResolver = Nothing}
 
         With xmlDoc
+            Try
             Do While .Read
 
                 Select Case .NodeType
@@ -134,7 +138,9 @@ Partial Module Modul_Speichern_Laden_Profile
                         End If
                 End Select
             Loop
+            Finally
             .Close()
+            End Try
         End With
         xmlDoc = Nothing
     End Sub

@@ -6,6 +6,7 @@ Partial Module Modul_Speichern_Laden_Profile
     ''' field whose tag is absent from the file keeps the value it already had.
     ''' </summary>
     Public Sub Heizung_4108_XML_Laden(Datei As String, Nummer As Single) '18599
+        Dim reader As XmlReader = Nothing
 
         ' Any exception, whether a missing file, malformed XML or a value that fails conversion,
         ' ends the load without a message. Fields already assigned before the failure keep their
@@ -18,7 +19,7 @@ Partial Module Modul_Speichern_Laden_Profile
             Dim Bezeichnung As String = ""
             ' Setting the resolver to Nothing stops the reader from fetching external DTDs or
             ' entities while parsing.
-            Dim reader As XmlReader = New XmlTextReader(Datei) With {.XmlResolver = Nothing}
+            reader = New XmlTextReader(Datei) With {.XmlResolver = Nothing}
 
             ' Parse the file.
             With reader
@@ -218,12 +219,12 @@ Partial Module Modul_Speichern_Laden_Profile
                     End Select
 
                 End While
-                ' Closing the reader releases the file. This line is reached only when reading
-                ' finishes without an exception.
+                ' Closing the reader releases the file. After an exception the Catch closes it.
                 .Close()
             End With
 
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
 
         End Try
 

@@ -19,6 +19,7 @@ Partial Module Modul_Speichern_Laden_Profile
 
         'Einlesen der Daten
         With xmlread
+            Try
             'Knoten der Reihe nach einlesen
             Do While .Read()
 
@@ -155,9 +156,11 @@ Partial Module Modul_Speichern_Laden_Profile
 
             Loop
 
+            Finally
             ' The file stays locked until the reader is closed.
             xmlread.Close()
             xmlread = Nothing
+            End Try
 
         End With
 
@@ -239,6 +242,7 @@ Partial Module Modul_Speichern_Laden_Profile
 
         'Einlesen der Daten
         With xmlread
+            Try
             'Knoten der Reihe nach einlesen
             Do While .Read()
 
@@ -301,9 +305,11 @@ Partial Module Modul_Speichern_Laden_Profile
 
             Loop
 
+            Finally
             ' The file stays locked until the reader is closed.
             xmlread.Close()
             xmlread = Nothing
+            End Try
 
         End With
 

@@ -13,6 +13,7 @@ Partial Module Modul_Speichern_Laden_Profile
 	''' field.
 	''' </summary>
 	Public Sub Klima_XML_Laden(ByVal Datei As String)
+		Dim XmlRw_File As XmlReader = Nothing
 		Try
 			' Starts at -1 so that a file without any Strahlungsintensitaet attribute leaves this
 			' value negative.
@@ -20,7 +21,6 @@ Partial Module Modul_Speichern_Laden_Profile
 			Dim Elementname As String = ""
 			Dim ElementValue As String = ""
 
-			Dim XmlRw_File As XmlReader
 
 			' With no resolver, external DTDs and entities referenced by the file are not fetched.
 			XmlRw_File = New XmlTextReader(Datei) With {.XmlResolver = Nothing}
@@ -1129,12 +1129,13 @@ Partial Module Modul_Speichern_Laden_Profile
 
 				End While
 
-				' Close is reached only after the whole file has been read without an exception.
+				' After an exception the Catch closes the reader instead.
 				.Close()
 
 
 			End With
 		Catch ex As Exception
+			If XmlRw_File IsNot Nothing Then XmlRw_File.Close()
 
 			' Every exception lands here, not only a missing file. Malformed XML and failed value
 			' conversions show this same text, and the exception details are dropped. The message

@@ -103,6 +103,7 @@ Partial Module Modul_Speichern_Laden_Profile
     ''' would be skipped.
     ''' </summary>
     Public Sub Lueftung_4108_XML_Laden(ByVal Datei As String, ByVal Nummer As Single)
+        Dim reader As XmlReader = Nothing
         Try
             Dim value As Single = -1
             Dim Wert As String = ""
@@ -110,7 +111,7 @@ Partial Module Modul_Speichern_Laden_Profile
 
             ' XmlTextReader decodes entities such as &amp; in text nodes. Names containing such
             ' characters come back exactly as they were written.
-            Dim reader As XmlReader = New XmlTextReader(Datei)
+            reader = New XmlTextReader(Datei)
             With reader
                 ' Parse the file and read each of the nodes.
                 While (.Read())
@@ -272,12 +273,12 @@ Partial Module Modul_Speichern_Laden_Profile
 
 
                 End While
-                ' The reader is only closed on the normal path. If an exception is thrown, control
-                ' goes straight to the catch and skips this line.
+                ' If an exception is thrown, control skips this line and the catch closes the reader.
                 .Close()
             End With
 
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
 
         End Try
     End Sub

@@ -21,6 +21,7 @@ Partial Module Modul_Speichern_Laden_Profile
         Dim Elementname As String = ""
         Dim Wert As String = ""
         Dim DokumentLesen As XmlReader = New Xml.XmlTextReader(Datei)
+        Try
         Do While (DokumentLesen.Read())
             Select Case DokumentLesen.NodeType
                 Case Xml.XmlNodeType.Element
@@ -55,7 +56,7 @@ Partial Module Modul_Speichern_Laden_Profile
                             Select Case Elementname
                                 ' With Option Strict Off, each assignment converts the text to the
                                 ' field's type at run time. Text that cannot be converted raises
-                                ' an exception that leaves this Sub before Close.
+                                ' an exception that leaves this Sub after Close.
                                 Case "L00" : .Aktiv = Wert
                                 Case "L01" : .Bezeichnung = Wert
                                 Case "L02" : .RLT_Anlagentyp = Wert
@@ -96,8 +97,10 @@ Partial Module Modul_Speichern_Laden_Profile
                     End If
             End Select
         Loop
+        Finally
         ' Releases the file handle so the file can be opened again.
         DokumentLesen.Close() : DokumentLesen = Nothing
+        End Try
     End Sub
     Public Sub Klima_XML_Speichern(ByVal Datei As String, ByVal Nummer As Single)
         Dim h As Single
