@@ -249,7 +249,7 @@ Public Class Form_Bauteil_Abseite_Detail_NWB_18599
         End If
     End Sub
 
-    Private Sub Auswahl_Referenzbauteil_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Auswahl_Referenzbauteil_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Auswahl_Referenzbauteil.SelectedIndexChanged
         Referenzbauteil_Auswahl(sender, e)
 
         Referenzbauteil_Auswahl(sender, e)

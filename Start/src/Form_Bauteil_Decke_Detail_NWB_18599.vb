@@ -324,7 +324,7 @@ Public Class Form_Bauteil_Decke_Detail_NWB_18599
 
     End Sub
 
-    Private Sub Auswahl_Referenzbauteil_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Auswahl_Referenzbauteil_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Auswahl_Referenzbauteil.SelectedIndexChanged
         Call Referenzbauteil_Auswahl(sender, e)
         Call Referenzbauteil_Auswahl(sender, e)
     End Sub
