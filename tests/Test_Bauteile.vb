@@ -191,6 +191,45 @@ Public Class Test_Bauteile
     End Sub
 
     <Fact>
+    Public Sub Keller_im_Nichtwohnbau_mit_Referenzbauteil()
+        VB_Version.Typ = 6
+        VB_Allgemein.Nichtwohnbau_Allgemein.Energiegesetzgebung = 14
+        VB_Bauteilaufbauten(1).Typ = 11
+        VB_Bauteilaufbauten(1).UWert = 0.35F
+        Dim Uhr = Meldungen_beantworten()
+        Try
+            Dim f As New Form_Bauteil_Keller_Detail_NWB_18599(1)
+            f.Show()
+            Warten()
+            f.Text_Bezeichnung.Text = "Kellerwand"
+            f.Text_UWert.Text = "1"
+            f.Button_Zone_Bauteillage1.PerformClick()
+            f.Auswahl_Zone1.SelectedIndex = 0
+            ' Choosing a reference construction takes over its U-value and locks the field.
+            f.Auswahl_Referenzbauteil.SelectedIndex = 1
+            Assert.False(f.Text_UWert.Enabled)
+            f.Button_OK.PerformClick()
+            Warten()
+            Assert.Empty(Meldungen)
+            Assert.Equal(0.35F, VB_BT_Keller(1).UWert)
+            Assert.Equal(1.0F, VB_BT_Keller(1).Bauteilaufbauten)
+
+            ' Once the construction is no longer listed, OK shows the error and keeps the screen
+            ' open instead of closing as if saved.
+            VB_Bauteilaufbauten(1).Typ = 1
+            Dim g As New Form_Bauteil_Keller_Detail_NWB_18599(1)
+            g.Show()
+            Warten()
+            g.Button_OK.PerformClick()
+            Warten()
+            Assert.True(g.Visible)
+            g.Button_Abbrechen.PerformClick()
+        Finally
+            Uhr.Stop()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Bauteilaufbau_aus_Materialdatenbank_mit_Luftschicht()
         Dim Uhr = Meldungen_beantworten()
         Try
