@@ -160,17 +160,52 @@ Public Class Test_DLL18599
     End Sub
 
     <Fact>
-    Public Sub Fensterflaechenanteil_2014_zaehlt_Sohle_zur_opaken_Flaeche()
-        Dim Teil2 As New Class_18599_2_2014
-        Teil2.Clear()
-        Teil2.DLL_Bauteil(0).Berechnung_Fensterflaechenanteil = True
-        Teil2.DLL_Bauteil(0).Flaeche = 70
-        Teil2.DLL_Bauteil_Fenster(0).Berechnung_Fensterflaechenanteil = True
-        Teil2.DLL_Bauteil_Fenster(0).Flaeche = 30
-        Teil2.DLL_Bauteil_Sohle(0).Berechnung_Fensterflaechenanteil = True
-        Teil2.DLL_Bauteil_Sohle(0).Flaeche = 50
+    Public Sub Fensterflaechenanteil_zaehlt_die_Sohle_zu_den_opaken_Flaechen()
+        ' 30 m2 window, 70 m2 net wall and a flagged 100 m2 floor slab: 30 / (30 + 70 + 100).
+        Dim Teil2_2014 As New Class_18599_2_2014
+        Teil2_2014.Clear()
+        Teil2_2014.DLL_Bauteil(0).Berechnung_Fensterflaechenanteil = True
+        Teil2_2014.DLL_Bauteil(0).Flaeche = 70
+        Teil2_2014.DLL_Bauteil_Fenster(0).Berechnung_Fensterflaechenanteil = True
+        Teil2_2014.DLL_Bauteil_Fenster(0).Flaeche = 30
+        Teil2_2014.DLL_Bauteil_Sohle(0).Berechnung_Fensterflaechenanteil = True
+        Teil2_2014.DLL_Bauteil_Sohle(0).Flaeche = 100
+        Assert.Equal(0.15, Teil2_2014.Berechnung_Fensterflaechenanteil(), 4)
 
-        Assert.Equal(30 / (30 + 70 + 50), Teil2.Berechnung_Fensterflaechenanteil(), 4)
+        Dim Teil2_2018 As New Class_18599_2_2018
+        Teil2_2018.Clear()
+        Teil2_2018.DLL_Bauteil(0).Flaeche = 80
+        Teil2_2018.DLL_Bauteil(0).Abzugsflaeche = 10
+        Teil2_2018.DLL_Bauteil(0).Berechnung_Fensterflaechenanteil = True
+        Teil2_2018.DLL_Bauteil_Fenster(0).Flaeche = 30
+        Teil2_2018.DLL_Bauteil_Fenster(0).Berechnung_Fensterflaechenanteil = True
+        Teil2_2018.DLL_Bauteil_Sohle(0).Flaeche = 100
+        Teil2_2018.DLL_Bauteil_Sohle(0).Berechnung_Fensterflaechenanteil = True
+        Assert.Equal(0.15, Teil2_2018.Berechnung_Fensterflaechenanteil(), 4)
+
+        Dim Teil2_2025 As New Class_18599_2_2025
+        Teil2_2025.Clear()
+        Teil2_2025.DLL_Bauteil(0) = Teil2_2018.DLL_Bauteil(0)
+        Teil2_2025.DLL_Bauteil_Fenster(0) = Teil2_2018.DLL_Bauteil_Fenster(0)
+        Teil2_2025.DLL_Bauteil_Sohle(0) = Teil2_2018.DLL_Bauteil_Sohle(0)
+        Assert.Equal(0.15, Teil2_2025.Berechnung_Fensterflaechenanteil(), 4)
+    End Sub
+
+    <Fact>
+    Public Sub Fensterluftwechsel_2025_mit_RLT_nimmt_den_hoehenbegrenzten_Grundwert()
+        Dim Teil2 As New Class_18599_2_2025
+        Teil2.Konstante = Konstante()
+        Teil2.Clear()
+        With Teil2.DLL_Zone
+            .Luftaufbereitung_Nr = 1
+            .Einstufung_der_Dichtheit_Wert = 2
+            .Nettoflaeche = 100
+            .Lueftungsvolumen = 600
+            .Hoehe = 6
+        End With
+
+        ' No minimum outdoor air and no RLT hours: only the base rate 1.5 * 0.2 / 6 = 0.05 is left.
+        Assert.Equal(0.05, Teil2.Berechnung_n_win_NWB(Class_18599_2_2025.VarNutzung.Nutz), 4)
     End Sub
 
 End Class
