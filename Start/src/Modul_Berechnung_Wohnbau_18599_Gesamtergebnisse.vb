@@ -322,6 +322,9 @@ Partial Module Modul_Berechnung_Wohnbau_18599
             VB_Konstante.Primaerenergiefaktor(10).EE_BW_Ergebnis = Addition(.Q_c_f_BW, VB_Konstante.Primaerenergiefaktor(10).EE_BW_Ergebnis)
             VB_Konstante.Primaerenergiefaktor(10).EE_HW_Ergebnis = Addition(.Q_c_f_HW, VB_Konstante.Primaerenergiefaktor(10).EE_HW_Ergebnis)
             VB_Konstante.Primaerenergiefaktor(10).PE_Ergebnis = Addition(.Q_c_p, VB_Konstante.Primaerenergiefaktor(10).PE_Ergebnis)
+            VB_Konstante.Primaerenergiefaktor(10).EE_BW_Ergebnis = Addition(.Q_c_f_BW_aux, VB_Konstante.Primaerenergiefaktor(10).EE_BW_Ergebnis)
+            VB_Konstante.Primaerenergiefaktor(10).EE_HW_Ergebnis = Addition(.Q_c_f_HW_aux, VB_Konstante.Primaerenergiefaktor(10).EE_HW_Ergebnis)
+            VB_Konstante.Primaerenergiefaktor(10).PE_Ergebnis = Addition(.Q_c_p_aux, VB_Konstante.Primaerenergiefaktor(10).PE_Ergebnis)
 
         End With
 
