@@ -131,10 +131,10 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                             ' ----------------------------------------------------------------------------
                             If VB_Allgemein.Photovoltaikanlage.Speicher_vorhanden = True Then ' PV-Anlage mit Speicher
                                 ' Storage raises the credit to the variant B value only when
-                                ' Speicherleistung is strictly greater than P_peak. When they are
-                                ' equal, variant A applies and the storage is only mentioned in
-                                ' the text.
-                                If VB_Allgemein.Photovoltaikanlage.Speicherleistung > VB_Allgemein.Photovoltaikanlage.P_peak Then 'Speicherplätze vorhanden
+                                ' Speicherleistung is at least P_peak. When it is smaller,
+                                ' variant A applies and the storage is only mentioned in the
+                                ' text.
+                                If VB_Allgemein.Photovoltaikanlage.Speicherleistung >= VB_Allgemein.Photovoltaikanlage.P_peak Then 'Speicherplätze vorhanden
                                     VB_Allgemein.Photovoltaikanlage.delta_Q_P = delta_Q_PB
                                     VB_Allgemein.Photovoltaikanlage.C_nenn = VB_Allgemein.Photovoltaikanlage.Speicherleistung
                                     VB_Allgemein.Photovoltaikanlage.Speichernutzung_Lang = "Ein Stromspeicher (" & FormatNumber(VB_Allgemein.Photovoltaikanlage.C_nenn, 1).ToString & " kWh) wurde in der Berechnung berücksichtigt."
