@@ -608,4 +608,55 @@ Public Class Test_Ergebnisse
         End With
     End Sub
 
+    ''' <summary>
+    ''' A room whose only window is ticked, with outside shading, but has no area yet: in every
+    ''' edition its limit stays a number and the room meets it.
+    ''' </summary>
+    <Fact>
+    Public Sub Sommerlicher_Waermeschutz_Fenster_ohne_Flaeche()
+        VB_Sommerlicher_Waermeschutz.Aktiv = True
+        VB_Sommerlicher_Waermeschutz.Klimaregion = 1
+        With VB_Sommerlicher_Waermeschutz.Raum(1)
+            .Bezeichnung = "Büro Nord"
+            .Grundflaeche = 20
+            .Aussenwandflaeche = 15
+            .Fenster(0).Aktiv = True
+            .Fenster(0).g_Wert = 0.3
+            .Fenster(0).Neigung = 90
+            .Fenster(0).Sonnenschutz = 1
+            .Fenster(0).Nutzerunabhaengig = True
+        End With
+        For Each Ausgabe In {2009, 2014, 2020}
+            Sommerliche_Waermeschutz_Berechnen(Ausgabe)
+            With VB_Sommerlicher_Waermeschutz.Raum(1)
+                Assert.False(Single.IsNaN(.S_zul))
+                Assert.Equal(MySprache(Global.Start.My.MySettingsProperty.Settings.Beschriftung_Anforderung_Erfuellt), .S_Erfuellt)
+            End With
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' PV credit of a residential building after DIN 4108-6: a storage of 1 kWh per kWp, the
+    ''' least the rule asks for, earns the same credit as a larger one.
+    ''' </summary>
+    <Fact>
+    Public Sub PV_Speicher_von_1_kWh_je_kWp_wird_angerechnet()
+        Wohnbau(11)
+        With VB_Allgemein.Photovoltaikanlage
+            .Aktiv = True
+            .Flaeche_Modul = 1.7
+            .Peakleistung_Modul = 300
+            .Anzahl_Module_1 = 20
+            .Speicher_vorhanden = True
+            .Speicherleistung = 100
+        End With
+        Alles_Berechnen()
+        Dim Mit_Speicher = VB_Allgemein.Photovoltaikanlage.delta_Q_P
+        Assert.True(Mit_Speicher > 0)
+
+        VB_Allgemein.Photovoltaikanlage.Speicherleistung = VB_Allgemein.Photovoltaikanlage.P_peak
+        Alles_Berechnen()
+        Assert.Equal(Mit_Speicher, VB_Allgemein.Photovoltaikanlage.delta_Q_P)
+    End Sub
+
 End Class
