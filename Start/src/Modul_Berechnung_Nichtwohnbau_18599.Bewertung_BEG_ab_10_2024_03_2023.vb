@@ -59,11 +59,13 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
             If VB_Allgemein.Nichtwohnbau.Anlass_der_Berechnung = 0 Then
                 If (.QP_EH_55 = True And .U_Durchschnitt_EH_55 = True) Then
                     If (.QP_EH_40 = True And .U_Durchschnitt_EH_40 = True) Then
-                        ' When EH 40 is met but the KFN class is off, this branch writes neither
-                        ' the text nor Anforderung_erfuellt, so both keep their earlier values.
+                        ' When EH 40 is met but the KFN class is off, the level is not met.
                         If VB_Allgemein.Nichtwohnbau.Foerderbedingungen_KFN_Klasse = True Then
                             .Gesamt_Bewertung_Text = MySprache(My.Settings.Beschriftung_EH_40_KFN_Neubau)
                             .Anforderung_erfuellt = True
+                        Else
+                            .Gesamt_Bewertung_Text = MySprache(My.Settings.Beschriftung_EH_nicht_erfuellt)
+                            .Anforderung_erfuellt = False
                         End If
                     Else
                         ' Likewise, when the KNN class is off, the text and the flag are left
