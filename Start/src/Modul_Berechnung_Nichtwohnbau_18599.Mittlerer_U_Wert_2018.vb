@@ -700,7 +700,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                     VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Zonen_vorh += 1
 
                     ' The boundary rule matches the zone loop: a ratio of exactly 100 percent
-                    ' passes. The building-wide flag is not touched in this mode.
+                    ' passes, and a failure clears the building-wide flag.
                     If .U_Durchschnitt_Opake_vorh / .U_Durchschnitt_Opake_zul * 100 <= 100 Then
                         VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Zonen_Opake_erfuellt += 1
                         .U_Durchschnitt_Opake_Prozent = .U_Durchschnitt_Opake_vorh / .U_Durchschnitt_Opake_zul * 100
@@ -708,6 +708,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                     Else
                         .U_Durchschnitt_Opake_Prozent = .U_Durchschnitt_Opake_vorh / .U_Durchschnitt_Opake_zul * 100
                         .U_Durchschnitt_Opake_Text = MySprache(My.Settings.Beschriftung_Bewertung_Anforderung_nicht_erfuellt)
+                        VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Erfuellt = False
                     End If
 
                     ' Windows of the single zone follow the same percentage rule as the opaque
@@ -719,6 +720,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                     Else
                         .U_Durchschnitt_Transparent_Prozent = .U_Durchschnitt_Transparent_vorh / .U_Durchschnitt_Transparent_zul * 100
                         .U_Durchschnitt_Transparent_Text = MySprache(My.Settings.Beschriftung_Bewertung_Anforderung_nicht_erfuellt)
+                        VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Erfuellt = False
                     End If
 
                     ' Skylight strips of the single zone follow the same percentage rule.
@@ -729,6 +731,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                     Else
                         .U_Durchschnitt_Lichtband_Prozent = .U_Durchschnitt_Lichtband_vorh / .U_Durchschnitt_Lichtband_zul * 100
                         .U_Durchschnitt_Lichtband_Text = MySprache(My.Settings.Beschriftung_Bewertung_Anforderung_nicht_erfuellt)
+                        VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Erfuellt = False
                     End If
                     ' ######################################  beginn BEG_100
 
@@ -1137,8 +1140,8 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
         End If
 
         ' In this mode only the legal limits are evaluated, with no tier checks and no tier sums.
-        ' The BEG counters and the BEG class means keep the zero set by the reset. The overall
-        ' flag is left as the reset set it.
+        ' The BEG counters and the BEG class means keep the zero set by the reset. A failed legal
+        ' check clears the overall flag.
         If VB_Allgemein.Nichtwohnbau.Randbedingung_Berechnungsart = 3 Then
 
             With VB_Anbau
@@ -1158,6 +1161,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                     Else
                         .U_Durchschnitt_Opake_Prozent = .U_Durchschnitt_Opake_vorh / .U_Durchschnitt_Opake_zul * 100
                         .U_Durchschnitt_Opake_Text = MySprache(My.Settings.Beschriftung_Bewertung_Anforderung_nicht_erfuellt)
+                        VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Erfuellt = False
                     End If
 
                     ' Windows of the extension are checked against the legal limit only.
@@ -1168,6 +1172,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                     Else
                         .U_Durchschnitt_Transparent_Prozent = .U_Durchschnitt_Transparent_vorh / .U_Durchschnitt_Transparent_zul * 100
                         .U_Durchschnitt_Transparent_Text = MySprache(My.Settings.Beschriftung_Bewertung_Anforderung_nicht_erfuellt)
+                        VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Erfuellt = False
                     End If
 
                     ' Skylight strips of the extension are checked against the legal limit only.
@@ -1178,6 +1183,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                     Else
                         .U_Durchschnitt_Lichtband_Prozent = .U_Durchschnitt_Lichtband_vorh / .U_Durchschnitt_Lichtband_zul * 100
                         .U_Durchschnitt_Lichtband_Text = MySprache(My.Settings.Beschriftung_Bewertung_Anforderung_nicht_erfuellt)
+                        VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Erfuellt = False
                     End If
 
 
