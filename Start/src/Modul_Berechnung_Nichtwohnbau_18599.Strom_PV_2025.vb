@@ -126,11 +126,10 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                             Kriterium_EGK_2 = Min((200 * VB_Allgemein.Photovoltaikanlage.P_peak + Kriterium_Q_PV), 0.45 * VB_Allgemein.Photovoltaikanlage.Q_p_ref)
 
                             If VB_Allgemein.Photovoltaikanlage.Speicher_vorhanden Then
-                                ' The storage earns the higher EGK_2 credit only when
-                                ' Speicherleistung is strictly greater than P_peak. An equal value
-                                ' falls back to EGK_1, though C_nenn and the text still record the
-                                ' storage.
-                                If VB_Allgemein.Photovoltaikanlage.Speicherleistung > VB_Allgemein.Photovoltaikanlage.P_peak Then
+                                ' The storage earns the higher EGK_2 credit when Speicherleistung
+                                ' is at least P_peak. A smaller value falls back to EGK_1, though
+                                ' C_nenn and the text still record the storage.
+                                If VB_Allgemein.Photovoltaikanlage.Speicherleistung >= VB_Allgemein.Photovoltaikanlage.P_peak Then
                                     VB_Allgemein.Photovoltaikanlage.delta_Q_P = Kriterium_EGK_2
                                     VB_Allgemein.Photovoltaikanlage.C_nenn = VB_Allgemein.Photovoltaikanlage.Speicherleistung
                                     VB_Allgemein.Photovoltaikanlage.Speichernutzung_Lang = "Ein Stromspeicher (" & FormatNumber(VB_Allgemein.Photovoltaikanlage.C_nenn, 1).ToString & " kWh) wurde in der Berechnung berücksichtigt."
