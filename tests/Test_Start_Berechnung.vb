@@ -166,4 +166,94 @@ Public Class Test_Start_Berechnung
         Assert.Equal(270.0F, VB_Konstante.Primaerenergiefaktor(2).Faktor_CO2)
     End Sub
 
+    <Fact>
+    Public Sub Raumsummen_bei_Neuberechnung()
+        Variablen_BT_Raum_Neu(0, VB_Anzahl_BT_Raum, True)
+        With VB_BT_Raum(1)
+            .Bezeichnung = "Büro" : .Bruttoflaeche = 120 : .Nettoflaeche = 100 : .Nutzflaeche = 80
+        End With
+        ' A recalculation replaces the totals of the first run.
+        Bauteil_Raum_NWB_18599_Berechnen()
+        Bauteil_Raum_NWB_18599_Berechnen()
+        Assert.Equal(80.0F, VB_Allgemein.BauteilErgebnisse.Raum.Nutzflaeche)
+        Assert.Equal(100.0F, VB_Allgemein.BauteilErgebnisse.Raum.Nettoflaeche)
+    End Sub
+
+    <Fact>
+    Public Sub Nichtwohnbau_Einzonenmodell_Anlagenflaechen_und_Referenzgebaeude()
+        PE_Faktoren_Konstante_Laden()
+        Variablen_Einzonengebaeude_Neu()
+        With VB_Einzonengebaeude
+            .Nettoflaeche = 500 : .Beleuchtung_Nr = 1 : .Warmwasser_Nr(0) = 1 : .Heizung_Nr(0) = 1
+        End With
+        Berechnen_NWB_18599_Zonen_EZM()
+        Berechnen_NWB_18599_Zonen_EZM()
+        Assert.Equal(500.0F, VB_Einzonengebaeude.Beleuchtung.Flaeche)
+        Assert.Equal(500.0F, VB_Zonen_Eingaben_Warmwasser(1, 0).Flaeche)
+        Assert.Equal(500.0F, VB_Zonen_Eingaben_Heizung(1, 0).Flaeche)
+
+        VB_Zonen_Referenzgebaeude_Ergebnisse_Beleuchtung(1) = New VarBeleuchtungErgebnisse
+        VB_Zonen_Referenzgebaeude_Ergebnisse_Warmwasser(1, 0) = New VarWarmwasserErgebnisse
+        VB_Zonen_Referenzgebaeude_Ergebnisse_Klima(1) = New VarKlimaErgebnisse
+        VB_Zonen_Referenzgebaeude_Ergebnisse_Heizung(1, 0) = New VarHeizungErgebnisse
+        VB_Zonen_Referenzgebaeude_Ergebnisse_Warmwasser(1, 0).Q_w_b_Normal = New VarErgebnisse With {.Januar = 40}
+        VB_Zonen_Referenzgebaeude_Ergebnisse_Heizung(1, 0).Q_h_b_Anteil_Normal = New VarErgebnisse With {.Januar = 60}
+        ' The reference building's demands start from zero on every run.
+        Berechnen_NWB_18599_Gesamtergebnisse_Einzonengebaeude_Referenzgebaeude()
+        Berechnen_NWB_18599_Gesamtergebnisse_Einzonengebaeude_Referenzgebaeude()
+        Assert.Equal(40.0F, VB_Allgemein.Nichtwohnbau_Einzonengebaeude_Referenzgebaeude.Q_w_b.Januar)
+        Assert.Equal(60.0F, VB_Allgemein.Nichtwohnbau_Einzonengebaeude_Referenzgebaeude.Q_h_b.Januar)
+    End Sub
+
+    <Fact>
+    Public Sub Nichtwohnbau_Einzonenmodell_Anforderungen()
+        VB_Allgemein.Nichtwohnbau.Anlass_der_Berechnung = 0
+        VB_Allgemein.Nichtwohnbau_Einzonengebaeude.Gesamtnettoflaeche = 500
+        VB_Allgemein.Nichtwohnbau_Einzonengebaeude_Referenzgebaeude.Q_f_HW = New VarErgebnisse With {.Jahr = 50000}
+        VB_Allgemein.Nichtwohnbau_Einzonengebaeude_Referenzgebaeude.Q_p = New VarErgebnisse With {.Jahr = 60000}
+        Berechnen_NWB_18599_Bewertung_EZM_Allgemein()
+        Assert.Equal(100.0F, VB_Allgemein.Bewertung.Q_f_zul_Jahr, 3)
+        Assert.Equal(120.0F, VB_Allgemein.Bewertung.Q_p_zul_Jahr, 3)
+    End Sub
+
+    <Fact>
+    Public Sub BEG_ab_12_2025_Neubau_EH_40_ohne_KFN()
+        VB_Allgemein.Nichtwohnbau.U_Durchschnitt_Betrachtung = 2
+        VB_Allgemein.Nichtwohnbau.Anlass_der_Berechnung = 0
+        VB_Allgemein.Nichtwohnbau.Foerderbedingungen_KFN_Klasse = False
+        With VB_Allgemein.Bewertung.KfW
+            .QP_EH_55 = True : .QP_EH_40 = True : .U_Durchschnitt_EH_55 = True : .U_Durchschnitt_EH_40 = True
+            ' The result of an earlier run.
+            .Anforderung_erfuellt = True : .Gesamt_Bewertung_Text = "EH 40"
+        End With
+        Berechnen_NWB_18599_Bewertung_BEG_ab_12_2025_Gesamtbewertung()
+        Assert.False(VB_Allgemein.Bewertung.KfW.Anforderung_erfuellt)
+        Assert.Equal(MySprache(Global.Start.My.MySettingsProperty.Settings.Beschriftung_EH_nicht_erfuellt), VB_Allgemein.Bewertung.KfW.Gesamt_Bewertung_Text)
+    End Sub
+
+    <Fact>
+    Public Sub Primaerenergiefaktoren_je_Gesetz()
+        Modul_Version.Version_Setzen()
+        VB_Version.Typ = 6
+        Variablen_Alle_Neu()
+        VB_Version.Onlineberechnung = True
+        VB_Allgemein.Nichtwohnbau_Allgemein.Energiegesetzgebung = 14
+        VB_Allgemein.Nichtwohnbau.Randbedingung_Berechnungsart = 0
+        ' The factors an earlier calculation after law 12 left.
+        VB_Konstante.Primaerenergiefaktor(10).PE_Faktor_Insgesamt = 2.8
+        VB_Konstante.Primaerenergiefaktor(10).PE_Faktor_Erneuerbarer_Anteil = 1.8
+        Alles_Berechnen()
+        Assert.Equal(2.2F, VB_Konstante.Primaerenergiefaktor(10).PE_Faktor_Insgesamt)
+        Assert.Equal(1.5F, VB_Konstante.Primaerenergiefaktor(10).PE_Faktor_Erneuerbarer_Anteil)
+
+        ' A value the user entered stays for every law.
+        VB_Version.Typ = 7
+        VB_Allgemein.Wohnbau_Allgemein.Energiegesetz = 9
+        With VB_Konstante.Primaerenergiefaktor(10)
+            .PE_Faktor_eigener_Wert = True : .PE_Faktor_Erneuerbarer_Anteil = 1.2
+        End With
+        Alles_Berechnen()
+        Assert.Equal(1.2F, VB_Konstante.Primaerenergiefaktor(10).PE_Faktor_Erneuerbarer_Anteil)
+    End Sub
+
 End Class
