@@ -206,10 +206,9 @@ Partial Module Modul_Speichern_Laden
         For e = 1 To 10
             With VB_Allgemein.Modernisierungsempfehlungen(e)
                 If .Bauteile > 0 Then
-                    ' The slot index e is passed as Nummer, so numbers follow the slots rather
-                    ' than counting up. Example: if only slots 2 and 5 are used, Nummer 2 and 5
-                    ' are written.
-                    XML_2016_Modernisierung_Schreiben(Xw, e, .Bauteile_Text, .Beschreibung, .Durchfuehrung_Text, Wert_Schreiben(.Amortisierung, 0), Wert_Schreiben(.Kosten, 0))
+                    ' Nummer is a running count, not the slot index. Example: if only slots 2
+                    ' and 5 are used, Nummer 1 and 2 are written.
+                    XML_2016_Modernisierung_Schreiben(Xw, Anzahl, .Bauteile_Text, .Beschreibung, .Durchfuehrung_Text, Wert_Schreiben(.Amortisierung, 0), Wert_Schreiben(.Kosten, 0))
                     Anzahl += 1
                 End If
             End With
