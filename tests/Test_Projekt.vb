@@ -45,6 +45,7 @@ Public Class Test_Projekt
                 P.Klick(Pb, "Button_OK")
                 With VB_BT_Wand(1) : .Bezeichnung = "Außenwand Süd" : .Aktiv = True : .Flaeche = 42.5F : .UWert = 0.24F : End With
                 With VB_BT_Fenster(1) : .Bezeichnung = "Fenster Süd" : .Aktiv = True : .Fensterbreite = 1.5F : .Fensterhoehe = 1.25F : .Fensteranzahl = 3 : End With
+                VB_Allgemein.Wohnbau.Lueftung(0).q_l_Detail_Bezeichnung = "Abluft Bad"
                 Alles_Berechnen()
                 Ergebnis = VB_Allgemein.Wohnbau_18599.HT_vorh
 
@@ -71,7 +72,20 @@ Public Class Test_Projekt
                 Assert.Equal(40.0F, VB_BT_Wand(1).Flaeche)
                 Assert.Equal(3.0F, VB_BT_Fenster(1).Fensteranzahl)
                 Assert.Equal(Ergebnis, VB_Allgemein.Wohnbau_18599.HT_vorh)
+                Assert.Equal("Abluft Bad", VB_Allgemein.Wohnbau.Lueftung(0).q_l_Detail_Bezeichnung)
                 Assert.Contains(Datei, P.F.Text)
+
+                ' Where the regional settings write a decimal point, a saved file reads the same.
+                Dim Kultur = Threading.Thread.CurrentThread.CurrentCulture
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                Try
+                    Daten_Speichern_Neu(Path.Combine(Ordner, "Punkt.WB1"))
+                    VB_BT_Fenster(1).Fensterbreite = 0
+                    Daten_Laden_Neu(Path.Combine(Ordner, "Punkt.WB1"))
+                Finally
+                    Threading.Thread.CurrentThread.CurrentCulture = Kultur
+                End Try
+                Assert.Equal(1.5F, VB_BT_Fenster(1).Fensterbreite)
             End Using
 
             ' A fresh program lists the file first among the recent files and opens it from there.
