@@ -302,6 +302,15 @@ Public Class Test_Ergebnisse
         Aufbau(1, 0.6F)
         Alles_Berechnen()
         Assert.Equal(Zulaessig, VB_Allgemein.Bewertung.Q_p_zul_Jahr, 2)
+
+        ' The 2016 certificate file names 140 % of the new-building limit as the existing one.
+        VB_Allgemein.Wohnbau.Anlass_der_Berechnung = 1
+        Alles_Berechnen()
+        Dim Datei = IO.Path.GetTempFileName()
+        Daten_EnEV_WB_4108_XML_2016_speichern(Datei)
+        Dim Bestand = Val(Text.RegularExpressions.Regex.Match(IO.File.ReadAllText(Datei), "Hoechstwert-Bestand>([\d.]+)<").Groups(1).Value)
+        IO.File.Delete(Datei)
+        Assert.InRange(Bestand, VB_Allgemein.Bewertung.Q_p_Neubau_Jahr * 1.4 - 0.06, VB_Allgemein.Bewertung.Q_p_Neubau_Jahr * 1.4 + 0.06)
     End Sub
 
     <Fact>
