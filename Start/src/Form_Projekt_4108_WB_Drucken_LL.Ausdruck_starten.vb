@@ -448,6 +448,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
         Catch ex As Exception
             ' Timer2 is started on failure as well, so its handler runs either way. Sections
             ' printed before the error are neither merged nor shown.
+            MsgBox("Bei der Erstellung der Druckseiten hat es einen Fehler gegeben. Bitte Aktualisieren Sie den Ausdruck nochmals." & vbCr & vbCr & ex.Message)
             Timer2.Start()
         End Try
     End Sub
