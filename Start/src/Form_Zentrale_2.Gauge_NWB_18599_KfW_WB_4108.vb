@@ -62,8 +62,7 @@ Partial Public Class Form_Zentrale_2
         Dim Gauge As New dotNetCHARTING.WinForms.SeriesCollection
 
         ' Indexes 0 and 1 below rely on getGaugeData18599_KfW returning two series. If its Try
-        ' block fails early, the collection comes back with fewer series and these index accesses
-        ' throw.
+        ' block fails, its exception is passed on here.
         Gauge = getGaugeData18599_KfW()
 
 
@@ -105,7 +104,7 @@ Partial Public Class Form_Zentrale_2
     ''' <summary>
     ''' Builds the two KfW series. Series 0 holds the actual and the allowed primary energy; series
     ''' 1 holds the actual value as a percentage of the requirement. Any exception inside is
-    ''' swallowed, so the caller may get a partial collection.
+    ''' passed on to the caller, so it never gets a partial collection.
     ''' </summary>
     Function getGaugeData18599_KfW() As dotNetCHARTING.WinForms.SeriesCollection
 
@@ -153,6 +152,7 @@ Partial Public Class Form_Zentrale_2
             sC.Add(s2)
 
         Catch ex As Exception
+            Throw
         End Try
 
         Return sC
