@@ -110,6 +110,20 @@ Public Class Test_Druck
     End Sub
 
     <Fact>
+    Public Sub Wohnbau_4108_Ausdruck_zeigt_die_Wohnflaechenformeln_nach_deren_eigener_Wahl()
+        Variablen_Alle_Neu()
+        VB_Allgemein.Wohnbau.Wohnflaeche_Formelberechnung = True
+        VB_Allgemein.Wohnbau.Nettovolumen_Formelberechnung = False
+        Using Formular As New Form_Projekt_4108_WB_Drucken_LL()
+            Aufrufen(Formular, "ListLabel_Randbedingungen_anmelden")
+            Dim Werte = Formular.ListLabel_SE.Variables.ToDictionary(Function(v) v.Key, Function(v) v.Value)
+
+            Assert.True(CBool(Werte("Randbedingungen.Wohnflaeche.Formel_Aktiv")))
+            Assert.False(CBool(Werte("Randbedingungen.Nettovolumen.Formel_Aktiv")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Wiki_INI_haelt_Gebaeude_und_Ergebnisse_und_nimmt_fuer_Typ9_das_Referenzgebaeude()
         VB_Wohnbau_18599.Bruttoflaeche = 180
         VB_Wohnbau_18599_Referenzgebaeude.Bruttoflaeche = 175
