@@ -90,39 +90,39 @@ Partial Public Class Class_18599_3_2018
 
                             ' Fan power per month from the airflow V_mech_b and the pressure data.
                             ' Example: airflow 3600, pressure loss 800 and efficiency 0.6 give
-                            ' 3600 × (800 × 0.6) / 0.6 / 3600 = 800. With an efficiency of 0 the
-                            ' Single arithmetic gives NaN instead of throwing. That NaN then runs
-                            ' through every sum built from PV_ZUL.
-                            PV_ZUL.Januar = .Luftaufbereitung_Normal_Werte.V_mech_b.Januar * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-                            PV_ZUL.Februar = .Luftaufbereitung_Normal_Werte.V_mech_b.Februar * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-                            PV_ZUL.Maerz = .Luftaufbereitung_Normal_Werte.V_mech_b.Maerz * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-                            PV_ZUL.April = .Luftaufbereitung_Normal_Werte.V_mech_b.April * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-                            PV_ZUL.Mai = .Luftaufbereitung_Normal_Werte.V_mech_b.Mai * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-                            PV_ZUL.Juni = .Luftaufbereitung_Normal_Werte.V_mech_b.Juni * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-                            PV_ZUL.Juli = .Luftaufbereitung_Normal_Werte.V_mech_b.Juli * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-                            PV_ZUL.August = .Luftaufbereitung_Normal_Werte.V_mech_b.August * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-                            PV_ZUL.September = .Luftaufbereitung_Normal_Werte.V_mech_b.September * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-                            PV_ZUL.Oktober = .Luftaufbereitung_Normal_Werte.V_mech_b.Oktober * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-                            PV_ZUL.November = .Luftaufbereitung_Normal_Werte.V_mech_b.November * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-                            PV_ZUL.Dezember = .Luftaufbereitung_Normal_Werte.V_mech_b.Dezember * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            ' 3600 × 800 / 0.6 / 3600 ≈ 1333.3. With an efficiency of 0 the
+                            ' Single arithmetic gives Infinity or NaN instead of throwing. That
+                            ' value then runs through every sum built from PV_ZUL.
+                            PV_ZUL.Januar = .Luftaufbereitung_Normal_Werte.V_mech_b.Januar * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.Februar = .Luftaufbereitung_Normal_Werte.V_mech_b.Februar * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.Maerz = .Luftaufbereitung_Normal_Werte.V_mech_b.Maerz * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.April = .Luftaufbereitung_Normal_Werte.V_mech_b.April * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.Mai = .Luftaufbereitung_Normal_Werte.V_mech_b.Mai * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.Juni = .Luftaufbereitung_Normal_Werte.V_mech_b.Juni * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.Juli = .Luftaufbereitung_Normal_Werte.V_mech_b.Juli * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.August = .Luftaufbereitung_Normal_Werte.V_mech_b.August * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.September = .Luftaufbereitung_Normal_Werte.V_mech_b.September * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.Oktober = .Luftaufbereitung_Normal_Werte.V_mech_b.Oktober * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.November = .Luftaufbereitung_Normal_Werte.V_mech_b.November * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.Dezember = .Luftaufbereitung_Normal_Werte.V_mech_b.Dezember * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
 
 
                         ' Same pressure-based formula as the normal case, but with the weekend
                         ' airflow from Luftaufbereitung_WE_Werte.
                         Case VarNutzung.WE
 
-                            PV_ZUL.Januar = .Luftaufbereitung_WE_Werte.V_mech_b.Januar * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-                            PV_ZUL.Februar = .Luftaufbereitung_WE_Werte.V_mech_b.Februar * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-                            PV_ZUL.Maerz = .Luftaufbereitung_WE_Werte.V_mech_b.Maerz * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-                            PV_ZUL.April = .Luftaufbereitung_WE_Werte.V_mech_b.April * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-                            PV_ZUL.Mai = .Luftaufbereitung_WE_Werte.V_mech_b.Mai * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-                            PV_ZUL.Juni = .Luftaufbereitung_WE_Werte.V_mech_b.Juni * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-                            PV_ZUL.Juli = .Luftaufbereitung_WE_Werte.V_mech_b.Juli * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-                            PV_ZUL.August = .Luftaufbereitung_WE_Werte.V_mech_b.August * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-                            PV_ZUL.September = .Luftaufbereitung_WE_Werte.V_mech_b.September * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-                            PV_ZUL.Oktober = .Luftaufbereitung_WE_Werte.V_mech_b.Oktober * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-                            PV_ZUL.November = .Luftaufbereitung_WE_Werte.V_mech_b.November * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-                            PV_ZUL.Dezember = .Luftaufbereitung_WE_Werte.V_mech_b.Dezember * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.Januar = .Luftaufbereitung_WE_Werte.V_mech_b.Januar * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.Februar = .Luftaufbereitung_WE_Werte.V_mech_b.Februar * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.Maerz = .Luftaufbereitung_WE_Werte.V_mech_b.Maerz * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.April = .Luftaufbereitung_WE_Werte.V_mech_b.April * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.Mai = .Luftaufbereitung_WE_Werte.V_mech_b.Mai * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.Juni = .Luftaufbereitung_WE_Werte.V_mech_b.Juni * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.Juli = .Luftaufbereitung_WE_Werte.V_mech_b.Juli * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.August = .Luftaufbereitung_WE_Werte.V_mech_b.August * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.September = .Luftaufbereitung_WE_Werte.V_mech_b.September * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.Oktober = .Luftaufbereitung_WE_Werte.V_mech_b.Oktober * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.November = .Luftaufbereitung_WE_Werte.V_mech_b.November * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+                            PV_ZUL.Dezember = .Luftaufbereitung_WE_Werte.V_mech_b.Dezember * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
 
                     End Select
 
@@ -184,34 +184,35 @@ Partial Public Class Class_18599_3_2018
                         Case VarNutzung.Nutz
 
                             ' Example: airflow 3600, exhaust pressure loss 500 and efficiency 0.5
-                            ' give 500 per month. An efficiency of 0 gives NaN, not an exception.
-                            PV_ABL.Januar = .Luftaufbereitung_Normal_Werte.V_mech_b.Januar * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-                            PV_ABL.Februar = .Luftaufbereitung_Normal_Werte.V_mech_b.Februar * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-                            PV_ABL.Maerz = .Luftaufbereitung_Normal_Werte.V_mech_b.Maerz * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-                            PV_ABL.April = .Luftaufbereitung_Normal_Werte.V_mech_b.April * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-                            PV_ABL.Mai = .Luftaufbereitung_Normal_Werte.V_mech_b.Mai * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-                            PV_ABL.Juni = .Luftaufbereitung_Normal_Werte.V_mech_b.Juni * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-                            PV_ABL.Juli = .Luftaufbereitung_Normal_Werte.V_mech_b.Juli * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-                            PV_ABL.August = .Luftaufbereitung_Normal_Werte.V_mech_b.August * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-                            PV_ABL.September = .Luftaufbereitung_Normal_Werte.V_mech_b.September * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-                            PV_ABL.Oktober = .Luftaufbereitung_Normal_Werte.V_mech_b.Oktober * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-                            PV_ABL.November = .Luftaufbereitung_Normal_Werte.V_mech_b.November * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-                            PV_ABL.Dezember = .Luftaufbereitung_Normal_Werte.V_mech_b.Dezember * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            ' give 1000 per month. An efficiency of 0 gives Infinity or NaN, not an
+                            ' exception.
+                            PV_ABL.Januar = .Luftaufbereitung_Normal_Werte.V_mech_b.Januar * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.Februar = .Luftaufbereitung_Normal_Werte.V_mech_b.Februar * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.Maerz = .Luftaufbereitung_Normal_Werte.V_mech_b.Maerz * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.April = .Luftaufbereitung_Normal_Werte.V_mech_b.April * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.Mai = .Luftaufbereitung_Normal_Werte.V_mech_b.Mai * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.Juni = .Luftaufbereitung_Normal_Werte.V_mech_b.Juni * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.Juli = .Luftaufbereitung_Normal_Werte.V_mech_b.Juli * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.August = .Luftaufbereitung_Normal_Werte.V_mech_b.August * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.September = .Luftaufbereitung_Normal_Werte.V_mech_b.September * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.Oktober = .Luftaufbereitung_Normal_Werte.V_mech_b.Oktober * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.November = .Luftaufbereitung_Normal_Werte.V_mech_b.November * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.Dezember = .Luftaufbereitung_Normal_Werte.V_mech_b.Dezember * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
 
                         Case VarNutzung.WE
 
-                            PV_ABL.Januar = .Luftaufbereitung_WE_Werte.V_mech_b.Januar * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-                            PV_ABL.Februar = .Luftaufbereitung_WE_Werte.V_mech_b.Februar * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-                            PV_ABL.Maerz = .Luftaufbereitung_WE_Werte.V_mech_b.Maerz * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-                            PV_ABL.April = .Luftaufbereitung_WE_Werte.V_mech_b.April * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-                            PV_ABL.Mai = .Luftaufbereitung_WE_Werte.V_mech_b.Mai * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-                            PV_ABL.Juni = .Luftaufbereitung_WE_Werte.V_mech_b.Juni * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-                            PV_ABL.Juli = .Luftaufbereitung_WE_Werte.V_mech_b.Juli * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-                            PV_ABL.August = .Luftaufbereitung_WE_Werte.V_mech_b.August * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-                            PV_ABL.September = .Luftaufbereitung_WE_Werte.V_mech_b.September * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-                            PV_ABL.Oktober = .Luftaufbereitung_WE_Werte.V_mech_b.Oktober * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-                            PV_ABL.November = .Luftaufbereitung_WE_Werte.V_mech_b.November * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-                            PV_ABL.Dezember = .Luftaufbereitung_WE_Werte.V_mech_b.Dezember * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.Januar = .Luftaufbereitung_WE_Werte.V_mech_b.Januar * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.Februar = .Luftaufbereitung_WE_Werte.V_mech_b.Februar * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.Maerz = .Luftaufbereitung_WE_Werte.V_mech_b.Maerz * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.April = .Luftaufbereitung_WE_Werte.V_mech_b.April * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.Mai = .Luftaufbereitung_WE_Werte.V_mech_b.Mai * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.Juni = .Luftaufbereitung_WE_Werte.V_mech_b.Juni * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.Juli = .Luftaufbereitung_WE_Werte.V_mech_b.Juli * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.August = .Luftaufbereitung_WE_Werte.V_mech_b.August * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.September = .Luftaufbereitung_WE_Werte.V_mech_b.September * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.Oktober = .Luftaufbereitung_WE_Werte.V_mech_b.Oktober * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.November = .Luftaufbereitung_WE_Werte.V_mech_b.November * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+                            PV_ABL.Dezember = .Luftaufbereitung_WE_Werte.V_mech_b.Dezember * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
 
                     End Select
 
