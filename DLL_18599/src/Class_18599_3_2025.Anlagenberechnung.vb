@@ -60,38 +60,38 @@ Partial Public Class Class_18599_3_2025
 					Select Case Nutzung
 						Case VarNutzung.Nutz
 							' The flow times the pressure loss is divided by 3600 to go from a
-							' per-hour flow to a per-second rate. The efficiency appears in the
-							' numerator and the denominator. Example: V_mech_b 1000, pressure loss
-							' 1800, efficiency 0.6 gives 1000 × (1800 × 0.6) / 0.6 / 3600 = 500.
-							' An efficiency of 0 makes the Single result NaN, not an exception.
-							PV_ZUL.Januar = .Luftaufbereitung_Normal_Werte.V_mech_b.Januar * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-							PV_ZUL.Februar = .Luftaufbereitung_Normal_Werte.V_mech_b.Februar * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-							PV_ZUL.Maerz = .Luftaufbereitung_Normal_Werte.V_mech_b.Maerz * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-							PV_ZUL.April = .Luftaufbereitung_Normal_Werte.V_mech_b.April * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-							PV_ZUL.Mai = .Luftaufbereitung_Normal_Werte.V_mech_b.Mai * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-							PV_ZUL.Juni = .Luftaufbereitung_Normal_Werte.V_mech_b.Juni * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-							PV_ZUL.Juli = .Luftaufbereitung_Normal_Werte.V_mech_b.Juli * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-							PV_ZUL.August = .Luftaufbereitung_Normal_Werte.V_mech_b.August * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-							PV_ZUL.September = .Luftaufbereitung_Normal_Werte.V_mech_b.September * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-							PV_ZUL.Oktober = .Luftaufbereitung_Normal_Werte.V_mech_b.Oktober * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-							PV_ZUL.November = .Luftaufbereitung_Normal_Werte.V_mech_b.November * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-							PV_ZUL.Dezember = .Luftaufbereitung_Normal_Werte.V_mech_b.Dezember * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							' per-hour flow to a per-second rate. The pressure loss is divided by
+							' the efficiency. Example: V_mech_b 1000, pressure loss 1800, efficiency
+							' 0.6 gives 1000 × 1800 / 0.6 / 3600 = 833.3. An efficiency of 0 makes
+							' the Single result Infinity or NaN, not an exception.
+							PV_ZUL.Januar = .Luftaufbereitung_Normal_Werte.V_mech_b.Januar * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.Februar = .Luftaufbereitung_Normal_Werte.V_mech_b.Februar * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.Maerz = .Luftaufbereitung_Normal_Werte.V_mech_b.Maerz * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.April = .Luftaufbereitung_Normal_Werte.V_mech_b.April * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.Mai = .Luftaufbereitung_Normal_Werte.V_mech_b.Mai * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.Juni = .Luftaufbereitung_Normal_Werte.V_mech_b.Juni * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.Juli = .Luftaufbereitung_Normal_Werte.V_mech_b.Juli * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.August = .Luftaufbereitung_Normal_Werte.V_mech_b.August * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.September = .Luftaufbereitung_Normal_Werte.V_mech_b.September * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.Oktober = .Luftaufbereitung_Normal_Werte.V_mech_b.Oktober * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.November = .Luftaufbereitung_Normal_Werte.V_mech_b.November * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.Dezember = .Luftaufbereitung_Normal_Werte.V_mech_b.Dezember * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
 
 						' The residential case uses the flow of Luftaudbereitung_WE_Werte with the
 						' same fan data.
 						Case VarNutzung.WE
-							PV_ZUL.Januar = .Luftaufbereitung_WE_Werte.V_mech_b.Januar * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-							PV_ZUL.Februar = .Luftaufbereitung_WE_Werte.V_mech_b.Februar * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-							PV_ZUL.Maerz = .Luftaufbereitung_WE_Werte.V_mech_b.Maerz * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-							PV_ZUL.April = .Luftaufbereitung_WE_Werte.V_mech_b.April * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-							PV_ZUL.Mai = .Luftaufbereitung_WE_Werte.V_mech_b.Mai * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-							PV_ZUL.Juni = .Luftaufbereitung_WE_Werte.V_mech_b.Juni * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-							PV_ZUL.Juli = .Luftaufbereitung_WE_Werte.V_mech_b.Juli * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-							PV_ZUL.August = .Luftaufbereitung_WE_Werte.V_mech_b.August * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-							PV_ZUL.September = .Luftaufbereitung_WE_Werte.V_mech_b.September * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-							PV_ZUL.Oktober = .Luftaufbereitung_WE_Werte.V_mech_b.Oktober * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-							PV_ZUL.November = .Luftaufbereitung_WE_Werte.V_mech_b.November * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
-							PV_ZUL.Dezember = .Luftaufbereitung_WE_Werte.V_mech_b.Dezember * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.Januar = .Luftaufbereitung_WE_Werte.V_mech_b.Januar * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.Februar = .Luftaufbereitung_WE_Werte.V_mech_b.Februar * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.Maerz = .Luftaufbereitung_WE_Werte.V_mech_b.Maerz * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.April = .Luftaufbereitung_WE_Werte.V_mech_b.April * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.Mai = .Luftaufbereitung_WE_Werte.V_mech_b.Mai * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.Juni = .Luftaufbereitung_WE_Werte.V_mech_b.Juni * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.Juli = .Luftaufbereitung_WE_Werte.V_mech_b.Juli * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.August = .Luftaufbereitung_WE_Werte.V_mech_b.August * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.September = .Luftaufbereitung_WE_Werte.V_mech_b.September * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.Oktober = .Luftaufbereitung_WE_Werte.V_mech_b.Oktober * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.November = .Luftaufbereitung_WE_Werte.V_mech_b.November * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
+							PV_ZUL.Dezember = .Luftaufbereitung_WE_Werte.V_mech_b.Dezember * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft / 3600
 					End Select
 					' When a specific power input is given, it replaces the pressure-based value
 					' computed just above for every month. The block above must stay first, or the
@@ -145,33 +145,33 @@ Partial Public Class Class_18599_3_2025
 				If .Luftaufbereitung.Abluftventilator_vorhanden = True Then
 					Select Case Nutzung
 						Case VarNutzung.Nutz
-							PV_ABL.Januar = .Luftaufbereitung_Normal_Werte.V_mech_b.Januar * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-							PV_ABL.Februar = .Luftaufbereitung_Normal_Werte.V_mech_b.Februar * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-							PV_ABL.Maerz = .Luftaufbereitung_Normal_Werte.V_mech_b.Maerz * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-							PV_ABL.April = .Luftaufbereitung_Normal_Werte.V_mech_b.April * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-							PV_ABL.Mai = .Luftaufbereitung_Normal_Werte.V_mech_b.Mai * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-							PV_ABL.Juni = .Luftaufbereitung_Normal_Werte.V_mech_b.Juni * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-							PV_ABL.Juli = .Luftaufbereitung_Normal_Werte.V_mech_b.Juli * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-							PV_ABL.August = .Luftaufbereitung_Normal_Werte.V_mech_b.August * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-							PV_ABL.September = .Luftaufbereitung_Normal_Werte.V_mech_b.September * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-							PV_ABL.Oktober = .Luftaufbereitung_Normal_Werte.V_mech_b.Oktober * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-							PV_ABL.November = .Luftaufbereitung_Normal_Werte.V_mech_b.November * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-							PV_ABL.Dezember = .Luftaufbereitung_Normal_Werte.V_mech_b.Dezember * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.Januar = .Luftaufbereitung_Normal_Werte.V_mech_b.Januar * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.Februar = .Luftaufbereitung_Normal_Werte.V_mech_b.Februar * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.Maerz = .Luftaufbereitung_Normal_Werte.V_mech_b.Maerz * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.April = .Luftaufbereitung_Normal_Werte.V_mech_b.April * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.Mai = .Luftaufbereitung_Normal_Werte.V_mech_b.Mai * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.Juni = .Luftaufbereitung_Normal_Werte.V_mech_b.Juni * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.Juli = .Luftaufbereitung_Normal_Werte.V_mech_b.Juli * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.August = .Luftaufbereitung_Normal_Werte.V_mech_b.August * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.September = .Luftaufbereitung_Normal_Werte.V_mech_b.September * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.Oktober = .Luftaufbereitung_Normal_Werte.V_mech_b.Oktober * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.November = .Luftaufbereitung_Normal_Werte.V_mech_b.November * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.Dezember = .Luftaufbereitung_Normal_Werte.V_mech_b.Dezember * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
 
 						' Same extract formula with the residential flow.
 						Case VarNutzung.WE
-							PV_ABL.Januar = .Luftaufbereitung_WE_Werte.V_mech_b.Januar * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-							PV_ABL.Februar = .Luftaufbereitung_WE_Werte.V_mech_b.Februar * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-							PV_ABL.Maerz = .Luftaufbereitung_WE_Werte.V_mech_b.Maerz * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-							PV_ABL.April = .Luftaufbereitung_WE_Werte.V_mech_b.April * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-							PV_ABL.Mai = .Luftaufbereitung_WE_Werte.V_mech_b.Mai * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-							PV_ABL.Juni = .Luftaufbereitung_WE_Werte.V_mech_b.Juni * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-							PV_ABL.Juli = .Luftaufbereitung_WE_Werte.V_mech_b.Juli * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-							PV_ABL.August = .Luftaufbereitung_WE_Werte.V_mech_b.August * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-							PV_ABL.September = .Luftaufbereitung_WE_Werte.V_mech_b.September * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-							PV_ABL.Oktober = .Luftaufbereitung_WE_Werte.V_mech_b.Oktober * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-							PV_ABL.November = .Luftaufbereitung_WE_Werte.V_mech_b.November * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
-							PV_ABL.Dezember = .Luftaufbereitung_WE_Werte.V_mech_b.Dezember * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.Januar = .Luftaufbereitung_WE_Werte.V_mech_b.Januar * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.Februar = .Luftaufbereitung_WE_Werte.V_mech_b.Februar * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.Maerz = .Luftaufbereitung_WE_Werte.V_mech_b.Maerz * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.April = .Luftaufbereitung_WE_Werte.V_mech_b.April * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.Mai = .Luftaufbereitung_WE_Werte.V_mech_b.Mai * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.Juni = .Luftaufbereitung_WE_Werte.V_mech_b.Juni * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.Juli = .Luftaufbereitung_WE_Werte.V_mech_b.Juli * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.August = .Luftaufbereitung_WE_Werte.V_mech_b.August * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.September = .Luftaufbereitung_WE_Werte.V_mech_b.September * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.Oktober = .Luftaufbereitung_WE_Werte.V_mech_b.Oktober * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.November = .Luftaufbereitung_WE_Werte.V_mech_b.November * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
+							PV_ABL.Dezember = .Luftaufbereitung_WE_Werte.V_mech_b.Dezember * .Luftaufbereitung.Gesamtdruckverlust_Abluft / .Luftaufbereitung.Gesamtwirkungsgrad_Abluft / 3600
 					End Select
 					' This overrides the pressure-based extract value just computed, in the same
 					' way as on the supply side. Example: V_mech_b 800 and
