@@ -1087,7 +1087,7 @@ Public Class Class_18599_4_2014
                 Beta_h = 40
         End Select
         If Beta_h < 60 Then
-            I_V_IV = System.Math.Cos(1.5 * Beta_h)
+            I_V_IV = System.Math.Cos(1.5 * Beta_h * System.Math.PI / 180)
         Else
             I_V_IV = 0
         End If
@@ -1113,7 +1113,7 @@ Public Class Class_18599_4_2014
         End Select
 
         If Beta_h < 67.5 Then
-            I_V_hA = System.Math.Cos(1.33 * Beta_h)
+            I_V_hA = System.Math.Cos(1.33 * Beta_h * System.Math.PI / 180)
         Else
             I_V_hA = 0
         End If
@@ -1449,7 +1449,7 @@ Public Class Class_18599_4_2014
                 B = 0.75
             Case -6, -4
                 B = 0.85
-            Case -5, -1, 0
+            Case -5, -2, 0
                 B = 1
         End Select
         ' Each bracket has the form 2 / (1 + e^(−k)) − 1, which is 0 at k = 0 and approaches 1 as
