@@ -963,7 +963,7 @@ Public Class Class_18599_4_2018
             Case 4 : Horizontwinkel_Grad = 40
         End Select
         If Horizontwinkel_Grad < 60 Then
-            I_V_IV = Math.Cos(1.5 * Horizontwinkel_Grad)
+            I_V_IV = Math.Cos(1.5 * Horizontwinkel_Grad * Math.PI / 180)
         Else
             I_V_IV = 0
         End If
@@ -980,7 +980,7 @@ Public Class Class_18599_4_2018
             Case 3 : hA_Grad = 60
         End Select
         If hA_Grad < 67.5 Then
-            I_V_hA = Math.Cos(1.33 * hA_Grad)
+            I_V_hA = Math.Cos(1.33 * hA_Grad * Math.PI / 180)
         Else
             I_V_hA = 0
         End If
@@ -1238,7 +1238,7 @@ Public Class Class_18599_4_2018
         Select Case Himmelsrichtung
             Case Is = -7, -3, -1 : Klasse_SNA = 0.75
             Case Is = -6, -4 : Klasse_SNA = 0.85
-            Case Is = -5, -1, 0 : Klasse_SNA = 1
+            Case Is = -5, -2, 0 : Klasse_SNA = 1
         End Select
 
         ' Example with E_m 500 (0.58 and 0.4), D_Rb 6.38, teta_eff_SNA 1 and Klasse_SNA 1: 0.58 ×
@@ -1252,6 +1252,8 @@ Public Class Class_18599_4_2018
     ' *** Himmelsrichtung (klassifiziert) Süd bzw. Südwest bis Südost ***
     ' Tageslichtversorgungsfaktoren C_Tl_Vers_SA
     Public Function Tabelle_9_Sued(Klassifizierung As Single, E_m As Single, teta_eff_SNA As Single) As Single
+        If Klassifizierung = 0 Then Exit Function
+        If E_m > 750 Then E_m = 750
         Dim Klasse_SA_06 As Single, Klasse_SA_07 As Single, Klasse_SA_08 As Single, Klasse_SA_09 As Single, Klasse_SA_10 As Single, Klasse_SA_12 As Single, Klasse_SA_15 As Single, Klasse_SA_20 As Single
 
         ' *** Festlegung Anteil Arbeitszeit, an dem im Nutzungsprofil Beleuchtung erforderlich ist ***
@@ -1544,6 +1546,8 @@ Public Class Class_18599_4_2018
     ' *** Tabelle 9 A.4.2.-8 Tageslichtversorgungsfaktoren ***
     ' *** Himmelsrichtung (klassifiziert) Ost bzw. Südosten bis Nordosten ***
     Public Function Tabelle_9_OstWest(Klassifizierung As Single, E_m As Single, teta_eff_SNA As Single) As Single
+        If Klassifizierung = 0 Then Exit Function
+        If E_m > 750 Then E_m = 750
         Dim Klasse_SA_06 As Single, Klasse_SA_07 As Single, Klasse_SA_08 As Single, Klasse_SA_09 As Single, Klasse_SA_10 As Single, Klasse_SA_12 As Single, Klasse_SA_15 As Single, Klasse_SA_20 As Single
 
         ' *** Festlegung Anteil Arbeitszeit, an dem im Nutzungsprofil Beleuchtung erforderlich ist ***
@@ -1835,6 +1839,8 @@ Public Class Class_18599_4_2018
     ' *** Tabelle 9 A.4.2.-8 Tageslichtversorgungsfaktoren ***
     ' *** Himmelsrichtung (klassifiziert) Nord ***
     Public Function Tabelle_9_Nord(Klassifizierung As Single, E_m As Single, teta_eff_SNA As Single) As Single
+        If Klassifizierung = 0 Then Exit Function
+        If E_m > 750 Then E_m = 750
         Dim Klasse_SA_06 As Single, Klasse_SA_07 As Single, Klasse_SA_08 As Single, Klasse_SA_09 As Single, Klasse_SA_10 As Single, Klasse_SA_12 As Single, Klasse_SA_15 As Single, Klasse_SA_20 As Single
 
         ' *** Festlegung Anteil Arbeitszeit, an dem im Nutzungsprofil Beleuchtung erforderlich ist ***
