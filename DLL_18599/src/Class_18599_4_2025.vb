@@ -1190,7 +1190,7 @@ Public Class Class_18599_4_2025
         End Select
 
         If Beta < 60 Then
-            WW = Math.Cos(1.5 * Beta)
+            WW = Math.Cos(1.5 * Beta * Math.PI / 180)
 
         Else
             WW = 0
@@ -1219,7 +1219,7 @@ Public Class Class_18599_4_2025
         End Select
 
         If Beta < 67.5 Then
-            WW = Math.Cos(1.33 * Beta)
+            WW = Math.Cos(1.33 * Beta * Math.PI / 180)
 
         Else
             WW = 0
@@ -1600,7 +1600,7 @@ Public Class Class_18599_4_2025
                 Const_1 = 0.75
             Case -6, -4
                 Const_1 = 0.85
-            Case -5, -1, 0
+            Case -5, -2, 0
                 Const_1 = 1
         End Select
 
