@@ -1415,6 +1415,7 @@ Partial Public Class Class_18599_5_2014
 
             End With
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
