@@ -259,7 +259,7 @@ Partial Public Class Class_18599_5_2014
 
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
@@ -399,7 +399,7 @@ Partial Public Class Class_18599_5_2014
 
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
