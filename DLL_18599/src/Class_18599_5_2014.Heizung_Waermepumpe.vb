@@ -493,9 +493,9 @@ Partial Public Class Class_18599_5_2014
 
                             ' h_hp_1 scales the band-1 reduction below. Mode 0 and any unlisted
                             ' mode give 0, so the full band stays with the heat pump. Modes 1 to 3
-                            ' divide by Normal_E_H_Soll_m, which must not be 0; as Single
-                            ' arithmetic it would not raise but would yield Infinity or NaN.
-                            Select Case Eingabe_WP_Betriebsmodus
+                            ' divide by Normal_E_H_Soll_m; a month whose total is 0 is handled
+                            ' as mode 0.
+                            Select Case If(Normal_E_H_Soll_m(Monat) = 0, 0, Eingabe_WP_Betriebsmodus)
                                 Case 0
                                     Normal_h_hp_1(Monat) = 0
                                 Case 1
@@ -1163,7 +1163,7 @@ Partial Public Class Class_18599_5_2014
                             Normal_n_hours_HO(Monat) = Function_WP_n_hours_theta(Monat, Eingabe_WP_Bivalenztemperatur)
                             Normal_n_hours_A(Monat) = Function_WP_n_hours_theta(Monat, Eingabe_WP_Abschalttemperatur)
 
-                            Select Case Eingabe_WP_Betriebsmodus
+                            Select Case If(Normal_E_H_Soll_m(Monat) = 0, 0, Eingabe_WP_Betriebsmodus)
                                 Case 0
                                     Normal_h_hp_1(Monat) = 0
                                 Case 1
@@ -1599,7 +1599,7 @@ Partial Public Class Class_18599_5_2014
                             Normal_n_hours_HO(Monat) = Function_WP_n_hours_theta(Monat, Eingabe_WP_Bivalenztemperatur)
                             Normal_n_hours_A(Monat) = Function_WP_n_hours_theta(Monat, Eingabe_WP_Abschalttemperatur)
 
-                            Select Case Eingabe_WP_Betriebsmodus
+                            Select Case If(Normal_E_H_Soll_m(Monat) = 0, 0, Eingabe_WP_Betriebsmodus)
                                 Case 0
                                     Normal_h_hp_1(Monat) = 0
                                 Case 1
@@ -2016,6 +2016,7 @@ Partial Public Class Class_18599_5_2014
                         .Q_h_g_aux_Normal.Oktober = aux_W_tot_h_hpg_m(10)
                         .Q_h_g_aux_Normal.November = aux_W_tot_h_hpg_m(11)
                         .Q_h_g_aux_Normal.Dezember = aux_W_tot_h_hpg_m(12)
+                        .Q_h_g_aux_Normal.Jahr = Jahressumme(.Q_h_g_aux_Normal)
 
                         .Q_h_f_BW_Normal.Januar = Q_h_f_BW_m(1)
                         .Q_h_f_BW_Normal.Februar = Q_h_f_BW_m(2)
@@ -2048,6 +2049,7 @@ Partial Public Class Class_18599_5_2014
                         .Q_h_g_aux_WE.Oktober = aux_W_tot_h_hpg_m(10)
                         .Q_h_g_aux_WE.November = aux_W_tot_h_hpg_m(11)
                         .Q_h_g_aux_WE.Dezember = aux_W_tot_h_hpg_m(12)
+                        .Q_h_g_aux_WE.Jahr = Jahressumme(.Q_h_g_aux_WE)
 
                         .Q_h_f_BW_WE.Januar = Q_h_f_BW_m(1)
                         .Q_h_f_BW_WE.Februar = Q_h_f_BW_m(2)
