@@ -260,17 +260,17 @@ Partial Public Class Class_18599_5_2014
                 f_K_w_ao = 0.5
                 x = 0
 
-                küj_w_au_slru = küj_slro_03
-                küj_w_ao_slru = küj_slro_05
-                küj_w_au_slro = küj_slro_03
+                küj_w_au_slru = küj_slru_05
+                küj_w_ao_slru = küj_slru_05
+                küj_w_au_slro = küj_slro_05
                 küj_w_ao_slro = küj_slro_05
 
         End Select
 
         ' This is step one: interpolate linearly in f_K_w_a, once on the lower slr row and once on
         ' the upper one. Both lines divide by x and measure from f_K_w_au.
-        küju = küj_w_au_slru + (küj_w_ao_slru - küj_w_au_slru) / x * (f_K_w_a - f_K_w_au)
-        küjo = küj_w_au_slro + (küj_w_ao_slro - küj_w_au_slro) / x * (f_K_w_a - f_K_w_au)
+        küju = küj_w_au_slru + If(x = 0, 0F, (küj_w_ao_slru - küj_w_au_slru) / x * (f_K_w_a - f_K_w_au))
+        küjo = küj_w_au_slro + If(x = 0, 0F, (küj_w_ao_slro - küj_w_au_slro) / x * (f_K_w_a - f_K_w_au))
         ' y is the slr spacing of the selected bracket, 0.00025 or 0.0005.
         y = slro1 - slru1
 
@@ -278,7 +278,7 @@ Partial Public Class Class_18599_5_2014
         ' 0.0006 and f_K_w_a = 0.15: küju = 1.312 + 0.154 / 0.1 * 0.05 = 1.389 and küjo = 1.162 +
         ' 0.138 / 0.1 * 0.05 = 1.231. The result is then 1.389 + (1.231 - 1.389) / 0.00025 *
         ' 0.0001 ≈ 1.3258.
-        Function_Tabelle_27 = küju + (küjo - küju) / y * (slr - slru1)
+        Function_Tabelle_27 = küju + If(y = 0, 0F, (küjo - küju) / y * (slr - slru1))
 
     End Function
 
@@ -518,9 +518,9 @@ Partial Public Class Class_18599_5_2014
                 slru1 = 0.006
                 slro1 = 0.006
                 x = slro1 - slru1
-                küh_v_hu_slru = küh_v_ho_slr5
-                küh_v_hu_slro = küh_v_ho_slr6
-                küh_v_ho_slru = küh_v_ho_slr5
+                küh_v_hu_slru = küh_v_hu_slr6
+                küh_v_hu_slro = küh_v_hu_slr6
+                küh_v_ho_slru = küh_v_ho_slr6
                 küh_v_ho_slro = küh_v_ho_slr6
 
         End Select
@@ -528,15 +528,15 @@ Partial Public Class Class_18599_5_2014
         ' This is step one: interpolate in slr within the lower v_h row and within the upper v_h
         ' row. Both use the same x and slru1. The slr Select must therefore have run after the v_h
         ' Select filled the slr1 to slr6 values.
-        kühu = küh_v_hu_slru + (küh_v_hu_slro - küh_v_hu_slru) / x * (slr - slru1)
-        küho = küh_v_ho_slru + (küh_v_ho_slro - küh_v_ho_slru) / x * (slr - slru1)
+        kühu = küh_v_hu_slru + If(x = 0, 0F, (küh_v_hu_slro - küh_v_hu_slru) / x * (slr - slru1))
+        küho = küh_v_ho_slru + If(x = 0, 0F, (küh_v_ho_slro - küh_v_ho_slru) / x * (slr - slru1))
         ' y is the v_h spacing of the chosen bracket, 10 within the table.
         y = v_ho - v_hu
 
         ' This is step two: interpolate in v_h. Example for v_h = 35 and slr = 0.0005: kühu =
         ' 1.017 + 0.008 / 0.00025 * 0.00015 = 1.0218 and küho = 1. The result is 1.0218 + (1 -
         ' 1.0218) / 10 * 5 ≈ 1.0109.
-        Function_Tabelle_29 = kühu + (küho - kühu) / y * (v_h - v_hu)
+        Function_Tabelle_29 = kühu + If(y = 0, 0F, (küho - kühu) / y * (v_h - v_hu))
 
     End Function
 
