@@ -312,7 +312,7 @@ Partial Public Class Class_18599_5_2014
                 ' x1 the first segment, at or above x3 the last. The x values must rise from x1 to
                 ' x3 for this and the search below to hold.
                 If xValue <= xArray(1) Or xValue >= xArray(lEnd) Then
-                    If xValue < xArray(1) Then
+                    If xValue <= xArray(1) Then
                         a = (yArray(2) - yArray(1)) / (xArray(2) - xArray(1))
                         b = yArray(2) - a * xArray(2)
                     Else
