@@ -85,7 +85,8 @@ Partial Public Class Class_18599_5_2014
 
     ''' <summary>
     ''' Each month is compared on its own, so the result can mix months taken from both inputs.
-    ''' Math.Min returns NaN for a month if either value is NaN.
+    ''' Math.Min returns NaN for a month if either value is NaN. Jahr is the sum of the monthly
+    ''' minima.
     ''' </summary>
     Function Min_Wert(Wert1 As DLL_Structure.Class_Structure.VarErgebnisse, Wert2 As DLL_Structure.Class_Structure.VarErgebnisse) As DLL_Structure.Class_Structure.VarErgebnisse
         Min_Wert.Januar = Math.Min(Wert1.Januar, Wert2.Januar)
@@ -100,6 +101,7 @@ Partial Public Class Class_18599_5_2014
         Min_Wert.Oktober = Math.Min(Wert1.Oktober, Wert2.Oktober)
         Min_Wert.November = Math.Min(Wert1.November, Wert2.November)
         Min_Wert.Dezember = Math.Min(Wert1.Dezember, Wert2.Dezember)
+        Min_Wert.Jahr = Jahressumme(Min_Wert)
     End Function
 
 
