@@ -277,9 +277,9 @@ Partial Public Class Class_18599_5_2014
                             f_sys = 1 / (4 - (f_sh_sys + ff_shy + ff_shz))
 
 
-                        ' Wall heating only takes the design values of floor heating (f_dT_L 1.1,
-                        ' FBH True, ff_sh_sys 1.0). f_rT_reg and f_rT_nutz stay at their initial
-                        ' 1.0.
+                        ' Wall heating takes the design values of floor heating (f_dT_L 1.1,
+                        ' FBH True, ff_sh_sys 1.0) and f_sys 1.0, so u_n is 0. f_rT_reg and
+                        ' f_rT_nutz stay at their initial 1.0.
                         Case 5 'Wandflächenheizung
                             '--------------------------------------------------
                             'Vorgabe: (entsprechend FBH)
@@ -287,6 +287,7 @@ Partial Public Class Class_18599_5_2014
                             FBH = True
 
                             ff_sh_sys = 1.0
+                            f_sys = 1.0
 
 
                         ' For direct electric heating, f_sys is read straight from a table chosen
