@@ -61,10 +61,10 @@ Partial Public Class Class_18599_5_2014
                         .q_B_S = q_B_s
                     Else
                         ' This finds how many 1500-litre blocks are started: 1500 < v_s_aux <=
-                        ' 3000 gives Stufe = 2, and so on up to 9000 with Stufe = 6. For example,
+                        ' 3000 gives Stufe = 2, 9000 gives Stufe = 6, and so on. For example,
                         ' 4000 gives Stufe = 3, so the loss is 2 * 5.8222 + 0.4 + 0.14 * 1000 ^
                         ' 0.5 = 16.47.
-                        For Lx = 1 To 5
+                        For Lx = 1 To CInt(Ceiling(v_s_aux / 1500))
                             If v_s_aux > CInt(Lx * 1500) Then
                                 If v_s_aux <= CInt((Lx + 1) * 1500) Then Stufe = Lx + 1
                             End If
