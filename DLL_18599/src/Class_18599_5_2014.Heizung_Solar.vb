@@ -229,9 +229,9 @@ Partial Public Class Class_18599_5_2014
                     If KGi <= 1500 Then
                         Af1 = 0.4 + 0.14 * KGi ^ 0.5
                     Else
-                        ' This finds the 1500-wide band holding KGi, so rows ends between 2 and 6
-                        ' for KGi up to 9000; above 9000 no band matches and rows stays 0.
-                        For i = 1 To 5
+                        ' This finds the 1500-wide band holding KGi, so rows ends at 2 or more,
+                        ' e.g. between 2 and 6 for KGi up to 9000.
+                        For i = 1 To CInt(Ceiling(KGi / 1500))
                             If KGi > i * 1500 Then
                                 If KGi <= (i + 1) * 1500 Then
                                     rows = i + 1
