@@ -245,7 +245,7 @@ Partial Public Class Class_18599_5_2018
             End With
 
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -361,7 +361,7 @@ Partial Public Class Class_18599_5_2018
             End With
 
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
