@@ -21,7 +21,7 @@ Partial Public Class Class_18599_5_2018
         Dim C As Single
         Dim Q_N As Single
 
-        ' An exception ends the remaining steps without any report. Results already assigned to
+        ' An exception ends the remaining steps and is passed on to the caller. Results already assigned to
         ' DLL_Zone_Ergebnisse stay in place.
         Try
 
@@ -256,7 +256,7 @@ Partial Public Class Class_18599_5_2018
 
             End With
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
