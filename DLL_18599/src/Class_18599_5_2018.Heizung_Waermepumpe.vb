@@ -1401,7 +1401,7 @@ Partial Public Class Class_18599_5_2018
                             Stunden_bis_Minimum(Monat) = Function_WP_Anzahl_Stunden_bis_Grenzwert(Monat, -15, False)
                             Stunden_nur_Grenze35(Monat) = Function_WP_Anzahl_Stunden_nur_Grenzwert(Monat, Math_Min(35, Heizgrenztemperatur_aktuell), False)
                             Grenze_35 = Math_Min(35, Heizgrenztemperatur_aktuell)
-                            Gradtagstunden_Grenze35(Monat) = Function_WP_Gradtagstunden_bis_Grenzwert(Monat, Grenze_35, Innentemperatur, False)
+                            Gradtagstunden_Grenze35(Monat) = Function_WP_Gradtagstunden_bis_Grenzwert(Monat, Grenze_35, Innentemperatur, True)
                             Gleichung_96_Mod(Monat) = Function_WP_Gleichung_96(Bivalenztemperatur, Innentemperatur, Gradtagstunden_Heizgrenze(Monat), Gradtagstunden_Bivalenz(Monat), Stunden_Bivalenz(Monat), Gradtagstunden_bis_Minimum(Monat), Gradtagstunden_Korrektur(Monat), Stunden_Korrektur(Monat), Stunden_bis_Grenze14(Monat), Stunden_bis_Minimum(Monat), Stunden_nur_Grenze35(Monat), Grenze_35, Gradtagstunden_Grenze35(Monat), -15)
                             Stunden_Abschaltung(Monat) = Function_WP_Anzahl_Stunden_bis_Grenzwert(Monat, Abschalttemperatur, True)
                             Gleichung_101_Mod(Monat) = Function_WP_Gleichung_101(Innentemperatur, Bivalenztemperatur, Abschalttemperatur, Gradtagstunden_Heizgrenze(Monat), Stunden_Korrektur(Monat), Stunden_bis_Grenze14(Monat), Stunden_bis_Minimum(Monat), Stunden_nur_Grenze35(Monat), Stunden_Abschaltung(Monat), -15, Grenze_35)
