@@ -239,9 +239,9 @@ Partial Public Class Class_18599_5_2018
                 f_K_w_3 = 0.5
                 f_K_w_4 = 0.5
                 delta_f_K_w = 0
-                temp_1 = Delta_Delta_theta_NV_y
-                temp_2 = f_K_w_2
-                delta_slr = Delta_Delta_theta_NV_y
+                temp_1 = Delta_theta_W_2
+                temp_2 = Delta_theta_W_2
+                delta_slr = f_K_w_2
                 temp_3 = f_K_w_2
         End Select
 
@@ -253,8 +253,8 @@ Partial Public Class Class_18599_5_2018
         ' one. Worked numbers for slr = 0.000375, f_K_w_a = 0.15: Delta_theta_1 = 1.569 + (1.751 -
         ' 1.569) / 0.1 * 0.05 = 1.66, and Delta_theta_2 = 1.312 + (1.466 - 1.312) / 0.1 * 0.05 =
         ' 1.389.
-        Delta_theta_1 = temp_1 + (temp_2 - temp_1) / delta_f_K_w * (f_K_w_a - f_K_w_3)
-        Delta_theta_2 = delta_slr + (temp_3 - delta_slr) / delta_f_K_w * (f_K_w_a - f_K_w_3)
+        Delta_theta_1 = If(delta_f_K_w = 0, temp_1, temp_1 + (temp_2 - temp_1) / delta_f_K_w * (f_K_w_a - f_K_w_3))
+        Delta_theta_2 = If(delta_f_K_w = 0, delta_slr, delta_slr + (temp_3 - delta_slr) / delta_f_K_w * (f_K_w_a - f_K_w_3))
 
         ' Whatever the name suggests, this is the width of the slr band: 0.00025 for slr up to
         ' 0.002, and 0.0005 above that.
@@ -262,7 +262,7 @@ Partial Public Class Class_18599_5_2018
 
         ' For the example above, (1.389 - 1.66) / 0.00025 * 0.000125 = -0.1355, so the function
         ' returns about 1.5245.
-        Return Delta_theta_1 + (Delta_theta_2 - Delta_theta_1) / delta_f_K_w_34 * (slr - N_K_slr_eq_1)
+        Return If(delta_f_K_w_34 = 0, Delta_theta_1, Delta_theta_1 + (Delta_theta_2 - Delta_theta_1) / delta_f_K_w_34 * (slr - N_K_slr_eq_1))
 
 
     End Function
@@ -463,9 +463,9 @@ Partial Public Class Class_18599_5_2018
                 theta_slr_LL_1 = 0.006
                 theta_slr_LL_2 = 0.006
                 delta_theta_slr_LL1_LL2 = theta_slr_LL_2 - theta_slr_LL_1
-                f_Delta_theta_slr1_LL1 = f_Delta_theta_v11
-                f_Delta_theta_slr2_LL1 = f_Delta_theta_v12
-                f_Delta_theta_slr1_LL2 = f_Delta_theta_v11
+                f_Delta_theta_slr1_LL1 = f_Delta_theta_v6
+                f_Delta_theta_slr2_LL1 = f_Delta_theta_v6
+                f_Delta_theta_slr1_LL2 = f_Delta_theta_v12
                 f_Delta_theta_slr2_LL2 = f_Delta_theta_v12
         End Select
 
@@ -475,16 +475,16 @@ Partial Public Class Class_18599_5_2018
 
         'Tabelle B.39 with linear interpolation
         'Delta_theta_v_1
-        Delta_theta_v1 = f_Delta_theta_slr1_LL1 + (f_Delta_theta_slr2_LL1 - f_Delta_theta_slr1_LL1) / delta_theta_slr_LL1_LL2 * (slr - theta_slr_LL_1)
+        Delta_theta_v1 = If(delta_theta_slr_LL1_LL2 = 0, f_Delta_theta_slr1_LL1, f_Delta_theta_slr1_LL1 + (f_Delta_theta_slr2_LL1 - f_Delta_theta_slr1_LL1) / delta_theta_slr_LL1_LL2 * (slr - theta_slr_LL_1))
         'Delta_theta_v_2
-        Delta_theta_v2 = f_Delta_theta_slr1_LL2 + (f_Delta_theta_slr2_LL2 - f_Delta_theta_slr1_LL2) / delta_theta_slr_LL1_LL2 * (slr - theta_slr_LL_1)
+        Delta_theta_v2 = If(delta_theta_slr_LL1_LL2 = 0, f_Delta_theta_slr1_LL2, f_Delta_theta_slr1_LL2 + (f_Delta_theta_slr2_LL2 - f_Delta_theta_slr1_LL2) / delta_theta_slr_LL1_LL2 * (slr - theta_slr_LL_1))
         ' Width of the v_h band, 10 for each band from 20 to 80.
         f_Delta_theta_slr_LL2 = theta_v_w_LL_2 - theta_v_w_LL_1
 
         ' Worked numbers: v_h = 25 and slr = 0.0003 sit halfway in both directions. Halfway from
         ' 1.028 to 1.034 gives 1.031, halfway from 1.014 to 1.017 gives 1.0155, and halfway
         ' between those the function returns 1.02325.
-        Return Delta_theta_v1 + (Delta_theta_v2 - Delta_theta_v1) / f_Delta_theta_slr_LL2 * (v_h - theta_v_w_LL_1)
+        Return If(f_Delta_theta_slr_LL2 = 0, Delta_theta_v1, Delta_theta_v1 + (Delta_theta_v2 - Delta_theta_v1) / f_Delta_theta_slr_LL2 * (v_h - theta_v_w_LL_1))
 
 
     End Function
@@ -787,7 +787,7 @@ Partial Public Class Class_18599_5_2018
                 Case 25
                     Function_Neigung_Ausrichtung_HZ = 0.797
                 Case 30
-                    Function_Neigung_Ausrichtung_HZ = 0.92
+                    Function_Neigung_Ausrichtung_HZ = 0.82
                 Case 40
                     Function_Neigung_Ausrichtung_HZ = 0.847
                 Case 45
