@@ -63,9 +63,9 @@ Partial Public Class Class_18599_5_2018
             ' ###### Gr13_7300
             Anzahl_Stunden = theta_Anzahl_WP(z, Wert_Monat)
 
-            ' And binds tighter than Or, so this reads A Or (B And C). A row above theta_2 is
-            ' still counted while it is at or below theta_HG.
-            If theta_Anzahl_WP(z, 0) < Wert_theta_1 Or theta_Anzahl_WP(z, 0) > Wert_theta_2 And theta_Anzahl_WP(z, 0) > Wert_theta_HG Then
+            ' Every test is joined by Or, so only rows from theta_1 to the lower of theta_2 and
+            ' theta_HG count.
+            If theta_Anzahl_WP(z, 0) < Wert_theta_1 Or theta_Anzahl_WP(z, 0) > Wert_theta_2 Or theta_Anzahl_WP(z, 0) > Wert_theta_HG Then
 
                 Anzahl_Stunden = 0
 
