@@ -1359,7 +1359,7 @@ Partial Public Class Class_18599_5_2018
                     Case 12
                         theta_Anzahl_WP = 0
                     Case 13
-                        theta_Anzahl_WP = 62
+                        theta_Anzahl_WP = 61
                 End Select
             Case 43
                 Select Case Monat
