@@ -59,9 +59,9 @@ Partial Public Class Class_18599_5_2018
                         q_B_S = 0.4 + 0.14 * V_s ^ 0.5
                         .q_B_S = q_B_S
                     Else
-                        ' Finds j with (j - 1) * 1500 < V_s <= j * 1500. Only bands up to 6 * 1500
-                        ' = 9000 are searched, so j takes values from 2 to 6.
-                        For i = 1 To 5
+                        ' Finds j with (j - 1) * 1500 < V_s <= j * 1500. The search runs up to the
+                        ' band that holds V_s, so j takes values from 2 upwards.
+                        For i = 1 To CInt(Math.Ceiling(V_s / 1500))
                             If V_s > i * 1500 Then
                                 If V_s <= (i + 1) * 1500 Then
                                     j = i + 1
