@@ -882,6 +882,7 @@ Partial Public Class Class_18599_5_2018
                 f_HS_L = (b_5 + c_W * (.Q_N ^ a_W)) / 1000
 
                 'Wird der Brennstoffspeiste kessel auch für das Warmwasser benutzt?jo- so wird 2 gemacht!
+                Bereich_5 = DLL_Zone.Heizung(DLL_Anlagennummer).gleicher_Erzeuger_wie_Trinkwarmwasser > 0
                 If Wandhung = True Then
                     If Bereich_5 = True Then
                         f_HS = f_HS * 1.4
@@ -1655,7 +1656,7 @@ Partial Public Class Class_18599_5_2018
             End With
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
