@@ -8,7 +8,7 @@ Partial Public Class Class_18599_5_2025
     ''' a factor that depends on the system type.
     ''' </summary>
     Public Sub Berechnung_Heizung_Elektro(ByVal Nutzung As VarNutzung)
-        ' Any exception is swallowed here and the caller gets no sign of it. Fields written before
+        ' Any exception is passed on to the caller. Fields written before
         ' the failure keep their new values and the rest keep their old ones.
         Try
             With DLL_Zone_Ergebnisse
@@ -152,7 +152,7 @@ Partial Public Class Class_18599_5_2025
                 End Select
             End With
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
@@ -163,8 +163,8 @@ Partial Public Class Class_18599_5_2025
     ''' cleared.
     ''' </summary>
     Public Sub Berechnung_Heizung_Dezentral_Systeme(ByVal Nutzung As VarNutzung)
-        ' Exceptions are swallowed here as well, leaving partly written results with no sign to
-        ' the caller.
+        ' Exceptions are passed on to the caller here as well; results may be left partly
+        ' written.
         Try
             With DLL_Zone_Ergebnisse
                 Dim Ntw As Single
@@ -266,7 +266,7 @@ Partial Public Class Class_18599_5_2025
             End With
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
