@@ -24,7 +24,7 @@ Partial Public Class Class_18599_5_2025
         Dim V_v_i_Erzeuger_Jahr As VarMonatswerte_Jahressumme
         Dim fab As Single
 
-        ' Any exception ends the method without notice. Months already written keep their new
+        ' Any exception is passed on to the caller. Months already written keep their new
         ' values, and the rest keep what they held before.
         Try
 
@@ -155,7 +155,7 @@ Partial Public Class Class_18599_5_2025
             End With
 
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -179,7 +179,7 @@ Partial Public Class Class_18599_5_2025
         Dim theta_i As Single
         Dim theta_L As Single
 
-        ' Exceptions end the method silently, as in the hall heater method. Months written so far
+        ' Exceptions are passed on to the caller, as in the hall heater method. Months written so far
         ' stay changed.
         Try
 
@@ -320,7 +320,7 @@ Partial Public Class Class_18599_5_2025
             End With
 
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
