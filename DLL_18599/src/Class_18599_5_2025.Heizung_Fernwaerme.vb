@@ -223,7 +223,7 @@ Partial Public Class Class_18599_5_2025
             End With
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
