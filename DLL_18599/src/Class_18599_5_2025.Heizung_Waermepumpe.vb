@@ -995,11 +995,11 @@ Partial Public Class Class_18599_5_2025
                                     .Heizleistung_PP_minus_7_100_Prozent_ntn = Function_WP14825_Gleichung_110(.Datensatz_Verwendet_nTn.PP_A_rel_Heizlast_Geb, .P_Rated)
                                     .Heizleistung_PP_plus_2_100_Prozent_ntn = Function_WP14825_Gleichung_110(.Datensatz_Verwendet_nTn.PP_B_rel_Heizlast_Geb, .P_Rated)
                                     .Heizleistung_PP_plus_7_100_Prozent_ntn = Function_WP14825_Gleichung_110(.Datensatz_Verwendet_nTn.PP_C_rel_Heizlast_Geb, .P_Rated)
-                                    ' For these types, the mtn capacities at -7 and +2 take the
-                                    ' ntn values instead of a second dataset.
+                                    ' For these types, the mtn capacities at -7, +2 and +7 take
+                                    ' the ntn values instead of a second dataset.
                                     .Heizleistung_PP_minus_7_100_Prozent_mtn = .Heizleistung_PP_minus_7_100_Prozent_ntn
                                     .Heizleistung_PP_plus_2_100_Prozent_mtn = .Heizleistung_PP_plus_2_100_Prozent_ntn
-                                    .Heizleistung_PP_plus_7_100_Prozent_mtn = .Heizleistung_PP_plus_7_100_Prozent_mtn
+                                    .Heizleistung_PP_plus_7_100_Prozent_mtn = .Heizleistung_PP_plus_7_100_Prozent_ntn
 
                                     ' The COPs are taken straight from the ntn dataset, without
                                     ' the flow-temperature interpolation of Gleichung 113.
