@@ -316,7 +316,7 @@ Partial Public Class Class_18599_5_2025
             ElseIf Delta_theta_Norm = 12 Then
                 Function_WP14825_Tabelle_35 = 0.918
             ElseIf Delta_theta_Norm = 13 Then
-                Function_WP14825_Tabelle_35 = 0.908
+                Function_WP14825_Tabelle_35 = 0.909
             ElseIf Delta_theta_Norm = 14 Then
                 Function_WP14825_Tabelle_35 = 0.898
             ElseIf Delta_theta_Norm = 15 Then
