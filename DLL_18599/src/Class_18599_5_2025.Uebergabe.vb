@@ -583,11 +583,10 @@ Partial Public Class Class_18599_5_2025
                                     ' Code 0 and all other hall kinds add 0.
                                     Select Case DLL_Zone.Heizung(DLL_Anlagennummer).Waermestrahlers_Art_5
                                         Case 1, 2, 3, 4, 5, 6, 7, 8
-                                            ' Peak January heat load per square metre of net floor
-                                            ' area, with the 1000 factor applied to the area. A
-                                            ' zero Nettoflaeche divides by zero. The result only
-                                            ' feeds the part-load formula below.
-                                            Dim spez_Q_h_max_m2 As Single = DLL_Zone.Q_h_max.Januar / (DLL_Zone.Nettoflaeche * 1000)
+                                            ' Peak January heat load in W per square metre of net
+                                            ' floor area. A zero Nettoflaeche divides by zero. The
+                                            ' result only feeds the part-load formula below.
+                                            Dim spez_Q_h_max_m2 As Single = DLL_Zone.Q_h_max.Januar / DLL_Zone.Nettoflaeche
                                             ' Part-load term for radiant hall heaters. Example:
                                             ' Waermestrahler 0.55, specific load 70 and room
                                             ' height 10 give 10 × (0.35 / 0.75 + 0.354 × 1 × 1 −
