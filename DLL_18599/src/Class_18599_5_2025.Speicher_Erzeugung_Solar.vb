@@ -65,10 +65,10 @@ Partial Public Class Class_18599_5_2025
                         .q_B_s = f_vb_s
                     Else 'V_s_aux > 1500
                         ' Larger volumes count as several storages. q_b_s becomes the unit count,
-                        ' 2 to 6, for volumes above 1500 l up to 9000 l. The upper edge of each
+                        ' one per started 1500 l band. The upper edge of each
                         ' band is inclusive, so 3000 l gives 2 units.
                         Dim S As Integer
-                        For S = 1 To 5
+                        For S = 1 To CInt(Ceiling(V_s_aux / 1500))
                             If V_s_aux > (S * 1500) Then
                                 If V_s_aux <= ((S + 1) * 1500) Then
                                     q_b_s = S + 1
