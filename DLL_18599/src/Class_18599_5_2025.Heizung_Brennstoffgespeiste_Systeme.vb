@@ -49,7 +49,7 @@ Partial Public Class Class_18599_5_2025
                 Dim Kesselart As String
                 Dim NT_KV_konstant As Boolean
                 Dim NT_Speicher_im_beheizten_Raum As Boolean
-                Dim Aufstellung_ausserhalb As Boolean
+                Dim Aufstellung_ausserhalb As Boolean = (DLL_Zone.Heizung(DLL_Anlagennummer).Erzeuger_Zone = 0)
                 Dim Brennwert As Boolean
 
                 Select Case DLL_Zone.Heizung(DLL_Anlagennummer).Erzeuger_Typ
