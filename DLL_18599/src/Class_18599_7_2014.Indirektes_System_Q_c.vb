@@ -252,9 +252,9 @@ Partial Public Class Class_18599_7_2014
                 .Klima.Erzeuger_Energietraeger = 10 'Fernwärme erneuerbar
 
 
-                Q_c_f_BW = Q_c_f_elektr
-                ' The annual total is written back onto the copy taken from Q_c_f_elektr before it
-                ' is stored.
+                Q_c_f_BW = Addition(Q_c_f_elektr, Q_c_f_th)
+                ' The annual total is written back onto the sum of electrical and thermal final
+                ' energy before it is stored.
                 Q_c_f_BW.Jahr = Jahressumme(Q_c_f_BW)
                 ' Konstante must already hold the primary-energy factor table when this method
                 ' runs, with an entry at the carrier index set above.
