@@ -60,20 +60,20 @@ Partial Public Class Class_18599_7_2014
     Public Function Berechnung_Beta_d_l(ByVal Q_c_outg As VarErgebnisse, ByVal QZ As VarErgebnisse, ByVal t_d_l As VarErgebnisse) As VarErgebnisse
         Try
 
-            ' A zero QZ or t_d_l gives infinity or NaN without raising. Example: 1000 / (10 * 200)
-            ' = 0.5.
-            Berechnung_Beta_d_l.Januar = Q_c_outg.Januar / (QZ.Januar * t_d_l.Januar)
-            Berechnung_Beta_d_l.Februar = Q_c_outg.Februar / (QZ.Februar * t_d_l.Februar)
-            Berechnung_Beta_d_l.Maerz = Q_c_outg.Maerz / (QZ.Maerz * t_d_l.Maerz)
-            Berechnung_Beta_d_l.April = Q_c_outg.April / (QZ.April * t_d_l.April)
-            Berechnung_Beta_d_l.Mai = Q_c_outg.Mai / (QZ.Mai * t_d_l.Mai)
-            Berechnung_Beta_d_l.Juni = Q_c_outg.Juni / (QZ.Juni * t_d_l.Juni)
-            Berechnung_Beta_d_l.Juli = Q_c_outg.Juli / (QZ.Juli * t_d_l.Juli)
-            Berechnung_Beta_d_l.August = Q_c_outg.August / (QZ.August * t_d_l.August)
-            Berechnung_Beta_d_l.September = Q_c_outg.September / (QZ.September * t_d_l.September)
-            Berechnung_Beta_d_l.Oktober = Q_c_outg.Oktober / (QZ.Oktober * t_d_l.Oktober)
-            Berechnung_Beta_d_l.November = Q_c_outg.November / (QZ.November * t_d_l.November)
-            Berechnung_Beta_d_l.Dezember = Q_c_outg.Dezember / (QZ.Dezember * t_d_l.Dezember)
+            ' A zero QZ or t_d_l gives 0 instead of infinity or NaN. Example: 1000 / (10 * 200) =
+            ' 0.5.
+            Berechnung_Beta_d_l.Januar = If(QZ.Januar * t_d_l.Januar = 0, 0, Q_c_outg.Januar / (QZ.Januar * t_d_l.Januar))
+            Berechnung_Beta_d_l.Februar = If(QZ.Februar * t_d_l.Februar = 0, 0, Q_c_outg.Februar / (QZ.Februar * t_d_l.Februar))
+            Berechnung_Beta_d_l.Maerz = If(QZ.Maerz * t_d_l.Maerz = 0, 0, Q_c_outg.Maerz / (QZ.Maerz * t_d_l.Maerz))
+            Berechnung_Beta_d_l.April = If(QZ.April * t_d_l.April = 0, 0, Q_c_outg.April / (QZ.April * t_d_l.April))
+            Berechnung_Beta_d_l.Mai = If(QZ.Mai * t_d_l.Mai = 0, 0, Q_c_outg.Mai / (QZ.Mai * t_d_l.Mai))
+            Berechnung_Beta_d_l.Juni = If(QZ.Juni * t_d_l.Juni = 0, 0, Q_c_outg.Juni / (QZ.Juni * t_d_l.Juni))
+            Berechnung_Beta_d_l.Juli = If(QZ.Juli * t_d_l.Juli = 0, 0, Q_c_outg.Juli / (QZ.Juli * t_d_l.Juli))
+            Berechnung_Beta_d_l.August = If(QZ.August * t_d_l.August = 0, 0, Q_c_outg.August / (QZ.August * t_d_l.August))
+            Berechnung_Beta_d_l.September = If(QZ.September * t_d_l.September = 0, 0, Q_c_outg.September / (QZ.September * t_d_l.September))
+            Berechnung_Beta_d_l.Oktober = If(QZ.Oktober * t_d_l.Oktober = 0, 0, Q_c_outg.Oktober / (QZ.Oktober * t_d_l.Oktober))
+            Berechnung_Beta_d_l.November = If(QZ.November * t_d_l.November = 0, 0, Q_c_outg.November / (QZ.November * t_d_l.November))
+            Berechnung_Beta_d_l.Dezember = If(QZ.Dezember * t_d_l.Dezember = 0, 0, Q_c_outg.Dezember / (QZ.Dezember * t_d_l.Dezember))
 
         Catch ex As Exception
             Berechnung_Beta_d_l = Nullnummer(0)
@@ -117,19 +117,20 @@ Partial Public Class Class_18599_7_2014
         Try
 
             ' Raising to the power -1 divides by Beta_d_l, so a lower part-load ratio raises the
-            ' expenditure figure. Example: f_e 2.25, C_p1 1, C_p2 1 and Beta 0.5 give 4.5.
-            Berechnung_e_d_l.Januar = f_e.Januar * (C_p1 * C_p2 * Beta_d_l.Januar ^ -1)
-            Berechnung_e_d_l.Februar = f_e.Februar * (C_p1 * C_p2 * Beta_d_l.Februar ^ -1)
-            Berechnung_e_d_l.Maerz = f_e.Maerz * (C_p1 * C_p2 * Beta_d_l.Maerz ^ -1)
-            Berechnung_e_d_l.April = f_e.April * (C_p1 * C_p2 * Beta_d_l.April ^ -1)
-            Berechnung_e_d_l.Mai = f_e.Mai * (C_p1 * C_p2 * Beta_d_l.Mai ^ -1)
-            Berechnung_e_d_l.Juni = f_e.Juni * (C_p1 * C_p2 * Beta_d_l.Juni ^ -1)
-            Berechnung_e_d_l.Juli = f_e.Juli * (C_p1 * C_p2 * Beta_d_l.Juli ^ -1)
-            Berechnung_e_d_l.August = f_e.August * (C_p1 * C_p2 * Beta_d_l.August ^ -1)
-            Berechnung_e_d_l.September = f_e.September * (C_p1 * C_p2 * Beta_d_l.September ^ -1)
-            Berechnung_e_d_l.Oktober = f_e.Oktober * (C_p1 * C_p2 * Beta_d_l.Oktober ^ -1)
-            Berechnung_e_d_l.November = f_e.November * (C_p1 * C_p2 * Beta_d_l.November ^ -1)
-            Berechnung_e_d_l.Dezember = f_e.Dezember * (C_p1 * C_p2 * Beta_d_l.Dezember ^ -1)
+            ' expenditure figure, and a zero ratio gives 0 instead of infinity. Example: f_e 2.25,
+            ' C_p1 1, C_p2 1 and Beta 0.5 give 6.75.
+            Berechnung_e_d_l.Januar = If(Beta_d_l.Januar = 0, 0, f_e.Januar * (C_p1 + C_p2 * Beta_d_l.Januar ^ -1))
+            Berechnung_e_d_l.Februar = If(Beta_d_l.Februar = 0, 0, f_e.Februar * (C_p1 + C_p2 * Beta_d_l.Februar ^ -1))
+            Berechnung_e_d_l.Maerz = If(Beta_d_l.Maerz = 0, 0, f_e.Maerz * (C_p1 + C_p2 * Beta_d_l.Maerz ^ -1))
+            Berechnung_e_d_l.April = If(Beta_d_l.April = 0, 0, f_e.April * (C_p1 + C_p2 * Beta_d_l.April ^ -1))
+            Berechnung_e_d_l.Mai = If(Beta_d_l.Mai = 0, 0, f_e.Mai * (C_p1 + C_p2 * Beta_d_l.Mai ^ -1))
+            Berechnung_e_d_l.Juni = If(Beta_d_l.Juni = 0, 0, f_e.Juni * (C_p1 + C_p2 * Beta_d_l.Juni ^ -1))
+            Berechnung_e_d_l.Juli = If(Beta_d_l.Juli = 0, 0, f_e.Juli * (C_p1 + C_p2 * Beta_d_l.Juli ^ -1))
+            Berechnung_e_d_l.August = If(Beta_d_l.August = 0, 0, f_e.August * (C_p1 + C_p2 * Beta_d_l.August ^ -1))
+            Berechnung_e_d_l.September = If(Beta_d_l.September = 0, 0, f_e.September * (C_p1 + C_p2 * Beta_d_l.September ^ -1))
+            Berechnung_e_d_l.Oktober = If(Beta_d_l.Oktober = 0, 0, f_e.Oktober * (C_p1 + C_p2 * Beta_d_l.Oktober ^ -1))
+            Berechnung_e_d_l.November = If(Beta_d_l.November = 0, 0, f_e.November * (C_p1 + C_p2 * Beta_d_l.November ^ -1))
+            Berechnung_e_d_l.Dezember = If(Beta_d_l.Dezember = 0, 0, f_e.Dezember * (C_p1 + C_p2 * Beta_d_l.Dezember ^ -1))
 
         Catch ex As Exception
             Berechnung_e_d_l = Nullnummer(0)
