@@ -221,9 +221,9 @@ Partial Public Class Class_18599_7_2018
         ' Beta_d_l ^ -1 divides by Beta_d_l, so a zero partial load ratio gives 0 here and not
         ' Infinity.
         If Beta_d_l <> 0 Then
-            ' Example: f_e 2.25, C_p1 1, C_p2 1 and Beta_d_l 0.5 give 4.5. A lower load ratio
+            ' Example: f_e 2.25, C_p1 1, C_p2 1 and Beta_d_l 0.5 give 6.75. A lower load ratio
             ' raises e_d_l.
-            Berechnung_e_d_l_Gleichung = (f_e * (C_p1 * C_p2 * Beta_d_l ^ -1))
+            Berechnung_e_d_l_Gleichung = (f_e * (C_p1 + C_p2 * Beta_d_l ^ -1))
         Else
             Berechnung_e_d_l_Gleichung = 0
         End If
