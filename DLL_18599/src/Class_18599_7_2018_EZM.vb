@@ -121,6 +121,8 @@ Public Class Class_18599_7_2018_EZM
                         DLL_Zone_Ergebnisse.Q_c_p_Normal.November = DLL_Zone_Ergebnisse.Q_c_p_Normal.November + 50 * .Gewerberaum_Flaeche / 365 * Konstante.Anzahl_Tage.November * DLL_Zone.Bilanzanteil_Normal
                         DLL_Zone_Ergebnisse.Q_c_p_Normal.Dezember = DLL_Zone_Ergebnisse.Q_c_p_Normal.Dezember + 50 * .Gewerberaum_Flaeche / 365 * Konstante.Anzahl_Tage.Dezember * DLL_Zone.Bilanzanteil_Normal
                         DLL_Zone_Ergebnisse.Q_c_p_Normal.Jahr = Jahressumme(DLL_Zone_Ergebnisse.Q_c_p_Normal)
+                        ' Final energy is rebuilt below from the whole primary demand, server room included.
+                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal = Nullnummer(0)
 
                         Dim fHS_HI_Diesel As Single = Konstante.Primaerenergiefaktor(10).Faktor_fHS_HI
                         Dim Faktor_PEGes_Diesel As Single = Konstante.Primaerenergiefaktor(10).PE_Faktor_Erneuerbarer_Anteil
@@ -215,6 +217,8 @@ Public Class Class_18599_7_2018_EZM
                             DLL_Zone_Ergebnisse.Q_c_p_WE.November = DLL_Zone_Ergebnisse.Q_c_p_WE.November + 50 * .Gewerberaum_Flaeche / 365 * Konstante.Anzahl_Tage.November * DLL_Zone.Bilanzanteil_WE
                             DLL_Zone_Ergebnisse.Q_c_p_WE.Dezember = DLL_Zone_Ergebnisse.Q_c_p_WE.Dezember + 50 * .Gewerberaum_Flaeche / 365 * Konstante.Anzahl_Tage.Dezember * DLL_Zone.Bilanzanteil_WE
                             DLL_Zone_Ergebnisse.Q_c_p_WE.Jahr = Jahressumme(DLL_Zone_Ergebnisse.Q_c_p_WE)
+                            ' Final energy is rebuilt below from the whole primary demand, server room included.
+                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE = Nullnummer(0)
 
                             Dim fHS_HI_Diesel As Single = Konstante.Primaerenergiefaktor(10).Faktor_fHS_HI
                             Dim Faktor_PEGes_Diesel As Single = Konstante.Primaerenergiefaktor(10).PE_Faktor_Erneuerbarer_Anteil
