@@ -163,7 +163,9 @@ Partial Public Class Class_18599_7_2025
                 ' The primary energy factor lookups below use it as their index and must stay
                 ' after this line.
                 .Klima.Erzeuger_Energietraeger = 10 'Strom angenommen
-                Dim Q_c_f_BW As VarErgebnisse = Q_c_f_elektr
+                ' Final energy is the chiller electricity plus the driving heat of absorption
+                ' chillers; each is zero for the other chiller types.
+                Dim Q_c_f_BW As VarErgebnisse = Addition(Q_c_f_elektr, Q_c_f_therm)
                 Q_c_f_BW.Jahr = Jahressumme(Q_c_f_BW)
 
                 Dim Q_c_f_BW_aux As VarErgebnisse
