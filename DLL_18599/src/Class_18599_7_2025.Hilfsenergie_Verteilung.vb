@@ -210,7 +210,7 @@ Partial Public Class Class_18599_7_2025
     End Function
 
     ''' <summary>
-    ''' Expenditure factor per month, inversely proportional to the load ratio.
+    ''' Expenditure factor per month: a constant share plus a share inversely proportional to the load ratio.
     ''' </summary>
     Function Berechnung_e_d_l(ByVal f_e As Class_Structure.VarErgebnisse, ByVal C_p1 As Single, ByVal C_p2 As Single, ByVal Beta_d_l As Class_Structure.VarErgebnisse) As Class_Structure.VarErgebnisse
 
@@ -264,8 +264,8 @@ Partial Public Class Class_18599_7_2025
         ' Beta_d_l = 0, for example from a month with no operating hours, gives 0 instead of
         ' Infinity.
         If Not (Beta_d_l = 0.0) Then
-            ' Example: f_e = 2.25, C_p1 = 1, C_p2 = 1, Beta_d_l = 0.5 gives 4.5.
-            Berechnung_e_d_l_Gleichung = f_e * (C_p1 * C_p2 * Beta_d_l ^ (-1))
+            ' Example: f_e = 2.25, C_p1 = 1, C_p2 = 1, Beta_d_l = 0.5 gives 6.75.
+            Berechnung_e_d_l_Gleichung = f_e * (C_p1 + C_p2 * Beta_d_l ^ (-1))
         Else 'Division durch 0 abfangen
             Berechnung_e_d_l_Gleichung = 0
         End If
