@@ -118,18 +118,18 @@ Public Class Class_18599_7_2025_EZM
                         fHS_HI_Gewerberaum = Konstante.Primaerenergiefaktor(10).Faktor_fHS_HI
                         PE_Faktor_Erneuerbarer_Anteil_Gewerberaum = Konstante.Primaerenergiefaktor(10).PE_Faktor_Erneuerbarer_Anteil
 
-                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.Januar += (DLL_Zone_Ergebnisse.Q_c_p_Normal.Januar) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
-                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.Februar += (DLL_Zone_Ergebnisse.Q_c_p_Normal.Februar) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
-                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.Maerz += (DLL_Zone_Ergebnisse.Q_c_p_Normal.Maerz) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
-                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.April += (DLL_Zone_Ergebnisse.Q_c_p_Normal.April) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
-                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.Mai += (DLL_Zone_Ergebnisse.Q_c_p_Normal.Mai) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
-                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.Juni += (DLL_Zone_Ergebnisse.Q_c_p_Normal.Juni) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
-                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.Juli += (DLL_Zone_Ergebnisse.Q_c_p_Normal.Juli) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
-                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.August += (DLL_Zone_Ergebnisse.Q_c_p_Normal.August) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
-                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.September += (DLL_Zone_Ergebnisse.Q_c_p_Normal.September) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
-                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.Oktober += (DLL_Zone_Ergebnisse.Q_c_p_Normal.Oktober) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
-                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.November += (DLL_Zone_Ergebnisse.Q_c_p_Normal.November) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
-                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.Dezember += (DLL_Zone_Ergebnisse.Q_c_p_Normal.Dezember) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
+                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.Januar = (DLL_Zone_Ergebnisse.Q_c_p_Normal.Januar) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
+                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.Februar = (DLL_Zone_Ergebnisse.Q_c_p_Normal.Februar) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
+                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.Maerz = (DLL_Zone_Ergebnisse.Q_c_p_Normal.Maerz) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
+                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.April = (DLL_Zone_Ergebnisse.Q_c_p_Normal.April) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
+                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.Mai = (DLL_Zone_Ergebnisse.Q_c_p_Normal.Mai) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
+                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.Juni = (DLL_Zone_Ergebnisse.Q_c_p_Normal.Juni) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
+                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.Juli = (DLL_Zone_Ergebnisse.Q_c_p_Normal.Juli) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
+                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.August = (DLL_Zone_Ergebnisse.Q_c_p_Normal.August) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
+                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.September = (DLL_Zone_Ergebnisse.Q_c_p_Normal.September) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
+                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.Oktober = (DLL_Zone_Ergebnisse.Q_c_p_Normal.Oktober) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
+                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.November = (DLL_Zone_Ergebnisse.Q_c_p_Normal.November) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
+                        DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.Dezember = (DLL_Zone_Ergebnisse.Q_c_p_Normal.Dezember) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum / fHS_HI_Gewerberaum)
                         DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.Jahr = Jahressumme(DLL_Zone_Ergebnisse.Q_c_f_BW_Normal)
 
                         ' This replaces the server-room net result rather than adding to it, and
@@ -212,18 +212,18 @@ Public Class Class_18599_7_2025_EZM
                             fHS_HI_Gewerberaum_WE = Konstante.Primaerenergiefaktor(10).Faktor_fHS_HI
                             PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE = Konstante.Primaerenergiefaktor(10).PE_Faktor_Erneuerbarer_Anteil
 
-                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.Januar += (DLL_Zone_Ergebnisse.Q_c_p_WE.Januar) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
-                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.Februar += (DLL_Zone_Ergebnisse.Q_c_p_WE.Februar) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
-                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.Maerz += (DLL_Zone_Ergebnisse.Q_c_p_WE.Maerz) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
-                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.April += (DLL_Zone_Ergebnisse.Q_c_p_WE.April) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
-                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.Mai += (DLL_Zone_Ergebnisse.Q_c_p_WE.Mai) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
-                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.Juni += (DLL_Zone_Ergebnisse.Q_c_p_WE.Juni) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
-                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.Juli += (DLL_Zone_Ergebnisse.Q_c_p_WE.Juli) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
-                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.August += (DLL_Zone_Ergebnisse.Q_c_p_WE.August) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
-                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.September += (DLL_Zone_Ergebnisse.Q_c_p_WE.September) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
-                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.Oktober += (DLL_Zone_Ergebnisse.Q_c_p_WE.Oktober) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
-                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.November += (DLL_Zone_Ergebnisse.Q_c_p_WE.November) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
-                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.Dezember += (DLL_Zone_Ergebnisse.Q_c_p_WE.Dezember) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
+                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.Januar = (DLL_Zone_Ergebnisse.Q_c_p_WE.Januar) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
+                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.Februar = (DLL_Zone_Ergebnisse.Q_c_p_WE.Februar) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
+                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.Maerz = (DLL_Zone_Ergebnisse.Q_c_p_WE.Maerz) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
+                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.April = (DLL_Zone_Ergebnisse.Q_c_p_WE.April) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
+                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.Mai = (DLL_Zone_Ergebnisse.Q_c_p_WE.Mai) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
+                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.Juni = (DLL_Zone_Ergebnisse.Q_c_p_WE.Juni) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
+                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.Juli = (DLL_Zone_Ergebnisse.Q_c_p_WE.Juli) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
+                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.August = (DLL_Zone_Ergebnisse.Q_c_p_WE.August) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
+                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.September = (DLL_Zone_Ergebnisse.Q_c_p_WE.September) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
+                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.Oktober = (DLL_Zone_Ergebnisse.Q_c_p_WE.Oktober) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
+                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.November = (DLL_Zone_Ergebnisse.Q_c_p_WE.November) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
+                            DLL_Zone_Ergebnisse.Q_c_f_BW_WE.Dezember = (DLL_Zone_Ergebnisse.Q_c_p_WE.Dezember) / (PE_Faktor_Erneuerbarer_Anteil_Gewerberaum_WE / fHS_HI_Gewerberaum_WE)
                             DLL_Zone_Ergebnisse.Q_c_f_BW_WE.Jahr = Jahressumme(DLL_Zone_Ergebnisse.Q_c_f_BW_WE)
 
                             ' This replaces the server-room weekend net result, as in the
