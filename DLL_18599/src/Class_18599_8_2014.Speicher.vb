@@ -575,6 +575,12 @@ Partial Public Class Class_18599_8_2014
                                         q_B_S = 0.29 + 0.019 * V_aux ^ 0.8
                                 End Select
 
+                                If DLL_Zone.Warmwasser(DLL_Anlagennummer).Speicher_selber_Raum Then
+                                    fb_S_sol = 1.2
+                                Else
+                                    fb_S_sol = 1.0
+                                End If
+
                                 ' Berechnungen der Speicher-Energieeinsparung
                                 .V_s_aux = V_aux
                                 .V_s_sol_TWW = 0
@@ -677,6 +683,12 @@ Partial Public Class Class_18599_8_2014
                                     Case 2
                                         q_B_S = 2 + 0.033 * V_aux ^ 1.1
                                 End Select
+
+                                If DLL_Zone.Warmwasser(DLL_Anlagennummer).Speicher_selber_Raum Then
+                                    fb_S_sol = 1.2
+                                Else
+                                    fb_S_sol = 1.0
+                                End If
 
                                 ' Berechnungen der Speicher-Energieeinsparung
                                 .V_s_aux = V_aux
