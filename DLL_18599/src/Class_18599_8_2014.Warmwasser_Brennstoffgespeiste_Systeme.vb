@@ -1036,20 +1036,20 @@ Partial Public Class Class_18599_8_2014
                     Case VarNutzung.Nutz
                         ' Gl. 57 and 58: P_circ_w during the t_w_Pn_day hours of each day, plus
                         ' P_saux for the remaining 24 - t hours on days beyond Betriebstage.
-                        ' Example: 0.19 * 0.69 * 31 + 0.015 * 23.31 * Max(31 - 15, 0), about 4.1 +
-                        ' 5.6 = 9.7.
-                        .Q_w_g_aux_Normal.Januar = P_circ_w * .t_w_Pn_day_Normal.Januar * (Konstante.Anzahl_Tage.Januar) + P_saux * (24 - .t_w_Pn_day_Normal.Januar) * Max(Konstante.Anzahl_Tage.Januar - Betriebstage.Januar, 0)
-                        .Q_w_g_aux_Normal.Februar = P_circ_w * .t_w_Pn_day_Normal.Februar * (Konstante.Anzahl_Tage.Februar) + P_saux * (24 - .t_w_Pn_day_Normal.Februar) * Max(Konstante.Anzahl_Tage.Februar - Betriebstage.Februar, 0)
-                        .Q_w_g_aux_Normal.Maerz = P_circ_w * .t_w_Pn_day_Normal.Maerz * (Konstante.Anzahl_Tage.Maerz) + P_saux * (24 - .t_w_Pn_day_Normal.Maerz) * Max(Konstante.Anzahl_Tage.Maerz - Betriebstage.Maerz, 0)
-                        .Q_w_g_aux_Normal.April = P_circ_w * .t_w_Pn_day_Normal.April * (Konstante.Anzahl_Tage.April) + P_saux * (24 - .t_w_Pn_day_Normal.April) * Max(Konstante.Anzahl_Tage.April - Betriebstage.April, 0)
-                        .Q_w_g_aux_Normal.Mai = P_circ_w * .t_w_Pn_day_Normal.Mai * (Konstante.Anzahl_Tage.Mai) + P_saux * (24 - .t_w_Pn_day_Normal.Mai) * Max(Konstante.Anzahl_Tage.Mai - Betriebstage.Mai, 0)
-                        .Q_w_g_aux_Normal.Juni = P_circ_w * .t_w_Pn_day_Normal.Juni * (Konstante.Anzahl_Tage.Juni) + P_saux * (24 - .t_w_Pn_day_Normal.Juni) * Max(Konstante.Anzahl_Tage.Juni - Betriebstage.Juni, 0)
-                        .Q_w_g_aux_Normal.Juli = P_circ_w * .t_w_Pn_day_Normal.Juli * (Konstante.Anzahl_Tage.Juli) + P_saux * (24 - .t_w_Pn_day_Normal.Juli) * Max(Konstante.Anzahl_Tage.Juli - Betriebstage.Juli, 0)
-                        .Q_w_g_aux_Normal.August = P_circ_w * .t_w_Pn_day_Normal.August * (Konstante.Anzahl_Tage.August) + P_saux * (24 - .t_w_Pn_day_Normal.August) * Max(Konstante.Anzahl_Tage.August - Betriebstage.August, 0)
-                        .Q_w_g_aux_Normal.September = P_circ_w * .t_w_Pn_day_Normal.September * (Konstante.Anzahl_Tage.September) + P_saux * (24 - .t_w_Pn_day_Normal.September) * Max(Konstante.Anzahl_Tage.September - Betriebstage.September, 0)
-                        .Q_w_g_aux_Normal.Oktober = P_circ_w * .t_w_Pn_day_Normal.Oktober * (Konstante.Anzahl_Tage.Oktober) + P_saux * (24 - .t_w_Pn_day_Normal.Oktober) * Max(Konstante.Anzahl_Tage.Oktober - Betriebstage.Oktober, 0)
-                        .Q_w_g_aux_Normal.November = P_circ_w * .t_w_Pn_day_Normal.November * (Konstante.Anzahl_Tage.November) + P_saux * (24 - .t_w_Pn_day_Normal.November) * Max(Konstante.Anzahl_Tage.November - Betriebstage.November, 0)
-                        .Q_w_g_aux_Normal.Dezember = P_circ_w * .t_w_Pn_day_Normal.Dezember * (Konstante.Anzahl_Tage.Dezember) + P_saux * (24 - .t_w_Pn_day_Normal.Dezember) * Max(Konstante.Anzahl_Tage.Dezember - Betriebstage.Dezember, 0)
+                        ' Example: 0.19 * 0.69 * 21.7 + 0.015 * 23.31 * Max(31 - 15, 0), about 2.8 +
+                        ' 5.6 = 8.4.
+                        .Q_w_g_aux_Normal.Januar = P_circ_w * .t_w_Pn_day_Normal.Januar * (Nutzung_Zeitprozent / 365 * Konstante.Anzahl_Tage.Januar) + P_saux * (24 - .t_w_Pn_day_Normal.Januar) * Max(Konstante.Anzahl_Tage.Januar - Betriebstage.Januar, 0)
+                        .Q_w_g_aux_Normal.Februar = P_circ_w * .t_w_Pn_day_Normal.Februar * (Nutzung_Zeitprozent / 365 * Konstante.Anzahl_Tage.Februar) + P_saux * (24 - .t_w_Pn_day_Normal.Februar) * Max(Konstante.Anzahl_Tage.Februar - Betriebstage.Februar, 0)
+                        .Q_w_g_aux_Normal.Maerz = P_circ_w * .t_w_Pn_day_Normal.Maerz * (Nutzung_Zeitprozent / 365 * Konstante.Anzahl_Tage.Maerz) + P_saux * (24 - .t_w_Pn_day_Normal.Maerz) * Max(Konstante.Anzahl_Tage.Maerz - Betriebstage.Maerz, 0)
+                        .Q_w_g_aux_Normal.April = P_circ_w * .t_w_Pn_day_Normal.April * (Nutzung_Zeitprozent / 365 * Konstante.Anzahl_Tage.April) + P_saux * (24 - .t_w_Pn_day_Normal.April) * Max(Konstante.Anzahl_Tage.April - Betriebstage.April, 0)
+                        .Q_w_g_aux_Normal.Mai = P_circ_w * .t_w_Pn_day_Normal.Mai * (Nutzung_Zeitprozent / 365 * Konstante.Anzahl_Tage.Mai) + P_saux * (24 - .t_w_Pn_day_Normal.Mai) * Max(Konstante.Anzahl_Tage.Mai - Betriebstage.Mai, 0)
+                        .Q_w_g_aux_Normal.Juni = P_circ_w * .t_w_Pn_day_Normal.Juni * (Nutzung_Zeitprozent / 365 * Konstante.Anzahl_Tage.Juni) + P_saux * (24 - .t_w_Pn_day_Normal.Juni) * Max(Konstante.Anzahl_Tage.Juni - Betriebstage.Juni, 0)
+                        .Q_w_g_aux_Normal.Juli = P_circ_w * .t_w_Pn_day_Normal.Juli * (Nutzung_Zeitprozent / 365 * Konstante.Anzahl_Tage.Juli) + P_saux * (24 - .t_w_Pn_day_Normal.Juli) * Max(Konstante.Anzahl_Tage.Juli - Betriebstage.Juli, 0)
+                        .Q_w_g_aux_Normal.August = P_circ_w * .t_w_Pn_day_Normal.August * (Nutzung_Zeitprozent / 365 * Konstante.Anzahl_Tage.August) + P_saux * (24 - .t_w_Pn_day_Normal.August) * Max(Konstante.Anzahl_Tage.August - Betriebstage.August, 0)
+                        .Q_w_g_aux_Normal.September = P_circ_w * .t_w_Pn_day_Normal.September * (Nutzung_Zeitprozent / 365 * Konstante.Anzahl_Tage.September) + P_saux * (24 - .t_w_Pn_day_Normal.September) * Max(Konstante.Anzahl_Tage.September - Betriebstage.September, 0)
+                        .Q_w_g_aux_Normal.Oktober = P_circ_w * .t_w_Pn_day_Normal.Oktober * (Nutzung_Zeitprozent / 365 * Konstante.Anzahl_Tage.Oktober) + P_saux * (24 - .t_w_Pn_day_Normal.Oktober) * Max(Konstante.Anzahl_Tage.Oktober - Betriebstage.Oktober, 0)
+                        .Q_w_g_aux_Normal.November = P_circ_w * .t_w_Pn_day_Normal.November * (Nutzung_Zeitprozent / 365 * Konstante.Anzahl_Tage.November) + P_saux * (24 - .t_w_Pn_day_Normal.November) * Max(Konstante.Anzahl_Tage.November - Betriebstage.November, 0)
+                        .Q_w_g_aux_Normal.Dezember = P_circ_w * .t_w_Pn_day_Normal.Dezember * (Nutzung_Zeitprozent / 365 * Konstante.Anzahl_Tage.Dezember) + P_saux * (24 - .t_w_Pn_day_Normal.Dezember) * Max(Konstante.Anzahl_Tage.Dezember - Betriebstage.Dezember, 0)
 
                     Case VarNutzung.WE
                         ' The P_circ_w term counts only the days of this mode. The P_saux term
