@@ -21,7 +21,7 @@ Partial Public Class Class_18599_8_2014
             If xValue > 0 Then
                 If xValue <= x(1) Or xValue >= x(n) Then 'Extrapolation
                     Dim a, b As Single
-                    If xValue < x(1) Then
+                    If xValue <= x(1) Then
                         ' Equal x values make this a Single division by zero, which yields
                         ' Infinity or NaN rather than an exception.
                         a = (y(2) - y(1)) / (x(2) - x(1))
