@@ -510,8 +510,8 @@ Partial Public Class Class_18599_8_2018
                         Q_w_gen_l_G_j_WN_theta_e_WN_anteilig(D) = (1 - xi_Bi_j(D)) * Q_w_outg__mit_Solarabzug_Ja(D)
                         ' Heat delivered by the pump (A_WM_theta_e_WP_Vorlauf times hours) divided
                         ' by the ratio C_G_WM_theta_e_WN_Ruecklauf. With a ratio of 3 the example
-                        ' gives 5580 / 3 = 1860. This value plus the direct share becomes
-                        ' Q_w_f_BW.
+                        ' gives 5580 / 3 = 1860. This value plus the direct and backup shares
+                        ' becomes Q_w_f_BW.
                         Q_w_gen_l_G_j_WN_theta_e_WP_modif(D) = A_WM_theta_e_WP_Vorlauf(D) * Q_w_gen_l_WN_theta_e_WP_anteilig(D) / C_G_WM_theta_e_WN_Ruecklauf(D)
                     Next
 
@@ -994,19 +994,20 @@ Partial Public Class Class_18599_8_2018
                 .Q_w_g_aux_Normal.Jahr = Jahressumme(.Q_w_g_aux_Normal)
 
                 ' Final energy per month is the pump input Q_w_gen_l_G_j_WN_theta_e_WP_modif plus
-                ' the direct share Q_P_WN_theta_e_WN_anteilig.
-                .Q_w_f_BW_Normal.Januar = Q_w_gen_l_G_j_WN_theta_e_WP_modif(1) + Q_P_WN_theta_e_WN_anteilig(1)
-                .Q_w_f_BW_Normal.Februar = Q_w_gen_l_G_j_WN_theta_e_WP_modif(2) + Q_P_WN_theta_e_WN_anteilig(2)
-                .Q_w_f_BW_Normal.Maerz = Q_w_gen_l_G_j_WN_theta_e_WP_modif(3) + Q_P_WN_theta_e_WN_anteilig(3)
-                .Q_w_f_BW_Normal.April = Q_w_gen_l_G_j_WN_theta_e_WP_modif(4) + Q_P_WN_theta_e_WN_anteilig(4)
-                .Q_w_f_BW_Normal.Mai = Q_w_gen_l_G_j_WN_theta_e_WP_modif(5) + Q_P_WN_theta_e_WN_anteilig(5)
-                .Q_w_f_BW_Normal.Juni = Q_w_gen_l_G_j_WN_theta_e_WP_modif(6) + Q_P_WN_theta_e_WN_anteilig(6)
-                .Q_w_f_BW_Normal.Juli = Q_w_gen_l_G_j_WN_theta_e_WP_modif(7) + Q_P_WN_theta_e_WN_anteilig(7)
-                .Q_w_f_BW_Normal.August = Q_w_gen_l_G_j_WN_theta_e_WP_modif(8) + Q_P_WN_theta_e_WN_anteilig(8)
-                .Q_w_f_BW_Normal.September = Q_w_gen_l_G_j_WN_theta_e_WP_modif(9) + Q_P_WN_theta_e_WN_anteilig(9)
-                .Q_w_f_BW_Normal.Oktober = Q_w_gen_l_G_j_WN_theta_e_WP_modif(10) + Q_P_WN_theta_e_WN_anteilig(10)
-                .Q_w_f_BW_Normal.November = Q_w_gen_l_G_j_WN_theta_e_WP_modif(11) + Q_P_WN_theta_e_WN_anteilig(11)
-                .Q_w_f_BW_Normal.Dezember = Q_w_gen_l_G_j_WN_theta_e_WP_modif(12) + Q_P_WN_theta_e_WN_anteilig(12)
+                ' the direct share Q_P_WN_theta_e_WN_anteilig plus the backup share
+                ' Q_w_gen_l_Bi_WN_theta_e_WN_anteilig.
+                .Q_w_f_BW_Normal.Januar = Q_w_gen_l_G_j_WN_theta_e_WP_modif(1) + Q_P_WN_theta_e_WN_anteilig(1) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(1)
+                .Q_w_f_BW_Normal.Februar = Q_w_gen_l_G_j_WN_theta_e_WP_modif(2) + Q_P_WN_theta_e_WN_anteilig(2) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(2)
+                .Q_w_f_BW_Normal.Maerz = Q_w_gen_l_G_j_WN_theta_e_WP_modif(3) + Q_P_WN_theta_e_WN_anteilig(3) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(3)
+                .Q_w_f_BW_Normal.April = Q_w_gen_l_G_j_WN_theta_e_WP_modif(4) + Q_P_WN_theta_e_WN_anteilig(4) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(4)
+                .Q_w_f_BW_Normal.Mai = Q_w_gen_l_G_j_WN_theta_e_WP_modif(5) + Q_P_WN_theta_e_WN_anteilig(5) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(5)
+                .Q_w_f_BW_Normal.Juni = Q_w_gen_l_G_j_WN_theta_e_WP_modif(6) + Q_P_WN_theta_e_WN_anteilig(6) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(6)
+                .Q_w_f_BW_Normal.Juli = Q_w_gen_l_G_j_WN_theta_e_WP_modif(7) + Q_P_WN_theta_e_WN_anteilig(7) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(7)
+                .Q_w_f_BW_Normal.August = Q_w_gen_l_G_j_WN_theta_e_WP_modif(8) + Q_P_WN_theta_e_WN_anteilig(8) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(8)
+                .Q_w_f_BW_Normal.September = Q_w_gen_l_G_j_WN_theta_e_WP_modif(9) + Q_P_WN_theta_e_WN_anteilig(9) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(9)
+                .Q_w_f_BW_Normal.Oktober = Q_w_gen_l_G_j_WN_theta_e_WP_modif(10) + Q_P_WN_theta_e_WN_anteilig(10) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(10)
+                .Q_w_f_BW_Normal.November = Q_w_gen_l_G_j_WN_theta_e_WP_modif(11) + Q_P_WN_theta_e_WN_anteilig(11) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(11)
+                .Q_w_f_BW_Normal.Dezember = Q_w_gen_l_G_j_WN_theta_e_WP_modif(12) + Q_P_WN_theta_e_WN_anteilig(12) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(12)
                 .Q_w_f_BW_Normal.Jahr = Jahressumme(.Q_w_f_BW_Normal)
 
                 .t_w_gen_op_sng_Normal.Januar = Q_w_gen_l_WN_theta_e_WP_anteilig(1)
@@ -1060,18 +1061,18 @@ Partial Public Class Class_18599_8_2018
                 .Q_w_g_aux_WE.Dezember = Wirkungsgrade_Di_Bi_dast(12)
                 .Q_w_g_aux_WE.Jahr = Jahressumme(.Q_w_g_aux_WE)
 
-                .Q_w_f_BW_WE.Januar = Q_w_gen_l_G_j_WN_theta_e_WP_modif(1) + Q_P_WN_theta_e_WN_anteilig(1)
-                .Q_w_f_BW_WE.Februar = Q_w_gen_l_G_j_WN_theta_e_WP_modif(2) + Q_P_WN_theta_e_WN_anteilig(2)
-                .Q_w_f_BW_WE.Maerz = Q_w_gen_l_G_j_WN_theta_e_WP_modif(3) + Q_P_WN_theta_e_WN_anteilig(3)
-                .Q_w_f_BW_WE.April = Q_w_gen_l_G_j_WN_theta_e_WP_modif(4) + Q_P_WN_theta_e_WN_anteilig(4)
-                .Q_w_f_BW_WE.Mai = Q_w_gen_l_G_j_WN_theta_e_WP_modif(5) + Q_P_WN_theta_e_WN_anteilig(5)
-                .Q_w_f_BW_WE.Juni = Q_w_gen_l_G_j_WN_theta_e_WP_modif(6) + Q_P_WN_theta_e_WN_anteilig(6)
-                .Q_w_f_BW_WE.Juli = Q_w_gen_l_G_j_WN_theta_e_WP_modif(7) + Q_P_WN_theta_e_WN_anteilig(7)
-                .Q_w_f_BW_WE.August = Q_w_gen_l_G_j_WN_theta_e_WP_modif(8) + Q_P_WN_theta_e_WN_anteilig(8)
-                .Q_w_f_BW_WE.September = Q_w_gen_l_G_j_WN_theta_e_WP_modif(9) + Q_P_WN_theta_e_WN_anteilig(9)
-                .Q_w_f_BW_WE.Oktober = Q_w_gen_l_G_j_WN_theta_e_WP_modif(10) + Q_P_WN_theta_e_WN_anteilig(10)
-                .Q_w_f_BW_WE.November = Q_w_gen_l_G_j_WN_theta_e_WP_modif(11) + Q_P_WN_theta_e_WN_anteilig(11)
-                .Q_w_f_BW_WE.Dezember = Q_w_gen_l_G_j_WN_theta_e_WP_modif(12) + Q_P_WN_theta_e_WN_anteilig(12)
+                .Q_w_f_BW_WE.Januar = Q_w_gen_l_G_j_WN_theta_e_WP_modif(1) + Q_P_WN_theta_e_WN_anteilig(1) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(1)
+                .Q_w_f_BW_WE.Februar = Q_w_gen_l_G_j_WN_theta_e_WP_modif(2) + Q_P_WN_theta_e_WN_anteilig(2) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(2)
+                .Q_w_f_BW_WE.Maerz = Q_w_gen_l_G_j_WN_theta_e_WP_modif(3) + Q_P_WN_theta_e_WN_anteilig(3) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(3)
+                .Q_w_f_BW_WE.April = Q_w_gen_l_G_j_WN_theta_e_WP_modif(4) + Q_P_WN_theta_e_WN_anteilig(4) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(4)
+                .Q_w_f_BW_WE.Mai = Q_w_gen_l_G_j_WN_theta_e_WP_modif(5) + Q_P_WN_theta_e_WN_anteilig(5) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(5)
+                .Q_w_f_BW_WE.Juni = Q_w_gen_l_G_j_WN_theta_e_WP_modif(6) + Q_P_WN_theta_e_WN_anteilig(6) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(6)
+                .Q_w_f_BW_WE.Juli = Q_w_gen_l_G_j_WN_theta_e_WP_modif(7) + Q_P_WN_theta_e_WN_anteilig(7) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(7)
+                .Q_w_f_BW_WE.August = Q_w_gen_l_G_j_WN_theta_e_WP_modif(8) + Q_P_WN_theta_e_WN_anteilig(8) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(8)
+                .Q_w_f_BW_WE.September = Q_w_gen_l_G_j_WN_theta_e_WP_modif(9) + Q_P_WN_theta_e_WN_anteilig(9) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(9)
+                .Q_w_f_BW_WE.Oktober = Q_w_gen_l_G_j_WN_theta_e_WP_modif(10) + Q_P_WN_theta_e_WN_anteilig(10) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(10)
+                .Q_w_f_BW_WE.November = Q_w_gen_l_G_j_WN_theta_e_WP_modif(11) + Q_P_WN_theta_e_WN_anteilig(11) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(11)
+                .Q_w_f_BW_WE.Dezember = Q_w_gen_l_G_j_WN_theta_e_WP_modif(12) + Q_P_WN_theta_e_WN_anteilig(12) + Q_w_gen_l_Bi_WN_theta_e_WN_anteilig(12)
                 .Q_w_f_BW_WE.Jahr = Jahressumme(.Q_w_f_BW_WE)
 
                 .t_w_gen_op_sng_WE.Januar = Q_w_gen_l_WN_theta_e_WP_anteilig(1)
