@@ -1079,11 +1079,8 @@ Partial Public Class Class_18599_8_2018
                                             .Q_w_d_Normal.Oktober = with_Qsteig_w_d.Oktober + with_Qstrang_w_d.Oktober + with_Qstich_w_d.Oktober
                                             .Q_w_d_Normal.November = with_Qsteig_w_d.November + with_Qstrang_w_d.November + with_Qstich_w_d.November
                                             .Q_w_d_Normal.Dezember = with_Qsteig_w_d.Dezember + with_Qstrang_w_d.Dezember + with_Qstich_w_d.Dezember
-                                            ' The annual totals are filled only in this
-                                            ' full-circulation branch. The reduced-circulation,
-                                            ' overflow and decentral branches write monthly values
-                                            ' and leave .Jahr as it stood. No branch sets .Jahr on
-                                            ' the aux results.
+                                            ' The annual totals are set here; the other branches
+                                            ' set them after writing the twelve months.
                                             .Q_w_d_Normal.Jahr = Jahressumme(.Q_w_d_Normal)
 
                                             .Q_w_d_l_Normal.Januar = with_Qsteig_w_d_l.Januar + with_Qstrang_w_d_l.Januar + with_Qstich_w_d_l.Januar
@@ -1502,8 +1499,12 @@ Partial Public Class Class_18599_8_2018
                                     ' keeps an earlier call's value from remaining.
                                     Select Case Nutzung
                                         Case VarNutzung.Nutz
+                                            .Q_w_d_Normal.Jahr = Jahressumme(.Q_w_d_Normal)
+                                            .Q_w_d_l_Normal.Jahr = Jahressumme(.Q_w_d_l_Normal)
                                             .Q_w_d_aux_Normal = Nullnummer(0)
                                         Case VarNutzung.WE
+                                            .Q_w_d_WE.Jahr = Jahressumme(.Q_w_d_WE)
+                                            .Q_w_d_l_WE.Jahr = Jahressumme(.Q_w_d_l_WE)
                                             .Q_w_d_aux_WE = Nullnummer(0)
                                     End Select
                                 End With
@@ -1709,9 +1710,13 @@ Partial Public Class Class_18599_8_2018
                                     ' would leave aux holding zeros.
                                     Select Case Nutzung
                                         Case VarNutzung.Nutz
+                                            .Q_w_d_Normal.Jahr = Jahressumme(.Q_w_d_Normal)
+                                            .Q_w_d_l_Normal.Jahr = Jahressumme(.Q_w_d_l_Normal)
                                             .Q_w_d_aux_Normal = .Q_w_d_Normal
                                             .Q_w_d_Normal = Nullnummer(0)
                                         Case VarNutzung.WE
+                                            .Q_w_d_WE.Jahr = Jahressumme(.Q_w_d_WE)
+                                            .Q_w_d_l_WE.Jahr = Jahressumme(.Q_w_d_l_WE)
                                             .Q_w_d_aux_WE = .Q_w_d_WE
                                             .Q_w_d_WE = Nullnummer(0)
                                     End Select
@@ -1804,8 +1809,12 @@ Partial Public Class Class_18599_8_2018
                             ' Decentral supply yields no aux loss.
                             Select Case Nutzung
                                 Case VarNutzung.Nutz
+                                    .Q_w_d_Normal.Jahr = Jahressumme(.Q_w_d_Normal)
+                                    .Q_w_d_l_Normal.Jahr = Jahressumme(.Q_w_d_l_Normal)
                                     .Q_w_d_aux_Normal = Nullnummer(0)
                                 Case VarNutzung.WE
+                                    .Q_w_d_WE.Jahr = Jahressumme(.Q_w_d_WE)
+                                    .Q_w_d_l_WE.Jahr = Jahressumme(.Q_w_d_l_WE)
                                     .Q_w_d_aux_WE = Nullnummer(0)
                             End Select
                         End With
