@@ -537,6 +537,10 @@ Partial Public Class Class_18599_8_2018
                                     Case 2
                                         f_B = 0.29 + 0.019 * V_s_aux ^ 0.8
                                 End Select
+                                If DLL_Zone.Warmwasser(DLL_Anlagennummer).Speicher_selber_Raum = True Then
+                                    B = 1.2
+                                Else : B = 1
+                                End If
                                 .V_s_aux = V_s_aux
                                 .V_s_sol = V_s_sol
                                 .q_B_S = f_B
@@ -625,6 +629,10 @@ Partial Public Class Class_18599_8_2018
                                     Case 2
                                         f_B = 2 + 0.033 * V_s_aux ^ 1.1
                                 End Select
+                                If DLL_Zone.Warmwasser(DLL_Anlagennummer).Speicher_selber_Raum = True Then
+                                    B = 1.2
+                                Else : B = 1
+                                End If
                                 .V_s_aux = V_s_aux
                                 .V_s_sol = V_s_sol
                                 .q_B_S = f_B
