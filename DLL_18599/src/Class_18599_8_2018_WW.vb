@@ -748,25 +748,26 @@ Partial Public Class Class_18599_8_2018
                 '"10.4-18 Warmwasser-Hilfsenergie, S. 177"
                 Select Case Nutzung
                     Case VarNutzung.Nutz
-                        ' Auxiliary energy is boiler consumption for the run hours plus pump and
-                        ' burner consumption for the remaining 24 - run hours. The standby part
-                        ' counts the calendar days of the month minus Betriebstage, clamped at 0.
-                        ' This step is not gated on demand > 0, so a month fully covered by solar
-                        ' still gets the standby part. Example: Hilfsenergie_Kessel 0.19, 0.5 run
-                        ' hours, 31 days, Hilfsenergie_Pumpe_Brenner 0.015 and 9 surplus days give
-                        ' 0.19 * 0.5 * 31 + 0.015 * 23.5 * 9 = 2.945 + 3.173 = 6.12.
-                        .Q_w_g_aux_Normal.Januar = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.Januar * Konstante.Anzahl_Tage.Januar + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.Januar) * (Math.Max(Konstante.Anzahl_Tage.Januar - Betriebstage.Januar, 0))
-                        .Q_w_g_aux_Normal.Februar = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.Februar * Konstante.Anzahl_Tage.Februar + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.Februar) * (Math.Max(Konstante.Anzahl_Tage.Februar - Betriebstage.Februar, 0))
-                        .Q_w_g_aux_Normal.Maerz = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.Maerz * Konstante.Anzahl_Tage.Maerz + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.Maerz) * (Math.Max(Konstante.Anzahl_Tage.Maerz - Betriebstage.Maerz, 0))
-                        .Q_w_g_aux_Normal.April = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.April * Konstante.Anzahl_Tage.April + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.April) * (Math.Max(Konstante.Anzahl_Tage.April - Betriebstage.April, 0))
-                        .Q_w_g_aux_Normal.Mai = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.Mai * Konstante.Anzahl_Tage.Mai + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.Mai) * (Math.Max(Konstante.Anzahl_Tage.Mai - Betriebstage.Mai, 0))
-                        .Q_w_g_aux_Normal.Juni = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.Juni * Konstante.Anzahl_Tage.Juni + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.Juni) * (Math.Max(Konstante.Anzahl_Tage.Juni - Betriebstage.Juni, 0))
-                        .Q_w_g_aux_Normal.Juli = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.Juli * Konstante.Anzahl_Tage.Juli + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.Juli) * (Math.Max(Konstante.Anzahl_Tage.Juli - Betriebstage.Juli, 0))
-                        .Q_w_g_aux_Normal.August = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.August * Konstante.Anzahl_Tage.August + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.August) * (Math.Max(Konstante.Anzahl_Tage.August - Betriebstage.August, 0))
-                        .Q_w_g_aux_Normal.September = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.September * Konstante.Anzahl_Tage.September + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.September) * (Math.Max(Konstante.Anzahl_Tage.September - Betriebstage.September, 0))
-                        .Q_w_g_aux_Normal.Oktober = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.Oktober * Konstante.Anzahl_Tage.Oktober + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.Oktober) * (Math.Max(Konstante.Anzahl_Tage.Oktober - Betriebstage.Oktober, 0))
-                        .Q_w_g_aux_Normal.November = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.November * Konstante.Anzahl_Tage.November + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.November) * (Math.Max(Konstante.Anzahl_Tage.November - Betriebstage.November, 0))
-                        .Q_w_g_aux_Normal.Dezember = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.Dezember * Konstante.Anzahl_Tage.Dezember + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.Dezember) * (Math.Max(Konstante.Anzahl_Tage.Dezember - Betriebstage.Dezember, 0))
+                        ' Auxiliary energy is boiler consumption for the run hours on the scaled
+                        ' days of use plus pump and burner consumption for the remaining 24 - run
+                        ' hours. The standby part counts the calendar days of the month minus
+                        ' Betriebstage, clamped at 0. This step is not gated on demand > 0, so a
+                        ' month fully covered by solar still gets the standby part. Example:
+                        ' Hilfsenergie_Kessel 0.19, 0.5 run hours, a share of 1 (31 days),
+                        ' Hilfsenergie_Pumpe_Brenner 0.015 and 9 surplus days give 0.19 * 0.5 * 31
+                        ' + 0.015 * 23.5 * 9 = 2.945 + 3.173 = 6.12.
+                        .Q_w_g_aux_Normal.Januar = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.Januar * (Beheizungstage_Jahr / 365 * Konstante.Anzahl_Tage.Januar) + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.Januar) * (Math.Max(Konstante.Anzahl_Tage.Januar - Betriebstage.Januar, 0))
+                        .Q_w_g_aux_Normal.Februar = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.Februar * (Beheizungstage_Jahr / 365 * Konstante.Anzahl_Tage.Februar) + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.Februar) * (Math.Max(Konstante.Anzahl_Tage.Februar - Betriebstage.Februar, 0))
+                        .Q_w_g_aux_Normal.Maerz = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.Maerz * (Beheizungstage_Jahr / 365 * Konstante.Anzahl_Tage.Maerz) + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.Maerz) * (Math.Max(Konstante.Anzahl_Tage.Maerz - Betriebstage.Maerz, 0))
+                        .Q_w_g_aux_Normal.April = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.April * (Beheizungstage_Jahr / 365 * Konstante.Anzahl_Tage.April) + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.April) * (Math.Max(Konstante.Anzahl_Tage.April - Betriebstage.April, 0))
+                        .Q_w_g_aux_Normal.Mai = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.Mai * (Beheizungstage_Jahr / 365 * Konstante.Anzahl_Tage.Mai) + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.Mai) * (Math.Max(Konstante.Anzahl_Tage.Mai - Betriebstage.Mai, 0))
+                        .Q_w_g_aux_Normal.Juni = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.Juni * (Beheizungstage_Jahr / 365 * Konstante.Anzahl_Tage.Juni) + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.Juni) * (Math.Max(Konstante.Anzahl_Tage.Juni - Betriebstage.Juni, 0))
+                        .Q_w_g_aux_Normal.Juli = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.Juli * (Beheizungstage_Jahr / 365 * Konstante.Anzahl_Tage.Juli) + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.Juli) * (Math.Max(Konstante.Anzahl_Tage.Juli - Betriebstage.Juli, 0))
+                        .Q_w_g_aux_Normal.August = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.August * (Beheizungstage_Jahr / 365 * Konstante.Anzahl_Tage.August) + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.August) * (Math.Max(Konstante.Anzahl_Tage.August - Betriebstage.August, 0))
+                        .Q_w_g_aux_Normal.September = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.September * (Beheizungstage_Jahr / 365 * Konstante.Anzahl_Tage.September) + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.September) * (Math.Max(Konstante.Anzahl_Tage.September - Betriebstage.September, 0))
+                        .Q_w_g_aux_Normal.Oktober = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.Oktober * (Beheizungstage_Jahr / 365 * Konstante.Anzahl_Tage.Oktober) + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.Oktober) * (Math.Max(Konstante.Anzahl_Tage.Oktober - Betriebstage.Oktober, 0))
+                        .Q_w_g_aux_Normal.November = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.November * (Beheizungstage_Jahr / 365 * Konstante.Anzahl_Tage.November) + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.November) * (Math.Max(Konstante.Anzahl_Tage.November - Betriebstage.November, 0))
+                        .Q_w_g_aux_Normal.Dezember = Hilfsenergie_Kessel * .t_w_Pn_day_Normal.Dezember * (Beheizungstage_Jahr / 365 * Konstante.Anzahl_Tage.Dezember) + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_Normal.Dezember) * (Math.Max(Konstante.Anzahl_Tage.Dezember - Betriebstage.Dezember, 0))
 
                     Case VarNutzung.WE
                         .Q_w_g_aux_WE.Januar = Hilfsenergie_Kessel * .t_w_Pn_day_WE.Januar * (Beheizungstage_Jahr / 365 * Konstante.Anzahl_Tage.Januar) + Hilfsenergie_Pumpe_Brenner * (24 - .t_w_Pn_day_WE.Januar) * (Math.Max(Konstante.Anzahl_Tage.Januar - Betriebstage.Januar, 0))
