@@ -1318,23 +1318,23 @@ Partial Public Class Class_18599_8_2025
                     Case VarNutzung.Nutz
 
                         ' Auxiliary energy for normal use is Deltat_w_g_Normal times full-load
-                        ' hours times the whole calendar days of the month, plus
-                        ' Waermeueberg_Regelung times the remaining hours of the day times
+                        ' hours times the active days, Bilanzanteil / 365 * days of the month,
+                        ' plus Waermeueberg_Regelung times the remaining hours of the day times
                         ' calendar days minus Betriebstage, floored at 0. Example: 0.1895 *
-                        ' 0.806 * 31 = 4.74, plus 0.015 * 23.19 * (31 - 15) = 5.57, gives
-                        ' 10.3.
-                        .Q_w_g_aux_Normal.Januar = Deltat_w_g_Normal * .t_w_Pn_day_Normal.Januar * Konstante.Anzahl_Tage.Januar + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.Januar) * Max(Konstante.Anzahl_Tage.Januar - Betriebstage.Januar, 0)
-                        .Q_w_g_aux_Normal.Februar = Deltat_w_g_Normal * .t_w_Pn_day_Normal.Februar * Konstante.Anzahl_Tage.Februar + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.Februar) * Max(Konstante.Anzahl_Tage.Februar - Betriebstage.Februar, 0)
-                        .Q_w_g_aux_Normal.Maerz = Deltat_w_g_Normal * .t_w_Pn_day_Normal.Maerz * Konstante.Anzahl_Tage.Maerz + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.Maerz) * Max(Konstante.Anzahl_Tage.Maerz - Betriebstage.Maerz, 0)
-                        .Q_w_g_aux_Normal.April = Deltat_w_g_Normal * .t_w_Pn_day_Normal.April * Konstante.Anzahl_Tage.April + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.April) * Max(Konstante.Anzahl_Tage.April - Betriebstage.April, 0)
-                        .Q_w_g_aux_Normal.Mai = Deltat_w_g_Normal * .t_w_Pn_day_Normal.Mai * Konstante.Anzahl_Tage.Mai + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.Mai) * Max(Konstante.Anzahl_Tage.Mai - Betriebstage.Mai, 0)
-                        .Q_w_g_aux_Normal.Juni = Deltat_w_g_Normal * .t_w_Pn_day_Normal.Juni * Konstante.Anzahl_Tage.Juni + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.Juni) * Max(Konstante.Anzahl_Tage.Juni - Betriebstage.Juni, 0)
-                        .Q_w_g_aux_Normal.Juli = Deltat_w_g_Normal * .t_w_Pn_day_Normal.Juli * Konstante.Anzahl_Tage.Juli + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.Juli) * Max(Konstante.Anzahl_Tage.Juli - Betriebstage.Juli, 0)
-                        .Q_w_g_aux_Normal.August = Deltat_w_g_Normal * .t_w_Pn_day_Normal.August * Konstante.Anzahl_Tage.August + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.August) * Max(Konstante.Anzahl_Tage.August - Betriebstage.August, 0)
-                        .Q_w_g_aux_Normal.September = Deltat_w_g_Normal * .t_w_Pn_day_Normal.September * Konstante.Anzahl_Tage.September + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.September) * Max(Konstante.Anzahl_Tage.September - Betriebstage.September, 0)
-                        .Q_w_g_aux_Normal.Oktober = Deltat_w_g_Normal * .t_w_Pn_day_Normal.Oktober * Konstante.Anzahl_Tage.Oktober + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.Oktober) * Max(Konstante.Anzahl_Tage.Oktober - Betriebstage.Oktober, 0)
-                        .Q_w_g_aux_Normal.November = Deltat_w_g_Normal * .t_w_Pn_day_Normal.November * Konstante.Anzahl_Tage.November + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.November) * Max(Konstante.Anzahl_Tage.November - Betriebstage.November, 0)
-                        .Q_w_g_aux_Normal.Dezember = Deltat_w_g_Normal * .t_w_Pn_day_Normal.Dezember * Konstante.Anzahl_Tage.Dezember + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.Dezember) * Max(Konstante.Anzahl_Tage.Dezember - Betriebstage.Dezember, 0)
+                        ' 0.806 * 18.6 = 2.84, plus 0.015 * 23.19 * (31 - 15) = 5.57, gives
+                        ' 8.4.
+                        .Q_w_g_aux_Normal.Januar = Deltat_w_g_Normal * .t_w_Pn_day_Normal.Januar * (Bilanzanteil / 365 * Konstante.Anzahl_Tage.Januar) + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.Januar) * Max(Konstante.Anzahl_Tage.Januar - Betriebstage.Januar, 0)
+                        .Q_w_g_aux_Normal.Februar = Deltat_w_g_Normal * .t_w_Pn_day_Normal.Februar * (Bilanzanteil / 365 * Konstante.Anzahl_Tage.Februar) + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.Februar) * Max(Konstante.Anzahl_Tage.Februar - Betriebstage.Februar, 0)
+                        .Q_w_g_aux_Normal.Maerz = Deltat_w_g_Normal * .t_w_Pn_day_Normal.Maerz * (Bilanzanteil / 365 * Konstante.Anzahl_Tage.Maerz) + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.Maerz) * Max(Konstante.Anzahl_Tage.Maerz - Betriebstage.Maerz, 0)
+                        .Q_w_g_aux_Normal.April = Deltat_w_g_Normal * .t_w_Pn_day_Normal.April * (Bilanzanteil / 365 * Konstante.Anzahl_Tage.April) + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.April) * Max(Konstante.Anzahl_Tage.April - Betriebstage.April, 0)
+                        .Q_w_g_aux_Normal.Mai = Deltat_w_g_Normal * .t_w_Pn_day_Normal.Mai * (Bilanzanteil / 365 * Konstante.Anzahl_Tage.Mai) + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.Mai) * Max(Konstante.Anzahl_Tage.Mai - Betriebstage.Mai, 0)
+                        .Q_w_g_aux_Normal.Juni = Deltat_w_g_Normal * .t_w_Pn_day_Normal.Juni * (Bilanzanteil / 365 * Konstante.Anzahl_Tage.Juni) + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.Juni) * Max(Konstante.Anzahl_Tage.Juni - Betriebstage.Juni, 0)
+                        .Q_w_g_aux_Normal.Juli = Deltat_w_g_Normal * .t_w_Pn_day_Normal.Juli * (Bilanzanteil / 365 * Konstante.Anzahl_Tage.Juli) + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.Juli) * Max(Konstante.Anzahl_Tage.Juli - Betriebstage.Juli, 0)
+                        .Q_w_g_aux_Normal.August = Deltat_w_g_Normal * .t_w_Pn_day_Normal.August * (Bilanzanteil / 365 * Konstante.Anzahl_Tage.August) + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.August) * Max(Konstante.Anzahl_Tage.August - Betriebstage.August, 0)
+                        .Q_w_g_aux_Normal.September = Deltat_w_g_Normal * .t_w_Pn_day_Normal.September * (Bilanzanteil / 365 * Konstante.Anzahl_Tage.September) + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.September) * Max(Konstante.Anzahl_Tage.September - Betriebstage.September, 0)
+                        .Q_w_g_aux_Normal.Oktober = Deltat_w_g_Normal * .t_w_Pn_day_Normal.Oktober * (Bilanzanteil / 365 * Konstante.Anzahl_Tage.Oktober) + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.Oktober) * Max(Konstante.Anzahl_Tage.Oktober - Betriebstage.Oktober, 0)
+                        .Q_w_g_aux_Normal.November = Deltat_w_g_Normal * .t_w_Pn_day_Normal.November * (Bilanzanteil / 365 * Konstante.Anzahl_Tage.November) + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.November) * Max(Konstante.Anzahl_Tage.November - Betriebstage.November, 0)
+                        .Q_w_g_aux_Normal.Dezember = Deltat_w_g_Normal * .t_w_Pn_day_Normal.Dezember * (Bilanzanteil / 365 * Konstante.Anzahl_Tage.Dezember) + Waermeueberg_Regelung * (24 - .t_w_Pn_day_Normal.Dezember) * Max(Konstante.Anzahl_Tage.Dezember - Betriebstage.Dezember, 0)
 
                     Case VarNutzung.WE
 
