@@ -1027,9 +1027,8 @@ Partial Public Class Class_18599_8_2025
                                             .Q_w_d_Normal.Oktober = Q_Steigleitung_Summe.Oktober + Q_Strangleitung_Summe.Oktober + Q_Anbindeleitung.Oktober
                                             .Q_w_d_Normal.November = Q_Steigleitung_Summe.November + Q_Strangleitung_Summe.November + Q_Anbindeleitung.November
                                             .Q_w_d_Normal.Dezember = Q_Steigleitung_Summe.Dezember + Q_Strangleitung_Summe.Dezember + Q_Anbindeleitung.Dezember
-                                            ' The annual totals are set only in this circulating
-                                            ' branch. The other branches write the twelve months
-                                            ' and leave Jahr untouched.
+                                            ' The annual totals are set here; the other branches
+                                            ' set them after writing the twelve months.
                                             .Q_w_d_Normal.Jahr = Jahressumme(.Q_w_d_Normal)
                                             ' The heated-zone share uses the same three terms, but
                                             ' with the _l riser part. That part differs from the
@@ -1428,8 +1427,12 @@ Partial Public Class Class_18599_8_2025
                                     ' usage.
                                     Select Case Nutzung
                                         Case VarNutzung.Nutz
+                                            .Q_w_d_Normal.Jahr = Jahressumme(.Q_w_d_Normal)
+                                            .Q_w_d_l_Normal.Jahr = Jahressumme(.Q_w_d_l_Normal)
                                             .Q_w_d_aux_Normal = Nullnummer(0)
                                         Case VarNutzung.WE
+                                            .Q_w_d_WE.Jahr = Jahressumme(.Q_w_d_WE)
+                                            .Q_w_d_l_WE.Jahr = Jahressumme(.Q_w_d_l_WE)
                                             .Q_w_d_aux_WE = Nullnummer(0)
                                     End Select
                                 ' With disinfection, risers and branch lines are held at 57.5 °C
@@ -1651,9 +1654,13 @@ Partial Public Class Class_18599_8_2025
                                             ' cleared. For this option Q_w_d_aux therefore holds
                                             ' kWh of pipe loss, not pump energy, and Q_w_d is
                                             ' zero. Q_w_d_l keeps the values written above.
+                                            .Q_w_d_Normal.Jahr = Jahressumme(.Q_w_d_Normal)
+                                            .Q_w_d_l_Normal.Jahr = Jahressumme(.Q_w_d_l_Normal)
                                             .Q_w_d_aux_Normal = .Q_w_d_Normal
                                             .Q_w_d_Normal = Nullnummer(0)
                                         Case VarNutzung.WE
+                                            .Q_w_d_WE.Jahr = Jahressumme(.Q_w_d_WE)
+                                            .Q_w_d_l_WE.Jahr = Jahressumme(.Q_w_d_l_WE)
                                             .Q_w_d_aux_WE = .Q_w_d_WE
                                             .Q_w_d_WE = Nullnummer(0)
                                     End Select
@@ -1742,8 +1749,12 @@ Partial Public Class Class_18599_8_2025
                             ' Decentral units have no circulation pump, so aux is cleared.
                             Select Case Nutzung
                                 Case VarNutzung.Nutz
+                                    .Q_w_d_Normal.Jahr = Jahressumme(.Q_w_d_Normal)
+                                    .Q_w_d_l_Normal.Jahr = Jahressumme(.Q_w_d_l_Normal)
                                     .Q_w_d_aux_Normal = Nullnummer(0)
                                 Case VarNutzung.WE
+                                    .Q_w_d_WE.Jahr = Jahressumme(.Q_w_d_WE)
+                                    .Q_w_d_l_WE.Jahr = Jahressumme(.Q_w_d_l_WE)
                                     .Q_w_d_aux_WE = Nullnummer(0)
                             End Select
                     End Select
