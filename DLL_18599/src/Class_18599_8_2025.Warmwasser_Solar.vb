@@ -261,12 +261,11 @@ Partial Public Class Class_18599_8_2025
                                 Koeff_a_Flaeche = -14
                                 Koeff_b_Flaeche = 14
                             End If
-                            ' A ratio of 1 or more makes the linear term zero or positive, so
-                            ' Min(…, 0) sets Delta_Flaeche to 0: a larger collector field never
-                            ' gets an area correction. Only a smaller field gives a negative
-                            ' value, e.g. ratio 0.8 gives -20 + 20 × 0.8 = -4, and at the lower
-                            ' clamp of 0.5 it gives -10.
-                            Delta_Flaeche = Math.Min(Koeff_a_Flaeche + Koeff_b_Flaeche * Verhaeltnis_Kollektorflaeche, 0)
+                            ' A ratio of 1 or more makes the linear term zero or positive, e.g.
+                            ' ratio 2 gives -14 + 14 × 2 = 14 and the clamp 4 gives 42. A smaller
+                            ' field gives a negative value, e.g. ratio 0.8 gives -20 + 20 × 0.8 =
+                            ' -4, and at the lower clamp of 0.5 it gives -10.
+                            Delta_Flaeche = Koeff_a_Flaeche + Koeff_b_Flaeche * Verhaeltnis_Kollektorflaeche
 
                             'Korrektur bei abweichendem Speichervolumen
                             Verhaeltnis_Speichervolumen = (DLL_Zone_Ergebnisse.V_s_aux + DLL_Zone_Ergebnisse.V_s_sol) / (DLL_Zone_Ergebnisse.V_s_aux_Referenz + DLL_Zone_Ergebnisse.V_s_sol_Referenz)
@@ -295,7 +294,8 @@ Partial Public Class Class_18599_8_2025
                                 ' Delta_Gesamt shifts the A3 term that the loss terms of the
                                 ' efficiency formula use. While F63 stays non-negative, a negative
                                 ' Delta_Gesamt (smaller field, larger storage) lowers the losses
-                                ' and raises G63. A positive one (smaller storage) lowers G63.
+                                ' and raises G63. A positive one (larger field, smaller storage)
+                                ' lowers G63.
                                 ' Example: A3 = 20 with Delta_Gesamt = -4 + 2 = -2 gives F63 = 18.
                                 F63(j) = A3(j) + Delta_Gesamt
                             Next j
@@ -345,31 +345,30 @@ Partial Public Class Class_18599_8_2025
                                     ' 4.24 gives 60 × 4.24 / 1.0609 ≈ 239.8. With Qw = 100 and Qh
                                     ' = 300 the share is 0.25, so the value is ≈ 59.95, below the
                                     ' cap of 100. Without heating support Qh is 0 and the share is
-                                    ' 1. A month where both demands are 0 gives 0/0 = NaN, which
-                                    ' Math.Min passes through.
-                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.Januar = Math.Min(E65(1) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.Januar / (zw_Q_h_outg.Januar + zw_Q_w_outg_ohne_Solarabzug.Januar)),
+                                    ' 1. A month where both demands are 0 gets a share of 0.
+                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.Januar = Math.Min(E65(1) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.Januar, zw_Q_h_outg.Januar),
                                                                                  zw_Q_w_outg_ohne_Solarabzug.Januar)
-                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.Februar = Math.Min(E65(2) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.Februar / (zw_Q_h_outg.Februar + zw_Q_w_outg_ohne_Solarabzug.Februar)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.Februar = Math.Min(E65(2) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.Februar, zw_Q_h_outg.Februar),
                                                                                  zw_Q_w_outg_ohne_Solarabzug.Februar)
-                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.Maerz = Math.Min(E65(3) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.Maerz / (zw_Q_h_outg.Maerz + zw_Q_w_outg_ohne_Solarabzug.Maerz)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.Maerz = Math.Min(E65(3) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.Maerz, zw_Q_h_outg.Maerz),
                                                                                  zw_Q_w_outg_ohne_Solarabzug.Maerz)
-                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.April = Math.Min(E65(4) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.April / (zw_Q_h_outg.April + zw_Q_w_outg_ohne_Solarabzug.April)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.April = Math.Min(E65(4) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.April, zw_Q_h_outg.April),
                                                                                 zw_Q_w_outg_ohne_Solarabzug.April)
-                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.Mai = Math.Min(E65(5) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.Mai / (zw_Q_h_outg.Mai + zw_Q_w_outg_ohne_Solarabzug.Mai)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.Mai = Math.Min(E65(5) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.Mai, zw_Q_h_outg.Mai),
                                                                                zw_Q_w_outg_ohne_Solarabzug.Mai)
-                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.Juni = Math.Min(E65(6) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.Juni / (zw_Q_h_outg.Juni + zw_Q_w_outg_ohne_Solarabzug.Juni)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.Juni = Math.Min(E65(6) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.Juni, zw_Q_h_outg.Juni),
                                                                                zw_Q_w_outg_ohne_Solarabzug.Juni)
-                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.Juli = Math.Min(E65(7) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.Juli / (zw_Q_h_outg.Juli + zw_Q_w_outg_ohne_Solarabzug.Juli)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.Juli = Math.Min(E65(7) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.Juli, zw_Q_h_outg.Juli),
                                                                                zw_Q_w_outg_ohne_Solarabzug.Juli)
-                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.August = Math.Min(E65(8) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.August / (zw_Q_h_outg.August + zw_Q_w_outg_ohne_Solarabzug.August)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.August = Math.Min(E65(8) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.August, zw_Q_h_outg.August),
                                                                                  zw_Q_w_outg_ohne_Solarabzug.August)
-                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.September = Math.Min(E65(9) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.September / (zw_Q_h_outg.September + zw_Q_w_outg_ohne_Solarabzug.September)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.September = Math.Min(E65(9) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.September, zw_Q_h_outg.September),
                                                                                  zw_Q_w_outg_ohne_Solarabzug.September)
-                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.Oktober = Math.Min(E65(10) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.Oktober / (zw_Q_h_outg.Oktober + zw_Q_w_outg_ohne_Solarabzug.Oktober)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.Oktober = Math.Min(E65(10) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.Oktober, zw_Q_h_outg.Oktober),
                                                                                  zw_Q_w_outg_ohne_Solarabzug.Oktober)
-                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.November = Math.Min(E65(11) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.November / (zw_Q_h_outg.November + zw_Q_w_outg_ohne_Solarabzug.November)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.November = Math.Min(E65(11) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.November, zw_Q_h_outg.November),
                                                                                  zw_Q_w_outg_ohne_Solarabzug.November)
-                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.Dezember = Math.Min(E65(12) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.Dezember / (zw_Q_h_outg.Dezember + zw_Q_w_outg_ohne_Solarabzug.Dezember)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_Normal.Dezember = Math.Min(E65(12) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.Dezember, zw_Q_h_outg.Dezember),
                                                                                  zw_Q_w_outg_ohne_Solarabzug.Dezember)
 
                                     'Bestimmung des Jahresumfang
@@ -395,22 +394,22 @@ Partial Public Class Class_18599_8_2025
                                     'Solaranlage auch zur Heizungsunterstützung
                                     If DLL_Zone.Warmwasser(DLL_Anlagennummer).Solar_Anlagenart = 1 Then
                                         'Berechnen des Solarenergieertrages
-                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.Januar = E65(1) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.Januar / (zw_Q_h_outg.Januar + zw_Q_w_outg_ohne_Solarabzug.Januar))  'Januar
+                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.Januar = E65(1) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.Januar, zw_Q_w_outg_ohne_Solarabzug.Januar)  'Januar
                                         ' The heating share uses the rest of the same corrected
                                         ' yield, Qh / (Qh + Qw), so water and heating together use
                                         ' the whole yield before the water cap. This value has no
                                         ' Math.Min cap. Example: 239.8 × 0.75 ≈ 179.8.
-                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.Februar = E65(2) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.Februar / (zw_Q_h_outg.Februar + zw_Q_w_outg_ohne_Solarabzug.Februar)) 'Februar
-                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.Maerz = E65(3) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.Maerz / (zw_Q_h_outg.Maerz + zw_Q_w_outg_ohne_Solarabzug.Maerz)) 'März
-                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.April = E65(4) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.April / (zw_Q_h_outg.April + zw_Q_w_outg_ohne_Solarabzug.April))  'April
-                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.Mai = E65(5) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.Mai / (zw_Q_h_outg.Mai + zw_Q_w_outg_ohne_Solarabzug.Mai)) 'Mai
-                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.Juni = E65(6) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.Juni / (zw_Q_h_outg.Juni + zw_Q_w_outg_ohne_Solarabzug.Juni))  'Juni
-                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.Juli = E65(7) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.Juli / (zw_Q_h_outg.Juli + zw_Q_w_outg_ohne_Solarabzug.Juli)) 'Juli
-                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.August = E65(8) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.August / (zw_Q_h_outg.August + zw_Q_w_outg_ohne_Solarabzug.August))   'August
-                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.September = E65(9) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.September / (zw_Q_h_outg.September + zw_Q_w_outg_ohne_Solarabzug.September))   'September
-                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.Oktober = E65(10) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.Oktober / (zw_Q_h_outg.Oktober + zw_Q_w_outg_ohne_Solarabzug.Oktober))   'Oktober
-                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.November = E65(11) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.November / (zw_Q_h_outg.November + zw_Q_w_outg_ohne_Solarabzug.November))   'November
-                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.Dezember = E65(12) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.Dezember / (zw_Q_h_outg.Dezember + zw_Q_w_outg_ohne_Solarabzug.Dezember))   'Dezember
+                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.Februar = E65(2) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.Februar, zw_Q_w_outg_ohne_Solarabzug.Februar) 'Februar
+                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.Maerz = E65(3) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.Maerz, zw_Q_w_outg_ohne_Solarabzug.Maerz) 'März
+                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.April = E65(4) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.April, zw_Q_w_outg_ohne_Solarabzug.April)  'April
+                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.Mai = E65(5) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.Mai, zw_Q_w_outg_ohne_Solarabzug.Mai) 'Mai
+                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.Juni = E65(6) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.Juni, zw_Q_w_outg_ohne_Solarabzug.Juni)  'Juni
+                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.Juli = E65(7) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.Juli, zw_Q_w_outg_ohne_Solarabzug.Juli) 'Juli
+                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.August = E65(8) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.August, zw_Q_w_outg_ohne_Solarabzug.August)   'August
+                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.September = E65(9) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.September, zw_Q_w_outg_ohne_Solarabzug.September)   'September
+                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.Oktober = E65(10) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.Oktober, zw_Q_w_outg_ohne_Solarabzug.Oktober)   'Oktober
+                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.November = E65(11) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.November, zw_Q_w_outg_ohne_Solarabzug.November)   'November
+                                        DLL_Zone_Ergebnisse.Q_h_sol_Normal.Dezember = E65(12) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.Dezember, zw_Q_w_outg_ohne_Solarabzug.Dezember)   'Dezember
 
                                         'Bestimmen des Jahresumfang
                                         DLL_Zone_Ergebnisse.Q_h_sol_Normal.Jahr = Jahressumme(DLL_Zone_Ergebnisse.Q_h_sol_Normal)
@@ -443,40 +442,40 @@ Partial Public Class Class_18599_8_2025
                                     ' The WE branch repeats the Normal formulas but writes only
                                     ' the WE fields. The Normal results are left untouched, and
                                     ' the Normal branch likewise leaves the WE fields alone.
-                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.Januar = Math.Min(E65(1) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.Januar / (zw_Q_h_outg.Januar + zw_Q_w_outg_ohne_Solarabzug.Januar)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.Januar = Math.Min(E65(1) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.Januar, zw_Q_h_outg.Januar),
                                                                           zw_Q_w_outg_ohne_Solarabzug.Januar)
                                     'Februar
-                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.Februar = Math.Min(E65(2) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.Februar / (zw_Q_h_outg.Februar + zw_Q_w_outg_ohne_Solarabzug.Februar)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.Februar = Math.Min(E65(2) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.Februar, zw_Q_h_outg.Februar),
                                                                           zw_Q_w_outg_ohne_Solarabzug.Februar)
                                     'März
-                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.Maerz = Math.Min(E65(3) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.Maerz / (zw_Q_h_outg.Maerz + zw_Q_w_outg_ohne_Solarabzug.Maerz)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.Maerz = Math.Min(E65(3) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.Maerz, zw_Q_h_outg.Maerz),
                                                                          zw_Q_w_outg_ohne_Solarabzug.Maerz)
                                     'April
-                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.April = Math.Min(E65(4) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.April / (zw_Q_h_outg.April + zw_Q_w_outg_ohne_Solarabzug.April)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.April = Math.Min(E65(4) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.April, zw_Q_h_outg.April),
                                                                          zw_Q_w_outg_ohne_Solarabzug.April)
                                     'Mai
-                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.Mai = Math.Min(E65(5) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.Mai / (zw_Q_h_outg.Mai + zw_Q_w_outg_ohne_Solarabzug.Mai)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.Mai = Math.Min(E65(5) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.Mai, zw_Q_h_outg.Mai),
                                                                         zw_Q_w_outg_ohne_Solarabzug.Mai)
                                     'Juni
-                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.Juni = Math.Min(E65(6) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.Juni / (zw_Q_h_outg.Juni + zw_Q_w_outg_ohne_Solarabzug.Juni)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.Juni = Math.Min(E65(6) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.Juni, zw_Q_h_outg.Juni),
                                                                         zw_Q_w_outg_ohne_Solarabzug.Juni)
                                     'Juli
-                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.Juli = Math.Min(E65(7) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.Juli / (zw_Q_h_outg.Juli + zw_Q_w_outg_ohne_Solarabzug.Juli)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.Juli = Math.Min(E65(7) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.Juli, zw_Q_h_outg.Juli),
                                                                         zw_Q_w_outg_ohne_Solarabzug.Juli)
                                     'August
-                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.August = Math.Min(E65(8) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.August / (zw_Q_h_outg.August + zw_Q_w_outg_ohne_Solarabzug.August)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.August = Math.Min(E65(8) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.August, zw_Q_h_outg.August),
                                                                           zw_Q_w_outg_ohne_Solarabzug.August)
                                     'September
-                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.September = Math.Min(E65(9) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.September / (zw_Q_h_outg.September + zw_Q_w_outg_ohne_Solarabzug.September)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.September = Math.Min(E65(9) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.September, zw_Q_h_outg.September),
                                                                           zw_Q_w_outg_ohne_Solarabzug.September)
                                     'Oktober
-                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.Oktober = Math.Min(E65(10) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.Oktober / (zw_Q_h_outg.Oktober + zw_Q_w_outg_ohne_Solarabzug.Oktober)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.Oktober = Math.Min(E65(10) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.Oktober, zw_Q_h_outg.Oktober),
                                                                           zw_Q_w_outg_ohne_Solarabzug.Oktober)
                                     'November
-                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.November = Math.Min(E65(11) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.November / (zw_Q_h_outg.November + zw_Q_w_outg_ohne_Solarabzug.November)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.November = Math.Min(E65(11) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.November, zw_Q_h_outg.November),
                                                                           zw_Q_w_outg_ohne_Solarabzug.November)
                                     'Dezember
-                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.Dezember = Math.Min(E65(12) * Kollektorflaeche / (F13 * F14) * (zw_Q_w_outg_ohne_Solarabzug.Dezember / (zw_Q_h_outg.Dezember + zw_Q_w_outg_ohne_Solarabzug.Dezember)),
+                                    DLL_Zone_Ergebnisse.Q_w_sol_WE.Dezember = Math.Min(E65(12) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_w_outg_ohne_Solarabzug.Dezember, zw_Q_h_outg.Dezember),
                                                                           zw_Q_w_outg_ohne_Solarabzug.Dezember)
 
                                     'Bestimmung des Jahresumfang
@@ -514,29 +513,29 @@ Partial Public Class Class_18599_8_2025
                                     ' auxiliary energy are zeroed, matching the Normal branch.
                                     If DLL_Zone.Warmwasser(DLL_Anlagennummer).Solar_Anlagenart = 1 Then
                                         'Berechnen des Solarenergieertrages
-                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.Januar = E65(1) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.Januar / (zw_Q_h_outg.Januar + zw_Q_w_outg_ohne_Solarabzug.Januar))  'Januar
+                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.Januar = E65(1) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.Januar, zw_Q_w_outg_ohne_Solarabzug.Januar)  'Januar
                                         'Februar
-                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.Februar = E65(2) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.Februar / (zw_Q_h_outg.Februar + zw_Q_w_outg_ohne_Solarabzug.Februar))
+                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.Februar = E65(2) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.Februar, zw_Q_w_outg_ohne_Solarabzug.Februar)
                                         'März
-                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.Maerz = E65(3) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.Maerz / (zw_Q_h_outg.Maerz + zw_Q_w_outg_ohne_Solarabzug.Maerz))
+                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.Maerz = E65(3) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.Maerz, zw_Q_w_outg_ohne_Solarabzug.Maerz)
                                         'April
-                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.April = E65(4) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.April / (zw_Q_h_outg.April + zw_Q_w_outg_ohne_Solarabzug.April))
+                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.April = E65(4) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.April, zw_Q_w_outg_ohne_Solarabzug.April)
                                         'Mai
-                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.Mai = E65(5) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.Mai / (zw_Q_h_outg.Mai + zw_Q_w_outg_ohne_Solarabzug.Mai))
+                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.Mai = E65(5) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.Mai, zw_Q_w_outg_ohne_Solarabzug.Mai)
                                         'Juni
-                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.Juni = E65(6) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.Juni / (zw_Q_h_outg.Juni + zw_Q_w_outg_ohne_Solarabzug.Juni))
+                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.Juni = E65(6) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.Juni, zw_Q_w_outg_ohne_Solarabzug.Juni)
                                         'Juli
-                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.Juli = E65(7) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.Juli / (zw_Q_h_outg.Juli + zw_Q_w_outg_ohne_Solarabzug.Juli))
+                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.Juli = E65(7) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.Juli, zw_Q_w_outg_ohne_Solarabzug.Juli)
                                         'August
-                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.August = E65(8) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.August / (zw_Q_h_outg.August + zw_Q_w_outg_ohne_Solarabzug.August))
+                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.August = E65(8) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.August, zw_Q_w_outg_ohne_Solarabzug.August)
                                         'September
-                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.September = E65(9) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.September / (zw_Q_h_outg.September + zw_Q_w_outg_ohne_Solarabzug.September))
+                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.September = E65(9) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.September, zw_Q_w_outg_ohne_Solarabzug.September)
                                         'Oktober
-                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.Oktober = E65(10) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.Oktober / (zw_Q_h_outg.Oktober + zw_Q_w_outg_ohne_Solarabzug.Oktober))
+                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.Oktober = E65(10) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.Oktober, zw_Q_w_outg_ohne_Solarabzug.Oktober)
                                         'November
-                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.November = E65(11) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.November / (zw_Q_h_outg.November + zw_Q_w_outg_ohne_Solarabzug.November))
+                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.November = E65(11) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.November, zw_Q_w_outg_ohne_Solarabzug.November)
                                         'Dezember
-                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.Dezember = E65(12) * Kollektorflaeche / (F13 * F14) * (zw_Q_h_outg.Dezember / (zw_Q_h_outg.Dezember + zw_Q_w_outg_ohne_Solarabzug.Dezember))
+                                        DLL_Zone_Ergebnisse.Q_h_sol_WE.Dezember = E65(12) * Kollektorflaeche / (F13 * F14) * Anteil_Solarertrag(zw_Q_h_outg.Dezember, zw_Q_w_outg_ohne_Solarabzug.Dezember)
 
                                         'Bestimmen des Jahresumfang
                                         DLL_Zone_Ergebnisse.Q_h_sol_WE.Jahr = Jahressumme(DLL_Zone_Ergebnisse.Q_h_sol_WE)
@@ -585,6 +584,14 @@ Partial Public Class Class_18599_8_2025
             MsgBox(ex.Message + "-" + ex.StackTrace)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Share Q_Anteil / (Q_Anteil + Q_Rest) of the solar yield; 0 when both demands are 0.
+    ''' </summary>
+    Private Shared Function Anteil_Solarertrag(Q_Anteil As Single, Q_Rest As Single) As Single
+        If Q_Anteil + Q_Rest = 0 Then Return 0
+        Return Q_Anteil / (Q_Anteil + Q_Rest)
+    End Function
 
 
 End Class
