@@ -19,8 +19,8 @@ Partial Public Class Class_18599_8_2025
                 Q_Rad = Function_Solar_Tabelle_17(Monat, Orientierung)
             Case Else
                 ' Only values between the tabulated keys reach this branch, so the shared
-                ' endpoints of neighbouring ranges never apply here. A value above 180, below -135
-                ' or between -180 and -135 matches no case, so Q_Rad stays 0.
+                ' endpoints of neighbouring ranges never apply here. A value above 180 or below -180
+                ' matches no case, so Q_Rad stays 0.
                 Select Case Orientierung
                     Case 0 To 45
                         x1 = Function_Solar_Tabelle_17(Monat, 0)
@@ -62,6 +62,10 @@ Partial Public Class Class_18599_8_2025
                         x1 = Function_Solar_Tabelle_17(Monat, -90)
                         x2 = Function_Solar_Tabelle_17(Monat, -135)
                         Q_Rad = x1 + (x2 - x1) / 45 * (Orientierung * (-1) - 90)
+                    Case -180 To -135
+                        x1 = Function_Solar_Tabelle_17(Monat, -135)
+                        x2 = Function_Solar_Tabelle_17(Monat, 180)
+                        Q_Rad = x1 + (x2 - x1) / 45 * (Orientierung * (-1) - 135)
                 End Select
         End Select
 
