@@ -293,8 +293,8 @@ raus:
                     ' Horizontwinkel        2.7
                     .Faktor_F_h_Wert_Winter = Horizontwinkel(.Neigung, .Faktor_F_h, .Himmelsrichtung_Berechnung, 0)
                     ' Faktor_F_h accepts classes 0..4. Faktor_F_o and Faktor_F_f accept only 0..3.
-                    ' An unlisted class returns 0, and through the Min below that drives FS, and
-                    ' with it every solar gain, to 0.
+                    ' An unlisted class returns 0, and through the product below that drives FS,
+                    ' and with it every solar gain, to 0.
                     .Faktor_F_h_Wert_Sommer = Horizontwinkel(.Neigung, .Faktor_F_h, .Himmelsrichtung_Berechnung, 1)
                     ' Überhangwinkel        2.8
                     .Faktor_F_o_Wert_Winter = Ueberhangwinkel(.Neigung, .Faktor_F_o, .Himmelsrichtung_Berechnung, 0)
@@ -303,8 +303,8 @@ raus:
                     .Faktor_F_f_Wert_Winter = Seitenwinkel(.Neigung, .Faktor_F_f, .Himmelsrichtung_Berechnung, 0)
                     .Faktor_F_f_Wert_Sommer = Seitenwinkel(.Neigung, .Faktor_F_f, .Himmelsrichtung_Berechnung, 1)
                     ' Faktor_FS             2.4
-                    .Faktor_FS_Winter = Math.Min(.Faktor_F_f_Wert_Winter, Math.Min(.Faktor_F_h_Wert_Winter, .Faktor_F_o_Wert_Winter))
-                    .Faktor_FS_Sommer = Math.Min(.Faktor_F_f_Wert_Sommer, Math.Min(.Faktor_F_h_Wert_Sommer, .Faktor_F_o_Wert_Sommer))
+                    .Faktor_FS_Winter = .Faktor_F_f_Wert_Winter * .Faktor_F_h_Wert_Winter * .Faktor_F_o_Wert_Winter
+                    .Faktor_FS_Sommer = .Faktor_F_f_Wert_Sommer * .Faktor_F_h_Wert_Sommer * .Faktor_F_o_Wert_Sommer
                 Else
                     ' Standard shading uses the same fixed 0.9 for winter and summer and sets the
                     ' component's Faktor_FF to 0.7. In the computed branch Faktor_FF is not
@@ -388,11 +388,11 @@ raus:
                 If .Sonnenschutz_Art > 0 Then
                     ' With a device fitted, each cooling month picks one of two paths. If the
                     ' shaded direct gain (g_tot × I_Kuehl) is below the unshaded diffuse gain
-                    ' (glazing g × I_diffuse), the diffuse path is used; otherwise the shaded
+                    ' (bare g × I_diffuse), the diffuse path is used; otherwise the shaded
                     ' direct path is used. This keeps the month from dropping under what diffuse
-                    ' light alone brings through. The test reads .Verglasung.GWert, but the
-                    ' diffuse result uses GWert_Gesamt; with manufacturer data the two can differ.
-                    If .Verglasung.GWert_tot(.Sonnenschutz_Art) * .Strahlungsintensitaet.Kuehl_Juli < .Verglasung.GWert * Konstante.Strahlungsintensitaet.Diffuse.Juli Then 'Juli
+                    ' light alone brings through. The test and the diffuse result both use
+                    ' GWert_Gesamt.
+                    If .Verglasung.GWert_tot(.Sonnenschutz_Art) * .Strahlungsintensitaet.Kuehl_Juli < .GWert_Gesamt * Konstante.Strahlungsintensitaet.Diffuse.Juli Then 'Juli
                         ' Climate gain = g × A × FF × FV × I, with no FW. For example, 0.6 × 5.04
                         ' × 0.7 × 1 × 100 ≈ 211.7.
                         .QS_mth_Klima.Juli = .GWert_Gesamt * .Flaeche * .Faktor_FF * DLL_Faktor_FV * Konstante.Strahlungsintensitaet.Diffuse.Juli
@@ -401,7 +401,7 @@ raus:
                     End If
                     ' September follows the same rule as July with the September intensities. Only
                     ' these two months are set in QS_mth_Klima here.
-                    If .Verglasung.GWert_tot(.Sonnenschutz_Art) * .Strahlungsintensitaet.Kuehl_September < .Verglasung.GWert * Konstante.Strahlungsintensitaet.Diffuse.September Then 'September
+                    If .Verglasung.GWert_tot(.Sonnenschutz_Art) * .Strahlungsintensitaet.Kuehl_September < .GWert_Gesamt * Konstante.Strahlungsintensitaet.Diffuse.September Then 'September
                         .QS_mth_Klima.September = .GWert_Gesamt * .Flaeche * .Faktor_FF * DLL_Faktor_FV * Konstante.Strahlungsintensitaet.Diffuse.September
                     Else
                         .QS_mth_Klima.September = .Verglasung.GWert_tot(.Sonnenschutz_Art) * .Flaeche * .Faktor_FF * DLL_Faktor_FV * .Strahlungsintensitaet.Kuehl_September
@@ -578,7 +578,7 @@ raus:
                     Case -6, -4
                         .t_TL_SNA_Referenz = 0.8 * 24
                         .t_TL_SA_Referenz = 0.2 * 24
-                    Case -5, -1, 0
+                    Case -5, -2, 0
                         .t_TL_SNA_Referenz = 0.67 * 24
                         .t_TL_SA_Referenz = 0.33 * 24
                     Case -8
