@@ -334,12 +334,12 @@ Public Class Class_NWB_Bauteil_Fenster
                     .Faktor_F_f_Wert_Sommer = Seitenwinkel(.Neigung, .Faktor_F_f, .Himmelsrichtung_Berechnung, 1)
 
 
-                    ' The combined shading factor is the smallest of the three obstruction
-                    ' factors, not their product, so the strongest single obstruction decides.
-                    ' Worked: horizon 0.90, overhang 0.80, side fin 0.95 gives FS 0.80. A 0 from
+                    ' The combined shading factor is the product of the three obstruction
+                    ' factors, so every obstruction reduces it.
+                    ' Worked: horizon 0.90, overhang 0.80, side fin 0.95 gives FS 0.684. A 0 from
                     ' any one of the three makes FS 0, and the gains below become 0 with it.
-                    .Faktor_FS_Winter = Math.Min(.Faktor_F_f_Wert_Winter, Math.Min(.Faktor_F_h_Wert_Winter, .Faktor_F_o_Wert_Winter))
-                    .Faktor_FS_Sommer = Math.Min(.Faktor_F_f_Wert_Sommer, Math.Min(.Faktor_F_h_Wert_Sommer, .Faktor_F_o_Wert_Sommer))
+                    .Faktor_FS_Winter = .Faktor_F_f_Wert_Winter * .Faktor_F_h_Wert_Winter * .Faktor_F_o_Wert_Winter
+                    .Faktor_FS_Sommer = .Faktor_F_f_Wert_Sommer * .Faktor_F_h_Wert_Sommer * .Faktor_F_o_Wert_Sommer
                 Else
                     ' With the standard shading setting, both seasons use the flat FS of 0.9 and
                     ' FF is forced to 0.7. In the detailed branch above, .Faktor_FF is not
