@@ -208,4 +208,44 @@ Public Class Test_DLL18599
         Assert.Equal(0.05, Teil2.Berechnung_n_win_NWB(Class_18599_2_2025.VarNutzung.Nutz), 4)
     End Sub
 
+    <Fact>
+    Public Sub Warmwasser_2014_Elektrospeicher_hat_Speicherverluste()
+        Dim Teil8 As New Class_18599_8_2014
+        Teil8.Konstante = Konstante()
+        ReDim Teil8.DLL_Zone.Warmwasser(0)
+        Teil8.DLL_Wohnbau = True
+        Teil8.DLL_Zone.Nettoflaeche = 80
+        Teil8.DLL_Zone.Bilanzanteil_Normal = 1
+        Teil8.DLL_v_i_Speicher_Normal = Monate(20)
+        With Teil8.DLL_Zone.Warmwasser(0)
+            .Speicher_vorhanden = True
+            .Speicher_Typ = 3
+            .Speicher_Baujahr_3 = 1
+            .Speicher_Zone = 1
+        End With
+
+        Teil8.Berechnung_Speicher(Class_18599_8_2014.VarNutzung.Nutz)
+
+        ' No demand, so the tank volume is 0 and q_B_S = 2: (50 - 20) / 45 * 31 days * 2.
+        Assert.Equal(30 / 45 * 31 * 2, Teil8.DLL_Zone_Ergebnisse.Q_w_s_Normal.Januar, 2)
+    End Sub
+
+    <Fact>
+    Public Sub Warmwasser_2014_Kessel_Hilfsenergie_zaehlt_nur_die_Tage_der_Nutzung()
+        Dim Teil8 As New Class_18599_8_2014
+        Teil8.Konstante = Konstante()
+        ReDim Teil8.DLL_Zone.Warmwasser(0)
+        Teil8.DLL_Zone.Warmwasser(0).Erzeuger_Typ = 2
+        Teil8.DLL_Zone.Warmwasser(0).Erzeuger_Zone = 1
+        Teil8.DLL_Zone.Bilanzanteil_Normal = 0.5
+        Teil8.DLL_Zone.Betriebstage_Normal = Monate(31)
+        Teil8.DLL_Zone_Ergebnisse.Q_N = 20
+        Teil8.DLL_Zone_Ergebnisse.Q_w_outg_Normal = Monate(155)
+
+        Teil8.Berechnung_Warmwasser_Brennstoffgespeiste_Systeme(Class_18599_8_2014.VarNutzung.Nutz)
+
+        ' 155 / (20 kW * 15.5 days) = 0.5 h a day at full load on the 15.5 days of this use.
+        Assert.Equal(45 * 20 ^ 0.48 / 1000 * 0.5 * 15.5, Teil8.DLL_Zone_Ergebnisse.Q_w_g_aux_Normal.Januar, 3)
+    End Sub
+
 End Class
