@@ -12,8 +12,8 @@ Partial Public Class Class_18599_5_2014
     ''' </summary>
     Sub Berechnung_Heizung_Elektro(ByVal Nutzung As VarNutzung)
 
-        ' Any exception is caught and dropped. Fields written before it keep their new values, and
-        ' the caller gets no sign of the failure.
+        ' Any exception is passed on to the caller. Fields written before it keep their new
+        ' values.
         Try
 
             With DLL_Zone_Ergebnisse
@@ -126,7 +126,7 @@ Partial Public Class Class_18599_5_2014
             End With
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
     ''' <summary>
@@ -134,8 +134,8 @@ Partial Public Class Class_18599_5_2014
     ''' then resets the chain terms of that case. Any Nutzung other than Nutz or WE changes nothing.
     ''' </summary>
     Sub Berechnung_Heizung_Dezentral_Systeme(ByVal Nutzung As VarNutzung)
-        ' Any exception is caught and dropped. Months written before it keep their new values, and
-        ' the caller gets no sign of the failure.
+        ' Any exception is passed on to the caller. Months written before it keep their new
+        ' values.
         Try
             With DLL_Zone_Ergebnisse
                 'Initialisierung
@@ -237,7 +237,7 @@ Partial Public Class Class_18599_5_2014
 
             End With
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 

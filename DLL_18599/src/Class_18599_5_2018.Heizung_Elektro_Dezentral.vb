@@ -16,8 +16,8 @@ Partial Public Class Class_18599_5_2018
     ''' Electric heating for one plant and one usage. It works out the monthly generator output and
     ''' the generation losses from the demand share and the transfer, distribution, storage and
     ''' solar figures in DLL_Zone_Ergebnisse, and writes them back there. Any exception is
-    ''' discarded. A failure part way through leaves the fields written so far and the rest
-    ''' unchanged.
+    ''' passed on to the caller. A failure part way through leaves the fields written so far and
+    ''' the rest unchanged.
     ''' </summary>
     Public Sub Berechnung_Heizung_Elektro(Nutzung As VarNutzung)
         Try
@@ -262,14 +262,14 @@ Partial Public Class Class_18599_5_2018
             End With
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
     ''' <summary>
     ''' Decentral heating for one plant and one usage. Monthly final energy is the demand share
     ''' times the Tabelle 42 factor, and then the stage figures that do not apply are cleared. Any
-    ''' exception is discarded. A failure part way through leaves the fields written so far and the
-    ''' rest unchanged.
+    ''' exception is passed on to the caller. A failure part way through leaves the fields written
+    ''' so far and the rest unchanged.
     ''' </summary>
     Public Sub Berechnung_Heizung_Dezentral_Systeme(Nutzung As VarNutzung)
         Try
@@ -516,7 +516,7 @@ Partial Public Class Class_18599_5_2018
             End With
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
