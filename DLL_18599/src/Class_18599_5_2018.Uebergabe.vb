@@ -658,10 +658,10 @@ Partial Public Class Class_18599_5_2018
                                     ' other heater codes get k_Fh = 0.
                                     Select Case DLL_Zone.Heizung(DLL_Anlagennummer).Waermestrahlers_Art_5
                                         Case 3, 4, 5, 6
-                                            ' k_Fh_2 is January's maximum load divided by 1000
-                                            ' times the net area. A zero January load makes 70 /
+                                            ' k_Fh_2 is January's maximum load in W per square
+                                            ' metre of net area. A zero January load makes 70 /
                                             ' k_Fh_2 infinite, and k_Fh becomes infinite too.
-                                            k_Fh_2 = DLL_Zone.Q_h_max.Januar / (DLL_Zone.Nettoflaeche * 1000)
+                                            k_Fh_2 = DLL_Zone.Q_h_max.Januar / DLL_Zone.Nettoflaeche
                                             ' Example: eta_S 0.55, k_Fh_2 70 and Raumhoehe_5 10
                                             ' give 10 * (0.35 / 0.75 + 0.354 - 0.9) = about -0.79,
                                             ' so this term can lower the sum.
