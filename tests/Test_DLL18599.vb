@@ -248,4 +248,66 @@ Public Class Test_DLL18599
         Assert.Equal(45 * 20 ^ 0.48 / 1000 * 0.5 * 15.5, Teil8.DLL_Zone_Ergebnisse.Q_w_g_aux_Normal.Januar, 3)
     End Sub
 
+    <Fact>
+    Public Sub Hellstrahler_2025_Teillastanteil_aus_Heizlast_in_W_je_m2()
+        Dim Teil5 As New Class_18599_5_2025
+        Teil5.Konstante = Konstante()
+        ReDim Teil5.DLL_Zone.Heizung(4)
+        With Teil5.DLL_Zone.Heizung(0)
+            .Uebergabe_vorhanden = True
+            .Uebergabe_Typ = 4
+            .Hallenheizung_Art_5 = 1
+            .Waermestrahlers_Art_5 = 3
+            .Raumhoehe_5 = 10
+        End With
+        Teil5.DLL_Zone.Nettoflaeche = 100
+        Teil5.DLL_Zone.Q_h_max = Monate(7000)
+        Teil5.DLL_Zone.Bilanzinnentemperatur_Heiz_Normal = Monate(20)
+        Teil5.DLL_Zone_Ergebnisse.Q_h_b_Anteil_Normal = Monate(1000)
+
+        Teil5.Berechnung_Uebergabe(Class_18599_5_2025.VarNutzung.Nutz)
+
+        ' 7000 W on 100 m2 is the reference load of 70 W/m2, so (70 / 70) ^ 0.12 = 1. Stratification,
+        ' control 2.5, part load and the unbalanced two-pipe term 0.6, over 20 K to the outside.
+        Dim Teil_Reg As Double = 10 * (0.35 / (0.55 + 0.2) + 0.354 - 0.9)
+        Dim Uebergabe As Double = 10 * (0.2 / 16) * (0.5 * 10 - 1.1) + 2.5 + Teil_Reg + 0.6
+        Assert.Equal(1000 * Uebergabe / 20, Teil5.DLL_Zone_Ergebnisse.Q_h_ce_Normal.Januar, 1)
+    End Sub
+
+    <Fact>
+    Public Sub Brennwertkessel_2025_im_unbeheizten_Bereich_mit_Zuschlag_auf_die_Hilfsenergie()
+        Dim Teil5 As New Class_18599_5_2025
+        Teil5.Konstante = Konstante()
+        ReDim Teil5.DLL_Zone.Heizung(4)
+        Teil5.DLL_Zone.Heizung(0).Erzeuger_Typ = 20
+        Teil5.DLL_Zone.Heizung(0).Erzeuger_Zone = 0
+        Teil5.DLL_Zone.Betriebstage_Normal = Monate(20)
+        Teil5.DLL_Zone.t_h_rL_T_Normal = Monate(10)
+        Teil5.DLL_Zone_Ergebnisse.Q_N = 20
+        Teil5.DLL_Zone_Ergebnisse.Q_h_b_Anteil_Normal = Monate(2000)
+
+        Teil5.Berechnung_Zeiten(Class_18599_5_2025.VarNutzung.Nutz)
+        Teil5.Berechnung_Heizung_Brennstoffgespeiste_Systeme(Class_18599_5_2025.VarNutzung.Nutz)
+
+        ' 2000 kWh in 20 days of 10 h load the 20 kW boiler to 0.5. Full and 30 % load power
+        ' (40 + 2 * 20) W and 1.8 * 20 W take the surcharge 1.4, standby (5 + 0.2 * 20) W does not.
+        Dim P_Last As Double = 1.4 * ((0.5 - 0.3) / 0.7 * (0.08 - 0.036) + 0.036)
+        Assert.Equal(P_Last * 200 + 0.009 * (24 * 31 - 200), Teil5.DLL_Zone_Ergebnisse.Q_h_g_aux_Normal.Januar, 2)
+    End Sub
+
+    <Fact>
+    Public Sub Speicher_2025_ueber_9000_Liter_je_1500_Liter_ein_Speicher()
+        Dim Teil5 As New Class_18599_5_2025
+        Teil5.Konstante = Konstante()
+        ReDim Teil5.DLL_Zone.Heizung(4)
+        Teil5.DLL_Zone.Heizung(0).Speicher_vorhanden = True
+        Teil5.DLL_Zone.Heizung(0).Speicher_Typ = 1
+        Teil5.DLL_Zone_Ergebnisse.Q_N = 200
+
+        Teil5.Berechnung_Speicher(Class_18599_5_2025.VarNutzung.Nutz)
+
+        ' 50 l/kW * 200 kW = 10000 l: six full 1500 l storages and one of 1000 l.
+        Assert.Equal(6 * (0.4 + 0.14 * Math.Sqrt(1500)) + 0.4 + 0.14 * Math.Sqrt(1000), Teil5.DLL_Zone_Ergebnisse.q_B_s, 2)
+    End Sub
+
 End Class
