@@ -6,7 +6,7 @@ Partial Public Class Class_18599_8_2018
 
     ''' <summary>
     ''' Returns the table value for a month and a whole-degree orientation, interpolating linearly
-    ''' between the two nearest 45-degree columns. Only orientations from -135 through 180 reach a
+    ''' between the two nearest 45-degree columns. Only orientations from -180 through 180 reach a
     ''' branch. Any other orientation, and any month outside 1 to 12, leaves X at 0.
     ''' </summary>
     Public Function Function_Solar_Tabelle_17_Zwischenwerte(ByVal Monat As Integer, ByVal Orientierung As Integer) As Single
@@ -61,6 +61,10 @@ Partial Public Class Class_18599_8_2018
                         E_Orientierung_minus = Function_Solar_Tabelle_17(Monat, -90)
                         E_Orientierung_plus = Function_Solar_Tabelle_17(Monat, -135)
                         X = E_Orientierung_minus + (E_Orientierung_plus - E_Orientierung_minus) / 45 * (Orientierung * -1 - 90)
+                    Case -180 To -135
+                        E_Orientierung_minus = Function_Solar_Tabelle_17(Monat, -135)
+                        E_Orientierung_plus = Function_Solar_Tabelle_17(Monat, 180)
+                        X = E_Orientierung_minus + (E_Orientierung_plus - E_Orientierung_minus) / 45 * (Orientierung * -1 - 135)
 
                 End Select
         End Select
