@@ -320,12 +320,10 @@ Partial Public Class Class_18599_8_2018
                                 End If
 
 
-                                ' With the ratio clamped to 0.5 to 4, this term is never positive.
-                                ' For a ratio of 1 or more, -14 + 14 * ratio is at least 0 and Min
-                                ' returns 0. So only a used area smaller than the computed one
-                                ' lowers it, linearly from 0 at ratio 1 to -10 at ratio 0.5 (-20 +
-                                ' 20 * 0.5).
-                                Faktor_TDV6_Rohr_neu = Min(V_s_s_Schnitt_1 + (V_s_s_Schnitt_2 * Bezugsverhaeltnis), 0)
+                                ' With the ratio clamped to 0.5 to 4, this term runs from -10 at
+                                ' ratio 0.5 (-20 + 20 * 0.5) through 0 at ratio 1 to 42 at ratio 4
+                                ' (-14 + 14 * 4).
+                                Faktor_TDV6_Rohr_neu = V_s_s_Schnitt_1 + (V_s_s_Schnitt_2 * Bezugsverhaeltnis)
                                 '#################################### Verhältnis Vsssolar zu Vsss
                                 V_s_s = (.V_s_aux + .V_s_sol) / (.V_s_aux_Referenz + .V_s_sol_Referenz)
                                 If V_s_s < 1 Then
@@ -346,7 +344,7 @@ Partial Public Class Class_18599_8_2018
                                 ' either side, so storage volumes equal to the reference add no
                                 ' correction.
                                 Faktor_TDV7_Tank_neu = Max(V_s_s_Schnitt_3 + (V_s_s_Schnitt_4 * V_s_s), -9)
-                                ' The combined correction lies between -10 and 4 and is added
+                                ' The combined correction lies between -16 and 46 and is added
                                 ' equally to all twelve monthly factors below. It is 0 when the
                                 ' computed area is used and the storage volume matches the
                                 ' reference; the second pass then repeats the first.
@@ -404,22 +402,21 @@ Partial Public Class Class_18599_8_2018
                                     ' its own demand before solar deduction. Example: yield 50 per
                                     ' month, area 5, heating 0, hot water 300 give min(250 /
                                     ' 1.0609 = 235.7, 300) = 235.7. A month where both demands are
-                                    ' 0 divides 0 by 0, which is NaN in Single arithmetic, and Min
-                                    ' passes the NaN on.
+                                    ' 0 gets a share of 0.
                                     Case VarNutzung.Nutz
                                         '############################################## Anteil Stream Warmwasser/(Stream Warmwasser + Stream Heizung)
-                                        .Q_w_sol_Normal.Januar = Min(((Monatsertrag_Gesamt(1) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.Januar / (Heizung_Monat_Collektor.Januar + Warmwasser_Monat_Collektor_vor_Abzug.Januar))), Warmwasser_Monat_Collektor_vor_Abzug.Januar)
-                                        .Q_w_sol_Normal.Februar = Min(((Monatsertrag_Gesamt(2) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.Februar / (Heizung_Monat_Collektor.Februar + Warmwasser_Monat_Collektor_vor_Abzug.Februar))), Warmwasser_Monat_Collektor_vor_Abzug.Februar)
-                                        .Q_w_sol_Normal.Maerz = Min(((Monatsertrag_Gesamt(3) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.Maerz / (Heizung_Monat_Collektor.Maerz + Warmwasser_Monat_Collektor_vor_Abzug.Maerz))), Warmwasser_Monat_Collektor_vor_Abzug.Maerz)
-                                        .Q_w_sol_Normal.April = Min(((Monatsertrag_Gesamt(4) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.April / (Heizung_Monat_Collektor.April + Warmwasser_Monat_Collektor_vor_Abzug.April))), Warmwasser_Monat_Collektor_vor_Abzug.April)
-                                        .Q_w_sol_Normal.Mai = Min(((Monatsertrag_Gesamt(5) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.Mai / (Heizung_Monat_Collektor.Mai + Warmwasser_Monat_Collektor_vor_Abzug.Mai))), Warmwasser_Monat_Collektor_vor_Abzug.Mai)
-                                        .Q_w_sol_Normal.Juni = Min(((Monatsertrag_Gesamt(6) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.Juni / (Heizung_Monat_Collektor.Juni + Warmwasser_Monat_Collektor_vor_Abzug.Juni))), Warmwasser_Monat_Collektor_vor_Abzug.Juni)
-                                        .Q_w_sol_Normal.Juli = Min(((Monatsertrag_Gesamt(7) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.Juli / (Heizung_Monat_Collektor.Juli + Warmwasser_Monat_Collektor_vor_Abzug.Juli))), Warmwasser_Monat_Collektor_vor_Abzug.Juli)
-                                        .Q_w_sol_Normal.August = Min(((Monatsertrag_Gesamt(8) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.August / (Heizung_Monat_Collektor.August + Warmwasser_Monat_Collektor_vor_Abzug.August))), Warmwasser_Monat_Collektor_vor_Abzug.August)
-                                        .Q_w_sol_Normal.September = Min(((Monatsertrag_Gesamt(9) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.September / (Heizung_Monat_Collektor.September + Warmwasser_Monat_Collektor_vor_Abzug.September))), Warmwasser_Monat_Collektor_vor_Abzug.September)
-                                        .Q_w_sol_Normal.Oktober = Min(((Monatsertrag_Gesamt(10) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.Oktober / (Heizung_Monat_Collektor.Oktober + Warmwasser_Monat_Collektor_vor_Abzug.Oktober))), Warmwasser_Monat_Collektor_vor_Abzug.Oktober)
-                                        .Q_w_sol_Normal.November = Min(((Monatsertrag_Gesamt(11) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.November / (Heizung_Monat_Collektor.November + Warmwasser_Monat_Collektor_vor_Abzug.November))), Warmwasser_Monat_Collektor_vor_Abzug.November)
-                                        .Q_w_sol_Normal.Dezember = Min(((Monatsertrag_Gesamt(12) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.Dezember / (Heizung_Monat_Collektor.Dezember + Warmwasser_Monat_Collektor_vor_Abzug.Dezember))), Warmwasser_Monat_Collektor_vor_Abzug.Dezember)
+                                        .Q_w_sol_Normal.Januar = Min(((Monatsertrag_Gesamt(1) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.Januar, Heizung_Monat_Collektor.Januar)), Warmwasser_Monat_Collektor_vor_Abzug.Januar)
+                                        .Q_w_sol_Normal.Februar = Min(((Monatsertrag_Gesamt(2) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.Februar, Heizung_Monat_Collektor.Februar)), Warmwasser_Monat_Collektor_vor_Abzug.Februar)
+                                        .Q_w_sol_Normal.Maerz = Min(((Monatsertrag_Gesamt(3) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.Maerz, Heizung_Monat_Collektor.Maerz)), Warmwasser_Monat_Collektor_vor_Abzug.Maerz)
+                                        .Q_w_sol_Normal.April = Min(((Monatsertrag_Gesamt(4) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.April, Heizung_Monat_Collektor.April)), Warmwasser_Monat_Collektor_vor_Abzug.April)
+                                        .Q_w_sol_Normal.Mai = Min(((Monatsertrag_Gesamt(5) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.Mai, Heizung_Monat_Collektor.Mai)), Warmwasser_Monat_Collektor_vor_Abzug.Mai)
+                                        .Q_w_sol_Normal.Juni = Min(((Monatsertrag_Gesamt(6) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.Juni, Heizung_Monat_Collektor.Juni)), Warmwasser_Monat_Collektor_vor_Abzug.Juni)
+                                        .Q_w_sol_Normal.Juli = Min(((Monatsertrag_Gesamt(7) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.Juli, Heizung_Monat_Collektor.Juli)), Warmwasser_Monat_Collektor_vor_Abzug.Juli)
+                                        .Q_w_sol_Normal.August = Min(((Monatsertrag_Gesamt(8) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.August, Heizung_Monat_Collektor.August)), Warmwasser_Monat_Collektor_vor_Abzug.August)
+                                        .Q_w_sol_Normal.September = Min(((Monatsertrag_Gesamt(9) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.September, Heizung_Monat_Collektor.September)), Warmwasser_Monat_Collektor_vor_Abzug.September)
+                                        .Q_w_sol_Normal.Oktober = Min(((Monatsertrag_Gesamt(10) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.Oktober, Heizung_Monat_Collektor.Oktober)), Warmwasser_Monat_Collektor_vor_Abzug.Oktober)
+                                        .Q_w_sol_Normal.November = Min(((Monatsertrag_Gesamt(11) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.November, Heizung_Monat_Collektor.November)), Warmwasser_Monat_Collektor_vor_Abzug.November)
+                                        .Q_w_sol_Normal.Dezember = Min(((Monatsertrag_Gesamt(12) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.Dezember, Heizung_Monat_Collektor.Dezember)), Warmwasser_Monat_Collektor_vor_Abzug.Dezember)
                                         ' This stays after the twelve monthly assignments, so
                                         ' Jahressumme gets the filled structure. The auxiliary
                                         ' energy below is 2.5 % of each month's solar heat.
@@ -447,18 +444,18 @@ Partial Public Class Class_18599_8_2018
                                             ' itself has no upper limit here. Example: scaled
                                             ' yield 235.7 with heating 100 and hot water 300 gives
                                             ' 235.7 * 100 / 400 = 58.9.
-                                            .Q_h_sol_Normal.Januar = (Monatsertrag_Gesamt(1) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.Januar / (Heizung_Monat_Collektor.Januar + Warmwasser_Monat_Collektor_vor_Abzug.Januar))
-                                            .Q_h_sol_Normal.Februar = (Monatsertrag_Gesamt(2) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.Februar / (Heizung_Monat_Collektor.Februar + Warmwasser_Monat_Collektor_vor_Abzug.Februar))
-                                            .Q_h_sol_Normal.Maerz = (Monatsertrag_Gesamt(3) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.Maerz / (Heizung_Monat_Collektor.Maerz + Warmwasser_Monat_Collektor_vor_Abzug.Maerz))
-                                            .Q_h_sol_Normal.April = (Monatsertrag_Gesamt(4) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.April / (Heizung_Monat_Collektor.April + Warmwasser_Monat_Collektor_vor_Abzug.April))
-                                            .Q_h_sol_Normal.Mai = (Monatsertrag_Gesamt(5) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.Mai / (Heizung_Monat_Collektor.Mai + Warmwasser_Monat_Collektor_vor_Abzug.Mai))
-                                            .Q_h_sol_Normal.Juni = (Monatsertrag_Gesamt(6) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.Juni / (Heizung_Monat_Collektor.Juni + Warmwasser_Monat_Collektor_vor_Abzug.Juni))
-                                            .Q_h_sol_Normal.Juli = (Monatsertrag_Gesamt(7) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.Juli / (Heizung_Monat_Collektor.Juli + Warmwasser_Monat_Collektor_vor_Abzug.Juli))
-                                            .Q_h_sol_Normal.August = (Monatsertrag_Gesamt(8) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.August / (Heizung_Monat_Collektor.August + Warmwasser_Monat_Collektor_vor_Abzug.August))
-                                            .Q_h_sol_Normal.September = (Monatsertrag_Gesamt(9) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.September / (Heizung_Monat_Collektor.September + Warmwasser_Monat_Collektor_vor_Abzug.September))
-                                            .Q_h_sol_Normal.Oktober = (Monatsertrag_Gesamt(10) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.Oktober / (Heizung_Monat_Collektor.Oktober + Warmwasser_Monat_Collektor_vor_Abzug.Oktober))
-                                            .Q_h_sol_Normal.November = (Monatsertrag_Gesamt(11) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.November / (Heizung_Monat_Collektor.November + Warmwasser_Monat_Collektor_vor_Abzug.November))
-                                            .Q_h_sol_Normal.Dezember = (Monatsertrag_Gesamt(12) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.Dezember / (Heizung_Monat_Collektor.Dezember + Warmwasser_Monat_Collektor_vor_Abzug.Dezember))
+                                            .Q_h_sol_Normal.Januar = (Monatsertrag_Gesamt(1) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.Januar, Warmwasser_Monat_Collektor_vor_Abzug.Januar)
+                                            .Q_h_sol_Normal.Februar = (Monatsertrag_Gesamt(2) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.Februar, Warmwasser_Monat_Collektor_vor_Abzug.Februar)
+                                            .Q_h_sol_Normal.Maerz = (Monatsertrag_Gesamt(3) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.Maerz, Warmwasser_Monat_Collektor_vor_Abzug.Maerz)
+                                            .Q_h_sol_Normal.April = (Monatsertrag_Gesamt(4) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.April, Warmwasser_Monat_Collektor_vor_Abzug.April)
+                                            .Q_h_sol_Normal.Mai = (Monatsertrag_Gesamt(5) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.Mai, Warmwasser_Monat_Collektor_vor_Abzug.Mai)
+                                            .Q_h_sol_Normal.Juni = (Monatsertrag_Gesamt(6) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.Juni, Warmwasser_Monat_Collektor_vor_Abzug.Juni)
+                                            .Q_h_sol_Normal.Juli = (Monatsertrag_Gesamt(7) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.Juli, Warmwasser_Monat_Collektor_vor_Abzug.Juli)
+                                            .Q_h_sol_Normal.August = (Monatsertrag_Gesamt(8) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.August, Warmwasser_Monat_Collektor_vor_Abzug.August)
+                                            .Q_h_sol_Normal.September = (Monatsertrag_Gesamt(9) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.September, Warmwasser_Monat_Collektor_vor_Abzug.September)
+                                            .Q_h_sol_Normal.Oktober = (Monatsertrag_Gesamt(10) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.Oktober, Warmwasser_Monat_Collektor_vor_Abzug.Oktober)
+                                            .Q_h_sol_Normal.November = (Monatsertrag_Gesamt(11) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.November, Warmwasser_Monat_Collektor_vor_Abzug.November)
+                                            .Q_h_sol_Normal.Dezember = (Monatsertrag_Gesamt(12) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.Dezember, Warmwasser_Monat_Collektor_vor_Abzug.Dezember)
                                             .Q_h_sol_Normal.Jahr = Jahressumme(.Q_h_sol_Normal)
 
 
@@ -487,18 +484,18 @@ Partial Public Class Class_18599_8_2018
                                         '############################# Teilmonatzählung
                                         '############################## Anteil Stream Warmwasser/(Stream Warmwasser + Stream Heizung)
                                         '############################# eigener Bilanzanteil
-                                        .Q_w_sol_WE.Januar = Min(((Monatsertrag_Gesamt(1) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.Januar / (Heizung_Monat_Collektor.Januar + Warmwasser_Monat_Collektor_vor_Abzug.Januar))), Warmwasser_Monat_Collektor_vor_Abzug.Januar)
-                                        .Q_w_sol_WE.Februar = Min(((Monatsertrag_Gesamt(2) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.Februar / (Heizung_Monat_Collektor.Februar + Warmwasser_Monat_Collektor_vor_Abzug.Februar))), Warmwasser_Monat_Collektor_vor_Abzug.Februar)
-                                        .Q_w_sol_WE.Maerz = Min(((Monatsertrag_Gesamt(3) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.Maerz / (Heizung_Monat_Collektor.Maerz + Warmwasser_Monat_Collektor_vor_Abzug.Maerz))), Warmwasser_Monat_Collektor_vor_Abzug.Maerz)
-                                        .Q_w_sol_WE.April = Min(((Monatsertrag_Gesamt(4) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.April / (Heizung_Monat_Collektor.April + Warmwasser_Monat_Collektor_vor_Abzug.April))), Warmwasser_Monat_Collektor_vor_Abzug.April)
-                                        .Q_w_sol_WE.Mai = Min(((Monatsertrag_Gesamt(5) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.Mai / (Heizung_Monat_Collektor.Mai + Warmwasser_Monat_Collektor_vor_Abzug.Mai))), Warmwasser_Monat_Collektor_vor_Abzug.Mai)
-                                        .Q_w_sol_WE.Juni = Min(((Monatsertrag_Gesamt(6) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.Juni / (Heizung_Monat_Collektor.Juni + Warmwasser_Monat_Collektor_vor_Abzug.Juni))), Warmwasser_Monat_Collektor_vor_Abzug.Juni)
-                                        .Q_w_sol_WE.Juli = Min(((Monatsertrag_Gesamt(7) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.Juli / (Heizung_Monat_Collektor.Juli + Warmwasser_Monat_Collektor_vor_Abzug.Juli))), Warmwasser_Monat_Collektor_vor_Abzug.Juli)
-                                        .Q_w_sol_WE.August = Min(((Monatsertrag_Gesamt(8) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.August / (Heizung_Monat_Collektor.August + Warmwasser_Monat_Collektor_vor_Abzug.August))), Warmwasser_Monat_Collektor_vor_Abzug.August)
-                                        .Q_w_sol_WE.September = Min(((Monatsertrag_Gesamt(9) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.September / (Heizung_Monat_Collektor.September + Warmwasser_Monat_Collektor_vor_Abzug.September))), Warmwasser_Monat_Collektor_vor_Abzug.September)
-                                        .Q_w_sol_WE.Oktober = Min(((Monatsertrag_Gesamt(10) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.Oktober / (Heizung_Monat_Collektor.Oktober + Warmwasser_Monat_Collektor_vor_Abzug.Oktober))), Warmwasser_Monat_Collektor_vor_Abzug.Oktober)
-                                        .Q_w_sol_WE.November = Min(((Monatsertrag_Gesamt(11) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.November / (Heizung_Monat_Collektor.November + Warmwasser_Monat_Collektor_vor_Abzug.November))), Warmwasser_Monat_Collektor_vor_Abzug.November)
-                                        .Q_w_sol_WE.Dezember = Min(((Monatsertrag_Gesamt(12) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Warmwasser_Monat_Collektor_vor_Abzug.Dezember / (Heizung_Monat_Collektor.Dezember + Warmwasser_Monat_Collektor_vor_Abzug.Dezember))), Warmwasser_Monat_Collektor_vor_Abzug.Dezember)
+                                        .Q_w_sol_WE.Januar = Min(((Monatsertrag_Gesamt(1) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.Januar, Heizung_Monat_Collektor.Januar)), Warmwasser_Monat_Collektor_vor_Abzug.Januar)
+                                        .Q_w_sol_WE.Februar = Min(((Monatsertrag_Gesamt(2) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.Februar, Heizung_Monat_Collektor.Februar)), Warmwasser_Monat_Collektor_vor_Abzug.Februar)
+                                        .Q_w_sol_WE.Maerz = Min(((Monatsertrag_Gesamt(3) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.Maerz, Heizung_Monat_Collektor.Maerz)), Warmwasser_Monat_Collektor_vor_Abzug.Maerz)
+                                        .Q_w_sol_WE.April = Min(((Monatsertrag_Gesamt(4) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.April, Heizung_Monat_Collektor.April)), Warmwasser_Monat_Collektor_vor_Abzug.April)
+                                        .Q_w_sol_WE.Mai = Min(((Monatsertrag_Gesamt(5) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.Mai, Heizung_Monat_Collektor.Mai)), Warmwasser_Monat_Collektor_vor_Abzug.Mai)
+                                        .Q_w_sol_WE.Juni = Min(((Monatsertrag_Gesamt(6) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.Juni, Heizung_Monat_Collektor.Juni)), Warmwasser_Monat_Collektor_vor_Abzug.Juni)
+                                        .Q_w_sol_WE.Juli = Min(((Monatsertrag_Gesamt(7) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.Juli, Heizung_Monat_Collektor.Juli)), Warmwasser_Monat_Collektor_vor_Abzug.Juli)
+                                        .Q_w_sol_WE.August = Min(((Monatsertrag_Gesamt(8) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.August, Heizung_Monat_Collektor.August)), Warmwasser_Monat_Collektor_vor_Abzug.August)
+                                        .Q_w_sol_WE.September = Min(((Monatsertrag_Gesamt(9) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.September, Heizung_Monat_Collektor.September)), Warmwasser_Monat_Collektor_vor_Abzug.September)
+                                        .Q_w_sol_WE.Oktober = Min(((Monatsertrag_Gesamt(10) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.Oktober, Heizung_Monat_Collektor.Oktober)), Warmwasser_Monat_Collektor_vor_Abzug.Oktober)
+                                        .Q_w_sol_WE.November = Min(((Monatsertrag_Gesamt(11) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.November, Heizung_Monat_Collektor.November)), Warmwasser_Monat_Collektor_vor_Abzug.November)
+                                        .Q_w_sol_WE.Dezember = Min(((Monatsertrag_Gesamt(12) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Warmwasser_Monat_Collektor_vor_Abzug.Dezember, Heizung_Monat_Collektor.Dezember)), Warmwasser_Monat_Collektor_vor_Abzug.Dezember)
                                         .Q_w_sol_WE.Jahr = Jahressumme(.Q_w_sol_WE)
                                         '################################################## Zusatzheizwärme WE
                                         .Q_w_sol_aux_WE.Januar = .Q_w_sol_WE.Januar * 0.025
@@ -515,18 +512,18 @@ Partial Public Class Class_18599_8_2018
                                         .Q_w_sol_aux_WE.Dezember = .Q_w_sol_WE.Dezember * 0.025
                                         .Q_w_sol_aux_WE.Jahr = Jahressumme(.Q_w_sol_aux_WE)
                                         If DLL_Zone.Warmwasser(DLL_Anlagennummer).Solar_Anlagenart = 1 Then
-                                            .Q_h_sol_WE.Januar = (Monatsertrag_Gesamt(1) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.Januar / (Heizung_Monat_Collektor.Januar + Warmwasser_Monat_Collektor_vor_Abzug.Januar))
-                                            .Q_h_sol_WE.Februar = (Monatsertrag_Gesamt(2) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.Februar / (Heizung_Monat_Collektor.Februar + Warmwasser_Monat_Collektor_vor_Abzug.Februar))
-                                            .Q_h_sol_WE.Maerz = (Monatsertrag_Gesamt(3) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.Maerz / (Heizung_Monat_Collektor.Maerz + Warmwasser_Monat_Collektor_vor_Abzug.Maerz))
-                                            .Q_h_sol_WE.April = (Monatsertrag_Gesamt(4) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.April / (Heizung_Monat_Collektor.April + Warmwasser_Monat_Collektor_vor_Abzug.April))
-                                            .Q_h_sol_WE.Mai = (Monatsertrag_Gesamt(5) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.Mai / (Heizung_Monat_Collektor.Mai + Warmwasser_Monat_Collektor_vor_Abzug.Mai))
-                                            .Q_h_sol_WE.Juni = (Monatsertrag_Gesamt(6) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.Juni / (Heizung_Monat_Collektor.Juni + Warmwasser_Monat_Collektor_vor_Abzug.Juni))
-                                            .Q_h_sol_WE.Juli = (Monatsertrag_Gesamt(7) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.Juli / (Heizung_Monat_Collektor.Juli + Warmwasser_Monat_Collektor_vor_Abzug.Juli))
-                                            .Q_h_sol_WE.August = (Monatsertrag_Gesamt(8) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.August / (Heizung_Monat_Collektor.August + Warmwasser_Monat_Collektor_vor_Abzug.August))
-                                            .Q_h_sol_WE.September = (Monatsertrag_Gesamt(9) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.September / (Heizung_Monat_Collektor.September + Warmwasser_Monat_Collektor_vor_Abzug.September))
-                                            .Q_h_sol_WE.Oktober = (Monatsertrag_Gesamt(10) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.Oktober / (Heizung_Monat_Collektor.Oktober + Warmwasser_Monat_Collektor_vor_Abzug.Oktober))
-                                            .Q_h_sol_WE.November = (Monatsertrag_Gesamt(11) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.November / (Heizung_Monat_Collektor.November + Warmwasser_Monat_Collektor_vor_Abzug.November))
-                                            .Q_h_sol_WE.Dezember = (Monatsertrag_Gesamt(12) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * (Heizung_Monat_Collektor.Dezember / (Heizung_Monat_Collektor.Dezember + Warmwasser_Monat_Collektor_vor_Abzug.Dezember))
+                                            .Q_h_sol_WE.Januar = (Monatsertrag_Gesamt(1) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.Januar, Warmwasser_Monat_Collektor_vor_Abzug.Januar)
+                                            .Q_h_sol_WE.Februar = (Monatsertrag_Gesamt(2) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.Februar, Warmwasser_Monat_Collektor_vor_Abzug.Februar)
+                                            .Q_h_sol_WE.Maerz = (Monatsertrag_Gesamt(3) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.Maerz, Warmwasser_Monat_Collektor_vor_Abzug.Maerz)
+                                            .Q_h_sol_WE.April = (Monatsertrag_Gesamt(4) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.April, Warmwasser_Monat_Collektor_vor_Abzug.April)
+                                            .Q_h_sol_WE.Mai = (Monatsertrag_Gesamt(5) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.Mai, Warmwasser_Monat_Collektor_vor_Abzug.Mai)
+                                            .Q_h_sol_WE.Juni = (Monatsertrag_Gesamt(6) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.Juni, Warmwasser_Monat_Collektor_vor_Abzug.Juni)
+                                            .Q_h_sol_WE.Juli = (Monatsertrag_Gesamt(7) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.Juli, Warmwasser_Monat_Collektor_vor_Abzug.Juli)
+                                            .Q_h_sol_WE.August = (Monatsertrag_Gesamt(8) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.August, Warmwasser_Monat_Collektor_vor_Abzug.August)
+                                            .Q_h_sol_WE.September = (Monatsertrag_Gesamt(9) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.September, Warmwasser_Monat_Collektor_vor_Abzug.September)
+                                            .Q_h_sol_WE.Oktober = (Monatsertrag_Gesamt(10) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.Oktober, Warmwasser_Monat_Collektor_vor_Abzug.Oktober)
+                                            .Q_h_sol_WE.November = (Monatsertrag_Gesamt(11) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.November, Warmwasser_Monat_Collektor_vor_Abzug.November)
+                                            .Q_h_sol_WE.Dezember = (Monatsertrag_Gesamt(12) * Warmwasser_Kollektorflaeche / (Faktor_TDV4 * Faktor_TDV5)) * Anteil_Solarertrag(Heizung_Monat_Collektor.Dezember, Warmwasser_Monat_Collektor_vor_Abzug.Dezember)
                                             .Q_h_sol_WE.Jahr = Jahressumme(.Q_h_sol_WE)
                                             '################################################## Zusatzheizwärme WE
                                             .Q_h_sol_aux_WE.Januar = .Q_h_sol_WE.Januar * 0.025
@@ -564,6 +561,14 @@ Partial Public Class Class_18599_8_2018
             MsgBox(ex.Message & "-" & ex.StackTrace)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Share Q_Anteil / (Q_Anteil + Q_Rest) of the solar yield; 0 when both demands are 0.
+    ''' </summary>
+    Private Shared Function Anteil_Solarertrag(Q_Anteil As Single, Q_Rest As Single) As Single
+        If Q_Anteil + Q_Rest = 0 Then Return 0
+        Return Q_Anteil / (Q_Anteil + Q_Rest)
+    End Function
 
 #End Region
 
