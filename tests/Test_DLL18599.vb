@@ -310,4 +310,93 @@ Public Class Test_DLL18599
         Assert.Equal(6 * (0.4 + 0.14 * Math.Sqrt(1500)) + 0.4 + 0.14 * Math.Sqrt(1000), Teil5.DLL_Zone_Ergebnisse.q_B_s, 2)
     End Sub
 
+    <Fact>
+    Public Sub Warmwasserspeicher_2018_Elektro_und_Durchlauferhitzer_haben_Verluste()
+        For Typ = 2 To 3
+            Dim Teil8 As New Class_18599_8_2018
+            Teil8.Konstante = Konstante()
+            ReDim Teil8.DLL_Zone.Warmwasser(4)
+            With Teil8.DLL_Zone
+                .Nettoflaeche = 80
+                .Bilanzanteil_Normal = 1
+                .Warmwasser(0).Speicher_vorhanden = True
+                .Warmwasser(0).Speicher_Typ = Typ
+                .Warmwasser(0).Speicher_Zone = 1
+                .Warmwasser(0).Speicher_Baujahr_2 = 2
+                .Warmwasser(0).Speicher_Baujahr_3 = 2
+            End With
+            Teil8.DLL_Wohnbau = True
+            Teil8.DLL_Zone_Ergebnisse.q_w_b = 12.5
+            Teil8.DLL_v_i_Speicher_Normal = Monate(20)
+
+            Teil8.Berechnung_Speicher(Class_18599_8_2018.VarNutzung.Nutz)
+
+            ' 55 °C storage against 20 °C for all 31 January days, times the loss factor q_B_S.
+            With Teil8.DLL_Zone_Ergebnisse
+                Assert.True(.q_B_S > 0)
+                Assert.Equal((55 - 20) / 45 * 31 * .q_B_S, .Q_w_s_Normal.Januar, 2)
+            End With
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Kessel_Hilfsenergie_Warmwasser_zaehlt_Volllaststunden_nur_an_Nutzungstagen()
+        Dim Zone As VarZonen
+        ReDim Zone.Warmwasser(4)
+        Zone.Warmwasser(0).Erzeuger_Typ = 1
+        Zone.Warmwasser(0).Erzeuger_Zone = 1
+        Zone.Bilanzanteil_Normal = 0.5
+        Zone.Nutzungsprofil_Normal.Taegliche_Nutzungszeit_von = 7
+        Zone.Nutzungsprofil_Normal.Taegliche_Nutzungszeit_bis = 18
+        Dim Ergebnisse As VarWarmwasserErgebnisse
+        Ergebnisse.Q_N = 20
+        Ergebnisse.Q_w_outg_ohne_Solarabzug_Normal = Monate(500)
+
+        Dim Teil8_2025 As New Class_18599_8_2025 With {.Konstante = Konstante(), .DLL_Zone = Zone, .DLL_Zone_Ergebnisse = Ergebnisse}
+        Teil8_2025.Berechnung_Warmwasser_Brennstoffgespeiste_Systeme(Class_18599_8_2025.VarNutzung.Nutz)
+        Dim Teil8_2018 As New Class_18599_8_2018 With {.Konstante = Konstante(), .DLL_Zone = Zone, .DLL_Zone_Ergebnisse = Ergebnisse}
+        Teil8_2018.Berechnung_Warmwasser_Brennstoffgespeiste_Systeme(Class_18599_8_2018.VarNutzung.Nutz)
+
+        ' Type 1 at 20 kW: 45 * 20^0.48 / 1000 per full-load hour on the 15.5 days of use, and
+        ' 0.015 per remaining hour on the 31 days without Betriebstage.
+        Dim t As Double = 500 / (20 * 31 * 0.5)
+        Dim Q_aux As Double = 45 * 20 ^ 0.48 / 1000 * t * 31 * 0.5 + 0.015 * (24 - t) * 31
+        Assert.Equal(Q_aux, Teil8_2025.DLL_Zone_Ergebnisse.Q_w_g_aux_Normal.Januar, 2)
+        Assert.Equal(Q_aux, Teil8_2018.DLL_Zone_Ergebnisse.Q_w_g_aux_Normal.Januar, 2)
+    End Sub
+
+    <Fact>
+    Public Sub Waermepumpe_Warmwasser_2018_Endenergie_enthaelt_den_Nachheizanteil()
+        Dim Teil8 As New Class_18599_8_2018
+        Dim K As VarKonstante = Konstante()
+        K.Klimazone.Aussentemperatur.Januar = -1
+        Teil8.Konstante = K
+        ReDim Teil8.DLL_Zone.Warmwasser(4)
+        Teil8.DLL_Zone.Warmwasser(0).Erzeuger_Typ = 125
+        Teil8.DLL_Zone.Warmwasser(0).Erzeuger_Zone = 1
+        Teil8.DLL_Zone.Bilanzanteil_Normal = 1
+        Teil8.DLL_Zone_Ergebnisse.Q_N = 10
+        Teil8.DLL_Zone_Ergebnisse.Q_w_outg_ohne_Solarabzug_Normal = Monate(500)
+
+        Teil8.Berechnung_Warmwasser_Waermepumpe(Class_18599_8_2018.VarNutzung.Nutz)
+
+        ' Operating mode 0 runs no heat pump hours: the direct share and the backup heater
+        ' cover the whole January demand, and both count fully as final energy.
+        Assert.Equal(500, Teil8.DLL_Zone_Ergebnisse.Q_w_f_BW_Normal.Januar, 2)
+    End Sub
+
+    <Fact>
+    Public Sub Solarstrahlung_Tabelle_17_zwischen_minus_135_und_minus_180_Grad()
+        Dim Teil8_2025 As New Class_18599_8_2025
+        Dim Teil8_2018 As New Class_18599_8_2018
+        For Monat = 1 To 12
+            ' -180 is the same direction as 180; -150 lies a third of the way from -135 to it.
+            Dim Wert_135 = Teil8_2025.Function_Solar_Tabelle_17(Monat, -135)
+            Dim Wert_180 = Teil8_2025.Function_Solar_Tabelle_17(Monat, 180)
+            Assert.Equal(Wert_180, Teil8_2025.Function_Solar_Tabelle_17_Zwischenwerte(Monat, -180), 3)
+            Assert.Equal(Wert_135 + (Wert_180 - Wert_135) / 3, Teil8_2025.Function_Solar_Tabelle_17_Zwischenwerte(Monat, -150), 3)
+            Assert.Equal(Teil8_2018.Function_Solar_Tabelle_17(Monat, 180), Teil8_2018.Function_Solar_Tabelle_17_Zwischenwerte(Monat, -180), 3)
+        Next
+    End Sub
+
 End Class
