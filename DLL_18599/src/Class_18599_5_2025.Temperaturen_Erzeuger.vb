@@ -62,18 +62,18 @@ Partial Public Class Class_18599_5_2025
                         If (.Beta_h_g_Normal.November > 1) Then .Beta_h_g_Normal.November = 1
                         If (.Beta_h_g_Normal.Dezember > 1) Then .Beta_h_g_Normal.Dezember = 1
                         'Minimalwert Belastungsgrad: 0--------------------------------------------------------------------------
-                        If (.Beta_h_g_Normal.Januar < 0) Then .Beta_h_g_Normal.Januar = 0
-                        If (.Beta_h_g_Normal.Februar < 0) Then .Beta_h_g_Normal.Februar = 0
-                        If (.Beta_h_g_Normal.Maerz < 0) Then .Beta_h_g_Normal.Maerz = 0
-                        If (.Beta_h_g_Normal.April < 0) Then .Beta_h_g_Normal.April = 0
-                        If (.Beta_h_g_Normal.Mai < 0) Then .Beta_h_g_Normal.Mai = 0
-                        If (.Beta_h_g_Normal.Juni < 0) Then .Beta_h_g_Normal.Juni = 0
-                        If (.Beta_h_g_Normal.Juli < 0) Then .Beta_h_g_Normal.Juli = 0
-                        If (.Beta_h_g_Normal.August < 0) Then .Beta_h_g_Normal.August = 0
-                        If (.Beta_h_g_Normal.September < 0) Then .Beta_h_g_Normal.September = 0
-                        If (.Beta_h_g_Normal.Oktober < 0) Then .Beta_h_g_Normal.Oktober = 0
-                        If (.Beta_h_g_Normal.November < 0) Then .Beta_h_g_Normal.November = 0
-                        If (.Beta_h_g_Normal.Dezember < 0) Then .Beta_h_g_Normal.Dezember = 0
+                        If Not (.Beta_h_g_Normal.Januar >= 0) Then .Beta_h_g_Normal.Januar = 0
+                        If Not (.Beta_h_g_Normal.Februar >= 0) Then .Beta_h_g_Normal.Februar = 0
+                        If Not (.Beta_h_g_Normal.Maerz >= 0) Then .Beta_h_g_Normal.Maerz = 0
+                        If Not (.Beta_h_g_Normal.April >= 0) Then .Beta_h_g_Normal.April = 0
+                        If Not (.Beta_h_g_Normal.Mai >= 0) Then .Beta_h_g_Normal.Mai = 0
+                        If Not (.Beta_h_g_Normal.Juni >= 0) Then .Beta_h_g_Normal.Juni = 0
+                        If Not (.Beta_h_g_Normal.Juli >= 0) Then .Beta_h_g_Normal.Juli = 0
+                        If Not (.Beta_h_g_Normal.August >= 0) Then .Beta_h_g_Normal.August = 0
+                        If Not (.Beta_h_g_Normal.September >= 0) Then .Beta_h_g_Normal.September = 0
+                        If Not (.Beta_h_g_Normal.Oktober >= 0) Then .Beta_h_g_Normal.Oktober = 0
+                        If Not (.Beta_h_g_Normal.November >= 0) Then .Beta_h_g_Normal.November = 0
+                        If Not (.Beta_h_g_Normal.Dezember >= 0) Then .Beta_h_g_Normal.Dezember = 0
 
                         '####################  VL  ####################################################
                         .V_VL_m_g_Normal = Berechnung_V_VL_m(.Beta_h_g_Normal, DLL_Zone.Heizung(DLL_Anlagennummer).Vorlauftemperatur, DLL_Zone.Nutzungsprofil_Normal.Raum_Solltemperatur_Heizung, .n)
@@ -119,18 +119,18 @@ Partial Public Class Class_18599_5_2025
                         If (.Beta_h_g_WE.November > 1) Then .Beta_h_g_WE.November = 1
                         If (.Beta_h_g_WE.Dezember > 1) Then .Beta_h_g_WE.Dezember = 1
                         'Minimalwert Belastungsgrad: 0--------------------------------------------------------------------------
-                        If (.Beta_h_g_WE.Januar < 0) Then .Beta_h_g_WE.Januar = 0
-                        If (.Beta_h_g_WE.Februar < 0) Then .Beta_h_g_WE.Februar = 0
-                        If (.Beta_h_g_WE.Maerz < 0) Then .Beta_h_g_WE.Maerz = 0
-                        If (.Beta_h_g_WE.April < 0) Then .Beta_h_g_WE.April = 0
-                        If (.Beta_h_g_WE.Mai < 0) Then .Beta_h_g_WE.Mai = 0
-                        If (.Beta_h_g_WE.Juni < 0) Then .Beta_h_g_WE.Juni = 0
-                        If (.Beta_h_g_WE.Juli < 0) Then .Beta_h_g_WE.Juli = 0
-                        If (.Beta_h_g_WE.August < 0) Then .Beta_h_g_WE.August = 0
-                        If (.Beta_h_g_WE.September < 0) Then .Beta_h_g_WE.September = 0
-                        If (.Beta_h_g_WE.Oktober < 0) Then .Beta_h_g_WE.Oktober = 0
-                        If (.Beta_h_g_WE.November < 0) Then .Beta_h_g_WE.November = 0
-                        If (.Beta_h_g_WE.Dezember < 0) Then .Beta_h_g_WE.Dezember = 0
+                        If Not (.Beta_h_g_WE.Januar >= 0) Then .Beta_h_g_WE.Januar = 0
+                        If Not (.Beta_h_g_WE.Februar >= 0) Then .Beta_h_g_WE.Februar = 0
+                        If Not (.Beta_h_g_WE.Maerz >= 0) Then .Beta_h_g_WE.Maerz = 0
+                        If Not (.Beta_h_g_WE.April >= 0) Then .Beta_h_g_WE.April = 0
+                        If Not (.Beta_h_g_WE.Mai >= 0) Then .Beta_h_g_WE.Mai = 0
+                        If Not (.Beta_h_g_WE.Juni >= 0) Then .Beta_h_g_WE.Juni = 0
+                        If Not (.Beta_h_g_WE.Juli >= 0) Then .Beta_h_g_WE.Juli = 0
+                        If Not (.Beta_h_g_WE.August >= 0) Then .Beta_h_g_WE.August = 0
+                        If Not (.Beta_h_g_WE.September >= 0) Then .Beta_h_g_WE.September = 0
+                        If Not (.Beta_h_g_WE.Oktober >= 0) Then .Beta_h_g_WE.Oktober = 0
+                        If Not (.Beta_h_g_WE.November >= 0) Then .Beta_h_g_WE.November = 0
+                        If Not (.Beta_h_g_WE.Dezember >= 0) Then .Beta_h_g_WE.Dezember = 0
 
                         '####################  VL  ####################################################
                         .V_VL_m_g_WE = Berechnung_V_VL_m(.Beta_h_g_WE, DLL_Zone.Heizung(DLL_Anlagennummer).Vorlauftemperatur, DLL_Zone.Nutzungsprofil_WE.Raum_Solltemperatur_Heizung, .n)
