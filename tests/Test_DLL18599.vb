@@ -399,4 +399,58 @@ Public Class Test_DLL18599
         Next
     End Sub
 
+    <Fact>
+    Public Sub Speicher_2018_ueber_9000_Liter_zaehlt_jedes_volle_1500_Liter_Band()
+        Dim Teil5 As New Class_18599_5_2018
+        Teil5.Konstante = Konstante()
+        ReDim Teil5.DLL_Zone.Heizung(4)
+        Teil5.DLL_Zone.Heizung(0).Speicher_vorhanden = True
+        Teil5.DLL_Zone.Heizung(0).Speicher_Typ = 1
+        Teil5.DLL_Zone_Ergebnisse.Q_N = 200
+
+        Teil5.Berechnung_Speicher(Class_18599_5_2018.VarNutzung.Nutz)
+
+        ' 50 l/kW * 200 kW = 10000 l: six full 1500 l bands and a remaining 1000 l.
+        Assert.Equal(6 * (0.4 + 0.14 * Math.Sqrt(1500)) + 0.4 + 0.14 * Math.Sqrt(1000), Teil5.DLL_Zone_Ergebnisse.q_B_S, 3)
+    End Sub
+
+    <Fact>
+    Public Sub Erzeugertemperaturen_ohne_Heizlast_bleiben_bei_der_Raumsolltemperatur()
+        ' A zone without heating load has a zero peak but full heating hours, so its load ratio
+        ' is 0 / 0; ratio 0 gives the room set temperature.
+        Dim Teil5_2018 As New Class_18599_5_2018
+        ReDim Teil5_2018.DLL_Zone.Heizung(4)
+        Teil5_2018.DLL_Zone.Heizung(0).Vorlauftemperatur = 55
+        Teil5_2018.DLL_Zone.Heizzeit_Normal = Monate(744)
+        Teil5_2018.DLL_Zone.Nutzungsprofil_Normal.Raum_Solltemperatur_Heizung = 20
+        Teil5_2018.DLL_Zone_Ergebnisse.n = 1.3
+        Teil5_2018.Berechnung_Temperaturen_Erzeuger(Class_18599_5_2018.VarNutzung.Nutz)
+        Assert.Equal(20, Teil5_2018.DLL_Zone_Ergebnisse.V_VL_m_g_Normal.Januar, 2)
+
+        Dim Teil5_2025 As New Class_18599_5_2025
+        Teil5_2025.DLL_Zone = Teil5_2018.DLL_Zone
+        Teil5_2025.DLL_Zone_Ergebnisse.n = 1.3
+        Teil5_2025.Berechnung_Temperaturen_Erzeuger(Class_18599_5_2025.VarNutzung.Nutz)
+        Assert.Equal(20, Teil5_2025.DLL_Zone_Ergebnisse.V_VL_m_g_Normal.Januar, 2)
+    End Sub
+
+    <Fact>
+    Public Sub Brennwerttherme_2018_fuer_Trinkwarmwasser_mit_erhoehter_Hilfsenergie()
+        Dim Teil5 As New Class_18599_5_2018
+        Teil5.Konstante = Konstante()
+        ReDim Teil5.DLL_Zone.Heizung(4)
+        Teil5.DLL_Zone.Heizung(0).Erzeuger_Typ = 20
+        Teil5.DLL_Zone.Heizung(0).gleicher_Erzeuger_wie_Trinkwarmwasser = 1
+        Teil5.DLL_Zone.Betriebstage_Normal = Monate(31)
+        Teil5.DLL_Zone.t_h_rL_T_Normal = Monate(10)
+        Teil5.DLL_Zone_Ergebnisse.Q_N = 20
+        Teil5.DLL_Zone_Ergebnisse.Q_h_b_Anteil_Normal = Monate(10000)
+
+        Teil5.Berechnung_Zeiten(Class_18599_5_2018.VarNutzung.Nutz)
+        Teil5.Berechnung_Heizung_Brennstoffgespeiste_Systeme(Class_18599_5_2018.VarNutzung.Nutz)
+
+        ' Full load for 31 * 10 h at (40 + 2 * 20) W * 1.4, standby (5 + 0.2 * 20) W for the rest.
+        Assert.Equal((40 + 2 * 20) * 1.4 / 1000 * 310 + (5 + 0.2 * 20) / 1000 * (744 - 310), Teil5.DLL_Zone_Ergebnisse.Q_h_g_aux_Normal.Januar, 3)
+    End Sub
+
 End Class
