@@ -77,35 +77,34 @@ Partial Public Class Class_18599_3_2014
                     Select Case Nutzung
                         Case Is = VarNutzung.Nutz
                             ' Supply-fan power per month comes from the profile's V_mech_b and the
-                            ' total pressure loss, divided by 3600. The efficiency appears in both
-                            ' numerator and denominator, so it cancels out of the result. If that
-                            ' efficiency is 0, the Single division yields NaN and no exception is
-                            ' thrown.
-                            PV_ZUL.Januar = .Luftaufbereitung_Normal_Werte.V_mech_b.Januar * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
-                            PV_ZUL.Februar = .Luftaufbereitung_Normal_Werte.V_mech_b.Februar * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
-                            PV_ZUL.Maerz = .Luftaufbereitung_Normal_Werte.V_mech_b.Maerz * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
-                            PV_ZUL.April = .Luftaufbereitung_Normal_Werte.V_mech_b.April * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
-                            PV_ZUL.Mai = .Luftaufbereitung_Normal_Werte.V_mech_b.Mai * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
-                            PV_ZUL.Juni = .Luftaufbereitung_Normal_Werte.V_mech_b.Juni * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
-                            PV_ZUL.Juli = .Luftaufbereitung_Normal_Werte.V_mech_b.Juli * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
-                            PV_ZUL.August = .Luftaufbereitung_Normal_Werte.V_mech_b.August * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
-                            PV_ZUL.September = .Luftaufbereitung_Normal_Werte.V_mech_b.September * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
-                            PV_ZUL.Oktober = .Luftaufbereitung_Normal_Werte.V_mech_b.Oktober * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
-                            PV_ZUL.November = .Luftaufbereitung_Normal_Werte.V_mech_b.November * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
-                            PV_ZUL.Dezember = .Luftaufbereitung_Normal_Werte.V_mech_b.Dezember * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            ' total pressure loss, divided by the efficiency and by 3600. If that
+                            ' efficiency is 0, the Single division yields Infinity or NaN and no
+                            ' exception is thrown.
+                            PV_ZUL.Januar = .Luftaufbereitung_Normal_Werte.V_mech_b.Januar * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.Februar = .Luftaufbereitung_Normal_Werte.V_mech_b.Februar * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.Maerz = .Luftaufbereitung_Normal_Werte.V_mech_b.Maerz * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.April = .Luftaufbereitung_Normal_Werte.V_mech_b.April * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.Mai = .Luftaufbereitung_Normal_Werte.V_mech_b.Mai * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.Juni = .Luftaufbereitung_Normal_Werte.V_mech_b.Juni * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.Juli = .Luftaufbereitung_Normal_Werte.V_mech_b.Juli * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.August = .Luftaufbereitung_Normal_Werte.V_mech_b.August * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.September = .Luftaufbereitung_Normal_Werte.V_mech_b.September * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.Oktober = .Luftaufbereitung_Normal_Werte.V_mech_b.Oktober * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.November = .Luftaufbereitung_Normal_Werte.V_mech_b.November * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.Dezember = .Luftaufbereitung_Normal_Werte.V_mech_b.Dezember * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
                         Case Is = VarNutzung.WE
-                            PV_ZUL.Januar = .Luftaufbereitung_WE_Werte.V_mech_b.Januar * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
-                            PV_ZUL.Februar = .Luftaufbereitung_WE_Werte.V_mech_b.Februar * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
-                            PV_ZUL.Maerz = .Luftaufbereitung_WE_Werte.V_mech_b.Maerz * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
-                            PV_ZUL.April = .Luftaufbereitung_WE_Werte.V_mech_b.April * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
-                            PV_ZUL.Mai = .Luftaufbereitung_WE_Werte.V_mech_b.Mai * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
-                            PV_ZUL.Juni = .Luftaufbereitung_WE_Werte.V_mech_b.Juni * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
-                            PV_ZUL.Juli = .Luftaufbereitung_WE_Werte.V_mech_b.Juli * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
-                            PV_ZUL.August = .Luftaufbereitung_WE_Werte.V_mech_b.August * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
-                            PV_ZUL.September = .Luftaufbereitung_WE_Werte.V_mech_b.September * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
-                            PV_ZUL.Oktober = .Luftaufbereitung_WE_Werte.V_mech_b.Oktober * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
-                            PV_ZUL.November = .Luftaufbereitung_WE_Werte.V_mech_b.November * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
-                            PV_ZUL.Dezember = .Luftaufbereitung_WE_Werte.V_mech_b.Dezember * (.Luftaufbereitung.Gesamtdruckverlust_Zuluft * .Luftaufbereitung.Gesamtwirkungsgrad_Zuluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.Januar = .Luftaufbereitung_WE_Werte.V_mech_b.Januar * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.Februar = .Luftaufbereitung_WE_Werte.V_mech_b.Februar * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.Maerz = .Luftaufbereitung_WE_Werte.V_mech_b.Maerz * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.April = .Luftaufbereitung_WE_Werte.V_mech_b.April * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.Mai = .Luftaufbereitung_WE_Werte.V_mech_b.Mai * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.Juni = .Luftaufbereitung_WE_Werte.V_mech_b.Juni * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.Juli = .Luftaufbereitung_WE_Werte.V_mech_b.Juli * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.August = .Luftaufbereitung_WE_Werte.V_mech_b.August * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.September = .Luftaufbereitung_WE_Werte.V_mech_b.September * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.Oktober = .Luftaufbereitung_WE_Werte.V_mech_b.Oktober * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.November = .Luftaufbereitung_WE_Werte.V_mech_b.November * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
+                            PV_ZUL.Dezember = .Luftaufbereitung_WE_Werte.V_mech_b.Dezember * .Luftaufbereitung.Gesamtdruckverlust_Zuluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft * 3600)
                     End Select
 
                     ' Once a measured power input is flagged, it replaces the pressure-based
@@ -159,33 +158,33 @@ Partial Public Class Class_18599_3_2014
                     Select Case Nutzung
                         Case Is = VarNutzung.Nutz
                             ' Exhaust-fan power uses the exhaust pressure loss and exhaust
-                            ' efficiency. The efficiency cancels out here as well, and the monthly
-                            ' flow is the same V_mech_b used for the supply side.
-                            PV_ABL.Januar = .Luftaufbereitung_Normal_Werte.V_mech_b.Januar * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
-                            PV_ABL.Februar = .Luftaufbereitung_Normal_Werte.V_mech_b.Februar * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
-                            PV_ABL.Maerz = .Luftaufbereitung_Normal_Werte.V_mech_b.Maerz * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
-                            PV_ABL.April = .Luftaufbereitung_Normal_Werte.V_mech_b.April * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
-                            PV_ABL.Mai = .Luftaufbereitung_Normal_Werte.V_mech_b.Mai * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
-                            PV_ABL.Juni = .Luftaufbereitung_Normal_Werte.V_mech_b.Juni * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
-                            PV_ABL.Juli = .Luftaufbereitung_Normal_Werte.V_mech_b.Juli * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
-                            PV_ABL.August = .Luftaufbereitung_Normal_Werte.V_mech_b.August * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
-                            PV_ABL.September = .Luftaufbereitung_Normal_Werte.V_mech_b.September * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
-                            PV_ABL.Oktober = .Luftaufbereitung_Normal_Werte.V_mech_b.Oktober * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
-                            PV_ABL.November = .Luftaufbereitung_Normal_Werte.V_mech_b.November * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
-                            PV_ABL.Dezember = .Luftaufbereitung_Normal_Werte.V_mech_b.Dezember * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            ' efficiency in the same way, and the monthly flow is the same
+                            ' V_mech_b used for the supply side.
+                            PV_ABL.Januar = .Luftaufbereitung_Normal_Werte.V_mech_b.Januar * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.Februar = .Luftaufbereitung_Normal_Werte.V_mech_b.Februar * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.Maerz = .Luftaufbereitung_Normal_Werte.V_mech_b.Maerz * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.April = .Luftaufbereitung_Normal_Werte.V_mech_b.April * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.Mai = .Luftaufbereitung_Normal_Werte.V_mech_b.Mai * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.Juni = .Luftaufbereitung_Normal_Werte.V_mech_b.Juni * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.Juli = .Luftaufbereitung_Normal_Werte.V_mech_b.Juli * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.August = .Luftaufbereitung_Normal_Werte.V_mech_b.August * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.September = .Luftaufbereitung_Normal_Werte.V_mech_b.September * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.Oktober = .Luftaufbereitung_Normal_Werte.V_mech_b.Oktober * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.November = .Luftaufbereitung_Normal_Werte.V_mech_b.November * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.Dezember = .Luftaufbereitung_Normal_Werte.V_mech_b.Dezember * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
                         Case Is = VarNutzung.WE
-                            PV_ABL.Januar = .Luftaufbereitung_WE_Werte.V_mech_b.Januar * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
-                            PV_ABL.Februar = .Luftaufbereitung_WE_Werte.V_mech_b.Februar * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
-                            PV_ABL.Maerz = .Luftaufbereitung_WE_Werte.V_mech_b.Maerz * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
-                            PV_ABL.April = .Luftaufbereitung_WE_Werte.V_mech_b.April * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
-                            PV_ABL.Mai = .Luftaufbereitung_WE_Werte.V_mech_b.Mai * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
-                            PV_ABL.Juni = .Luftaufbereitung_WE_Werte.V_mech_b.Juni * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
-                            PV_ABL.Juli = .Luftaufbereitung_WE_Werte.V_mech_b.Juli * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
-                            PV_ABL.August = .Luftaufbereitung_WE_Werte.V_mech_b.August * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
-                            PV_ABL.September = .Luftaufbereitung_WE_Werte.V_mech_b.September * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
-                            PV_ABL.Oktober = .Luftaufbereitung_WE_Werte.V_mech_b.Oktober * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
-                            PV_ABL.November = .Luftaufbereitung_WE_Werte.V_mech_b.November * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
-                            PV_ABL.Dezember = .Luftaufbereitung_WE_Werte.V_mech_b.Dezember * (.Luftaufbereitung.Gesamtdruckverlust_Abluft * .Luftaufbereitung.Gesamtwirkungsgrad_Abluft) / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.Januar = .Luftaufbereitung_WE_Werte.V_mech_b.Januar * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.Februar = .Luftaufbereitung_WE_Werte.V_mech_b.Februar * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.Maerz = .Luftaufbereitung_WE_Werte.V_mech_b.Maerz * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.April = .Luftaufbereitung_WE_Werte.V_mech_b.April * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.Mai = .Luftaufbereitung_WE_Werte.V_mech_b.Mai * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.Juni = .Luftaufbereitung_WE_Werte.V_mech_b.Juni * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.Juli = .Luftaufbereitung_WE_Werte.V_mech_b.Juli * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.August = .Luftaufbereitung_WE_Werte.V_mech_b.August * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.September = .Luftaufbereitung_WE_Werte.V_mech_b.September * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.Oktober = .Luftaufbereitung_WE_Werte.V_mech_b.Oktober * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.November = .Luftaufbereitung_WE_Werte.V_mech_b.November * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
+                            PV_ABL.Dezember = .Luftaufbereitung_WE_Werte.V_mech_b.Dezember * .Luftaufbereitung.Gesamtdruckverlust_Abluft / (.Luftaufbereitung.Gesamtwirkungsgrad_Abluft * 3600)
                     End Select
 
                     ' As on the supply side, a flagged measured power input overwrites the
