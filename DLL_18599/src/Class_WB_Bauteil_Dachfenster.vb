@@ -241,11 +241,11 @@ Public Class Class_WB_Bauteil_Dachfenster
                     .Faktor_F_f_Wert_Winter = Seitenwinkel(.Neigung, .Faktor_F_f, .Himmelsrichtung_Berechnung, 0)
                     .Faktor_F_f_Wert_Sommer = Seitenwinkel(.Neigung, .Faktor_F_f, .Himmelsrichtung_Berechnung, 1)
 
-                    ' The smallest of the three factors counts. Example: horizon 0.63, overhang
-                    ' 0.95 and side 0.84 give 0.63. An angle class, tilt or orientation that a
+                    ' The product of the three factors counts. Example: horizon 0.63, overhang
+                    ' 0.95 and side 0.84 give 0.50. An angle class, tilt or orientation that a
                     ' table does not cover yields 0, which makes FS and all solar gains 0.
-                    .Faktor_FS_Winter = Math.Min(.Faktor_F_f_Wert_Winter, Math.Min(.Faktor_F_h_Wert_Winter, .Faktor_F_o_Wert_Winter))
-                    .Faktor_FS_Sommer = Math.Min(.Faktor_F_f_Wert_Sommer, Math.Min(.Faktor_F_h_Wert_Sommer, .Faktor_F_o_Wert_Sommer))
+                    .Faktor_FS_Winter = .Faktor_F_f_Wert_Winter * .Faktor_F_h_Wert_Winter * .Faktor_F_o_Wert_Winter
+                    .Faktor_FS_Sommer = .Faktor_F_f_Wert_Sommer * .Faktor_F_h_Wert_Sommer * .Faktor_F_o_Wert_Sommer
                 Else
                     .Faktor_FS_Winter = DLL_Faktor_FS
                     .Faktor_FS_Sommer = DLL_Faktor_FS
@@ -314,16 +314,16 @@ Public Class Class_WB_Bauteil_Dachfenster
                 .QS_mth = Berechnung_day_mth(.QS_day)
 
                 ' With sun protection, July and September are handled separately. If g_tot ×
-                ' cooling intensity is below the glazing g-value × the diffuse constant, the gain
+                ' cooling intensity is below the window g-value × the diffuse constant, the gain
                 ' is based on the diffuse constant instead of the cooling intensity. These cooling
                 ' gains apply FF and FV only, not FS or FW.
                 If .Sonnenschutz_Art > 0 Then
-                    If (.Verglasung.GWert_tot(.Sonnenschutz_Art) * .Strahlungsintensitaet.Kuehl_Juli) < (.Verglasung.GWert * Konstante.Strahlungsintensitaet.Diffuse.Juli) Then
+                    If (.Verglasung.GWert_tot(.Sonnenschutz_Art) * .Strahlungsintensitaet.Kuehl_Juli) < (.GWert_Gesamt * Konstante.Strahlungsintensitaet.Diffuse.Juli) Then
                         .QS_mth_Klima.Juli = .GWert_Gesamt * .Flaeche * .Faktor_FF * DLL_Faktor_FV * Konstante.Strahlungsintensitaet.Diffuse.Juli
                     Else
                         .QS_mth_Klima.Juli = .Verglasung.GWert_tot(.Sonnenschutz_Art) * .Flaeche * .Faktor_FF * DLL_Faktor_FV * .Strahlungsintensitaet.Kuehl_Juli
                     End If
-                    If (.Verglasung.GWert_tot(.Sonnenschutz_Art) * .Strahlungsintensitaet.Kuehl_September) < (.Verglasung.GWert * Konstante.Strahlungsintensitaet.Diffuse.September) Then
+                    If (.Verglasung.GWert_tot(.Sonnenschutz_Art) * .Strahlungsintensitaet.Kuehl_September) < (.GWert_Gesamt * Konstante.Strahlungsintensitaet.Diffuse.September) Then
                         .QS_mth_Klima.September = .GWert_Gesamt * .Flaeche * .Faktor_FF * DLL_Faktor_FV * Konstante.Strahlungsintensitaet.Diffuse.September
                     Else
                         .QS_mth_Klima.September = .Verglasung.GWert_tot(.Sonnenschutz_Art) * .Flaeche * .Faktor_FF * DLL_Faktor_FV * .Strahlungsintensitaet.Kuehl_September

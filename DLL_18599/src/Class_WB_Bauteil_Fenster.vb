@@ -316,10 +316,10 @@ Public Class Class_WB_Bauteil_Fenster
                     .Faktor_F_f_Wert_Winter = Seitenwinkel(.Neigung, .Faktor_F_f, .Himmelsrichtung_Berechnung, 0)
                     .Faktor_F_f_Wert_Sommer = Seitenwinkel(.Neigung, .Faktor_F_f, .Himmelsrichtung_Berechnung, 1)
 
-                    ' The smallest of the three factors becomes FS for the season. For example,
-                    ' 0.92, 0.97 and 0.88 give 0.88.
-                    .Faktor_FS_Winter = Math.Min(.Faktor_F_f_Wert_Winter, Math.Min(.Faktor_F_h_Wert_Winter, .Faktor_F_o_Wert_Winter))
-                    .Faktor_FS_Sommer = Math.Min(.Faktor_F_f_Wert_Sommer, Math.Min(.Faktor_F_h_Wert_Sommer, .Faktor_F_o_Wert_Sommer))
+                    ' The product of the three factors becomes FS for the season. For example,
+                    ' 0.92, 0.97 and 0.88 give 0.785.
+                    .Faktor_FS_Winter = .Faktor_F_f_Wert_Winter * .Faktor_F_h_Wert_Winter * .Faktor_F_o_Wert_Winter
+                    .Faktor_FS_Sommer = .Faktor_F_f_Wert_Sommer * .Faktor_F_h_Wert_Sommer * .Faktor_F_o_Wert_Sommer
                 Else
                     ' Standard shading uses the fixed 0.9 for both seasons. This is the only place
                     ' .Faktor_FF is written, as 0.7. With individual shading the record keeps
