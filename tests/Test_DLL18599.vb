@@ -453,4 +453,69 @@ Public Class Test_DLL18599
         Assert.Equal((40 + 2 * 20) * 1.4 / 1000 * 310 + (5 + 0.2 * 20) / 1000 * (744 - 310), Teil5.DLL_Zone_Ergebnisse.Q_h_g_aux_Normal.Januar, 3)
     End Sub
 
+    <Fact>
+    Public Sub Ventilatorleistung_aus_Druckverlust_wird_durch_den_Wirkungsgrad_geteilt()
+        Dim Zone As VarZonen
+        Zone.Luftaufbereitung_Nr = 1
+        Zone.Luftaufbereitung.Zuluftventilator_vorhanden = True
+        Zone.Luftaufbereitung.Gesamtdruckverlust_Zuluft = 900
+        Zone.Luftaufbereitung.Gesamtwirkungsgrad_Zuluft = 0.5
+        Zone.Luftaufbereitung.Abluftventilator_vorhanden = True
+        Zone.Luftaufbereitung.Gesamtdruckverlust_Abluft = 450
+        Zone.Luftaufbereitung.Gesamtwirkungsgrad_Abluft = 0.25
+        Zone.Luftaufbereitung_Normal_Werte.V_mech_b.Januar = 1000
+
+        ' 1000 m3/h * 900 Pa / 0.5 / 3600 = 500 W supply; 1000 * 450 / 0.25 / 3600 = 500 W exhaust.
+        Dim Teil3_2014 As New Class_18599_3_2014 With {.Konstante = Konstante(), .DLL_Zone = Zone}
+        Teil3_2014.Berechnung(Class_18599_3_2014.VarNutzung.Nutz)
+        Assert.Equal(500, Teil3_2014.DLL_Zone_Ergebnisse.PV_ZUL_Normal.Januar, 2)
+        Assert.Equal(500, Teil3_2014.DLL_Zone_Ergebnisse.PV_ABL_Normal.Januar, 2)
+        Dim Teil3_2018 As New Class_18599_3_2018 With {.Konstante = Konstante(), .DLL_Zone = Zone}
+        Teil3_2018.Berechnung(Class_18599_3_2018.VarNutzung.Nutz)
+        Assert.Equal(500, Teil3_2018.DLL_Zone_Ergebnisse.PV_ZUL_Normal.Januar, 2)
+        Assert.Equal(500, Teil3_2018.DLL_Zone_Ergebnisse.PV_ABL_Normal.Januar, 2)
+        Dim Teil3_2025 As New Class_18599_3_2025 With {.Konstante = Konstante(), .DLL_Zone = Zone}
+        Teil3_2025.Berechnung(Class_18599_3_2025.VarNutzung.Nutz)
+        Assert.Equal(500, Teil3_2025.DLL_Zone_Ergebnisse.PV_ZUL_Normal.Januar, 2)
+        Assert.Equal(500, Teil3_2025.DLL_Zone_Ergebnisse.PV_ABL_Normal.Januar, 2)
+    End Sub
+
+    <Fact>
+    Public Sub Tageslicht_Verbauungswinkel_in_Grad_und_Suedwest_wie_Sued()
+        ' Horizon class 3 is 30 degrees: cos(1.5 * 30 deg); overhang class 1 is 30 degrees:
+        ' cos(1.33 * 30 deg). South-west (-2) belongs to the south group (-5) of the daylight factor.
+        Dim F_h As Double = Math.Cos(45 * Math.PI / 180), F_o As Double = Math.Cos(39.9 * Math.PI / 180)
+        Dim Teil4_2014 As New Class_18599_4_2014
+        Assert.Equal(F_h, Teil4_2014.I_V_IV(3), 4)
+        Assert.Equal(F_o, Teil4_2014.I_V_hA(1), 4)
+        Assert.Equal(Teil4_2014.Funktion_C_TL_Vers_SNA(-5, 6, 500, 0.6), Teil4_2014.Funktion_C_TL_Vers_SNA(-2, 6, 500, 0.6), 4)
+        Dim Teil4_2018 As New Class_18599_4_2018
+        Assert.Equal(F_h, Teil4_2018.I_V_IV(3), 4)
+        Assert.Equal(F_o, Teil4_2018.I_V_hA(1), 4)
+        Assert.Equal(Teil4_2018.Funktion_C_TL_Vers_SNA(-5, 6, 500, 0.6), Teil4_2018.Funktion_C_TL_Vers_SNA(-2, 6, 500, 0.6), 4)
+        Dim Teil4_2025 As New Class_18599_4_2025
+        Assert.Equal(F_h, Teil4_2025.I_V_IV(3), 4)
+        Assert.Equal(F_o, Teil4_2025.I_V_hA(1), 4)
+        Assert.Equal(Teil4_2025.Funktion_C_TL_Vers_SNA(-5, 6, 500, 0.6), Teil4_2025.Funktion_C_TL_Vers_SNA(-2, 6, 500, 0.6), 4)
+    End Sub
+
+    <Fact>
+    Public Sub Verschattungsfaktor_ist_das_Produkt_aus_Horizont_Ueberhang_und_Seitenblende()
+        Dim Fenster As New Class_NWB_Bauteil_Fenster With {.Konstante = Konstante(), .DLL_Energieeinsparverordnung = 12}
+        With Fenster.DLL_Bauteil
+            .Aktiv = True
+            .Bezeichnung = "F1"
+            .Himmelsrichtung = -5
+            .Neigung = 90
+            .Faktor_F_h = 2
+            .Faktor_F_o = 2
+        End With
+        Fenster.Berechnung()
+
+        With Fenster.DLL_Bauteil
+            Assert.True(.Faktor_F_h_Wert_Winter < 1 And .Faktor_F_o_Wert_Winter < 1)
+            Assert.Equal(.Faktor_F_h_Wert_Winter * .Faktor_F_o_Wert_Winter * .Faktor_F_f_Wert_Winter, .Faktor_FS_Winter, 4)
+        End With
+    End Sub
+
 End Class
