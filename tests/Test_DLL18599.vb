@@ -518,4 +518,69 @@ Public Class Test_DLL18599
         End With
     End Sub
 
+    <Fact>
+    Public Sub Waermepumpe_2014_Monat_ohne_Heizgradstunden_gibt_keine_NaN()
+        Dim Teil5 As New Class_18599_5_2014
+        Teil5.Konstante = Konstante()
+        ReDim Teil5.DLL_Zone.Heizung(4)
+        Teil5.DLL_Zone.Heizung(0).Erzeuger_Typ = 125
+        Teil5.DLL_Zone.Heizung(0).WP_Betriebsmodus = 1
+        Teil5.DLL_Zone.Q_h_max.Januar = 10000
+        With Teil5.DLL_Zone_Ergebnisse
+            .Q_N = 10
+            .V_VL_m_g_Normal = Teil5.Nullnummer(35)
+            .Q_h_b_Anteil_Normal = Monate(1000)
+        End With
+
+        Teil5.Berechnung_Heizung_Waermepumpe(Class_18599_5_2014.VarNutzung.Nutz)
+
+        ' The heating limit falls far below zero, so July has no degree-hours: its share is 0, not
+        ' 0 / 0, and the year holds only January.
+        Assert.Equal(0, Teil5.DLL_Zone_Ergebnisse.Q_h_f_BW_Normal.Juli, 2)
+        Assert.Equal(Teil5.DLL_Zone_Ergebnisse.Q_h_f_BW_Normal.Januar, Teil5.DLL_Zone_Ergebnisse.Q_h_f_BW_Normal.Jahr, 1)
+    End Sub
+
+    <Fact>
+    Public Sub Tabellen_27_29_und_Interpolation_2014_an_den_Raendern()
+        Dim Teil5 As New Class_18599_5_2014
+        ' f_K_w_a above 0.5 keeps the 0.5 column of both slr rows: 1.852 - 0.21 * 0.0001 / 0.00025.
+        Assert.Equal(1.768, Teil5.Function_Tabelle_27(0.0006, 0.6), 3)
+        ' slr above the last row keeps that row.
+        Assert.Equal(0.564, Teil5.Function_Tabelle_27(0.006, 0.3), 3)
+        ' slr above 0.006 keeps the last column of both v_h rows: 1 and 0.948 at v_h 40 and 50.
+        Assert.Equal(0.948, Teil5.Function_Tabelle_29(0.007, 50), 3)
+        ' A flow temperature of exactly 35 takes the first point's factor.
+        Assert.Equal(0.69, Teil5.Function_Interpolieren_3(35, 45, 55, 0.69, 0.66, 0.64, 35), 3)
+    End Sub
+
+    <Fact>
+    Public Sub Speicher_2014_ueber_9000_Liter_zaehlt_jeden_vollen_1500_Liter_Block()
+        Dim Teil5 As New Class_18599_5_2014
+        Teil5.Konstante = Konstante()
+        ReDim Teil5.DLL_Zone.Heizung(4)
+        Teil5.DLL_Zone.Heizung(0).Speicher_vorhanden = True
+        Teil5.DLL_Zone.Heizung(0).Speicher_Typ = 1
+        Teil5.DLL_Zone_Ergebnisse.Q_N = 200
+
+        Teil5.Berechnung_Speicher(Class_18599_5_2014.VarNutzung.Nutz)
+
+        ' 50 l/kW * 200 kW = 10000 l: six full blocks of 0.4 + 0.14 * 1500 ^ 0.5 and a 1000 l rest.
+        Assert.Equal(6 * (0.4 + 0.14 * Math.Sqrt(1500)) + 0.4 + 0.14 * Math.Sqrt(1000), Teil5.DLL_Zone_Ergebnisse.q_B_S, 2)
+    End Sub
+
+    <Fact>
+    Public Sub Wandflaechenheizung_2014_hat_keine_unendlichen_Uebergabeverluste()
+        Dim Teil5 As New Class_18599_5_2014
+        Teil5.Konstante = Konstante()
+        ReDim Teil5.DLL_Zone.Heizung(4)
+        Teil5.DLL_Zone.Heizung(0).Uebergabe_vorhanden = True
+        Teil5.DLL_Zone.Heizung(0).Uebergabe_Typ = 5
+        Teil5.DLL_Zone_Ergebnisse.Q_h_b_Anteil_Normal = Monate(1000)
+
+        Teil5.Berechnung_Uebergabe(Class_18599_5_2014.VarNutzung.Nutz)
+
+        ' Floor-heating design values with f_sys 1 leave u_n at 0.
+        Assert.Equal(0, Teil5.DLL_Zone_Ergebnisse.Q_h_ce_Normal.Januar, 2)
+    End Sub
+
 End Class
