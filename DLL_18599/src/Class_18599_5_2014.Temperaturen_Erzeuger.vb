@@ -48,22 +48,22 @@ Partial Public Class Class_18599_5_2014
                         If .Beta_h_g_Normal.November > 1 Then .Beta_h_g_Normal.November = 1
                         If .Beta_h_g_Normal.Dezember > 1 Then .Beta_h_g_Normal.Dezember = 1
 
-                        ' Floors the ratio at 0, which also catches negative Infinity. NaN passes
-                        ' both passes unchanged, because every comparison with it is false.
-                        ' Otherwise the ratio now lies in [0, 1]. That keeps Belastungsgrad ^ (1 /
-                        ' n) between 0 and 1 in the temperature functions.
-                        If .Beta_h_g_Normal.Januar < 0 Then .Beta_h_g_Normal.Januar = 0
-                        If .Beta_h_g_Normal.Februar < 0 Then .Beta_h_g_Normal.Februar = 0
-                        If .Beta_h_g_Normal.Maerz < 0 Then .Beta_h_g_Normal.Maerz = 0
-                        If .Beta_h_g_Normal.April < 0 Then .Beta_h_g_Normal.April = 0
-                        If .Beta_h_g_Normal.Mai < 0 Then .Beta_h_g_Normal.Mai = 0
-                        If .Beta_h_g_Normal.Juni < 0 Then .Beta_h_g_Normal.Juni = 0
-                        If .Beta_h_g_Normal.Juli < 0 Then .Beta_h_g_Normal.Juli = 0
-                        If .Beta_h_g_Normal.August < 0 Then .Beta_h_g_Normal.August = 0
-                        If .Beta_h_g_Normal.September < 0 Then .Beta_h_g_Normal.September = 0
-                        If .Beta_h_g_Normal.Oktober < 0 Then .Beta_h_g_Normal.Oktober = 0
-                        If .Beta_h_g_Normal.November < 0 Then .Beta_h_g_Normal.November = 0
-                        If .Beta_h_g_Normal.Dezember < 0 Then .Beta_h_g_Normal.Dezember = 0
+                        ' Floors the ratio at 0, which also catches negative Infinity and the NaN
+                        ' of a zone without heating load (0 / 0). The ratio now lies in [0, 1].
+                        ' That keeps Belastungsgrad ^ (1 / n) between 0 and 1 in the temperature
+                        ' functions.
+                        If Not (.Beta_h_g_Normal.Januar >= 0) Then .Beta_h_g_Normal.Januar = 0
+                        If Not (.Beta_h_g_Normal.Februar >= 0) Then .Beta_h_g_Normal.Februar = 0
+                        If Not (.Beta_h_g_Normal.Maerz >= 0) Then .Beta_h_g_Normal.Maerz = 0
+                        If Not (.Beta_h_g_Normal.April >= 0) Then .Beta_h_g_Normal.April = 0
+                        If Not (.Beta_h_g_Normal.Mai >= 0) Then .Beta_h_g_Normal.Mai = 0
+                        If Not (.Beta_h_g_Normal.Juni >= 0) Then .Beta_h_g_Normal.Juni = 0
+                        If Not (.Beta_h_g_Normal.Juli >= 0) Then .Beta_h_g_Normal.Juli = 0
+                        If Not (.Beta_h_g_Normal.August >= 0) Then .Beta_h_g_Normal.August = 0
+                        If Not (.Beta_h_g_Normal.September >= 0) Then .Beta_h_g_Normal.September = 0
+                        If Not (.Beta_h_g_Normal.Oktober >= 0) Then .Beta_h_g_Normal.Oktober = 0
+                        If Not (.Beta_h_g_Normal.November >= 0) Then .Beta_h_g_Normal.November = 0
+                        If Not (.Beta_h_g_Normal.Dezember >= 0) Then .Beta_h_g_Normal.Dezember = 0
 
                         ' Flow temperature is computed first because the return-temperature call
                         ' takes it as an input for mixing. CInt on the Single plant number rounds
@@ -105,18 +105,18 @@ Partial Public Class Class_18599_5_2014
                         If .Beta_h_g_WE.November > 1 Then .Beta_h_g_WE.November = 1
                         If .Beta_h_g_WE.Dezember > 1 Then .Beta_h_g_WE.Dezember = 1
 
-                        If .Beta_h_g_WE.Januar < 0 Then .Beta_h_g_WE.Januar = 0
-                        If .Beta_h_g_WE.Februar < 0 Then .Beta_h_g_WE.Februar = 0
-                        If .Beta_h_g_WE.Maerz < 0 Then .Beta_h_g_WE.Maerz = 0
-                        If .Beta_h_g_WE.April < 0 Then .Beta_h_g_WE.April = 0
-                        If .Beta_h_g_WE.Mai < 0 Then .Beta_h_g_WE.Mai = 0
-                        If .Beta_h_g_WE.Juni < 0 Then .Beta_h_g_WE.Juni = 0
-                        If .Beta_h_g_WE.Juli < 0 Then .Beta_h_g_WE.Juli = 0
-                        If .Beta_h_g_WE.August < 0 Then .Beta_h_g_WE.August = 0
-                        If .Beta_h_g_WE.September < 0 Then .Beta_h_g_WE.September = 0
-                        If .Beta_h_g_WE.Oktober < 0 Then .Beta_h_g_WE.Oktober = 0
-                        If .Beta_h_g_WE.November < 0 Then .Beta_h_g_WE.November = 0
-                        If .Beta_h_g_WE.Dezember < 0 Then .Beta_h_g_WE.Dezember = 0
+                        If Not (.Beta_h_g_WE.Januar >= 0) Then .Beta_h_g_WE.Januar = 0
+                        If Not (.Beta_h_g_WE.Februar >= 0) Then .Beta_h_g_WE.Februar = 0
+                        If Not (.Beta_h_g_WE.Maerz >= 0) Then .Beta_h_g_WE.Maerz = 0
+                        If Not (.Beta_h_g_WE.April >= 0) Then .Beta_h_g_WE.April = 0
+                        If Not (.Beta_h_g_WE.Mai >= 0) Then .Beta_h_g_WE.Mai = 0
+                        If Not (.Beta_h_g_WE.Juni >= 0) Then .Beta_h_g_WE.Juni = 0
+                        If Not (.Beta_h_g_WE.Juli >= 0) Then .Beta_h_g_WE.Juli = 0
+                        If Not (.Beta_h_g_WE.August >= 0) Then .Beta_h_g_WE.August = 0
+                        If Not (.Beta_h_g_WE.September >= 0) Then .Beta_h_g_WE.September = 0
+                        If Not (.Beta_h_g_WE.Oktober >= 0) Then .Beta_h_g_WE.Oktober = 0
+                        If Not (.Beta_h_g_WE.November >= 0) Then .Beta_h_g_WE.November = 0
+                        If Not (.Beta_h_g_WE.Dezember >= 0) Then .Beta_h_g_WE.Dezember = 0
 
                         ' As on normal days, flow comes before return and the heating-circuit
                         ' values come last, each step feeding the next.
