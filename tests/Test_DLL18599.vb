@@ -432,6 +432,12 @@ Public Class Test_DLL18599
         Teil5_2025.DLL_Zone_Ergebnisse.n = 1.3
         Teil5_2025.Berechnung_Temperaturen_Erzeuger(Class_18599_5_2025.VarNutzung.Nutz)
         Assert.Equal(20, Teil5_2025.DLL_Zone_Ergebnisse.V_VL_m_g_Normal.Januar, 2)
+
+        Dim Teil5_2014 As New Class_18599_5_2014
+        Teil5_2014.DLL_Zone = Teil5_2018.DLL_Zone
+        Teil5_2014.DLL_Zone_Ergebnisse.n = 1.3
+        Teil5_2014.Berechnung_Temperaturen_Erzeuger(Class_18599_5_2014.VarNutzung.Nutz)
+        Assert.Equal(20, Teil5_2014.DLL_Zone_Ergebnisse.V_VL_m_g_Normal.Januar, 2)
     End Sub
 
     <Fact>
