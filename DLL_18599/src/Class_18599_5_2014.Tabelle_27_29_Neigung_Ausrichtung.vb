@@ -738,7 +738,7 @@ Partial Public Class Class_18599_5_2014
                     Case 0 : Function_Neigung_Ausrichtung_HZ = 0.66
                     Case 15 : Function_Neigung_Ausrichtung_HZ = 0.75
                     Case 25 : Function_Neigung_Ausrichtung_HZ = 0.797
-                    Case 30 : Function_Neigung_Ausrichtung_HZ = 0.92
+                    Case 30 : Function_Neigung_Ausrichtung_HZ = 0.82
                     Case 40 : Function_Neigung_Ausrichtung_HZ = 0.847
                     Case 45 : Function_Neigung_Ausrichtung_HZ = 0.86
                     Case 50 : Function_Neigung_Ausrichtung_HZ = 0.86
