@@ -296,18 +296,29 @@ Public Class Test_DLL18599
     End Sub
 
     <Fact>
-    Public Sub Speicher_2025_ueber_9000_Liter_je_1500_Liter_ein_Speicher()
-        Dim Teil5 As New Class_18599_5_2025
-        Teil5.Konstante = Konstante()
-        ReDim Teil5.DLL_Zone.Heizung(4)
-        Teil5.DLL_Zone.Heizung(0).Speicher_vorhanden = True
-        Teil5.DLL_Zone.Heizung(0).Speicher_Typ = 1
-        Teil5.DLL_Zone_Ergebnisse.Q_N = 200
+    Public Sub Heizungsspeicher_ueber_9000_Liter_zaehlt_jeden_vollen_1500_Liter_Block()
+        ' 50 l/kW * 200 kW = 10000 l: six full blocks of 0.4 + 0.14 * 1500 ^ 0.5 and a 1000 l rest.
+        Dim q_B_S As Double = 6 * (0.4 + 0.14 * Math.Sqrt(1500)) + 0.4 + 0.14 * Math.Sqrt(1000)
 
-        Teil5.Berechnung_Speicher(Class_18599_5_2025.VarNutzung.Nutz)
+        Dim Teil5_2014 As New Class_18599_5_2014
+        ReDim Teil5_2014.DLL_Zone.Heizung(4)
+        Teil5_2014.DLL_Zone.Heizung(0).Speicher_vorhanden = True
+        Teil5_2014.DLL_Zone.Heizung(0).Speicher_Typ = 1
+        Teil5_2014.DLL_Zone_Ergebnisse.Q_N = 200
+        Teil5_2014.Berechnung_Speicher(Class_18599_5_2014.VarNutzung.Nutz)
+        Assert.Equal(q_B_S, Teil5_2014.DLL_Zone_Ergebnisse.q_B_S, 2)
 
-        ' 50 l/kW * 200 kW = 10000 l: six full 1500 l storages and one of 1000 l.
-        Assert.Equal(6 * (0.4 + 0.14 * Math.Sqrt(1500)) + 0.4 + 0.14 * Math.Sqrt(1000), Teil5.DLL_Zone_Ergebnisse.q_B_s, 2)
+        Dim Teil5_2018 As New Class_18599_5_2018
+        Teil5_2018.DLL_Zone = Teil5_2014.DLL_Zone
+        Teil5_2018.DLL_Zone_Ergebnisse.Q_N = 200
+        Teil5_2018.Berechnung_Speicher(Class_18599_5_2018.VarNutzung.Nutz)
+        Assert.Equal(q_B_S, Teil5_2018.DLL_Zone_Ergebnisse.q_B_S, 2)
+
+        Dim Teil5_2025 As New Class_18599_5_2025
+        Teil5_2025.DLL_Zone = Teil5_2014.DLL_Zone
+        Teil5_2025.DLL_Zone_Ergebnisse.Q_N = 200
+        Teil5_2025.Berechnung_Speicher(Class_18599_5_2025.VarNutzung.Nutz)
+        Assert.Equal(q_B_S, Teil5_2025.DLL_Zone_Ergebnisse.q_B_S, 2)
     End Sub
 
     <Fact>
@@ -397,21 +408,6 @@ Public Class Test_DLL18599
             Assert.Equal(Wert_135 + (Wert_180 - Wert_135) / 3, Teil8_2025.Function_Solar_Tabelle_17_Zwischenwerte(Monat, -150), 3)
             Assert.Equal(Teil8_2018.Function_Solar_Tabelle_17(Monat, 180), Teil8_2018.Function_Solar_Tabelle_17_Zwischenwerte(Monat, -180), 3)
         Next
-    End Sub
-
-    <Fact>
-    Public Sub Speicher_2018_ueber_9000_Liter_zaehlt_jedes_volle_1500_Liter_Band()
-        Dim Teil5 As New Class_18599_5_2018
-        Teil5.Konstante = Konstante()
-        ReDim Teil5.DLL_Zone.Heizung(4)
-        Teil5.DLL_Zone.Heizung(0).Speicher_vorhanden = True
-        Teil5.DLL_Zone.Heizung(0).Speicher_Typ = 1
-        Teil5.DLL_Zone_Ergebnisse.Q_N = 200
-
-        Teil5.Berechnung_Speicher(Class_18599_5_2018.VarNutzung.Nutz)
-
-        ' 50 l/kW * 200 kW = 10000 l: six full 1500 l bands and a remaining 1000 l.
-        Assert.Equal(6 * (0.4 + 0.14 * Math.Sqrt(1500)) + 0.4 + 0.14 * Math.Sqrt(1000), Teil5.DLL_Zone_Ergebnisse.q_B_S, 3)
     End Sub
 
     <Fact>
@@ -557,21 +553,6 @@ Public Class Test_DLL18599
         Assert.Equal(0.948, Teil5.Function_Tabelle_29(0.007, 50), 3)
         ' A flow temperature of exactly 35 takes the first point's factor.
         Assert.Equal(0.69, Teil5.Function_Interpolieren_3(35, 45, 55, 0.69, 0.66, 0.64, 35), 3)
-    End Sub
-
-    <Fact>
-    Public Sub Speicher_2014_ueber_9000_Liter_zaehlt_jeden_vollen_1500_Liter_Block()
-        Dim Teil5 As New Class_18599_5_2014
-        Teil5.Konstante = Konstante()
-        ReDim Teil5.DLL_Zone.Heizung(4)
-        Teil5.DLL_Zone.Heizung(0).Speicher_vorhanden = True
-        Teil5.DLL_Zone.Heizung(0).Speicher_Typ = 1
-        Teil5.DLL_Zone_Ergebnisse.Q_N = 200
-
-        Teil5.Berechnung_Speicher(Class_18599_5_2014.VarNutzung.Nutz)
-
-        ' 50 l/kW * 200 kW = 10000 l: six full blocks of 0.4 + 0.14 * 1500 ^ 0.5 and a 1000 l rest.
-        Assert.Equal(6 * (0.4 + 0.14 * Math.Sqrt(1500)) + 0.4 + 0.14 * Math.Sqrt(1000), Teil5.DLL_Zone_Ergebnisse.q_B_S, 2)
     End Sub
 
     <Fact>
