@@ -206,7 +206,7 @@ Partial Public Class Class_18599_7_2018
                 .Klima.Erzeuger_Energietraeger = 10
 
                 Dim Q_c_f_BW As VarErgebnisse 'Endenergiebedarf Kälteanlage in kWh
-                Q_c_f_BW = Q_c_f_elektr
+                Q_c_f_BW = Addition(Q_c_f_elektr, Q_c_f_therm)
                 ' The monthly helpers fill only the twelve months, so the annual total is
                 ' summed here once the monthly values are final.
                 Q_c_f_BW.Jahr = Jahressumme(Q_c_f_BW)
