@@ -570,4 +570,80 @@ Public Class Test_DLL18599
         Assert.Equal(0, Teil5.DLL_Zone_Ergebnisse.Q_h_ce_Normal.Januar, 2)
     End Sub
 
+    <Fact>
+    Public Sub Einzonenmodell_Endenergie_zaehlt_Serverraum_und_Gewerberaum_je_einmal()
+        Dim Zone As VarZonen
+        Zone.Serverraum_vorhanden = True
+        Zone.Serverraum_Flaeche = 10
+        Zone.Gewerberaum_vorhanden = True
+        Zone.Gewerberaum_Flaeche = 100
+        Zone.Bilanzanteil_Normal = 1
+        ' All factors are 1, so final energy equals the summed yearly values 650 and 50 per m².
+        Dim Januar As Single = (650 * 10 + 50 * 100) / 365 * 31
+
+        Dim EZM_2014 As New Class_18599_7_2014_EZM With {.Konstante = Konstante(), .DLL_Zone = Zone}
+        EZM_2014.Berechnung(Class_18599_7_2014_EZM.VarNutzung.Nutz)
+        Assert.Equal(Januar, EZM_2014.DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.Januar, 1)
+
+        Dim EZM_2018 As New Class_18599_7_2018_EZM With {.Konstante = Konstante(), .DLL_Zone = Zone}
+        EZM_2018.Berechnung(Class_18599_7_2018_EZM.VarNutzung.Nutz)
+        Assert.Equal(Januar, EZM_2018.DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.Januar, 1)
+
+        Dim EZM_2025 As New Class_18599_7_2025_EZM With {.Konstante = Konstante(), .DLL_Zone = Zone}
+        EZM_2025.Berechnung(Class_18599_7_2025_EZM.VarNutzung.Nutz)
+        Assert.Equal(Januar, EZM_2025.DLL_Zone_Ergebnisse.Q_c_f_BW_Normal.Januar, 1)
+    End Sub
+
+    <Fact>
+    Public Sub Kaltwasserpumpe_Aufwandszahl_Grundanteil_plus_Teillastanteil_und_ohne_Kuehlung_null()
+        ' January is cooled with pumps running all month; February has no cooling at all.
+        Dim Teil7 As New Class_18599_7_2014
+        Teil7.Konstante = Konstante()
+        Teil7.Konstante.Anzahl_Tage.Februar = 28
+        Dim Q_c_outg As VarErgebnisse = Monate(1000)
+        Dim QZ = Teil7.Berechnung_QZ(4, Q_c_outg)
+        Dim Pd_hydr = Teil7.Berechnung_Pd_hydr(100, Teil7.Berechnung_VZ(QZ, 6, 0))
+        Dim f_e = Teil7.Berechnung_f_e(Pd_hydr, 1, 1, 0)
+        Dim t_d_l = Teil7.Berechnung_t_d_l(3, Q_c_outg, 1)
+        Dim Beta = Teil7.Berechnung_Beta_d_l(Q_c_outg, QZ, t_d_l)
+        Dim e_d_l = Teil7.Berechnung_e_d_l(f_e, Teil7.Berechnung_C_p1(0), Teil7.Berechnung_C_p2(0), Beta)
+        Dim Q_Z_aux_d = Teil7.Berechnung_Q_Z_aux_d(Teil7.Berechnung_Wd_hydr(Pd_hydr, t_d_l, Beta, 1), e_d_l)
+
+        ' Pump mode 0: constant share C_p1 = 0.25 plus C_p2 = 0.75 over the load ratio.
+        Assert.Equal(f_e.Januar * (0.25 + 0.75 / Beta.Januar), e_d_l.Januar, 3)
+        Assert.Equal(0, Q_Z_aux_d.Februar)
+        Assert.Equal(2.25 * (0.25 + 0.75 / 0.5), New Class_18599_7_2018().Berechnung_e_d_l_Gleichung(2.25, 0.25, 0.75, 0.5), 4)
+        Assert.Equal(2.25 * (0.25 + 0.75 / 0.5), New Class_18599_7_2025().Berechnung_e_d_l_Gleichung(2.25, 0.25, 0.75, 0.5), 4)
+    End Sub
+
+    <Fact>
+    Public Sub Absorptionskaelte_Antriebswaerme_steht_in_End_und_Primaerenergie()
+        Dim Zone As VarZonen
+        With Zone
+            .Klima_Nr = 1
+            .Klima.Kuehlsystem_Art = 1
+            .Klima.Kaeltemaschine_Art_Indirekt = 10
+            .Klima.Teillastregelung_Indirekt = 1
+            .Klima.Heizmedientemperatur_Indirekt = 1
+            .Nutzungsprofil_Normal.Klimakennwerttabelle_2018 = 2
+            .Nutzungsprofil_Normal.Klimakennwerttabelle_1_2023 = 2
+            .Bilanzanteil_Normal = 1
+            .Q_c_b_Normal = Monate(1000)
+            .Q_c_b.Jahr = 1000
+        End With
+
+        Dim Teil7_2014 As New Class_18599_7_2014 With {.Konstante = Konstante(), .DLL_Zone = Zone}
+        Teil7_2014.Berechnung(Class_18599_7_2014.VarNutzung.Nutz)
+        Dim Teil7_2018 As New Class_18599_7_2018 With {.Konstante = Konstante(), .DLL_Zone = Zone}
+        Teil7_2018.Berechnung(Class_18599_7_2018.VarNutzung.Nutz)
+        Dim Teil7_2025 As New Class_18599_7_2025 With {.Konstante = Konstante(), .DLL_Zone = Zone}
+        Teil7_2025.Berechnung(Class_18599_7_2025.VarNutzung.Nutz)
+
+        For Each E In {Teil7_2014.DLL_Zone_Ergebnisse, Teil7_2018.DLL_Zone_Ergebnisse, Teil7_2025.DLL_Zone_Ergebnisse}
+            Assert.True(E.Q_c_f_therm_Normal.Januar > 0)
+            Assert.Equal(E.Q_c_f_therm_Normal.Januar, E.Q_c_f_BW_Normal.Januar, 2)
+            Assert.Equal(E.Q_c_f_therm_Normal.Januar, E.Q_c_p_Normal.Januar, 2)
+        Next
+    End Sub
+
 End Class
