@@ -219,9 +219,9 @@ Public Class Class_NWB_Bauteil_Wand
             .UWB = (.Flaeche - .Abzugsflaeche) * DLL_UWB
             .FXUA = .UA * .FX
             .FXUA_UWB = .FXUA + (.Flaeche - .Abzugsflaeche) * DLL_UWB
-            ' The irradiance lookup uses .Himmelsrichtung alone, while the labels above use
-            ' .Himmelsrichtung plus .Himmelsrichtung_Offset.
-            Dim Berechnung1 As VarErgebnisse = Strahlungsintensitaet(.Neigung, .Himmelsrichtung)
+            ' The irradiance lookup uses .Himmelsrichtung plus .Himmelsrichtung_Offset, the same
+            ' direction as the labels above.
+            Dim Berechnung1 As VarErgebnisse = Strahlungsintensitaet(.Neigung, .Himmelsrichtung + .Himmelsrichtung_Offset)
             .Strahlungsintensitaet = Berechnung1
             Dim UWB_Referenz As Single
             ' Reference U-values depend on the building set temperature code: 0 and 2 use per-use
@@ -271,7 +271,7 @@ Public Class Class_NWB_Bauteil_Wand
             .FXUA_UWB_Referenz = .FXUA_Referenz + (.Flaeche - .Abzugsflaeche) * UWB_Referenz
             ' Same arguments as for the actual wall, so the reference irradiance always equals the
             ' actual one.
-            Dim Berechnung2 As VarErgebnisse = Strahlungsintensitaet(.Neigung, .Himmelsrichtung)
+            Dim Berechnung2 As VarErgebnisse = Strahlungsintensitaet(.Neigung, .Himmelsrichtung + .Himmelsrichtung_Offset)
             .Strahlungsintensitaet_Referenz = Berechnung2
             'Bauteilverfahren ermitteln
             Select Case .Bauteilverfahren
