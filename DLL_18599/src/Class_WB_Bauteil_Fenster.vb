@@ -422,7 +422,7 @@ Public Class Class_WB_Bauteil_Fenster
                         .QS_mth_Klima.Juli = .Verglasung.GWert_tot(.Sonnenschutz_Art) * .Flaeche * .Faktor_FF * DLL_Faktor_FV * .Strahlungsintensitaet.Kuehl_Juli
                     End If
 
-                    If .Verglasung.GWert_tot(.Sonnenschutz_Art) * .Strahlungsintensitaet.Kuehl_September < .Verglasung.GWert * Konstante.Strahlungsintensitaet.Diffuse.September Then
+                    If .Verglasung.GWert_tot(.Sonnenschutz_Art) * .Strahlungsintensitaet.Kuehl_September < .GWert_Gesamt * Konstante.Strahlungsintensitaet.Diffuse.September Then
                         .QS_mth_Klima.September = .GWert_Gesamt * .Flaeche * .Faktor_FF * DLL_Faktor_FV * Konstante.Strahlungsintensitaet.Diffuse.September
                     Else
                         .QS_mth_Klima.September = .Verglasung.GWert_tot(.Sonnenschutz_Art) * .Flaeche * .Faktor_FF * DLL_Faktor_FV * .Strahlungsintensitaet.Kuehl_September
@@ -539,7 +539,7 @@ Public Class Class_WB_Bauteil_Fenster
                     .QS_mth_Klima_Referenzgebaeude.September = .GWert_Referenz * .Flaeche * .Faktor_FF * DLL_Faktor_FV * .Strahlungsintensitaet.Kuehl_September
                 End If
 
-                Dim Intensitaet_Referenz As DLL_Structure.Class_Structure.VarErgebnisse = Strahlungsintensitaet(.Neigung, .Himmelsrichtung)
+                Dim Intensitaet_Referenz As DLL_Structure.Class_Structure.VarErgebnisse = Strahlungsintensitaet(.Neigung, .Himmelsrichtung_Berechnung)
 
                 .Strahlungsintensitaet_Referenz = Intensitaet_Referenz
 
