@@ -27,7 +27,7 @@ Public Class Class_WB_Bauteil_Sohle
     ''' <summary>
     ''' Recomputes all results of DLL_Bauteil, so DLL_Bauteil, DLL_UWB and
     ''' DLL_Energieeinsparverordnung must be set before the call. A second run is not a pure repeat:
-    ''' the first run may already have overwritten the slab dimensions, Nutzungsart, RSI, RSE and
+    ''' the first run may already have overwritten the slab dimensions, RSI, RSE and
     ''' UWert.
     ''' </summary>
     Public Sub Berechnung()
@@ -87,18 +87,18 @@ Public Class Class_WB_Bauteil_Sohle
                 ' set, with an eighth entry for Nutzungsart 7. Every branch sets Zone_Bauteillage
                 ' to 1. A Nutzungsart outside the listed cases leaves the label empty and
                 ' Zone_Bauteillage unchanged.
+                Dim Nutzungsart_Berechnung As Integer = .Nutzungsart
                 Select Case DLL_Energieeinsparverordnung
                     Case 4, 5, 6, 8, 10, 12
 
-                        ' This overwrites the Nutzungsart stored in DLL_Bauteil, so the component
-                        ' keeps 0 after this call. The minimum-protection check and the cooling
-                        ' temperature below then see 0, and a later run under version 14 no longer
-                        ' finds 7. Versions 4 to 12 have no factor table for 7, so without this
+                        ' The mapping applies to a local copy only; the Nutzungsart stored in
+                        ' DLL_Bauteil keeps 7, so a later run under version 14 still finds it.
+                        ' Versions 4 to 12 have no factor table for 7, so without this
                         ' mapping Berechnung_Fx would return 0 for it.
-                        If .Nutzungsart = 7 Then
-                            .Nutzungsart = 0
+                        If Nutzungsart_Berechnung = 7 Then
+                            Nutzungsart_Berechnung = 0
                         End If
-                        Select Case .Nutzungsart
+                        Select Case Nutzungsart_Berechnung
                             Case 0
                                 .Nutzungsart_Lang = My.Settings.Beschriftung_Sohle_Nutzung_1
                                 .Zone_Bauteillage = 1
@@ -181,7 +181,7 @@ Public Class Class_WB_Bauteil_Sohle
 
                 'Berechnung des Temperatur-Korrektur-Faktors
                 .FX = Berechnung_Fx(DLL_Energieeinsparverordnung,
-                                    .Nutzungsart, .UWert, .RSI, .RSE, .Bodenplattenmass_Umfang, .Bodenplattenmass_Flaeche,
+                                    Nutzungsart_Berechnung, .UWert, .RSI, .RSE, .Bodenplattenmass_Umfang, .Bodenplattenmass_Flaeche,
                                     .Waermedurchlasswiderstand_Randdaemmung, .Waermedurchlasswiderstand_erdberuehrter_Waende)
 
                 '-----------------------------------------------------------
@@ -301,8 +301,7 @@ Public Class Class_WB_Bauteil_Sohle
                     dummy_RSI_RSE = dummy_RSI_RSE_ges - .RSI - .RSE
 
                     Select Case .Nutzungsart
-                        ' Nutzungsart 7 reaches this list only under version 14 or an unrecognized
-                        ' version, because versions 4 to 12 mapped it to 0 above. Any Nutzungsart
+                        ' Nutzungsart 7 is checked like 0 under every version. Any Nutzungsart
                         ' outside 0 to 7 leaves the three fields as they were.
                         Case 0, 1, 2, 3, 4, 5, 7
                             .Mindestwaermeschutz_RWert_Ist = FormatNumber(dummy_RSI_RSE, 2).ToString
