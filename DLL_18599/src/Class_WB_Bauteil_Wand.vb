@@ -331,7 +331,7 @@ Public Class Class_WB_Bauteil_Wand
                 .FXUA_UWB_EnEV = (.Flaeche - .Abzugsflaeche) * .UWert * .FX + (.Flaeche - .Abzugsflaeche) * DLL_UWB
 
                 ' Strahlungsintensitäten'
-                Strahlungsintensitaet_Aktuell = Strahlungsintensitaet(.Neigung, .Himmelsrichtung)
+                Strahlungsintensitaet_Aktuell = Strahlungsintensitaet(.Neigung, .Himmelsrichtung + .Himmelsrichtung_Offset)
                 ' Aktuelle'
                 .Strahlungsintensitaet = Strahlungsintensitaet_Aktuell
                 ' Referenz'
@@ -365,7 +365,7 @@ Public Class Class_WB_Bauteil_Wand
                 .FXUA_UWB_Referenz_EnEV = (.Flaeche - .Abzugsflaeche) * .UWert_Referenz * .FX + _
                                            (.Flaeche - .Abzugsflaeche) * Mindestwaermeschutz_UWert_Soll
                 ' Strahlungsintensitäten'
-                Strahlungsintensitaet_Referenz = Strahlungsintensitaet(.Neigung, .Himmelsrichtung)
+                Strahlungsintensitaet_Referenz = Strahlungsintensitaet(.Neigung, .Himmelsrichtung + .Himmelsrichtung_Offset)
                 ' Aktuelle'
                 .Strahlungsintensitaet_Referenz = Strahlungsintensitaet_Referenz
 
