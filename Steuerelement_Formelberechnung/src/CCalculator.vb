@@ -1,5 +1,6 @@
 Imports System.CodeDom.Compiler
 Imports System.Reflection
+Imports System.Text.RegularExpressions
 
 Namespace Steuerelement_Formelberechnung
 Public Class CCalculator
@@ -15,6 +16,18 @@ Public Class CCalculator
             Return 0
         End If
         expr = expr.Replace(",", ".")
+
+        If Not Regex.IsMatch(expr, "^[0-9A-Za-z_. \t+\-*/\\^()]*$") Then
+            Throw New ApplicationException("Ungültiges Zeichen im Ausdruck: " & expr)
+        End If
+        For Each m As Match In Regex.Matches(expr, "[0-9.]+([Ee][+\-]?[0-9]+)?|[A-Za-z_]\w*")
+            If Char.IsLetter(m.Value(0)) OrElse m.Value(0) = "_"c Then
+                If Not String.Equals(m.Value, "Mod", StringComparison.OrdinalIgnoreCase) AndAlso _
+                   GetType(Math).GetMember(m.Value, BindingFlags.Public Or BindingFlags.Static Or BindingFlags.DeclaredOnly Or BindingFlags.IgnoreCase).Length = 0 Then
+                    Throw New ApplicationException("Unbekannter Bezeichner im Ausdruck: " & m.Value)
+                End If
+            End If
+        Next
 
         Dim parameters As New CompilerParameters(Nothing, String.Empty, False)
         parameters.GenerateExecutable = False
