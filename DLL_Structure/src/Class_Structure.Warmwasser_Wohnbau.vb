@@ -551,7 +551,7 @@ Partial Public Class Class_Structure
         Dim EE2024_Q_w_Waermeerzeuger_Erzeuger As Integer
         Dim EE2024_Q_w_Waermeerzeuger_Energietraeger As Integer
         Dim EE2024_Q_w_Waermeerzeuger_Zuordnung As Integer
-        Dim EE2024_Q_w_Waermeerzeuger_Anteil As Integer
+        Dim EE2024_Q_w_Waermeerzeuger_Anteil As Single
         Dim EE2024_Zuordnung_Q_w_Sol_Normal As VarErgebnisse
         Dim EE2024_Zuordnung_Q_w_Sol_WE As VarErgebnisse
         Dim EE2024_Zuordnung_Q_w_outg_EE_Brennstoff_Normal As VarErgebnisse
