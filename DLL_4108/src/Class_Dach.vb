@@ -86,10 +86,9 @@ Public Class Class_Dach
                 '--------------------------------------------------
                 Select Case .Nutzungsart
                     Case 0
-                        ' The code adds Himmelsrichtung_Offset to pick the label, but
-                        ' OpakBerechnung below receives Himmelsrichtung without it. Only case -8
-                        ' (horizontal) also writes Neigung = 0 onto the element, before the solar
-                        ' step reads it.
+                        ' The label and OpakBerechnung below both use Himmelsrichtung plus
+                        ' Himmelsrichtung_Offset. Only case -8 (horizontal) also writes Neigung = 0
+                        ' onto the element, before the solar step reads it.
                         Select Case .Himmelsrichtung + .Himmelsrichtung_Offset
                             Case -8 : .Himmelsrichtung_Kurz = "HOR" : .Himmelsrichtung_Lang = My.Settings.HR_Horizontal : .Neigung = 0
                             Case -7 : .Himmelsrichtung_Kurz = "N" : .Himmelsrichtung_Lang = My.Settings.HR_Nord
@@ -119,7 +118,7 @@ Public Class Class_Dach
                     Case 1
                         .Opak_Lang = My.Settings.Beschriftung_Opak_Ja
                         ' The reference values follow below, once UWert_Referenz is set.
-                        Dim Opak_Ergebnis As VarErgebnisse = OpakBerechnung(.Neigung, .Himmelsrichtung, .UWert, .Flaeche, .Abzugsflaeche, .RSE)
+                        Dim Opak_Ergebnis As VarErgebnisse = OpakBerechnung(.Neigung, .Himmelsrichtung + .Himmelsrichtung_Offset, .UWert, .Flaeche, .Abzugsflaeche, .RSE)
                         .OpakErgebnisse = Opak_Ergebnis
                 End Select
                 '------------------------------------------------------------------------------
@@ -137,7 +136,7 @@ Public Class Class_Dach
                 ' Reference roof with U 0.2 and a surcharge of 0.05 per m². Example: net 100 m²
                 ' and FX 1 give UA_Referenz 20 and FXUA_UWB_Referenz 25.
                 .UA_Referenz = (.Flaeche - .Abzugsflaeche) * .UWert_Referenz
-                If .Opak = 1 Then .OpakErgebnisse_Referenz = OpakBerechnung(.Neigung, .Himmelsrichtung, .UWert_Referenz, .Flaeche, .Abzugsflaeche, .RSE)
+                If .Opak = 1 Then .OpakErgebnisse_Referenz = OpakBerechnung(.Neigung, .Himmelsrichtung + .Himmelsrichtung_Offset, .UWert_Referenz, .Flaeche, .Abzugsflaeche, .RSE)
                 .FXUA_Referenz = .UA_Referenz * .FX
                 .FXUA_UWB_Referenz = .FXUA_Referenz + (.Flaeche - .Abzugsflaeche) * 0.05
                 .FXUA_UWB_Referenz_EnEV = (.Flaeche - .Abzugsflaeche) * .UWert_Referenz * .FX + (.Flaeche - .Abzugsflaeche) * 0.05

@@ -164,7 +164,7 @@ Public Class Class_Wand
                     DLL_Bauteil.OpakErgebnisse_Referenz = Nullnummer(0)
                 Case 1
                     DLL_Bauteil.Opak_Lang = My.Settings.Beschriftung_Opak_Ja
-                    Opak = OpakBerechnung(DLL_Bauteil.Neigung, DLL_Bauteil.Himmelsrichtung, DLL_Bauteil.UWert, DLL_Bauteil.Flaeche, DLL_Bauteil.Abzugsflaeche, DLL_Bauteil.RSE)
+                    Opak = OpakBerechnung(DLL_Bauteil.Neigung, DLL_Bauteil.Himmelsrichtung + DLL_Bauteil.Himmelsrichtung_Offset, DLL_Bauteil.UWert, DLL_Bauteil.Flaeche, DLL_Bauteil.Abzugsflaeche, DLL_Bauteil.RSE)
                     DLL_Bauteil.OpakErgebnisse = Opak
                     ' The reference values follow below, once UWert_Referenz is set.
             End Select
@@ -190,7 +190,7 @@ Public Class Class_Wand
             ' Net area is Flaeche minus Abzugsflaeche throughout. Example: 20 m² minus 4 m² at the
             ' fixed reference U of 0.28 gives 16 × 0.28 = 4.48.
             DLL_Bauteil.UA_Referenz = (DLL_Bauteil.Flaeche - DLL_Bauteil.Abzugsflaeche) * DLL_Bauteil.UWert_Referenz
-            If DLL_Bauteil.Opak = 1 Then DLL_Bauteil.OpakErgebnisse_Referenz = OpakBerechnung(DLL_Bauteil.Neigung, DLL_Bauteil.Himmelsrichtung, DLL_Bauteil.UWert_Referenz, DLL_Bauteil.Flaeche, DLL_Bauteil.Abzugsflaeche, DLL_Bauteil.RSE)
+            If DLL_Bauteil.Opak = 1 Then DLL_Bauteil.OpakErgebnisse_Referenz = OpakBerechnung(DLL_Bauteil.Neigung, DLL_Bauteil.Himmelsrichtung + DLL_Bauteil.Himmelsrichtung_Offset, DLL_Bauteil.UWert_Referenz, DLL_Bauteil.Flaeche, DLL_Bauteil.Abzugsflaeche, DLL_Bauteil.RSE)
             '-FX*U*A
             DLL_Bauteil.FXUA_Referenz = DLL_Bauteil.UA_Referenz * DLL_Bauteil.FX
             '-FX*U*A + Summe_Ui*Ai
@@ -261,8 +261,8 @@ Public Class Class_Wand
             Dim Solar As VarSolar
             ' Direction codes -7 to 0 select the same compass tables as the labels in Berechnung
             ' (-7 N, -6 W, -5 S, -4 O, -3 NW, -2 SW, -1 NO, 0 SO). Any other code leaves Solar at
-            ' its default values. This receives the raw Himmelsrichtung, while Berechnung adds
-            ' Himmelsrichtung_Offset only for the labels.
+            ' its default values. Berechnung passes Himmelsrichtung plus Himmelsrichtung_Offset, as
+            ' for the labels.
             Select Case Himmelsrichtung
                 Case -7
                     'N
