@@ -87,9 +87,8 @@ Public Class Class_NWB_Bauteil_Dach
                 Select Case .Nutzungsart
                     Case 0
                         ' The orientation code is the stored direction plus its offset. Only -8 to
-                        ' 0 are mapped, and any other sum leaves both labels empty. Only these
-                        ' labels use the offset: Strahlungsintensitaet below receives
-                        ' .Himmelsrichtung alone.
+                        ' 0 are mapped, and any other sum leaves both labels empty.
+                        ' Strahlungsintensitaet below receives the same sum.
                         Dim Himmelsrichtung_Offset As Single = .Himmelsrichtung + .Himmelsrichtung_Offset
                         If Himmelsrichtung_Offset = -8 Then
                             .Himmelsrichtung_Kurz = "HOR"
@@ -199,7 +198,7 @@ Public Class Class_NWB_Bauteil_Dach
                 Dim Einheit As DLL_Structure.Class_Structure.VarErgebnisse
                 ' Uses the tilt, which may just have been forced to 0 for horizontal. The call at
                 ' the reference step repeats it with the same inputs.
-                Einheit = Strahlungsintensitaet(.Neigung, .Himmelsrichtung)
+                Einheit = Strahlungsintensitaet(.Neigung, .Himmelsrichtung + .Himmelsrichtung_Offset)
                 .Strahlungsintensitaet = Einheit
 
                 ' The reference U-value and thermal-bridge surcharge depend on the building type.
@@ -224,7 +223,7 @@ Public Class Class_NWB_Bauteil_Dach
                 .UWB_Referenz = (.Flaeche - .Abzugsflaeche) * UWB
                 .FXUA_Referenz = .UA_Referenz * .FX
                 .FXUA_UWB_Referenz = .FXUA_Referenz + ((.Flaeche - .Abzugsflaeche) * UWB)
-                Einheit = Strahlungsintensitaet(.Neigung, .Himmelsrichtung)
+                Einheit = Strahlungsintensitaet(.Neigung, .Himmelsrichtung + .Himmelsrichtung_Offset)
                 .Strahlungsintensitaet_Referenz = Einheit
 
                 ' 0 means no limit is checked. 21 to 24 are checked against 0.24 and 25 against

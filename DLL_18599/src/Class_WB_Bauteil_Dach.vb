@@ -174,7 +174,7 @@ Public Class Class_WB_Bauteil_Dach
                 .FXUA_UWB_EnEV = (.Flaeche - .Abzugsflaeche) * .UWert * .FX + (.Flaeche - .Abzugsflaeche) * DLL_UWB
 
                 ' Strahlungsintensität
-                Ergebnis_Strahlung = Strahlungsintensitaet(.Neigung, .Himmelsrichtung)
+                Ergebnis_Strahlung = Strahlungsintensitaet(.Neigung, .Himmelsrichtung + .Himmelsrichtung_Offset)
                 .Strahlungsintensitaet = Ergebnis_Strahlung
 
                 ' Werte U-WB-Referenz setzen
@@ -190,7 +190,7 @@ Public Class Class_WB_Bauteil_Dach
                 .FXUA_UWB_Referenz_EnEV = (.Flaeche - .Abzugsflaeche) * .UWert_Referenz * .FX + (.Flaeche - .Abzugsflaeche) * UWB_Referenz_Wert
 
                 ' Strahlungsintensität
-                Ergebnis_Strahlung = Strahlungsintensitaet(.Neigung, .Himmelsrichtung)
+                Ergebnis_Strahlung = Strahlungsintensitaet(.Neigung, .Himmelsrichtung + .Himmelsrichtung_Offset)
                 .Strahlungsintensitaet_Referenz = Ergebnis_Strahlung
 
                 ' Bauteilverfahren
