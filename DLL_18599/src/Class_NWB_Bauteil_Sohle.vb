@@ -62,13 +62,13 @@ Public Class Class_NWB_Bauteil_Sohle
 					.Bodenplattenmass_Flaeche = .Flaeche - .Abzugsflaeche
 					.Bodenplattenmass_Umfang = .Umfang
 				End If
+				Dim Nutzungsart_Berechnung As Integer = .Nutzungsart
 				Select Case DLL_Energieeinsparverordnung
 					Case 4, 5, 6, 8, 10, 12
-						' Versions before 14 have no code 7, so it is rewritten to 0 on the
-						' component itself. Berechnung_Fx and the checks below then see 0, and the
-						' change persists after the call.
-						If .Nutzungsart = 7 Then .Nutzungsart = 0
-						Select Case .Nutzungsart
+						' Versions before 14 have no code 7, so it is read as 0 for the label and
+						' Berechnung_Fx. The component keeps 7, so a later run under 14 still finds it.
+						If Nutzungsart_Berechnung = 7 Then Nutzungsart_Berechnung = 0
+						Select Case Nutzungsart_Berechnung
 							Case 0 : .Nutzungsart_Lang = My.Settings.Beschriftung_Sohle_Nutzung_1
 							Case 1 : .Nutzungsart_Lang = My.Settings.Beschriftung_Sohle_Nutzung_2
 							Case 2 : .Nutzungsart_Lang = My.Settings.Beschriftung_Sohle_Nutzung_3
@@ -112,7 +112,7 @@ Public Class Class_NWB_Bauteil_Sohle
 
 				' This must run after RSI, RSE and UWert are settled above, because Fx depends on
 				' Rf = 1 / U - RSI - RSE.
-				.FX = Berechnung_Fx(DLL_Energieeinsparverordnung, .Nutzungsart, .UWert, .RSI, .RSE, .Bodenplattenmass_Umfang, .Bodenplattenmass_Flaeche, .Waermedurchlasswiderstand_Randdaemmung, .Waermedurchlasswiderstand_erdberuehrter_Waende)
+				.FX = Berechnung_Fx(DLL_Energieeinsparverordnung, Nutzungsart_Berechnung, .UWert, .RSI, .RSE, .Bodenplattenmass_Umfang, .Bodenplattenmass_Flaeche, .Waermedurchlasswiderstand_Randdaemmung, .Waermedurchlasswiderstand_erdberuehrter_Waende)
 
 				Select Case .Zone_Bauteillage
 					' Other Zone_Bauteillage values leave the previous text in place.
