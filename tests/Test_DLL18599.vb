@@ -646,4 +646,71 @@ Public Class Test_DLL18599
         Next
     End Sub
 
+    <Fact>
+    Public Sub Wohnbau_Fenster_September_Mindestgewinn_und_Referenzstrahlung_ueber_die_Wand()
+        Dim K As VarKonstante = Konstante()
+        K.Strahlungsintensitaet.S.September = 400
+        K.Strahlungsintensitaet.Diffuse.September = 80
+        Dim Fenster As New Class_WB_Bauteil_Fenster With {.Konstante = K, .DLL_Energieeinsparverordnung = 12}
+        With Fenster.DLL_Bauteil
+            .Aktiv = True
+            .Bezeichnung = "F1"
+            ' Manufacturer g 0.6 on 1 m², glazing g 0.2 and a device with g_tot 0.1.
+            .Berechnungsart = 2
+            .Herstellerwerte_Flaeche = 1
+            .Herstellerwerte_GWert = 0.6
+            .Verglasung.GWert = 0.2
+            .Verglasung.GWert_tot = {0, 0.1F}
+            .Sonnenschutz_Art = 1
+            .Verschattung_Standard = True
+            ' The window follows wall 1, which faces south at 90 degrees.
+            .Himmelsrichtung = 1
+            .Himmelsrichtung_Wand = -5
+            .Neigung_Wand = 90
+        End With
+        Fenster.Berechnung()
+
+        With Fenster.DLL_Bauteil
+            ' 0.1 * 400 = 40 is below 0.6 * 80 = 48, so September takes the floor
+            ' 0.6 * 1 m² * 0.7 * 80.
+            Assert.Equal(0.6 * 0.7 * 80, .QS_mth_Klima.September, 2)
+            ' The reference building sees the same south radiation as the window.
+            Assert.Equal(400, .Strahlungsintensitaet_Referenz.Kuehl_September, 2)
+            Assert.Equal(.Strahlungsintensitaet, .Strahlungsintensitaet_Referenz)
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub Sohle_Nutzungsart_7_bleibt_nach_Lauf_unter_Version_12_erhalten()
+        ' Residential and non-residential slab, each record copied back as Start does.
+        For Each Sohle As Object In New Object() {New Class_WB_Bauteil_Sohle, New Class_NWB_Bauteil_Sohle}
+            Dim Rechnen = Function(Bauteil As VarBT, Gesetz As Integer) As VarBT
+                              Sohle.DLL_Energieeinsparverordnung = Gesetz
+                              Sohle.DLL_Bauteil = Bauteil
+                              Sohle.Berechnung()
+                              Return CType(Sohle.DLL_Bauteil, VarBT)
+                          End Function
+            Dim Platte As VarBT
+            Platte.Aktiv = True
+            Platte.Bezeichnung = "S1"
+            Platte.Flaeche = 100
+            Platte.Umfang = 40
+            Platte.UWert = 0.4
+            Dim Nutzung_0 As VarBT = Rechnen(Platte, 12)
+            Platte.Nutzungsart = 7
+
+            ' Version 12 calculates 7 as 0, but the record keeps 7.
+            Dim Lauf_12 As VarBT = Rechnen(Platte, 12)
+            Assert.Equal(7.0F, Lauf_12.Nutzungsart)
+            Assert.Equal(Nutzung_0.Nutzungsart_Lang, Lauf_12.Nutzungsart_Lang)
+            Assert.Equal(Nutzung_0.FX, Lauf_12.FX)
+
+            ' The record copied back and run again under version 14 is calculated as 7.
+            Dim Lauf_14 As VarBT = Rechnen(Lauf_12, 14)
+            Dim Nutzung_7 As VarBT = Rechnen(Platte, 14)
+            Assert.Equal(Nutzung_7.Nutzungsart_Lang, Lauf_14.Nutzungsart_Lang)
+            Assert.Equal(Nutzung_7.FX, Lauf_14.FX)
+        Next
+    End Sub
+
 End Class
