@@ -63,14 +63,14 @@ Partial Public Class GlaserControl
             Dim Schrift_Dicke_Zahl As New Font("Arial", 7, FontStyle.Bold)
             Dim Schrift_Temp As New Font("Arial Narrow", 6)
 
-            Dim Stift_Schwarz As New Pen(Color.Gray, 1)
+            Dim Stift_Grau As New Pen(Color.Gray, 1)
             Dim Stift_Rot_Dick As New Pen(Color.Red, 2)
             Dim Stift_Rot_Duenn As New Pen(Color.Red, 1)
             Dim Stift_Gruen_Dick As New Pen(Color.Green, 2)
 
             Dim Stift_rot_gerissen As New Pen(Color.Red, 1)
             Stift_rot_gerissen.DashStyle = DashStyle.Dot
-            Dim Stift_grau_gerissen As New Pen(Color.Black, 2)
+            Dim Stift_Schwarz_Dick As New Pen(Color.Black, 2)
 
             ' The layer arrays use indices 1 to 15 and the edge arrays 1 to 16, with index 0
             ' unused. Bauteil_x_Position(n) is the left edge of layer n, and (16) is the outer
@@ -234,9 +234,9 @@ Partial Public Class GlaserControl
 
                 ' Base line of the s_d axis 10 px under the wall, with end ticks at the inner and
                 ' outer faces.
-                Zeichne_Tau.DrawLine(Stift_Schwarz, Bauteil_x_Position(1), Bauteil_y_Position(2) + 10, Bauteil_x_Position(16), Bauteil_y_Position(2) + 10)
-                Zeichne_Tau.DrawLine(Stift_Schwarz, Bauteil_x_Position(1), Bauteil_y_Position(2) + 5, Bauteil_x_Position(1), Bauteil_y_Position(2) + 15)
-                Zeichne_Tau.DrawLine(Stift_Schwarz, Bauteil_x_Position(16), Bauteil_y_Position(2) + 5, Bauteil_x_Position(16), Bauteil_y_Position(2) + 15)
+                Zeichne_Tau.DrawLine(Stift_Grau, Bauteil_x_Position(1), Bauteil_y_Position(2) + 10, Bauteil_x_Position(16), Bauteil_y_Position(2) + 10)
+                Zeichne_Tau.DrawLine(Stift_Grau, Bauteil_x_Position(1), Bauteil_y_Position(2) + 5, Bauteil_x_Position(1), Bauteil_y_Position(2) + 15)
+                Zeichne_Tau.DrawLine(Stift_Grau, Bauteil_x_Position(16), Bauteil_y_Position(2) + 5, Bauteil_x_Position(16), Bauteil_y_Position(2) + 15)
 
                 ' Total s_d in metres with one decimal, written at the outer end of the axis.
                 Zeichne_Tau.DrawString(FormatNumber(Summe_s_eq / 10000, 1), Schrift_Dicke_Legende, Brushes.Black, Bauteil_x_Position(16), Bauteil_y_Position(2) + 15)
@@ -301,7 +301,7 @@ Partial Public Class GlaserControl
                         Exit For
                     End If
 
-                    Zeichne_Tau.DrawLine(Stift_Schwarz, Bauteil_x_Position(1) + (Zaehler * 5000 * Dicke_Bauteil), Bauteil_y_Position(2) + 5, Bauteil_x_Position(1) + (Zaehler * 5000 * Dicke_Bauteil), Bauteil_y_Position(2) + 15)
+                    Zeichne_Tau.DrawLine(Stift_Grau, Bauteil_x_Position(1) + (Zaehler * 5000 * Dicke_Bauteil), Bauteil_y_Position(2) + 5, Bauteil_x_Position(1) + (Zaehler * 5000 * Dicke_Bauteil), Bauteil_y_Position(2) + 15)
                     Zeichne_Tau.DrawString(FormatNumber((Zaehler * 5000) / 10000, 1), Schrift_Dicke_Legende, Brushes.Black, Bauteil_x_Position(1) + (Zaehler * 5000 * Dicke_Bauteil), Bauteil_y_Position(2) + 15)
                 Next
 
@@ -312,7 +312,7 @@ Partial Public Class GlaserControl
                 If Bauteil.Dicke(1) > 0 Then
                     Bauteil_Hatch = FunktionHatch(101)
                     Zeichne_Tau.FillRectangle(Bauteil_Hatch, Bauteil_Rechteck_1)
-                    Zeichne_Tau.DrawRectangle(Stift_Schwarz, Bauteil_Rechteck_1)
+                    Zeichne_Tau.DrawRectangle(Stift_Grau, Bauteil_Rechteck_1)
                     Zeichne_Tau.DrawString("1", Schrift_Dicke_Zahl, Brushes.Black, Bauteil_breite(1) - 3, I_Temp_Druck_Y_Position_unten)
 
                     If VB_Legende = 1 Then
@@ -327,7 +327,7 @@ Partial Public Class GlaserControl
                 If Bauteil.Dicke(2) > 0 Then
                     Bauteil_Hatch_2 = FunktionHatch(101)
                     Zeichne_Tau.FillRectangle(Bauteil_Hatch_2, Bauteil_Rechteck_2)
-                    Zeichne_Tau.DrawRectangle(Stift_Schwarz, Bauteil_Rechteck_2)
+                    Zeichne_Tau.DrawRectangle(Stift_Grau, Bauteil_Rechteck_2)
                     Zeichne_Tau.DrawString("2", Schrift_Dicke_Zahl, Brushes.Black, Bauteil_breite(2) - 3, I_Temp_Druck_Y_Position_unten)
 
                     If VB_Legende = 1 Then
@@ -340,7 +340,7 @@ Partial Public Class GlaserControl
                 If Bauteil.Dicke(3) > 0 Then
                     Bauteil_Hatch_3 = FunktionHatch(101)
                     Zeichne_Tau.FillRectangle(Bauteil_Hatch_3, Bauteil_Rechteck_3)
-                    Zeichne_Tau.DrawRectangle(Stift_Schwarz, Bauteil_Rechteck_3)
+                    Zeichne_Tau.DrawRectangle(Stift_Grau, Bauteil_Rechteck_3)
                     Zeichne_Tau.DrawString("3", Schrift_Dicke_Zahl, Brushes.Black, Bauteil_breite(3) - 3, I_Temp_Druck_Y_Position_unten)
 
                     If VB_Legende = 1 Then
@@ -352,7 +352,7 @@ Partial Public Class GlaserControl
                 If Bauteil.Dicke(4) > 0 Then
                     Bauteil_Hatch_4 = FunktionHatch(101)
                     Zeichne_Tau.FillRectangle(Bauteil_Hatch_4, Bauteil_Rechteck_4)
-                    Zeichne_Tau.DrawRectangle(Stift_Schwarz, Bauteil_Rechteck_4)
+                    Zeichne_Tau.DrawRectangle(Stift_Grau, Bauteil_Rechteck_4)
                     Zeichne_Tau.DrawString("4", Schrift_Dicke_Zahl, Brushes.Black, Bauteil_breite(4) - 3, I_Temp_Druck_Y_Position_unten)
 
                     If VB_Legende = 1 Then
@@ -364,7 +364,7 @@ Partial Public Class GlaserControl
                 If Bauteil.Dicke(5) > 0 Then
                     Bauteil_Hatch_5 = FunktionHatch(101)
                     Zeichne_Tau.FillRectangle(Bauteil_Hatch_5, Bauteil_Rechteck_5)
-                    Zeichne_Tau.DrawRectangle(Stift_Schwarz, Bauteil_Rechteck_5)
+                    Zeichne_Tau.DrawRectangle(Stift_Grau, Bauteil_Rechteck_5)
                     Zeichne_Tau.DrawString("5", Schrift_Dicke_Zahl, Brushes.Black, Bauteil_breite(5) - 3, I_Temp_Druck_Y_Position_unten)
 
                     If VB_Legende = 1 Then
@@ -376,7 +376,7 @@ Partial Public Class GlaserControl
                 If Bauteil.Dicke(6) > 0 Then
                     Bauteil_Hatch_6 = FunktionHatch(101)
                     Zeichne_Tau.FillRectangle(Bauteil_Hatch_6, Bauteil_Rechteck_6)
-                    Zeichne_Tau.DrawRectangle(Stift_Schwarz, Bauteil_Rechteck_6)
+                    Zeichne_Tau.DrawRectangle(Stift_Grau, Bauteil_Rechteck_6)
                     Zeichne_Tau.DrawString("6", Schrift_Dicke_Zahl, Brushes.Black, Bauteil_breite(6) - 3, I_Temp_Druck_Y_Position_unten)
 
                     If VB_Legende = 1 Then
@@ -388,7 +388,7 @@ Partial Public Class GlaserControl
                 If Bauteil.Dicke(7) > 0 Then
                     Bauteil_Hatch_7 = FunktionHatch(101)
                     Zeichne_Tau.FillRectangle(Bauteil_Hatch_7, Bauteil_Rechteck_7)
-                    Zeichne_Tau.DrawRectangle(Stift_Schwarz, Bauteil_Rechteck_7)
+                    Zeichne_Tau.DrawRectangle(Stift_Grau, Bauteil_Rechteck_7)
                     Zeichne_Tau.DrawString("7", Schrift_Dicke_Zahl, Brushes.Black, Bauteil_breite(7) - 3, I_Temp_Druck_Y_Position_unten)
 
                     If VB_Legende = 1 Then
@@ -400,7 +400,7 @@ Partial Public Class GlaserControl
                 If Bauteil.Dicke(8) > 0 Then
                     Bauteil_Hatch_8 = FunktionHatch(101)
                     Zeichne_Tau.FillRectangle(Bauteil_Hatch_8, Bauteil_Rechteck_8)
-                    Zeichne_Tau.DrawRectangle(Stift_Schwarz, Bauteil_Rechteck_8)
+                    Zeichne_Tau.DrawRectangle(Stift_Grau, Bauteil_Rechteck_8)
                     Zeichne_Tau.DrawString("8", Schrift_Dicke_Zahl, Brushes.Black, Bauteil_breite(8) - 3, I_Temp_Druck_Y_Position_unten)
 
                     If VB_Legende = 1 Then
@@ -412,7 +412,7 @@ Partial Public Class GlaserControl
                 If Bauteil.Dicke(9) > 0 Then
                     Bauteil_Hatch_9 = FunktionHatch(101)
                     Zeichne_Tau.FillRectangle(Bauteil_Hatch_9, Bauteil_Rechteck_9)
-                    Zeichne_Tau.DrawRectangle(Stift_Schwarz, Bauteil_Rechteck_9)
+                    Zeichne_Tau.DrawRectangle(Stift_Grau, Bauteil_Rechteck_9)
                     Zeichne_Tau.DrawString("9", Schrift_Dicke_Zahl, Brushes.Black, Bauteil_breite(9) - 3, I_Temp_Druck_Y_Position_unten)
 
                     If VB_Legende = 1 Then
@@ -424,7 +424,7 @@ Partial Public Class GlaserControl
                 If Bauteil.Dicke(10) > 0 Then
                     Bauteil_Hatch_10 = FunktionHatch(101)
                     Zeichne_Tau.FillRectangle(Bauteil_Hatch_10, Bauteil_Rechteck_10)
-                    Zeichne_Tau.DrawRectangle(Stift_Schwarz, Bauteil_Rechteck_10)
+                    Zeichne_Tau.DrawRectangle(Stift_Grau, Bauteil_Rechteck_10)
                     ' Two-digit numbers move 7 px left instead of 3 to stay centred in the layer.
                     Zeichne_Tau.DrawString("10", Schrift_Dicke_Zahl, Brushes.Black, Bauteil_breite(10) - 7, I_Temp_Druck_Y_Position_unten)
 
@@ -437,7 +437,7 @@ Partial Public Class GlaserControl
                 If Bauteil.Dicke(11) > 0 Then
                     Bauteil_Hatch_11 = FunktionHatch(101)
                     Zeichne_Tau.FillRectangle(Bauteil_Hatch_11, Bauteil_Rechteck_11)
-                    Zeichne_Tau.DrawRectangle(Stift_Schwarz, Bauteil_Rechteck_11)
+                    Zeichne_Tau.DrawRectangle(Stift_Grau, Bauteil_Rechteck_11)
                     Zeichne_Tau.DrawString("11", Schrift_Dicke_Zahl, Brushes.Black, Bauteil_breite(11) - 7, I_Temp_Druck_Y_Position_unten)
 
                     If VB_Legende = 1 Then
@@ -449,7 +449,7 @@ Partial Public Class GlaserControl
                 If Bauteil.Dicke(12) > 0 Then
                     Bauteil_Hatch_12 = FunktionHatch(101)
                     Zeichne_Tau.FillRectangle(Bauteil_Hatch_12, Bauteil_Rechteck_12)
-                    Zeichne_Tau.DrawRectangle(Stift_Schwarz, Bauteil_Rechteck_12)
+                    Zeichne_Tau.DrawRectangle(Stift_Grau, Bauteil_Rechteck_12)
                     Zeichne_Tau.DrawString("12", Schrift_Dicke_Zahl, Brushes.Black, Bauteil_breite(12) - 7, I_Temp_Druck_Y_Position_unten)
 
                     If VB_Legende = 1 Then
@@ -461,7 +461,7 @@ Partial Public Class GlaserControl
                 If Bauteil.Dicke(13) > 0 Then
                     Bauteil_Hatch_13 = FunktionHatch(101)
                     Zeichne_Tau.FillRectangle(Bauteil_Hatch_13, Bauteil_Rechteck_13)
-                    Zeichne_Tau.DrawRectangle(Stift_Schwarz, Bauteil_Rechteck_13)
+                    Zeichne_Tau.DrawRectangle(Stift_Grau, Bauteil_Rechteck_13)
                     Zeichne_Tau.DrawString("13", Schrift_Dicke_Zahl, Brushes.Black, Bauteil_breite(13) - 7, I_Temp_Druck_Y_Position_unten)
 
                     If VB_Legende = 1 Then
@@ -473,7 +473,7 @@ Partial Public Class GlaserControl
                 If Bauteil.Dicke(14) > 0 Then
                     Bauteil_Hatch_14 = FunktionHatch(101)
                     Zeichne_Tau.FillRectangle(Bauteil_Hatch_14, Bauteil_Rechteck_14)
-                    Zeichne_Tau.DrawRectangle(Stift_Schwarz, Bauteil_Rechteck_14)
+                    Zeichne_Tau.DrawRectangle(Stift_Grau, Bauteil_Rechteck_14)
                     Zeichne_Tau.DrawString("14", Schrift_Dicke_Zahl, Brushes.Black, Bauteil_breite(14) - 7, I_Temp_Druck_Y_Position_unten)
 
                     If VB_Legende = 1 Then
@@ -485,7 +485,7 @@ Partial Public Class GlaserControl
                 If Bauteil.Dicke(15) > 0 Then
                     Bauteil_Hatch_15 = FunktionHatch(101)
                     Zeichne_Tau.FillRectangle(Bauteil_Hatch_15, Bauteil_Rechteck_15)
-                    Zeichne_Tau.DrawRectangle(Stift_Schwarz, Bauteil_Rechteck_15)
+                    Zeichne_Tau.DrawRectangle(Stift_Grau, Bauteil_Rechteck_15)
                     Zeichne_Tau.DrawString("15", Schrift_Dicke_Zahl, Brushes.Black, Bauteil_breite(15) - 7, I_Temp_Druck_Y_Position_unten)
 
                     If VB_Legende = 1 Then
@@ -495,7 +495,7 @@ Partial Public Class GlaserControl
 
                 ' The outline of the whole wall is drawn after the single layers so that it lies
                 ' on top of their edges.
-                Zeichne_Tau.DrawRectangle(Stift_grau_gerissen, Bauteil_Rechteck_gesamt)
+                Zeichne_Tau.DrawRectangle(Stift_Schwarz_Dick, Bauteil_Rechteck_gesamt)
 
                 'Innenbezeichnung
                 Dim Beschriftung_Innenseite As String = My.MySettings.Default.Beschriftung_Innenseite
@@ -1836,12 +1836,12 @@ Partial Public Class GlaserControl
             Schrift_Dicke_Legende.Dispose()
             Schrift_Dicke_Zahl.Dispose()
             Schrift_Temp.Dispose()
-            Stift_Schwarz.Dispose()
+            Stift_Grau.Dispose()
             Stift_Rot_Dick.Dispose()
             Stift_Rot_Duenn.Dispose()
             Stift_Gruen_Dick.Dispose()
             Stift_rot_gerissen.Dispose()
-            Stift_grau_gerissen.Dispose()
+            Stift_Schwarz_Dick.Dispose()
 
         Catch ex As Exception
 

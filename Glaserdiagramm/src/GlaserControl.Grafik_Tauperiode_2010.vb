@@ -52,20 +52,20 @@ Partial Public Class GlaserControl
             Dim Beschriftung_Saettigungsdampfdruck As String = My.Settings.Beschriftung_Saettigungsdampfdruck
             Dim Beschriftung_Dampfdruck As String = My.Settings.Beschriftung_Dampfdruck
 
-            Dim font001 As New Font("Arial", 12, FontStyle.Bold)
-            Dim font002 As New Font("Arial", 9, FontStyle.Bold)
-            Dim font003 As New Font("Arial Narrow", 8)
-            Dim font003S As New Font("Arial", 7)
-            Dim font003SF As New Font("Arial", 7, FontStyle.Bold)
-            Dim font004 As New Font("Arial Narrow", 6)
+            Dim Schrift_Titel As New Font("Arial", 12, FontStyle.Bold)
+            Dim Schrift_U_Wert As New Font("Arial", 9, FontStyle.Bold)
+            Dim Schrift_Text_oben As New Font("Arial Narrow", 8)
+            Dim Schrift_Dicke_Legende As New Font("Arial", 7)
+            Dim Schrift_Dicke_Zahl As New Font("Arial", 7, FontStyle.Bold)
+            Dim Schrift_Temp As New Font("Arial Narrow", 6)
 
-            Dim pen0001 As New Pen(Color.Gray, 1)
-            Dim pen0002 As New Pen(Color.Red, 2)
-            Dim pen0003 As New Pen(Color.Red, 1)
-            Dim pen0004 As New Pen(Color.Green, 2)
-            Dim pen0006 As New Pen(Color.Red, 1)
-            pen0006.DashStyle = Drawing2D.DashStyle.Dot
-            Dim pen0007 As New Pen(Color.Black, 2)
+            Dim Stift_Grau As New Pen(Color.Gray, 1)
+            Dim Stift_Rot_Dick As New Pen(Color.Red, 2)
+            Dim Stift_Rot_Duenn As New Pen(Color.Red, 1)
+            Dim Stift_Gruen_Dick As New Pen(Color.Green, 2)
+            Dim Stift_rot_gerissen As New Pen(Color.Red, 1)
+            Stift_rot_gerissen.DashStyle = Drawing2D.DashStyle.Dot
+            Dim Stift_Schwarz_Dick As New Pen(Color.Black, 2)
 
 
             ' Index 0 is never used. Indices 1 to 15 are the layers, and Pos_Schicht_von(16) is
@@ -194,22 +194,22 @@ Partial Public Class GlaserControl
             ' the white bitmap remains, and the U-value and the table are left unchanged.
             If Summe_Dicke > 0 Then
 
-                myGraphics.DrawString(Beschriftung_Diagramm.ToString, font001, Brushes.Black, Pos_Schicht_von(1), 10)
+                myGraphics.DrawString(Beschriftung_Diagramm.ToString, Schrift_Titel, Brushes.Black, Pos_Schicht_von(1), 10)
 
-                myGraphics.DrawString("[m] 0", font003S, Brushes.Black, Pos_Schicht_von(1) - 30, Pos_Diagramm_y(2) + 15)
-                myGraphics.DrawLine(pen0001, Pos_Schicht_von(1), Pos_Diagramm_y(2) + 10, Pos_Schicht_von(16), Pos_Diagramm_y(2) + 10)
-                myGraphics.DrawLine(pen0001, Pos_Schicht_von(1), Pos_Diagramm_y(2) + 5, Pos_Schicht_von(1), Pos_Diagramm_y(2) + 15)
-                myGraphics.DrawLine(pen0001, Pos_Schicht_von(16), Pos_Diagramm_y(2) + 5, Pos_Schicht_von(16), Pos_Diagramm_y(2) + 15)
+                myGraphics.DrawString("[m] 0", Schrift_Dicke_Legende, Brushes.Black, Pos_Schicht_von(1) - 30, Pos_Diagramm_y(2) + 15)
+                myGraphics.DrawLine(Stift_Grau, Pos_Schicht_von(1), Pos_Diagramm_y(2) + 10, Pos_Schicht_von(16), Pos_Diagramm_y(2) + 10)
+                myGraphics.DrawLine(Stift_Grau, Pos_Schicht_von(1), Pos_Diagramm_y(2) + 5, Pos_Schicht_von(1), Pos_Diagramm_y(2) + 15)
+                myGraphics.DrawLine(Stift_Grau, Pos_Schicht_von(16), Pos_Diagramm_y(2) + 5, Pos_Schicht_von(16), Pos_Diagramm_y(2) + 15)
                 ' The right end of the axis shows the total sd in metres, since Dicke * Mue_Min /
                 ' 10000 is metres of equivalent air layer.
-                myGraphics.DrawString(FormatNumber(Summe_s_eq / 10000, 1), font003S, Brushes.Black, Pos_Schicht_von(16), Pos_Diagramm_y(2) + 15)
+                myGraphics.DrawString(FormatNumber(Summe_s_eq / 10000, 1), Schrift_Dicke_Legende, Brushes.Black, Pos_Schicht_von(16), Pos_Diagramm_y(2) + 15)
 
 
-                myGraphics.DrawString(My.Settings.Beschriftung_aequiv_Luftschichtdicke & " s", font003, Brushes.Black, Pos_Schicht_von(1), Pos_Diagramm_y(2) + 23)
+                myGraphics.DrawString(My.Settings.Beschriftung_aequiv_Luftschichtdicke & " s", Schrift_Text_oben, Brushes.Black, Pos_Schicht_von(1), Pos_Diagramm_y(2) + 23)
                 ' The "d" is placed 102 px right and 4 px lower as a subscript to the "s" at the
                 ' end of the label. The offset is fixed and does not follow the length of the text
                 ' from the settings.
-                myGraphics.DrawString("d", font003, Brushes.Black, Pos_Schicht_von(1) + 102, Pos_Diagramm_y(2) + 27)
+                myGraphics.DrawString("d", Schrift_Text_oben, Brushes.Black, Pos_Schicht_von(1) + 102, Pos_Diagramm_y(2) + 27)
 
                 Dim Sprung, Zwischen_1 As Single
 
@@ -234,145 +234,145 @@ Partial Public Class GlaserControl
                 ' Because the loop stops at alpha 500, no ticks are drawn beyond 250 m.
                 For alpha = Sprung To 500 Step Zwischen_1
                     If alpha * 5000 < Summe_s_eq Then
-                        myGraphics.DrawLine(pen0001, Pos_Schicht_von(1) + (alpha * 5000) * TeilergebnissE, Pos_Diagramm_y(2) + 5, Pos_Schicht_von(1) + (alpha * 5000) * TeilergebnissE, Pos_Diagramm_y(2) + 15)
-                        myGraphics.DrawString(FormatNumber(alpha * 5000 / 10000, 1), font003S, Brushes.Black, Pos_Schicht_von(1) + (alpha * 5000) * TeilergebnissE, Pos_Diagramm_y(2) + 15)
+                        myGraphics.DrawLine(Stift_Grau, Pos_Schicht_von(1) + (alpha * 5000) * TeilergebnissE, Pos_Diagramm_y(2) + 5, Pos_Schicht_von(1) + (alpha * 5000) * TeilergebnissE, Pos_Diagramm_y(2) + 15)
+                        myGraphics.DrawString(FormatNumber(alpha * 5000 / 10000, 1), Schrift_Dicke_Legende, Brushes.Black, Pos_Schicht_von(1) + (alpha * 5000) * TeilergebnissE, Pos_Diagramm_y(2) + 15)
                     End If
                 Next
 
                 If Bauteil.Dicke(1) > 0 Then
                     Dim myHatch As Brush = FunktionHatch(101)
                     myGraphics.FillRectangle(myHatch, Rechteck_Schicht01_von_cm)
-                    myGraphics.DrawRectangle(pen0001, Rechteck_Schicht01_von_cm)
+                    myGraphics.DrawRectangle(Stift_Grau, Rechteck_Schicht01_von_cm)
                     ' The number is shifted 3 px left for one digit and 7 px left for two digits
                     ' so that it sits roughly centred in the bar.
-                    myGraphics.DrawString(1, font003SF, Brushes.Black, Pos_Schicht_Mitte(1) - 3, Pos_text_y)
+                    myGraphics.DrawString(1, Schrift_Dicke_Zahl, Brushes.Black, Pos_Schicht_Mitte(1) - 3, Pos_text_y)
                     ' Each layer's legend line is placed at row (k - 1) * 12 whether or not the
                     ' layers before it are shown, so the legend keeps gaps for empty layers.
-                    If VB_Legende = 1 Then myGraphics.DrawString("1) " & Bauteil.Bezeichnung(1), font003, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 0)
+                    If VB_Legende = 1 Then myGraphics.DrawString("1) " & Bauteil.Bezeichnung(1), Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 0)
                 End If
 
                 If Bauteil.Dicke(2) > 0 Then
                     Dim myHatch As Brush = FunktionHatch(101)
                     myGraphics.FillRectangle(myHatch, Rechteck_Schicht02_von_cm)
-                    myGraphics.DrawRectangle(pen0001, Rechteck_Schicht02_von_cm)
-                    myGraphics.DrawString(2, font003SF, Brushes.Black, Pos_Schicht_Mitte(2) - 3, Pos_text_y)
-                    If VB_Legende = 1 Then myGraphics.DrawString("2) " & Bauteil.Bezeichnung(2), font003, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 12)
+                    myGraphics.DrawRectangle(Stift_Grau, Rechteck_Schicht02_von_cm)
+                    myGraphics.DrawString(2, Schrift_Dicke_Zahl, Brushes.Black, Pos_Schicht_Mitte(2) - 3, Pos_text_y)
+                    If VB_Legende = 1 Then myGraphics.DrawString("2) " & Bauteil.Bezeichnung(2), Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 12)
                 End If
 
                 If Bauteil.Dicke(3) > 0 Then
                     Dim myHatch As Brush = FunktionHatch(101)
                     myGraphics.FillRectangle(myHatch, Rechteck_Schicht03_von_cm)
-                    myGraphics.DrawRectangle(pen0001, Rechteck_Schicht03_von_cm)
-                    myGraphics.DrawString(3, font003SF, Brushes.Black, Pos_Schicht_Mitte(3) - 3, Pos_text_y)
-                    If VB_Legende = 1 Then myGraphics.DrawString("3) " & Bauteil.Bezeichnung(3), font003, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 24)
+                    myGraphics.DrawRectangle(Stift_Grau, Rechteck_Schicht03_von_cm)
+                    myGraphics.DrawString(3, Schrift_Dicke_Zahl, Brushes.Black, Pos_Schicht_Mitte(3) - 3, Pos_text_y)
+                    If VB_Legende = 1 Then myGraphics.DrawString("3) " & Bauteil.Bezeichnung(3), Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 24)
                 End If
 
                 If Bauteil.Dicke(4) > 0 Then
                     Dim myHatch As Brush = FunktionHatch(101)
                     myGraphics.FillRectangle(myHatch, Rechteck_Schicht04_von_cm)
-                    myGraphics.DrawRectangle(pen0001, Rechteck_Schicht04_von_cm)
-                    myGraphics.DrawString(4, font003SF, Brushes.Black, Pos_Schicht_Mitte(4) - 3, Pos_text_y)
-                    If VB_Legende = 1 Then myGraphics.DrawString("4) " & Bauteil.Bezeichnung(4), font003, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 36)
+                    myGraphics.DrawRectangle(Stift_Grau, Rechteck_Schicht04_von_cm)
+                    myGraphics.DrawString(4, Schrift_Dicke_Zahl, Brushes.Black, Pos_Schicht_Mitte(4) - 3, Pos_text_y)
+                    If VB_Legende = 1 Then myGraphics.DrawString("4) " & Bauteil.Bezeichnung(4), Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 36)
                 End If
 
                 If Bauteil.Dicke(5) > 0 Then
                     Dim myHatch As Brush = FunktionHatch(101)
                     myGraphics.FillRectangle(myHatch, Rechteck_Schicht05_von_cm)
-                    myGraphics.DrawRectangle(pen0001, Rechteck_Schicht05_von_cm)
-                    myGraphics.DrawString(5, font003SF, Brushes.Black, Pos_Schicht_Mitte(5) - 3, Pos_text_y)
-                    If VB_Legende = 1 Then myGraphics.DrawString("5) " & Bauteil.Bezeichnung(5), font003, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 48)
+                    myGraphics.DrawRectangle(Stift_Grau, Rechteck_Schicht05_von_cm)
+                    myGraphics.DrawString(5, Schrift_Dicke_Zahl, Brushes.Black, Pos_Schicht_Mitte(5) - 3, Pos_text_y)
+                    If VB_Legende = 1 Then myGraphics.DrawString("5) " & Bauteil.Bezeichnung(5), Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 48)
                 End If
 
                 If Bauteil.Dicke(6) > 0 Then
                     Dim myHatch As Brush = FunktionHatch(101)
                     myGraphics.FillRectangle(myHatch, Rechteck_Schicht06_von_cm)
-                    myGraphics.DrawRectangle(pen0001, Rechteck_Schicht06_von_cm)
-                    myGraphics.DrawString(6, font003SF, Brushes.Black, Pos_Schicht_Mitte(6) - 3, Pos_text_y)
-                    If VB_Legende = 1 Then myGraphics.DrawString("6) " & Bauteil.Bezeichnung(6), font003, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 60)
+                    myGraphics.DrawRectangle(Stift_Grau, Rechteck_Schicht06_von_cm)
+                    myGraphics.DrawString(6, Schrift_Dicke_Zahl, Brushes.Black, Pos_Schicht_Mitte(6) - 3, Pos_text_y)
+                    If VB_Legende = 1 Then myGraphics.DrawString("6) " & Bauteil.Bezeichnung(6), Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 60)
                 End If
 
                 If Bauteil.Dicke(7) > 0 Then
                     Dim myHatch As Brush = FunktionHatch(101)
                     myGraphics.FillRectangle(myHatch, Rechteck_Schicht07_von_cm)
-                    myGraphics.DrawRectangle(pen0001, Rechteck_Schicht07_von_cm)
-                    myGraphics.DrawString(7, font003SF, Brushes.Black, Pos_Schicht_Mitte(7) - 3, Pos_text_y)
-                    If VB_Legende = 1 Then myGraphics.DrawString("7) " & Bauteil.Bezeichnung(7), font003, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 72)
+                    myGraphics.DrawRectangle(Stift_Grau, Rechteck_Schicht07_von_cm)
+                    myGraphics.DrawString(7, Schrift_Dicke_Zahl, Brushes.Black, Pos_Schicht_Mitte(7) - 3, Pos_text_y)
+                    If VB_Legende = 1 Then myGraphics.DrawString("7) " & Bauteil.Bezeichnung(7), Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 72)
                 End If
 
                 If Bauteil.Dicke(8) > 0 Then
                     Dim myHatch As Brush = FunktionHatch(101)
                     myGraphics.FillRectangle(myHatch, Rechteck_Schicht08_von_cm)
-                    myGraphics.DrawRectangle(pen0001, Rechteck_Schicht08_von_cm)
-                    myGraphics.DrawString(8, font003SF, Brushes.Black, Pos_Schicht_Mitte(8) - 3, Pos_text_y)
-                    If VB_Legende = 1 Then myGraphics.DrawString("8) " & Bauteil.Bezeichnung(8), font003, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 84)
+                    myGraphics.DrawRectangle(Stift_Grau, Rechteck_Schicht08_von_cm)
+                    myGraphics.DrawString(8, Schrift_Dicke_Zahl, Brushes.Black, Pos_Schicht_Mitte(8) - 3, Pos_text_y)
+                    If VB_Legende = 1 Then myGraphics.DrawString("8) " & Bauteil.Bezeichnung(8), Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 84)
                 End If
 
                 If Bauteil.Dicke(9) > 0 Then
                     Dim myHatch As Brush = FunktionHatch(101)
                     myGraphics.FillRectangle(myHatch, Rechteck_Schicht09_von_cm)
-                    myGraphics.DrawRectangle(pen0001, Rechteck_Schicht09_von_cm)
-                    myGraphics.DrawString(9, font003SF, Brushes.Black, Pos_Schicht_Mitte(9) - 3, Pos_text_y)
-                    If VB_Legende = 1 Then myGraphics.DrawString("9) " & Bauteil.Bezeichnung(9), font003, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 96)
+                    myGraphics.DrawRectangle(Stift_Grau, Rechteck_Schicht09_von_cm)
+                    myGraphics.DrawString(9, Schrift_Dicke_Zahl, Brushes.Black, Pos_Schicht_Mitte(9) - 3, Pos_text_y)
+                    If VB_Legende = 1 Then myGraphics.DrawString("9) " & Bauteil.Bezeichnung(9), Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 96)
                 End If
 
                 If Bauteil.Dicke(10) > 0 Then
                     Dim myHatch As Brush = FunktionHatch(101)
                     myGraphics.FillRectangle(myHatch, Rechteck_Schicht10_von_cm)
-                    myGraphics.DrawRectangle(pen0001, Rechteck_Schicht10_von_cm)
-                    myGraphics.DrawString(10, font003SF, Brushes.Black, Pos_Schicht_Mitte(10) - 7, Pos_text_y)
-                    If VB_Legende = 1 Then myGraphics.DrawString("10) " & Bauteil.Bezeichnung(10), font003, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 108)
+                    myGraphics.DrawRectangle(Stift_Grau, Rechteck_Schicht10_von_cm)
+                    myGraphics.DrawString(10, Schrift_Dicke_Zahl, Brushes.Black, Pos_Schicht_Mitte(10) - 7, Pos_text_y)
+                    If VB_Legende = 1 Then myGraphics.DrawString("10) " & Bauteil.Bezeichnung(10), Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 108)
                 End If
 
                 If Bauteil.Dicke(11) > 0 Then
                     Dim myHatch As Brush = FunktionHatch(101)
                     myGraphics.FillRectangle(myHatch, Rechteck_Schicht11_von_cm)
-                    myGraphics.DrawRectangle(pen0001, Rechteck_Schicht11_von_cm)
-                    myGraphics.DrawString(11, font003SF, Brushes.Black, Pos_Schicht_Mitte(11) - 7, Pos_text_y)
-                    If VB_Legende = 1 Then myGraphics.DrawString("11) " & Bauteil.Bezeichnung(11), font003, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 120)
+                    myGraphics.DrawRectangle(Stift_Grau, Rechteck_Schicht11_von_cm)
+                    myGraphics.DrawString(11, Schrift_Dicke_Zahl, Brushes.Black, Pos_Schicht_Mitte(11) - 7, Pos_text_y)
+                    If VB_Legende = 1 Then myGraphics.DrawString("11) " & Bauteil.Bezeichnung(11), Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 120)
                 End If
 
                 If Bauteil.Dicke(12) > 0 Then
                     Dim myHatch As Brush = FunktionHatch(101)
                     myGraphics.FillRectangle(myHatch, Rechteck_Schicht12_von_cm)
-                    myGraphics.DrawRectangle(pen0001, Rechteck_Schicht12_von_cm)
-                    myGraphics.DrawString(12, font003SF, Brushes.Black, Pos_Schicht_Mitte(12) - 7, Pos_text_y)
-                    If VB_Legende = 1 Then myGraphics.DrawString("12) " & Bauteil.Bezeichnung(12), font003, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 132)
+                    myGraphics.DrawRectangle(Stift_Grau, Rechteck_Schicht12_von_cm)
+                    myGraphics.DrawString(12, Schrift_Dicke_Zahl, Brushes.Black, Pos_Schicht_Mitte(12) - 7, Pos_text_y)
+                    If VB_Legende = 1 Then myGraphics.DrawString("12) " & Bauteil.Bezeichnung(12), Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 132)
                 End If
 
                 If Bauteil.Dicke(13) > 0 Then
                     Dim myHatch As Brush = FunktionHatch(101)
                     myGraphics.FillRectangle(myHatch, Rechteck_Schicht13_von_cm)
-                    myGraphics.DrawRectangle(pen0001, Rechteck_Schicht13_von_cm)
-                    myGraphics.DrawString(13, font003SF, Brushes.Black, Pos_Schicht_Mitte(13) - 7, Pos_text_y)
-                    If VB_Legende = 1 Then myGraphics.DrawString("13) " & Bauteil.Bezeichnung(13), font003, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 144)
+                    myGraphics.DrawRectangle(Stift_Grau, Rechteck_Schicht13_von_cm)
+                    myGraphics.DrawString(13, Schrift_Dicke_Zahl, Brushes.Black, Pos_Schicht_Mitte(13) - 7, Pos_text_y)
+                    If VB_Legende = 1 Then myGraphics.DrawString("13) " & Bauteil.Bezeichnung(13), Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 144)
                 End If
 
                 If Bauteil.Dicke(14) > 0 Then
                     Dim myHatch As Brush = FunktionHatch(101)
                     myGraphics.FillRectangle(myHatch, Rechteck_Schicht14_von_cm)
-                    myGraphics.DrawRectangle(pen0001, Rechteck_Schicht14_von_cm)
-                    myGraphics.DrawString(14, font003SF, Brushes.Black, Pos_Schicht_Mitte(14) - 7, Pos_text_y)
-                    If VB_Legende = 1 Then myGraphics.DrawString("14) " & Bauteil.Bezeichnung(14), font003, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 156)
+                    myGraphics.DrawRectangle(Stift_Grau, Rechteck_Schicht14_von_cm)
+                    myGraphics.DrawString(14, Schrift_Dicke_Zahl, Brushes.Black, Pos_Schicht_Mitte(14) - 7, Pos_text_y)
+                    If VB_Legende = 1 Then myGraphics.DrawString("14) " & Bauteil.Bezeichnung(14), Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 156)
                 End If
 
                 If Bauteil.Dicke(15) > 0 Then
                     Dim myHatch As Brush = FunktionHatch(101)
                     myGraphics.FillRectangle(myHatch, Rechteck_Schicht15_von_cm)
-                    myGraphics.DrawRectangle(pen0001, Rechteck_Schicht15_von_cm)
-                    myGraphics.DrawString(15, font003SF, Brushes.Black, Pos_Schicht_Mitte(15) - 7, Pos_text_y)
-                    If VB_Legende = 1 Then myGraphics.DrawString("15) " & Bauteil.Bezeichnung(15), font003, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 168)
+                    myGraphics.DrawRectangle(Stift_Grau, Rechteck_Schicht15_von_cm)
+                    myGraphics.DrawString(15, Schrift_Dicke_Zahl, Brushes.Black, Pos_Schicht_Mitte(15) - 7, Pos_text_y)
+                    If VB_Legende = 1 Then myGraphics.DrawString("15) " & Bauteil.Bezeichnung(15), Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang, Pos_Diagramm_y(1) + 168)
                 End If
 
                 ' The heavy outer frame is drawn after all the fills so that the hatching cannot
                 ' cover it.
-                myGraphics.DrawRectangle(pen0007, Rechteck_alle_Schichten_cm)
+                myGraphics.DrawRectangle(Stift_Schwarz_Dick, Rechteck_alle_Schichten_cm)
 
                 Dim Innenseite As String = My.Settings.Beschriftung_Innenseite
                 ' The side labels are rotated 270 degrees and centred 7 px outside the inner and
                 ' outer faces.
-                DrawRotatedString(Innenseite, myGraphics, font003SF, Brushes.DarkGray, Pos_Schicht_von(1) - 7, Pos_text_y, 270, XYPosition.CenterMiddle)
+                DrawRotatedString(Innenseite, myGraphics, Schrift_Dicke_Zahl, Brushes.DarkGray, Pos_Schicht_von(1) - 7, Pos_text_y, 270, XYPosition.CenterMiddle)
                 Dim Aussenseite As String = My.Settings.Beschriftung_Aussenseite
-                DrawRotatedString(Aussenseite, myGraphics, font003SF, Brushes.DarkGray, Pos_Schicht_von(16) + 7, Pos_text_y, 270, XYPosition.CenterMiddle)
+                DrawRotatedString(Aussenseite, myGraphics, Schrift_Dicke_Zahl, Brushes.DarkGray, Pos_Schicht_von(16) + 7, Pos_text_y, 270, XYPosition.CenterMiddle)
 
                 'U-Wert Berechnung
 
@@ -397,16 +397,16 @@ Partial Public Class GlaserControl
                 ' U is the reciprocal of the total resistance. Example: RSI 0.13, RSE 0.04 and one
                 ' layer of 0.3 give 0.47, so U ≈ 2.128 W/(m²K).
                 Bauteil.UWert = 1 / Bauteil.UWert
-                myGraphics.DrawString(Beschriftung_UWert & FormatNumber(Bauteil.UWert, 3) & Beschriftung_UWert1, font002, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + 192)
+                myGraphics.DrawString(Beschriftung_UWert & FormatNumber(Bauteil.UWert, 3) & Beschriftung_UWert1, Schrift_U_Wert, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + 192)
 
                 ' Dicke / 100 gives centimetres, so one unit of Dicke is 0.1 mm. For example, 2400
                 ' units show as 24.0 cm.
-                myGraphics.DrawString(Beschriftung_Dicke & FormatNumber(Summe_Dicke / 100, 1) & " [cm]", font002, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + 207.6)
+                myGraphics.DrawString(Beschriftung_Dicke & FormatNumber(Summe_Dicke / 100, 1) & " [cm]", Schrift_U_Wert, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + 207.6)
 
-                myGraphics.DrawLine(pen0002, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + 6 + 228, X_Legende_Text_Anfang + 18, Pos_Diagramm_y(1) + 6 + 228)
-                myGraphics.DrawString(Beschriftung_Saettigungsdampfdruck, font003, Brushes.Black, X_Legende_Text_Anfang + 20, Pos_Diagramm_y(1) + 228)
-                myGraphics.DrawLine(pen0004, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + 6 + 240, X_Legende_Text_Anfang + 18, Pos_Diagramm_y(1) + 6 + 240)
-                myGraphics.DrawString(Beschriftung_Dampfdruck, font003, Brushes.Black, X_Legende_Text_Anfang + 20, Pos_Diagramm_y(1) + 240)
+                myGraphics.DrawLine(Stift_Rot_Dick, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + 6 + 228, X_Legende_Text_Anfang + 18, Pos_Diagramm_y(1) + 6 + 228)
+                myGraphics.DrawString(Beschriftung_Saettigungsdampfdruck, Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 20, Pos_Diagramm_y(1) + 228)
+                myGraphics.DrawLine(Stift_Gruen_Dick, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + 6 + 240, X_Legende_Text_Anfang + 18, Pos_Diagramm_y(1) + 6 + 240)
+                myGraphics.DrawString(Beschriftung_Dampfdruck, Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 20, Pos_Diagramm_y(1) + 240)
 
 
                 'Berechnung für die Skalen
@@ -427,13 +427,13 @@ Partial Public Class GlaserControl
                         Skala_Diff = Skala_Max - Skala_Min : Faktor_Y_Akse = BalkenHoehe / 45
                 End Select
 
-                myGraphics.DrawLine(pen0003, Pos_Schicht_von(1) - 20, Pos_Diagramm_y(1), Pos_Schicht_von(1) - 20, Pos_Diagramm_y(2))
+                myGraphics.DrawLine(Stift_Rot_Duenn, Pos_Schicht_von(1) - 20, Pos_Diagramm_y(1), Pos_Schicht_von(1) - 20, Pos_Diagramm_y(2))
 
                 ' Ticks are drawn every 100 Pa, counted downward from the top edge, so the tick at
                 ' offset 0 stands for the top of the range. Pressures themselves are plotted
                 ' upward from Pos_Diagramm_y(2).
                 For Abstand_auf_y_Achse = 0 To Skala_Diff Step 100
-                    myGraphics.DrawLine(pen0003, Pos_Schicht_von(1) - 22, Pos_Diagramm_y(1) + Faktor_Y_Akse * Abstand_auf_y_Achse / 100, Pos_Schicht_von(1) - 18, Pos_Diagramm_y(1) + Faktor_Y_Akse * Abstand_auf_y_Achse / 100)
+                    myGraphics.DrawLine(Stift_Rot_Duenn, Pos_Schicht_von(1) - 22, Pos_Diagramm_y(1) + Faktor_Y_Akse * Abstand_auf_y_Achse / 100, Pos_Schicht_von(1) - 18, Pos_Diagramm_y(1) + Faktor_Y_Akse * Abstand_auf_y_Achse / 100)
                 Next
 
 
@@ -441,68 +441,68 @@ Partial Public Class GlaserControl
                     Case 0
 
                         Dim ssp3 As String = "[Pa]"
-                        Dim drawF3 As SizeF = myGraphics.MeasureString(ssp3, font003SF)
+                        Dim drawF3 As SizeF = myGraphics.MeasureString(ssp3, Schrift_Dicke_Zahl)
                         ' Each scale label is measured so that it can be right-aligned 25 px left
                         ' of the wall, just left of the red axis. The -6 lifts the text to centre
                         ' it on its tick, and "[Pa]" is placed 20 px above the top tick.
-                        myGraphics.DrawString(ssp3, font003SF, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF3.Width, Pos_Diagramm_y(1) - 20)
+                        myGraphics.DrawString(ssp3, Schrift_Dicke_Zahl, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF3.Width, Pos_Diagramm_y(1) - 20)
 
                         Dim ssp1 As String = "2500"
-                        Dim drawF1 As SizeF = myGraphics.MeasureString(ssp1, font003SF)
-                        myGraphics.DrawString(ssp1, font003SF, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF1.Width, Pos_Diagramm_y(1) - 6)
+                        Dim drawF1 As SizeF = myGraphics.MeasureString(ssp1, Schrift_Dicke_Zahl)
+                        myGraphics.DrawString(ssp1, Schrift_Dicke_Zahl, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF1.Width, Pos_Diagramm_y(1) - 6)
                         Dim ssp2 As String = "2000"
-                        Dim drawF2 As SizeF = myGraphics.MeasureString(ssp2, font003SF)
-                        myGraphics.DrawString(ssp2, font003SF, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF2.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 5)
+                        Dim drawF2 As SizeF = myGraphics.MeasureString(ssp2, Schrift_Dicke_Zahl)
+                        myGraphics.DrawString(ssp2, Schrift_Dicke_Zahl, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF2.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 5)
                         Dim ssp4 As String = "1500"
-                        Dim drawF4 As SizeF = myGraphics.MeasureString(ssp4, font003SF)
-                        myGraphics.DrawString(ssp4, font003SF, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF4.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 10)
+                        Dim drawF4 As SizeF = myGraphics.MeasureString(ssp4, Schrift_Dicke_Zahl)
+                        myGraphics.DrawString(ssp4, Schrift_Dicke_Zahl, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF4.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 10)
                         Dim ssp5 As String = "1000"
-                        Dim drawF5 As SizeF = myGraphics.MeasureString(ssp5, font003SF)
-                        myGraphics.DrawString(ssp5, font003SF, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF5.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 15)
+                        Dim drawF5 As SizeF = myGraphics.MeasureString(ssp5, Schrift_Dicke_Zahl)
+                        myGraphics.DrawString(ssp5, Schrift_Dicke_Zahl, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF5.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 15)
                         Dim ssp6 As String = "500"
-                        Dim drawF6 As SizeF = myGraphics.MeasureString(ssp6, font003SF)
-                        myGraphics.DrawString(ssp6, font003SF, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF6.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 20)
+                        Dim drawF6 As SizeF = myGraphics.MeasureString(ssp6, Schrift_Dicke_Zahl)
+                        myGraphics.DrawString(ssp6, Schrift_Dicke_Zahl, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF6.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 20)
                         Dim ssp7 As String = "0"
-                        Dim drawF7 As SizeF = myGraphics.MeasureString(ssp7, font003SF)
-                        myGraphics.DrawString(ssp7, font003SF, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF7.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 25)
+                        Dim drawF7 As SizeF = myGraphics.MeasureString(ssp7, Schrift_Dicke_Zahl)
+                        myGraphics.DrawString(ssp7, Schrift_Dicke_Zahl, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF7.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 25)
 
 
                     Case 1, 2
 
                         Dim ssp3 As String = "[Pa]"
-                        Dim drawF3 As SizeF = myGraphics.MeasureString(ssp3, font003SF)
-                        myGraphics.DrawString(ssp3, font003SF, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF3.Width, Pos_Diagramm_y(1) - 20)
+                        Dim drawF3 As SizeF = myGraphics.MeasureString(ssp3, Schrift_Dicke_Zahl)
+                        myGraphics.DrawString(ssp3, Schrift_Dicke_Zahl, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF3.Width, Pos_Diagramm_y(1) - 20)
 
                         Dim ssp1 As String = "4500"
-                        Dim drawF1 As SizeF = myGraphics.MeasureString(ssp1, font003SF)
-                        myGraphics.DrawString(ssp1, font003SF, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF1.Width, Pos_Diagramm_y(1) - 6)
+                        Dim drawF1 As SizeF = myGraphics.MeasureString(ssp1, Schrift_Dicke_Zahl)
+                        myGraphics.DrawString(ssp1, Schrift_Dicke_Zahl, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF1.Width, Pos_Diagramm_y(1) - 6)
                         Dim ssp2 As String = "4000"
-                        Dim drawF2 As SizeF = myGraphics.MeasureString(ssp2, font003SF)
-                        myGraphics.DrawString(ssp2, font003SF, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF2.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 5)
+                        Dim drawF2 As SizeF = myGraphics.MeasureString(ssp2, Schrift_Dicke_Zahl)
+                        myGraphics.DrawString(ssp2, Schrift_Dicke_Zahl, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF2.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 5)
                         Dim ssp4 As String = "3500"
-                        Dim drawF4 As SizeF = myGraphics.MeasureString(ssp4, font003SF)
-                        myGraphics.DrawString(ssp4, font003SF, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF4.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 10)
+                        Dim drawF4 As SizeF = myGraphics.MeasureString(ssp4, Schrift_Dicke_Zahl)
+                        myGraphics.DrawString(ssp4, Schrift_Dicke_Zahl, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF4.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 10)
                         Dim ssp5 As String = "3000"
-                        Dim drawF5 As SizeF = myGraphics.MeasureString(ssp5, font003SF)
-                        myGraphics.DrawString(ssp5, font003SF, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF5.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 15)
+                        Dim drawF5 As SizeF = myGraphics.MeasureString(ssp5, Schrift_Dicke_Zahl)
+                        myGraphics.DrawString(ssp5, Schrift_Dicke_Zahl, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF5.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 15)
                         Dim ssp7 As String = "2500"
-                        Dim drawF7 As SizeF = myGraphics.MeasureString(ssp7, font003SF)
-                        myGraphics.DrawString(ssp7, font003SF, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF7.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 20)
+                        Dim drawF7 As SizeF = myGraphics.MeasureString(ssp7, Schrift_Dicke_Zahl)
+                        myGraphics.DrawString(ssp7, Schrift_Dicke_Zahl, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF7.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 20)
                         Dim ssp8 As String = "2000"
-                        Dim drawF8 As SizeF = myGraphics.MeasureString(ssp8, font003SF)
-                        myGraphics.DrawString(ssp8, font003SF, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF8.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 25)
+                        Dim drawF8 As SizeF = myGraphics.MeasureString(ssp8, Schrift_Dicke_Zahl)
+                        myGraphics.DrawString(ssp8, Schrift_Dicke_Zahl, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF8.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 25)
                         Dim ssp9 As String = "1500"
-                        Dim drawF9 As SizeF = myGraphics.MeasureString(ssp9, font003SF)
-                        myGraphics.DrawString(ssp9, font003SF, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF9.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 30)
+                        Dim drawF9 As SizeF = myGraphics.MeasureString(ssp9, Schrift_Dicke_Zahl)
+                        myGraphics.DrawString(ssp9, Schrift_Dicke_Zahl, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF9.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 30)
                         Dim ssp10 As String = "1000"
-                        Dim drawF10 As SizeF = myGraphics.MeasureString(ssp10, font003SF)
-                        myGraphics.DrawString(ssp10, font003SF, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF10.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 35)
+                        Dim drawF10 As SizeF = myGraphics.MeasureString(ssp10, Schrift_Dicke_Zahl)
+                        myGraphics.DrawString(ssp10, Schrift_Dicke_Zahl, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF10.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 35)
                         Dim ssp11 As String = "500"
-                        Dim drawF11 As SizeF = myGraphics.MeasureString(ssp11, font003SF)
-                        myGraphics.DrawString(ssp11, font003SF, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF11.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 40)
+                        Dim drawF11 As SizeF = myGraphics.MeasureString(ssp11, Schrift_Dicke_Zahl)
+                        myGraphics.DrawString(ssp11, Schrift_Dicke_Zahl, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF11.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 40)
                         Dim ssp12 As String = "0"
-                        Dim drawF12 As SizeF = myGraphics.MeasureString(ssp12, font003SF)
-                        myGraphics.DrawString(ssp12, font003SF, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF12.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 45)
+                        Dim drawF12 As SizeF = myGraphics.MeasureString(ssp12, Schrift_Dicke_Zahl)
+                        myGraphics.DrawString(ssp12, Schrift_Dicke_Zahl, Brushes.Red, Pos_Schicht_von(1) - 25 - drawF12.Width, Pos_Diagramm_y(1) - 6 + Faktor_Y_Akse * 45)
 
                 End Select
 
@@ -539,7 +539,7 @@ Partial Public Class GlaserControl
                 Tabelle_Berechnung_rechts.TextMatrix(3, 1) = FormatNumber(Bauteilauswertung.Dampf(1), 0)
                 ' The value labels sit 10 px above their point and are drawn only when
                 ' VB_Schrift_Temp is 0.
-                If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(1), 0), font004, Brushes.Red, Pos_Schicht_von(1) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(1) * Faktor_Y_Akse - 10)
+                If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(1), 0), Schrift_Temp, Brushes.Red, Pos_Schicht_von(1) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(1) * Faktor_Y_Akse - 10)
 
 
                 If Bauteil.Dicke(1) > 0 Then
@@ -555,9 +555,9 @@ Partial Public Class GlaserControl
                     ' The saturation curve is drawn as one straight segment per layer between the
                     ' two interface values. Within a layer it is linear in sd, not the actual
                     ' curve.
-                    myGraphics.DrawLine(pen0002, Pos_Schicht_von(1), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(1) * Faktor_Y_Akse, Pos_Schicht_von(2), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(2) * Faktor_Y_Akse)
+                    myGraphics.DrawLine(Stift_Rot_Dick, Pos_Schicht_von(1), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(1) * Faktor_Y_Akse, Pos_Schicht_von(2), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(2) * Faktor_Y_Akse)
                     Tabelle_Berechnung_rechts.TextMatrix(4, 1) = FormatNumber(Bauteilauswertung.Dampf(2), 0)
-                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(2), 0), font004, Brushes.Red, Pos_Schicht_von(2) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(2) * Faktor_Y_Akse - 10)
+                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(2), 0), Schrift_Temp, Brushes.Red, Pos_Schicht_von(2) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(2) * Faktor_Y_Akse - 10)
 
                     ' Letzte_Schicht ends up as the number of the last non-empty layer, and it
                     ' chooses the table row that the closing lines write into.
@@ -575,9 +575,9 @@ Partial Public Class GlaserControl
                     Pos_Grenzschicht_y(2) = Pos_Grenzschicht_y(1) + (Pos_Grenzschicht_y(4) - Pos_Grenzschicht_y(1)) / 6 * 3
                     Pos_Grenzschicht_y(3) = Pos_Grenzschicht_y(1) + (Pos_Grenzschicht_y(4) - Pos_Grenzschicht_y(1)) / 6 * 5
 
-                    myGraphics.DrawLine(pen0002, Pos_Schicht_von(1) - 20, Pos_Grenzschicht_y(1), Pos_Schicht_von(1) - 14, Pos_Grenzschicht_y(2))
-                    myGraphics.DrawLine(pen0002, Pos_Schicht_von(1) - 14, Pos_Grenzschicht_y(2), Pos_Schicht_von(1) - 8, Pos_Grenzschicht_y(3))
-                    myGraphics.DrawLine(pen0002, Pos_Schicht_von(1) - 8, Pos_Grenzschicht_y(3), Pos_Schicht_von(1), Pos_Grenzschicht_y(4))
+                    myGraphics.DrawLine(Stift_Rot_Dick, Pos_Schicht_von(1) - 20, Pos_Grenzschicht_y(1), Pos_Schicht_von(1) - 14, Pos_Grenzschicht_y(2))
+                    myGraphics.DrawLine(Stift_Rot_Dick, Pos_Schicht_von(1) - 14, Pos_Grenzschicht_y(2), Pos_Schicht_von(1) - 8, Pos_Grenzschicht_y(3))
+                    myGraphics.DrawLine(Stift_Rot_Dick, Pos_Schicht_von(1) - 8, Pos_Grenzschicht_y(3), Pos_Schicht_von(1), Pos_Grenzschicht_y(4))
 
                 Else
                     ' An empty first layer has no width and no resistance. Dampf(2) therefore
@@ -600,9 +600,9 @@ Partial Public Class GlaserControl
                     ' left from an earlier call can enter these sums. An empty layer adds nothing.
                     Bauteilauswertung.Dampf(3) = Wert_DampfDruck_2010(Bauteil.Tau_Temp_Innen - Waermestromdichte * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2)))
 
-                    myGraphics.DrawLine(pen0002, Pos_Schicht_von(2), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(2) * Faktor_Y_Akse, Pos_Schicht_von(3), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(3) * Faktor_Y_Akse)
+                    myGraphics.DrawLine(Stift_Rot_Dick, Pos_Schicht_von(2), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(2) * Faktor_Y_Akse, Pos_Schicht_von(3), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(3) * Faktor_Y_Akse)
                     Tabelle_Berechnung_rechts.TextMatrix(5, 1) = FormatNumber(Bauteilauswertung.Dampf(3), 0)
-                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(3), 0), font004, Brushes.Red, Pos_Schicht_von(3) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(3) * Faktor_Y_Akse - 10)
+                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(3), 0), Schrift_Temp, Brushes.Red, Pos_Schicht_von(3) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(3) * Faktor_Y_Akse - 10)
                     Letzte_Schicht = 2
 
                 Else
@@ -619,9 +619,9 @@ Partial Public Class GlaserControl
 
                     Bauteilauswertung.Dampf(4) = Wert_DampfDruck_2010(Bauteil.Tau_Temp_Innen - Waermestromdichte * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3)))
 
-                    myGraphics.DrawLine(pen0002, Pos_Schicht_von(3), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(3) * Faktor_Y_Akse, Pos_Schicht_von(4), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(4) * Faktor_Y_Akse)
+                    myGraphics.DrawLine(Stift_Rot_Dick, Pos_Schicht_von(3), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(3) * Faktor_Y_Akse, Pos_Schicht_von(4), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(4) * Faktor_Y_Akse)
                     Tabelle_Berechnung_rechts.TextMatrix(6, 1) = FormatNumber(Bauteilauswertung.Dampf(4), 0)
-                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(4), 0), font004, Brushes.Red, Pos_Schicht_von(4) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(4) * Faktor_Y_Akse - 10)
+                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(4), 0), Schrift_Temp, Brushes.Red, Pos_Schicht_von(4) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(4) * Faktor_Y_Akse - 10)
                     Letzte_Schicht = 3
 
                 Else
@@ -638,9 +638,9 @@ Partial Public Class GlaserControl
 
                     Bauteilauswertung.Dampf(5) = Wert_DampfDruck_2010(Bauteil.Tau_Temp_Innen - Waermestromdichte * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4)))
 
-                    myGraphics.DrawLine(pen0002, Pos_Schicht_von(4), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(4) * Faktor_Y_Akse, Pos_Schicht_von(5), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(5) * Faktor_Y_Akse)
+                    myGraphics.DrawLine(Stift_Rot_Dick, Pos_Schicht_von(4), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(4) * Faktor_Y_Akse, Pos_Schicht_von(5), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(5) * Faktor_Y_Akse)
                     Tabelle_Berechnung_rechts.TextMatrix(7, 1) = FormatNumber(Bauteilauswertung.Dampf(5), 0)
-                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(5), 0), font004, Brushes.Red, Pos_Schicht_von(5) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(5) * Faktor_Y_Akse - 10)
+                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(5), 0), Schrift_Temp, Brushes.Red, Pos_Schicht_von(5) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(5) * Faktor_Y_Akse - 10)
                     Letzte_Schicht = 4
 
                 Else
@@ -658,9 +658,9 @@ Partial Public Class GlaserControl
 
                     Bauteilauswertung.Dampf(6) = Wert_DampfDruck_2010(Bauteil.Tau_Temp_Innen - Waermestromdichte * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4) + Bauteilauswertung.Lambda(5)))
 
-                    myGraphics.DrawLine(pen0002, Pos_Schicht_von(5), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(5) * Faktor_Y_Akse, Pos_Schicht_von(6), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(6) * Faktor_Y_Akse)
+                    myGraphics.DrawLine(Stift_Rot_Dick, Pos_Schicht_von(5), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(5) * Faktor_Y_Akse, Pos_Schicht_von(6), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(6) * Faktor_Y_Akse)
                     Tabelle_Berechnung_rechts.TextMatrix(8, 1) = FormatNumber(Bauteilauswertung.Dampf(6), 0)
-                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(6), 0), font004, Brushes.Red, Pos_Schicht_von(6) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(6) * Faktor_Y_Akse - 10)
+                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(6), 0), Schrift_Temp, Brushes.Red, Pos_Schicht_von(6) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(6) * Faktor_Y_Akse - 10)
                     Letzte_Schicht = 5
 
                 Else
@@ -677,9 +677,9 @@ Partial Public Class GlaserControl
 
                     Bauteilauswertung.Dampf(7) = Wert_DampfDruck_2010(Bauteil.Tau_Temp_Innen - Waermestromdichte * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4) + Bauteilauswertung.Lambda(5) + Bauteilauswertung.Lambda(6)))
 
-                    myGraphics.DrawLine(pen0002, Pos_Schicht_von(6), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(6) * Faktor_Y_Akse, Pos_Schicht_von(7), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(7) * Faktor_Y_Akse)
+                    myGraphics.DrawLine(Stift_Rot_Dick, Pos_Schicht_von(6), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(6) * Faktor_Y_Akse, Pos_Schicht_von(7), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(7) * Faktor_Y_Akse)
                     Tabelle_Berechnung_rechts.TextMatrix(9, 1) = FormatNumber(Bauteilauswertung.Dampf(7), 0)
-                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(7), 0), font004, Brushes.Red, Pos_Schicht_von(7) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(7) * Faktor_Y_Akse - 10)
+                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(7), 0), Schrift_Temp, Brushes.Red, Pos_Schicht_von(7) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(7) * Faktor_Y_Akse - 10)
                     Letzte_Schicht = 6
 
                 Else
@@ -696,9 +696,9 @@ Partial Public Class GlaserControl
 
                     Bauteilauswertung.Dampf(8) = Wert_DampfDruck_2010(Bauteil.Tau_Temp_Innen - Waermestromdichte * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4) + Bauteilauswertung.Lambda(5) + Bauteilauswertung.Lambda(6) + Bauteilauswertung.Lambda(7)))
 
-                    myGraphics.DrawLine(pen0002, Pos_Schicht_von(7), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(7) * Faktor_Y_Akse, Pos_Schicht_von(8), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(8) * Faktor_Y_Akse)
+                    myGraphics.DrawLine(Stift_Rot_Dick, Pos_Schicht_von(7), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(7) * Faktor_Y_Akse, Pos_Schicht_von(8), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(8) * Faktor_Y_Akse)
                     Tabelle_Berechnung_rechts.TextMatrix(10, 1) = FormatNumber(Bauteilauswertung.Dampf(8), 0)
-                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(8), 0), font004, Brushes.Red, Pos_Schicht_von(8) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(8) * Faktor_Y_Akse - 10)
+                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(8), 0), Schrift_Temp, Brushes.Red, Pos_Schicht_von(8) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(8) * Faktor_Y_Akse - 10)
                     Letzte_Schicht = 7
 
                 Else
@@ -716,9 +716,9 @@ Partial Public Class GlaserControl
                     Bauteilauswertung.Dampf(9) = Wert_DampfDruck_2010(Bauteil.Tau_Temp_Innen - Waermestromdichte * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4) + Bauteilauswertung.Lambda(5) + Bauteilauswertung.Lambda(6) + Bauteilauswertung.Lambda(7) + Bauteilauswertung.Lambda(8)))
 
 
-                    myGraphics.DrawLine(pen0002, Pos_Schicht_von(8), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(8) * Faktor_Y_Akse, Pos_Schicht_von(9), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(9) * Faktor_Y_Akse)
+                    myGraphics.DrawLine(Stift_Rot_Dick, Pos_Schicht_von(8), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(8) * Faktor_Y_Akse, Pos_Schicht_von(9), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(9) * Faktor_Y_Akse)
                     Tabelle_Berechnung_rechts.TextMatrix(11, 1) = FormatNumber(Bauteilauswertung.Dampf(9), 0)
-                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(9), 0), font004, Brushes.Red, Pos_Schicht_von(9) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(9) * Faktor_Y_Akse - 10)
+                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(9), 0), Schrift_Temp, Brushes.Red, Pos_Schicht_von(9) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(9) * Faktor_Y_Akse - 10)
                     Letzte_Schicht = 8
 
                 Else
@@ -735,9 +735,9 @@ Partial Public Class GlaserControl
 
                     Bauteilauswertung.Dampf(10) = Wert_DampfDruck_2010(Bauteil.Tau_Temp_Innen - Waermestromdichte * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4) + Bauteilauswertung.Lambda(5) + Bauteilauswertung.Lambda(6) + Bauteilauswertung.Lambda(7) + Bauteilauswertung.Lambda(8) + Bauteilauswertung.Lambda(9)))
 
-                    myGraphics.DrawLine(pen0002, Pos_Schicht_von(9), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(9) * Faktor_Y_Akse, Pos_Schicht_von(10), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(10) * Faktor_Y_Akse)
+                    myGraphics.DrawLine(Stift_Rot_Dick, Pos_Schicht_von(9), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(9) * Faktor_Y_Akse, Pos_Schicht_von(10), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(10) * Faktor_Y_Akse)
                     Tabelle_Berechnung_rechts.TextMatrix(12, 1) = FormatNumber(Bauteilauswertung.Dampf(10), 0)
-                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(10), 0), font004, Brushes.Red, Pos_Schicht_von(10) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(10) * Faktor_Y_Akse - 10)
+                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(10), 0), Schrift_Temp, Brushes.Red, Pos_Schicht_von(10) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(10) * Faktor_Y_Akse - 10)
                     Letzte_Schicht = 9
 
                 Else
@@ -754,10 +754,10 @@ Partial Public Class GlaserControl
 
                     Bauteilauswertung.Dampf(11) = Wert_DampfDruck_2010(Bauteil.Tau_Temp_Innen - Waermestromdichte * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4) + Bauteilauswertung.Lambda(5) + Bauteilauswertung.Lambda(6) + Bauteilauswertung.Lambda(7) + Bauteilauswertung.Lambda(8) + Bauteilauswertung.Lambda(9) + Bauteilauswertung.Lambda(10)))
 
-                    myGraphics.DrawLine(pen0002, Pos_Schicht_von(10), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(10) * Faktor_Y_Akse, Pos_Schicht_von(11), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(11) * Faktor_Y_Akse)
+                    myGraphics.DrawLine(Stift_Rot_Dick, Pos_Schicht_von(10), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(10) * Faktor_Y_Akse, Pos_Schicht_von(11), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(11) * Faktor_Y_Akse)
 
                     Tabelle_Berechnung_rechts.TextMatrix(13, 1) = FormatNumber(Bauteilauswertung.Dampf(11), 0)
-                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(11), 0), font004, Brushes.Red, Pos_Schicht_von(11) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(11) * Faktor_Y_Akse - 10)
+                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(11), 0), Schrift_Temp, Brushes.Red, Pos_Schicht_von(11) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(11) * Faktor_Y_Akse - 10)
                     Letzte_Schicht = 10
 
                 Else
@@ -773,10 +773,10 @@ Partial Public Class GlaserControl
                     End If
 
                     Bauteilauswertung.Dampf(12) = Wert_DampfDruck_2010(Bauteil.Tau_Temp_Innen - Waermestromdichte * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4) + Bauteilauswertung.Lambda(5) + Bauteilauswertung.Lambda(6) + Bauteilauswertung.Lambda(7) + Bauteilauswertung.Lambda(8) + Bauteilauswertung.Lambda(9) + Bauteilauswertung.Lambda(10) + Bauteilauswertung.Lambda(11)))
-                    myGraphics.DrawLine(pen0002, Pos_Schicht_von(11), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(11) * Faktor_Y_Akse, Pos_Schicht_von(12), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(12) * Faktor_Y_Akse)
+                    myGraphics.DrawLine(Stift_Rot_Dick, Pos_Schicht_von(11), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(11) * Faktor_Y_Akse, Pos_Schicht_von(12), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(12) * Faktor_Y_Akse)
 
                     Tabelle_Berechnung_rechts.TextMatrix(14, 1) = FormatNumber(Bauteilauswertung.Dampf(12), 0)
-                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(12), 0), font004, Brushes.Red, Pos_Schicht_von(12) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(12) * Faktor_Y_Akse - 10)
+                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(12), 0), Schrift_Temp, Brushes.Red, Pos_Schicht_von(12) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(12) * Faktor_Y_Akse - 10)
                     Letzte_Schicht = 11
 
                 Else
@@ -791,10 +791,10 @@ Partial Public Class GlaserControl
                         Bauteilauswertung.Lambda(12) = 0
                     End If
                     Bauteilauswertung.Dampf(13) = Wert_DampfDruck_2010(Bauteil.Tau_Temp_Innen - Waermestromdichte * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4) + Bauteilauswertung.Lambda(5) + Bauteilauswertung.Lambda(6) + Bauteilauswertung.Lambda(7) + Bauteilauswertung.Lambda(8) + Bauteilauswertung.Lambda(9) + Bauteilauswertung.Lambda(10) + Bauteilauswertung.Lambda(11) + Bauteilauswertung.Lambda(12)))
-                    myGraphics.DrawLine(pen0002, Pos_Schicht_von(12), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(12) * Faktor_Y_Akse, Pos_Schicht_von(13), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(13) * Faktor_Y_Akse)
+                    myGraphics.DrawLine(Stift_Rot_Dick, Pos_Schicht_von(12), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(12) * Faktor_Y_Akse, Pos_Schicht_von(13), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(13) * Faktor_Y_Akse)
 
                     Tabelle_Berechnung_rechts.TextMatrix(15, 1) = FormatNumber(Bauteilauswertung.Dampf(13), 0)
-                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(13), 0), font004, Brushes.Red, Pos_Schicht_von(13) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(13) * Faktor_Y_Akse - 10)
+                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(13), 0), Schrift_Temp, Brushes.Red, Pos_Schicht_von(13) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(13) * Faktor_Y_Akse - 10)
                     Letzte_Schicht = 12
 
                 Else
@@ -809,10 +809,10 @@ Partial Public Class GlaserControl
                         Bauteilauswertung.Lambda(13) = 0
                     End If
                     Bauteilauswertung.Dampf(14) = Wert_DampfDruck_2010(Bauteil.Tau_Temp_Innen - Waermestromdichte * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4) + Bauteilauswertung.Lambda(5) + Bauteilauswertung.Lambda(6) + Bauteilauswertung.Lambda(7) + Bauteilauswertung.Lambda(8) + Bauteilauswertung.Lambda(9) + Bauteilauswertung.Lambda(10) + Bauteilauswertung.Lambda(11) + Bauteilauswertung.Lambda(12) + Bauteilauswertung.Lambda(13)))
-                    myGraphics.DrawLine(pen0002, Pos_Schicht_von(13), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(13) * Faktor_Y_Akse, Pos_Schicht_von(14), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(14) * Faktor_Y_Akse)
+                    myGraphics.DrawLine(Stift_Rot_Dick, Pos_Schicht_von(13), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(13) * Faktor_Y_Akse, Pos_Schicht_von(14), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(14) * Faktor_Y_Akse)
 
                     Tabelle_Berechnung_rechts.TextMatrix(16, 1) = FormatNumber(Bauteilauswertung.Dampf(14), 0)
-                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(14), 0), font004, Brushes.Red, Pos_Schicht_von(14) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(14) * Faktor_Y_Akse - 10)
+                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(14), 0), Schrift_Temp, Brushes.Red, Pos_Schicht_von(14) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(14) * Faktor_Y_Akse - 10)
                     Letzte_Schicht = 13
 
                 Else
@@ -827,10 +827,10 @@ Partial Public Class GlaserControl
                         Bauteilauswertung.Lambda(14) = 0
                     End If
                     Bauteilauswertung.Dampf(15) = Wert_DampfDruck_2010(Bauteil.Tau_Temp_Innen - Waermestromdichte * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4) + Bauteilauswertung.Lambda(5) + Bauteilauswertung.Lambda(6) + Bauteilauswertung.Lambda(7) + Bauteilauswertung.Lambda(8) + Bauteilauswertung.Lambda(9) + Bauteilauswertung.Lambda(10) + Bauteilauswertung.Lambda(11) + Bauteilauswertung.Lambda(12) + Bauteilauswertung.Lambda(13) + Bauteilauswertung.Lambda(14)))
-                    myGraphics.DrawLine(pen0002, Pos_Schicht_von(14), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(14) * Faktor_Y_Akse, Pos_Schicht_von(15), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(15) * Faktor_Y_Akse)
+                    myGraphics.DrawLine(Stift_Rot_Dick, Pos_Schicht_von(14), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(14) * Faktor_Y_Akse, Pos_Schicht_von(15), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(15) * Faktor_Y_Akse)
 
                     Tabelle_Berechnung_rechts.TextMatrix(17, 1) = FormatNumber(Bauteilauswertung.Dampf(15), 0)
-                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(15), 0), font004, Brushes.Red, Pos_Schicht_von(15) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(15) * Faktor_Y_Akse - 10)
+                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(15), 0), Schrift_Temp, Brushes.Red, Pos_Schicht_von(15) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(15) * Faktor_Y_Akse - 10)
                     Letzte_Schicht = 14
 
                 Else
@@ -846,9 +846,9 @@ Partial Public Class GlaserControl
                     End If
                     Bauteilauswertung.Dampf(16) = Wert_DampfDruck_2010(Bauteil.Tau_Temp_Innen - Waermestromdichte * (Bauteil.RSI + Bauteilauswertung.Lambda(1) + Bauteilauswertung.Lambda(2) + Bauteilauswertung.Lambda(3) + Bauteilauswertung.Lambda(4) + Bauteilauswertung.Lambda(5) + Bauteilauswertung.Lambda(6) + Bauteilauswertung.Lambda(7) + Bauteilauswertung.Lambda(8) + Bauteilauswertung.Lambda(9) + Bauteilauswertung.Lambda(10) + Bauteilauswertung.Lambda(11) + Bauteilauswertung.Lambda(12) + Bauteilauswertung.Lambda(13) + Bauteilauswertung.Lambda(14) + Bauteilauswertung.Lambda(15)))
 
-                    myGraphics.DrawLine(pen0002, Pos_Schicht_von(15), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(15) * Faktor_Y_Akse, Pos_Schicht_von(16), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(16) * Faktor_Y_Akse)
+                    myGraphics.DrawLine(Stift_Rot_Dick, Pos_Schicht_von(15), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(15) * Faktor_Y_Akse, Pos_Schicht_von(16), Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(16) * Faktor_Y_Akse)
                     Tabelle_Berechnung_rechts.TextMatrix(18, 1) = FormatNumber(Bauteilauswertung.Dampf(16), 0)
-                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(16), 0), font004, Brushes.Red, Pos_Schicht_von(16) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(16) * Faktor_Y_Akse - 10)
+                    If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(Bauteilauswertung.Dampf(16), 0), Schrift_Temp, Brushes.Red, Pos_Schicht_von(16) + 2, Pos_Diagramm_y(2) - Bauteilauswertung.Dampf(16) * Faktor_Y_Akse - 10)
                     Letzte_Schicht = 15
 
                 Else
@@ -926,7 +926,7 @@ Partial Public Class GlaserControl
                 ' This dotted red line joins the indoor and outdoor partial pressures straight
                 ' across the whole sd width. It ignores saturation, so it shows where the green
                 ' curve would run if there were no condensation.
-                myGraphics.DrawLine(pen0006, Pos_Schicht_von(1), Pos_Diagramm_y(2) - DampfSInnen * Faktor_Y_Akse, Pos_Schicht_von(16), Pos_Diagramm_y(2) - DampfSAussen * Faktor_Y_Akse)
+                myGraphics.DrawLine(Stift_rot_gerissen, Pos_Schicht_von(1), Pos_Diagramm_y(2) - DampfSInnen * Faktor_Y_Akse, Pos_Schicht_von(16), Pos_Diagramm_y(2) - DampfSAussen * Faktor_Y_Akse)
 
 
                 Dim Teildruck(15), Punkt_x(15), Punkt_Druck(15) As Single
@@ -940,16 +940,16 @@ Partial Public Class GlaserControl
                 ' row.
                 Dim DampfDrucklinie As Single = 23
 
-                If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Feuchtigkeit_am, font003, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
+                If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Feuchtigkeit_am, Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
 
                 DampfDrucklinie = DampfDrucklinie + 1
 
                 ' This short green stub runs from the pressure axis to the inner face at the
                 ' indoor partial pressure. The partial pressure has no drop across the surface
                 ' resistance.
-                myGraphics.DrawLine(pen0004, Pos_Schicht_von(1) - 20, Pos_Diagramm_y(2) - DampfSInnen * Faktor_Y_Akse, Pos_Schicht_von(1), Pos_Diagramm_y(2) - DampfSInnen * Faktor_Y_Akse)
+                myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(1) - 20, Pos_Diagramm_y(2) - DampfSInnen * Faktor_Y_Akse, Pos_Schicht_von(1), Pos_Diagramm_y(2) - DampfSInnen * Faktor_Y_Akse)
                 Tabelle_Berechnung_rechts.TextMatrix(2, 2) = FormatNumber(DampfSInnen, 0)
-                If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(DampfSInnen, 0), font004, Brushes.Green, Pos_Schicht_von(1) + 2, Pos_Diagramm_y(2) - DampfSInnen * Faktor_Y_Akse - 10)
+                If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(DampfSInnen, 0), Schrift_Temp, Brushes.Green, Pos_Schicht_von(1) + 2, Pos_Diagramm_y(2) - DampfSInnen * Faktor_Y_Akse - 10)
 
                 Berechnung_Druck_Pi = DampfSInnen
 
@@ -968,14 +968,14 @@ Partial Public Class GlaserControl
                     Punkt_x(Punkt_Nr) = Pos_Schicht_von(1)
                     Punkt_Nr = Punkt_Nr + 1
 
-                    If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_An_der_Wandinnenseite, font003, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
+                    If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_An_der_Wandinnenseite, Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
                     Dampf_Fehler(0) = 1
                     ' The three lines form a small downward-pointing triangle above the top of the
                     ' bars, with its tip on the condensation plane. The same marker is used at
                     ' every interface.
-                    myGraphics.DrawLine(pen0004, Pos_Schicht_von(1), Pos_Diagramm_y(1), Pos_Schicht_von(1) - 10, Pos_Diagramm_y(1) - 6)
-                    myGraphics.DrawLine(pen0004, Pos_Schicht_von(1), Pos_Diagramm_y(1), Pos_Schicht_von(1) + 10, Pos_Diagramm_y(1) - 6)
-                    myGraphics.DrawLine(pen0004, Pos_Schicht_von(1) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(1) + 10, Pos_Diagramm_y(1) - 6)
+                    myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(1), Pos_Diagramm_y(1), Pos_Schicht_von(1) - 10, Pos_Diagramm_y(1) - 6)
+                    myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(1), Pos_Diagramm_y(1), Pos_Schicht_von(1) + 10, Pos_Diagramm_y(1) - 6)
+                    myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(1) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(1) + 10, Pos_Diagramm_y(1) - 6)
                     DampfDrucklinie = DampfDrucklinie + 1
                     Berechnung_Druck_Psw(0) = Teildruck(0)
                 Else
@@ -1004,11 +1004,11 @@ Partial Public Class GlaserControl
                         Punkt_Druck(Punkt_Nr) = Teildruck(1)
                         Punkt_x(Punkt_Nr) = Pos_Schicht_von(2)
                         Punkt_Nr = Punkt_Nr + 1
-                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 1 " & My.Settings.Beschriftung_zu_Schicht & " 2", font003, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
+                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 1 " & My.Settings.Beschriftung_zu_Schicht & " 2", Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
                         Dampf_Fehler(1) = 1
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(2), Pos_Diagramm_y(1), Pos_Schicht_von(2) - 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(2), Pos_Diagramm_y(1), Pos_Schicht_von(2) + 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(2) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(2) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(2), Pos_Diagramm_y(1), Pos_Schicht_von(2) - 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(2), Pos_Diagramm_y(1), Pos_Schicht_von(2) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(2) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(2) + 10, Pos_Diagramm_y(1) - 6)
                         DampfDrucklinie = DampfDrucklinie + 1
                     End If
 
@@ -1036,11 +1036,11 @@ Partial Public Class GlaserControl
                         Punkt_Druck(Punkt_Nr) = Teildruck(2)
                         Punkt_x(Punkt_Nr) = Pos_Schicht_von(3)
                         Punkt_Nr = Punkt_Nr + 1
-                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 2 " & My.Settings.Beschriftung_zu_Schicht & " 3", font003, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
+                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 2 " & My.Settings.Beschriftung_zu_Schicht & " 3", Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
                         Dampf_Fehler(2) = 1
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(3), Pos_Diagramm_y(1), Pos_Schicht_von(3) - 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(3), Pos_Diagramm_y(1), Pos_Schicht_von(3) + 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(3) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(3) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(3), Pos_Diagramm_y(1), Pos_Schicht_von(3) - 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(3), Pos_Diagramm_y(1), Pos_Schicht_von(3) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(3) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(3) + 10, Pos_Diagramm_y(1) - 6)
                         DampfDrucklinie = DampfDrucklinie + 1
                     End If
 
@@ -1059,11 +1059,11 @@ Partial Public Class GlaserControl
                         Punkt_Druck(Punkt_Nr) = Teildruck(3)
                         Punkt_x(Punkt_Nr) = Pos_Schicht_von(4)
                         Punkt_Nr = Punkt_Nr + 1
-                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 3 " & My.Settings.Beschriftung_zu_Schicht & " 4", font003, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
+                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 3 " & My.Settings.Beschriftung_zu_Schicht & " 4", Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
                         Dampf_Fehler(3) = 1
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(4), Pos_Diagramm_y(1), Pos_Schicht_von(4) - 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(4), Pos_Diagramm_y(1), Pos_Schicht_von(4) + 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(4) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(4) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(4), Pos_Diagramm_y(1), Pos_Schicht_von(4) - 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(4), Pos_Diagramm_y(1), Pos_Schicht_von(4) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(4) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(4) + 10, Pos_Diagramm_y(1) - 6)
                         DampfDrucklinie = DampfDrucklinie + 1
                     End If
                     Tabelle_Berechnung_rechts.TextMatrix(6, 2) = FormatNumber(Teildruck(3), 0)
@@ -1081,11 +1081,11 @@ Partial Public Class GlaserControl
                         Punkt_Druck(Punkt_Nr) = Teildruck(4)
                         Punkt_x(Punkt_Nr) = Pos_Schicht_von(5)
                         Punkt_Nr = Punkt_Nr + 1
-                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 4 " & My.Settings.Beschriftung_zu_Schicht & " 5", font003, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
+                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 4 " & My.Settings.Beschriftung_zu_Schicht & " 5", Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
                         Dampf_Fehler(4) = 1
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(5), Pos_Diagramm_y(1), Pos_Schicht_von(5) - 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(5), Pos_Diagramm_y(1), Pos_Schicht_von(5) + 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(5) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(5) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(5), Pos_Diagramm_y(1), Pos_Schicht_von(5) - 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(5), Pos_Diagramm_y(1), Pos_Schicht_von(5) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(5) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(5) + 10, Pos_Diagramm_y(1) - 6)
                         DampfDrucklinie = DampfDrucklinie + 1
                     End If
                     Tabelle_Berechnung_rechts.TextMatrix(7, 2) = FormatNumber(Teildruck(4), 0)
@@ -1103,11 +1103,11 @@ Partial Public Class GlaserControl
                         Punkt_Druck(Punkt_Nr) = Teildruck(5)
                         Punkt_x(Punkt_Nr) = Pos_Schicht_von(6)
                         Punkt_Nr = Punkt_Nr + 1
-                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 5 " & My.Settings.Beschriftung_zu_Schicht & " 6", font003, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
+                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 5 " & My.Settings.Beschriftung_zu_Schicht & " 6", Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
                         Dampf_Fehler(5) = 1
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(6), Pos_Diagramm_y(1), Pos_Schicht_von(6) - 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(6), Pos_Diagramm_y(1), Pos_Schicht_von(6) + 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(6) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(6) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(6), Pos_Diagramm_y(1), Pos_Schicht_von(6) - 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(6), Pos_Diagramm_y(1), Pos_Schicht_von(6) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(6) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(6) + 10, Pos_Diagramm_y(1) - 6)
                         DampfDrucklinie = DampfDrucklinie + 1
                     End If
                     Tabelle_Berechnung_rechts.TextMatrix(8, 2) = FormatNumber(Teildruck(5), 0)
@@ -1126,11 +1126,11 @@ Partial Public Class GlaserControl
                         Punkt_Druck(Punkt_Nr) = Teildruck(6)
                         Punkt_x(Punkt_Nr) = Pos_Schicht_von(7)
                         Punkt_Nr = Punkt_Nr + 1
-                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 6 " & My.Settings.Beschriftung_zu_Schicht & " 7", font003, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
+                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 6 " & My.Settings.Beschriftung_zu_Schicht & " 7", Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
                         Dampf_Fehler(6) = 1
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(7), Pos_Diagramm_y(1), Pos_Schicht_von(7) - 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(7), Pos_Diagramm_y(1), Pos_Schicht_von(7) + 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(7) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(7) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(7), Pos_Diagramm_y(1), Pos_Schicht_von(7) - 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(7), Pos_Diagramm_y(1), Pos_Schicht_von(7) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(7) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(7) + 10, Pos_Diagramm_y(1) - 6)
                         DampfDrucklinie = DampfDrucklinie + 1
                     End If
                     Tabelle_Berechnung_rechts.TextMatrix(9, 2) = FormatNumber(Teildruck(6), 0)
@@ -1148,11 +1148,11 @@ Partial Public Class GlaserControl
                         Punkt_Druck(Punkt_Nr) = Teildruck(7)
                         Punkt_x(Punkt_Nr) = Pos_Schicht_von(8)
                         Punkt_Nr = Punkt_Nr + 1
-                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 7 " & My.Settings.Beschriftung_zu_Schicht & " 8", font003, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
+                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 7 " & My.Settings.Beschriftung_zu_Schicht & " 8", Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
                         Dampf_Fehler(7) = 1
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(8), Pos_Diagramm_y(1), Pos_Schicht_von(8) - 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(8), Pos_Diagramm_y(1), Pos_Schicht_von(8) + 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(8) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(8) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(8), Pos_Diagramm_y(1), Pos_Schicht_von(8) - 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(8), Pos_Diagramm_y(1), Pos_Schicht_von(8) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(8) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(8) + 10, Pos_Diagramm_y(1) - 6)
                         DampfDrucklinie = DampfDrucklinie + 1
                     End If
                     Tabelle_Berechnung_rechts.TextMatrix(10, 2) = FormatNumber(Teildruck(7), 0)
@@ -1170,11 +1170,11 @@ Partial Public Class GlaserControl
                         Punkt_Druck(Punkt_Nr) = Teildruck(8)
                         Punkt_x(Punkt_Nr) = Pos_Schicht_von(9)
                         Punkt_Nr = Punkt_Nr + 1
-                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 8 " & My.Settings.Beschriftung_zu_Schicht & " 9", font003, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
+                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 8 " & My.Settings.Beschriftung_zu_Schicht & " 9", Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
                         Dampf_Fehler(8) = 1
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(9), Pos_Diagramm_y(1), Pos_Schicht_von(9) - 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(9), Pos_Diagramm_y(1), Pos_Schicht_von(9) + 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(9) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(9) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(9), Pos_Diagramm_y(1), Pos_Schicht_von(9) - 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(9), Pos_Diagramm_y(1), Pos_Schicht_von(9) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(9) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(9) + 10, Pos_Diagramm_y(1) - 6)
                         DampfDrucklinie = DampfDrucklinie + 1
                     End If
                     Tabelle_Berechnung_rechts.TextMatrix(11, 2) = FormatNumber(Teildruck(8), 0)
@@ -1192,11 +1192,11 @@ Partial Public Class GlaserControl
                         Punkt_Druck(Punkt_Nr) = Teildruck(9)
                         Punkt_x(Punkt_Nr) = Pos_Schicht_von(10)
                         Punkt_Nr = Punkt_Nr + 1
-                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 9 " & My.Settings.Beschriftung_zu_Schicht & " 10", font003, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
+                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 9 " & My.Settings.Beschriftung_zu_Schicht & " 10", Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
                         Dampf_Fehler(9) = 1
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(10), Pos_Diagramm_y(1), Pos_Schicht_von(10) - 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(10), Pos_Diagramm_y(1), Pos_Schicht_von(10) + 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(10) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(10) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(10), Pos_Diagramm_y(1), Pos_Schicht_von(10) - 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(10), Pos_Diagramm_y(1), Pos_Schicht_von(10) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(10) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(10) + 10, Pos_Diagramm_y(1) - 6)
                         DampfDrucklinie = DampfDrucklinie + 1
                     End If
                     Tabelle_Berechnung_rechts.TextMatrix(12, 2) = FormatNumber(Teildruck(9), 0)
@@ -1214,11 +1214,11 @@ Partial Public Class GlaserControl
                         Punkt_Druck(Punkt_Nr) = Teildruck(10)
                         Punkt_x(Punkt_Nr) = Pos_Schicht_von(11)
                         Punkt_Nr = Punkt_Nr + 1
-                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 10 " & My.Settings.Beschriftung_zu_Schicht & " 11", font003, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
+                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 10 " & My.Settings.Beschriftung_zu_Schicht & " 11", Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
                         Dampf_Fehler(10) = 1
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(11), Pos_Diagramm_y(1), Pos_Schicht_von(11) - 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(11), Pos_Diagramm_y(1), Pos_Schicht_von(11) + 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(11) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(11) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(11), Pos_Diagramm_y(1), Pos_Schicht_von(11) - 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(11), Pos_Diagramm_y(1), Pos_Schicht_von(11) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(11) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(11) + 10, Pos_Diagramm_y(1) - 6)
                         DampfDrucklinie = DampfDrucklinie + 1
                     End If
                     Tabelle_Berechnung_rechts.TextMatrix(13, 2) = FormatNumber(Teildruck(10), 0)
@@ -1236,11 +1236,11 @@ Partial Public Class GlaserControl
                         Punkt_Druck(Punkt_Nr) = Teildruck(11)
                         Punkt_x(Punkt_Nr) = Pos_Schicht_von(12)
                         Punkt_Nr = Punkt_Nr + 1
-                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 11 " & My.Settings.Beschriftung_zu_Schicht & " 12", font003, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
+                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 11 " & My.Settings.Beschriftung_zu_Schicht & " 12", Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
                         Dampf_Fehler(11) = 1
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(12), Pos_Diagramm_y(1), Pos_Schicht_von(12) - 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(12), Pos_Diagramm_y(1), Pos_Schicht_von(12) + 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(12) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(12) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(12), Pos_Diagramm_y(1), Pos_Schicht_von(12) - 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(12), Pos_Diagramm_y(1), Pos_Schicht_von(12) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(12) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(12) + 10, Pos_Diagramm_y(1) - 6)
                         DampfDrucklinie = DampfDrucklinie + 1
                     End If
                     Tabelle_Berechnung_rechts.TextMatrix(14, 2) = FormatNumber(Teildruck(11), 0)
@@ -1258,11 +1258,11 @@ Partial Public Class GlaserControl
                         Punkt_Druck(Punkt_Nr) = Teildruck(12)
                         Punkt_x(Punkt_Nr) = Pos_Schicht_von(13)
                         Punkt_Nr = Punkt_Nr + 1
-                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 12 " & My.Settings.Beschriftung_zu_Schicht & " 13", font003, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
+                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 12 " & My.Settings.Beschriftung_zu_Schicht & " 13", Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
                         Dampf_Fehler(12) = 1
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(13), Pos_Diagramm_y(1), Pos_Schicht_von(13) - 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(13), Pos_Diagramm_y(1), Pos_Schicht_von(13) + 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(13) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(13) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(13), Pos_Diagramm_y(1), Pos_Schicht_von(13) - 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(13), Pos_Diagramm_y(1), Pos_Schicht_von(13) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(13) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(13) + 10, Pos_Diagramm_y(1) - 6)
                         DampfDrucklinie = DampfDrucklinie + 1
                     End If
                     Tabelle_Berechnung_rechts.TextMatrix(15, 2) = FormatNumber(Teildruck(12), 0)
@@ -1280,11 +1280,11 @@ Partial Public Class GlaserControl
                         Punkt_Druck(Punkt_Nr) = Teildruck(13)
                         Punkt_x(Punkt_Nr) = Pos_Schicht_von(14)
                         Punkt_Nr = Punkt_Nr + 1
-                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 13 " & My.Settings.Beschriftung_zu_Schicht & " 14", font003, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
+                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 13 " & My.Settings.Beschriftung_zu_Schicht & " 14", Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
                         Dampf_Fehler(13) = 1
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(14), Pos_Diagramm_y(1), Pos_Schicht_von(14) - 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(14), Pos_Diagramm_y(1), Pos_Schicht_von(14) + 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(14) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(14) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(14), Pos_Diagramm_y(1), Pos_Schicht_von(14) - 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(14), Pos_Diagramm_y(1), Pos_Schicht_von(14) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(14) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(14) + 10, Pos_Diagramm_y(1) - 6)
                         DampfDrucklinie = DampfDrucklinie + 1
                     End If
                     Tabelle_Berechnung_rechts.TextMatrix(16, 2) = FormatNumber(Teildruck(13), 0)
@@ -1302,11 +1302,11 @@ Partial Public Class GlaserControl
                         Punkt_Druck(Punkt_Nr) = Teildruck(14)
                         Punkt_x(Punkt_Nr) = Pos_Schicht_von(15)
                         Punkt_Nr = Punkt_Nr + 1
-                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 14 " & My.Settings.Beschriftung_zu_Schicht & " 15", font003, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
+                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Uebergang_von_Schicht & " 14 " & My.Settings.Beschriftung_zu_Schicht & " 15", Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
                         Dampf_Fehler(14) = 1
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(15), Pos_Diagramm_y(1), Pos_Schicht_von(15) - 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(15), Pos_Diagramm_y(1), Pos_Schicht_von(15) + 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(15) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(15) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(15), Pos_Diagramm_y(1), Pos_Schicht_von(15) - 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(15), Pos_Diagramm_y(1), Pos_Schicht_von(15) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(15) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(15) + 10, Pos_Diagramm_y(1) - 6)
                         DampfDrucklinie = DampfDrucklinie + 1
                     End If
                     Tabelle_Berechnung_rechts.TextMatrix(17, 2) = FormatNumber(Teildruck(14), 0)
@@ -1326,11 +1326,11 @@ Partial Public Class GlaserControl
                         Punkt_Nr = Punkt_Nr + 1
                         ' The face after layer 15 is the outer face of the wall, so its legend
                         ' line uses the outside label instead of a layer transition.
-                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Aussenseite, font003, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
+                        If VB_Legende = 1 Then myGraphics.DrawString(My.Settings.Beschriftung_Aussenseite, Schrift_Text_oben, Brushes.Black, X_Legende_Text_Anfang + 10, Pos_Diagramm_y(1) + (DampfDrucklinie - 1) * 12)
                         Dampf_Fehler(15) = 1
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(16), Pos_Diagramm_y(1), Pos_Schicht_von(16) - 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(16), Pos_Diagramm_y(1), Pos_Schicht_von(16) + 10, Pos_Diagramm_y(1) - 6)
-                        myGraphics.DrawLine(pen0004, Pos_Schicht_von(16) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(16) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(16), Pos_Diagramm_y(1), Pos_Schicht_von(16) - 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(16), Pos_Diagramm_y(1), Pos_Schicht_von(16) + 10, Pos_Diagramm_y(1) - 6)
+                        myGraphics.DrawLine(Stift_Gruen_Dick, Pos_Schicht_von(16) - 10, Pos_Diagramm_y(1) - 6, Pos_Schicht_von(16) + 10, Pos_Diagramm_y(1) - 6)
                         DampfDrucklinie = DampfDrucklinie + 1
                     End If
                     Tabelle_Berechnung_rechts.TextMatrix(18, 2) = FormatNumber(Teildruck(15), 0)
@@ -1365,19 +1365,19 @@ Partial Public Class GlaserControl
                 ' condensation need no vertex of their own. Punkt_Nr indexes the last vertex, so
                 ' the loop draws Punkt_Nr segments joining Punkt_Nr + 1 points.
                 For Laufer2 = 0 To Punkt_Nr - 1
-                    myGraphics.DrawLine(pen0004, Punkt_x(Laufer2), Pos_Diagramm_y(2) - Punkt_Druck(Laufer2) * Faktor_Y_Akse, Punkt_x(Laufer2 + 1), Pos_Diagramm_y(2) - Punkt_Druck(Laufer2 + 1) * Faktor_Y_Akse)
+                    myGraphics.DrawLine(Stift_Gruen_Dick, Punkt_x(Laufer2), Pos_Diagramm_y(2) - Punkt_Druck(Laufer2) * Faktor_Y_Akse, Punkt_x(Laufer2 + 1), Pos_Diagramm_y(2) - Punkt_Druck(Laufer2 + 1) * Faktor_Y_Akse)
                 Next
 
                 ' The outdoor value is labelled at the right edge, in line with the other labels
                 ' drawn when VB_Schrift_Temp is 0.
-                If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(DampfSAussen, 0), font004, Brushes.Green, Pos_Schicht_von(16) + 2, Pos_Diagramm_y(2) - DampfSAussen * Faktor_Y_Akse - 10)
+                If VB_Schrift_Temp = 0 Then myGraphics.DrawString(FormatNumber(DampfSAussen, 0), Schrift_Temp, Brushes.Green, Pos_Schicht_von(16) + 2, Pos_Diagramm_y(2) - DampfSAussen * Faktor_Y_Akse - 10)
 
             End If
 
             ' The finished bitmap is assigned to the control again after drawing.
             Grafik_Tau.Image = myBitmap
-            myGraphics.Dispose() : font001.Dispose() : font002.Dispose() : font003.Dispose() : font003S.Dispose() : font003SF.Dispose() : font004.Dispose()
-            pen0001.Dispose() : pen0002.Dispose() : pen0003.Dispose() : pen0004.Dispose() : pen0006.Dispose() : pen0007.Dispose()
+            myGraphics.Dispose() : Schrift_Titel.Dispose() : Schrift_U_Wert.Dispose() : Schrift_Text_oben.Dispose() : Schrift_Dicke_Legende.Dispose() : Schrift_Dicke_Zahl.Dispose() : Schrift_Temp.Dispose()
+            Stift_Grau.Dispose() : Stift_Rot_Dick.Dispose() : Stift_Rot_Duenn.Dispose() : Stift_Gruen_Dick.Dispose() : Stift_rot_gerissen.Dispose() : Stift_Schwarz_Dick.Dispose()
 
         Catch ex As Exception
 

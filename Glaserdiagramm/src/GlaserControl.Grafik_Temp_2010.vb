@@ -70,12 +70,12 @@ Partial Public Class GlaserControl
             Dim Font_Temp_Beschriftung_unten_Bauteil_Beschriftung_unten As New Font("Arial Narrow", 10, FontStyle.Bold)
 
             'Farben und Linienarten der verschiedenen Linien/Balken usw. nach Vorgabewerten bestimmen
-            Dim StiftBraun_breit As New Pen(Color.Gray, 1)                   'Farbe und Linienstärke für Schichenbezeichnungsbalken
+            Dim StiftGrau_schmal As New Pen(Color.Gray, 1)                   'Farbe und Linienstärke für Schichenbezeichnungsbalken
             Dim StiftBlau_breit As New Pen(Color.Blue, 2)                           'Farbe und Linienstärke für Temperaturlinie
             Dim StiftBlau_schmal As New Pen(Color.Blue, 1)
             Dim StiftSchwarz_breit As New Pen(Color.Black, 2)                       'Stiftfarbe und -stärke für Rahmenaussenlinie
             Dim StiftGrün_breit As New Pen(Color.Green, 2)                          'Farbe und Linienstärke für Verdunstungsperiodelinien
-            Grafikressourcen.AddRange(New IDisposable() {Font_Temp1, Font_Temp2, FONT_Legende, FONT_Skala, FONT_Nummer, Font_Temp_Werte, Font_Temp_Beschriftung_unten_Bauteil_Beschriftung_unten, StiftBraun_breit, StiftBlau_breit, StiftBlau_schmal, StiftSchwarz_breit, StiftGrün_breit})
+            Grafikressourcen.AddRange(New IDisposable() {Font_Temp1, Font_Temp2, FONT_Legende, FONT_Skala, FONT_Nummer, Font_Temp_Werte, Font_Temp_Beschriftung_unten_Bauteil_Beschriftung_unten, StiftGrau_schmal, StiftBlau_breit, StiftBlau_schmal, StiftSchwarz_breit, StiftGrün_breit})
 
 
             'Hilfsvariablen leeren/deklarieren/
@@ -217,10 +217,10 @@ Partial Public Class GlaserControl
                 'Grundraster zeichnen: Linien fuer Dicke:
                 grafikobjekt_temp.DrawString("[mm] 0", FONT_Skala, Brushes.Black, Temp_Kordinate_x1(1) - 30, Balken_Kordinate_y(2) + 15)
                 ' The scale line runs 10 px below the bar, with end ticks from +5 to +15.
-                grafikobjekt_temp.DrawLine(StiftBraun_breit, Temp_Kordinate_x1(1), Balken_Kordinate_y(2) + 10, Temp_Kordinate_x1(16), Balken_Kordinate_y(2) + 10)
+                grafikobjekt_temp.DrawLine(StiftGrau_schmal, Temp_Kordinate_x1(1), Balken_Kordinate_y(2) + 10, Temp_Kordinate_x1(16), Balken_Kordinate_y(2) + 10)
 
-                grafikobjekt_temp.DrawLine(StiftBraun_breit, Temp_Kordinate_x1(1), Balken_Kordinate_y(2) + 5, Temp_Kordinate_x1(1), Balken_Kordinate_y(2) + 15)
-                grafikobjekt_temp.DrawLine(StiftBraun_breit, Temp_Kordinate_x1(16), Balken_Kordinate_y(2) + 5, Temp_Kordinate_x1(16), Balken_Kordinate_y(2) + 15)
+                grafikobjekt_temp.DrawLine(StiftGrau_schmal, Temp_Kordinate_x1(1), Balken_Kordinate_y(2) + 5, Temp_Kordinate_x1(1), Balken_Kordinate_y(2) + 15)
+                grafikobjekt_temp.DrawLine(StiftGrau_schmal, Temp_Kordinate_x1(16), Balken_Kordinate_y(2) + 5, Temp_Kordinate_x1(16), Balken_Kordinate_y(2) + 15)
 
                 ' The total thickness in mm is printed at the right end of the scale.
                 grafikobjekt_temp.DrawString(Gesamtbreite_Bauteil / 10, FONT_Skala, Brushes.Black, Temp_Kordinate_x1(16), Balken_Kordinate_y(2) + 15)
@@ -230,7 +230,7 @@ Partial Public Class GlaserControl
                     ' stops before the total, so no tick lands on the end mark. Example: 1650
                     ' units give ticks at 50, 100 and 150 mm.
                     If I * 500 >= Gesamtbreite_Bauteil Then GoTo Skalenende
-                    grafikobjekt_temp.DrawLine(StiftBraun_breit, Temp_Kordinate_x1(1) + I * 500 * faktor, Balken_Kordinate_y(2) + 5, Temp_Kordinate_x1(1) + I * 500 * faktor, Balken_Kordinate_y(2) + 15)
+                    grafikobjekt_temp.DrawLine(StiftGrau_schmal, Temp_Kordinate_x1(1) + I * 500 * faktor, Balken_Kordinate_y(2) + 5, Temp_Kordinate_x1(1) + I * 500 * faktor, Balken_Kordinate_y(2) + 15)
                     grafikobjekt_temp.DrawString(I * 50, FONT_Skala, Brushes.Black, Temp_Kordinate_x1(1) + I * 500 * faktor, Balken_Kordinate_y(2) + 15)
                 Next
 
@@ -242,7 +242,7 @@ Skalenende:
                 If Dicke(1) > 0 Then
                     Pinselart_Schichtsymbolik = FunktionHatch(Schraffur(1))
                     grafikobjekt_temp.FillRectangle(Pinselart_Schichtsymbolik, rechteck1_temp)
-                    grafikobjekt_temp.DrawRectangle(StiftBraun_breit, rechteck1_temp)
+                    grafikobjekt_temp.DrawRectangle(StiftGrau_schmal, rechteck1_temp)
                     ' One-digit numbers shift 3 px left and two-digit ones (from layer 10 on) 7
                     ' px, to sit roughly centred in the layer.
                     grafikobjekt_temp.DrawString("1", FONT_Nummer, Brushes.Black, Nummer_Mitte(1) - 3, Y_Balken)
@@ -254,98 +254,98 @@ Skalenende:
                 If Dicke(2) > 0 Then
                     Pinselart_Schichtsymbolik = FunktionHatch(Schraffur(2))
                     grafikobjekt_temp.FillRectangle(Pinselart_Schichtsymbolik, rechteck2_temp)
-                    grafikobjekt_temp.DrawRectangle(StiftBraun_breit, rechteck2_temp)
+                    grafikobjekt_temp.DrawRectangle(StiftGrau_schmal, rechteck2_temp)
                     grafikobjekt_temp.DrawString("2", FONT_Nummer, Brushes.Black, Nummer_Mitte(2) - 3, Y_Balken)
                     If VB_Legende = 1 Then grafikobjekt_temp.DrawString("2) " & Bezeichnung(2), FONT_Legende, Brushes.Black, Temp_Skalennullpunkt, Balken_Kordinate_y(1) + 12)
                 End If
                 If Dicke(3) > 0 Then
                     Pinselart_Schichtsymbolik = FunktionHatch(Schraffur(3))
                     grafikobjekt_temp.FillRectangle(Pinselart_Schichtsymbolik, rechteck3_temp)
-                    grafikobjekt_temp.DrawRectangle(StiftBraun_breit, rechteck3_temp)
+                    grafikobjekt_temp.DrawRectangle(StiftGrau_schmal, rechteck3_temp)
                     grafikobjekt_temp.DrawString("3", FONT_Nummer, Brushes.Black, Nummer_Mitte(3) - 3, Y_Balken)
                     If VB_Legende = 1 Then grafikobjekt_temp.DrawString("3) " & Bezeichnung(3), FONT_Legende, Brushes.Black, Temp_Skalennullpunkt, Balken_Kordinate_y(1) + 24)
                 End If
                 If Dicke(4) > 0 Then
                     Pinselart_Schichtsymbolik = FunktionHatch(Schraffur(4))
                     grafikobjekt_temp.FillRectangle(Pinselart_Schichtsymbolik, rechteck4_temp)
-                    grafikobjekt_temp.DrawRectangle(StiftBraun_breit, rechteck4_temp)
+                    grafikobjekt_temp.DrawRectangle(StiftGrau_schmal, rechteck4_temp)
                     grafikobjekt_temp.DrawString("4", FONT_Nummer, Brushes.Black, Nummer_Mitte(4) - 3, Y_Balken)
                     If VB_Legende = 1 Then grafikobjekt_temp.DrawString("4) " & Bezeichnung(4), FONT_Legende, Brushes.Black, Temp_Skalennullpunkt, Balken_Kordinate_y(1) + 36)
                 End If
                 If Dicke(5) > 0 Then
                     Pinselart_Schichtsymbolik = FunktionHatch(Schraffur(5))
                     grafikobjekt_temp.FillRectangle(Pinselart_Schichtsymbolik, rechteck5_temp)
-                    grafikobjekt_temp.DrawRectangle(StiftBraun_breit, rechteck5_temp)
+                    grafikobjekt_temp.DrawRectangle(StiftGrau_schmal, rechteck5_temp)
                     grafikobjekt_temp.DrawString("5", FONT_Nummer, Brushes.Black, Nummer_Mitte(5) - 3, Y_Balken)
                     If VB_Legende = 1 Then grafikobjekt_temp.DrawString("5) " & Bezeichnung(5), FONT_Legende, Brushes.Black, Temp_Skalennullpunkt, Balken_Kordinate_y(1) + 48)
                 End If
                 If Dicke(6) > 0 Then
                     Pinselart_Schichtsymbolik = FunktionHatch(Schraffur(6))
                     grafikobjekt_temp.FillRectangle(Pinselart_Schichtsymbolik, rechteck6_temp)
-                    grafikobjekt_temp.DrawRectangle(StiftBraun_breit, rechteck6_temp)
+                    grafikobjekt_temp.DrawRectangle(StiftGrau_schmal, rechteck6_temp)
                     grafikobjekt_temp.DrawString("6", FONT_Nummer, Brushes.Black, Nummer_Mitte(6) - 3, Y_Balken)
                     If VB_Legende = 1 Then grafikobjekt_temp.DrawString("6) " & Bezeichnung(6), FONT_Legende, Brushes.Black, Temp_Skalennullpunkt, Balken_Kordinate_y(1) + 60)
                 End If
                 If Dicke(7) > 0 Then
                     Pinselart_Schichtsymbolik = FunktionHatch(Schraffur(7))
                     grafikobjekt_temp.FillRectangle(Pinselart_Schichtsymbolik, rechteck7_temp)
-                    grafikobjekt_temp.DrawRectangle(StiftBraun_breit, rechteck7_temp)
+                    grafikobjekt_temp.DrawRectangle(StiftGrau_schmal, rechteck7_temp)
                     grafikobjekt_temp.DrawString("7", FONT_Nummer, Brushes.Black, Nummer_Mitte(7) - 3, Y_Balken)
                     If VB_Legende = 1 Then grafikobjekt_temp.DrawString("7) " & Bezeichnung(7), FONT_Legende, Brushes.Black, Temp_Skalennullpunkt, Balken_Kordinate_y(1) + 72)
                 End If
                 If Dicke(8) > 0 Then
                     Pinselart_Schichtsymbolik = FunktionHatch(Schraffur(8))
                     grafikobjekt_temp.FillRectangle(Pinselart_Schichtsymbolik, rechteck8_temp)
-                    grafikobjekt_temp.DrawRectangle(StiftBraun_breit, rechteck8_temp)
+                    grafikobjekt_temp.DrawRectangle(StiftGrau_schmal, rechteck8_temp)
                     grafikobjekt_temp.DrawString("8", FONT_Nummer, Brushes.Black, Nummer_Mitte(8) - 3, Y_Balken)
                     If VB_Legende = 1 Then grafikobjekt_temp.DrawString("8) " & Bezeichnung(8), FONT_Legende, Brushes.Black, Temp_Skalennullpunkt, Balken_Kordinate_y(1) + 84)
                 End If
                 If Dicke(9) > 0 Then
                     Pinselart_Schichtsymbolik = FunktionHatch(Schraffur(9))
                     grafikobjekt_temp.FillRectangle(Pinselart_Schichtsymbolik, rechteck9_temp)
-                    grafikobjekt_temp.DrawRectangle(StiftBraun_breit, rechteck9_temp)
+                    grafikobjekt_temp.DrawRectangle(StiftGrau_schmal, rechteck9_temp)
                     grafikobjekt_temp.DrawString("9", FONT_Nummer, Brushes.Black, Nummer_Mitte(9) - 3, Y_Balken)
                     If VB_Legende = 1 Then grafikobjekt_temp.DrawString("9) " & Bezeichnung(9), FONT_Legende, Brushes.Black, Temp_Skalennullpunkt, Balken_Kordinate_y(1) + 96)
                 End If
                 If Dicke(10) > 0 Then
                     Pinselart_Schichtsymbolik = FunktionHatch(Schraffur(10))
                     grafikobjekt_temp.FillRectangle(Pinselart_Schichtsymbolik, rechteck10_temp)
-                    grafikobjekt_temp.DrawRectangle(StiftBraun_breit, rechteck10_temp)
+                    grafikobjekt_temp.DrawRectangle(StiftGrau_schmal, rechteck10_temp)
                     grafikobjekt_temp.DrawString("10", FONT_Nummer, Brushes.Black, Nummer_Mitte(10) - 7, Y_Balken)
                     If VB_Legende = 1 Then grafikobjekt_temp.DrawString("10) " & Bezeichnung(10), FONT_Legende, Brushes.Black, Temp_Skalennullpunkt, Balken_Kordinate_y(1) + 108)
                 End If
                 If Dicke(11) > 0 Then
                     Pinselart_Schichtsymbolik = FunktionHatch(Schraffur(11))
                     grafikobjekt_temp.FillRectangle(Pinselart_Schichtsymbolik, rechteck11_temp)
-                    grafikobjekt_temp.DrawRectangle(StiftBraun_breit, rechteck11_temp)
+                    grafikobjekt_temp.DrawRectangle(StiftGrau_schmal, rechteck11_temp)
                     grafikobjekt_temp.DrawString("11", FONT_Nummer, Brushes.Black, Nummer_Mitte(11) - 7, Y_Balken)
                     If VB_Legende = 1 Then grafikobjekt_temp.DrawString("11) " & Bezeichnung(11), FONT_Legende, Brushes.Black, Temp_Skalennullpunkt, Balken_Kordinate_y(1) + 120)
                 End If
                 If Dicke(12) > 0 Then
                     Pinselart_Schichtsymbolik = FunktionHatch(Schraffur(12))
                     grafikobjekt_temp.FillRectangle(Pinselart_Schichtsymbolik, rechteck12_temp)
-                    grafikobjekt_temp.DrawRectangle(StiftBraun_breit, rechteck12_temp)
+                    grafikobjekt_temp.DrawRectangle(StiftGrau_schmal, rechteck12_temp)
                     grafikobjekt_temp.DrawString("12", FONT_Nummer, Brushes.Black, Nummer_Mitte(12) - 7, Y_Balken)
                     If VB_Legende = 1 Then grafikobjekt_temp.DrawString("12) " & Bezeichnung(12), FONT_Legende, Brushes.Black, Temp_Skalennullpunkt, Balken_Kordinate_y(1) + 132)
                 End If
                 If Dicke(13) > 0 Then
                     Pinselart_Schichtsymbolik = FunktionHatch(Schraffur(13))
                     grafikobjekt_temp.FillRectangle(Pinselart_Schichtsymbolik, rechteck13_temp)
-                    grafikobjekt_temp.DrawRectangle(StiftBraun_breit, rechteck13_temp)
+                    grafikobjekt_temp.DrawRectangle(StiftGrau_schmal, rechteck13_temp)
                     grafikobjekt_temp.DrawString("13", FONT_Nummer, Brushes.Black, Nummer_Mitte(13) - 7, Y_Balken)
                     If VB_Legende = 1 Then grafikobjekt_temp.DrawString("13) " & Bezeichnung(13), FONT_Legende, Brushes.Black, Temp_Skalennullpunkt, Balken_Kordinate_y(1) + 144)
                 End If
                 If Dicke(14) > 0 Then
                     Pinselart_Schichtsymbolik = FunktionHatch(Schraffur(14))
                     grafikobjekt_temp.FillRectangle(Pinselart_Schichtsymbolik, rechteck14_temp)
-                    grafikobjekt_temp.DrawRectangle(StiftBraun_breit, rechteck14_temp)
+                    grafikobjekt_temp.DrawRectangle(StiftGrau_schmal, rechteck14_temp)
                     grafikobjekt_temp.DrawString("14", FONT_Nummer, Brushes.Black, Nummer_Mitte(14) - 7, Y_Balken)
                     If VB_Legende = 1 Then grafikobjekt_temp.DrawString("14) " & Bezeichnung(14), FONT_Legende, Brushes.Black, Temp_Skalennullpunkt, Balken_Kordinate_y(1) + 156)
                 End If
                 If Dicke(15) > 0 Then
                     Pinselart_Schichtsymbolik = FunktionHatch(Schraffur(15))
                     grafikobjekt_temp.FillRectangle(Pinselart_Schichtsymbolik, rechteck15_temp)
-                    grafikobjekt_temp.DrawRectangle(StiftBraun_breit, rechteck15_temp)
+                    grafikobjekt_temp.DrawRectangle(StiftGrau_schmal, rechteck15_temp)
                     grafikobjekt_temp.DrawString("15", FONT_Nummer, Brushes.Black, Nummer_Mitte(15) - 7, Y_Balken)
                     If VB_Legende = 1 Then grafikobjekt_temp.DrawString("15) " & Bezeichnung(15), FONT_Legende, Brushes.Black, Temp_Skalennullpunkt, Balken_Kordinate_y(1) + 168)
                 End If
