@@ -443,138 +443,138 @@ Skalenende:
                 Next
 
                 'Temperaturverlaufgrafik beschriften
-                Dim Längeneinheit, String_Länge_LT As String
+                Dim Temperatureinheit, String_Temperatur As String
                 Dim Sf_Einheit, Sf_String, Sf_String2, Sf_String3, Sf_String4 As SizeF
 
                 'Beschriftung oben einfügen
                 Select Case VB_Skalentyp
                     Case 0                                                          '+20 bis -10
-                        Längeneinheit = "[°C]"
-                        Sf_Einheit = grafikobjekt_temp.MeasureString(Längeneinheit, FONT_Nummer)
+                        Temperatureinheit = "[°C]"
+                        Sf_Einheit = grafikobjekt_temp.MeasureString(Temperatureinheit, FONT_Nummer)
                         ' The unit sits 20 px above the top of the bar, right-aligned like the
                         ' values.
-                        grafikobjekt_temp.DrawString(Längeneinheit, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_Einheit.Width, (Balken_Kordinate_y(1) + -20))
+                        grafikobjekt_temp.DrawString(Temperatureinheit, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_Einheit.Width, (Balken_Kordinate_y(1) + -20))
 
-                        String_Länge_LT = "20.0"
-                        Sf_String = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
+                        String_Temperatur = "20.0"
+                        Sf_String = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
                         ' Labels are right-aligned 5 px left of the axis, which lies 20 px left of
                         ' the inner edge with ticks from 22 to 18 px. The -6 lifts the 7 pt text
                         ' so its middle sits about on the tick.
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String.Width, (Balken_Kordinate_y(1) + -6))
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String.Width, (Balken_Kordinate_y(1) + -6))
 
-                        String_Länge_LT = "15.0"
-                        Sf_String2 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String2.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 5)))
+                        String_Temperatur = "15.0"
+                        Sf_String2 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String2.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 5)))
 
-                        String_Länge_LT = "10.0"
-                        Sf_String3 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String3.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 10)))
+                        String_Temperatur = "10.0"
+                        Sf_String3 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String3.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 10)))
 
-                        String_Länge_LT = "5.0"
-                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 15)))
+                        String_Temperatur = "5.0"
+                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 15)))
 
-                        String_Länge_LT = "0.0"
-                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 20)))
+                        String_Temperatur = "0.0"
+                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 20)))
 
-                        String_Länge_LT = "-5.0"
-                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 25)))
+                        String_Temperatur = "-5.0"
+                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 25)))
 
-                        String_Länge_LT = "-10.0"
-                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 30)))
+                        String_Temperatur = "-10.0"
+                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 30)))
 
                     Case 1                                                          '+30 bis -10
-                        Längeneinheit = "[°C]"
-                        Sf_Einheit = grafikobjekt_temp.MeasureString(Längeneinheit, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(Längeneinheit, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_Einheit.Width, (Balken_Kordinate_y(1) + -20))
+                        Temperatureinheit = "[°C]"
+                        Sf_Einheit = grafikobjekt_temp.MeasureString(Temperatureinheit, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(Temperatureinheit, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_Einheit.Width, (Balken_Kordinate_y(1) + -20))
 
-                        String_Länge_LT = "30.0"
-                        Sf_String = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String.Width, (Balken_Kordinate_y(1) + -6))
+                        String_Temperatur = "30.0"
+                        Sf_String = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String.Width, (Balken_Kordinate_y(1) + -6))
 
-                        String_Länge_LT = "25.0"
-                        Sf_String2 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String2.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 5)))
+                        String_Temperatur = "25.0"
+                        Sf_String2 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String2.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 5)))
 
-                        String_Länge_LT = "20.0"
-                        Sf_String3 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String3.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 10)))
+                        String_Temperatur = "20.0"
+                        Sf_String3 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String3.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 10)))
 
-                        String_Länge_LT = "15.0"
-                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 15)))
+                        String_Temperatur = "15.0"
+                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 15)))
 
-                        String_Länge_LT = "10.0"
-                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 20)))
+                        String_Temperatur = "10.0"
+                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 20)))
 
-                        String_Länge_LT = "5.0"
-                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 25)))
+                        String_Temperatur = "5.0"
+                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 25)))
 
-                        String_Länge_LT = "0.0"
-                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 30)))
+                        String_Temperatur = "0.0"
+                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 30)))
 
-                        String_Länge_LT = "-5.0"
-                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 35)))
+                        String_Temperatur = "-5.0"
+                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 35)))
 
-                        String_Länge_LT = "-10.0"
-                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 40)))
+                        String_Temperatur = "-10.0"
+                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 40)))
 
                     Case 2                                                          '+30 bis -20
-                        Längeneinheit = "[°C]"
-                        Sf_Einheit = grafikobjekt_temp.MeasureString(Längeneinheit, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(Längeneinheit, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_Einheit.Width, (Balken_Kordinate_y(1) + -20))
+                        Temperatureinheit = "[°C]"
+                        Sf_Einheit = grafikobjekt_temp.MeasureString(Temperatureinheit, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(Temperatureinheit, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_Einheit.Width, (Balken_Kordinate_y(1) + -20))
 
-                        String_Länge_LT = "30.0"
-                        Sf_String = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String.Width, (Balken_Kordinate_y(1) + -6))
+                        String_Temperatur = "30.0"
+                        Sf_String = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String.Width, (Balken_Kordinate_y(1) + -6))
 
-                        String_Länge_LT = "25.0"
-                        Sf_String2 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String2.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 5)))
+                        String_Temperatur = "25.0"
+                        Sf_String2 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String2.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 5)))
 
-                        String_Länge_LT = "20.0"
-                        Sf_String3 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String3.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 10)))
+                        String_Temperatur = "20.0"
+                        Sf_String3 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String3.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 10)))
 
-                        String_Länge_LT = "15.0"
-                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 15)))
+                        String_Temperatur = "15.0"
+                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 15)))
 
-                        String_Länge_LT = "10.0"
-                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 20)))
+                        String_Temperatur = "10.0"
+                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 20)))
 
-                        String_Länge_LT = "5.0"
-                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 25)))
+                        String_Temperatur = "5.0"
+                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 25)))
 
-                        String_Länge_LT = "0.0"
-                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 30)))
+                        String_Temperatur = "0.0"
+                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 30)))
 
-                        String_Länge_LT = "-5.0"
-                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 35)))
+                        String_Temperatur = "-5.0"
+                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 35)))
 
-                        String_Länge_LT = "-10.0"
-                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 40)))
+                        String_Temperatur = "-10.0"
+                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 40)))
 
-                        String_Länge_LT = "-15.0"
-                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 45)))
+                        String_Temperatur = "-15.0"
+                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 45)))
 
-                        String_Länge_LT = "-20.0"
-                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Länge_LT, FONT_Nummer)
-                        grafikobjekt_temp.DrawString(String_Länge_LT, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 50)))
+                        String_Temperatur = "-20.0"
+                        Sf_String4 = grafikobjekt_temp.MeasureString(String_Temperatur, FONT_Nummer)
+                        grafikobjekt_temp.DrawString(String_Temperatur, FONT_Nummer, Brushes.Blue, Temp_Kordinate_x1(1) - 25 - Sf_String4.Width, (Balken_Kordinate_y(1) + -6 + (Balkenabstand_Gesamt * 50)))
 
                 End Select
 

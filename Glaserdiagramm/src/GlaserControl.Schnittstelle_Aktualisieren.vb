@@ -418,7 +418,7 @@ Partial Public Class GlaserControl
             Picture()
         End If
     End Sub
-    Private Sub TabControl1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl.Click
+    Private Sub TabControl_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl.Click
         Aktualisieren()
     End Sub
     Private Sub GlaserControl_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
