@@ -92,7 +92,7 @@ Partial Public Class GlaserControl
             Top(4) = Top(3) + 22
             Top(5) = Top(4) + 5
 
-            For Zaehler = 1 To 15
+            For Zaehler = 1 To Schichten_max
                 If Not (Bauteil.Bezeichnung(Zaehler) = "") Then
                     ' A layer with an empty Bezeichnung adds no height, so filled layers close up
                     ' and Top(20) sits just below the last drawn layer.
@@ -110,7 +110,7 @@ Partial Public Class GlaserControl
 
 
             ' Gesamtdicke berechnen
-            For Zaehler = 1 To 15
+            For Zaehler = 1 To Schichten_max
                 ' All 15 thicknesses count, including layers with no Bezeichnung. Such a layer can
                 ' enable drawing without ever getting a row.
                 Gesamtdicke = Gesamtdicke + Bauteil.Dicke(Zaehler)
@@ -171,7 +171,7 @@ Partial Public Class GlaserControl
 
 
                 ' Bauteilschichten einbinden
-                For Zaehler = 1 To 15
+                For Zaehler = 1 To Schichten_max
                     If Not (Bauteil.Bezeichnung(Zaehler) = "") Then
                         DrawArea.DrawString(Zaehler & ".) ", Font_Normal, Brushes.Black, Left(1), Top(5 + Zaehler))
                         DrawArea.DrawString(Bauteil.Bezeichnung(Zaehler), Font_Normal, Brushes.Black, Left(1) + 30, Top(5 + Zaehler))

@@ -128,7 +128,7 @@ Partial Public Class GlaserControl
             X_Startposition = 0
             ' The Single counter is rounded to an index. The loop reads all 15 layers, empty ones
             ' included, since they add 0.
-            For Temp_Anzahl_1 = 1 To 15 Step 1
+            For Temp_Anzahl_1 = 1 To Schichten_max Step 1
                 ' Summe_Dicke stays in tenths of a millimetre. The legend divides it by 100 for
                 ' cm.
                 Summe_Dicke = Summe_Dicke + Bauteil.Dicke(Temp_Anzahl_1)
@@ -515,7 +515,7 @@ Partial Public Class GlaserControl
                 ' until it is inverted below.
                 Bauteil.UWert = Bauteil.RSI + Bauteil.RSE
                 Temp_Anzahl_1 = 1
-                Do Until Temp_Anzahl_1 > 15
+                Do Until Temp_Anzahl_1 > Schichten_max
                     If Bauteil.Lambda(Temp_Anzahl_1) > 0 Then
                         ' Thermal resistance of the layer in m²K/W, Dicke / 10000 in metres
                         ' divided by Lambda. Layers with Lambda of 0 or less add nothing, and

@@ -105,7 +105,7 @@ Partial Public Class GlaserControl
 
             ' Dicke is in tenths of a millimetre: the scale prints it /10 as mm, the total /100 as
             ' cm, and the U-value uses /10000 as metres. Index 0 is not used.
-            For x = 1 To 15
+            For x = 1 To Schichten_max
                 SGradient1 = SGradient1 + Dicke(x)
             Next
 
@@ -413,7 +413,7 @@ Partial Public Class GlaserControl
                 ' until the inversion below.
                 UWert = RSI + RSE
 
-                For x = 1 To 15
+                For x = 1 To Schichten_max
                     ' Layers with λ ≤ 0 add no resistance. Layers of zero thickness add 0 anyway,
                     ' so no thickness check is needed here.
                     If Bauteil.Lambda(x) > 0 Then

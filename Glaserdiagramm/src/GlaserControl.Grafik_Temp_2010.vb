@@ -108,7 +108,7 @@ Partial Public Class GlaserControl
             Skalenabstand_oben = 0
 
             'Gesamtbreite des Bauteils berechnen
-            For I = 1 To 15
+            For I = 1 To Schichten_max
                 Gesamtbreite_Bauteil = Gesamtbreite_Bauteil + Dicke(I)
             Next
 
@@ -371,7 +371,7 @@ Skalenende:
                 ' Starts from the surface resistances, so with no usable layer resistance UWert
                 ' becomes 1 / (RSI + RSE).
                 UWert = RSI + RSE
-                For I = 1 To 15
+                For I = 1 To Schichten_max
                     ' Layers with a Lambda of zero or below add no resistance here. The per-layer
                     ' temperature steps below skip them by the same rule, so the outer surface
                     ' still lands on the outside air temperature plus q times RSE.

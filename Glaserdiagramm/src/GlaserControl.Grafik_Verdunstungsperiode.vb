@@ -111,7 +111,7 @@ Partial Public Class GlaserControl
 
 
             'Zähler für die Gesamt-Diffusionsdicken
-            For Zaehler = 1 To 15
+            For Zaehler = 1 To Schichten_max
                 Gesamtdicke += Bauteil.Dicke(Zaehler)
                 BT_Gesamtdicke += Bauteil.Dicke(Zaehler) * Bauteil.Mue_Min(Zaehler)
 
@@ -567,7 +567,7 @@ Partial Public Class GlaserControl
                 ' and U about 2.128. Layers with lambda 0 or less add nothing.
                 Bauteil.UWert = Bauteil.RSI + Bauteil.RSE
                 Dim Schicht As Single
-                For Schicht = 1 To 15
+                For Schicht = 1 To Schichten_max
 
                     If Bauteil.Lambda(Schicht) > 0 Then
 

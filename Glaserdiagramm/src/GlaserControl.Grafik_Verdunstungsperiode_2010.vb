@@ -100,7 +100,7 @@ Partial Public Class GlaserControl
 
             ' All 15 slots are summed. Unused slots must hold Dicke 0 so they add nothing to
             ' either total.
-            For x = 1 To 15
+            For x = 1 To Schichten_max
                 C_S_Gesamt += Bauteil.Dicke(x)
                 C_S_Gesamt_d += Bauteil.Dicke(x) * Bauteil.Mue_Min(x)
             Next
@@ -486,7 +486,7 @@ Partial Public Class GlaserControl
 
                 Dim Schicht As Single
 
-                For Schicht = 1 To 15 'REM --- lücke=0... +
+                For Schicht = 1 To Schichten_max 'REM --- lücke=0... +
 
                     If Bauteil.Lambda(Schicht) > 0 Then
                         Dim Widerstand_Schicht As Single = Bauteil.Dicke(Schicht) / 10000 / Bauteil.Lambda(Schicht)
@@ -1097,7 +1097,7 @@ Partial Public Class GlaserControl
                         ' sd_T is the total sd in metres over all 15 slots. The loop below adds
                         ' the sd from the inside up to and including layer ew.
                         Dim Winter_Dunst_Sd_T As Single = 0
-                        For Dunst_z = 1 To 15
+                        For Dunst_z = 1 To Schichten_max
                             Winter_Dunst_Sd_T += Bauteil.Dicke(Dunst_z) / 10000 * Bauteil.Mue_Min(Dunst_z)
                         Next
 
@@ -1218,7 +1218,7 @@ Partial Public Class GlaserControl
                                 Dim Druck_Pc_Dunst As Single = PC_Dunst_Wert
 
                                 Dim Dunst_Winter As Single = 0
-                                For Dunst_z = 1 To 15
+                                For Dunst_z = 1 To Schichten_max
                                     Dunst_Winter += Bauteil.Dicke(Dunst_z) / 10000 * Bauteil.Mue_Min(Dunst_z)
                                 Next
 
@@ -1298,7 +1298,7 @@ Partial Public Class GlaserControl
                                 Dim Druck_Pc2_Dunst As Single = Bauteilauswertung.Dampf_Dunst(ew_Dampf_Dunst_Verdunstung + 1)
 
                                 Dim Dunst_Winter As Single = 0
-                                For Dunst_z = 1 To 15
+                                For Dunst_z = 1 To Schichten_max
                                     Dunst_Winter += Bauteil.Dicke(Dunst_z) / 10000 * Bauteil.Mue_Min(Dunst_z)
                                 Next
 

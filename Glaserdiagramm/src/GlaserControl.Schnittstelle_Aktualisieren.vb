@@ -188,7 +188,7 @@ Partial Public Class GlaserControl
         Tabelle_Berechnung_links.TextMatrix(1, 0) = My.Settings.Beschriftung_Nr & "."
         ' Layer a is labelled in row a + 2, so layers 1 to 15 fill rows 3 to 17. Row 2 is the
         ' inner side and row 18 the outer side.
-        For a = 1 To 15 Step 1
+        For a = 1 To Schichten_max Step 1
             Tabelle_Berechnung_links.TextMatrix(a + 2, 0) = My.Settings.Beschriftung_Schicht & " " & a
         Next
         Tabelle_Berechnung_links.TextMatrix(2, 1) = My.Settings.Beschriftung_Waermeuebergang_innen
@@ -282,7 +282,7 @@ Partial Public Class GlaserControl
     Public Sub Add(ByVal Nr As Single, ByVal Bezeichnung As String, ByVal Dichte As Single, ByVal Dicke As Single, ByVal Lambda As Single, ByVal Mue_Min As Single, ByVal Mue_Max As Single, ByVal Schraffur As Single)
         ' Only 0 < Nr <= 15 is stored. Any other Nr shows a message box and changes nothing. Add
         ' only stores the layer and does not redraw.
-        If Nr <= 15 And Nr > 0 Then
+        If Nr <= Schichten_max And Nr > 0 Then
             Bauteil.Bezeichnung(Nr) = Bezeichnung
             Bauteil.Dichte(Nr) = Dichte
             ' The stored thickness is the passed value times 10000, so 0.24 is stored as 2400.

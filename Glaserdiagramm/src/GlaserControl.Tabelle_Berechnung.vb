@@ -71,7 +71,7 @@ Partial Public Class GlaserControl
         Try
             Me.Tabelle_Berechnung_links.TextMatrix(2, 4) = FormatNumber(Bauteil.RSI, 2)
             Me.Tabelle_Berechnung_links.TextMatrix(18, 4) = FormatNumber(Bauteil.RSE, 2)
-            For X As Single = 1 To 15
+            For X As Single = 1 To Schichten_max
                 ' Layers 1 to 15 fill rows 3 to 17, between the RSI row 2 and the RSE row 18.
                 ' Unnamed layers are skipped and their rows stay blank.
                 If Not Me.Bauteil.Bezeichnung(X) = "" Then
