@@ -118,8 +118,7 @@ Public Class Class_Dach
                     Case 1
                         .Opak_Lang = My.Settings.Beschriftung_Opak_Ja
                         ' The reference values follow below, once UWert_Referenz is set.
-                        Dim Opak_Ergebnis As VarErgebnisse = OpakBerechnung(.Neigung, .Himmelsrichtung + .Himmelsrichtung_Offset, .UWert, .Flaeche, .Abzugsflaeche, .RSE)
-                        .OpakErgebnisse = Opak_Ergebnis
+                        .OpakErgebnisse = OpakBerechnung(.Neigung, .Himmelsrichtung + .Himmelsrichtung_Offset, .UWert, .Flaeche, .Abzugsflaeche, .RSE)
                 End Select
                 '------------------------------------------------------------------------------
                 ' AUSWERTUNG

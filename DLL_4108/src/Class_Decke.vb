@@ -98,12 +98,9 @@ Public Class Class_Decke
                     Case 1
                         .Opak_Lang = My.Settings.Beschriftung_Opak_Ja
 
-                        Dim Ergebnisse As VarErgebnisse
-
                         'Ermittlung Opak-Wert
-                        Ergebnisse = OpakBerechnung(.Neigung, .Himmelsrichtung, .UWert, .Flaeche,
-                                                    .Abzugsflaeche, .RSE)
-                        .OpakErgebnisse = Ergebnisse
+                        .OpakErgebnisse = OpakBerechnung(.Neigung, .Himmelsrichtung, .UWert, .Flaeche,
+                                                         .Abzugsflaeche, .RSE)
                         ' The reference values follow below, once UWert_Referenz is set.
 
                 End Select

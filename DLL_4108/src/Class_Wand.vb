@@ -154,7 +154,6 @@ Public Class Class_Wand
             DLL_Bauteil.Vorhangfassade_XML = "false"
 
             'Opak
-            Dim Opak As VarErgebnisse
             ' Opak values other than 0 and 1 leave both result sets as they were from the previous
             ' run.
             Select Case DLL_Bauteil.Opak
@@ -164,8 +163,7 @@ Public Class Class_Wand
                     DLL_Bauteil.OpakErgebnisse_Referenz = Nullnummer(0)
                 Case 1
                     DLL_Bauteil.Opak_Lang = My.Settings.Beschriftung_Opak_Ja
-                    Opak = OpakBerechnung(DLL_Bauteil.Neigung, DLL_Bauteil.Himmelsrichtung + DLL_Bauteil.Himmelsrichtung_Offset, DLL_Bauteil.UWert, DLL_Bauteil.Flaeche, DLL_Bauteil.Abzugsflaeche, DLL_Bauteil.RSE)
-                    DLL_Bauteil.OpakErgebnisse = Opak
+                    DLL_Bauteil.OpakErgebnisse = OpakBerechnung(DLL_Bauteil.Neigung, DLL_Bauteil.Himmelsrichtung + DLL_Bauteil.Himmelsrichtung_Offset, DLL_Bauteil.UWert, DLL_Bauteil.Flaeche, DLL_Bauteil.Abzugsflaeche, DLL_Bauteil.RSE)
                     ' The reference values follow below, once UWert_Referenz is set.
             End Select
 
