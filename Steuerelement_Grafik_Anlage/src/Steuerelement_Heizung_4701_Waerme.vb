@@ -465,7 +465,7 @@ Public Class Steuerelement_Heizung_4701_Waerme
             AusgabeText = "(" & Steuerelement.Bezeichnung & ")"
             ' The title is placed at a fixed left edge, not centred. A Nothing Bezeichnung is
             ' drawn as "()" because & treats Nothing as an empty string.
-            DrawArea.DrawString(AusgabeText, Font_Titel, myBrush, CSng(175), CSng(13))
+            DrawArea.DrawString(AusgabeText, Font_Titel, myBrush, 175, 13)
 
             '  q_H
             ' Ziel:	gibt den Gesamtheizenergiebedarf des Systems an
@@ -477,132 +477,132 @@ Public Class Steuerelement_Heizung_4701_Waerme
             ' Each value is centred on a column by moving it left by half its measured width. For
             ' example, text 40 px wide at column 636 starts at x = 616. The rows here are about 41
             ' px apart, starting at y = 162.
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(162))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 162)
 
             ' Warmwasserbedarf 
             AusgabeText = FormatNumber(Steuerelement.q_H_TW, 2).ToString
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(203))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 203)
 
             ' q_H_L 
             AusgabeText = FormatNumber(Steuerelement.q_H_L, 2).ToString
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(244))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 244)
 
             ' q_H_ce 
             AusgabeText = FormatNumber(Steuerelement.q_H_ce, 2).ToString
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(285))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 285)
 
             ' q_H_d 
             AusgabeText = FormatNumber(Steuerelement.q_H_d, 2).ToString
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(326))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 326)
 
             ' q_H_s 
             AusgabeText = FormatNumber(Steuerelement.q_H_s, 2).ToString
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(367))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 367)
 
             ' q_H_Outg 
             AusgabeText = FormatNumber(Steuerelement.q_H_Outg, 2).ToString
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(407))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 407)
 
             ' Anteil_H_g_1 
             AusgabeText = FormatNumber(Steuerelement.Anteil_H_g_1, 3).ToString
             ' The three heat generators use column centres 548, 636 and 724, 88 px apart. Shares
             ' and efficiencies are shown with three decimals, the energy values with two.
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(548 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(570))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(548 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 570)
 
             ' Anteil_H_g_2 
             AusgabeText = FormatNumber(Steuerelement.Anteil_H_g_2, 3).ToString
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(570))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 570)
 
             ' Anteil_H_g_3 
             AusgabeText = FormatNumber(Steuerelement.Anteil_H_g_3, 3).ToString
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(724 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(570))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(724 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 570)
 
             ' eta_H_g_1 
             AusgabeText = FormatNumber(Steuerelement.e_H_g_1, 3).ToString
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(548 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(611))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(548 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 611)
 
             ' eta_H_g_2
             AusgabeText = FormatNumber(Steuerelement.e_H_g_2, 3).ToString
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(611))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 611)
 
             ' eta_H_g_3
             AusgabeText = FormatNumber(Steuerelement.e_H_g_3, 3).ToString
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(724 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(611))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(724 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 611)
 
             ' q_H_E_1 
             AusgabeText = FormatNumber(q_H_E_1, 2).ToString
             ' From here on the values are read through the public properties instead of the field.
             ' Both return the same value.
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(548 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(696))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(548 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 696)
 
             ' q_H_E_2 
             AusgabeText = FormatNumber(q_H_E_2, 2).ToString
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(696))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 696)
 
             ' q_H_E_3 
             AusgabeText = FormatNumber(q_H_E_3, 2).ToString
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(724 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(696))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(724 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 696)
 
             ' q_H_E_ges
             AusgabeText = FormatNumber(q_H_E, 2).ToString
             ' Column 1081 holds the totals and the building values, separate from the
             ' per-generator columns.
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(1081 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(696))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(1081 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 696)
 
             ' q_H_fP_Name
             AusgabeText = q_H_fP_Name_1
             ' Fuel names use the 7 pt font because the generator columns are only 88 px apart. A
             ' name wider than that reaches into the neighbouring column, since nothing clips it.
-            DrawArea.DrawString(AusgabeText, Font_Grafik_Beschreibung, myBrush, CSng(548 - (DrawArea.MeasureString(AusgabeText, Font_Grafik_Beschreibung).Width * 0.5)), CSng(750))
+            DrawArea.DrawString(AusgabeText, Font_Grafik_Beschreibung, myBrush, CSng(548 - (DrawArea.MeasureString(AusgabeText, Font_Grafik_Beschreibung).Width * 0.5)), 750)
 
             ' q_H_fP_Name
             AusgabeText = q_H_fP_Name_2
-            DrawArea.DrawString(AusgabeText, Font_Grafik_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Grafik_Beschreibung).Width * 0.5)), CSng(750))
+            DrawArea.DrawString(AusgabeText, Font_Grafik_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Grafik_Beschreibung).Width * 0.5)), 750)
 
             ' q_H_fP_Name
             AusgabeText = q_H_fP_Name_3
-            DrawArea.DrawString(AusgabeText, Font_Grafik_Beschreibung, myBrush, CSng(724 - (DrawArea.MeasureString(AusgabeText, Font_Grafik_Beschreibung).Width * 0.5)), CSng(750))
+            DrawArea.DrawString(AusgabeText, Font_Grafik_Beschreibung, myBrush, CSng(724 - (DrawArea.MeasureString(AusgabeText, Font_Grafik_Beschreibung).Width * 0.5)), 750)
 
             ' q_H_fP_1 
             AusgabeText = FormatNumber(q_H_fP_1, 2).ToString
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(548 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(790))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(548 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 790)
 
             ' q_H_fP_2 
             AusgabeText = FormatNumber(q_H_fP_2, 2).ToString
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(790))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 790)
 
             ' q_H_fP_3 
             AusgabeText = FormatNumber(q_H_fP_3, 2).ToString
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(724 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(790))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(724 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 790)
 
             ' q_H_P_1 
             AusgabeText = FormatNumber(q_H_P_1, 2).ToString
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(548 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(835))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(548 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 835)
 
             ' q_H_P_2
             AusgabeText = FormatNumber(q_H_P_2, 2).ToString
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(835))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(636 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 835)
 
             ' q_H_P_3
             AusgabeText = FormatNumber(q_H_P_3, 2).ToString
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(724 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(835))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(724 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 835)
 
             ' q_H_P_ges
             AusgabeText = FormatNumber(q_H_P, 2).ToString
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(1081 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(835))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(1081 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 835)
 
             ' Q_h_m2 
             AusgabeText = FormatNumber(Q_h_m2, 2).ToString
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(1081 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(162))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(1081 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 162)
 
             ' ANutz 
             AusgabeText = FormatNumber(ANutz, 2).ToString
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(1081 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(203))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(1081 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 203)
 
             ' Q_h 
             AusgabeText = FormatNumber(Q_h, 0).ToString
             ' Q_h is shown without decimals, unlike the other energy values.
-            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(1081 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), CSng(244))
+            DrawArea.DrawString(AusgabeText, Font_Beschreibung, myBrush, CSng(1081 - (DrawArea.MeasureString(AusgabeText, Font_Beschreibung).Width * 0.5)), 244)
 
 
             DrawArea.Dispose()

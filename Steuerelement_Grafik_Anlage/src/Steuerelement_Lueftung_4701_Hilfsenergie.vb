@@ -206,60 +206,60 @@ Public Class Steuerelement_Lueftung_4701_Hilfsenergie
             y_text = 382 + Steuerelement.Versatz
             ' Each value is centred on x_text, and y_text is its top edge. A string 60 px wide at
             ' x 619 starts at 589.
-            gr.DrawString(text, Schriftart, Schreibfarbe, CSng(x_text - gr.MeasureString(text, Schriftart).Width * 0.5), CSng(y_text))
+            gr.DrawString(text, Schriftart, Schreibfarbe, CSng(x_text - gr.MeasureString(text, Schriftart).Width * 0.5), y_text)
             text = FormatNumber(Steuerelement.q_L_g_HE_WP, 2).ToString
             x_text = 619
             y_text = 382 + Steuerelement.Versatz
-            gr.DrawString(text, Schriftart, Schreibfarbe, CSng(x_text - gr.MeasureString(text, Schriftart).Width * 0.5), CSng(y_text))
+            gr.DrawString(text, Schriftart, Schreibfarbe, CSng(x_text - gr.MeasureString(text, Schriftart).Width * 0.5), y_text)
             text = FormatNumber(Steuerelement.q_L_g_HE_HR, 2).ToString
             x_text = 732
             y_text = 382 + Steuerelement.Versatz
-            gr.DrawString(text, Schriftart, Schreibfarbe, CSng(x_text - gr.MeasureString(text, Schriftart).Width * 0.5), CSng(y_text))
+            gr.DrawString(text, Schriftart, Schreibfarbe, CSng(x_text - gr.MeasureString(text, Schriftart).Width * 0.5), y_text)
             'Mehrbedarf durch Lüftungs-Wärmeerzeuger-Kältebedarf für Kühlzwecke (7.4.4)
             text = FormatNumber(Steuerelement.q_L_ce_HE, 2).ToString
             x_text = 619
             y_text = 531 + Steuerelement.Versatz
-            gr.DrawString(text, Schriftart, Schreibfarbe, CSng(x_text - gr.MeasureString(text, Schriftart).Width * 0.5), CSng(y_text))
+            gr.DrawString(text, Schriftart, Schreibfarbe, CSng(x_text - gr.MeasureString(text, Schriftart).Width * 0.5), y_text)
             'Destillation (7.4.5)
             text = FormatNumber(Steuerelement.q_L_d_HE, 2).ToString
             x_text = 619
             y_text = 572 + Steuerelement.Versatz
-            gr.DrawString(text, Schriftart, Schreibfarbe, CSng(x_text - gr.MeasureString(text, Schriftart).Width * 0.5), CSng(y_text))
+            gr.DrawString(text, Schriftart, Schreibfarbe, CSng(x_text - gr.MeasureString(text, Schriftart).Width * 0.5), y_text)
             'Gesamtaufwand für Hilfsenergie (q_L_HE_E) 'Justiert 7.4.6
             text = FormatNumber(Steuerelement.q_L_HE_E, 2).ToString
             x_text = 619
             y_text = 661 + Steuerelement.Versatz
-            gr.DrawString(text, Schriftart, Schreibfarbe, CSng(x_text - gr.MeasureString(text, Schriftart).Width * 0.5), CSng(y_text))
+            gr.DrawString(text, Schriftart, Schreibfarbe, CSng(x_text - gr.MeasureString(text, Schriftart).Width * 0.5), y_text)
             'Gesamtaufwand für Hilfsenergie (q_L_HE_E)
             text = FormatNumber(Steuerelement.q_L_HE_E, 2).ToString
             ' q_L_HE_E appears a second time in the right column at x 1074, so both entries change
             ' together.
             x_text = 1074
             y_text = 661 + Steuerelement.Versatz
-            gr.DrawString(text, Schriftart, Schreibfarbe, CSng(x_text - gr.MeasureString(text, Schriftart).Width * 0.5), CSng(y_text))
+            gr.DrawString(text, Schriftart, Schreibfarbe, CSng(x_text - gr.MeasureString(text, Schriftart).Width * 0.5), y_text)
             'anrechenbare Primärenergieeinsparung -q_L_fP    
             text = Steuerelement.q_L_fP_Name_HE
             x_text = 619
             y_text = 706 + Steuerelement.Versatz
             ' The name is drawn in the 7 pt legend font and centred like the numbers.
-            gr.DrawString(text, Schriftart_Legende, Schreibfarbe, CSng(x_text - gr.MeasureString(text, Schriftart_Legende).Width * 0.5), CSng(y_text))
+            gr.DrawString(text, Schriftart_Legende, Schreibfarbe, CSng(x_text - gr.MeasureString(text, Schriftart_Legende).Width * 0.5), y_text)
 
             text = FormatNumber(Steuerelement.q_L_HE_fP, 2).ToString
             x_text = 619
             y_text = 756 + Steuerelement.Versatz
-            gr.DrawString(text, Schriftart, Schreibfarbe, CSng(x_text - gr.MeasureString(text, Schriftart).Width * 0.5), CSng(y_text))
+            gr.DrawString(text, Schriftart, Schreibfarbe, CSng(x_text - gr.MeasureString(text, Schriftart).Width * 0.5), y_text)
 
             'Anrechenbarer Hilfsenergiebedarf (q_L_HE_P)
             text = FormatNumber(Steuerelement.q_L_HE_P, 2).ToString
             x_text = 619
             y_text = 796 + Steuerelement.Versatz
-            gr.DrawString(text, Schriftart, Schreibfarbe, CSng(x_text - gr.MeasureString(text, Schriftart).Width * 0.5), CSng(y_text))
+            gr.DrawString(text, Schriftart, Schreibfarbe, CSng(x_text - gr.MeasureString(text, Schriftart).Width * 0.5), y_text)
 
             text = FormatNumber(Steuerelement.q_L_HE_P, 2).ToString
             ' q_L_HE_P is likewise shown twice, at x 619 and at x 1074.
             x_text = 1074
             y_text = 796 + Steuerelement.Versatz
-            gr.DrawString(text, Schriftart, Schreibfarbe, CSng(x_text - gr.MeasureString(text, Schriftart).Width * 0.5), CSng(y_text))
+            gr.DrawString(text, Schriftart, Schreibfarbe, CSng(x_text - gr.MeasureString(text, Schriftart).Width * 0.5), y_text)
 
 
             ' The image is only replaced after every value has been drawn. A failure above keeps
