@@ -213,8 +213,8 @@ Public Class Steuerelement_Heizung_4701_Hilfsenergie
 #Region "Grafik Zeichnen"
     Private Sub Grafik_Aktualisieren()
         Try
-            Dim Schriftart1 As New Font("Arial", 14, FontStyle.Regular)
-            Dim Schriftart2 As New Font("Arial", 7, FontStyle.Regular)
+            Dim Schriftart As New Font("Arial", 14, FontStyle.Regular)
+            Dim Schriftart_Legende As New Font("Arial", 7, FontStyle.Regular)
             Dim Schriftfarbe As New SolidBrush(Color.Black)
             ' The bitmap is 870 plus Versatz_Hoehe pixels tall, but the background is always 1260
             ' by 870 drawn from Versatz down. With Versatz 30 and Versatz_Hoehe 30 the bitmap is
@@ -235,52 +235,52 @@ Public Class Steuerelement_Heizung_4701_Hilfsenergie
             Wert = FormatNumber(Steuerelement.q_H_ce_HE, 2).ToString
             ' Each value is centred on a fixed x of the background picture: a text 80 pixels wide
             ' starts at 636 - 40 = 596. Moving a field means changing both that x and the y here.
-            Grafik.DrawString(Wert, Schriftart1, Schriftfarbe, 636 - Grafik.MeasureString(Wert, Schriftart1).Width * 0.5, 156 + Steuerelement.Versatz)
+            Grafik.DrawString(Wert, Schriftart, Schriftfarbe, 636 - Grafik.MeasureString(Wert, Schriftart).Width * 0.5, 156 + Steuerelement.Versatz)
             Wert = FormatNumber(Steuerelement.q_H_d_HE, 2).ToString
-            Grafik.DrawString(Wert, Schriftart1, Schriftfarbe, 636 - Grafik.MeasureString(Wert, Schriftart1).Width * 0.5, 197 + Steuerelement.Versatz)
+            Grafik.DrawString(Wert, Schriftart, Schriftfarbe, 636 - Grafik.MeasureString(Wert, Schriftart).Width * 0.5, 197 + Steuerelement.Versatz)
             Wert = FormatNumber(Steuerelement.q_H_s_HE, 2).ToString
-            Grafik.DrawString(Wert, Schriftart1, Schriftfarbe, 636 - Grafik.MeasureString(Wert, Schriftart1).Width * 0.5, 238 + Steuerelement.Versatz)
+            Grafik.DrawString(Wert, Schriftart, Schriftfarbe, 636 - Grafik.MeasureString(Wert, Schriftart).Width * 0.5, 238 + Steuerelement.Versatz)
             Wert = FormatNumber(Steuerelement.Anteil_H_g_1, 3).ToString
-            Grafik.DrawString(Wert, Schriftart1, Schriftfarbe, 548 - Grafik.MeasureString(Wert, Schriftart1).Width * 0.5, 401 + Steuerelement.Versatz)
+            Grafik.DrawString(Wert, Schriftart, Schriftfarbe, 548 - Grafik.MeasureString(Wert, Schriftart).Width * 0.5, 401 + Steuerelement.Versatz)
             Wert = FormatNumber(Steuerelement.Anteil_H_g_2, 3).ToString
-            Grafik.DrawString(Wert, Schriftart1, Schriftfarbe, 636 - Grafik.MeasureString(Wert, Schriftart1).Width * 0.5, 401 + Steuerelement.Versatz)
+            Grafik.DrawString(Wert, Schriftart, Schriftfarbe, 636 - Grafik.MeasureString(Wert, Schriftart).Width * 0.5, 401 + Steuerelement.Versatz)
             Wert = FormatNumber(Steuerelement.Anteil_H_g_3, 3).ToString
-            Grafik.DrawString(Wert, Schriftart1, Schriftfarbe, 724 - Grafik.MeasureString(Wert, Schriftart1).Width * 0.5, 401 + Steuerelement.Versatz)
+            Grafik.DrawString(Wert, Schriftart, Schriftfarbe, 724 - Grafik.MeasureString(Wert, Schriftart).Width * 0.5, 401 + Steuerelement.Versatz)
             Wert = FormatNumber(Steuerelement.q_H_g_HE_1, 3).ToString
-            Grafik.DrawString(Wert, Schriftart1, Schriftfarbe, 548 - Grafik.MeasureString(Wert, Schriftart1).Width * 0.5, 442 + Steuerelement.Versatz)
+            Grafik.DrawString(Wert, Schriftart, Schriftfarbe, 548 - Grafik.MeasureString(Wert, Schriftart).Width * 0.5, 442 + Steuerelement.Versatz)
             Wert = FormatNumber(Steuerelement.q_H_g_HE_2, 3).ToString
-            Grafik.DrawString(Wert, Schriftart1, Schriftfarbe, 636 - Grafik.MeasureString(Wert, Schriftart1).Width * 0.5, 442 + Steuerelement.Versatz)
+            Grafik.DrawString(Wert, Schriftart, Schriftfarbe, 636 - Grafik.MeasureString(Wert, Schriftart).Width * 0.5, 442 + Steuerelement.Versatz)
             Wert = FormatNumber(Steuerelement.q_H_g_HE_3, 3).ToString
-            Grafik.DrawString(Wert, Schriftart1, Schriftfarbe, 724 - Grafik.MeasureString(Wert, Schriftart1).Width * 0.5, 442 + Steuerelement.Versatz)
+            Grafik.DrawString(Wert, Schriftart, Schriftfarbe, 724 - Grafik.MeasureString(Wert, Schriftart).Width * 0.5, 442 + Steuerelement.Versatz)
             ' This row is computed at drawing time, not set by the caller: q_H_g_HE_1 0.5 times
             ' Anteil_H_g_1 0.6 shows 0.300.
             Wert = FormatNumber(Steuerelement.q_H_g_HE_1 * Steuerelement.Anteil_H_g_1, 3).ToString
-            Grafik.DrawString(Wert, Schriftart1, Schriftfarbe, 548 - Grafik.MeasureString(Wert, Schriftart1).Width * 0.5, 483 + Steuerelement.Versatz)
+            Grafik.DrawString(Wert, Schriftart, Schriftfarbe, 548 - Grafik.MeasureString(Wert, Schriftart).Width * 0.5, 483 + Steuerelement.Versatz)
             Wert = FormatNumber(Steuerelement.q_H_g_HE_2 * Steuerelement.Anteil_H_g_2, 3).ToString
-            Grafik.DrawString(Wert, Schriftart1, Schriftfarbe, 636 - Grafik.MeasureString(Wert, Schriftart1).Width * 0.5, 483 + Steuerelement.Versatz)
+            Grafik.DrawString(Wert, Schriftart, Schriftfarbe, 636 - Grafik.MeasureString(Wert, Schriftart).Width * 0.5, 483 + Steuerelement.Versatz)
             Wert = FormatNumber(Steuerelement.q_H_g_HE_3 * Steuerelement.Anteil_H_g_3, 3).ToString
-            Grafik.DrawString(Wert, Schriftart1, Schriftfarbe, 724 - Grafik.MeasureString(Wert, Schriftart1).Width * 0.5, 483 + Steuerelement.Versatz)
+            Grafik.DrawString(Wert, Schriftart, Schriftfarbe, 724 - Grafik.MeasureString(Wert, Schriftart).Width * 0.5, 483 + Steuerelement.Versatz)
             Wert = FormatNumber(Steuerelement.q_H_HE_E, 3).ToString
-            Grafik.DrawString(Wert, Schriftart1, Schriftfarbe, 636 - Grafik.MeasureString(Wert, Schriftart1).Width * 0.5, 565 + Steuerelement.Versatz)
+            Grafik.DrawString(Wert, Schriftart, Schriftfarbe, 636 - Grafik.MeasureString(Wert, Schriftart).Width * 0.5, 565 + Steuerelement.Versatz)
             ' The name of the primary energy factor is drawn in the smaller 7 point font so that
             ' longer texts fit.
             Wert = Steuerelement.q_H_fP_Name_HE
-            Grafik.DrawString(Wert, Schriftart2, Schriftfarbe, 636 - Grafik.MeasureString(Wert, Schriftart2).Width * 0.5, 618 + Steuerelement.Versatz)
+            Grafik.DrawString(Wert, Schriftart_Legende, Schriftfarbe, 636 - Grafik.MeasureString(Wert, Schriftart_Legende).Width * 0.5, 618 + Steuerelement.Versatz)
             Wert = FormatNumber(Steuerelement.q_H_HE_fP, 2).ToString
-            Grafik.DrawString(Wert, Schriftart1, Schriftfarbe, 636 - Grafik.MeasureString(Wert, Schriftart1).Width * 0.5, 660 + Steuerelement.Versatz)
+            Grafik.DrawString(Wert, Schriftart, Schriftfarbe, 636 - Grafik.MeasureString(Wert, Schriftart).Width * 0.5, 660 + Steuerelement.Versatz)
             Wert = FormatNumber(Steuerelement.q_H_HE_P, 3).ToString
-            Grafik.DrawString(Wert, Schriftart1, Schriftfarbe, 636 - Grafik.MeasureString(Wert, Schriftart1).Width * 0.5, 704 + Steuerelement.Versatz)
+            Grafik.DrawString(Wert, Schriftart, Schriftfarbe, 636 - Grafik.MeasureString(Wert, Schriftart).Width * 0.5, 704 + Steuerelement.Versatz)
             ' q_H_HE_E is drawn a second time at x 1081 with 2 decimals; it is not linked to the
             ' 3-decimal copy in the middle column.
             Wert = FormatNumber(Steuerelement.q_H_HE_E, 2).ToString
-            Grafik.DrawString(Wert, Schriftart1, Schriftfarbe, 1081 - Grafik.MeasureString(Wert, Schriftart1).Width * 0.5, 565 + Steuerelement.Versatz)
+            Grafik.DrawString(Wert, Schriftart, Schriftfarbe, 1081 - Grafik.MeasureString(Wert, Schriftart).Width * 0.5, 565 + Steuerelement.Versatz)
             ' q_H_HE_P also appears twice, with 3 decimals at 704 in the middle column and 2
             ' decimals here.
             Wert = FormatNumber(Steuerelement.q_H_HE_P, 2).ToString
-            Grafik.DrawString(Wert, Schriftart1, Schriftfarbe, 1081 - Grafik.MeasureString(Wert, Schriftart1).Width * 0.5, 704 + Steuerelement.Versatz)
+            Grafik.DrawString(Wert, Schriftart, Schriftfarbe, 1081 - Grafik.MeasureString(Wert, Schriftart).Width * 0.5, 704 + Steuerelement.Versatz)
             Grafik.Dispose()
-            Schriftart1.Dispose()
-            Schriftart2.Dispose()
+            Schriftart.Dispose()
+            Schriftart_Legende.Dispose()
             Schriftfarbe.Dispose()
             Dim AltesBild As Image = PictureBox.Image
             PictureBox.Image = Bitmap  'Weisung zugewiesene Grafik anzuzeigen
