@@ -560,8 +560,8 @@ Public Class Steuerelement_WB2020_Seite_4
 
         Try
 
-            Dim NrF_2 As New Font("Arial", 15, FontStyle.Regular)
-            Dim NrF_3 As New Font("Arial", 17, FontStyle.Regular)
+            Dim Font_15 As New Font("Arial", 15, FontStyle.Regular)
+            Dim Font_17 As New Font("Arial", 17, FontStyle.Regular)
 
             Dim SchriftFarbe As New SolidBrush(Color.Black)
             Dim Strich As New Pen(Color.Black, 2)
@@ -621,7 +621,7 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 1026
             A = l + (r - l) / 2
             o = 205 + Rand_y
-            g.DrawString(Text, NrF_3, SchriftFarbe, A - g.MeasureString(Text, NrF_3).Width * 0.5, o)
+            g.DrawString(Text, Font_17, SchriftFarbe, A - g.MeasureString(Text, Font_17).Width * 0.5, o)
 
             ' Überschrift 2
             Text = Steuerelement.EPASS_Text_1
@@ -630,7 +630,7 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 1458
             A = l + (r - l) / 2
             o = 319 + Rand_y
-            g.DrawString(Text, NrF_3, SchriftFarbe, A - g.MeasureString(Text, NrF_3).Width * 0.5, o)
+            g.DrawString(Text, Font_17, SchriftFarbe, A - g.MeasureString(Text, Font_17).Width * 0.5, o)
 
             '**************************************
 
@@ -640,7 +640,7 @@ Public Class Steuerelement_WB2020_Seite_4
             A = 670 + Rand_x3
             B = 1417 + Rand_y3
 
-            g.DrawString(Text, NrF_3, SchriftFarbe, A, B)
+            g.DrawString(Text, Font_17, SchriftFarbe, A, B)
 
             Text = Steuerelement.EPASS_Text_3
 
@@ -659,7 +659,7 @@ Public Class Steuerelement_WB2020_Seite_4
 
             ' With a rectangle DrawString wraps the text at the width, and text that does not fit
             ' in the height is not drawn.
-            g.DrawString(Text, NrF_3, SchriftFarbe, Rechteck)
+            g.DrawString(Text, Font_17, SchriftFarbe, Rechteck)
 
 
             '**************************************
@@ -674,7 +674,7 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 196
             A = l + (r - l) / 2
             B = 754 + Rand_y2
-            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, Font_15, SchriftFarbe, A - g.MeasureString(Text, Font_15).Width * 0.5, B)
 
             Text = Steuerelement.EPAS_Empfehlung_1.Bauteil
 
@@ -689,7 +689,7 @@ Public Class Steuerelement_WB2020_Seite_4
             Rechteck.Width = r - l
             Rechteck.Height = u - o
 
-            g.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
+            g.DrawString(Text, Font_15, SchriftFarbe, Rechteck)
 
             Text = Steuerelement.EPAS_Empfehlung_1.Massnahme
 
@@ -704,7 +704,7 @@ Public Class Steuerelement_WB2020_Seite_4
             Rechteck.Width = r - l
             Rechteck.Height = u - o
 
-            g.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
+            g.DrawString(Text, Font_15, SchriftFarbe, Rechteck)
 
             ' A tick is drawn as a cross from the two diagonals of a box about 15 × 14 pixels;
             ' unset flags leave the printed box empty.
@@ -733,7 +733,7 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 1326
             A = l + (r - l) / 2
             B = 754 + Rand_y2
-            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, Font_15, SchriftFarbe, A - g.MeasureString(Text, Font_15).Width * 0.5, B)
 
             ' Rounded to whole euros in the current culture's number format and centred between
             ' 1329 and 1560, so a wide amount grows evenly to both sides.
@@ -742,7 +742,7 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 1560
             A = l + (r - l) / 2
             B = 754 + Rand_y2
-            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, Font_15, SchriftFarbe, A - g.MeasureString(Text, Font_15).Width * 0.5, B)
 
             'Zweite Zeile
 
@@ -753,7 +753,7 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 196
             A = l + (r - l) / 2
             B = 865 + Rand_y2
-            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, Font_15, SchriftFarbe, A - g.MeasureString(Text, Font_15).Width * 0.5, B)
 
             Text = Steuerelement.EPAS_Empfehlung_2.Bauteil
 
@@ -766,7 +766,7 @@ Public Class Steuerelement_WB2020_Seite_4
             Rechteck.Width = r - l
             Rechteck.Height = u - o
 
-            g.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
+            g.DrawString(Text, Font_15, SchriftFarbe, Rechteck)
 
             Text = Steuerelement.EPAS_Empfehlung_2.Massnahme
 
@@ -779,7 +779,7 @@ Public Class Steuerelement_WB2020_Seite_4
             Rechteck.Width = r - l
             Rechteck.Height = u - o
 
-            g.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
+            g.DrawString(Text, Font_15, SchriftFarbe, Rechteck)
 
             If Steuerelement.EPAS_Empfehlung_2.Empfohlen_1 Then
                 l = 1060
@@ -804,14 +804,14 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 1326
             A = l + (r - l) / 2
             B = 865 + Rand_y2
-            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, Font_15, SchriftFarbe, A - g.MeasureString(Text, Font_15).Width * 0.5, B)
 
             Text = FormatNumber(Steuerelement.EPAS_Empfehlung_2.Kosten, 0).ToString & " Euro"
             l = 1329
             r = 1560
             A = l + (r - l) / 2
             B = 865 + Rand_y2
-            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, Font_15, SchriftFarbe, A - g.MeasureString(Text, Font_15).Width * 0.5, B)
 
             'Dritte Zeile
 
@@ -823,7 +823,7 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 196
             A = l + (r - l) / 2
             B = 976 + Rand_y2
-            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, Font_15, SchriftFarbe, A - g.MeasureString(Text, Font_15).Width * 0.5, B)
 
             Text = Steuerelement.EPAS_Empfehlung_3.Bauteil
 
@@ -836,7 +836,7 @@ Public Class Steuerelement_WB2020_Seite_4
             Rechteck.Width = r - l
             Rechteck.Height = u - o
 
-            g.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
+            g.DrawString(Text, Font_15, SchriftFarbe, Rechteck)
 
             Text = Steuerelement.EPAS_Empfehlung_3.Massnahme
 
@@ -849,7 +849,7 @@ Public Class Steuerelement_WB2020_Seite_4
             Rechteck.Width = r - l
             Rechteck.Height = u - o
 
-            g.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
+            g.DrawString(Text, Font_15, SchriftFarbe, Rechteck)
 
             If Steuerelement.EPAS_Empfehlung_3.Empfohlen_1 Then
                 l = 1060
@@ -874,14 +874,14 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 1326
             A = l + (r - l) / 2
             B = 976 + Rand_y2
-            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, Font_15, SchriftFarbe, A - g.MeasureString(Text, Font_15).Width * 0.5, B)
 
             Text = FormatNumber(Steuerelement.EPAS_Empfehlung_3.Kosten, 0).ToString & " Euro"
             l = 1329
             r = 1560
             A = l + (r - l) / 2
             B = 976 + Rand_y2
-            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, Font_15, SchriftFarbe, A - g.MeasureString(Text, Font_15).Width * 0.5, B)
 
             'Vierte Zeile
 
@@ -892,7 +892,7 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 196
             A = l + (r - l) / 2
             B = 1086 + Rand_y2
-            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, Font_15, SchriftFarbe, A - g.MeasureString(Text, Font_15).Width * 0.5, B)
 
             Text = Steuerelement.EPAS_Empfehlung_4.Bauteil
 
@@ -905,7 +905,7 @@ Public Class Steuerelement_WB2020_Seite_4
             Rechteck.Width = r - l
             Rechteck.Height = u - o
 
-            g.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
+            g.DrawString(Text, Font_15, SchriftFarbe, Rechteck)
 
             Text = Steuerelement.EPAS_Empfehlung_4.Massnahme
 
@@ -918,7 +918,7 @@ Public Class Steuerelement_WB2020_Seite_4
             Rechteck.Width = r - l
             Rechteck.Height = u - o
 
-            g.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
+            g.DrawString(Text, Font_15, SchriftFarbe, Rechteck)
             If Steuerelement.EPAS_Empfehlung_4.Empfohlen_1 Then
                 l = 1060
                 r = 1075
@@ -942,14 +942,14 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 1326
             A = l + (r - l) / 2
             B = 1086 + Rand_y2
-            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, Font_15, SchriftFarbe, A - g.MeasureString(Text, Font_15).Width * 0.5, B)
 
             Text = FormatNumber(Steuerelement.EPAS_Empfehlung_4.Kosten, 0).ToString & " Euro"
             l = 1329
             r = 1560
             A = l + (r - l) / 2
             B = 1086 + Rand_y2
-            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, Font_15, SchriftFarbe, A - g.MeasureString(Text, Font_15).Width * 0.5, B)
 
             'fünfte Zeile
 
@@ -960,7 +960,7 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 196
             A = l + (r - l) / 2
             B = 1197 + Rand_y2
-            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, Font_15, SchriftFarbe, A - g.MeasureString(Text, Font_15).Width * 0.5, B)
 
             Text = Steuerelement.EPAS_Empfehlung_5.Bauteil
 
@@ -972,7 +972,7 @@ Public Class Steuerelement_WB2020_Seite_4
             Rechteck.Y = o
             Rechteck.Width = r - l
             Rechteck.Height = u - o
-            g.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
+            g.DrawString(Text, Font_15, SchriftFarbe, Rechteck)
 
             Text = Steuerelement.EPAS_Empfehlung_5.Massnahme
             l = 389 + Rand_x2
@@ -983,7 +983,7 @@ Public Class Steuerelement_WB2020_Seite_4
             Rechteck.Y = o
             Rechteck.Width = r - l
             Rechteck.Height = u - o
-            g.DrawString(Text, NrF_2, SchriftFarbe, Rechteck)
+            g.DrawString(Text, Font_15, SchriftFarbe, Rechteck)
 
             If Steuerelement.EPAS_Empfehlung_5.Empfohlen_1 Then
                 l = 1060
@@ -1008,14 +1008,14 @@ Public Class Steuerelement_WB2020_Seite_4
             r = 1326
             A = l + (r - l) / 2
             B = 1197 + Rand_y2
-            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, Font_15, SchriftFarbe, A - g.MeasureString(Text, Font_15).Width * 0.5, B)
 
             Text = FormatNumber(Steuerelement.EPAS_Empfehlung_5.Kosten, 0).ToString & " Euro"
             l = 1329
             r = 1560
             A = l + (r - l) / 2
             B = 1197 + Rand_y2
-            g.DrawString(Text, NrF_2, SchriftFarbe, A - g.MeasureString(Text, NrF_2).Width * 0.5, B)
+            g.DrawString(Text, Font_15, SchriftFarbe, A - g.MeasureString(Text, Font_15).Width * 0.5, B)
 
             'Checkbox ankreuzen
 
@@ -1050,7 +1050,7 @@ Public Class Steuerelement_WB2020_Seite_4
 
             ' Assigned only after all drawing succeeded; Zoom is set again so the full page stays
             ' visible whatever the control size.
-            g.Dispose() : NrF_2.Dispose() : NrF_3.Dispose() : SchriftFarbe.Dispose() : Strich.Dispose()
+            g.Dispose() : Font_15.Dispose() : Font_17.Dispose() : SchriftFarbe.Dispose() : Strich.Dispose()
             Dim Bild_Alt As Image = PictureBox.Image
             PictureBox.Image = bild
             If Bild_Alt IsNot Nothing Then Bild_Alt.Dispose()

@@ -99,8 +99,8 @@ Public Class Steuerelement_WB2020_Seite_5
 
     Private Sub Grafik_Aktualisieren()
         Try
-            Dim Font3 As New Font("Arial", 17, FontStyle.Regular)
-            Dim textBrush0 As New SolidBrush(Color.Black)
+            Dim Font_17 As New Font("Arial", 17, FontStyle.Regular)
+            Dim Schriftfarbe As New SolidBrush(Color.Black)
             ' Fixed page size in pixels; the page image is stretched to exactly this size, so the
             ' text positions below are in these pixels.
             Dim Bild = New System.Drawing.Bitmap(1653, 2339, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
@@ -117,7 +117,7 @@ Public Class Steuerelement_WB2020_Seite_5
             Dim FZ1 As Single = 5
 
             Dim S1, X11, X12, Y1 As Single
-            Dim tx0 = EPASS_Text_0
+            Dim Datum = EPASS_Text_0
 
 
             ' Schriftfarbe = schwarz
@@ -127,9 +127,9 @@ Public Class Steuerelement_WB2020_Seite_5
             ' measured text width centres the date on it.
             S1 = X11 + (X12 - X11) / 2
             Y1 = 205 + FZ1
-            Grafik.DrawString(tx0, Font3, textBrush0, S1 - (Grafik.MeasureString(tx0, Font3).Width * 0.5), Y1)
+            Grafik.DrawString(Datum, Font_17, Schriftfarbe, S1 - (Grafik.MeasureString(Datum, Font_17).Width * 0.5), Y1)
 
-            Grafik.Dispose() : Font3.Dispose() : textBrush0.Dispose()
+            Grafik.Dispose() : Font_17.Dispose() : Schriftfarbe.Dispose()
             Dim Bild_Alt As Image = PictureBox.Image
             PictureBox.Image = Bild
             If Bild_Alt IsNot Nothing Then Bild_Alt.Dispose()

@@ -191,9 +191,9 @@ Public Class Steuerelement_WB_Label
         Dim formGraphics As Graphics
         Dim schriftart_normal As Font
         Dim schriftart_gross As Font
-        Dim aBrush As System.Drawing.Brush
-        Dim bBrush As System.Drawing.Brush
-        Dim aPen As System.Drawing.Pen
+        Dim Pinsel_Schwarz As System.Drawing.Brush
+        Dim Pinsel_Grau As System.Drawing.Brush
+        Dim Stift_Schwarz As System.Drawing.Pen
         Dim myString As String
         Dim Platzhalter As Single
         Dim Reference As Single
@@ -204,9 +204,9 @@ Public Class Steuerelement_WB_Label
             schriftart_normal = New Font("Arial", 40, FontStyle.Regular)
             schriftart_gross = New Font("Arial", 45, FontStyle.Regular)
 
-            aBrush = New SolidBrush(Color.Black)
-            bBrush = New SolidBrush(Color.Gray)
-            aPen = New Pen(Color.Black, 2)
+            Pinsel_Schwarz = New SolidBrush(Color.Black)
+            Pinsel_Grau = New SolidBrush(Color.Gray)
+            Stift_Schwarz = New Pen(Color.Black, 2)
 
             ' The bitmap is always 2200 x 600 px regardless of the control size. All coordinates
             ' below are in this space, and the PictureBox in Zoom mode scales the result to fit.
@@ -241,89 +241,89 @@ Public Class Steuerelement_WB_Label
                     ' Each label is centred on its position by subtracting half its measured
                     ' width.
                     x = CType(Platzhalter + 21 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                    formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                    formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                     myString = "25"
                     x = CType(Platzhalter + 214 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                    formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                    formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                     myString = "50"
                     x = CType(Platzhalter + 425 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                    formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                    formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                     myString = "75"
                     x = CType(Platzhalter + 627 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                    formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                    formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                     myString = "100"
                     x = CType(Platzhalter + 830 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                    formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                    formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                     myString = "125"
                     x = CType(Platzhalter + 1046 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                    formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                    formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                     myString = "150"
                     x = CType(Platzhalter + 1253 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                    formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                    formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                     myString = "175"
                     x = CType(Platzhalter + 1465 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                    formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                    formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                     myString = "200"
                     x = CType(Platzhalter + 1664 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                    formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                    formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                     myString = "225"
                     x = CType(Platzhalter + 1876 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                    formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                    formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                     myString = "≥250"
                     x = CType(Platzhalter + 2082 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                    formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                    formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
 
                     'Striche
                     x = Platzhalter + 267
                     ' The ticks mark the class boundaries and run from y 180 to 265, between the
                     ' letter row at 190 and the number row at 270. Each letter below is centred
                     ' between two ticks, e.g. "A" at 346 between 267 and 425.
-                    formGraphics.DrawLine(aPen, x, 265, x, 180)
+                    formGraphics.DrawLine(Stift_Schwarz, x, 265, x, 180)
                     x = Platzhalter + 425
-                    formGraphics.DrawLine(aPen, x, 265, x, 180)
+                    formGraphics.DrawLine(Stift_Schwarz, x, 265, x, 180)
                     x = Platzhalter + 627
-                    formGraphics.DrawLine(aPen, x, 265, x, 180)
+                    formGraphics.DrawLine(Stift_Schwarz, x, 265, x, 180)
                     x = Platzhalter + 830
-                    formGraphics.DrawLine(aPen, x, 265, x, 180)
+                    formGraphics.DrawLine(Stift_Schwarz, x, 265, x, 180)
                     x = Platzhalter + 1086
-                    formGraphics.DrawLine(aPen, x, 265, x, 180)
+                    formGraphics.DrawLine(Stift_Schwarz, x, 265, x, 180)
                     x = Platzhalter + 1332
-                    formGraphics.DrawLine(aPen, x, 265, x, 180)
+                    formGraphics.DrawLine(Stift_Schwarz, x, 265, x, 180)
                     x = Platzhalter + 1664
-                    formGraphics.DrawLine(aPen, x, 265, x, 180)
+                    formGraphics.DrawLine(Stift_Schwarz, x, 265, x, 180)
                     x = Platzhalter + 2013
-                    formGraphics.DrawLine(aPen, x, 265, x, 180)
+                    formGraphics.DrawLine(Stift_Schwarz, x, 265, x, 180)
 
 
                     '----- Bildskala unten -----------
                     y = 190
                     myString = "A+"
                     x = CType(Platzhalter + 150 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                    formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                    formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                     myString = "A"
                     x = CType(Platzhalter + 346 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                    formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                    formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                     myString = "B"
                     x = CType(Platzhalter + 523 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                    formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                    formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                     myString = "C"
                     x = CType(Platzhalter + 731 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                    formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                    formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                     myString = "D"
                     x = CType(Platzhalter + 955 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                    formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                    formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                     myString = "E"
                     x = CType(Platzhalter + 1208 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                    formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                    formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                     myString = "F"
                     x = CType(Platzhalter + 1505 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                    formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                    formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                     myString = "G"
                     x = CType(Platzhalter + 1834 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                    formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                    formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                     myString = "H"
                     x = CType(Platzhalter + 2082 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                    formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                    formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
 
                     'Pfeil und Wert für Endenergie
                     Reference = 250
@@ -359,11 +359,11 @@ Public Class Steuerelement_WB_Label
                         Case Is >= 1045
                             x = x + 20 - formGraphics.MeasureString(myString, schriftart_gross).Width
                     End Select
-                    formGraphics.DrawString(myString, schriftart_gross, aBrush, x, 15)
+                    formGraphics.DrawString(myString, schriftart_gross, Pinsel_Schwarz, x, 15)
                     ' FormatNumber uses the current culture, so 123.456 is shown as "123,46" under
                     ' a German culture.
                     myString = FormatNumber(Steuerelement.Wert_EE, 2) & " kWh/(m²a)"
-                    formGraphics.DrawString(myString, schriftart_gross, aBrush, x, 80)
+                    formGraphics.DrawString(myString, schriftart_gross, Pinsel_Schwarz, x, 80)
 
                     'Pfeil und Wert für Primärenergie
                     Select Case Steuerelement.Wert_PE
@@ -392,9 +392,9 @@ Public Class Steuerelement_WB_Label
                     End Select
                     ' Below the band the order is mirrored: the value sits at y 450 next to the
                     ' band and the caption at 515 on the outside.
-                    formGraphics.DrawString(myString, schriftart_gross, aBrush, x, 515)
+                    formGraphics.DrawString(myString, schriftart_gross, Pinsel_Schwarz, x, 515)
                     myString = FormatNumber(Steuerelement.Wert_PE, 2) & " kWh/(m²a)"
-                    formGraphics.DrawString(myString, schriftart_gross, aBrush, x, 450)
+                    formGraphics.DrawString(myString, schriftart_gross, Pinsel_Schwarz, x, 450)
 
                 Case 0 'EnEV = 2009
                     Select Case Steuerelement.Wert_zul_Neubau
@@ -419,37 +419,37 @@ Public Class Steuerelement_WB_Label
                             y = 270
                             myString = "0"
                             x = CType(100 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "50"
                             x = CType(300 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "100"
                             x = CType(500 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "150"
                             x = CType(700 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "200"
                             x = CType(900 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "250"
                             x = CType(1100 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "300"
                             x = CType(1300 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "350"
                             x = CType(1500 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "400"
                             x = CType(1700 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "450"
                             x = CType(1900 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "≥500"
                             x = CType(2100 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             ' Each scale sets Reference to twice the upper bound of its Skala
                             ' range, so the new-building limit always lands in the left half of
                             ' the axis. Only Skala 0 to 3 assign Reference. Any other value leaves
@@ -461,111 +461,111 @@ Public Class Steuerelement_WB_Label
                             y = 270
                             myString = "0"
                             x = CType(100 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "100"
                             x = CType(300 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "200"
                             x = CType(500 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "300"
                             x = CType(700 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "400"
                             x = CType(900 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "500"
                             x = CType(1100 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "600"
                             x = CType(1300 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "700"
                             x = CType(1500 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "800"
                             x = CType(1700 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "900"
                             x = CType(1900 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "≥1.000"
                             x = CType(2100 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             Reference = 1000
 
                         Case 2
                             y = 270
                             myString = "0"
                             x = CType(100 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "150"
                             x = CType(300 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "300"
                             x = CType(500 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "450"
                             x = CType(700 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "600"
                             x = CType(900 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "750"
                             x = CType(1100 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "900"
                             x = CType(1300 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "1050"
                             x = CType(1500 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "1200"
                             x = CType(1700 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "1350"
                             x = CType(1900 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "≥1.500"
                             x = CType(2100 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             Reference = 1500
 
                         Case 3
                             y = 270
                             myString = "0"
                             x = CType(100 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "200"
                             x = CType(300 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "400"
                             x = CType(500 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "600"
                             x = CType(700 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "800"
                             x = CType(900 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "1.000"
                             x = CType(1100 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "1.200"
                             x = CType(1300 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "1.400"
                             x = CType(1500 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "1.600"
                             x = CType(1700 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "1.800"
                             x = CType(1900 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             myString = "≥2.000"
                             x = CType(2100 - (formGraphics.MeasureString(myString, schriftart_normal).Width * 0.5), Single)
-                            formGraphics.DrawString(myString, schriftart_normal, aBrush, x, y)
+                            formGraphics.DrawString(myString, schriftart_normal, Pinsel_Schwarz, x, y)
                             Reference = 2000
 
                     End Select
@@ -585,9 +585,9 @@ Public Class Steuerelement_WB_Label
                     If x > 1100 Then
                         x = x - 130 - formGraphics.MeasureString(myString, schriftart_gross).Width
                     End If
-                    formGraphics.DrawString(myString, schriftart_gross, aBrush, x, 15)
+                    formGraphics.DrawString(myString, schriftart_gross, Pinsel_Schwarz, x, 15)
                     myString = FormatNumber(Steuerelement.Wert_vorh, 2) & " kWh/(m²a)"
-                    formGraphics.DrawString(myString, schriftart_gross, aBrush, x, 80)
+                    formGraphics.DrawString(myString, schriftart_gross, Pinsel_Schwarz, x, 80)
 
                     x = 100 + 2000 / Reference * Steuerelement.Wert_zul_Neubau - 60
                     formGraphics.DrawImage(My.Resources.Pfeil_unten, x, 425, 120, 150)
@@ -596,12 +596,12 @@ Public Class Steuerelement_WB_Label
                     ' "Neubau" left of its arrow. "Modernisierung" starts 100 px after its arrow's
                     ' left edge, on the right side.
                     x = 100 + 2000 / Reference * Steuerelement.Wert_zul_Neubau - 60 - formGraphics.MeasureString(myString, schriftart_gross).Width + 30
-                    formGraphics.DrawString(myString, schriftart_gross, bBrush, x, 445)
+                    formGraphics.DrawString(myString, schriftart_gross, Pinsel_Grau, x, 445)
                     x = 100 + 2000 / Reference * Steuerelement.Wert_zul_Altbau - 60
                     formGraphics.DrawImage(My.Resources.Pfeil_unten, x, 425, 120, 150)
                     myString = "Modernisierung"
                     x = x + 100
-                    formGraphics.DrawString(myString, schriftart_gross, bBrush, x, 445)
+                    formGraphics.DrawString(myString, schriftart_gross, Pinsel_Grau, x, 445)
 
                     'Anforderungsbereich
                     formGraphics.FillRectangle(System.Drawing.Brushes.White, 25, 535, 2150, 80)
@@ -614,10 +614,10 @@ Public Class Steuerelement_WB_Label
                     ' offset. Example: Reference 500, Altbau 200 and Neubau 140 give 900 and 660,
                     ' so the text is centred on 780.
                     x = (100 + 2000 / Reference * Steuerelement.Wert_zul_Altbau + (100 + 2000 / Reference * Steuerelement.Wert_zul_Neubau)) / 2 - formGraphics.MeasureString(myString, schriftart_gross).Width / 2
-                    formGraphics.DrawString(myString, schriftart_gross, bBrush, x, 535)
+                    formGraphics.DrawString(myString, schriftart_gross, Pinsel_Grau, x, 535)
             End Select
             'Display the graphic in the PictureBox
-            formGraphics.Dispose() : schriftart_normal.Dispose() : schriftart_gross.Dispose() : aBrush.Dispose() : bBrush.Dispose() : aPen.Dispose()
+            formGraphics.Dispose() : schriftart_normal.Dispose() : schriftart_gross.Dispose() : Pinsel_Schwarz.Dispose() : Pinsel_Grau.Dispose() : Stift_Schwarz.Dispose()
             Dim Bild_Alt As Image = PictureBox.Image
             PictureBox.Image = myBitmap_bearb
             If Bild_Alt IsNot Nothing Then Bild_Alt.Dispose()
