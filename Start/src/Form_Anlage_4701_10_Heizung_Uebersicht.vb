@@ -40,7 +40,7 @@ Public Class Form_Anlage_4701_10_Heizung_Uebersicht
 
     End Sub
 
-    Private Sub Form_Allgemeines_Ergebnisse_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.GotFocus, MyBase.Activated
+    Private Sub Form_Anlage_4701_10_Heizung_Uebersicht_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.GotFocus, MyBase.Activated
 
         ' Both GotFocus and Activated start the same timer, so the recalculation waits 500 ms
         ' after the window comes to the front. Because Tick stops the timer first, each burst of

@@ -44,7 +44,7 @@ Public Class Form_Anlage_4701_10_Lueftung_Uebersicht
     ''' Handles both GotFocus and Activated but only starts the timer, so the heavy calculation runs
     ''' after the focus change has finished, not inside the event.
     ''' </summary>
-    Private Sub Form_Allgemeines_Ergebnisse_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus, MyBase.Activated
+    Private Sub Form_Anlage_4701_10_Lueftung_Uebersicht_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus, MyBase.Activated
 
 
 

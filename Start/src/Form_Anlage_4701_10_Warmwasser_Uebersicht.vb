@@ -31,7 +31,7 @@ Public Class Form_Anlage_4701_10_Warmwasser_Uebersicht
     ''' recalculation runs on the timer tick, 500 ms later as set in the designer, not inside the
     ''' focus event.
     ''' </summary>
-    Private Sub Form_Allgemeines_Ergebnisse_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus, MyBase.Activated
+    Private Sub Form_Anlage_4701_10_Warmwasser_Uebersicht_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus, MyBase.Activated
         'Bericht Echtdaten aktualisieren
         Timer1.Start()
     End Sub
