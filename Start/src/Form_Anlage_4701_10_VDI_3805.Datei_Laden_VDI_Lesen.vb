@@ -113,14 +113,12 @@ Partial Public Class Form_Anlage_4701_10_VDI_3805
         Dim Typ As String = ""
         Dim Wert As String = ""
 
-        Dim FileName_XML As String = filename
-
         ' neue Größe des Arrays festlegen
 
         ReDim VB_VDI(VB_VDI_Anzahl)
 
         ' Datei öffnen und VDI lesen
-        Dim Reader As System.Xml.XmlTextReader = New System.Xml.XmlTextReader(FileName_XML)
+        Dim Reader As System.Xml.XmlTextReader = New System.Xml.XmlTextReader(filename)
         ' No external DTD or entity is fetched while reading the file.
         Reader.XmlResolver = Nothing
 
