@@ -9,21 +9,21 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
 
     Private Sub Auswahl_Erzeugung_Erzeuger_1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Auswahl_Erzeugung_Erzeuger_1.SelectedIndexChanged
         '
-        Dim Index_Erzeuger As Single
-        Dim Index_Verfahren As Single
+        Dim Erzeugerart As Single
+        Dim Berechnungsverfahren As Single
         '
-        Index_Erzeuger = GetItemData(Auswahl_Erzeugung_Erzeuger_1, Auswahl_Erzeugung_Erzeuger_1.SelectedIndex)
-        Index_Verfahren = GetItemData(Auswahl_Erzeugung_Berechnungsverfahren, Auswahl_Erzeugung_Berechnungsverfahren.SelectedIndex)
+        Erzeugerart = GetItemData(Auswahl_Erzeugung_Erzeuger_1, Auswahl_Erzeugung_Erzeuger_1.SelectedIndex)
+        Berechnungsverfahren = GetItemData(Auswahl_Erzeugung_Berechnungsverfahren, Auswahl_Erzeugung_Berechnungsverfahren.SelectedIndex)
         '
         Try
             'Anzeige der Detailwerte am Bildschirm
             '-------------------------------------
             'Detailwerte anzeigen
-            Select Case Index_Verfahren
+            Select Case Berechnungsverfahren
                 ' Detail values apply only to method 1. The carrier list further down depends on
                 ' the generator alone and is rebuilt whatever the method is.
                 Case 1 'Berechnungsverfahren wurde nach Anlage 1 Nr. 1 BEG WW festgelegt
-                    Select Case Index_Erzeuger
+                    Select Case Erzeugerart
 
                         '----- Kessel und Gas-/Öl-Thermen -----
                         'Anzeigen der Detailwerte 1
@@ -118,7 +118,7 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
             ' here. Read the chosen carrier through GetItemData, not SelectedIndex. No generator
             ' value appears in two of these Case lists; if one ever did, only the first matching
             ' list would be used.
-            Select Case Index_Erzeuger
+            Select Case Erzeugerart
                 Case 42, 43, 44, 48, 49, 50, 58, 59, 60, 64, 65, 66, 70, 71, 72, 103, 104
                     ' Clear comes first so the fixed list replaces the old entries instead of
                     ' adding to them. Each Add must be followed by SetItemData at the same

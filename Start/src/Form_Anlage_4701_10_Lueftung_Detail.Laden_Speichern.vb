@@ -239,11 +239,11 @@ Partial Public Class Form_Anlage_4701_10_Lueftung_Detail
         ' Only a close that did not come from the two buttons reaches this prompt. That includes
         ' the title bar, the system menu or a Close from elsewhere.
         If Sofortbeenden = 0 Then
-            Dim n As Single
-            n = MsgBox(MySprache(My.Settings.Meldung_Fenster_beenden), MsgBoxStyle.YesNo, MySprache(My.Settings.Meldung_Achtung))
+            Dim Antwort As Single
+            Antwort = MsgBox(MySprache(My.Settings.Meldung_Fenster_beenden), MsgBoxStyle.YesNo, MySprache(My.Settings.Meldung_Achtung))
             ' Answering No cancels the close and shows the window again. Answering Yes lets it
             ' close without writing any control back to Lueftung(0).
-            If n = MsgBoxResult.No Then
+            If Antwort = MsgBoxResult.No Then
                 e.Cancel = True
                 Me.Visible = True
             Else

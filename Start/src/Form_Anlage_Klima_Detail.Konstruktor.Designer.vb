@@ -28,21 +28,21 @@ Partial Class Form_Anlage_Klima_Detail
         Auswahl_Kuehlsystem_Art.Items.Add(MySprache(My.MySettings.Default.Beschriftung_Kuehlsystem_Art_1))
         VB6.SetItemData(Auswahl_Kuehlsystem_Art, 1, 1)
 
-        Dim ListIndex As Single
+        Dim Zone As Single
         Dim i As Single = 0
         Auswahl_Erzeuger_Zone.Items.Add(MySprache(My.MySettings.Default.Beschriftung_Aufstellung_unbeheizte_Bereich))
         VB6.SetItemData(Auswahl_Erzeuger_Zone, i, 0)
         i = 1
 
-        For ListIndex = 1 To VB_Anzahl_Zonen
+        For Zone = 1 To VB_Anzahl_Zonen
 
-            If VB_Zonen(ListIndex).Aktiv = True Then
-                Auswahl_Erzeuger_Zone.Items.Add(MySprache(My.MySettings.Default.Beschriftung_Zone) & " " & ListIndex & " (" & VB_Zonen(ListIndex).Bezeichnung & ")")
-                VB6.SetItemData(Auswahl_Erzeuger_Zone, i, ListIndex)
+            If VB_Zonen(Zone).Aktiv = True Then
+                Auswahl_Erzeuger_Zone.Items.Add(MySprache(My.MySettings.Default.Beschriftung_Zone) & " " & Zone & " (" & VB_Zonen(Zone).Bezeichnung & ")")
+                VB6.SetItemData(Auswahl_Erzeuger_Zone, i, Zone)
                 i = i + 1
             End If
 
-        Next ListIndex
+        Next Zone
 
         Auswahl_Baujahr.Items.Add(MySprache(My.MySettings.Default.Beschriftung_Zeit_nach_1990))
         VB6.SetItemData(Auswahl_Baujahr, 0, 0)

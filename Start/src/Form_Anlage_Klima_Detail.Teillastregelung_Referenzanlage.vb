@@ -127,7 +127,7 @@ Partial Public Class Form_Anlage_Klima_Detail
 
     Private Sub Auswahl_Referenzanlage_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Auswahl_Referenzanlage.SelectedIndexChanged
 
-        Dim i As Single = GetItemData(Auswahl_Referenzanlage, Auswahl_Referenzanlage.SelectedIndex)
+        Dim Auswahl As Single = GetItemData(Auswahl_Referenzanlage, Auswahl_Referenzanlage.SelectedIndex)
 
         ' The text changes only for version type 6 with reference item data 1. Any other
         ' combination leaves the label's previous text in place.
@@ -137,12 +137,12 @@ Partial Public Class Form_Anlage_Klima_Detail
                 ' Editions 5 and 6 show the 2009 description; editions 8, 10, 12 and 14 show the
                 ' 2020 one.
                 Case 5, 6
-                    Select Case i
+                    Select Case Auswahl
                         Case 1
                             Text_Referenzanlage_Beschreibung.Text = MySprache(My.Settings.Referenzanlage_Klima_1_2009)
                     End Select
                 Case 8, 10, 12, 14
-                    Select Case i
+                    Select Case Auswahl
                         Case 1
                             Text_Referenzanlage_Beschreibung.Text = MySprache(My.Settings.Referenzanlage_Klima_1_2020)
                     End Select

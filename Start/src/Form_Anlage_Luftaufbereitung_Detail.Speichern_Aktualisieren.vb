@@ -142,7 +142,7 @@ Partial Public Class Form_Anlage_Luftaufbereitung_Detail
 
                 ' A new calculation object is created on every call. It is used only to compute
                 ' the system number from the current selections.
-                Dim Struct18599_3 As New Class_18599_3_2018
+                Dim Klasse_18599_3_2018 As New Class_18599_3_2018
 
                 'Abhängigkeiten bzgl. Typ
                 Select Case GetItemData(Auswahl_RLT_Anlagentyp, Auswahl_RLT_Anlagentyp.SelectedIndex)
@@ -205,7 +205,7 @@ Partial Public Class Form_Anlage_Luftaufbereitung_Detail
                         Dim Anlagennummer_Deckung As Single
 
                         'Deckung Kühlleistung
-                        Anlagennummer_Deckung = Struct18599_3.Anlagennummer(GetItemData(Auswahl_RLT_Anlagentyp, Auswahl_RLT_Anlagentyp.SelectedIndex), GetItemData(Auswahl_Feuchteanforderung, Auswahl_Feuchteanforderung.SelectedIndex), _
+                        Anlagennummer_Deckung = Klasse_18599_3_2018.Anlagennummer(GetItemData(Auswahl_RLT_Anlagentyp, Auswahl_RLT_Anlagentyp.SelectedIndex), GetItemData(Auswahl_Feuchteanforderung, Auswahl_Feuchteanforderung.SelectedIndex), _
                                                                 GetItemData(Auswahl_Befeuchter_Typ, Auswahl_Befeuchter_Typ.SelectedIndex), GetItemData(Auswahl_WRG_Typ, Auswahl_WRG_Typ.SelectedIndex), GetItemData(Auswahl_WRG_Groesse, Auswahl_WRG_Groesse.SelectedIndex), _
                                                                 Check_Waermerueckgewinnung_vorhanden.Checked, Check_Befeuchter_vorhanden.Checked, Check_Heizregister_vorhanden.Checked, Check_Kuehlregister_vorhanden.Checked)
 
@@ -242,7 +242,7 @@ Partial Public Class Form_Anlage_Luftaufbereitung_Detail
                 With Steuerelement_Anlage
                     ' Component flags and selections are pushed before Aktualisieren on the
                     ' control, so the schematic is redrawn from the complete current state.
-                    .Anlagennummer = Struct18599_3.Anlagennummer(GetItemData(Auswahl_RLT_Anlagentyp, Auswahl_RLT_Anlagentyp.SelectedIndex), GetItemData(Auswahl_Feuchteanforderung, Auswahl_Feuchteanforderung.SelectedIndex), _
+                    .Anlagennummer = Klasse_18599_3_2018.Anlagennummer(GetItemData(Auswahl_RLT_Anlagentyp, Auswahl_RLT_Anlagentyp.SelectedIndex), GetItemData(Auswahl_Feuchteanforderung, Auswahl_Feuchteanforderung.SelectedIndex), _
                                                               GetItemData(Auswahl_Befeuchter_Typ, Auswahl_Befeuchter_Typ.SelectedIndex), GetItemData(Auswahl_WRG_Typ, Auswahl_WRG_Typ.SelectedIndex), GetItemData(Auswahl_WRG_Groesse, Auswahl_WRG_Groesse.SelectedIndex), _
                                                               Check_Waermerueckgewinnung_vorhanden.Checked, Check_Befeuchter_vorhanden.Checked, Check_Heizregister_vorhanden.Checked, Check_Kuehlregister_vorhanden.Checked)
 
@@ -291,7 +291,7 @@ Partial Public Class Form_Anlage_Luftaufbereitung_Detail
                 Dim Anlagennummer As Single
 
                 '###Abhängigkeiten für die freie Eingabe der Anlagenspezifischen Zulufttemperatur
-                Anlagennummer = Struct18599_3.Anlagennummer(GetItemData(Auswahl_RLT_Anlagentyp, Auswahl_RLT_Anlagentyp.SelectedIndex), GetItemData(Auswahl_Feuchteanforderung, Auswahl_Feuchteanforderung.SelectedIndex), _
+                Anlagennummer = Klasse_18599_3_2018.Anlagennummer(GetItemData(Auswahl_RLT_Anlagentyp, Auswahl_RLT_Anlagentyp.SelectedIndex), GetItemData(Auswahl_Feuchteanforderung, Auswahl_Feuchteanforderung.SelectedIndex), _
                                                         GetItemData(Auswahl_Befeuchter_Typ, Auswahl_Befeuchter_Typ.SelectedIndex), GetItemData(Auswahl_WRG_Typ, Auswahl_WRG_Typ.SelectedIndex), GetItemData(Auswahl_WRG_Groesse, Auswahl_WRG_Groesse.SelectedIndex), _
                                                         Check_Waermerueckgewinnung_vorhanden.Checked, Check_Befeuchter_vorhanden.Checked, Check_Heizregister_vorhanden.Checked, Check_Kuehlregister_vorhanden.Checked)
 
@@ -305,7 +305,7 @@ Partial Public Class Form_Anlage_Luftaufbereitung_Detail
                 End If
 
                 '###Abhängigkeiten für den Eingabe der WRG-Grösse
-                Anlagennummer = Struct18599_3.Anlagennummer(GetItemData(Auswahl_RLT_Anlagentyp, Auswahl_RLT_Anlagentyp.SelectedIndex), GetItemData(Auswahl_Feuchteanforderung, Auswahl_Feuchteanforderung.SelectedIndex), _
+                Anlagennummer = Klasse_18599_3_2018.Anlagennummer(GetItemData(Auswahl_RLT_Anlagentyp, Auswahl_RLT_Anlagentyp.SelectedIndex), GetItemData(Auswahl_Feuchteanforderung, Auswahl_Feuchteanforderung.SelectedIndex), _
                                                         GetItemData(Auswahl_Befeuchter_Typ, Auswahl_Befeuchter_Typ.SelectedIndex), GetItemData(Auswahl_WRG_Typ, Auswahl_WRG_Typ.SelectedIndex), GetItemData(Auswahl_WRG_Groesse, Auswahl_WRG_Groesse.SelectedIndex), _
                                                         Check_Waermerueckgewinnung_vorhanden.Checked, Check_Befeuchter_vorhanden.Checked, Check_Heizregister_vorhanden.Checked, Check_Kuehlregister_vorhanden.Checked)
 
@@ -329,7 +329,7 @@ Partial Public Class Form_Anlage_Luftaufbereitung_Detail
 
                 ' A system number of 0 disables OK, so a combination that yields 0 cannot be
                 ' confirmed.
-                If Struct18599_3.Anlagennummer(GetItemData(Auswahl_RLT_Anlagentyp, Auswahl_RLT_Anlagentyp.SelectedIndex), GetItemData(Auswahl_Feuchteanforderung, Auswahl_Feuchteanforderung.SelectedIndex), _
+                If Klasse_18599_3_2018.Anlagennummer(GetItemData(Auswahl_RLT_Anlagentyp, Auswahl_RLT_Anlagentyp.SelectedIndex), GetItemData(Auswahl_Feuchteanforderung, Auswahl_Feuchteanforderung.SelectedIndex), _
                                                         GetItemData(Auswahl_Befeuchter_Typ, Auswahl_Befeuchter_Typ.SelectedIndex), GetItemData(Auswahl_WRG_Typ, Auswahl_WRG_Typ.SelectedIndex), GetItemData(Auswahl_WRG_Groesse, Auswahl_WRG_Groesse.SelectedIndex), _
                                                         Check_Waermerueckgewinnung_vorhanden.Checked, Check_Befeuchter_vorhanden.Checked, Check_Heizregister_vorhanden.Checked, Check_Kuehlregister_vorhanden.Checked) = 0 Then
                     Button_OK.Enabled = False
@@ -338,7 +338,7 @@ Partial Public Class Form_Anlage_Luftaufbereitung_Detail
                 End If
 
                 '###Abhängigkeiten für die Eingabe des Heizungs-Nutzungsgrades
-                Anlagennummer = Struct18599_3.Anlagennummer(GetItemData(Auswahl_RLT_Anlagentyp, Auswahl_RLT_Anlagentyp.SelectedIndex), GetItemData(Auswahl_Feuchteanforderung, Auswahl_Feuchteanforderung.SelectedIndex), _
+                Anlagennummer = Klasse_18599_3_2018.Anlagennummer(GetItemData(Auswahl_RLT_Anlagentyp, Auswahl_RLT_Anlagentyp.SelectedIndex), GetItemData(Auswahl_Feuchteanforderung, Auswahl_Feuchteanforderung.SelectedIndex), _
                                                         GetItemData(Auswahl_Befeuchter_Typ, Auswahl_Befeuchter_Typ.SelectedIndex), GetItemData(Auswahl_WRG_Typ, Auswahl_WRG_Typ.SelectedIndex), GetItemData(Auswahl_WRG_Groesse, Auswahl_WRG_Groesse.SelectedIndex), _
                                                         Check_Waermerueckgewinnung_vorhanden.Checked, Check_Befeuchter_vorhanden.Checked, Check_Heizregister_vorhanden.Checked, Check_Kuehlregister_vorhanden.Checked)
 
@@ -354,7 +354,7 @@ Partial Public Class Form_Anlage_Luftaufbereitung_Detail
                 End If
 
                 '###Abhängigkeiten für die Eingabe des Kälte-Nutzungsgrades
-                Anlagennummer = Struct18599_3.Anlagennummer(GetItemData(Auswahl_RLT_Anlagentyp, Auswahl_RLT_Anlagentyp.SelectedIndex), GetItemData(Auswahl_Feuchteanforderung, Auswahl_Feuchteanforderung.SelectedIndex), _
+                Anlagennummer = Klasse_18599_3_2018.Anlagennummer(GetItemData(Auswahl_RLT_Anlagentyp, Auswahl_RLT_Anlagentyp.SelectedIndex), GetItemData(Auswahl_Feuchteanforderung, Auswahl_Feuchteanforderung.SelectedIndex), _
                                                         GetItemData(Auswahl_Befeuchter_Typ, Auswahl_Befeuchter_Typ.SelectedIndex), GetItemData(Auswahl_WRG_Typ, Auswahl_WRG_Typ.SelectedIndex), GetItemData(Auswahl_WRG_Groesse, Auswahl_WRG_Groesse.SelectedIndex), _
                                                         Check_Waermerueckgewinnung_vorhanden.Checked, Check_Befeuchter_vorhanden.Checked, Check_Heizregister_vorhanden.Checked, Check_Kuehlregister_vorhanden.Checked)
 

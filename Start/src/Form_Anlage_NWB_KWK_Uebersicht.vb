@@ -103,8 +103,8 @@ Public Class Form_Anlage_NWB_KWK_Uebersicht
         ' Alle Werte Berechnen
         Call Alles_Berechnen()
 
-        ' Aktuelle Bauteilnummer ermitteln (Ausgewählte Zeile in Tabelle ermitteln)
-        Dim Bauteil_Aktuell As Single = FlexGrid.Row
+        ' Aktuelle KWK-Nummer ermitteln (Ausgewählte Zeile in Tabelle ermitteln)
+        Dim KWK_Aktuell As Single = FlexGrid.Row
 
         ' Tabelle neu füllen
         Dim counter As Single
@@ -117,8 +117,8 @@ Public Class Form_Anlage_NWB_KWK_Uebersicht
         If FlexGrid.Row > 0 Then
             ' Restores the previous selection only if that row still exists, for example after a
             ' delete has shortened the list.
-            If Bauteil_Aktuell < FlexGrid.Rows Then
-                FlexGrid.Row = Bauteil_Aktuell
+            If KWK_Aktuell < FlexGrid.Rows Then
+                FlexGrid.Row = KWK_Aktuell
             End If
 
         End If
@@ -195,7 +195,7 @@ Public Class Form_Anlage_NWB_KWK_Uebersicht
 
     Private Sub Bearbeiten_Oeffnen(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuBearbeiten.Click, FlexGrid.DoubleClick, CMenuBearbeiten.Click
 
-        ' Aktuelle Bauteilnummer ermitteln (Ausgewählte Zeile in Tabelle ermitteln)
+        ' Aktuelle KWK-Nummer ermitteln (Ausgewählte Zeile in Tabelle ermitteln)
 
         Dim Formular As New Form_Anlage_KWK_Detail(FlexGrid.TextMatrix(FlexGrid.Row, 1))
         Formular.Name = mySprache(My.Settings.Beschriftung_Tabelle_KWK) & "-" & FlexGrid.TextMatrix(FlexGrid.Row, 1)
@@ -217,11 +217,11 @@ Public Class Form_Anlage_NWB_KWK_Uebersicht
 
     Private Sub Button_Loeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuLoeschen.Click, CMenuLoeschen.Click
 
-        ' Aktuelle Bauteilnummer ermitteln (Ausgewählte Zeile in Tabelle ermitteln)
+        ' Aktuelle KWK-Nummer ermitteln (Ausgewählte Zeile in Tabelle ermitteln)
         If FlexGrid.Row > 0 Then
-            Dim Bauteil_Aktuell As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+            Dim KWK_Aktuell As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
             ' Löschen Aufrufen
-            Loeschen_KWK(Bauteil_Aktuell)
+            Loeschen_KWK(KWK_Aktuell)
         End If
 
         ' Tabelle aktualisieren
@@ -232,19 +232,19 @@ Public Class Form_Anlage_NWB_KWK_Uebersicht
 
     Private Sub Button_Hochschieben_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuHochschieben.Click, CMenuHochschieben.Click
 
-        ' Aktuelle Bauteilnummer ermitteln (Ausgewählte Zeile in Tabelle ermitteln)
+        ' Aktuelle KWK-Nummer ermitteln (Ausgewählte Zeile in Tabelle ermitteln)
         If FlexGrid.Row > 0 Then
 
-            Dim Bauteil_Aktuell As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+            Dim KWK_Aktuell As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
 
             ' Bewegen Aufrufen
-            Hochschieben_KWK(Bauteil_Aktuell)
+            Hochschieben_KWK(KWK_Aktuell)
 
             Call Tabelle_Aktualisieren()
 
             ' Fokus neu Positionieren
             If FlexGrid.Row > 1 Then
-                FlexGrid.Row = Bauteil_Aktuell - 1
+                FlexGrid.Row = KWK_Aktuell - 1
             End If
 
         End If
@@ -257,18 +257,18 @@ Public Class Form_Anlage_NWB_KWK_Uebersicht
         ' the moved plant.
         Try
 
-            ' Aktuelle Bauteilnummer ermitteln (Ausgewählte Zeile in Tabelle ermitteln)
+            ' Aktuelle KWK-Nummer ermitteln (Ausgewählte Zeile in Tabelle ermitteln)
             If FlexGrid.Row > 0 Then
 
-                Dim Bauteil_Aktuell As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+                Dim KWK_Aktuell As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
 
                 ' Bewegen Aufrufen
-                Runterschieben_KWK(Bauteil_Aktuell)
+                Runterschieben_KWK(KWK_Aktuell)
 
                 Call Tabelle_Aktualisieren()
 
                 ' Fokus neu Positionieren
-                FlexGrid.Row = Bauteil_Aktuell + 1
+                FlexGrid.Row = KWK_Aktuell + 1
 
             End If
         Catch ex As Exception

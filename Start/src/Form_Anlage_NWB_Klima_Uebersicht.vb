@@ -375,8 +375,8 @@ Public Class Form_Anlage_NWB_Klima_Uebersicht
         Dim Offen As ListView = Nothing
         Try
             Dim index As Single
-            Static Font9 As Font = New System.Drawing.Font("Arial", 8)
-            Static Font12 As Font = New System.Drawing.Font("Arial", 9)
+            Static Font8 As Font = New System.Drawing.Font("Arial", 8)
+            Static Font9 As Font = New System.Drawing.Font("Arial", 9)
 
             With ListView
 
@@ -384,18 +384,18 @@ Public Class Form_Anlage_NWB_Klima_Uebersicht
                 ' 9.
                 Select Case VB_Version.MDI_Breite
                     Case Is <= 1000
-                        .Font = Font9
+                        .Font = Font8
                     Case Else
-                        .Font = Font12
+                        .Font = Font9
                 End Select
 
             End With
             With ListView_Ref
                 Select Case VB_Version.MDI_Breite
                     Case Is <= 1000
-                        .Font = Font9
+                        .Font = Font8
                     Case Else
-                        .Font = Font12
+                        .Font = Font9
                 End Select
 
             End With

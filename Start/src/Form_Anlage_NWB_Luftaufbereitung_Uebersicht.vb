@@ -423,14 +423,14 @@ Public Class Form_Anlage_NWB_Luftaufbereitung_Uebersicht
 
         Try
 
-            Dim Font9 As New Font("Arial", 8)
-            Dim Font10 As New Font("Arial", 9)
+            Dim Font8 As New Font("Arial", 8)
+            Dim Font9 As New Font("Arial", 9)
             With ListView
                 ' An MDI width of 1000 or less gets the 8-point font; wider areas get 9 points.
-                If VB_Version.MDI_Breite <= 1000 Then .Font = Font9 Else .Font = Font10
+                If VB_Version.MDI_Breite <= 1000 Then .Font = Font8 Else .Font = Font9
             End With
             With ListView_Ref
-                If VB_Version.MDI_Breite <= 1000 Then .Font = Font9 Else .Font = Font10
+                If VB_Version.MDI_Breite <= 1000 Then .Font = Font8 Else .Font = Font9
             End With
 
             ' Results are recalculated before they are read, so both lists show current values.

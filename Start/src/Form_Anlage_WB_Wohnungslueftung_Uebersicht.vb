@@ -255,29 +255,29 @@ Public Class Form_Anlage_WB_Wohnungslueftung_Uebersicht
         'Button Löschen:
         'Wohnungslueftung löschen und folgende verschieben
         If FlexGrid.Row <= 0 Then Exit Sub
-        Dim l As Single
-        l = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+        Dim Anlage As Single
+        Anlage = FlexGrid.TextMatrix(FlexGrid.Row, 1)
 
 
-        Loeschen_Wohnungslueftung(l)
+        Loeschen_Wohnungslueftung(Anlage)
         Tabelle_Aktualisieren()
 
     End Sub
 
     Private Sub Button_Hochschieben_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMenuHochschieben.Click, MenuHochschieben.Click
         'Eine Anlage hoch schieben
-        Dim l As Single
+        Dim Anlage As Single
         If FlexGrid.Row > 0 Then
-            l = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
-            Hochschieben_Wohnungslueftung(l)
+            Anlage = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
+            Hochschieben_Wohnungslueftung(Anlage)
 
             'Tabelle weiterführen
             Tabelle_Aktualisieren()
             ' After the move the system sits one row higher, so the selection follows it; e.g.
-            ' moving system 3 selects row 2. After the refresh Row equals l again, so for l = 1
+            ' moving system 3 selects row 2. After the refresh Row equals Anlage again, so for Anlage = 1
             ' the header row is never selected.
             If FlexGrid.Row > 1 Then
-                FlexGrid.Row = l - 1
+                FlexGrid.Row = Anlage - 1
             End If
         End If
 
@@ -287,16 +287,16 @@ Public Class Form_Anlage_WB_Wohnungslueftung_Uebersicht
     Private Sub Button_Runterschieben_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMenuRunterschieben.Click, MenuRunterschieben.Click
         'Anlage runterschieben
         Try
-            Dim l As Single
+            Dim Anlage As Single
 
             If FlexGrid.Row > 0 Then
-                l = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
+                Anlage = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
 
-                Runterschieben_Wohnungslueftung(l)
+                Runterschieben_Wohnungslueftung(Anlage)
                 Tabelle_Aktualisieren()
 
                 '... und Zeile anwählen der Kopie!
-                FlexGrid.Row = l + 1
+                FlexGrid.Row = Anlage + 1
 
             End If
         Catch ex As Exception
