@@ -44,7 +44,7 @@ Public Class Form_Allgemeines_Nutzungsprofile_Uebersicht
 
     End Sub
 
-    Private Sub Form_Randbedingungen_Uebersicht_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub Form_Allgemeines_Nutzungsprofile_Uebersicht_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
     End Sub
 

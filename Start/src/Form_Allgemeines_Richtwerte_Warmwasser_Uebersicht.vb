@@ -31,7 +31,7 @@ Public Class Form_Allgemeines_Richtwerte_Warmwasser_Uebersicht
 
     End Sub
 
-    Private Sub Form_Randbedingungen_Uebersicht_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Form_Allgemeines_Richtwerte_Warmwasser_Uebersicht_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
 
 
     End Sub

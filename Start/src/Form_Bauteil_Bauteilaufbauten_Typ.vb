@@ -51,7 +51,7 @@ Public Class Form_Bauteil_Bauteilaufbauten_Typ
         VB6.SetItemData(Auswahl_Typ, 13, 13)
     End Sub
 
-    Private Sub Form_Allgemeines_Referenzbauteil_Typ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Form_Bauteil_Bauteilaufbauten_Typ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim i As Single
         ' Selects the entry whose ItemData matches the stored Typ. If nothing matches, the
         ' selection is left as it was.

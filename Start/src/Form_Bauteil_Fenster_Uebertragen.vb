@@ -122,7 +122,7 @@ Public Class Form_Bauteil_Fenster_Uebertragen
 
         End With
 
-        ListView_Rahmen_fuellen()
+        ListView_Bauteile_fuellen()
 
     End Sub
 
@@ -130,7 +130,7 @@ Public Class Form_Bauteil_Fenster_Uebertragen
     ''' Lists every named window of the kind being copied, except the source window itself, so a
     ''' window can never be copied onto itself.
     ''' </summary>
-    Private Sub ListView_Rahmen_fuellen()
+    Private Sub ListView_Bauteile_fuellen()
 
         'kompletten Bildschirm/Ansicht sperren
         ListView_Bauteile.BeginUpdate()
@@ -275,7 +275,7 @@ Public Class Form_Bauteil_Fenster_Uebertragen
         Alles_Berechnen()
 
         ' The rebuild creates every item checked again, so earlier unticks by the user are lost.
-        ListView_Rahmen_fuellen()
+        ListView_Bauteile_fuellen()
 
     End Sub
 
@@ -296,11 +296,11 @@ Public Class Form_Bauteil_Fenster_Uebertragen
 
     Function ListViewItem_Bauteile(Nr As Integer, Bezeichnung As String, Himmelsrichtung As String, Flaeche As Single, U_Wert As Single, G_Wert As Single, Gruppe As Integer, Typ As String) As ListViewItem
 
-        Dim ListViewItem_PKG As New ListViewItem
+        Dim Eintrag As New ListViewItem
 
-        ListViewItem_PKG.Text = ""
+        Eintrag.Text = ""
 
-        With ListViewItem_PKG.SubItems
+        With Eintrag.SubItems
             .Add(Bezeichnung)
             .Add(Himmelsrichtung)
             .Add(FormatNumber(Flaeche, 2))
@@ -310,18 +310,18 @@ Public Class Form_Bauteil_Fenster_Uebertragen
 
         ' Items start checked, so a transfer reaches every listed window unless the user unticks
         ' it.
-        ListViewItem_PKG.Checked = True
+        Eintrag.Checked = True
 
-        ListViewItem_PKG.Tag = Typ
+        Eintrag.Tag = Typ
         ' The index is stored as its text form and read back as an Integer in
         ' Button_Uebertragen_Click.
-        ListViewItem_PKG.Name = Nr
+        Eintrag.Name = Nr
 
 
         ' Gruppe must be 0 or 1, matching the two groups added in Tabellen_Abmessung.
-        ListViewItem_PKG.Group = ListView_Bauteile.Groups.Item(Gruppe)
+        Eintrag.Group = ListView_Bauteile.Groups.Item(Gruppe)
 
-        Return ListViewItem_PKG
+        Return Eintrag
 
     End Function
 

@@ -50,7 +50,7 @@ Public Class Form_Bauteil_Uebersicht
         ' by index.
         ListView_Tabellen_Abmessung()
 
-        ListView_Ergebnisse_fuellen()
+        ListView_Bauteile_fuellen()
         Timer2.Start()
     End Sub
 
@@ -112,7 +112,7 @@ Public Class Form_Bauteil_Uebersicht
 
 
     End Sub
-    Private Sub ListView_Ergebnisse_fuellen()
+    Private Sub ListView_Bauteile_fuellen()
 
         ListView_Bauteile.BeginUpdate()
 
