@@ -261,13 +261,13 @@ Public Class Form_Bauteil_Abseite_Detail_NWB_18599
     ''' </summary>
     Private Sub Referenzbauteil_Auswahl(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            Dim listindex As Single
-            listindex = GetItemData(Auswahl_Referenzbauteil, Auswahl_Referenzbauteil.SelectedIndex)
-            If listindex = 0 Then
+            Dim Referenzbauteil As Single
+            Referenzbauteil = GetItemData(Auswahl_Referenzbauteil, Auswahl_Referenzbauteil.SelectedIndex)
+            If Referenzbauteil = 0 Then
                 Text_UWert.Enabled = True
             Else
                 Text_UWert.Enabled = False
-                Text_UWert.Text = FormatNumber(VB_Bauteilaufbauten(listindex).UWert)
+                Text_UWert.Text = FormatNumber(VB_Bauteilaufbauten(Referenzbauteil).UWert)
             End If
 
         Catch ex As Exception

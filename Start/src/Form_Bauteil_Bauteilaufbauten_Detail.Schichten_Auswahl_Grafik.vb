@@ -143,17 +143,17 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
         If Me.TreeView_Hersteller.SelectedNode Is Nothing Then Exit Sub
         ' Name and Tag are converted to Single implicitly. A node whose Name or Tag is not numeric
         ' makes this conversion throw, and this handler has no Try block.
-        Dim node1 As Single = Me.TreeView_Hersteller.SelectedNode.Name
-        Dim node2 As Single = Me.TreeView_Hersteller.SelectedNode.Tag
-        TreeView_Hersteller_Selektieren(node1, node2)
+        Dim Gruppe As Single = Me.TreeView_Hersteller.SelectedNode.Name
+        Dim Nummer As Single = Me.TreeView_Hersteller.SelectedNode.Tag
+        TreeView_Hersteller_Selektieren(Gruppe, Nummer)
     End Sub
     Private Sub TreeView_Hersteller_Auswahl(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles TreeView_Hersteller.NodeMouseClick
         Try
             ' A failed numeric conversion, or an error inside TreeView_Hersteller_Selektieren, is
             ' caught and ignored. The click then has no effect.
-            Dim node1 As Single = e.Node.Name
-            Dim node2 As Single = e.Node.Tag
-            TreeView_Hersteller_Selektieren(node1, node2)
+            Dim Gruppe As Single = e.Node.Name
+            Dim Nummer As Single = e.Node.Tag
+            TreeView_Hersteller_Selektieren(Gruppe, Nummer)
         Catch ex As Exception
         End Try
     End Sub
@@ -166,18 +166,18 @@ Partial Public Class Form_Bauteil_Bauteilaufbauten_Detail
     ''' </summary>
     Private Sub TreeView_DIN_Key(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TreeView_DIN.KeyDown, TreeView_DIN.KeyUp
         If Me.TreeView_DIN.SelectedNode Is Nothing Then Exit Sub
-        Dim node1 As Single = Me.TreeView_DIN.SelectedNode.Name
-        Dim node2 As Single = Me.TreeView_DIN.SelectedNode.Tag
-        TreeView_DIN_Selektieren(node1, node2)
+        Dim Gruppe As Single = Me.TreeView_DIN.SelectedNode.Name
+        Dim Nummer As Single = Me.TreeView_DIN.SelectedNode.Tag
+        TreeView_DIN_Selektieren(Gruppe, Nummer)
     End Sub
     ''' <summary>
     ''' Errors from the conversion or from TreeView_DIN_Selektieren are swallowed here.
     ''' </summary>
     Private Sub TreeView_DIN_Auswahl(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles TreeView_DIN.NodeMouseClick
         Try
-            Dim node1 As Single = e.Node.Name
-            Dim node2 As Single = e.Node.Tag
-            TreeView_DIN_Selektieren(node1, node2)
+            Dim Gruppe As Single = e.Node.Name
+            Dim Nummer As Single = e.Node.Tag
+            TreeView_DIN_Selektieren(Gruppe, Nummer)
         Catch ex As Exception
         End Try
     End Sub

@@ -165,33 +165,33 @@ Public Class Form_Bauteil_Dach_Uebersicht
         ' Only Typ 6 and 7 open a detail form; any other value does nothing.
         Select Case VB_Version.Typ
             Case 6
-                Dim a As Form_Bauteil_Dach_Detail_NWB_18599 = New Form_Bauteil_Dach_Detail_NWB_18599(FlexGrid.TextMatrix(FlexGrid.Row, 1))
+                Dim Formular As Form_Bauteil_Dach_Detail_NWB_18599 = New Form_Bauteil_Dach_Detail_NWB_18599(FlexGrid.TextMatrix(FlexGrid.Row, 1))
                 ' The name built from caption and entry number is the key formularoffen checks, so
                 ' one entry opens at most one detail form.
-                a.Name = MySprache(My.Settings.Beschriftung_Dach) & "-" & FlexGrid.TextMatrix(FlexGrid.Row, 1)
-                If formularoffen(a.Name) = False Then
-                    a.MdiParent = VB_Version.Masterformular
-                    a.Text = a.Name
-                    a.Show()
-                    formularoeffnen(a.Name)
+                Formular.Name = MySprache(My.Settings.Beschriftung_Dach) & "-" & FlexGrid.TextMatrix(FlexGrid.Row, 1)
+                If formularoffen(Formular.Name) = False Then
+                    Formular.MdiParent = VB_Version.Masterformular
+                    Formular.Text = Formular.Name
+                    Formular.Show()
+                    formularoeffnen(Formular.Name)
                 Else
                     MsgBox("          " & MySprache(My.Settings.Meldung_Bauteil_ist_Geoeffnet) & "          ")
                     ' The form was already constructed before the check, so the unused instance is
                     ' disposed here.
-                    a.Dispose()
+                    Formular.Dispose()
                 End If
 
             Case 7
-                Dim a As Form_Bauteil_Dach_Detail_WB_4108_18599 = New Form_Bauteil_Dach_Detail_WB_4108_18599(FlexGrid.TextMatrix(FlexGrid.Row, 1))
-                a.Name = MySprache(My.Settings.Beschriftung_Dach) & "-" & FlexGrid.TextMatrix(FlexGrid.Row, 1)
-                If formularoffen(a.Name) = False Then
-                    a.MdiParent = VB_Version.Masterformular
-                    a.Text = a.Name
-                    a.Show()
-                    formularoeffnen(a.Name)
+                Dim Formular As Form_Bauteil_Dach_Detail_WB_4108_18599 = New Form_Bauteil_Dach_Detail_WB_4108_18599(FlexGrid.TextMatrix(FlexGrid.Row, 1))
+                Formular.Name = MySprache(My.Settings.Beschriftung_Dach) & "-" & FlexGrid.TextMatrix(FlexGrid.Row, 1)
+                If formularoffen(Formular.Name) = False Then
+                    Formular.MdiParent = VB_Version.Masterformular
+                    Formular.Text = Formular.Name
+                    Formular.Show()
+                    formularoeffnen(Formular.Name)
                 Else
                     MsgBox("          " & MySprache(My.Settings.Meldung_Bauteil_ist_Geoeffnet) & "          ")
-                    a.Dispose()
+                    Formular.Dispose()
                 End If
         End Select
     End Sub

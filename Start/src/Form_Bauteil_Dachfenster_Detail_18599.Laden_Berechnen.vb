@@ -15,13 +15,13 @@ Partial Public Class Form_Bauteil_Dachfenster_Detail_18599
             'Berechnungsart bestimmen
 
 
-            Dim aa1 As Single
+            Dim Zaehler As Single
 
             ' Each list is searched for the item whose ItemData equals the stored code. If none
             ' matches, the selection stays as it was. If several match, the last one wins.
-            For aa1 = 0 To Auswahl_Berechnungsart.Items.Count - 1
-                If GetItemData(Auswahl_Berechnungsart, CInt(aa1)) = .Berechnungsart Then Auswahl_Berechnungsart.SelectedIndex = CInt(aa1)
-            Next aa1
+            For Zaehler = 0 To Auswahl_Berechnungsart.Items.Count - 1
+                If GetItemData(Auswahl_Berechnungsart, CInt(Zaehler)) = .Berechnungsart Then Auswahl_Berechnungsart.SelectedIndex = CInt(Zaehler)
+            Next Zaehler
 
             ' A digit count of -1 uses the system's default number of decimal places.
             FormelControl_Flaeche.Wert = FormatNumber(.Herstellerwerte_Flaeche, -1)
@@ -39,16 +39,16 @@ Partial Public Class Form_Bauteil_Dachfenster_Detail_18599
 
             'Verglasungstyp bestimmen
 
-            For aa1 = 0 To Auswahl_Verglasung.Items.Count - 1
-                If GetItemData(Auswahl_Verglasung, CInt(aa1)) = .Verglasung_Auswahl Then Auswahl_Verglasung.SelectedIndex = CInt(aa1)
-            Next aa1
+            For Zaehler = 0 To Auswahl_Verglasung.Items.Count - 1
+                If GetItemData(Auswahl_Verglasung, CInt(Zaehler)) = .Verglasung_Auswahl Then Auswahl_Verglasung.SelectedIndex = CInt(Zaehler)
+            Next Zaehler
 
             Text_UWert_Verglasung.Text = FormatNumber(.Verglasung.UWert, -1)
             Text_GWert.Text = FormatNumber(.Verglasung.GWert, -1)
 
-            For aa1 = 0 To Auswahl_Glastyp.Items.Count - 1
-                If GetItemData(Auswahl_Glastyp, CInt(aa1)) = .Verglasung.Glastyp Then Auswahl_Glastyp.SelectedIndex = CInt(aa1)
-            Next aa1
+            For Zaehler = 0 To Auswahl_Glastyp.Items.Count - 1
+                If GetItemData(Auswahl_Glastyp, CInt(Zaehler)) = .Verglasung.Glastyp Then Auswahl_Glastyp.SelectedIndex = CInt(Zaehler)
+            Next Zaehler
 
             Text_Te.Text = FormatNumber(.Verglasung.Teta_e, -1)
             Text_TD65.Text = FormatNumber(.Verglasung.Teta_D65, -1)
@@ -74,49 +74,49 @@ Partial Public Class Form_Bauteil_Dachfenster_Detail_18599
 
             'Rahmenart bestimmen
 
-            Dim aa11 As Single
-            For aa11 = 0 To Auswahl_Rahmen.Items.Count - 1
-                If GetItemData(Auswahl_Rahmen, CInt(aa11)) = .Rahmen_Auswahl Then Auswahl_Rahmen.SelectedIndex = CInt(aa11)
-            Next aa11
+            Dim Zaehler_Rahmen As Single
+            For Zaehler_Rahmen = 0 To Auswahl_Rahmen.Items.Count - 1
+                If GetItemData(Auswahl_Rahmen, CInt(Zaehler_Rahmen)) = .Rahmen_Auswahl Then Auswahl_Rahmen.SelectedIndex = CInt(Zaehler_Rahmen)
+            Next Zaehler_Rahmen
 
             Text_UWert_Rahmen.Text = FormatNumber(.Rahmen.UWert, -1)
 
             'Abstandshaltertyp bestimmen
 
-            Dim aa12 As Single
-            For aa12 = 0 To Auswahl_Abstandshalter.Items.Count - 1
-                If GetItemData(Auswahl_Abstandshalter, CInt(aa12)) = .Abstandshalter_Auswahl Then Auswahl_Abstandshalter.SelectedIndex = CInt(aa12)
-            Next aa12
+            Dim Zaehler_Abstandshalter As Single
+            For Zaehler_Abstandshalter = 0 To Auswahl_Abstandshalter.Items.Count - 1
+                If GetItemData(Auswahl_Abstandshalter, CInt(Zaehler_Abstandshalter)) = .Abstandshalter_Auswahl Then Auswahl_Abstandshalter.SelectedIndex = CInt(Zaehler_Abstandshalter)
+            Next Zaehler_Abstandshalter
 
             Text_UWert_Abstandshalter.Text = FormatNumber(.Abstandshalter.UWert, -1)
 
             'Nutzungsart bestimmen
 
-            Dim aa13 As Single
-            For aa13 = 0 To Auswahl_Nutzungsart.Items.Count - 1
-                If GetItemData(Auswahl_Nutzungsart, CInt(aa13)) = .Nutzungsart Then Auswahl_Nutzungsart.SelectedIndex = CInt(aa13)
-            Next aa13
+            Dim Zaehler_Nutzungsart As Single
+            For Zaehler_Nutzungsart = 0 To Auswahl_Nutzungsart.Items.Count - 1
+                If GetItemData(Auswahl_Nutzungsart, CInt(Zaehler_Nutzungsart)) = .Nutzungsart Then Auswahl_Nutzungsart.SelectedIndex = CInt(Zaehler_Nutzungsart)
+            Next Zaehler_Nutzungsart
 
             'Bestimmung Bauteillage
 
             Text_Neigung.Text = FormatNumber(.Neigung, -1)
 
-            Dim aa14 As Single
-            For aa14 = 0 To Auswahl_Himmelsrichtung.Items.Count - 1
-                If GetItemData(Auswahl_Himmelsrichtung, CInt(aa14)) = .Himmelsrichtung Then Auswahl_Himmelsrichtung.SelectedIndex = CInt(aa14)
-            Next aa14
+            Dim Zaehler_Himmelsrichtung As Single
+            For Zaehler_Himmelsrichtung = 0 To Auswahl_Himmelsrichtung.Items.Count - 1
+                If GetItemData(Auswahl_Himmelsrichtung, CInt(Zaehler_Himmelsrichtung)) = .Himmelsrichtung Then Auswahl_Himmelsrichtung.SelectedIndex = CInt(Zaehler_Himmelsrichtung)
+            Next Zaehler_Himmelsrichtung
 
             'Bestimmung Klimazonen
 
-            Dim aa15 As Single
-            For aa15 = 0 To Auswahl_Zone1.Items.Count - 1
-                If GetItemData(Auswahl_Zone1, CInt(aa15)) = .Zone1 Then Auswahl_Zone1.SelectedIndex = CInt(aa15)
-            Next aa15
+            Dim Zaehler_Zone1 As Single
+            For Zaehler_Zone1 = 0 To Auswahl_Zone1.Items.Count - 1
+                If GetItemData(Auswahl_Zone1, CInt(Zaehler_Zone1)) = .Zone1 Then Auswahl_Zone1.SelectedIndex = CInt(Zaehler_Zone1)
+            Next Zaehler_Zone1
 
-            Dim aa16 As Single
-            For aa16 = 0 To Auswahl_Zone2.Items.Count - 1
-                If GetItemData(Auswahl_Zone2, CInt(aa16)) = .Zone2 Then Auswahl_Zone2.SelectedIndex = CInt(aa16)
-            Next aa16
+            Dim Zaehler_Zone2 As Single
+            For Zaehler_Zone2 = 0 To Auswahl_Zone2.Items.Count - 1
+                If GetItemData(Auswahl_Zone2, CInt(Zaehler_Zone2)) = .Zone2 Then Auswahl_Zone2.SelectedIndex = CInt(Zaehler_Zone2)
+            Next Zaehler_Zone2
 
             ' Only 1 and 2 check a radio button; any other value leaves both buttons in their
             ' designer state.
@@ -129,34 +129,34 @@ Partial Public Class Form_Bauteil_Dachfenster_Detail_18599
 
             'Bestimmung Sonnenschutzvorrichtung
 
-            Dim aa17 As Single
-            For aa17 = 0 To Auswahl_Sonnenschutz_Art.Items.Count - 1
-                If GetItemData(Auswahl_Sonnenschutz_Art, CInt(aa17)) = .Sonnenschutz_Art Then Auswahl_Sonnenschutz_Art.SelectedIndex = CInt(aa17)
-            Next aa17
+            Dim Zaehler_Sonnenschutz_Art As Single
+            For Zaehler_Sonnenschutz_Art = 0 To Auswahl_Sonnenschutz_Art.Items.Count - 1
+                If GetItemData(Auswahl_Sonnenschutz_Art, CInt(Zaehler_Sonnenschutz_Art)) = .Sonnenschutz_Art Then Auswahl_Sonnenschutz_Art.SelectedIndex = CInt(Zaehler_Sonnenschutz_Art)
+            Next Zaehler_Sonnenschutz_Art
 
-            Dim aa18 As Single
-            For aa18 = 0 To Auswahl_Sonnenschutz_Typ.Items.Count - 1
-                If GetItemData(Auswahl_Sonnenschutz_Typ, CInt(aa18)) = .Sonnenschutz_Typ Then Auswahl_Sonnenschutz_Typ.SelectedIndex = CInt(aa18)
-            Next aa18
+            Dim Zaehler_Sonnenschutz_Typ As Single
+            For Zaehler_Sonnenschutz_Typ = 0 To Auswahl_Sonnenschutz_Typ.Items.Count - 1
+                If GetItemData(Auswahl_Sonnenschutz_Typ, CInt(Zaehler_Sonnenschutz_Typ)) = .Sonnenschutz_Typ Then Auswahl_Sonnenschutz_Typ.SelectedIndex = CInt(Zaehler_Sonnenschutz_Typ)
+            Next Zaehler_Sonnenschutz_Typ
 
             'Bestimmung Verschattung
 
             Check_Verschattung_Standard.Checked = .Verschattung_Standard
 
-            Dim aa19 As Single
-            For aa19 = 0 To Auswahl_Horizontwinkel.Items.Count - 1
-                If GetItemData(Auswahl_Horizontwinkel, CInt(aa19)) = .Faktor_F_h Then Auswahl_Horizontwinkel.SelectedIndex = CInt(aa19)
-            Next aa19
+            Dim Zaehler_Horizontwinkel As Single
+            For Zaehler_Horizontwinkel = 0 To Auswahl_Horizontwinkel.Items.Count - 1
+                If GetItemData(Auswahl_Horizontwinkel, CInt(Zaehler_Horizontwinkel)) = .Faktor_F_h Then Auswahl_Horizontwinkel.SelectedIndex = CInt(Zaehler_Horizontwinkel)
+            Next Zaehler_Horizontwinkel
 
-            Dim aa20 As Single
-            For aa20 = 0 To Auswahl_Ueberhangwinkel.Items.Count - 1
-                If GetItemData(Auswahl_Ueberhangwinkel, CInt(aa20)) = .Faktor_F_o Then Auswahl_Ueberhangwinkel.SelectedIndex = CInt(aa20)
-            Next aa20
+            Dim Zaehler_Ueberhangwinkel As Single
+            For Zaehler_Ueberhangwinkel = 0 To Auswahl_Ueberhangwinkel.Items.Count - 1
+                If GetItemData(Auswahl_Ueberhangwinkel, CInt(Zaehler_Ueberhangwinkel)) = .Faktor_F_o Then Auswahl_Ueberhangwinkel.SelectedIndex = CInt(Zaehler_Ueberhangwinkel)
+            Next Zaehler_Ueberhangwinkel
 
-            Dim aa21 As Single
-            For aa21 = 0 To Auswahl_Seitenwinkel.Items.Count - 1
-                If GetItemData(Auswahl_Seitenwinkel, CInt(aa21)) = .Faktor_F_f Then Auswahl_Seitenwinkel.SelectedIndex = CInt(aa21)
-            Next aa21
+            Dim Zaehler_Seitenwinkel As Single
+            For Zaehler_Seitenwinkel = 0 To Auswahl_Seitenwinkel.Items.Count - 1
+                If GetItemData(Auswahl_Seitenwinkel, CInt(Zaehler_Seitenwinkel)) = .Faktor_F_f Then Auswahl_Seitenwinkel.SelectedIndex = CInt(Zaehler_Seitenwinkel)
+            Next Zaehler_Seitenwinkel
 
             'Bestimmung Tageslichtbereich
 
@@ -204,11 +204,11 @@ Partial Public Class Form_Bauteil_Dachfenster_Detail_18599
 
             'UWERT
 
-            Dim FTMP As New Class_Fenster
+            Dim Dachfenster As New Class_Fenster
 
             Dim UWERT As Single
 
-            With FTMP
+            With Dachfenster
                 ' The helper object is reset before new inputs are assigned.
                 .Clear()
 

@@ -361,13 +361,13 @@ Partial Public Class Form_Bauteil_Dachfenster_Detail_18599_ALT
         ' and only then is the user asked.
         MyBase.OnClosing(e)
 
-        Dim RS As Single
+        Dim Antwort As Single
 
         If Sofortbeenden = 0 Then
 
-            RS = MsgBox(MySprache(My.Settings.Meldung_Fenster_beenden), vbYesNo, MySprache(My.Settings.Meldung_Achtung))
+            Antwort = MsgBox(MySprache(My.Settings.Meldung_Fenster_beenden), vbYesNo, MySprache(My.Settings.Meldung_Achtung))
 
-            If RS = vbNo Then
+            If Antwort = vbNo Then
 
                 ' Answering No keeps the dialog open and visible.
                 e.Cancel = True

@@ -417,31 +417,31 @@ Public Class Form_Bauteil_Dachfenster_Detail_WB_4108
     ''' labels keep their previous text.
     ''' </summary>
     Private Sub Aktualisieren()
-        Dim Zonenflaeche As Single
+        Dim Fensterflaeche As Single
         Dim UWert As Single
 
         Try
-            'Zonenfläche
-            Zonenflaeche = CSng(Text_Breite.Text * Text_Hoehe.Text * Text_Anzahl.Text)
+            'Fensterfläche
+            Fensterflaeche = CSng(Text_Breite.Text * Text_Hoehe.Text * Text_Anzahl.Text)
 
             'U-Werte
-            Dim Class_Fenster As New Class_Fenster
+            Dim Dachfenster As New Class_Fenster
 
-            Call Class_Fenster.Clear()
+            Call Dachfenster.Clear()
 
-            Class_Fenster.Breite = CSng(Text_Breite.Text)
-            Class_Fenster.Hoehe = CSng(Text_Hoehe.Text)
-            Class_Fenster.Rahmendicke = CSng(Text_Rahmendicke.Text)
+            Dachfenster.Breite = CSng(Text_Breite.Text)
+            Dachfenster.Hoehe = CSng(Text_Hoehe.Text)
+            Dachfenster.Rahmendicke = CSng(Text_Rahmendicke.Text)
 
-            Class_Fenster.U_Wert_Verglasung = CSng(Text_UWert_Verglasung.Text)
-            Class_Fenster.U_Wert_Rahmen = CSng(Text_UWert_Rahmen.Text)
-            Class_Fenster.U_Wert_Abstandshalter = CSng(Text_UWert_Abstandshalter.Text)
+            Dachfenster.U_Wert_Verglasung = CSng(Text_UWert_Verglasung.Text)
+            Dachfenster.U_Wert_Rahmen = CSng(Text_UWert_Rahmen.Text)
+            Dachfenster.U_Wert_Abstandshalter = CSng(Text_UWert_Abstandshalter.Text)
 
-            Class_Fenster.Berechnung_Fenster()
+            Dachfenster.Berechnung_Fenster()
 
-            UWert = Class_Fenster.UWERT
+            UWert = Dachfenster.UWERT
 
-            Label_Flaeche.Text = MySprache(My.Settings.Beschriftung_Flaeche) & ": " & FormatNumber(Zonenflaeche, -1) & " [m²]"
+            Label_Flaeche.Text = MySprache(My.Settings.Beschriftung_Flaeche) & ": " & FormatNumber(Fensterflaeche, -1) & " [m²]"
             Label_UWert.Text = MySprache(My.Settings.Beschriftung_UWert) & ": " & FormatNumber(UWert, -1) & " [W/(m²K)]"
 
         Catch ex As Exception
@@ -532,12 +532,12 @@ Public Class Form_Bauteil_Dachfenster_Detail_WB_4108
     Protected Overrides Sub OnClosing(e As System.ComponentModel.CancelEventArgs)
         MyBase.OnClosing(e)
 
-        Dim A As Single
+        Dim Antwort As Single
 
         If (Sofortbeenden = 0) Then
 
-            A = MsgBox(MySprache(My.Settings.Meldung_Fenster_beenden), vbYesNo, MySprache(My.Settings.Meldung_Achtung))
-            If (A = vbNo) Then
+            Antwort = MsgBox(MySprache(My.Settings.Meldung_Fenster_beenden), vbYesNo, MySprache(My.Settings.Meldung_Achtung))
+            If (Antwort = vbNo) Then
                 e.Cancel = True
                 Me.Visible = True
             Else

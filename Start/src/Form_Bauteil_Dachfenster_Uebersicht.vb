@@ -217,8 +217,8 @@ Public Class Form_Bauteil_Dachfenster_Uebersicht
     Private Sub Button_Loeschen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMenuLoeschen.Click, MenuLoeschen.Click
         ' Rows 0 and 1 are headers; only a data row's index text is converted to Single.
         If FlexGrid.Row > 1 Then
-            Dim Name As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
-            Loeschen_Dachfenster(Name)
+            Dim Bauteil_Nummer As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+            Loeschen_Dachfenster(Bauteil_Nummer)
             Tabelle_Aktualisieren()
         End If
     End Sub
@@ -226,12 +226,13 @@ Public Class Form_Bauteil_Dachfenster_Uebersicht
     Private Sub Button_Hochschieben_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMenuHochschieben.Click, MenuHochschieben.Click
         ' Row 1 is the unit header row, so this moves only data rows.
         If FlexGrid.Row > 1 Then
-            Dim Name As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
-            Hochschieben_Dachfenster(Name)
+            Dim Bauteil_Nummer As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+            Hochschieben_Dachfenster(Bauteil_Nummer)
             Tabelle_Aktualisieren()
             If FlexGrid.Row > 2 Then
-                ' Entry Name-1 sits in grid row Name, so the selection follows the moved entry.
-                FlexGrid.Row = Name
+                ' Entry Bauteil_Nummer-1 sits in grid row Bauteil_Nummer, so the selection follows the
+                ' moved entry.
+                FlexGrid.Row = Bauteil_Nummer
             End If
 
         End If
@@ -240,12 +241,12 @@ Public Class Form_Bauteil_Dachfenster_Uebersicht
     Private Sub Button_Runterschieben_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMenuRunterschieben.Click, MenuRunterschieben.Click
         Try
             If FlexGrid.Row > 1 Then
-                Dim Name As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
-                Runterschieben_Dachfenster(Name)
+                Dim Bauteil_Nummer As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+                Runterschieben_Dachfenster(Bauteil_Nummer)
                 Tabelle_Aktualisieren()
-                ' Entry Name+1 sits in grid row Name+2. Any failure, such as moving past the last
-                ' row, is swallowed.
-                FlexGrid.Row = Name + 2
+                ' Entry Bauteil_Nummer+1 sits in grid row Bauteil_Nummer+2. Any failure, such as moving
+                ' past the last row, is swallowed.
+                FlexGrid.Row = Bauteil_Nummer + 2
             End If
         Catch ex As Exception
         End Try
@@ -253,8 +254,8 @@ Public Class Form_Bauteil_Dachfenster_Uebersicht
 
     Private Sub Button_Kopieren_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMenuKopieren.Click, MenuKopieren.Click
         If FlexGrid.Row > 1 Then
-            Dim Name As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
-            Kopieren_Dachfenster(Name)
+            Dim Bauteil_Nummer As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+            Kopieren_Dachfenster(Bauteil_Nummer)
             ' The paste buttons start disabled and stay enabled after the first copy.
             MenuEinfuegen.Enabled = True
             CMenuEinfuegen.Enabled = True
@@ -263,9 +264,9 @@ Public Class Form_Bauteil_Dachfenster_Uebersicht
 
     Private Sub Button_Einfuegen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMenuEinfuegen.Click, MenuEinfuegen.Click
         If FlexGrid.Row > 1 Then
-            Dim Name As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
+            Dim Bauteil_Nummer As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
             ' The current row's index is passed as the paste target.
-            Einfuegen_Dachfenster(Name)
+            Einfuegen_Dachfenster(Bauteil_Nummer)
             Tabelle_Aktualisieren()
         End If
     End Sub

@@ -182,7 +182,7 @@ Public Class Form_Bauteil_Decke_Uebersicht
     ''' detail form; any other type does nothing.
     ''' </summary>
     Private Sub Bearbeiten_Oeffnen(sender As Object, e As EventArgs) Handles MenuBearbeiten.Click, CMenuBearbeiten.Click, FlexGrid.DoubleClick
-        Dim Form As Boolean
+        Dim Formular_offen As Boolean
         Dim Bauteil_Nummer As Single
 
         Select Case (VB_Version.Typ)
@@ -194,8 +194,8 @@ Public Class Form_Bauteil_Decke_Uebersicht
                 ' The form name ("caption-number") is the key for detecting an already open
                 ' editor. A duplicate has already been constructed, so it is disposed rather than
                 ' shown.
-                Form = formularoffen(Form_Bauteil_Decke_Detail.Name)      ' ist Formular schon offen?
-                If Form = False Then                                            ' wenn Formular nicht gefunden, neu Eröffnen
+                Formular_offen = formularoffen(Form_Bauteil_Decke_Detail.Name)      ' ist Formular schon offen?
+                If Formular_offen = False Then                                            ' wenn Formular nicht gefunden, neu Eröffnen
                     Form_Bauteil_Decke_Detail.MdiParent = VB_Version.Masterformular
                     Form_Bauteil_Decke_Detail.Text = Form_Bauteil_Decke_Detail.Name
                     Form_Bauteil_Decke_Detail.Show()
@@ -210,8 +210,8 @@ Public Class Form_Bauteil_Decke_Uebersicht
                 Bauteil_Nummer = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
                 Dim Form_Bauteil_Decke_Detail As New Form_Bauteil_Decke_Detail_WB_4108_18599(Bauteil_Nummer)
                 Form_Bauteil_Decke_Detail.Name = MySprache(My.Settings.Beschriftung_Decke) & "-" & FlexGrid.TextMatrix(FlexGrid.Row, 1)
-                Form = formularoffen(Form_Bauteil_Decke_Detail.Name)      ' ist Formular schon offen?
-                If Form = False Then                                            ' wenn Formular nicht gefunden, neu Eröffnen
+                Formular_offen = formularoffen(Form_Bauteil_Decke_Detail.Name)      ' ist Formular schon offen?
+                If Formular_offen = False Then                                            ' wenn Formular nicht gefunden, neu Eröffnen
                     Form_Bauteil_Decke_Detail.MdiParent = VB_Version.Masterformular
                     Form_Bauteil_Decke_Detail.Text = Form_Bauteil_Decke_Detail.Name
                     Form_Bauteil_Decke_Detail.Show()

@@ -226,11 +226,11 @@ Public Class Form_Bauteil_Keller_Detail_WB_4108_18599
     ''' bar button. Answering No cancels the close and shows the form again.
     ''' </summary>
     Protected Overrides Sub OnClosing(ByVal e As System.ComponentModel.CancelEventArgs)
-        Dim x As Single
+        Dim Antwort As Single
         MyBase.OnClosing(e)
         If Sofortbeenden = 0 Then
-            x = MsgBox(MySprache(My.Settings.Meldung_Fenster_beenden), vbYesNo, MySprache(My.Settings.Meldung_Achtung))
-            If x = vbNo Then
+            Antwort = MsgBox(MySprache(My.Settings.Meldung_Fenster_beenden), vbYesNo, MySprache(My.Settings.Meldung_Achtung))
+            If Antwort = vbNo Then
                 e.Cancel = True
                 Me.Visible = True
             Else
@@ -276,7 +276,7 @@ Public Class Form_Bauteil_Keller_Detail_WB_4108_18599
     Private Sub Auswahl_Nutzungsart_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Auswahl_Nutzungsart.SelectedIndexChanged
         ' This is the stored usage value, not the list position. Under the 2023 list, the third
         ' entry shown (position 3) yields 5 here.
-        Dim z As Single = GetItemData(Auswahl_Nutzungsart, Auswahl_Nutzungsart.SelectedIndex)
+        Dim Nutzungsart As Single = GetItemData(Auswahl_Nutzungsart, Auswahl_Nutzungsart.SelectedIndex)
 
         Select Case Gesetz
             ' Older laws never show the resistance tab, whatever usage is chosen.
@@ -285,7 +285,7 @@ Public Class Form_Bauteil_Keller_Detail_WB_4108_18599
             Case 13, 14
                 ' Values 2 and 4 enable both resistance choices. Values 5 and 6 disable edge
                 ' insulation and keep only the wall resistance.
-                Select Case z
+                Select Case Nutzungsart
                     Case 2, 4
                         UltraTabControl.Tabs.Item("RWD").Visible = True
                         Label_Waermedurchlasswiderstand_Randdaemmung.Enabled = True

@@ -73,8 +73,8 @@ Public Class Form_Bauteil_Referenzfenster_Detail
         If Sofortbeenden = 0 Then
             ' MsgBox returns a MsgBoxResult, and the comparison below works because it and
             ' DialogResult both use 7 for No.
-            Dim MyValue As Single = CInt(MsgBox(MySprache(My.MySettings.Default.Meldung_Fenster_beenden), MsgBoxStyle.YesNo, MySprache(My.MySettings.Default.Meldung_Achtung)))
-            If MyValue = Windows.Forms.DialogResult.No Then
+            Dim Antwort As Single = CInt(MsgBox(MySprache(My.MySettings.Default.Meldung_Fenster_beenden), MsgBoxStyle.YesNo, MySprache(My.MySettings.Default.Meldung_Achtung)))
+            If Antwort = Windows.Forms.DialogResult.No Then
                 e.Cancel = True
                 Me.Visible = True
             Else

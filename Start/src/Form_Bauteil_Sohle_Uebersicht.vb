@@ -213,10 +213,10 @@ Public Class Form_Bauteil_Sohle_Uebersicht
             Exit Sub
         End If
 
-        Dim Form As Single
+        Dim Bauteil_Nummer As Single
 
-        Form = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
-        Loeschen_Sohle(Form)
+        Bauteil_Nummer = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
+        Loeschen_Sohle(Bauteil_Nummer)
 
         Tabelle_Aktualisieren()
 
@@ -229,18 +229,18 @@ Public Class Form_Bauteil_Sohle_Uebersicht
             Exit Sub
         End If
 
-        Dim Form As Single
+        Dim Bauteil_Nummer As Single
 
-        Form = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
+        Bauteil_Nummer = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
 
-        Hochschieben_Sohle(Form)
+        Hochschieben_Sohle(Bauteil_Nummer)
 
         Call Tabelle_Aktualisieren()
 
         If FlexGrid.Row > 2 Then
             ' Slab N moves to position N − 1, which is grid row N. Slab 3 in row 4 ends up in row
             ' 3.
-            FlexGrid.Row = CInt(Form)
+            FlexGrid.Row = CInt(Bauteil_Nummer)
         End If
 
     End Sub
@@ -253,17 +253,17 @@ Public Class Form_Bauteil_Sohle_Uebersicht
                 Exit Sub
             End If
 
-            Dim Form As Single
+            Dim Bauteil_Nummer As Single
 
-            Form = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
+            Bauteil_Nummer = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
 
-            Runterschieben_Sohle(Form)
+            Runterschieben_Sohle(Bauteil_Nummer)
 
             Call Tabelle_Aktualisieren()
 
             ' Slab N moves to position N + 1, which is grid row N + 2. Slab 3 in row 4 ends up in
             ' row 5. Any exception here is ignored.
-            FlexGrid.Row = CInt(Form + 2)
+            FlexGrid.Row = CInt(Bauteil_Nummer + 2)
 
         Catch ex As Exception
         End Try
@@ -276,11 +276,11 @@ Public Class Form_Bauteil_Sohle_Uebersicht
             Exit Sub
         End If
 
-        Dim Form As Single
+        Dim Bauteil_Nummer As Single
 
-        Form = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
+        Bauteil_Nummer = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
 
-        Kopieren_Sohle(Form)
+        Kopieren_Sohle(Bauteil_Nummer)
         ' Paste is disabled at design time and only becomes available after a copy.
         MenuEinfuegen.Enabled = True
         CMenuEinfuegen.Enabled = True
@@ -292,11 +292,11 @@ Public Class Form_Bauteil_Sohle_Uebersicht
             Exit Sub
         End If
 
-        Dim Form As Single
+        Dim Bauteil_Nummer As Single
 
-        Form = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
+        Bauteil_Nummer = CSng(FlexGrid.TextMatrix(FlexGrid.Row, 1))
 
-        Einfuegen_Sohle(Form)
+        Einfuegen_Sohle(Bauteil_Nummer)
 
         Call Tabelle_Aktualisieren()
     End Sub

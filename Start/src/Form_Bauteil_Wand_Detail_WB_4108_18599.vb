@@ -88,7 +88,7 @@ Public Class Form_Bauteil_Wand_Detail_WB_4108_18599
         SetItemData((Auswahl_Referenzbauteil), 0, 0)
 
         Dim Zaehler As Single
-        Dim Z2 As Single
+        Dim Zaehler_Wintergarten As Single
         Dim Zaehler_Bauteil As Single
         Zaehler_Bauteil = 1
         ' Only constructions of type 1, 11, 13 or 0 are offered. Zaehler_Bauteil starts at 1
@@ -107,16 +107,16 @@ Public Class Form_Bauteil_Wand_Detail_WB_4108_18599
         ' Defaultwerte
         Auswahl_Wintergarten.Items.Add(Modul_Sprache.MySprache(My.Settings.Beschriftung_kein_Wintergarten))
         SetItemData((Auswahl_Wintergarten), 0, 0)
-        ' Z2 counts only conservatories with a name, so it gives the list position. The ItemData
-        ' holds the array index. If conservatory 1 has no name, conservatory 2 becomes entry 1
-        ' with ItemData 2.
-        Z2 = 0
+        ' Zaehler_Wintergarten counts only conservatories with a name, so it gives the list
+        ' position. The ItemData holds the array index. If conservatory 1 has no name,
+        ' conservatory 2 becomes entry 1 with ItemData 2.
+        Zaehler_Wintergarten = 0
         For Zaehler = 1 To VB_Anzahl_BT_Wintergarten
             With VB_BT_Wintergarten(Zaehler)
                 If .Bezeichnung <> "" Then
                     Auswahl_Wintergarten.Items.Add(Modul_Sprache.MySprache(My.Settings.Beschriftung_Wintergarten) + " (" + .Bezeichnung + ")")
-                    SetItemData((Auswahl_Wintergarten), Z2 + 1, Zaehler)
-                    Z2 = Z2 + 1
+                    SetItemData((Auswahl_Wintergarten), Zaehler_Wintergarten + 1, Zaehler)
+                    Zaehler_Wintergarten = Zaehler_Wintergarten + 1
                 End If
             End With
         Next Zaehler

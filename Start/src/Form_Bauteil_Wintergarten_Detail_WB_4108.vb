@@ -145,9 +145,9 @@ Public Class Form_Bauteil_Wintergarten_Detail_WB_4108
         ' Only closes that do not come from OK or Cancel reach this prompt. Answering No cancels
         ' the close and shows the form again, since OK and Cancel hide it first.
         If Sofortbeenden = 0 Then
-            Dim Meldung As Single
-            Meldung = MsgBox(MySprache(My.Settings.Meldung_Fenster_beenden), MsgBoxStyle.YesNo, MySprache(My.Settings.Meldung_Achtung))
-            If Meldung = MsgBoxResult.No Then
+            Dim Antwort As Single
+            Antwort = MsgBox(MySprache(My.Settings.Meldung_Fenster_beenden), MsgBoxStyle.YesNo, MySprache(My.Settings.Meldung_Achtung))
+            If Antwort = MsgBoxResult.No Then
                 e.Cancel = True
                 Me.Visible = True
             Else
