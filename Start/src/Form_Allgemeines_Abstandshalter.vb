@@ -111,21 +111,21 @@ Public Class Form_Allgemeines_Abstandshalter
     Private Sub ListView_Abstandshalter_fuellen()
 
         Dim Laufvariable As Single
-        Dim Tempitem As ListViewItem
+        Dim Eintrag As ListViewItem
 
         ListView_Abstandshalter.BeginUpdate()
 
         For Laufvariable = 0 To VB_Anzahl_Abstandshalter
-            Tempitem = New ListViewItem
+            Eintrag = New ListViewItem
 
-            Tempitem.Text = VB_Konstante.Abstandshalter(CInt(Laufvariable)).Name
-            Tempitem.Name = CStr(Laufvariable)
+            Eintrag.Text = VB_Konstante.Abstandshalter(CInt(Laufvariable)).Name
+            Eintrag.Name = CStr(Laufvariable)
 
             'Richtiger Eintrag erfolgt mit Group, ansonsten wird Items im GroupKey gefunden
-            Tempitem.Tag = "A" + CStr(Laufvariable)
-            Tempitem.Group = ListView_Abstandshalter.Groups(0)
+            Eintrag.Tag = "A" + CStr(Laufvariable)
+            Eintrag.Group = ListView_Abstandshalter.Groups(0)
 
-            ListView_Abstandshalter.Items.Add(Tempitem)
+            ListView_Abstandshalter.Items.Add(Eintrag)
 
         Next
 

@@ -311,19 +311,19 @@ Partial Public Class Form_Allgemeines_NWB_18599
             Case 8
                 ' All three detail dialogs get 1 as the first argument. Only the second argument
                 ' (2020, 2023 or 2024) differs between the regulation codes.
-                Dim haupt As New Form_Anlage_PV_Detail(1, 2020)
-                haupt.ShowDialog()
-                haupt.Dispose()
+                Dim Formular As New Form_Anlage_PV_Detail(1, 2020)
+                Formular.ShowDialog()
+                Formular.Dispose()
 
             Case 10
-                Dim haupt As New Form_Anlage_PV_Detail(1, 2023)
-                haupt.ShowDialog()
-                haupt.Dispose()
+                Dim Formular As New Form_Anlage_PV_Detail(1, 2023)
+                Formular.ShowDialog()
+                Formular.Dispose()
 
             Case 12, 14
-                Dim haupt As New Form_Anlage_PV_Detail(1, 2024)
-                haupt.ShowDialog()
-                haupt.Dispose()
+                Dim Formular As New Form_Anlage_PV_Detail(1, 2024)
+                Formular.ShowDialog()
+                Formular.Dispose()
 
         End Select
 

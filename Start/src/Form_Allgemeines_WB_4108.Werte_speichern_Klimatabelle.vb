@@ -232,10 +232,10 @@ Partial Public Class Form_Allgemeines_WB_4108
         ' Names of both the 2012 and the 2014 reference climate are shown under the same shortened
         ' label. Every other climate name passes through unchanged. Replace compares
         ' case-sensitively here, so the text must match exactly.
-        Dim temp_text As String = VB_Konstante.Klimazone.Name
-        temp_text = Replace(temp_text, "Referenzklima Deutschland (EnEV 2012)", "Referenzklima Deutschland")
-        temp_text = Replace(temp_text, "Referenzklima Deutschland (EnEV 2014)", "Referenzklima Deutschland")
-        Text_Klimazone_Bezeichnung.Text = temp_text
+        Dim TextKlima As String = VB_Konstante.Klimazone.Name
+        TextKlima = Replace(TextKlima, "Referenzklima Deutschland (EnEV 2012)", "Referenzklima Deutschland")
+        TextKlima = Replace(TextKlima, "Referenzklima Deutschland (EnEV 2014)", "Referenzklima Deutschland")
+        Text_Klimazone_Bezeichnung.Text = TextKlima
 
         ' Redrawing is suspended while the old rows are removed and about thirty new ones are
         ' added. It must be paired with the EndUpdate at the end of the method.
