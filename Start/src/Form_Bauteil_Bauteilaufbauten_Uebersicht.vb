@@ -215,12 +215,11 @@ Public Class Form_Bauteil_Bauteilaufbauten_Uebersicht
         Dim Position As Single = FlexGrid.TextMatrix(FlexGrid.Row, 1)
         Dim Antwort As Single
         If VB_Bauteilaufbauten(Position).Bezeichnung <> "" Then
-            ' Style 4 is Yes/No, and 7 is the No answer. An empty entry skips the question, so
-            ' Antwort stays 0 and loading goes ahead.
-            Antwort = MsgBox("                              " & MySprache(My.Settings.Meldung_Daten_Ueberschreiben) & "                              ", 4, MySprache(My.Settings.Meldung_Achtung))
+            ' An empty entry skips the question, so Antwort stays 0 and loading goes ahead.
+            Antwort = MsgBox("                              " & MySprache(My.Settings.Meldung_Daten_Ueberschreiben) & "                              ", MsgBoxStyle.YesNo, MySprache(My.Settings.Meldung_Achtung))
         Else
         End If
-        If Antwort = 7 Then
+        If Antwort = MsgBoxResult.No Then
 
         Else
             If FlexGrid.Row > 1 Then

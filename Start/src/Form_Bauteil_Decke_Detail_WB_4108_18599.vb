@@ -188,8 +188,8 @@ Public Class Form_Bauteil_Decke_Detail_WB_4108_18599
         If Sofortbeenden = 0 Then
             Dim Antwort As Single
             Antwort = MsgBox(MySprache(My.Settings.Meldung_Fenster_beenden), MsgBoxStyle.YesNo, MySprache(My.Settings.Meldung_Achtung))
-            ' 7 is the No answer: closing is cancelled and the hidden dialog is shown again.
-            If Antwort = 7 Then
+            ' On No, closing is cancelled and the hidden dialog is shown again.
+            If Antwort = MsgBoxResult.No Then
                 e.Cancel = True
                 Me.Visible = True
             Else

@@ -278,9 +278,9 @@ Partial Public Class Form_Bauteil_Fenster_Detail_WB_4108
         If Sofortbeenden = 0 Then
             Dim Nachfrage As Single
             Nachfrage = CInt(MsgBox(MySprache(My.Settings.Meldung_Fenster_beenden), MsgBoxStyle.YesNo, MySprache(My.Settings.Meldung_Achtung)))
-            ' 7 is the No result of a Yes/No MsgBox. The close is cancelled and the form shown
-            ' again, which undoes the hiding done by OK or Cancel.
-            If Nachfrage = 7 Then
+            ' On No the close is cancelled and the form shown again, which undoes the hiding done
+            ' by OK or Cancel.
+            If Nachfrage = MsgBoxResult.No Then
                 e.Cancel = True
                 Me.Visible = True
             Else

@@ -301,11 +301,11 @@ Public Class Form_Bauteil_Sohle_Detail_NWB_18599
 
         If Sofortbeenden = 0 Then
 
-            Dim X As Single
-            X = MsgBox(MySprache(My.Settings.Meldung_Fenster_beenden), MsgBoxStyle.YesNo, MySprache(My.Settings.Meldung_Achtung))
-            ' 7 is the No answer of MsgBox. The close is cancelled and the dialog shown again,
-            ' because OK and Cancel hide it before closing.
-            If X = 7 Then
+            Dim Antwort As Single
+            Antwort = MsgBox(MySprache(My.Settings.Meldung_Fenster_beenden), MsgBoxStyle.YesNo, MySprache(My.Settings.Meldung_Achtung))
+            ' On No the close is cancelled and the dialog shown again, because OK and Cancel hide
+            ' it before closing.
+            If Antwort = MsgBoxResult.No Then
                 e.Cancel = True
                 Me.Visible = True
             Else

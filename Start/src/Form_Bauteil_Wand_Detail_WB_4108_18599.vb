@@ -325,9 +325,9 @@ Public Class Form_Bauteil_Wand_Detail_WB_4108_18599
         If Sofortbeenden = 0 Then
             Dim Antwort As Single
             Antwort = MsgBox(Modul_Sprache.MySprache(My.Settings.Meldung_Fenster_beenden), MsgBoxStyle.YesNo, Modul_Sprache.MySprache(My.Settings.Meldung_Achtung))
-            ' 7 is the MsgBox result for No. The close is cancelled and the hidden form is shown
-            ' again. Yes closes the form without saving.
-            If Antwort = 7 Then 'Nein
+            ' On No the close is cancelled and the hidden form is shown again. Yes closes the form
+            ' without saving.
+            If Antwort = MsgBoxResult.No Then 'Nein
                 e.Cancel = True
                 Me.Visible = True
             Else
