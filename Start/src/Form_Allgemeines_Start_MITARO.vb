@@ -14,8 +14,7 @@ Public NotInheritable Class Form_Allgemeines_Start_MITARO
     End Sub
 
     Private Sub Form_Allgemeines_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
-        Dim keycode As Integer = Asc(e.KeyChar)
-        Select Case keycode
+        Select Case Asc(e.KeyChar)
             ' Enter (code 13) turns VB_Version.Entwicklung on; every other key is marked as
             ' handled.
             Case 13

@@ -274,7 +274,7 @@ Public Class Form_Bauteil_Dach_Detail_WB_4108_18599
 
     Private Sub Text_Markieren(ByVal sender As Object)
         Try
-            With CType(sender, Object)
+            With sender
                 ' The call is late-bound, so any control without Select(start, length) raises an
                 ' error here, and that error is ignored.
                 .Select(0, .Text.Length)
@@ -288,7 +288,7 @@ Public Class Form_Bauteil_Dach_Detail_WB_4108_18599
  Handles Text_Bezeichnung.KeyPress, Text_UWert.KeyPress, Text_Neigung.KeyPress, _
          Auswahl_Referenzbauteil.KeyPress, Auswahl_Nutzungsart.KeyPress, Auswahl_Himmelsrichtung.KeyPress, FormelControl_Flaeche.KeyPress, Auswahl_Opak.KeyPress, UltraTabControl.KeyPress
 
-        With CType(sender, Object)
+        With sender
             Select Case Asc(e.KeyChar)
                 ' Enter moves to the next control in tab order and wraps around at the end.
                 Case Keys.Return

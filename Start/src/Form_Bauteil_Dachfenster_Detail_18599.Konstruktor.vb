@@ -142,7 +142,6 @@ Partial Public Class Form_Bauteil_Dachfenster_Detail_18599
         ' Weitere Himmelsrichtung
         Dim i As Single
         Dim Index As Single
-        Dim Hilf_String As String
 
         ' Index starts at 8, the list position of the Horizontal entry, so the first named roof
         ' lands at position 9. Roofs with an empty Bezeichnung are skipped, so list position and
@@ -153,9 +152,7 @@ Partial Public Class Form_Bauteil_Dachfenster_Detail_18599
         ' The loop starts at 1, so VB_BT_Dach(0) is never offered as an orientation source.
         For i = 1 To VB_Anzahl_BT_Dach
             With VB_BT_Dach(i)
-                Hilf_String = .Bezeichnung
-
-                If Hilf_String <> "" Then
+                If .Bezeichnung <> "" Then
                     ' The entry shows the roof name, its number and its long orientation text.
                     ' Only the item data links the entry back to the roof.
                     Auswahl_Himmelsrichtung.Items.Add(.Bezeichnung & " (" & MySprache(My.Settings.Beschriftung_Dach_Nr) & " " & i & " - " & .Himmelsrichtung_Lang & ")")

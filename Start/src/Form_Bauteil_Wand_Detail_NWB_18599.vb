@@ -343,11 +343,9 @@ Public Class Form_Bauteil_Wand_Detail_NWB_18599
     Auswahl_Himmelsrichtung.KeyPress, Auswahl_Zone1.KeyPress, Auswahl_Zone2.KeyPress, Button_Zone_Bauteillage1.KeyPress, _
     Button_Zone_Bauteillage2.KeyPress, UltraTabControl.KeyPress, Auswahl_Opak.KeyPress, Auswahl_Opak_Material.KeyPress, FormelControl_Flaeche.KeyPress
         With sender
-            Dim Tastencode As Integer
-            Tastencode = Asc(e.KeyChar)
             ' Enter (code 13) moves focus to the next tab stop like Tab, wrapping from the last
             ' control to the first.
-            If Tastencode = 13 Then Me.SelectNextControl(sender, True, True, True, True)
+            If Asc(e.KeyChar) = 13 Then Me.SelectNextControl(sender, True, True, True, True)
         End With
     End Sub
 End Class
