@@ -95,7 +95,7 @@ Partial Public Class Class_18599_2_2025
         Dim Solltemperatur As Single
         Dim Absenkung As Single
         Dim Nichtnutzungstage_pro_Woche As Single
-        Dim tau_h_0 As VarErgebnisse
+        Dim ausnutzungsgrad As VarErgebnisse
         Dim Jahresnutzungstage As Single
         Dim Differenz_zu_365_Tage As Single
         Dim Anzahl_Nutzungstage As VarErgebnisse
@@ -132,48 +132,48 @@ Partial Public Class Class_18599_2_2025
             End Select
 
             ' The False flag selects the heating utilisation factor, the same call
-            ' Berechnung_Heizwaermebedarf makes, so both see identical tau values for the same
+            ' Berechnung_Heizwaermebedarf makes, so both see identical utilisation factors for the same
             ' Q_sink and Q_source.
-            tau_h_0 = Berechnung_Ausnutzungsgrad(Nutzung, Q_sink, Q_source, False)
+            ausnutzungsgrad = Berechnung_Ausnutzungsgrad(Nutzung, Q_sink, Q_source, False)
 
             ' With Normal True the result is Nullnummer(0) even when there are fewer than 365 use
-            ' days. The tau computation above still runs.
+            ' days. The utilisation factor above is still computed.
             If Normal = True Then
                 dummy_delta_Q_C_b = Nullnummer(0)
             Else
                 With dummy_delta_Q_C_b
                     ' Three bounds take the smallest value: twice the gap between the setpoint and
                     ' v_i_h, the setback Absenkung, and the sink left after used gains, Q_sink -
-                    ' tau_h_0 * Q_source. The first two are scaled by C and by non-use days per
+                    ' ausnutzungsgrad * Q_source. The first two are scaled by C and by non-use days per
                     ' Nichtnutzungstage_pro_Woche. The third bound equals the heating demand before
                     ' reduction, so with the same inputs the reduction cannot push that demand
                     ' below zero.
-                    .Januar = Math.Min(C * 2 * (Solltemperatur - v_i_h.Januar) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Januar, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Januar, Q_sink.Januar - tau_h_0.Januar * Q_source.Januar))
+                    .Januar = Math.Min(C * 2 * (Solltemperatur - v_i_h.Januar) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Januar, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Januar, Q_sink.Januar - ausnutzungsgrad.Januar * Q_source.Januar))
                     ' This must run after the Min, because a setpoint below v_i_h makes the first
                     ' bound negative. Only this check forces zero here; the other two bounds are
                     ' taken as they are.
                     If Solltemperatur < v_i_h.Januar Then .Januar = 0
-                    .Februar = Math.Min(C * 2 * (Solltemperatur - v_i_h.Februar) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Februar, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Februar, Q_sink.Februar - tau_h_0.Februar * Q_source.Februar))
+                    .Februar = Math.Min(C * 2 * (Solltemperatur - v_i_h.Februar) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Februar, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Februar, Q_sink.Februar - ausnutzungsgrad.Februar * Q_source.Februar))
                     If Solltemperatur < v_i_h.Februar Then .Februar = 0
-                    .Maerz = Math.Min(C * 2 * (Solltemperatur - v_i_h.Maerz) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Maerz, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Maerz, Q_sink.Maerz - tau_h_0.Maerz * Q_source.Maerz))
+                    .Maerz = Math.Min(C * 2 * (Solltemperatur - v_i_h.Maerz) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Maerz, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Maerz, Q_sink.Maerz - ausnutzungsgrad.Maerz * Q_source.Maerz))
                     If Solltemperatur < v_i_h.Maerz Then .Maerz = 0
-                    .April = Math.Min(C * 2 * (Solltemperatur - v_i_h.April) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.April, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.April, Q_sink.April - tau_h_0.April * Q_source.April))
+                    .April = Math.Min(C * 2 * (Solltemperatur - v_i_h.April) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.April, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.April, Q_sink.April - ausnutzungsgrad.April * Q_source.April))
                     If Solltemperatur < v_i_h.April Then .April = 0
-                    .Mai = Math.Min(C * 2 * (Solltemperatur - v_i_h.Mai) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Mai, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Mai, Q_sink.Mai - tau_h_0.Mai * Q_source.Mai))
+                    .Mai = Math.Min(C * 2 * (Solltemperatur - v_i_h.Mai) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Mai, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Mai, Q_sink.Mai - ausnutzungsgrad.Mai * Q_source.Mai))
                     If Solltemperatur < v_i_h.Mai Then .Mai = 0
-                    .Juni = Math.Min(C * 2 * (Solltemperatur - v_i_h.Juni) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Juni, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Juni, Q_sink.Juni - tau_h_0.Juni * Q_source.Juni))
+                    .Juni = Math.Min(C * 2 * (Solltemperatur - v_i_h.Juni) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Juni, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Juni, Q_sink.Juni - ausnutzungsgrad.Juni * Q_source.Juni))
                     If Solltemperatur < v_i_h.Juni Then .Juni = 0
-                    .Juli = Math.Min(C * 2 * (Solltemperatur - v_i_h.Juli) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Juli, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Juli, Q_sink.Juli - tau_h_0.Juli * Q_source.Juli))
+                    .Juli = Math.Min(C * 2 * (Solltemperatur - v_i_h.Juli) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Juli, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Juli, Q_sink.Juli - ausnutzungsgrad.Juli * Q_source.Juli))
                     If Solltemperatur < v_i_h.Juli Then .Juli = 0
-                    .August = Math.Min(C * 2 * (Solltemperatur - v_i_h.August) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.August, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.August, Q_sink.August - tau_h_0.August * Q_source.August))
+                    .August = Math.Min(C * 2 * (Solltemperatur - v_i_h.August) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.August, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.August, Q_sink.August - ausnutzungsgrad.August * Q_source.August))
                     If Solltemperatur < v_i_h.August Then .August = 0
-                    .September = Math.Min(C * 2 * (Solltemperatur - v_i_h.September) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.September, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.September, Q_sink.September - tau_h_0.September * Q_source.September))
+                    .September = Math.Min(C * 2 * (Solltemperatur - v_i_h.September) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.September, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.September, Q_sink.September - ausnutzungsgrad.September * Q_source.September))
                     If Solltemperatur < v_i_h.September Then .September = 0
-                    .Oktober = Math.Min(C * 2 * (Solltemperatur - v_i_h.Oktober) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Oktober, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Oktober, Q_sink.Oktober - tau_h_0.Oktober * Q_source.Oktober))
+                    .Oktober = Math.Min(C * 2 * (Solltemperatur - v_i_h.Oktober) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Oktober, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Oktober, Q_sink.Oktober - ausnutzungsgrad.Oktober * Q_source.Oktober))
                     If Solltemperatur < v_i_h.Oktober Then .Oktober = 0
-                    .November = Math.Min(C * 2 * (Solltemperatur - v_i_h.November) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.November, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.November, Q_sink.November - tau_h_0.November * Q_source.November))
+                    .November = Math.Min(C * 2 * (Solltemperatur - v_i_h.November) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.November, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.November, Q_sink.November - ausnutzungsgrad.November * Q_source.November))
                     If Solltemperatur < v_i_h.November Then .November = 0
-                    .Dezember = Math.Min(C * 2 * (Solltemperatur - v_i_h.Dezember) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Dezember, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Dezember, Q_sink.Dezember - tau_h_0.Dezember * Q_source.Dezember))
+                    .Dezember = Math.Min(C * 2 * (Solltemperatur - v_i_h.Dezember) / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Dezember, Math.Min(C * Absenkung / Nichtnutzungstage_pro_Woche * Anzahl_Nicht_Nutzungstage.Dezember, Q_sink.Dezember - ausnutzungsgrad.Dezember * Q_source.Dezember))
                     If Solltemperatur < v_i_h.Dezember Then .Dezember = 0
                 End With
             End If
@@ -208,21 +208,21 @@ Partial Public Class Class_18599_2_2025
             If con = 0 Or con = 2 Then
                 dummy_Heizwaermebedarf = Nullnummer(0)
             ElseIf con = 1 Or con = 3 Then
-                Dim tau_H As VarErgebnisse
-                tau_H = Berechnung_Ausnutzungsgrad(Nutzung, Q_sink, Q_source, False)
+                Dim ausnutzungsgrad As VarErgebnisse
+                ausnutzungsgrad = Berechnung_Ausnutzungsgrad(Nutzung, Q_sink, Q_source, False)
                 With dummy_Heizwaermebedarf
-                    .Januar = Q_sink.Januar - tau_H.Januar * Q_source.Januar - delta_Q_C_b.Januar
-                    .Februar = Q_sink.Februar - tau_H.Februar * Q_source.Februar - delta_Q_C_b.Februar
-                    .Maerz = Q_sink.Maerz - tau_H.Maerz * Q_source.Maerz - delta_Q_C_b.Maerz
-                    .April = Q_sink.April - tau_H.April * Q_source.April - delta_Q_C_b.April
-                    .Mai = Q_sink.Mai - tau_H.Mai * Q_source.Mai - delta_Q_C_b.Mai
-                    .Juni = Q_sink.Juni - tau_H.Juni * Q_source.Juni - delta_Q_C_b.Juni
-                    .Juli = Q_sink.Juli - tau_H.Juli * Q_source.Juli - delta_Q_C_b.Juli
-                    .August = Q_sink.August - tau_H.August * Q_source.August - delta_Q_C_b.August
-                    .September = Q_sink.September - tau_H.September * Q_source.September - delta_Q_C_b.September
-                    .Oktober = Q_sink.Oktober - tau_H.Oktober * Q_source.Oktober - delta_Q_C_b.Oktober
-                    .November = Q_sink.November - tau_H.November * Q_source.November - delta_Q_C_b.November
-                    .Dezember = Q_sink.Dezember - tau_H.Dezember * Q_source.Dezember - delta_Q_C_b.Dezember
+                    .Januar = Q_sink.Januar - ausnutzungsgrad.Januar * Q_source.Januar - delta_Q_C_b.Januar
+                    .Februar = Q_sink.Februar - ausnutzungsgrad.Februar * Q_source.Februar - delta_Q_C_b.Februar
+                    .Maerz = Q_sink.Maerz - ausnutzungsgrad.Maerz * Q_source.Maerz - delta_Q_C_b.Maerz
+                    .April = Q_sink.April - ausnutzungsgrad.April * Q_source.April - delta_Q_C_b.April
+                    .Mai = Q_sink.Mai - ausnutzungsgrad.Mai * Q_source.Mai - delta_Q_C_b.Mai
+                    .Juni = Q_sink.Juni - ausnutzungsgrad.Juni * Q_source.Juni - delta_Q_C_b.Juni
+                    .Juli = Q_sink.Juli - ausnutzungsgrad.Juli * Q_source.Juli - delta_Q_C_b.Juli
+                    .August = Q_sink.August - ausnutzungsgrad.August * Q_source.August - delta_Q_C_b.August
+                    .September = Q_sink.September - ausnutzungsgrad.September * Q_source.September - delta_Q_C_b.September
+                    .Oktober = Q_sink.Oktober - ausnutzungsgrad.Oktober * Q_source.Oktober - delta_Q_C_b.Oktober
+                    .November = Q_sink.November - ausnutzungsgrad.November * Q_source.November - delta_Q_C_b.November
+                    .Dezember = Q_sink.Dezember - ausnutzungsgrad.Dezember * Q_source.Dezember - delta_Q_C_b.Dezember
                     ' Months below 0.1, negatives included, become 0 before Jahr is summed. This
                     ' keeps the annual total free of negative months.
                     If .Januar < 0.1 Then .Januar = 0
@@ -257,7 +257,7 @@ Partial Public Class Class_18599_2_2025
 #Region "3.5.5.4 Berechnung des Kühlbedarf (18484)"
 
     ''' <summary>
-    ''' Monthly cooling demand is the unused share (1 - tau_K) of the cooling-side sources.
+    ''' Monthly cooling demand is the unused share (1 - ausnutzungsgrad) of the cooling-side sources.
     ''' </summary>
     Public Function Berechnung_Kuehlbedarf(ByVal Nutzung As VarNutzung, ByVal Q_sink As VarErgebnisse, ByVal Q_source As VarErgebnisse, ByVal Q_source_Kuehl As VarErgebnisse, ByVal v_i_h As VarErgebnisse) As VarErgebnisse
 
@@ -272,23 +272,23 @@ Partial Public Class Class_18599_2_2025
             If con = 0 Or con = 1 Then
                 dummy_Kuehlbedarf = Nullnummer(0)
             ElseIf con = 2 Or con = 3 Then
-                Dim tau_K As VarErgebnisse
-                ' tau_K comes from Q_sink and Q_source with the cooling flag, but it is applied to
+                Dim ausnutzungsgrad As VarErgebnisse
+                ' ausnutzungsgrad comes from Q_sink and Q_source with the cooling flag, but it is applied to
                 ' Q_source_Kuehl. Callers must pass all three for the same month set.
-                tau_K = Berechnung_Ausnutzungsgrad(Nutzung, Q_sink, Q_source, True)
+                ausnutzungsgrad = Berechnung_Ausnutzungsgrad(Nutzung, Q_sink, Q_source, True)
                 With dummy_Kuehlbedarf
-                    .Januar = (1.0F - tau_K.Januar) * Q_source_Kuehl.Januar
-                    .Februar = (1.0F - tau_K.Februar) * Q_source_Kuehl.Februar
-                    .Maerz = (1.0F - tau_K.Maerz) * Q_source_Kuehl.Maerz
-                    .April = (1.0F - tau_K.April) * Q_source_Kuehl.April
-                    .Mai = (1.0F - tau_K.Mai) * Q_source_Kuehl.Mai
-                    .Juni = (1.0F - tau_K.Juni) * Q_source_Kuehl.Juni
-                    .Juli = (1.0F - tau_K.Juli) * Q_source_Kuehl.Juli
-                    .August = (1.0F - tau_K.August) * Q_source_Kuehl.August
-                    .September = (1.0F - tau_K.September) * Q_source_Kuehl.September
-                    .Oktober = (1.0F - tau_K.Oktober) * Q_source_Kuehl.Oktober
-                    .November = (1.0F - tau_K.November) * Q_source_Kuehl.November
-                    .Dezember = (1.0F - tau_K.Dezember) * Q_source_Kuehl.Dezember
+                    .Januar = (1.0F - ausnutzungsgrad.Januar) * Q_source_Kuehl.Januar
+                    .Februar = (1.0F - ausnutzungsgrad.Februar) * Q_source_Kuehl.Februar
+                    .Maerz = (1.0F - ausnutzungsgrad.Maerz) * Q_source_Kuehl.Maerz
+                    .April = (1.0F - ausnutzungsgrad.April) * Q_source_Kuehl.April
+                    .Mai = (1.0F - ausnutzungsgrad.Mai) * Q_source_Kuehl.Mai
+                    .Juni = (1.0F - ausnutzungsgrad.Juni) * Q_source_Kuehl.Juni
+                    .Juli = (1.0F - ausnutzungsgrad.Juli) * Q_source_Kuehl.Juli
+                    .August = (1.0F - ausnutzungsgrad.August) * Q_source_Kuehl.August
+                    .September = (1.0F - ausnutzungsgrad.September) * Q_source_Kuehl.September
+                    .Oktober = (1.0F - ausnutzungsgrad.Oktober) * Q_source_Kuehl.Oktober
+                    .November = (1.0F - ausnutzungsgrad.November) * Q_source_Kuehl.November
+                    .Dezember = (1.0F - ausnutzungsgrad.Dezember) * Q_source_Kuehl.Dezember
                     If .Januar < 0.1 Then .Januar = 0
                     If .Februar < 0.1 Then .Februar = 0
                     If .Maerz < 0.1 Then .Maerz = 0
@@ -302,20 +302,20 @@ Partial Public Class Class_18599_2_2025
                     If .November < 0.1 Then .November = 0
                     If .Dezember < 0.1 Then .Dezember = 0
                     ' This check is needed beside the 0.1 check because a negative Q_source_Kuehl
-                    ' with tau_K above 1 gives a positive product. For example, tau_K 1.2 and
+                    ' with ausnutzungsgrad above 1 gives a positive product. For example, ausnutzungsgrad 1.2 and
                     ' Q_source_Kuehl -10 give 2.0, which passes the 0.1 check but is zeroed here.
-                    If tau_K.Januar >= 1.0F Then .Januar = 0
-                    If tau_K.Februar >= 1.0F Then .Februar = 0
-                    If tau_K.Maerz >= 1.0F Then .Maerz = 0
-                    If tau_K.April >= 1.0F Then .April = 0
-                    If tau_K.Mai >= 1.0F Then .Mai = 0
-                    If tau_K.Juni >= 1.0F Then .Juni = 0
-                    If tau_K.Juli >= 1.0F Then .Juli = 0
-                    If tau_K.August >= 1.0F Then .August = 0
-                    If tau_K.September >= 1.0F Then .September = 0
-                    If tau_K.Oktober >= 1.0F Then .Oktober = 0
-                    If tau_K.November >= 1.0F Then .November = 0
-                    If tau_K.Dezember >= 1.0F Then .Dezember = 0
+                    If ausnutzungsgrad.Januar >= 1.0F Then .Januar = 0
+                    If ausnutzungsgrad.Februar >= 1.0F Then .Februar = 0
+                    If ausnutzungsgrad.Maerz >= 1.0F Then .Maerz = 0
+                    If ausnutzungsgrad.April >= 1.0F Then .April = 0
+                    If ausnutzungsgrad.Mai >= 1.0F Then .Mai = 0
+                    If ausnutzungsgrad.Juni >= 1.0F Then .Juni = 0
+                    If ausnutzungsgrad.Juli >= 1.0F Then .Juli = 0
+                    If ausnutzungsgrad.August >= 1.0F Then .August = 0
+                    If ausnutzungsgrad.September >= 1.0F Then .September = 0
+                    If ausnutzungsgrad.Oktober >= 1.0F Then .Oktober = 0
+                    If ausnutzungsgrad.November >= 1.0F Then .November = 0
+                    If ausnutzungsgrad.Dezember >= 1.0F Then .Dezember = 0
                     .Jahr = .Januar + .Februar + .Maerz + .April + .Mai + .Juni + .Juli + .August + .September + .Oktober + .November + .Dezember
                 End With
             End If
