@@ -13,9 +13,9 @@ Partial Public Class Class_18599_2_2014
 #Region "Lastmodule Sink"
 
     Public Function Berechnung_Sink_Q_V_win(ByVal Nutzung As VarNutzung, ByVal Bilanzanteil As Single, ByVal v_i_h As VarErgebnisse) As VarErgebnisse
-        Dim Berechnung_H_V_win_sum As VarErgebnisse
+        Dim H_V_win_seasonal As VarErgebnisse
         Dim H_V_win As Single = 0
-        Dim v_l_sink_WE As VarErgebnisse = Nullnummer(0.0#)
+        Dim e_win As VarErgebnisse = Nullnummer(0.0#)
         'Wärmeverluste über Fensterlüftung sowohl für Wohnungs- als auch Wohngebäude gemäß 18599-2 Kap. 4.4.1
         'Berechnung des spezifischen Wärmeverlustes durch Lüftung
         If DLL_Wohnbau = False Then
@@ -30,110 +30,110 @@ Partial Public Class Class_18599_2_2014
                         ' interior value is not above the outside temperature keeps the zero from
                         ' Nullnummer, so outside air warmer than inside never yields a negative
                         ' loss.
-                        v_l_sink_WE.Januar = CSng((H_V_win * (v_i_h.Januar - Konstante.Klimazone.Aussentemperatur.Januar) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil))
+                        e_win.Januar = CSng((H_V_win * (v_i_h.Januar - Konstante.Klimazone.Aussentemperatur.Januar) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil))
                     End If
                     If v_i_h.Februar > Konstante.Klimazone.Aussentemperatur.Februar Then
-                        v_l_sink_WE.Februar = CSng((H_V_win * (v_i_h.Februar - Konstante.Klimazone.Aussentemperatur.Februar) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil))
+                        e_win.Februar = CSng((H_V_win * (v_i_h.Februar - Konstante.Klimazone.Aussentemperatur.Februar) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil))
                     End If
                     If v_i_h.Maerz > Konstante.Klimazone.Aussentemperatur.Maerz Then
-                        v_l_sink_WE.Maerz = CSng((H_V_win * (v_i_h.Maerz - Konstante.Klimazone.Aussentemperatur.Maerz) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil))
+                        e_win.Maerz = CSng((H_V_win * (v_i_h.Maerz - Konstante.Klimazone.Aussentemperatur.Maerz) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil))
                     End If
                     If v_i_h.April > Konstante.Klimazone.Aussentemperatur.April Then
-                        v_l_sink_WE.April = CSng((H_V_win * (v_i_h.April - Konstante.Klimazone.Aussentemperatur.April) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil))
+                        e_win.April = CSng((H_V_win * (v_i_h.April - Konstante.Klimazone.Aussentemperatur.April) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil))
                     End If
                     If v_i_h.Mai > Konstante.Klimazone.Aussentemperatur.Mai Then
-                        v_l_sink_WE.Mai = CSng((H_V_win * (v_i_h.Mai - Konstante.Klimazone.Aussentemperatur.Mai) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil))
+                        e_win.Mai = CSng((H_V_win * (v_i_h.Mai - Konstante.Klimazone.Aussentemperatur.Mai) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil))
                     End If
                     If v_i_h.Juni > Konstante.Klimazone.Aussentemperatur.Juni Then
-                        v_l_sink_WE.Juni = CSng((H_V_win * (v_i_h.Juni - Konstante.Klimazone.Aussentemperatur.Juni) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil))
+                        e_win.Juni = CSng((H_V_win * (v_i_h.Juni - Konstante.Klimazone.Aussentemperatur.Juni) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil))
                     End If
                     If v_i_h.Juli > Konstante.Klimazone.Aussentemperatur.Juli Then
-                        v_l_sink_WE.Juli = CSng((H_V_win * (v_i_h.Juli - Konstante.Klimazone.Aussentemperatur.Juli) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil))
+                        e_win.Juli = CSng((H_V_win * (v_i_h.Juli - Konstante.Klimazone.Aussentemperatur.Juli) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil))
                     End If
                     If v_i_h.August > Konstante.Klimazone.Aussentemperatur.August Then
-                        v_l_sink_WE.August = CSng((H_V_win * (v_i_h.August - Konstante.Klimazone.Aussentemperatur.August) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil))
+                        e_win.August = CSng((H_V_win * (v_i_h.August - Konstante.Klimazone.Aussentemperatur.August) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil))
                     End If
                     If v_i_h.September > Konstante.Klimazone.Aussentemperatur.September Then
-                        v_l_sink_WE.September = CSng((H_V_win * (v_i_h.September - Konstante.Klimazone.Aussentemperatur.September) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil))
+                        e_win.September = CSng((H_V_win * (v_i_h.September - Konstante.Klimazone.Aussentemperatur.September) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil))
                     End If
                     If v_i_h.Oktober > Konstante.Klimazone.Aussentemperatur.Oktober Then
-                        v_l_sink_WE.Oktober = CSng((H_V_win * (v_i_h.Oktober - Konstante.Klimazone.Aussentemperatur.Oktober) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil))
+                        e_win.Oktober = CSng((H_V_win * (v_i_h.Oktober - Konstante.Klimazone.Aussentemperatur.Oktober) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil))
                     End If
                     If v_i_h.November > Konstante.Klimazone.Aussentemperatur.November Then
-                        v_l_sink_WE.November = CSng((H_V_win * (v_i_h.November - Konstante.Klimazone.Aussentemperatur.November) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil))
+                        e_win.November = CSng((H_V_win * (v_i_h.November - Konstante.Klimazone.Aussentemperatur.November) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil))
                     End If
                     If v_i_h.Dezember > Konstante.Klimazone.Aussentemperatur.Dezember Then
-                        v_l_sink_WE.Dezember = CSng((H_V_win * (v_i_h.Dezember - Konstante.Klimazone.Aussentemperatur.Dezember) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil))
+                        e_win.Dezember = CSng((H_V_win * (v_i_h.Dezember - Konstante.Klimazone.Aussentemperatur.Dezember) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil))
                     End If
                     ' Jahr is the plain sum of the twelve months, so it must be recomputed after
                     ' any month is changed.
-                    v_l_sink_WE.Jahr = v_l_sink_WE.Januar + v_l_sink_WE.Februar + v_l_sink_WE.Maerz + v_l_sink_WE.April + v_l_sink_WE.Mai + v_l_sink_WE.Juni + v_l_sink_WE.Juli + v_l_sink_WE.August + v_l_sink_WE.September + v_l_sink_WE.Oktober + v_l_sink_WE.November + v_l_sink_WE.Dezember
+                    e_win.Jahr = e_win.Januar + e_win.Februar + e_win.Maerz + e_win.April + e_win.Mai + e_win.Juni + e_win.Juli + e_win.August + e_win.September + e_win.Oktober + e_win.November + e_win.Dezember
                 ' Night ventilation and no window ventilation contribute no window losses, so the
                 ' whole result including Jahr is zero. Any other Fensterlueftung_Art also leaves
                 ' the zeros from Nullnummer.
                 Case 1, 2
                     '1 = Nachtlüftung und 2 = keine Lüftung (reine Nachtlüftung und Klimatisierung)
-                    v_l_sink_WE = Nullnummer(0.0#)
+                    e_win = Nullnummer(0.0#)
             End Select
         ElseIf DLL_Wohnbau = True Then
             ' Residential zones use a separate coefficient for each month, whereas the
             ' non-residential branch uses one coefficient for the whole year. This ElseIf catches
             ' every case the first If does not.
-            Berechnung_H_V_win_sum = Berechnung_H_V_win_seasonal(Nutzung)
+            H_V_win_seasonal = Berechnung_H_V_win_seasonal(Nutzung)
             Select Case DLL_Zone.Fensterlueftung_Art
                 Case 0
                     'Fensterlüftung
                     If v_i_h.Januar > Konstante.Klimazone.Aussentemperatur.Januar Then
-                        v_l_sink_WE.Januar = CSng((Berechnung_H_V_win_sum.Januar * (v_i_h.Januar - Konstante.Klimazone.Aussentemperatur.Januar) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil))
+                        e_win.Januar = CSng((H_V_win_seasonal.Januar * (v_i_h.Januar - Konstante.Klimazone.Aussentemperatur.Januar) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil))
                     End If
                     If v_i_h.Februar > Konstante.Klimazone.Aussentemperatur.Februar Then
-                        v_l_sink_WE.Februar = CSng((Berechnung_H_V_win_sum.Februar * (v_i_h.Februar - Konstante.Klimazone.Aussentemperatur.Februar) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil))
+                        e_win.Februar = CSng((H_V_win_seasonal.Februar * (v_i_h.Februar - Konstante.Klimazone.Aussentemperatur.Februar) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil))
                     End If
                     If v_i_h.Maerz > Konstante.Klimazone.Aussentemperatur.Maerz Then
-                        v_l_sink_WE.Maerz = CSng((Berechnung_H_V_win_sum.Maerz * (v_i_h.Maerz - Konstante.Klimazone.Aussentemperatur.Maerz) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil))
+                        e_win.Maerz = CSng((H_V_win_seasonal.Maerz * (v_i_h.Maerz - Konstante.Klimazone.Aussentemperatur.Maerz) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil))
                     End If
                     If v_i_h.April > Konstante.Klimazone.Aussentemperatur.April Then
-                        v_l_sink_WE.April = CSng((Berechnung_H_V_win_sum.April * (v_i_h.April - Konstante.Klimazone.Aussentemperatur.April) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil))
+                        e_win.April = CSng((H_V_win_seasonal.April * (v_i_h.April - Konstante.Klimazone.Aussentemperatur.April) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil))
                     End If
                     If v_i_h.Mai > Konstante.Klimazone.Aussentemperatur.Mai Then
-                        v_l_sink_WE.Mai = CSng((Berechnung_H_V_win_sum.Mai * (v_i_h.Mai - Konstante.Klimazone.Aussentemperatur.Mai) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil))
+                        e_win.Mai = CSng((H_V_win_seasonal.Mai * (v_i_h.Mai - Konstante.Klimazone.Aussentemperatur.Mai) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil))
                     End If
                     If v_i_h.Juni > Konstante.Klimazone.Aussentemperatur.Juni Then
-                        v_l_sink_WE.Juni = CSng((Berechnung_H_V_win_sum.Juni * (v_i_h.Juni - Konstante.Klimazone.Aussentemperatur.Juni) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil))
+                        e_win.Juni = CSng((H_V_win_seasonal.Juni * (v_i_h.Juni - Konstante.Klimazone.Aussentemperatur.Juni) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil))
                     End If
                     If v_i_h.Juli > Konstante.Klimazone.Aussentemperatur.Juli Then
-                        v_l_sink_WE.Juli = CSng((Berechnung_H_V_win_sum.Juli * (v_i_h.Juli - Konstante.Klimazone.Aussentemperatur.Juli) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil))
+                        e_win.Juli = CSng((H_V_win_seasonal.Juli * (v_i_h.Juli - Konstante.Klimazone.Aussentemperatur.Juli) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil))
                     End If
                     If v_i_h.August > Konstante.Klimazone.Aussentemperatur.August Then
-                        v_l_sink_WE.August = CSng((Berechnung_H_V_win_sum.August * (v_i_h.August - Konstante.Klimazone.Aussentemperatur.August) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil))
+                        e_win.August = CSng((H_V_win_seasonal.August * (v_i_h.August - Konstante.Klimazone.Aussentemperatur.August) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil))
                     End If
                     If v_i_h.September > Konstante.Klimazone.Aussentemperatur.September Then
-                        v_l_sink_WE.September = CSng((Berechnung_H_V_win_sum.September * (v_i_h.September - Konstante.Klimazone.Aussentemperatur.September) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil))
+                        e_win.September = CSng((H_V_win_seasonal.September * (v_i_h.September - Konstante.Klimazone.Aussentemperatur.September) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil))
                     End If
                     If v_i_h.Oktober > Konstante.Klimazone.Aussentemperatur.Oktober Then
-                        v_l_sink_WE.Oktober = CSng((Berechnung_H_V_win_sum.Oktober * (v_i_h.Oktober - Konstante.Klimazone.Aussentemperatur.Oktober) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil))
+                        e_win.Oktober = CSng((H_V_win_seasonal.Oktober * (v_i_h.Oktober - Konstante.Klimazone.Aussentemperatur.Oktober) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil))
                     End If
                     If v_i_h.November > Konstante.Klimazone.Aussentemperatur.November Then
-                        v_l_sink_WE.November = CSng((Berechnung_H_V_win_sum.November * (v_i_h.November - Konstante.Klimazone.Aussentemperatur.November) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil))
+                        e_win.November = CSng((H_V_win_seasonal.November * (v_i_h.November - Konstante.Klimazone.Aussentemperatur.November) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil))
                     End If
                     If v_i_h.Dezember > Konstante.Klimazone.Aussentemperatur.Dezember Then
-                        v_l_sink_WE.Dezember = CSng((Berechnung_H_V_win_sum.Dezember * (v_i_h.Dezember - Konstante.Klimazone.Aussentemperatur.Dezember) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil))
+                        e_win.Dezember = CSng((H_V_win_seasonal.Dezember * (v_i_h.Dezember - Konstante.Klimazone.Aussentemperatur.Dezember) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil))
                     End If
-                    v_l_sink_WE.Jahr = v_l_sink_WE.Januar + v_l_sink_WE.Februar + v_l_sink_WE.Maerz + v_l_sink_WE.April + v_l_sink_WE.Mai + v_l_sink_WE.Juni + v_l_sink_WE.Juli + v_l_sink_WE.August + v_l_sink_WE.September + v_l_sink_WE.Oktober + v_l_sink_WE.November + v_l_sink_WE.Dezember
+                    e_win.Jahr = e_win.Januar + e_win.Februar + e_win.Maerz + e_win.April + e_win.Mai + e_win.Juni + e_win.Juli + e_win.August + e_win.September + e_win.Oktober + e_win.November + e_win.Dezember
                 Case 1, 2
                     '1 = Nachtlüftung und 2 = keine Lüftung (reine Nachtlüftung und Klimatisierung)
-                    v_l_sink_WE = Nullnummer(0.0#)
+                    e_win = Nullnummer(0.0#)
             End Select
         End If
-        Return v_l_sink_WE
+        Return e_win
     End Function
 
     Public Function Berechnung_Sink_Klima_Q_V_win(ByVal Nutzung As VarNutzung, ByVal v_e_max As VarErgebnisse) As VarErgebnisse
         Dim H_V_win As Single = 0
-        Dim v_l_sink_c_WE As VarErgebnisse
+        Dim e_win_k As VarErgebnisse
         ' gemittelter Wärmeverlustkoeffizient der Fensterlüftung nach Formel in Kapitel 4.4.3.3
         H_V_win = Berechnung_H_V_win(Nutzung)
-        v_l_sink_c_WE = Nullnummer(0.0#)
+        e_win_k = Nullnummer(0.0#)
         ' nur über Fensterlüftung --> sommerlicher Wärmeschutz ohne Lüftungsanlage
         Select Case DLL_Zone.Fensterlueftung_Art
             Case 0
@@ -144,24 +144,24 @@ Partial Public Class Class_18599_2_2014
                     ' Bilanzanteil, so it is a rate, not a monthly energy. It compares against
                     ' Strahlungsintensitaet temperatures rather than the climate zone's outside
                     ' temperatures.
-                    v_l_sink_c_WE.Juli = H_V_win * (v_e_max.Juli - Konstante.Strahlungsintensitaet.Temperatur.Juli)
+                    e_win_k.Juli = H_V_win * (v_e_max.Juli - Konstante.Strahlungsintensitaet.Temperatur.Juli)
                 End If
                 If v_e_max.September > Konstante.Strahlungsintensitaet.Temperatur.September Then
-                    v_l_sink_c_WE.September = H_V_win * (v_e_max.September - Konstante.Strahlungsintensitaet.Temperatur.September)
+                    e_win_k.September = H_V_win * (v_e_max.September - Konstante.Strahlungsintensitaet.Temperatur.September)
                 End If
             Case 1, 2
                 '1 = Nachtlüftung und 2 = keine Lüftung (reine Nachtlüftung und Klimatisierung)
-                v_l_sink_c_WE = Nullnummer(0.0#)
+                e_win_k = Nullnummer(0.0#)
         End Select
-        Return v_l_sink_c_WE
+        Return e_win_k
     End Function
 
     Public Function Berechnung_Sink_Heiz_Q_V_win(ByVal Nutzung As VarNutzung, ByVal v_i_h_min As VarErgebnisse) As VarErgebnisse
         Dim H_V_win As Single = 0
-        Dim v_l_sink_c_WE As VarErgebnisse
+        Dim e_win_min As VarErgebnisse
         'Ermittlung von Wärme oder Kälteverlusten oder -gewinnen infolge Fensterlüftung 18599-2 in Kapitel 4.4.1 Seiten 7 und 8 
         H_V_win = Berechnung_H_V_win(Nutzung)
-        v_l_sink_c_WE = Nullnummer(0.0#)
+        e_win_min = Nullnummer(0.0#)
         Select Case DLL_Zone.Fensterlueftung_Art
             Case 0
                 If DLL_Wohnbau = False Then
@@ -172,31 +172,31 @@ Partial Public Class Class_18599_2_2014
                             ' counts. Only January is set and there is no sign check, so v_i_h_min
                             ' below the reference temperature gives a negative value. A negative
                             ' number matches neither case and leaves zero.
-                            v_l_sink_c_WE.Januar = CSng((0.5 * H_V_win * (v_i_h_min.Januar - Konstante.Strahlungsintensitaet.Temperatur.Januar)))
+                            e_win_min.Januar = CSng((0.5 * H_V_win * (v_i_h_min.Januar - Konstante.Strahlungsintensitaet.Temperatur.Januar)))
                         Case Is > 0
-                            v_l_sink_c_WE.Januar = CSng((H_V_win * (v_i_h_min.Januar - Konstante.Strahlungsintensitaet.Temperatur.Januar)))
+                            e_win_min.Januar = CSng((H_V_win * (v_i_h_min.Januar - Konstante.Strahlungsintensitaet.Temperatur.Januar)))
                     End Select
                 Else 'Wohnbau
                     Select Case DLL_Zone.Wohnungslueftung_Nr
                         Case 0
-                            v_l_sink_c_WE.Januar = CSng((0.5 * H_V_win * (v_i_h_min.Januar - Konstante.Strahlungsintensitaet.Temperatur.Januar)))
+                            e_win_min.Januar = CSng((0.5 * H_V_win * (v_i_h_min.Januar - Konstante.Strahlungsintensitaet.Temperatur.Januar)))
                         Case Is > 0
-                            v_l_sink_c_WE.Januar = CSng((H_V_win * (v_i_h_min.Januar - Konstante.Strahlungsintensitaet.Temperatur.Januar)))
+                            e_win_min.Januar = CSng((H_V_win * (v_i_h_min.Januar - Konstante.Strahlungsintensitaet.Temperatur.Januar)))
                     End Select
                 End If
             Case 1, 2
                 '1 = Nachtlüftung und 2 = keine Lüftung (reine Nachtlüftung und Klimatisierung)
-                v_l_sink_c_WE = Nullnummer(0.0#)
+                e_win_min = Nullnummer(0.0#)
         End Select
-        Return v_l_sink_c_WE
+        Return e_win_min
     End Function
 
     Public Function Berechnung_Sink_Q_V_mech(ByVal Nutzung As VarNutzung, ByVal Bilanzanteil As Single, ByVal v_i_h As VarErgebnisse) As VarErgebnisse
         Dim H_V_mech_sum As VarH_V_mech
-        Dim v_l_sink_c_WE As VarErgebnisse
+        Dim e_mech As VarErgebnisse
         'Wärmeverluste mechanischer Lüftungsanlagen sowohl für Wohnungs- als auch Wohngebäude gemäß Kap. 4.4.2
         'Berechnung der Koeffizienten
-        v_l_sink_c_WE = Nullnummer(0.0#)
+        e_mech = Nullnummer(0.0#)
         'Berechnung des spezifischen Wärmeverlustes durch Lüftungsanlage 
         If DLL_Wohnbau = False Then
             ' Both builders return the same structure: coefficients and supply temperatures per
@@ -209,49 +209,49 @@ Partial Public Class Class_18599_2_2014
         ' the outside temperature, and uses a separate coefficient for each month. Months where
         ' the interior is not warmer than the supply air stay zero.
         If v_i_h.Januar > H_V_mech_sum.v_V_mech.Januar Then
-            v_l_sink_c_WE.Januar = CSng((H_V_mech_sum.H_V_mech_v.Januar * (v_i_h.Januar - H_V_mech_sum.v_V_mech.Januar) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil))
+            e_mech.Januar = CSng((H_V_mech_sum.H_V_mech_v.Januar * (v_i_h.Januar - H_V_mech_sum.v_V_mech.Januar) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil))
         End If
         If v_i_h.Februar > H_V_mech_sum.v_V_mech.Februar Then
-            v_l_sink_c_WE.Februar = CSng((H_V_mech_sum.H_V_mech_v.Februar * (v_i_h.Februar - H_V_mech_sum.v_V_mech.Februar) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil))
+            e_mech.Februar = CSng((H_V_mech_sum.H_V_mech_v.Februar * (v_i_h.Februar - H_V_mech_sum.v_V_mech.Februar) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil))
         End If
         If v_i_h.Maerz > H_V_mech_sum.v_V_mech.Maerz Then
-            v_l_sink_c_WE.Maerz = CSng((H_V_mech_sum.H_V_mech_v.Maerz * (v_i_h.Maerz - H_V_mech_sum.v_V_mech.Maerz) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil))
+            e_mech.Maerz = CSng((H_V_mech_sum.H_V_mech_v.Maerz * (v_i_h.Maerz - H_V_mech_sum.v_V_mech.Maerz) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil))
         End If
         If v_i_h.April > H_V_mech_sum.v_V_mech.April Then
-            v_l_sink_c_WE.April = CSng((H_V_mech_sum.H_V_mech_v.April * (v_i_h.April - H_V_mech_sum.v_V_mech.April) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil))
+            e_mech.April = CSng((H_V_mech_sum.H_V_mech_v.April * (v_i_h.April - H_V_mech_sum.v_V_mech.April) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil))
         End If
         If v_i_h.Mai > H_V_mech_sum.v_V_mech.Mai Then
-            v_l_sink_c_WE.Mai = CSng((H_V_mech_sum.H_V_mech_v.Mai * (v_i_h.Mai - H_V_mech_sum.v_V_mech.Mai) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil))
+            e_mech.Mai = CSng((H_V_mech_sum.H_V_mech_v.Mai * (v_i_h.Mai - H_V_mech_sum.v_V_mech.Mai) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil))
         End If
         If v_i_h.Juni > H_V_mech_sum.v_V_mech.Juni Then
-            v_l_sink_c_WE.Juni = CSng((H_V_mech_sum.H_V_mech_v.Juni * (v_i_h.Juni - H_V_mech_sum.v_V_mech.Juni) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil))
+            e_mech.Juni = CSng((H_V_mech_sum.H_V_mech_v.Juni * (v_i_h.Juni - H_V_mech_sum.v_V_mech.Juni) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil))
         End If
         If v_i_h.Juli > H_V_mech_sum.v_V_mech.Juli Then
-            v_l_sink_c_WE.Juli = CSng((H_V_mech_sum.H_V_mech_v.Juli * (v_i_h.Juli - H_V_mech_sum.v_V_mech.Juli) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil))
+            e_mech.Juli = CSng((H_V_mech_sum.H_V_mech_v.Juli * (v_i_h.Juli - H_V_mech_sum.v_V_mech.Juli) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil))
         End If
         If v_i_h.August > H_V_mech_sum.v_V_mech.August Then
-            v_l_sink_c_WE.August = CSng((H_V_mech_sum.H_V_mech_v.August * (v_i_h.August - H_V_mech_sum.v_V_mech.August) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil))
+            e_mech.August = CSng((H_V_mech_sum.H_V_mech_v.August * (v_i_h.August - H_V_mech_sum.v_V_mech.August) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil))
         End If
         If v_i_h.September > H_V_mech_sum.v_V_mech.September Then
-            v_l_sink_c_WE.September = CSng((H_V_mech_sum.H_V_mech_v.September * (v_i_h.September - H_V_mech_sum.v_V_mech.September) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil))
+            e_mech.September = CSng((H_V_mech_sum.H_V_mech_v.September * (v_i_h.September - H_V_mech_sum.v_V_mech.September) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil))
         End If
         If v_i_h.Oktober > H_V_mech_sum.v_V_mech.Oktober Then
-            v_l_sink_c_WE.Oktober = CSng((H_V_mech_sum.H_V_mech_v.Oktober * (v_i_h.Oktober - H_V_mech_sum.v_V_mech.Oktober) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil))
+            e_mech.Oktober = CSng((H_V_mech_sum.H_V_mech_v.Oktober * (v_i_h.Oktober - H_V_mech_sum.v_V_mech.Oktober) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil))
         End If
         If v_i_h.November > H_V_mech_sum.v_V_mech.November Then
-            v_l_sink_c_WE.November = CSng((H_V_mech_sum.H_V_mech_v.November * (v_i_h.November - H_V_mech_sum.v_V_mech.November) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil))
+            e_mech.November = CSng((H_V_mech_sum.H_V_mech_v.November * (v_i_h.November - H_V_mech_sum.v_V_mech.November) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil))
         End If
         If v_i_h.Dezember > H_V_mech_sum.v_V_mech.Dezember Then
-            v_l_sink_c_WE.Dezember = CSng((H_V_mech_sum.H_V_mech_v.Dezember * (v_i_h.Dezember - H_V_mech_sum.v_V_mech.Dezember) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil))
+            e_mech.Dezember = CSng((H_V_mech_sum.H_V_mech_v.Dezember * (v_i_h.Dezember - H_V_mech_sum.v_V_mech.Dezember) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil))
         End If
-        v_l_sink_c_WE.Jahr = v_l_sink_c_WE.Januar + v_l_sink_c_WE.Februar + v_l_sink_c_WE.Maerz + v_l_sink_c_WE.April + v_l_sink_c_WE.Mai + v_l_sink_c_WE.Juni + v_l_sink_c_WE.Juli + v_l_sink_c_WE.August + v_l_sink_c_WE.September + v_l_sink_c_WE.Oktober + v_l_sink_c_WE.November + v_l_sink_c_WE.Dezember
-        Return v_l_sink_c_WE
+        e_mech.Jahr = e_mech.Januar + e_mech.Februar + e_mech.Maerz + e_mech.April + e_mech.Mai + e_mech.Juni + e_mech.Juli + e_mech.August + e_mech.September + e_mech.Oktober + e_mech.November + e_mech.Dezember
+        Return e_mech
     End Function
 
     Public Function Berechnung_Sink_Klima_Q_V_mech(ByVal Nutzung As VarNutzung, ByVal v_i_c_max As VarErgebnisse) As VarErgebnisse   'Berechnung_Sink_Klima_Q_V_mech(hier) und in der 18599-2 Kap. 4.4.3.2 
-        Dim v_l_sink_c_WE As VarErgebnisse
+        Dim e_mech_k As VarErgebnisse
         Dim n_ZUL_NWB As Single
-        v_l_sink_c_WE = Nullnummer(0.0#)
+        e_mech_k = Nullnummer(0.0#)
         If DLL_Wohnbau = False Then
             ' Luftwechsel nach Formel 9 Kapitel 0
             n_ZUL_NWB = Berechnung_n_ZUL_NWB(Nutzung)
@@ -260,16 +260,16 @@ Partial Public Class Class_18599_2_2014
                 ' Without air handling no mechanical ventilation loss is counted; the zero result
                 ' is returned directly.
                 Case 0
-                    v_l_sink_c_WE = Nullnummer(0.0#)
+                    e_mech_k = Nullnummer(0.0#)
                 Case Is > 0
                     ' 0.34 is the volumetric heat capacity of air in the standard's units. For
                     ' example, 2 * 0.34 * (26 - 18) = 5.44. This is a rate for the design months
                     ' only: there are no days, no 0.024 and no Bilanzanteil. There is no sign
                     ' check, so a cooler interior than supply air gives a negative value.
-                    v_l_sink_c_WE.Juli = CSng((n_ZUL_NWB * 0.34 * (v_i_c_max.Juli - DLL_Zone.Luftaufbereitung_Normal_Werte.v_V_mech.Juli)))
-                    v_l_sink_c_WE.September = CSng((n_ZUL_NWB * 0.34 * (v_i_c_max.September - DLL_Zone.Luftaufbereitung_Normal_Werte.v_V_mech.September)))
+                    e_mech_k.Juli = CSng((n_ZUL_NWB * 0.34 * (v_i_c_max.Juli - DLL_Zone.Luftaufbereitung_Normal_Werte.v_V_mech.Juli)))
+                    e_mech_k.September = CSng((n_ZUL_NWB * 0.34 * (v_i_c_max.September - DLL_Zone.Luftaufbereitung_Normal_Werte.v_V_mech.September)))
             End Select
-            Return v_l_sink_c_WE
+            Return e_mech_k
         ElseIf DLL_Wohnbau = True Then
             ' Luftwechsel nach Formel 9 Kapitel 0
             n_ZUL_NWB = Berechnung_n_ZUL_NWB(Nutzung)
@@ -277,13 +277,13 @@ Partial Public Class Class_18599_2_2014
             Select Case DLL_Zone.Wohnungslueftung_Nr
                 ' Without residential ventilation (number 0) the result is all zeros.
                 Case 0
-                    v_l_sink_c_WE = Nullnummer(0.0#)
+                    e_mech_k = Nullnummer(0.0#)
                 Case Is > 0
-                    v_l_sink_c_WE.Juli = CSng((n_ZUL_NWB * 0.34 * (v_i_c_max.Juli - DLL_Zone.Wohnungslueftung_Normal_Werte.v_V_mech.Juli)))
-                    v_l_sink_c_WE.September = CSng((n_ZUL_NWB * 0.34 * (v_i_c_max.September - DLL_Zone.Wohnungslueftung_Normal_Werte.v_V_mech.September)))
+                    e_mech_k.Juli = CSng((n_ZUL_NWB * 0.34 * (v_i_c_max.Juli - DLL_Zone.Wohnungslueftung_Normal_Werte.v_V_mech.Juli)))
+                    e_mech_k.September = CSng((n_ZUL_NWB * 0.34 * (v_i_c_max.September - DLL_Zone.Wohnungslueftung_Normal_Werte.v_V_mech.September)))
             End Select
         End If
-        Return v_l_sink_c_WE
+        Return e_mech_k
     End Function
 
     Public Function Berechnung_Sink_Heiz_Q_V_mech(ByVal Nutzung As VarNutzung, ByVal v_i_h_min As VarErgebnisse) As VarErgebnisse 'Prüfung ohne Recheck 30.12.2021
@@ -292,8 +292,8 @@ Partial Public Class Class_18599_2_2014
         'Berechnung des spezifischen was Wärmeverlustes durch Lüftung
         Dim Temperatur_innen_aktuelle_Zone As Single = 21 'in °C Innenraumtemperatur nur vorübergehend bis diese Größe in die Übergabe aufgenommen wird.
         Dim H_V_mech_sum As VarH_V_mech
-        Dim v_l_sink_c_WE As VarErgebnisse
-        v_l_sink_c_WE = Nullnummer(0.0#)
+        Dim e_mech_min As VarErgebnisse
+        e_mech_min = Nullnummer(0.0#)
         If DLL_Wohnbau = False Then
             H_V_mech_sum = Berechnung_H_V_mech_v_NWB(Nutzung) 'siehe (20)
         Else
@@ -305,37 +305,37 @@ Partial Public Class Class_18599_2_2014
         If DLL_Wohnbau = False Then
             Select Case DLL_Zone.Luftaufbereitung_Nr 'Prüfung gerechnet Konst.
                 Case 0
-                    v_l_sink_c_WE.Januar = 0 'nach 18599-10 Kap.4.1
+                    e_mech_min.Januar = 0 'nach 18599-10 Kap.4.1
                 Case Is > 0
             End Select
         Else 'Wohnbau
             Select Case DLL_Zone.Wohnungslueftung_Nr
                 Case 0
-                    v_l_sink_c_WE.Januar = 0
+                    e_mech_min.Januar = 0
                 Case Is > 0
                     ' Residential reference temperature blends the outside temperature towards a
                     ' fixed 21 °C interior by n_exch_mth. For example, outside -1 °C and
                     ' n_exch_mth 0.8 give -1 + 0.8 * 22 = 16.6 °C. With v_i_h_min 20 °C and a
                     ' coefficient of 40, January becomes 40 * 3.4 = 136. Nothing is added unless
                     ' the coefficient is positive.
-                    If H_V_mech_sum.H_V_mech_v.Januar > 0 Then v_l_sink_c_WE.Januar = CSng((H_V_mech_sum.H_V_mech_v.Januar * (v_i_h_min.Januar - (Konstante.Klimazone.Aussentemperatur.Januar + DLL_Zone.Wohnungslueftung.n_exch_mth * (Temperatur_innen_aktuelle_Zone - Konstante.Klimazone.Aussentemperatur.Januar)))))
+                    If H_V_mech_sum.H_V_mech_v.Januar > 0 Then e_mech_min.Januar = CSng((H_V_mech_sum.H_V_mech_v.Januar * (v_i_h_min.Januar - (Konstante.Klimazone.Aussentemperatur.Januar + DLL_Zone.Wohnungslueftung.n_exch_mth * (Temperatur_innen_aktuelle_Zone - Konstante.Klimazone.Aussentemperatur.Januar)))))
             End Select
         End If
-        Return v_l_sink_c_WE
+        Return e_mech_min
     End Function
 
     Public Function Berechnung_Sink_Q_V_z(ByVal Nutzung As VarNutzung, ByVal Bilanzanteil As Single) As VarErgebnisse 'Berechnung_Sink_Q_V_z(soll) und in der 18599-2 Kap. 4.4.4 
         'Berechnung des spezifischen Wärmeverlustes durch Lüftung nicht Bestandteil.
-        Dim v_l_sink_c_WE As VarErgebnisse
-        Return v_l_sink_c_WE
+        Dim Ergebnis As VarErgebnisse
+        Return Ergebnis
     End Function
 
     Public Function Berechnung_Sink_Klima_Q_V_z(ByVal Nutzung As VarNutzung, ByVal Bilanzanteil As Single) As VarErgebnisse
         'Berechnung des spezifischen Wärmeverlustes durch Lüftung  'Berechnung_Sink_Klima_Q_V_z(hier) und in der 18599-2 Kap. 4.4.4 
         ' Toilettenraum ohne Fenster und ohne Abwärme sowie ohne mechanische Lüftungsanlage - für die Area_i irrelevant, da hier die
         'Area_zentr (Summe der Flächen der Nutzungseinheit (Wohnung) bzw der Nutzzone (NWB) zugrunde gelegt wird.
-        Dim v_l_sink_c_WE As VarErgebnisse
-        Return v_l_sink_c_WE
+        Dim Ergebnis As VarErgebnisse
+        Return Ergebnis
     End Function
 
     Public Function Berechnung_Sink_Q_I_sink_c(ByVal Nutzung As VarNutzung, ByVal Bilanzanteil As Single, ByVal Anzahl_Durchlauf As Single) As VarErgebnisse

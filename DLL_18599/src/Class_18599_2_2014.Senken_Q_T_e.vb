@@ -113,33 +113,33 @@ Partial Public Class Class_18599_2_2014
     ''' </summary>
     Function Berechnung_Sink_Klima_Q_T_e(ByVal Nutzung As VarNutzung, ByVal v_e_max As VarErgebnisse) As VarErgebnisse
 
-        Dim q_int As VarErgebnisse = Nullnummer(0)
-        ' The result is h times a temperature difference, with no 0.024 factor and no day count,
-        ' so its unit follows h. Example: h = 200 and a difference of 3 K give 600 for that month.
-        Dim h As Single = Berechnung_H_T_D(Nutzung)
+        Dim Q_T_e As VarErgebnisse = Nullnummer(0)
+        ' The result is H_T_D times a temperature difference, with no 0.024 factor and no day count,
+        ' so its unit follows H_T_D. Example: H_T_D = 200 and a difference of 3 K give 600 for that month.
+        Dim H_T_D As Single = Berechnung_H_T_D(Nutzung)
 
         If v_e_max.Juli > Konstante.Strahlungsintensitaet.Temperatur.Juli Then
-            q_int.Juli = h * (v_e_max.Juli - Konstante.Strahlungsintensitaet.Temperatur.Juli)
+            Q_T_e.Juli = H_T_D * (v_e_max.Juli - Konstante.Strahlungsintensitaet.Temperatur.Juli)
         End If
         If v_e_max.September > Konstante.Strahlungsintensitaet.Temperatur.September Then
-            q_int.September = h * (v_e_max.September - Konstante.Strahlungsintensitaet.Temperatur.September)
+            Q_T_e.September = H_T_D * (v_e_max.September - Konstante.Strahlungsintensitaet.Temperatur.September)
         End If
-        Berechnung_Sink_Klima_Q_T_e = q_int
+        Berechnung_Sink_Klima_Q_T_e = Q_T_e
     End Function
     ''' <summary>
     ''' Same pattern as the cooling variant, but for January only.
     ''' </summary>
     Function Berechnung_Sink_Heiz_Q_T_e(ByVal Nutzung As VarNutzung, ByVal v_i_h_min As VarErgebnisse) As VarErgebnisse
-        Dim q_int As VarErgebnisse = Nullnummer(0)
+        Dim Q_T_e As VarErgebnisse = Nullnummer(0)
         ' This uses Berechnung_H_T_D_Fx, not Berechnung_H_T_D as the cooling variant does. Only
         ' January is set, and only when v_i_h_min.Januar is above the January value of
         ' Strahlungsintensitaet.Temperatur.
-        Dim h As Single = Berechnung_H_T_D_Fx(Nutzung)
+        Dim H_T_D As Single = Berechnung_H_T_D_Fx(Nutzung)
         If v_i_h_min.Januar > Konstante.Strahlungsintensitaet.Temperatur.Januar Then
-            q_int.Januar = h * (v_i_h_min.Januar - Konstante.Strahlungsintensitaet.Temperatur.Januar)
+            Q_T_e.Januar = H_T_D * (v_i_h_min.Januar - Konstante.Strahlungsintensitaet.Temperatur.Januar)
         End If
 
-        Berechnung_Sink_Heiz_Q_T_e = q_int
+        Berechnung_Sink_Heiz_Q_T_e = Q_T_e
 
     End Function
 

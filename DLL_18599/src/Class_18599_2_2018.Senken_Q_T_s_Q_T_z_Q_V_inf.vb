@@ -261,22 +261,22 @@ Partial Public Class Class_18599_2_2018
     Public Function Berechnung_Sink_Klima_Q_T_s(Nutzung As VarNutzung, v_e_max As DLL_Structure.Class_Structure.VarErgebnisse) As DLL_Structure.Class_Structure.VarErgebnisse
 
         Dim Sink_Klima_Q_T_s As DLL_Structure.Class_Structure.VarErgebnisse = Nullnummer(0)
-        Dim klima As Single
+        Dim H_T_s As Single
 
         'Berechnung des Wärmestromes nach unten
         '  Randbedingung unten: außen
 
         'HT_s_Konditioniert
-        klima = Berechnung_H_T_s(Nutzung)
+        H_T_s = Berechnung_H_T_s(Nutzung)
 
         ' Only a positive excess counts; otherwise Juli stays zero. No day count or Bilanzanteil
         ' is applied.
         If v_e_max.Juli > Konstante.Strahlungsintensitaet.Temperatur.Juli Then
-            Sink_Klima_Q_T_s.Juli = klima * (v_e_max.Juli - Konstante.Strahlungsintensitaet.Temperatur.Juli)
+            Sink_Klima_Q_T_s.Juli = H_T_s * (v_e_max.Juli - Konstante.Strahlungsintensitaet.Temperatur.Juli)
         End If
 
         If v_e_max.September > Konstante.Strahlungsintensitaet.Temperatur.September Then
-            Sink_Klima_Q_T_s.September = klima * (v_e_max.September - Konstante.Strahlungsintensitaet.Temperatur.September)
+            Sink_Klima_Q_T_s.September = H_T_s * (v_e_max.September - Konstante.Strahlungsintensitaet.Temperatur.September)
         End If
 
         Berechnung_Sink_Klima_Q_T_s = Sink_Klima_Q_T_s

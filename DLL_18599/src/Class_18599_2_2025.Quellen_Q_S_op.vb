@@ -15,7 +15,7 @@ Partial Public Class Class_18599_2_2025
     ''' </summary>
     Function Berechnung_Source_Q_S_op(Nutzung As VarNutzung, Bilanzanteil As Single) As Class_Structure.VarErgebnisse
 
-        Dim Q_Sink As Class_Structure.VarErgebnisse
+        Dim Q_Source As Class_Structure.VarErgebnisse
         Dim i As Single
         ' Every threshold below is Formfaktor * (5 * Emissionsgrad) * 10, which is 45 ×
         ' Formfaktor with this value. A Formfaktor of 0.5 gives a threshold of 22.5. Changing this
@@ -23,9 +23,9 @@ Partial Public Class Class_18599_2_2025
         ' at once.
         Dim Emissionsgrad As Single = 0.9
 
-        ' Q_Sink starts from Nullnummer(0), and the loops below only add to its month fields.
+        ' Q_Source starts from Nullnummer(0), and the loops below only add to its month fields.
         ' Whatever Nullnummer(0) puts in the months therefore stays part of the result.
-        Q_Sink = Nullnummer(0)
+        Q_Source = Nullnummer(0)
 
         If DLL_Referenzgebaeude = False Then
 
@@ -49,40 +49,40 @@ Partial Public Class Class_18599_2_2025
                         ' intensity 100, Formfaktor 0.5 and Bilanzanteil 1. The bracket is 50 -
                         ' 22.5 = 27.5. Then 0.04 × 0.3 × 10 × 27.5 = 3.3, and 3.3 × 0.024 × 31
                         ' days = 2.4552 added to January.
-                        Q_Sink.Januar += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Januar - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
+                        Q_Source.Januar += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Januar - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
                     End If
                     If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Februar > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                        Q_Sink.Februar += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Februar - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
+                        Q_Source.Februar += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Februar - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
                     End If
                     If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Maerz > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                        Q_Sink.Maerz += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Maerz - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
+                        Q_Source.Maerz += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Maerz - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
                     End If
                     If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.April > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                        Q_Sink.April += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.April - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
+                        Q_Source.April += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.April - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
                     End If
                     If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Mai > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                        Q_Sink.Mai += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Mai - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
+                        Q_Source.Mai += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Mai - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
                     End If
                     If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Juni > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                        Q_Sink.Juni += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Juni - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
+                        Q_Source.Juni += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Juni - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
                     End If
                     If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Juli > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                        Q_Sink.Juli += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Juli - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
+                        Q_Source.Juli += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Juli - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
                     End If
                     If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.August > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                        Q_Sink.August += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.August - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
+                        Q_Source.August += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.August - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
                     End If
                     If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.September > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                        Q_Sink.September += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.September - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
+                        Q_Source.September += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.September - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
                     End If
                     If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Oktober > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                        Q_Sink.Oktober += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Oktober - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
+                        Q_Source.Oktober += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Oktober - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
                     End If
                     If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.November > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                        Q_Sink.November += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.November - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
+                        Q_Source.November += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.November - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
                     End If
                     If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Dezember > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                        Q_Sink.Dezember += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Dezember - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
+                        Q_Source.Dezember += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet.Dezember - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
                     End If
 
                 End If
@@ -106,60 +106,60 @@ Partial Public Class Class_18599_2_2025
                                 ' Windows use the full Flaeche with no Abzugsflaeche deducted, and
                                 ' UWert_Gesamt in place of UWert. The threshold, the guard and the
                                 ' day factor are the same as for opaque elements.
-                                Q_Sink.Januar += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Januar - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
+                                Q_Source.Januar += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Januar - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
                             End If
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Februar > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                                Q_Sink.Februar += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Februar - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
+                                Q_Source.Februar += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Februar - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
                             End If
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Maerz > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                                Q_Sink.Maerz += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Maerz - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
+                                Q_Source.Maerz += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Maerz - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
                             End If
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.April > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                                Q_Sink.April += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.April - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
+                                Q_Source.April += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.April - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
                             End If
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Mai > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                                Q_Sink.Mai += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Mai - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
+                                Q_Source.Mai += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Mai - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
                             End If
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juni > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                                Q_Sink.Juni += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juni - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
+                                Q_Source.Juni += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juni - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
                             End If
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juli > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                                Q_Sink.Juli += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juli - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
+                                Q_Source.Juli += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Juli - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
                             End If
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.August > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                                Q_Sink.August += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.August - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
+                                Q_Source.August += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.August - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
                             End If
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.September > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                                Q_Sink.September += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.September - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
+                                Q_Source.September += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.September - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
                             End If
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Oktober > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                                Q_Sink.Oktober += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Oktober - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
+                                Q_Source.Oktober += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Oktober - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
                             End If
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.November > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                                Q_Sink.November += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.November - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
+                                Q_Source.November += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.November - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
                             End If
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Dezember > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                                Q_Sink.Dezember += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Dezember - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
+                                Q_Source.Dezember += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Gesamt * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet.Dezember - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
                             End If
 
                         Case 0 To 4
 
                             ' These additions of zero leave every month unchanged.
-                            Q_Sink.Januar += 0
-                            Q_Sink.Februar += 0
-                            Q_Sink.Maerz += 0
-                            Q_Sink.April += 0
-                            Q_Sink.Mai += 0
-                            Q_Sink.Juni += 0
-                            Q_Sink.Juli += 0
-                            Q_Sink.August += 0
-                            Q_Sink.September += 0
-                            Q_Sink.Oktober += 0
-                            Q_Sink.November += 0
-                            Q_Sink.Dezember += 0
+                            Q_Source.Januar += 0
+                            Q_Source.Februar += 0
+                            Q_Source.Maerz += 0
+                            Q_Source.April += 0
+                            Q_Source.Mai += 0
+                            Q_Source.Juni += 0
+                            Q_Source.Juli += 0
+                            Q_Source.August += 0
+                            Q_Source.September += 0
+                            Q_Source.Oktober += 0
+                            Q_Source.November += 0
+                            Q_Source.Dezember += 0
                             ' The Jahr value is replaced by the monthly sum after the loops, so
                             ' this line has no effect on the result.
-                            Q_Sink.Jahr += 0
+                            Q_Source.Jahr += 0
 
                     End Select
 
@@ -185,40 +185,40 @@ Partial Public Class Class_18599_2_2025
                         ' The net area Flaeche - Abzugsflaeche is used as in the actual-building
                         ' branch. With the same inputs as the January example but reference
                         ' values, the result scales directly with UWert_Referenz.
-                        Q_Sink.Januar += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Januar - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
+                        Q_Source.Januar += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Januar - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
                     End If
                     If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Februar > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                        Q_Sink.Februar += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Februar - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
+                        Q_Source.Februar += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Februar - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
                     End If
                     If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Maerz > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                        Q_Sink.Maerz += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Maerz - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
+                        Q_Source.Maerz += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Maerz - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
                     End If
                     If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.April > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                        Q_Sink.April += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.April - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
+                        Q_Source.April += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.April - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
                     End If
                     If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Mai > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                        Q_Sink.Mai += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Mai - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
+                        Q_Source.Mai += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Mai - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
                     End If
                     If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Juni > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                        Q_Sink.Juni += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Juni - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
+                        Q_Source.Juni += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Juni - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
                     End If
                     If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Juli > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                        Q_Sink.Juli += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Juli - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
+                        Q_Source.Juli += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Juli - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
                     End If
                     If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.August > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                        Q_Sink.August += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.August - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
+                        Q_Source.August += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.August - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
                     End If
                     If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.September > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                        Q_Sink.September += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.September - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
+                        Q_Source.September += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.September - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
                     End If
                     If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Oktober > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                        Q_Sink.Oktober += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Oktober - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
+                        Q_Source.Oktober += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Oktober - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
                     End If
                     If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.November > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                        Q_Sink.November += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.November - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
+                        Q_Source.November += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.November - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
                     End If
                     If DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Dezember > DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                        Q_Sink.Dezember += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Dezember - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
+                        Q_Source.Dezember += DLL_Bauteil(i).RSE * DLL_Bauteil(i).UWert_Referenz * (DLL_Bauteil(i).Flaeche - DLL_Bauteil(i).Abzugsflaeche) * (DLL_Bauteil(i).Strahlungsabsorptionsgrad * DLL_Bauteil(i).Strahlungsintensitaet_Referenz.Dezember - DLL_Bauteil(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
                     End If
 
                 End If
@@ -239,60 +239,60 @@ Partial Public Class Class_18599_2_2025
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Januar > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
                                 ' Reference windows use UWert_Referenz where the actual-building
                                 ' windows use UWert_Gesamt. The area is again the full Flaeche.
-                                Q_Sink.Januar += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Januar - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
+                                Q_Source.Januar += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Januar - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
                             End If
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Februar > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                                Q_Sink.Februar += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Februar - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
+                                Q_Source.Februar += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Februar - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
                             End If
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Maerz > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                                Q_Sink.Maerz += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Maerz - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
+                                Q_Source.Maerz += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Maerz - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
                             End If
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.April > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                                Q_Sink.April += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.April - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
+                                Q_Source.April += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.April - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
                             End If
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Mai > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                                Q_Sink.Mai += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Mai - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
+                                Q_Source.Mai += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Mai - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
                             End If
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juni > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                                Q_Sink.Juni += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juni - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
+                                Q_Source.Juni += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juni - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
                             End If
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juli > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                                Q_Sink.Juli += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juli - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
+                                Q_Source.Juli += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Juli - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
                             End If
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.August > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                                Q_Sink.August += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.August - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
+                                Q_Source.August += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.August - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
                             End If
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.September > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                                Q_Sink.September += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.September - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
+                                Q_Source.September += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.September - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
                             End If
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Oktober > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                                Q_Sink.Oktober += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Oktober - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
+                                Q_Source.Oktober += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Oktober - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
                             End If
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.November > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                                Q_Sink.November += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.November - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
+                                Q_Source.November += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.November - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
                             End If
                             If DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Dezember > DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10 Then
-                                Q_Sink.Dezember += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Dezember - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
+                                Q_Source.Dezember += DLL_Bauteil_Fenster(i).RSE * DLL_Bauteil_Fenster(i).UWert_Referenz * DLL_Bauteil_Fenster(i).Flaeche * (DLL_Bauteil_Fenster(i).Strahlungsabsorptionsgrad * DLL_Bauteil_Fenster(i).Strahlungsintensitaet_Referenz.Dezember - DLL_Bauteil_Fenster(i).Formfaktor * (5 * Emissionsgrad) * 10) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
                             End If
 
                         Case 0 To 4
 
                             ' These additions of zero leave every month unchanged.
-                            Q_Sink.Januar += 0
-                            Q_Sink.Februar += 0
-                            Q_Sink.Maerz += 0
-                            Q_Sink.April += 0
-                            Q_Sink.Mai += 0
-                            Q_Sink.Juni += 0
-                            Q_Sink.Juli += 0
-                            Q_Sink.August += 0
-                            Q_Sink.September += 0
-                            Q_Sink.Oktober += 0
-                            Q_Sink.November += 0
-                            Q_Sink.Dezember += 0
+                            Q_Source.Januar += 0
+                            Q_Source.Februar += 0
+                            Q_Source.Maerz += 0
+                            Q_Source.April += 0
+                            Q_Source.Mai += 0
+                            Q_Source.Juni += 0
+                            Q_Source.Juli += 0
+                            Q_Source.August += 0
+                            Q_Source.September += 0
+                            Q_Source.Oktober += 0
+                            Q_Source.November += 0
+                            Q_Source.Dezember += 0
                             ' As in the actual-building branch, Jahr is overwritten by the monthly
                             ' sum at the end.
-                            Q_Sink.Jahr += 0
+                            Q_Source.Jahr += 0
 
                     End Select
 
@@ -302,7 +302,7 @@ Partial Public Class Class_18599_2_2025
 
         End If
 
-        With Q_Sink
+        With Q_Source
 
             ' Jahr is recomputed here from the twelve months and replaces anything previously
             ' accumulated into it. The returned Jahr therefore always equals the sum of the
@@ -313,7 +313,7 @@ Partial Public Class Class_18599_2_2025
 
         ' The returned months hold only the positive per-month contributions added above. Jahr
         ' holds their sum.
-        Return Q_Sink
+        Return Q_Source
 
     End Function
 

@@ -8,19 +8,19 @@ Partial Public Class Class_18599_2_2025
 
 
     ''' <summary>
-    ''' Totals the heat a zone takes in from outside through walls, windows and the Temp_02 term,
+    ''' Totals the heat a zone takes in from outside through walls, windows and the H_T_UWB term,
     ''' month by month, then sums the year. v_i_h supplies the monthly inside temperature compared
     ''' against Konstante.Klimazone.Aussentemperatur. Bilanzanteil scales every term linearly: 0.5
-    ''' halves each month and 0 adds nothing. Nutzung is used only to obtain Temp_02.
+    ''' halves each month and 0 adds nothing. Nutzung is used only to obtain H_T_UWB.
     ''' </summary>
     Function Berechnung_Source_Q_T_e(Nutzung As VarNutzung, Bilanzanteil As Single, v_i_h As DLL_Structure.Class_Structure.VarErgebnisse) As DLL_Structure.Class_Structure.VarErgebnisse
         ' Every month below adds onto whatever Nullnummer(0) starts with rather than assigning to
-        ' it. Walls, windows and the Temp_02 term therefore sum into the same fields in that
+        ' it. Walls, windows and the H_T_UWB term therefore sum into the same fields in that
         ' order.
         Dim Dummy_Ergebnis As DLL_Structure.Class_Structure.VarErgebnisse = Nullnummer(0)
         ' j is a Single, and array indexing depends on its conversion to an integer index.
         Dim j As Single
-        Dim Temp_02 As Single
+        Dim H_T_UWB As Single
 
         ' The loop runs from 0 through Anzahl_Bauteil inclusive, so DLL_Bauteil must hold at least
         ' Anzahl_Bauteil + 1 entries or indexing fails. The Single counter is converted to an
@@ -214,92 +214,92 @@ Partial Public Class Class_18599_2_2025
         Next
 
         ' This zero is overwritten on the next line and affects nothing.
-        Temp_02 = 0
+        H_T_UWB = 0
         ' This is computed once for the whole zone, not per component. It is then added once per
         ' month below, so it must not be folded into the per-component loops or it would be
         ' counted repeatedly.
-        Temp_02 = Berechnung_H_T_UWB(Nutzung)
+        H_T_UWB = Berechnung_H_T_UWB(Nutzung)
 
-        ' Both cases add the same Temp_02 term, so DLL_Referenzgebaeude has no effect on this
+        ' Both cases add the same H_T_UWB term, so DLL_Referenzgebaeude has no effect on this
         ' step. Only the walls and windows above switch between UA and UA_Referenz.
         Select Case DLL_Referenzgebaeude
             Case False
-                ' Temp_02 replaces a component UA in the same formula, with the same strict
+                ' H_T_UWB replaces a component UA in the same formula, with the same strict
                 ' temperature test and the same 0.024 * days * Bilanzanteil factor.
                 If Konstante.Klimazone.Aussentemperatur.Januar > v_i_h.Januar Then
-                    Dummy_Ergebnis.Januar += Temp_02 * (Konstante.Klimazone.Aussentemperatur.Januar - v_i_h.Januar) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
+                    Dummy_Ergebnis.Januar += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.Januar - v_i_h.Januar) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
                 End If
                 If Konstante.Klimazone.Aussentemperatur.Februar > v_i_h.Februar Then
-                    Dummy_Ergebnis.Februar += Temp_02 * (Konstante.Klimazone.Aussentemperatur.Februar - v_i_h.Februar) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
+                    Dummy_Ergebnis.Februar += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.Februar - v_i_h.Februar) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
                 End If
                 If Konstante.Klimazone.Aussentemperatur.Maerz > v_i_h.Maerz Then
-                    Dummy_Ergebnis.Maerz += Temp_02 * (Konstante.Klimazone.Aussentemperatur.Maerz - v_i_h.Maerz) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
+                    Dummy_Ergebnis.Maerz += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.Maerz - v_i_h.Maerz) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
                 End If
                 If Konstante.Klimazone.Aussentemperatur.April > v_i_h.April Then
-                    Dummy_Ergebnis.April += Temp_02 * (Konstante.Klimazone.Aussentemperatur.April - v_i_h.April) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
+                    Dummy_Ergebnis.April += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.April - v_i_h.April) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
                 End If
                 If Konstante.Klimazone.Aussentemperatur.Mai > v_i_h.Mai Then
-                    Dummy_Ergebnis.Mai += Temp_02 * (Konstante.Klimazone.Aussentemperatur.Mai - v_i_h.Mai) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
+                    Dummy_Ergebnis.Mai += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.Mai - v_i_h.Mai) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
                 End If
                 If Konstante.Klimazone.Aussentemperatur.Juni > v_i_h.Juni Then
-                    Dummy_Ergebnis.Juni += Temp_02 * (Konstante.Klimazone.Aussentemperatur.Juni - v_i_h.Juni) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
+                    Dummy_Ergebnis.Juni += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.Juni - v_i_h.Juni) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
                 End If
                 If Konstante.Klimazone.Aussentemperatur.Juli > v_i_h.Juli Then
-                    Dummy_Ergebnis.Juli += Temp_02 * (Konstante.Klimazone.Aussentemperatur.Juli - v_i_h.Juli) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
+                    Dummy_Ergebnis.Juli += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.Juli - v_i_h.Juli) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
                 End If
                 If Konstante.Klimazone.Aussentemperatur.August > v_i_h.August Then
-                    Dummy_Ergebnis.August += Temp_02 * (Konstante.Klimazone.Aussentemperatur.August - v_i_h.August) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
+                    Dummy_Ergebnis.August += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.August - v_i_h.August) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
                 End If
                 If Konstante.Klimazone.Aussentemperatur.September > v_i_h.September Then
-                    Dummy_Ergebnis.September += Temp_02 * (Konstante.Klimazone.Aussentemperatur.September - v_i_h.September) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
+                    Dummy_Ergebnis.September += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.September - v_i_h.September) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
                 End If
                 If Konstante.Klimazone.Aussentemperatur.Oktober > v_i_h.Oktober Then
-                    Dummy_Ergebnis.Oktober += Temp_02 * (Konstante.Klimazone.Aussentemperatur.Oktober - v_i_h.Oktober) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
+                    Dummy_Ergebnis.Oktober += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.Oktober - v_i_h.Oktober) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
                 End If
                 If Konstante.Klimazone.Aussentemperatur.November > v_i_h.November Then
-                    Dummy_Ergebnis.November += Temp_02 * (Konstante.Klimazone.Aussentemperatur.November - v_i_h.November) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
+                    Dummy_Ergebnis.November += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.November - v_i_h.November) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
                 End If
                 If Konstante.Klimazone.Aussentemperatur.Dezember > v_i_h.Dezember Then
-                    ' The Temp_02 contribution is added after all walls and windows, once per
+                    ' The H_T_UWB contribution is added after all walls and windows, once per
                     ' month.
-                    Dummy_Ergebnis.Dezember += Temp_02 * (Konstante.Klimazone.Aussentemperatur.Dezember - v_i_h.Dezember) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
+                    Dummy_Ergebnis.Dezember += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.Dezember - v_i_h.Dezember) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
                 End If
             Case True
                 If Konstante.Klimazone.Aussentemperatur.Januar > v_i_h.Januar Then
-                    Dummy_Ergebnis.Januar += Temp_02 * (Konstante.Klimazone.Aussentemperatur.Januar - v_i_h.Januar) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
+                    Dummy_Ergebnis.Januar += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.Januar - v_i_h.Januar) * 0.024 * Konstante.Anzahl_Tage.Januar * Bilanzanteil
                 End If
                 If Konstante.Klimazone.Aussentemperatur.Februar > v_i_h.Februar Then
-                    Dummy_Ergebnis.Februar += Temp_02 * (Konstante.Klimazone.Aussentemperatur.Februar - v_i_h.Februar) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
+                    Dummy_Ergebnis.Februar += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.Februar - v_i_h.Februar) * 0.024 * Konstante.Anzahl_Tage.Februar * Bilanzanteil
                 End If
                 If Konstante.Klimazone.Aussentemperatur.Maerz > v_i_h.Maerz Then
-                    Dummy_Ergebnis.Maerz += Temp_02 * (Konstante.Klimazone.Aussentemperatur.Maerz - v_i_h.Maerz) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
+                    Dummy_Ergebnis.Maerz += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.Maerz - v_i_h.Maerz) * 0.024 * Konstante.Anzahl_Tage.Maerz * Bilanzanteil
                 End If
                 If Konstante.Klimazone.Aussentemperatur.April > v_i_h.April Then
-                    Dummy_Ergebnis.April += Temp_02 * (Konstante.Klimazone.Aussentemperatur.April - v_i_h.April) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
+                    Dummy_Ergebnis.April += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.April - v_i_h.April) * 0.024 * Konstante.Anzahl_Tage.April * Bilanzanteil
                 End If
                 If Konstante.Klimazone.Aussentemperatur.Mai > v_i_h.Mai Then
-                    Dummy_Ergebnis.Mai += Temp_02 * (Konstante.Klimazone.Aussentemperatur.Mai - v_i_h.Mai) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
+                    Dummy_Ergebnis.Mai += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.Mai - v_i_h.Mai) * 0.024 * Konstante.Anzahl_Tage.Mai * Bilanzanteil
                 End If
                 If Konstante.Klimazone.Aussentemperatur.Juni > v_i_h.Juni Then
-                    Dummy_Ergebnis.Juni += Temp_02 * (Konstante.Klimazone.Aussentemperatur.Juni - v_i_h.Juni) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
+                    Dummy_Ergebnis.Juni += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.Juni - v_i_h.Juni) * 0.024 * Konstante.Anzahl_Tage.Juni * Bilanzanteil
                 End If
                 If Konstante.Klimazone.Aussentemperatur.Juli > v_i_h.Juli Then
-                    Dummy_Ergebnis.Juli += Temp_02 * (Konstante.Klimazone.Aussentemperatur.Juli - v_i_h.Juli) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
+                    Dummy_Ergebnis.Juli += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.Juli - v_i_h.Juli) * 0.024 * Konstante.Anzahl_Tage.Juli * Bilanzanteil
                 End If
                 If Konstante.Klimazone.Aussentemperatur.August > v_i_h.August Then
-                    Dummy_Ergebnis.August += Temp_02 * (Konstante.Klimazone.Aussentemperatur.August - v_i_h.August) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
+                    Dummy_Ergebnis.August += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.August - v_i_h.August) * 0.024 * Konstante.Anzahl_Tage.August * Bilanzanteil
                 End If
                 If Konstante.Klimazone.Aussentemperatur.September > v_i_h.September Then
-                    Dummy_Ergebnis.September += Temp_02 * (Konstante.Klimazone.Aussentemperatur.September - v_i_h.September) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
+                    Dummy_Ergebnis.September += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.September - v_i_h.September) * 0.024 * Konstante.Anzahl_Tage.September * Bilanzanteil
                 End If
                 If Konstante.Klimazone.Aussentemperatur.Oktober > v_i_h.Oktober Then
-                    Dummy_Ergebnis.Oktober += Temp_02 * (Konstante.Klimazone.Aussentemperatur.Oktober - v_i_h.Oktober) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
+                    Dummy_Ergebnis.Oktober += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.Oktober - v_i_h.Oktober) * 0.024 * Konstante.Anzahl_Tage.Oktober * Bilanzanteil
                 End If
                 If Konstante.Klimazone.Aussentemperatur.November > v_i_h.November Then
-                    Dummy_Ergebnis.November += Temp_02 * (Konstante.Klimazone.Aussentemperatur.November - v_i_h.November) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
+                    Dummy_Ergebnis.November += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.November - v_i_h.November) * 0.024 * Konstante.Anzahl_Tage.November * Bilanzanteil
                 End If
                 If Konstante.Klimazone.Aussentemperatur.Dezember > v_i_h.Dezember Then
-                    Dummy_Ergebnis.Dezember += Temp_02 * (Konstante.Klimazone.Aussentemperatur.Dezember - v_i_h.Dezember) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
+                    Dummy_Ergebnis.Dezember += H_T_UWB * (Konstante.Klimazone.Aussentemperatur.Dezember - v_i_h.Dezember) * 0.024 * Konstante.Anzahl_Tage.Dezember * Bilanzanteil
                 End If
         End Select
 

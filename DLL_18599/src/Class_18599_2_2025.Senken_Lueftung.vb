@@ -374,7 +374,7 @@ Partial Public Class Class_18599_2_2025
     ''' </summary>
     Function Berechnung_Sink_Klima_Q_V_mech(Nutzung As VarNutzung, v_i_c_max As VarErgebnisse) As VarErgebnisse
 
-        Dim H_V_mech As Single
+        Dim n_ZUL As Single
 
         Berechnung_Sink_Klima_Q_V_mech = Nullnummer(0)
 
@@ -382,7 +382,7 @@ Partial Public Class Class_18599_2_2025
 
             Case False
 
-                H_V_mech = Berechnung_n_ZUL_NWB(Nutzung)
+                n_ZUL = Berechnung_n_ZUL_NWB(Nutzung)
 
                 Select Case DLL_Zone.Luftaufbereitung_Nr
 
@@ -392,13 +392,13 @@ Partial Public Class Class_18599_2_2025
 
                     Case > 0
 
-                        ' H_V_mech holds the value of Berechnung_n_ZUL_NWB times 0.34, and the
+                        ' The value of Berechnung_n_ZUL_NWB is taken times 0.34, and the
                         ' reference is the July or September supply temperature. For example, 200
                         ' * 0.34 * (26 - 18) = 544. The difference is not checked for sign, so a
                         ' supply temperature above v_i_c_max gives a negative value.
-                        Berechnung_Sink_Klima_Q_V_mech.Juli = H_V_mech * 0.34 * (v_i_c_max.Juli - DLL_Zone.Luftaufbereitung_Normal_Werte.v_V_mech.Juli)
+                        Berechnung_Sink_Klima_Q_V_mech.Juli = n_ZUL * 0.34 * (v_i_c_max.Juli - DLL_Zone.Luftaufbereitung_Normal_Werte.v_V_mech.Juli)
 
-                        Berechnung_Sink_Klima_Q_V_mech.September = H_V_mech * 0.34 * (v_i_c_max.September - DLL_Zone.Luftaufbereitung_Normal_Werte.v_V_mech.September)
+                        Berechnung_Sink_Klima_Q_V_mech.September = n_ZUL * 0.34 * (v_i_c_max.September - DLL_Zone.Luftaufbereitung_Normal_Werte.v_V_mech.September)
 
                 End Select
 
@@ -406,7 +406,7 @@ Partial Public Class Class_18599_2_2025
 
                 ' Berechnung_n_ZUL_WB takes no argument, so in residential zones this value does
                 ' not depend on Nutzung.
-                H_V_mech = Berechnung_n_ZUL_WB()
+                n_ZUL = Berechnung_n_ZUL_WB()
 
                 Select Case DLL_Zone.Wohnungslueftung_Nr
 
@@ -418,9 +418,9 @@ Partial Public Class Class_18599_2_2025
 
                         ' The residential branch uses the same 0.34 factor, so both n_ZUL
                         ' functions must return the same kind of quantity.
-                        Berechnung_Sink_Klima_Q_V_mech.Juli = H_V_mech * 0.34 * (v_i_c_max.Juli - DLL_Zone.Wohnungslueftung_Normal_Werte.v_V_mech.Juli)
+                        Berechnung_Sink_Klima_Q_V_mech.Juli = n_ZUL * 0.34 * (v_i_c_max.Juli - DLL_Zone.Wohnungslueftung_Normal_Werte.v_V_mech.Juli)
 
-                        Berechnung_Sink_Klima_Q_V_mech.September = H_V_mech * 0.34 * (v_i_c_max.September - DLL_Zone.Wohnungslueftung_Normal_Werte.v_V_mech.September)
+                        Berechnung_Sink_Klima_Q_V_mech.September = n_ZUL * 0.34 * (v_i_c_max.September - DLL_Zone.Wohnungslueftung_Normal_Werte.v_V_mech.September)
 
                 End Select
 

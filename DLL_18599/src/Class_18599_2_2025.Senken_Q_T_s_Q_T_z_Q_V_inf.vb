@@ -210,17 +210,17 @@ Partial Public Class Class_18599_2_2025
     ''' <remarks>Q_T_s [kWh/Monat]</remarks>
     Public Function Berechnung_Sink_Klima_Q_T_s(ByVal Nutzung As VarNutzung, ByVal v_e_max As VarErgebnisse) As VarErgebnisse
         Dim Q_T_s As VarErgebnisse = Nullnummer(0)
-        Dim H_V_inf As Single
+        Dim H_T_s As Single
 
-        H_V_inf = Berechnung_H_T_s(Nutzung)
+        H_T_s = Berechnung_H_T_s(Nutzung)
         ' Only Juli and September are filled. Every other month, and either of these two months
         ' when v_e_max is not above the reference temperature, stays at the initial zero.
         If v_e_max.Juli > Konstante.Strahlungsintensitaet.Temperatur.Juli Then ' da keine Heizung in Juli
-            Q_T_s.Juli = H_V_inf * (v_e_max.Juli - Konstante.Strahlungsintensitaet.Temperatur.Juli)
+            Q_T_s.Juli = H_T_s * (v_e_max.Juli - Konstante.Strahlungsintensitaet.Temperatur.Juli)
         End If
 
         If v_e_max.September > Konstante.Strahlungsintensitaet.Temperatur.September Then
-            Q_T_s.September = H_V_inf * (v_e_max.September - Konstante.Strahlungsintensitaet.Temperatur.September)
+            Q_T_s.September = H_T_s * (v_e_max.September - Konstante.Strahlungsintensitaet.Temperatur.September)
         End If
 
         Return Q_T_s
