@@ -227,15 +227,15 @@ Partial Public Class Class_18599_2_2014
     ''' Nullnummer(0) when Wohnungslueftung_Nr is 0. Under demand-led operation, days are counted
     ''' only in months with heating demand.
     ''' </summary>
-    Public Function Berechnung_Monatliche_Betriebstage_Wohnungslueftung(ByVal Q_h_b_Nutz As VarErgebnisse, ByVal Nutzung As VarNutzung) As VarErgebnisse
-        Dim Betriebsstage_new As VarErgebnisse
-        ' For any Nutzung other than Nutz or WE, Betriebsstage_new stays at its default.
+    Public Function Berechnung_Monatliche_Betriebstage_Wohnungslueftung(ByVal Q_h_b As VarErgebnisse, ByVal Nutzung As VarNutzung) As VarErgebnisse
+        Dim Nutzungstage As VarErgebnisse
+        ' For any Nutzung other than Nutz or WE, Nutzungstage stays at its default.
         Select Case Nutzung
             Case VarNutzung.Nutz
-                Betriebsstage_new = Berechnung_Anzahl_Nutzungstage()
+                Nutzungstage = Berechnung_Anzahl_Nutzungstage()
 
             Case VarNutzung.WE
-                Betriebsstage_new = Berechnung_Anzahl_Nichtnutzungstage()
+                Nutzungstage = Berechnung_Anzahl_Nichtnutzungstage()
 
         End Select
         ' Only 0 and positive numbers pick a branch. A negative number falls to Case Else and
@@ -252,26 +252,26 @@ Partial Public Class Class_18599_2_2014
                 ' result.
                 Select Case DLL_Zone.Wohnungslueftung.WLA_1_Betriebsart
 
-                    ' Heating-demand-led operation: a month counts only when Q_h_b_Nutz is
+                    ' Heating-demand-led operation: a month counts only when Q_h_b is
                     ' strictly above 1. Other months keep the result's default value rather than a
                     ' copied day count.
                     Case 1 'Betrieb Wärmebedarfsgeführt
-                        If Q_h_b_Nutz.Januar > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.Januar = Betriebsstage_new.Januar
-                        If Q_h_b_Nutz.Februar > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.Februar = Betriebsstage_new.Februar
-                        If Q_h_b_Nutz.Maerz > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.Maerz = Betriebsstage_new.Maerz
-                        If Q_h_b_Nutz.April > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.April = Betriebsstage_new.April
-                        If Q_h_b_Nutz.Mai > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.Mai = Betriebsstage_new.Mai
-                        If Q_h_b_Nutz.Juni > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.Juni = Betriebsstage_new.Juni
-                        If Q_h_b_Nutz.Juli > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.Juli = Betriebsstage_new.Juli
-                        If Q_h_b_Nutz.August > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.August = Betriebsstage_new.August
-                        If Q_h_b_Nutz.September > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.September = Betriebsstage_new.September
-                        If Q_h_b_Nutz.Oktober > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.Oktober = Betriebsstage_new.Oktober
-                        If Q_h_b_Nutz.November > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.November = Betriebsstage_new.November
-                        If Q_h_b_Nutz.Dezember > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.Dezember = Betriebsstage_new.Dezember
+                        If Q_h_b.Januar > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.Januar = Nutzungstage.Januar
+                        If Q_h_b.Februar > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.Februar = Nutzungstage.Februar
+                        If Q_h_b.Maerz > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.Maerz = Nutzungstage.Maerz
+                        If Q_h_b.April > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.April = Nutzungstage.April
+                        If Q_h_b.Mai > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.Mai = Nutzungstage.Mai
+                        If Q_h_b.Juni > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.Juni = Nutzungstage.Juni
+                        If Q_h_b.Juli > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.Juli = Nutzungstage.Juli
+                        If Q_h_b.August > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.August = Nutzungstage.August
+                        If Q_h_b.September > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.September = Nutzungstage.September
+                        If Q_h_b.Oktober > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.Oktober = Nutzungstage.Oktober
+                        If Q_h_b.November > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.November = Nutzungstage.November
+                        If Q_h_b.Dezember > 1.0F Then Berechnung_Monatliche_Betriebstage_Wohnungslueftung.Dezember = Nutzungstage.Dezember
                     Case 2 'Betrieb konstant
                         ' Constant operation copies the day counts for every month, regardless of
                         ' heating demand.
-                        Berechnung_Monatliche_Betriebstage_Wohnungslueftung = Betriebsstage_new
+                        Berechnung_Monatliche_Betriebstage_Wohnungslueftung = Nutzungstage
                     Case Else
                         'Keine Lüftung in Betrieb
                 End Select

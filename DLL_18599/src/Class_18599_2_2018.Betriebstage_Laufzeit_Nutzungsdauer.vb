@@ -480,7 +480,7 @@ Partial Public Class Class_18599_2_2018
 	''' <summary>
 	''' This computes residential ventilation operating days per month for usage or non-usage days.
 	''' </summary>
-	Public Function Berechnung_Monatliche_Betriebstage_Wohnungslueftung(ByVal Q_h_b_Nutz As DLL_Structure.Class_Structure.VarErgebnisse, ByVal Nutzung As VarNutzung) As DLL_Structure.Class_Structure.VarErgebnisse
+	Public Function Berechnung_Monatliche_Betriebstage_Wohnungslueftung(ByVal Q_h_b As DLL_Structure.Class_Structure.VarErgebnisse, ByVal Nutzung As VarNutzung) As DLL_Structure.Class_Structure.VarErgebnisse
 		Dim Betriebstage As DLL_Structure.Class_Structure.VarErgebnisse
 		Dim Nutzungstage As DLL_Structure.Class_Structure.VarErgebnisse
 

@@ -448,7 +448,7 @@ Partial Public Class Class_18599_2_2025
     ''' Monthly operating days of the residential ventilation system. Nutz counts usage days and WE
     ''' counts non-usage days. The Betriebsart then selects which months count.
     ''' </summary>
-    Public Function Berechnung_Monatliche_Betriebstage_Wohnungslueftung(ByVal Q_h_b_Nutz As DLL_Structure.Class_Structure.VarErgebnisse, Nutzung As VarNutzung) As DLL_Structure.Class_Structure.VarErgebnisse
+    Public Function Berechnung_Monatliche_Betriebstage_Wohnungslueftung(ByVal Q_h_b As DLL_Structure.Class_Structure.VarErgebnisse, Nutzung As VarNutzung) As DLL_Structure.Class_Structure.VarErgebnisse
 
         Dim Betriebstage_Wohnungslueftung As DLL_Structure.Class_Structure.VarErgebnisse
         Dim Nutzungstage_monatlich As DLL_Structure.Class_Structure.VarErgebnisse
