@@ -337,17 +337,17 @@ Public Class Class_18599_9_2018
     ''' </summary>
     Function Strahlungsintensitaet(Neigung As Single, Himmelsrichtung As Single) As VarErgebnisse
 
-        Dim xx_Januar As Single
-        Dim xx_Juli As Single
-        Dim xx_September As Single
-        Dim yy_Januar As Single
-        Dim yy_Juli As Single
-        Dim yy_September As Single
+        Dim Intensitaet_0_Januar As Single
+        Dim Intensitaet_0_Juli As Single
+        Dim Intensitaet_0_September As Single
+        Dim Intensitaet_90_Januar As Single
+        Dim Intensitaet_90_Juli As Single
+        Dim Intensitaet_90_September As Single
 
         Dim Delta_X As Single
         Dim Delta_Neigung As Single
-        Dim xx As VarErgebnisse
-        Dim yy As VarErgebnisse
+        Dim Solar_Start As VarErgebnisse
+        Dim Solar_End As VarErgebnisse
 
         Dim Koeffizient As VarSolar
 
@@ -364,12 +364,12 @@ Public Class Class_18599_9_2018
                     Koeffizient.Solar_60 = Konstante.Klimazone.N.Solar_60
                     Koeffizient.Solar_90 = Konstante.Klimazone.N.Solar_90
 
-                    xx_Januar = Konstante.Strahlungsintensitaet.Horizontal.Januar
-                    xx_Juli = Konstante.Strahlungsintensitaet.Horizontal.Juli
-                    xx_September = Konstante.Strahlungsintensitaet.Horizontal.September
-                    yy_Januar = Konstante.Strahlungsintensitaet.N.Januar
-                    yy_Juli = Konstante.Strahlungsintensitaet.N.Juli
-                    yy_September = Konstante.Strahlungsintensitaet.N.September
+                    Intensitaet_0_Januar = Konstante.Strahlungsintensitaet.Horizontal.Januar
+                    Intensitaet_0_Juli = Konstante.Strahlungsintensitaet.Horizontal.Juli
+                    Intensitaet_0_September = Konstante.Strahlungsintensitaet.Horizontal.September
+                    Intensitaet_90_Januar = Konstante.Strahlungsintensitaet.N.Januar
+                    Intensitaet_90_Juli = Konstante.Strahlungsintensitaet.N.Juli
+                    Intensitaet_90_September = Konstante.Strahlungsintensitaet.N.September
                 Case -1
                     Koeffizient.Solar_0 = Konstante.Klimazone.Solar_0
                     Koeffizient.Solar_30 = Konstante.Klimazone.NO.Solar_30
@@ -377,12 +377,12 @@ Public Class Class_18599_9_2018
                     Koeffizient.Solar_60 = Konstante.Klimazone.NO.Solar_60
                     Koeffizient.Solar_90 = Konstante.Klimazone.NO.Solar_90
 
-                    xx_Januar = Konstante.Strahlungsintensitaet.Horizontal.Januar
-                    xx_Juli = Konstante.Strahlungsintensitaet.Horizontal.Juli
-                    xx_September = Konstante.Strahlungsintensitaet.Horizontal.September
-                    yy_Januar = Konstante.Strahlungsintensitaet.NO.Januar
-                    yy_Juli = Konstante.Strahlungsintensitaet.NO.Juli
-                    yy_September = Konstante.Strahlungsintensitaet.NO.September
+                    Intensitaet_0_Januar = Konstante.Strahlungsintensitaet.Horizontal.Januar
+                    Intensitaet_0_Juli = Konstante.Strahlungsintensitaet.Horizontal.Juli
+                    Intensitaet_0_September = Konstante.Strahlungsintensitaet.Horizontal.September
+                    Intensitaet_90_Januar = Konstante.Strahlungsintensitaet.NO.Januar
+                    Intensitaet_90_Juli = Konstante.Strahlungsintensitaet.NO.Juli
+                    Intensitaet_90_September = Konstante.Strahlungsintensitaet.NO.September
                 Case -3
                     Koeffizient.Solar_0 = Konstante.Klimazone.Solar_0
                     Koeffizient.Solar_30 = Konstante.Klimazone.NW.Solar_30
@@ -390,12 +390,12 @@ Public Class Class_18599_9_2018
                     Koeffizient.Solar_60 = Konstante.Klimazone.NW.Solar_60
                     Koeffizient.Solar_90 = Konstante.Klimazone.NW.Solar_90
 
-                    xx_Januar = Konstante.Strahlungsintensitaet.Horizontal.Januar
-                    xx_Juli = Konstante.Strahlungsintensitaet.Horizontal.Juli
-                    xx_September = Konstante.Strahlungsintensitaet.Horizontal.September
-                    yy_Januar = Konstante.Strahlungsintensitaet.NW.Januar
-                    yy_Juli = Konstante.Strahlungsintensitaet.NW.Juli
-                    yy_September = Konstante.Strahlungsintensitaet.NW.September
+                    Intensitaet_0_Januar = Konstante.Strahlungsintensitaet.Horizontal.Januar
+                    Intensitaet_0_Juli = Konstante.Strahlungsintensitaet.Horizontal.Juli
+                    Intensitaet_0_September = Konstante.Strahlungsintensitaet.Horizontal.September
+                    Intensitaet_90_Januar = Konstante.Strahlungsintensitaet.NW.Januar
+                    Intensitaet_90_Juli = Konstante.Strahlungsintensitaet.NW.Juli
+                    Intensitaet_90_September = Konstante.Strahlungsintensitaet.NW.September
                 Case -4
                     Koeffizient.Solar_0 = Konstante.Klimazone.Solar_0
                     Koeffizient.Solar_30 = Konstante.Klimazone.O.Solar_30
@@ -403,12 +403,12 @@ Public Class Class_18599_9_2018
                     Koeffizient.Solar_60 = Konstante.Klimazone.O.Solar_60
                     Koeffizient.Solar_90 = Konstante.Klimazone.O.Solar_90
 
-                    xx_Januar = Konstante.Strahlungsintensitaet.Horizontal.Januar
-                    xx_Juli = Konstante.Strahlungsintensitaet.Horizontal.Juli
-                    xx_September = Konstante.Strahlungsintensitaet.Horizontal.September
-                    yy_Januar = Konstante.Strahlungsintensitaet.O.Januar
-                    yy_Juli = Konstante.Strahlungsintensitaet.O.Juli
-                    yy_September = Konstante.Strahlungsintensitaet.O.September
+                    Intensitaet_0_Januar = Konstante.Strahlungsintensitaet.Horizontal.Januar
+                    Intensitaet_0_Juli = Konstante.Strahlungsintensitaet.Horizontal.Juli
+                    Intensitaet_0_September = Konstante.Strahlungsintensitaet.Horizontal.September
+                    Intensitaet_90_Januar = Konstante.Strahlungsintensitaet.O.Januar
+                    Intensitaet_90_Juli = Konstante.Strahlungsintensitaet.O.Juli
+                    Intensitaet_90_September = Konstante.Strahlungsintensitaet.O.September
                 Case -6
                     Koeffizient.Solar_0 = Konstante.Klimazone.Solar_0
                     Koeffizient.Solar_30 = Konstante.Klimazone.W.Solar_30
@@ -416,12 +416,12 @@ Public Class Class_18599_9_2018
                     Koeffizient.Solar_60 = Konstante.Klimazone.W.Solar_60
                     Koeffizient.Solar_90 = Konstante.Klimazone.W.Solar_90
 
-                    xx_Januar = Konstante.Strahlungsintensitaet.Horizontal.Januar
-                    xx_Juli = Konstante.Strahlungsintensitaet.Horizontal.Juli
-                    xx_September = Konstante.Strahlungsintensitaet.Horizontal.September
-                    yy_Januar = Konstante.Strahlungsintensitaet.W.Januar
-                    yy_Juli = Konstante.Strahlungsintensitaet.W.Juli
-                    yy_September = Konstante.Strahlungsintensitaet.W.September
+                    Intensitaet_0_Januar = Konstante.Strahlungsintensitaet.Horizontal.Januar
+                    Intensitaet_0_Juli = Konstante.Strahlungsintensitaet.Horizontal.Juli
+                    Intensitaet_0_September = Konstante.Strahlungsintensitaet.Horizontal.September
+                    Intensitaet_90_Januar = Konstante.Strahlungsintensitaet.W.Januar
+                    Intensitaet_90_Juli = Konstante.Strahlungsintensitaet.W.Juli
+                    Intensitaet_90_September = Konstante.Strahlungsintensitaet.W.September
                 Case 0
                     Koeffizient.Solar_0 = Konstante.Klimazone.Solar_0
                     Koeffizient.Solar_30 = Konstante.Klimazone.SO.Solar_30
@@ -429,12 +429,12 @@ Public Class Class_18599_9_2018
                     Koeffizient.Solar_60 = Konstante.Klimazone.SO.Solar_60
                     Koeffizient.Solar_90 = Konstante.Klimazone.SO.Solar_90
 
-                    xx_Januar = Konstante.Strahlungsintensitaet.Horizontal.Januar
-                    xx_Juli = Konstante.Strahlungsintensitaet.Horizontal.Juli
-                    xx_September = Konstante.Strahlungsintensitaet.Horizontal.September
-                    yy_Januar = Konstante.Strahlungsintensitaet.SO.Januar
-                    yy_Juli = Konstante.Strahlungsintensitaet.SO.Juli
-                    yy_September = Konstante.Strahlungsintensitaet.SO.September
+                    Intensitaet_0_Januar = Konstante.Strahlungsintensitaet.Horizontal.Januar
+                    Intensitaet_0_Juli = Konstante.Strahlungsintensitaet.Horizontal.Juli
+                    Intensitaet_0_September = Konstante.Strahlungsintensitaet.Horizontal.September
+                    Intensitaet_90_Januar = Konstante.Strahlungsintensitaet.SO.Januar
+                    Intensitaet_90_Juli = Konstante.Strahlungsintensitaet.SO.Juli
+                    Intensitaet_90_September = Konstante.Strahlungsintensitaet.SO.September
                 Case -2
                     Koeffizient.Solar_0 = Konstante.Klimazone.Solar_0
                     Koeffizient.Solar_30 = Konstante.Klimazone.SW.Solar_30
@@ -442,12 +442,12 @@ Public Class Class_18599_9_2018
                     Koeffizient.Solar_60 = Konstante.Klimazone.SW.Solar_60
                     Koeffizient.Solar_90 = Konstante.Klimazone.SW.Solar_90
 
-                    xx_Januar = Konstante.Strahlungsintensitaet.Horizontal.Januar
-                    xx_Juli = Konstante.Strahlungsintensitaet.Horizontal.Juli
-                    xx_September = Konstante.Strahlungsintensitaet.Horizontal.September
-                    yy_Januar = Konstante.Strahlungsintensitaet.SW.Januar
-                    yy_Juli = Konstante.Strahlungsintensitaet.SW.Juli
-                    yy_September = Konstante.Strahlungsintensitaet.SW.September
+                    Intensitaet_0_Januar = Konstante.Strahlungsintensitaet.Horizontal.Januar
+                    Intensitaet_0_Juli = Konstante.Strahlungsintensitaet.Horizontal.Juli
+                    Intensitaet_0_September = Konstante.Strahlungsintensitaet.Horizontal.September
+                    Intensitaet_90_Januar = Konstante.Strahlungsintensitaet.SW.Januar
+                    Intensitaet_90_Juli = Konstante.Strahlungsintensitaet.SW.Juli
+                    Intensitaet_90_September = Konstante.Strahlungsintensitaet.SW.September
                 Case -5
                     Koeffizient.Solar_0 = Konstante.Klimazone.Solar_0
                     Koeffizient.Solar_30 = Konstante.Klimazone.S.Solar_30
@@ -455,12 +455,12 @@ Public Class Class_18599_9_2018
                     Koeffizient.Solar_60 = Konstante.Klimazone.S.Solar_60
                     Koeffizient.Solar_90 = Konstante.Klimazone.S.Solar_90
 
-                    xx_Januar = Konstante.Strahlungsintensitaet.Horizontal.Januar
-                    xx_Juli = Konstante.Strahlungsintensitaet.Horizontal.Juli
-                    xx_September = Konstante.Strahlungsintensitaet.Horizontal.September
-                    yy_Januar = Konstante.Strahlungsintensitaet.S.Januar
-                    yy_Juli = Konstante.Strahlungsintensitaet.S.Juli
-                    yy_September = Konstante.Strahlungsintensitaet.S.September
+                    Intensitaet_0_Januar = Konstante.Strahlungsintensitaet.Horizontal.Januar
+                    Intensitaet_0_Juli = Konstante.Strahlungsintensitaet.Horizontal.Juli
+                    Intensitaet_0_September = Konstante.Strahlungsintensitaet.Horizontal.September
+                    Intensitaet_90_Januar = Konstante.Strahlungsintensitaet.S.Januar
+                    Intensitaet_90_Juli = Konstante.Strahlungsintensitaet.S.Juli
+                    Intensitaet_90_September = Konstante.Strahlungsintensitaet.S.September
             End Select
 
 
@@ -470,56 +470,56 @@ Public Class Class_18599_9_2018
             If Neigung >= 0 And Neigung <= 30 Then 'Solar 0 - Solar 30
                 Delta_X = 30
                 Delta_Neigung = 0
-                xx = Koeffizient.Solar_0
-                yy = Koeffizient.Solar_30
+                Solar_Start = Koeffizient.Solar_0
+                Solar_End = Koeffizient.Solar_30
             End If
             If Neigung > 30 And Neigung <= 45 Then 'Solar 30 - solar 45
                 Delta_X = 15
                 Delta_Neigung = 30
-                xx = Koeffizient.Solar_30
-                yy = Koeffizient.Solar_45
+                Solar_Start = Koeffizient.Solar_30
+                Solar_End = Koeffizient.Solar_45
             End If
             If Neigung > 45 And Neigung <= 60 Then 'Solar 45 - 60
                 Delta_X = 15
                 Delta_Neigung = 45
-                xx = Koeffizient.Solar_45
-                yy = Koeffizient.Solar_60
+                Solar_Start = Koeffizient.Solar_45
+                Solar_End = Koeffizient.Solar_60
             End If
             If Neigung > 60 And Neigung <= 90 Then 'Solar 60 - 90
                 Delta_X = 30
                 Delta_Neigung = 60
-                xx = Koeffizient.Solar_60
-                yy = Koeffizient.Solar_90
+                Solar_Start = Koeffizient.Solar_60
+                Solar_End = Koeffizient.Solar_90
             End If
 
             With Strahlungsintensitaet
                 ' Example for tilt 40: band 30–45, Delta_X 15, Delta_Neigung 30. With Solar_30 =
                 ' 100 and Solar_45 = 85 the result is 100 - 15 / 15 * 10 = 90.
-                .Januar = xx.Januar - (xx.Januar - yy.Januar) / Delta_X * (Neigung - Delta_Neigung)
+                .Januar = Solar_Start.Januar - (Solar_Start.Januar - Solar_End.Januar) / Delta_X * (Neigung - Delta_Neigung)
                 ' A negative interpolated value is replaced by its absolute value, not clipped to
                 ' zero.
                 If .Januar < 0 Then .Januar = .Januar * -1
-                .Februar = xx.Februar - (xx.Februar - yy.Februar) / Delta_X * (Neigung - Delta_Neigung)
+                .Februar = Solar_Start.Februar - (Solar_Start.Februar - Solar_End.Februar) / Delta_X * (Neigung - Delta_Neigung)
                 If .Februar < 0 Then .Februar = .Februar * -1
-                .Maerz = xx.Maerz - (xx.Maerz - yy.Maerz) / Delta_X * (Neigung - Delta_Neigung)
+                .Maerz = Solar_Start.Maerz - (Solar_Start.Maerz - Solar_End.Maerz) / Delta_X * (Neigung - Delta_Neigung)
                 If .Maerz < 0 Then .Maerz = .Maerz * -1
-                .April = xx.April - (xx.April - yy.April) / Delta_X * (Neigung - Delta_Neigung)
+                .April = Solar_Start.April - (Solar_Start.April - Solar_End.April) / Delta_X * (Neigung - Delta_Neigung)
                 If .April < 0 Then .April = .April * -1
-                .Mai = xx.Mai - (xx.Mai - yy.Mai) / Delta_X * (Neigung - Delta_Neigung)
+                .Mai = Solar_Start.Mai - (Solar_Start.Mai - Solar_End.Mai) / Delta_X * (Neigung - Delta_Neigung)
                 If .Mai < 0 Then .Mai = .Mai * -1
-                .Juni = xx.Juni - (xx.Juni - yy.Juni) / Delta_X * (Neigung - Delta_Neigung)
+                .Juni = Solar_Start.Juni - (Solar_Start.Juni - Solar_End.Juni) / Delta_X * (Neigung - Delta_Neigung)
                 If .Juni < 0 Then .Juni = .Juni * -1
-                .Juli = xx.Juli - (xx.Juli - yy.Juli) / Delta_X * (Neigung - Delta_Neigung)
+                .Juli = Solar_Start.Juli - (Solar_Start.Juli - Solar_End.Juli) / Delta_X * (Neigung - Delta_Neigung)
                 If .Juli < 0 Then .Juli = .Juli * -1
-                .August = xx.August - (xx.August - yy.August) / Delta_X * (Neigung - Delta_Neigung)
+                .August = Solar_Start.August - (Solar_Start.August - Solar_End.August) / Delta_X * (Neigung - Delta_Neigung)
                 If .August < 0 Then .August = .August * -1
-                .September = xx.September - (xx.September - yy.September) / Delta_X * (Neigung - Delta_Neigung)
+                .September = Solar_Start.September - (Solar_Start.September - Solar_End.September) / Delta_X * (Neigung - Delta_Neigung)
                 If .September < 0 Then .September = .September * -1
-                .Oktober = xx.Oktober - (xx.Oktober - yy.Oktober) / Delta_X * (Neigung - Delta_Neigung)
+                .Oktober = Solar_Start.Oktober - (Solar_Start.Oktober - Solar_End.Oktober) / Delta_X * (Neigung - Delta_Neigung)
                 If .Oktober < 0 Then .Oktober = .Oktober * -1
-                .November = xx.November - (xx.November - yy.November) / Delta_X * (Neigung - Delta_Neigung)
+                .November = Solar_Start.November - (Solar_Start.November - Solar_End.November) / Delta_X * (Neigung - Delta_Neigung)
                 If .November < 0 Then .November = .November * -1
-                .Dezember = xx.Dezember - (xx.Dezember - yy.Dezember) / Delta_X * (Neigung - Delta_Neigung)
+                .Dezember = Solar_Start.Dezember - (Solar_Start.Dezember - Solar_End.Dezember) / Delta_X * (Neigung - Delta_Neigung)
                 If .Dezember < 0 Then .Dezember = .Dezember * -1
             End With
 

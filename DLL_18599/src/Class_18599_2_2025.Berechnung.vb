@@ -147,7 +147,7 @@ Partial Public Class Class_18599_2_2025
                 .Tau = Berechnung_Zeitkonstante(VarNutzung.Nutz)
 
                 If DLL_Referenzgebaeude And Not DLL_Vorbemessung Then
-                    Dim i123456 As Integer = 0 'Platzhalter für Referenzgebäude
+                    Dim Platzhalter As Integer = 0 'Platzhalter für Referenzgebäude
                 End If
 
                 '======================================================================================================================================
@@ -634,9 +634,9 @@ Partial Public Class Class_18599_2_2025
                     .Vorbemessung_Heizperiode_fuer_Lueftung = Berechnung_Heizperiode_fuer_Lueftung(.Vorbemessung_Q_h_b)
 
                     If DLL_Referenzgebaeude Then
-                        Dim i123456 As Integer = 0 'Platzhalter für Vorbemessung_Output
+                        Dim Platzhalter As Integer = 0 'Platzhalter für Vorbemessung_Output
                     Else
-                        Dim i123456 As Integer = 0 'Platzhalter für Vorbemessung_Input
+                        Dim Platzhalter As Integer = 0 'Platzhalter für Vorbemessung_Input
                     End If
                 End If
 

@@ -875,8 +875,8 @@ Public Class Class_18599_4_2025
     ''' Nullnummer(1) serves as the flat monthly weights, where Jahr is not read.
     ''' </summary>
     Public Function Nullnummer(Wert As Single) As VarErgebnisse
-        Dim WW As VarErgebnisse
-        With WW
+        Dim Ergebnis As VarErgebnisse
+        With Ergebnis
 
             .Januar = Wert
             .Februar = Wert
@@ -894,7 +894,7 @@ Public Class Class_18599_4_2025
 
         End With
 
-        Return WW
+        Return Ergebnis
 
     End Function
 
@@ -1117,11 +1117,11 @@ Public Class Class_18599_4_2025
     ' Berechnung der Jahressumme!
     Public Function Jahressumme(Wert As VarErgebnisse) As Single
         ' Sums the twelve months; the Jahr field of the input is ignored.
-        Dim WW As Single
+        Dim Ergebnis As Single
 
-        WW = Wert.Januar + Wert.Februar + Wert.Maerz + Wert.April + Wert.Mai + Wert.Juni + Wert.Juli + Wert.August + Wert.September + Wert.Oktober + Wert.November + Wert.Dezember
+        Ergebnis = Wert.Januar + Wert.Februar + Wert.Maerz + Wert.April + Wert.Mai + Wert.Juni + Wert.Juli + Wert.August + Wert.September + Wert.Oktober + Wert.November + Wert.Dezember
 
-        Return WW
+        Return Ergebnis
 
     End Function
     ''' <summary>
@@ -1156,15 +1156,15 @@ Public Class Class_18599_4_2025
     ''' otherwise only the part above it counts. Sill 0.5, window 1.5 and plane 0.8 give 1.2.
     ''' </summary>
     Public Function Fensterhoehe_eff(Fensterhoehe As Single, Bruestungshoehe As Single, Hoehe_der_Nutzebene As Single) As Single
-        Dim WW As Single
+        Dim Ergebnis As Single
         If Bruestungshoehe > Hoehe_der_Nutzebene Then
-            WW = Fensterhoehe
+            Ergebnis = Fensterhoehe
         Else
-            WW = Fensterhoehe + Bruestungshoehe - Hoehe_der_Nutzebene
+            Ergebnis = Fensterhoehe + Bruestungshoehe - Hoehe_der_Nutzebene
 
         End If
 
-        Return WW
+        Return Ergebnis
     End Function
 
     ''' <summary>
@@ -1172,7 +1172,7 @@ Public Class Class_18599_4_2025
     ''' and returns Cos(0) = 1.
     ''' </summary>
     Public Function I_V_IV(Horizontwinkel As Single) As Single
-        Dim WW As Single
+        Dim Ergebnis As Single
         Dim Beta As Double
         Select Case Horizontwinkel
             Case 0
@@ -1190,20 +1190,20 @@ Public Class Class_18599_4_2025
         End Select
 
         If Beta < 60 Then
-            WW = Math.Cos(1.5 * Beta * Math.PI / 180)
+            Ergebnis = Math.Cos(1.5 * Beta * Math.PI / 180)
 
         Else
-            WW = 0
+            Ergebnis = 0
         End If
 
-        Return WW
+        Return Ergebnis
     End Function
     ''' <summary>
     ''' Maps overhang class 0 to 3 to Beta 0, 30, 45 and 60. Other classes keep Beta at 0, which
     ''' gives 1.
     ''' </summary>
     Public Function I_V_hA(Ueberhangwinkel As Single) As Single
-        Dim WW As Single
+        Dim Ergebnis As Single
         Dim Beta As Double
         Select Case Ueberhangwinkel
             Case 0
@@ -1219,20 +1219,20 @@ Public Class Class_18599_4_2025
         End Select
 
         If Beta < 67.5 Then
-            WW = Math.Cos(1.33 * Beta * Math.PI / 180)
+            Ergebnis = Math.Cos(1.33 * Beta * Math.PI / 180)
 
         Else
-            WW = 0
+            Ergebnis = 0
         End If
 
-        Return WW
+        Return Ergebnis
     End Function
     ''' <summary>
     ''' Side-fin class 0 to 3 is used directly as Beta, so the factor runs from 1 down to 1 − 3 /
     ''' 300 = 0.99. Other classes give 1.
     ''' </summary>
     Public Function I_V_vA(Seitenwinkel As Single) As Single
-        Dim WW As Single
+        Dim Ergebnis As Single
         Dim Beta As Double
         Select Case Seitenwinkel
             Case 0
@@ -1247,9 +1247,9 @@ Public Class Class_18599_4_2025
 
         End Select
 
-        WW = 1 - Beta / 300
+        Ergebnis = 1 - Beta / 300
 
-        Return WW
+        Return Ergebnis
     End Function
 
     ''' <summary>
@@ -2877,8 +2877,8 @@ Public Class Class_18599_4_2025
     ''' was before.
     ''' </summary>
     Public Function Multiplizieren(Wert_1 As VarErgebnisse, Multiplikator As Single) As VarErgebnisse
-        Dim WW As VarErgebnisse
-        With WW
+        Dim Ergebnis As VarErgebnisse
+        With Ergebnis
             .Januar = Wert_1.Januar * Multiplikator
             .Februar = Wert_1.Februar * Multiplikator
             .Maerz = Wert_1.Maerz * Multiplikator
@@ -2893,6 +2893,6 @@ Public Class Class_18599_4_2025
             .Dezember = Wert_1.Dezember * Multiplikator
             .Jahr = Wert_1.Jahr * Multiplikator
         End With
-        Return WW
+        Return Ergebnis
     End Function
  End Class

@@ -61,21 +61,21 @@ Partial Public Class Class_18599_5_2025
                     ' Daily heating operation is fixed at 17 hours. This feeds the hour correction
                     ' of Gleichung 124 for every bin and month.
                     .t_h_op_day = 17 'Heizbetrieb täglich von Start bis 17 Uhr
-                    Dim HZQ5 As Single
+                    Dim Q_w_outg_max As Single
                     Dim Summe As VarErgebnisse
                     Dim theta_h_int_set As Single
                     Dim t_w_gen_op_sng_year As VarErgebnisse
                     Dim t_w_gen_op_combi_year As VarErgebnisse
                     Dim theta_VL_av_year As VarErgebnisse
 
-                    ' Only Nutz and WE are handled. For any other value, HZQ5, Summe,
+                    ' Only Nutz and WE are handled. For any other value, Q_w_outg_max, Summe,
                     ' theta_h_int_set and the three monthly series keep their defaults, and
                     ' everything below runs on those.
                     Select Case Nutzung
 
                         Case VarNutzung.Nutz
 
-                            HZQ5 = DLL_Q_w_outg_max_Nutz
+                            Q_w_outg_max = DLL_Q_w_outg_max_Nutz
                             ' Monthly heat the generator must deliver: the b-share plus the ce, d
                             ' and s losses, minus the solar contribution. If the solar term is
                             ' larger, the month turns negative, and that value flows unchanged
@@ -111,7 +111,7 @@ Partial Public Class Class_18599_5_2025
                             ' 126/127/133 and 128/134 use it, through f_T.
                             theta_VL_av_year = DLL_Zone_Ergebnisse.V_VL_m_g_Normal
                         Case VarNutzung.WE
-                            HZQ5 = DLL_Q_w_outg_max_WE
+                            Q_w_outg_max = DLL_Q_w_outg_max_WE
                             DLL_Zone_Ergebnisse.Q_h_outg_mit_Solarabzug_WE.Januar = (DLL_Zone_Ergebnisse.Q_h_b_Anteil_WE.Januar + DLL_Zone_Ergebnisse.Q_h_ce_WE.Januar + DLL_Zone_Ergebnisse.Q_h_d_WE.Januar + DLL_Zone_Ergebnisse.Q_h_s_WE.Januar - DLL_Zone_Ergebnisse.Q_h_sol_WE.Januar)
                             DLL_Zone_Ergebnisse.Q_h_outg_mit_Solarabzug_WE.Februar = (DLL_Zone_Ergebnisse.Q_h_b_Anteil_WE.Februar + DLL_Zone_Ergebnisse.Q_h_ce_WE.Februar + DLL_Zone_Ergebnisse.Q_h_d_WE.Februar + DLL_Zone_Ergebnisse.Q_h_s_WE.Februar - DLL_Zone_Ergebnisse.Q_h_sol_WE.Februar)
                             DLL_Zone_Ergebnisse.Q_h_outg_mit_Solarabzug_WE.Maerz = (DLL_Zone_Ergebnisse.Q_h_b_Anteil_WE.Maerz + DLL_Zone_Ergebnisse.Q_h_ce_WE.Maerz + DLL_Zone_Ergebnisse.Q_h_d_WE.Maerz + DLL_Zone_Ergebnisse.Q_h_s_WE.Maerz - DLL_Zone_Ergebnisse.Q_h_sol_WE.Maerz)
@@ -600,9 +600,9 @@ Partial Public Class Class_18599_5_2025
                                     .Heizleistung_HL_biv = Function_WP14825_Gleichung_106(.Q_h_max, DLL_theta_e_min, .theta_HG_18599, .theta_e_biv)
 
                                     ' The heat pump capacity at the bivalence point also depends
-                                    ' on Art_Beheizung, the daily off time and HZQ5. The argument
+                                    ' on Art_Beheizung, the daily off time and Q_w_outg_max. The argument
                                     ' 31 is the same in every type branch.
-                                    .Heizleistung_HP_biv = Function_WP14825_Gleichung_107(.Art_Beheizung, .t_off_hp_day, HZQ5, 31, .Heizleistung_HL_biv)
+                                    .Heizleistung_HP_biv = Function_WP14825_Gleichung_107(.Art_Beheizung, .t_off_hp_day, Q_w_outg_max, 31, .Heizleistung_HL_biv)
 
                                     ' P_Rated comes from the heating limit, theta_e_biv and the
                                     ' bivalence capacity. It must be set before the Gleichung 110
@@ -751,7 +751,7 @@ Partial Public Class Class_18599_5_2025
 
                                     .Heizleistung_HL_biv = Function_WP14825_Gleichung_106(.Q_h_max, DLL_theta_e_min, .theta_HG_18599, .theta_e_biv)
 
-                                    .Heizleistung_HP_biv = Function_WP14825_Gleichung_107(.Art_Beheizung, .t_off_hp_day, HZQ5, 31, .Heizleistung_HL_biv)
+                                    .Heizleistung_HP_biv = Function_WP14825_Gleichung_107(.Art_Beheizung, .t_off_hp_day, Q_w_outg_max, 31, .Heizleistung_HL_biv)
 
                                     .P_Rated = Function_WP14825_Gleichung_108(.theta_HG_18599, .theta_e_biv, .Heizleistung_HP_biv)
 
@@ -874,7 +874,7 @@ Partial Public Class Class_18599_5_2025
 
                                     .Heizleistung_HL_biv = Function_WP14825_Gleichung_106(.Q_h_max, DLL_theta_e_min, .theta_HG_18599, .theta_e_biv)
 
-                                    .Heizleistung_HP_biv = Function_WP14825_Gleichung_107(.Art_Beheizung, .t_off_hp_day, HZQ5, 31, .Heizleistung_HL_biv)
+                                    .Heizleistung_HP_biv = Function_WP14825_Gleichung_107(.Art_Beheizung, .t_off_hp_day, Q_w_outg_max, 31, .Heizleistung_HL_biv)
 
                                     .P_Rated = Function_WP14825_Gleichung_108(.theta_HG_18599, .theta_e_biv, .Heizleistung_HP_biv)
 
@@ -986,7 +986,7 @@ Partial Public Class Class_18599_5_2025
 
                                     .Heizleistung_HL_biv = Function_WP14825_Gleichung_106(.Q_h_max, DLL_theta_e_min, .theta_HG_18599, .theta_e_biv)
 
-                                    .Heizleistung_HP_biv = Function_WP14825_Gleichung_107(.Art_Beheizung, .t_off_hp_day, HZQ5, 31, .Heizleistung_HL_biv)
+                                    .Heizleistung_HP_biv = Function_WP14825_Gleichung_107(.Art_Beheizung, .t_off_hp_day, Q_w_outg_max, 31, .Heizleistung_HL_biv)
 
                                     .P_Rated = Function_WP14825_Gleichung_108(.theta_HG_18599, .theta_e_biv, .Heizleistung_HP_biv)
                                     .Heizleistung_minus_7_100_Prozent = Function_WP14825_Gleichung_109(-7, .Datensatz_Verwendet_nTn.PP_F_Theta_e, .Heizleistung_HP_biv) 'Gleichung 109

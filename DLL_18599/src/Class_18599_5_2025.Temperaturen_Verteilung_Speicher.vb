@@ -23,8 +23,8 @@ Partial Public Class Class_18599_5_2025
         Try
             With Me.DLL_Zone_Ergebnisse
                 ' January's peak value is the reference load for all twelve months, scaled down by
-                ' 1000. Example: Q_h_max.Januar = 20000 gives Temp_Leistung = 20.
-                Dim Temp_Leistung As Single = Me.DLL_Zone.Q_h_max.Januar / 1000
+                ' 1000. Example: Q_h_max.Januar = 20000 gives Leistung_h_max = 20.
+                Dim Leistung_h_max As Single = Me.DLL_Zone.Q_h_max.Januar / 1000
                 Select Case Nutzung
                     Case VarNutzung.Nutz
 
@@ -34,70 +34,70 @@ Partial Public Class Class_18599_5_2025
                             ' The load factor is the heat to deliver divided by the deliverable
                             ' heat, then weighted by f_hydr. Example: (800 + 200) / (20 * 100) *
                             ' 1.0 = 0.5. With f_hydr = 1.02 it becomes 0.51.
-                            .Beta_h_d_Normal.Januar = (.Q_h_b_Anteil_Normal.Januar + .Q_h_ce_Normal.Januar) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.Januar)  * .f_hydr
+                            .Beta_h_d_Normal.Januar = (.Q_h_b_Anteil_Normal.Januar + .Q_h_ce_Normal.Januar) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.Januar)  * .f_hydr
                         Else
                             .Beta_h_d_Normal.Januar = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_Normal.Februar > 0) Then
-                            .Beta_h_d_Normal.Februar = (.Q_h_b_Anteil_Normal.Februar + .Q_h_ce_Normal.Februar) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.Februar) * .f_hydr
+                            .Beta_h_d_Normal.Februar = (.Q_h_b_Anteil_Normal.Februar + .Q_h_ce_Normal.Februar) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.Februar) * .f_hydr
                         Else
                             .Beta_h_d_Normal.Februar = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_Normal.Maerz > 0) Then
-                            .Beta_h_d_Normal.Maerz = (.Q_h_b_Anteil_Normal.Maerz + .Q_h_ce_Normal.Maerz) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.Maerz) * .f_hydr
+                            .Beta_h_d_Normal.Maerz = (.Q_h_b_Anteil_Normal.Maerz + .Q_h_ce_Normal.Maerz) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.Maerz) * .f_hydr
                         Else
                             .Beta_h_d_Normal.Maerz = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_Normal.April > 0) Then
-                            .Beta_h_d_Normal.April = (.Q_h_b_Anteil_Normal.April + .Q_h_ce_Normal.April) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.April) * .f_hydr
+                            .Beta_h_d_Normal.April = (.Q_h_b_Anteil_Normal.April + .Q_h_ce_Normal.April) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.April) * .f_hydr
                         Else
                             .Beta_h_d_Normal.April = 0
                         End If
 
                         If (Me.DLL_Zone.Heizzeit_Normal.Mai > 0) Then
-                            .Beta_h_d_Normal.Mai = (.Q_h_b_Anteil_Normal.Mai + .Q_h_ce_Normal.Mai) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.Mai) * .f_hydr
+                            .Beta_h_d_Normal.Mai = (.Q_h_b_Anteil_Normal.Mai + .Q_h_ce_Normal.Mai) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.Mai) * .f_hydr
                         Else
                             .Beta_h_d_Normal.Mai = 0
                         End If
 
                         If (Me.DLL_Zone.Heizzeit_Normal.Juni > 0) Then
-                            .Beta_h_d_Normal.Juni = (.Q_h_b_Anteil_Normal.Juni + .Q_h_ce_Normal.Juni) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.Juni) * .f_hydr
+                            .Beta_h_d_Normal.Juni = (.Q_h_b_Anteil_Normal.Juni + .Q_h_ce_Normal.Juni) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.Juni) * .f_hydr
                         Else
                             .Beta_h_d_Normal.Juni = 0
                         End If
 
                         If (Me.DLL_Zone.Heizzeit_Normal.Juli > 0) Then
-                            .Beta_h_d_Normal.Juli = (.Q_h_b_Anteil_Normal.Juli + .Q_h_ce_Normal.Juli) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.Juli) * .f_hydr
+                            .Beta_h_d_Normal.Juli = (.Q_h_b_Anteil_Normal.Juli + .Q_h_ce_Normal.Juli) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.Juli) * .f_hydr
                         Else
                             .Beta_h_d_Normal.Juli = 0
                         End If
 
                         If (Me.DLL_Zone.Heizzeit_Normal.August > 0) Then
-                            .Beta_h_d_Normal.August = (.Q_h_b_Anteil_Normal.August + .Q_h_ce_Normal.August) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.August) * .f_hydr
+                            .Beta_h_d_Normal.August = (.Q_h_b_Anteil_Normal.August + .Q_h_ce_Normal.August) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.August) * .f_hydr
                         Else
                             .Beta_h_d_Normal.August = 0
                         End If
 
                         If (Me.DLL_Zone.Heizzeit_Normal.September > 0) Then
-                            .Beta_h_d_Normal.September = (.Q_h_b_Anteil_Normal.September + .Q_h_ce_Normal.September) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.September) * .f_hydr
+                            .Beta_h_d_Normal.September = (.Q_h_b_Anteil_Normal.September + .Q_h_ce_Normal.September) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.September) * .f_hydr
                         Else
                             .Beta_h_d_Normal.September = 0
                         End If
 
                         If (Me.DLL_Zone.Heizzeit_Normal.Oktober > 0) Then
-                            .Beta_h_d_Normal.Oktober = (.Q_h_b_Anteil_Normal.Oktober + .Q_h_ce_Normal.Oktober) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.Oktober) * .f_hydr
+                            .Beta_h_d_Normal.Oktober = (.Q_h_b_Anteil_Normal.Oktober + .Q_h_ce_Normal.Oktober) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.Oktober) * .f_hydr
                         Else
                             .Beta_h_d_Normal.Oktober = 0
                         End If
 
                         If (Me.DLL_Zone.Heizzeit_Normal.November > 0) Then
-                            .Beta_h_d_Normal.November = (.Q_h_b_Anteil_Normal.November + .Q_h_ce_Normal.November) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.November) * .f_hydr
+                            .Beta_h_d_Normal.November = (.Q_h_b_Anteil_Normal.November + .Q_h_ce_Normal.November) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.November) * .f_hydr
                         Else
                             .Beta_h_d_Normal.November = 0
                         End If
 
                         If (Me.DLL_Zone.Heizzeit_Normal.Dezember > 0) Then
-                            .Beta_h_d_Normal.Dezember = (.Q_h_b_Anteil_Normal.Dezember + .Q_h_ce_Normal.Dezember) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.Dezember) * .f_hydr
+                            .Beta_h_d_Normal.Dezember = (.Q_h_b_Anteil_Normal.Dezember + .Q_h_ce_Normal.Dezember) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.Dezember) * .f_hydr
                         Else
                             .Beta_h_d_Normal.Dezember = 0
                         End If
@@ -137,72 +137,72 @@ Partial Public Class Class_18599_5_2025
                         ' Zero or negative weekend heating time gives a factor of 0 and keeps the
                         ' divisor nonzero.
                         If (Me.DLL_Zone.Heizzeit_WE.Januar > 0) Then
-                            .Beta_h_d_WE.Januar = (.Q_h_b_Anteil_WE.Januar + .Q_h_ce_WE.Januar) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.Januar) * .f_hydr
+                            .Beta_h_d_WE.Januar = (.Q_h_b_Anteil_WE.Januar + .Q_h_ce_WE.Januar) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.Januar) * .f_hydr
                         Else
                             .Beta_h_d_WE.Januar = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_WE.Februar > 0) Then
-                            .Beta_h_d_WE.Februar = (.Q_h_b_Anteil_WE.Februar + .Q_h_ce_WE.Februar) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.Februar) * .f_hydr
+                            .Beta_h_d_WE.Februar = (.Q_h_b_Anteil_WE.Februar + .Q_h_ce_WE.Februar) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.Februar) * .f_hydr
                         Else
                             .Beta_h_d_WE.Februar = 0
                         End If
 
                         If (Me.DLL_Zone.Heizzeit_WE.Maerz > 0) Then
-                            .Beta_h_d_WE.Maerz = (.Q_h_b_Anteil_WE.Maerz + .Q_h_ce_WE.Maerz) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.Maerz) * .f_hydr
+                            .Beta_h_d_WE.Maerz = (.Q_h_b_Anteil_WE.Maerz + .Q_h_ce_WE.Maerz) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.Maerz) * .f_hydr
                         Else
                             .Beta_h_d_WE.Maerz = 0
                         End If
 
                         If (Me.DLL_Zone.Heizzeit_WE.April > 0) Then
-                            .Beta_h_d_WE.April = (.Q_h_b_Anteil_WE.April + .Q_h_ce_WE.April) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.April) * .f_hydr
+                            .Beta_h_d_WE.April = (.Q_h_b_Anteil_WE.April + .Q_h_ce_WE.April) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.April) * .f_hydr
                         Else
                             .Beta_h_d_WE.April = 0
                         End If
 
                         If (Me.DLL_Zone.Heizzeit_WE.Mai > 0) Then
-                            .Beta_h_d_WE.Mai = (.Q_h_b_Anteil_WE.Mai + .Q_h_ce_WE.Mai) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.Mai) * .f_hydr
+                            .Beta_h_d_WE.Mai = (.Q_h_b_Anteil_WE.Mai + .Q_h_ce_WE.Mai) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.Mai) * .f_hydr
                         Else
                             .Beta_h_d_WE.Mai = 0
                         End If
 
                         If (Me.DLL_Zone.Heizzeit_WE.Juni > 0) Then
-                            .Beta_h_d_WE.Juni = (.Q_h_b_Anteil_WE.Juni + .Q_h_ce_WE.Juni) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.Juni) * .f_hydr
+                            .Beta_h_d_WE.Juni = (.Q_h_b_Anteil_WE.Juni + .Q_h_ce_WE.Juni) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.Juni) * .f_hydr
                         Else
                             .Beta_h_d_WE.Juni = 0
                         End If
 
                         If (Me.DLL_Zone.Heizzeit_WE.Juli > 0) Then
-                            .Beta_h_d_WE.Juli = (.Q_h_b_Anteil_WE.Juli + .Q_h_ce_WE.Juli) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.Juli) * .f_hydr
+                            .Beta_h_d_WE.Juli = (.Q_h_b_Anteil_WE.Juli + .Q_h_ce_WE.Juli) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.Juli) * .f_hydr
                         Else
                             .Beta_h_d_WE.Juli = 0
                         End If
 
                         If (Me.DLL_Zone.Heizzeit_WE.August > 0) Then
-                            .Beta_h_d_WE.August = (.Q_h_b_Anteil_WE.August + .Q_h_ce_WE.August) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.August) * .f_hydr
+                            .Beta_h_d_WE.August = (.Q_h_b_Anteil_WE.August + .Q_h_ce_WE.August) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.August) * .f_hydr
                         Else
                             .Beta_h_d_WE.August = 0
                         End If
 
                         If (Me.DLL_Zone.Heizzeit_WE.September > 0) Then
-                            .Beta_h_d_WE.September = (.Q_h_b_Anteil_WE.September + .Q_h_ce_WE.September) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.September) * .f_hydr
+                            .Beta_h_d_WE.September = (.Q_h_b_Anteil_WE.September + .Q_h_ce_WE.September) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.September) * .f_hydr
                         Else
                             .Beta_h_d_WE.September = 0
                         End If
 
                         If (Me.DLL_Zone.Heizzeit_WE.Oktober > 0) Then
-                            .Beta_h_d_WE.Oktober = (.Q_h_b_Anteil_WE.Oktober + .Q_h_ce_WE.Oktober) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.Oktober) * .f_hydr
+                            .Beta_h_d_WE.Oktober = (.Q_h_b_Anteil_WE.Oktober + .Q_h_ce_WE.Oktober) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.Oktober) * .f_hydr
                         Else
                             .Beta_h_d_WE.Oktober = 0
                         End If
 
                         If (Me.DLL_Zone.Heizzeit_WE.November > 0) Then
-                            .Beta_h_d_WE.November = (.Q_h_b_Anteil_WE.November + .Q_h_ce_WE.November) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.November) * .f_hydr
+                            .Beta_h_d_WE.November = (.Q_h_b_Anteil_WE.November + .Q_h_ce_WE.November) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.November) * .f_hydr
                         Else
                             .Beta_h_d_WE.November = 0
                         End If
 
                         If (Me.DLL_Zone.Heizzeit_WE.Dezember > 0) Then
-                            .Beta_h_d_WE.Dezember = (.Q_h_b_Anteil_WE.Dezember + .Q_h_ce_WE.Dezember) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.Dezember) * .f_hydr
+                            .Beta_h_d_WE.Dezember = (.Q_h_b_Anteil_WE.Dezember + .Q_h_ce_WE.Dezember) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.Dezember) * .f_hydr
                         Else
                             .Beta_h_d_WE.Dezember = 0
                         End If
@@ -248,7 +248,7 @@ Partial Public Class Class_18599_5_2025
 
                 ' The reference load is again January's peak, scaled down by 1000, and it is used
                 ' for every month.
-                Dim Temp_Leistung As Single = Me.DLL_Zone.Q_h_max.Januar / 1000
+                Dim Leistung_h_max As Single = Me.DLL_Zone.Q_h_max.Januar / 1000
                 Select Case Nutzung
                     Case VarNutzung.Nutz
 
@@ -259,62 +259,62 @@ Partial Public Class Class_18599_5_2025
                             ' and ce. The distribution amount Q_h_d is added unweighted before
                             ' dividing. Example: ((800 + 200) * 1.0 + 200) / (20 * 100) = 0.6,
                             ' against 0.5 for distribution with the same inputs.
-                            .Beta_h_s_Normal.Januar = ((.Q_h_b_Anteil_Normal.Januar + .Q_h_ce_Normal.Januar) * .f_hydr + .Q_h_d_Normal.Januar) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.Januar)
+                            .Beta_h_s_Normal.Januar = ((.Q_h_b_Anteil_Normal.Januar + .Q_h_ce_Normal.Januar) * .f_hydr + .Q_h_d_Normal.Januar) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.Januar)
                         Else
                             .Beta_h_s_Normal.Januar = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_Normal.Februar > 0) Then
-                            .Beta_h_s_Normal.Februar = ((.Q_h_b_Anteil_Normal.Februar + .Q_h_ce_Normal.Februar) * .f_hydr + .Q_h_d_Normal.Februar) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.Februar)
+                            .Beta_h_s_Normal.Februar = ((.Q_h_b_Anteil_Normal.Februar + .Q_h_ce_Normal.Februar) * .f_hydr + .Q_h_d_Normal.Februar) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.Februar)
                         Else
                             .Beta_h_s_Normal.Februar = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_Normal.Maerz > 0) Then
-                            .Beta_h_s_Normal.Maerz = ((.Q_h_b_Anteil_Normal.Maerz + .Q_h_ce_Normal.Maerz) * .f_hydr + .Q_h_d_Normal.Maerz) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.Maerz)
+                            .Beta_h_s_Normal.Maerz = ((.Q_h_b_Anteil_Normal.Maerz + .Q_h_ce_Normal.Maerz) * .f_hydr + .Q_h_d_Normal.Maerz) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.Maerz)
                         Else
                             .Beta_h_s_Normal.Maerz = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_Normal.April > 0) Then
-                            .Beta_h_s_Normal.April = ((.Q_h_b_Anteil_Normal.April + .Q_h_ce_Normal.April) * .f_hydr + .Q_h_d_Normal.April) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.April)
+                            .Beta_h_s_Normal.April = ((.Q_h_b_Anteil_Normal.April + .Q_h_ce_Normal.April) * .f_hydr + .Q_h_d_Normal.April) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.April)
                         Else
                             .Beta_h_s_Normal.April = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_Normal.Mai > 0) Then
-                            .Beta_h_s_Normal.Mai = ((.Q_h_b_Anteil_Normal.Mai + .Q_h_ce_Normal.Mai) * .f_hydr + .Q_h_d_Normal.Mai) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.Mai)
+                            .Beta_h_s_Normal.Mai = ((.Q_h_b_Anteil_Normal.Mai + .Q_h_ce_Normal.Mai) * .f_hydr + .Q_h_d_Normal.Mai) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.Mai)
                         Else
                             .Beta_h_s_Normal.Mai = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_Normal.Juni > 0) Then
-                            .Beta_h_s_Normal.Juni = ((.Q_h_b_Anteil_Normal.Juni + .Q_h_ce_Normal.Juni) * .f_hydr + .Q_h_d_Normal.Juni) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.Juni)
+                            .Beta_h_s_Normal.Juni = ((.Q_h_b_Anteil_Normal.Juni + .Q_h_ce_Normal.Juni) * .f_hydr + .Q_h_d_Normal.Juni) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.Juni)
                         Else
                             .Beta_h_s_Normal.Juni = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_Normal.Juli > 0) Then
-                            .Beta_h_s_Normal.Juli = ((.Q_h_b_Anteil_Normal.Juli + .Q_h_ce_Normal.Juli) * .f_hydr + .Q_h_d_Normal.Juli) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.Juli)
+                            .Beta_h_s_Normal.Juli = ((.Q_h_b_Anteil_Normal.Juli + .Q_h_ce_Normal.Juli) * .f_hydr + .Q_h_d_Normal.Juli) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.Juli)
                         Else
                             .Beta_h_s_Normal.Juli = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_Normal.August > 0) Then
-                            .Beta_h_s_Normal.August = ((.Q_h_b_Anteil_Normal.August + .Q_h_ce_Normal.August) * .f_hydr + .Q_h_d_Normal.August) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.August)
+                            .Beta_h_s_Normal.August = ((.Q_h_b_Anteil_Normal.August + .Q_h_ce_Normal.August) * .f_hydr + .Q_h_d_Normal.August) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.August)
                         Else
                             .Beta_h_s_Normal.August = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_Normal.September > 0) Then
-                            .Beta_h_s_Normal.September = ((.Q_h_b_Anteil_Normal.September + .Q_h_ce_Normal.September) * .f_hydr + .Q_h_d_Normal.September) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.September)
+                            .Beta_h_s_Normal.September = ((.Q_h_b_Anteil_Normal.September + .Q_h_ce_Normal.September) * .f_hydr + .Q_h_d_Normal.September) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.September)
                         Else
                             .Beta_h_s_Normal.September = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_Normal.Oktober > 0) Then
-                            .Beta_h_s_Normal.Oktober = ((.Q_h_b_Anteil_Normal.Oktober + .Q_h_ce_Normal.Oktober) * .f_hydr + .Q_h_d_Normal.Oktober) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.Oktober)
+                            .Beta_h_s_Normal.Oktober = ((.Q_h_b_Anteil_Normal.Oktober + .Q_h_ce_Normal.Oktober) * .f_hydr + .Q_h_d_Normal.Oktober) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.Oktober)
                         Else
                             .Beta_h_s_Normal.Oktober = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_Normal.November > 0) Then
-                            .Beta_h_s_Normal.November = ((.Q_h_b_Anteil_Normal.November + .Q_h_ce_Normal.November) * .f_hydr + .Q_h_d_Normal.November) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.November)
+                            .Beta_h_s_Normal.November = ((.Q_h_b_Anteil_Normal.November + .Q_h_ce_Normal.November) * .f_hydr + .Q_h_d_Normal.November) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.November)
                         Else
                             .Beta_h_s_Normal.November = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_Normal.Dezember > 0) Then
-                            .Beta_h_s_Normal.Dezember = ((.Q_h_b_Anteil_Normal.Dezember + .Q_h_ce_Normal.Dezember) * .f_hydr + .Q_h_d_Normal.Dezember) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_Normal.Dezember)
+                            .Beta_h_s_Normal.Dezember = ((.Q_h_b_Anteil_Normal.Dezember + .Q_h_ce_Normal.Dezember) * .f_hydr + .Q_h_d_Normal.Dezember) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_Normal.Dezember)
                         Else
                             .Beta_h_s_Normal.Dezember = 0
                         End If
@@ -352,62 +352,62 @@ Partial Public Class Class_18599_5_2025
 
                         ' Zero or negative weekend heating time gives a factor of 0.
                         If (Me.DLL_Zone.Heizzeit_WE.Januar > 0) Then
-                            .Beta_h_s_WE.Januar = ((.Q_h_b_Anteil_WE.Januar + .Q_h_ce_WE.Januar) * .f_hydr + .Q_h_d_WE.Januar) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.Januar)
+                            .Beta_h_s_WE.Januar = ((.Q_h_b_Anteil_WE.Januar + .Q_h_ce_WE.Januar) * .f_hydr + .Q_h_d_WE.Januar) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.Januar)
                         Else
                             .Beta_h_s_WE.Januar = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_WE.Februar > 0) Then
-                            .Beta_h_s_WE.Februar = ((.Q_h_b_Anteil_WE.Februar + .Q_h_ce_WE.Februar) * .f_hydr + .Q_h_d_WE.Februar) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.Februar)
+                            .Beta_h_s_WE.Februar = ((.Q_h_b_Anteil_WE.Februar + .Q_h_ce_WE.Februar) * .f_hydr + .Q_h_d_WE.Februar) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.Februar)
                         Else
                             .Beta_h_s_WE.Februar = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_WE.Maerz > 0) Then
-                            .Beta_h_s_WE.Maerz = ((.Q_h_b_Anteil_WE.Maerz + .Q_h_ce_WE.Maerz) * .f_hydr + .Q_h_d_WE.Maerz) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.Maerz)
+                            .Beta_h_s_WE.Maerz = ((.Q_h_b_Anteil_WE.Maerz + .Q_h_ce_WE.Maerz) * .f_hydr + .Q_h_d_WE.Maerz) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.Maerz)
                         Else
                             .Beta_h_s_WE.Maerz = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_WE.April > 0) Then
-                            .Beta_h_s_WE.April = ((.Q_h_b_Anteil_WE.April + .Q_h_ce_WE.April) * .f_hydr + .Q_h_d_WE.April) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.April)
+                            .Beta_h_s_WE.April = ((.Q_h_b_Anteil_WE.April + .Q_h_ce_WE.April) * .f_hydr + .Q_h_d_WE.April) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.April)
                         Else
                             .Beta_h_s_WE.April = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_WE.Mai > 0) Then
-                            .Beta_h_s_WE.Mai = ((.Q_h_b_Anteil_WE.Mai + .Q_h_ce_WE.Mai) * .f_hydr + .Q_h_d_WE.Mai) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.Mai)
+                            .Beta_h_s_WE.Mai = ((.Q_h_b_Anteil_WE.Mai + .Q_h_ce_WE.Mai) * .f_hydr + .Q_h_d_WE.Mai) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.Mai)
                         Else
                             .Beta_h_s_WE.Mai = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_WE.Juni > 0) Then
-                            .Beta_h_s_WE.Juni = ((.Q_h_b_Anteil_WE.Juni + .Q_h_ce_WE.Juni) * .f_hydr + .Q_h_d_WE.Juni) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.Juni)
+                            .Beta_h_s_WE.Juni = ((.Q_h_b_Anteil_WE.Juni + .Q_h_ce_WE.Juni) * .f_hydr + .Q_h_d_WE.Juni) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.Juni)
                         Else
                             .Beta_h_s_WE.Juni = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_WE.Juli > 0) Then
-                            .Beta_h_s_WE.Juli = ((.Q_h_b_Anteil_WE.Juli + .Q_h_ce_WE.Juli) * .f_hydr + .Q_h_d_WE.Juli) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.Juli)
+                            .Beta_h_s_WE.Juli = ((.Q_h_b_Anteil_WE.Juli + .Q_h_ce_WE.Juli) * .f_hydr + .Q_h_d_WE.Juli) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.Juli)
                         Else
                             .Beta_h_s_WE.Juli = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_WE.August > 0) Then
-                            .Beta_h_s_WE.August = ((.Q_h_b_Anteil_WE.August + .Q_h_ce_WE.August) * .f_hydr + .Q_h_d_WE.August) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.August)
+                            .Beta_h_s_WE.August = ((.Q_h_b_Anteil_WE.August + .Q_h_ce_WE.August) * .f_hydr + .Q_h_d_WE.August) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.August)
                         Else
                             .Beta_h_s_WE.August = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_WE.September > 0) Then
-                            .Beta_h_s_WE.September = ((.Q_h_b_Anteil_WE.September + .Q_h_ce_WE.September) * .f_hydr + .Q_h_d_WE.September) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.September)
+                            .Beta_h_s_WE.September = ((.Q_h_b_Anteil_WE.September + .Q_h_ce_WE.September) * .f_hydr + .Q_h_d_WE.September) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.September)
                         Else
                             .Beta_h_s_WE.September = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_WE.Oktober > 0) Then
-                            .Beta_h_s_WE.Oktober = ((.Q_h_b_Anteil_WE.Oktober + .Q_h_ce_WE.Oktober) * .f_hydr + .Q_h_d_WE.Oktober) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.Oktober)
+                            .Beta_h_s_WE.Oktober = ((.Q_h_b_Anteil_WE.Oktober + .Q_h_ce_WE.Oktober) * .f_hydr + .Q_h_d_WE.Oktober) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.Oktober)
                         Else
                             .Beta_h_s_WE.Oktober = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_WE.November > 0) Then
-                            .Beta_h_s_WE.November = ((.Q_h_b_Anteil_WE.November + .Q_h_ce_WE.November) * .f_hydr + .Q_h_d_WE.November) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.November)
+                            .Beta_h_s_WE.November = ((.Q_h_b_Anteil_WE.November + .Q_h_ce_WE.November) * .f_hydr + .Q_h_d_WE.November) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.November)
                         Else
                             .Beta_h_s_WE.November = 0
                         End If
                         If (Me.DLL_Zone.Heizzeit_WE.Dezember > 0) Then
-                            .Beta_h_s_WE.Dezember = ((.Q_h_b_Anteil_WE.Dezember + .Q_h_ce_WE.Dezember) * .f_hydr + .Q_h_d_WE.Dezember) / (Temp_Leistung * Me.DLL_Zone.Heizzeit_WE.Dezember)
+                            .Beta_h_s_WE.Dezember = ((.Q_h_b_Anteil_WE.Dezember + .Q_h_ce_WE.Dezember) * .f_hydr + .Q_h_d_WE.Dezember) / (Leistung_h_max * Me.DLL_Zone.Heizzeit_WE.Dezember)
                         Else
                             .Beta_h_s_WE.Dezember = 0
                         End If

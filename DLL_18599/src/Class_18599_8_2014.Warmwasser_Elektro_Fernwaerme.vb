@@ -62,7 +62,7 @@ Partial Public Class Class_18599_8_2014
     'DIN 18599 Versand_20_01_2011
     Public Sub Berechnung_Warmwasser_Fernwaerme(ByVal Nutzung As VarNutzung)
         Dim Summe_Bilanzanteil_Nutzung As Single
-        Dim val1 As Single, h As Single
+        Dim Nettogrundflaeche As Single, h As Single
         Dim Temp_Solltemperatur As Single, q_w_bez As Single
         Dim Betriebstemperatur As Single, Spreizung As Single
         Dim Daemmklasse As Single, h_tw_max As Single
@@ -75,12 +75,12 @@ Partial Public Class Class_18599_8_2014
 
             With DLL_Zone_Ergebnisse
                 'Initialisierungen: 
-                val1 = DLL_Zone.Nettoflaeche 'NummerN3
+                Nettogrundflaeche = DLL_Zone.Nettoflaeche 'NummerN3
                 ' The stored reference area takes the place of the net floor area, and it is also
-                ' what val1 feeds into the temperature-hours formula.
+                ' what Nettogrundflaeche feeds into the temperature-hours formula.
                 If DLL_Zone.RichtwerteWW_Bezugsflaeche_Aktiv Then
                     'Anstatt Nettogrundfläche als Bezugsgröße, wird die hier hinterlegte Größe verwendet.
-                    val1 = DLL_Zone.RichtwerteWW_Bezugsflaeche
+                    Nettogrundflaeche = DLL_Zone.RichtwerteWW_Bezugsflaeche
                 End If
 
                 ' If Nutzung is neither case, v stays unset and h stays 0, so the monthly losses
@@ -188,7 +188,7 @@ Partial Public Class Class_18599_8_2014
                             Faktor2 = h_tw_max * (Q_p_w_max ^ (1 / 3))
 
                             'Gleichung (62)
-                            Solltemperatur_6tage_3continuierlich_24h = 10 + (1 / (0.07 + (50 / val1)))  'Nummer V3
+                            Solltemperatur_6tage_3continuierlich_24h = 10 + (1 / (0.07 + (50 / Nettogrundflaeche)))  'Nummer V3
 
                             'Gleichung (63)
                             Monatsmitteltemperatur = 40 * (24 - Solltemperatur_6tage_3continuierlich_24h) / 24 + 50 * Solltemperatur_6tage_3continuierlich_24h / 24  'Nummer V4 = Thetas (Tabelle 55)

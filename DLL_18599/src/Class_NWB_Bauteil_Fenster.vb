@@ -55,7 +55,7 @@ Public Class Class_NWB_Bauteil_Fenster
     Public Sub Berechnung()
         ' Local, so it starts at 0 on every call. It stays 0 when no Solltemperatur branch matches
         ' and DLL_Anbau is False.
-        Dim xx_Referenzgebaeude_UWB As Single
+        Dim Referenzgebaeude_UWB As Single
 
         With DLL_Bauteil
             .UA = 0
@@ -544,7 +544,7 @@ Public Class Class_NWB_Bauteil_Fenster
                                 .TD65_Referenz = 0
                                 .Glastyp_Referenz = 1
                         End Select
-                        xx_Referenzgebaeude_UWB = 0.05
+                        Referenzgebaeude_UWB = 0.05
                     Case 1
                         Select Case .Nutzungsart
                             Case 0 '### Fall 1 ##########################################
@@ -575,11 +575,11 @@ Public Class Class_NWB_Bauteil_Fenster
                                 .TD65_Referenz = 0
                                 .Glastyp_Referenz = 1
                         End Select
-                        xx_Referenzgebaeude_UWB = 0.1
+                        Referenzgebaeude_UWB = 0.1
                 End Select
                 ' Placed after the Solltemperatur select so that it overrides the surcharge chosen
                 ' there.
-                If DLL_Anbau Then xx_Referenzgebaeude_UWB = DLL_UWB
+                If DLL_Anbau Then Referenzgebaeude_UWB = DLL_UWB
                 '############################################################
 
                 '### Referenzgebäude - Fall 1-5 ####################################
@@ -604,16 +604,16 @@ Public Class Class_NWB_Bauteil_Fenster
                 End Select
 
                 '### UA_UWB #########################################
-                .UA_UWB_Referenz = .UA_Referenz + (.Flaeche * xx_Referenzgebaeude_UWB)
+                .UA_UWB_Referenz = .UA_Referenz + (.Flaeche * Referenzgebaeude_UWB)
                 ' Like the actual window, the reference surcharge is added unweighted.
                 ' FXUA_Referenz uses the actual window's FX.
-                .UWB_Referenz = .Flaeche * xx_Referenzgebaeude_UWB
+                .UWB_Referenz = .Flaeche * Referenzgebaeude_UWB
                 '####################################################
 
                 '### FXUA_Referenz ##########################################################
                 .FXUA_Referenz = .UA_Referenz * .FX
                 '### FXUA_UWB ###############################################################
-                .FXUA_UWB_Referenz = .FXUA_Referenz + (.Flaeche * xx_Referenzgebaeude_UWB)
+                .FXUA_UWB_Referenz = .FXUA_Referenz + (.Flaeche * Referenzgebaeude_UWB)
                 '############################################################################
 
 
