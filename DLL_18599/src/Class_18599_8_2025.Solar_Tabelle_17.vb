@@ -70,7 +70,7 @@ Partial Public Class Class_18599_8_2025
         End Select
 
         'Ausgabe
-        Function_Solar_Tabelle_17_Zwischenwerte = CSng(Q_Rad)
+        Function_Solar_Tabelle_17_Zwischenwerte = Q_Rad
     End Function
 
     ''' <summary>
