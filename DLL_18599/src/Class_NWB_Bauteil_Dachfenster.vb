@@ -377,8 +377,7 @@ raus:
 
                 ' 9. Strahlung
                 ' 9.1 Direkte Strahlung
-                Dim VarStrahlungsintensitaet As DLL_Structure.Class_Structure.VarErgebnisse = Strahlungsintensitaet(.Neigung, .Himmelsrichtung_Berechnung)
-                .Strahlungsintensitaet = VarStrahlungsintensitaet
+                .Strahlungsintensitaet = Strahlungsintensitaet(.Neigung, .Himmelsrichtung_Berechnung)
                 ' Daily solar gain per month uses winter g_eff for October–March and summer g_eff
                 ' for April–September.
                 .QS_day = Berechnung_QS_day(.Flaeche, .GWert_eff_Winter, .GWert_eff_Sommer, .Faktor_FF, .Strahlungsintensitaet)

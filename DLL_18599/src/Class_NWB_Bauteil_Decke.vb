@@ -279,10 +279,9 @@ Public Class Class_NWB_Bauteil_Decke
                 .FXUA_UWB = .FXUA + (.Flaeche - .Abzugsflaeche) * DLL_UWB
 
                 ' Berechnung der Bestrahlungsstärke
-                Dim Ergebnis As DLL_Structure.Class_Structure.VarErgebnisse = Strahlungsintensitaet(.Neigung, .Himmelsrichtung)
                 ' Net area is Flaeche minus Abzugsflaeche throughout, e.g. 50 minus 5 times UWert
                 ' 0.3 gives UA 13.5.
-                .Strahlungsintensitaet = Ergebnis
+                .Strahlungsintensitaet = Strahlungsintensitaet(.Neigung, .Himmelsrichtung)
 
                 ' =========================
                 ' Referenzbauteil Variante 2

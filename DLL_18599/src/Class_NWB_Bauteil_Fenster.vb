@@ -436,11 +436,9 @@ Public Class Class_NWB_Bauteil_Fenster
                 '####################################################
 
                 '### Strahlungsintensität ###
-                Dim Ergebnis_Strahlung As VarErgebnisse
                 ' Stored on the record because QS_day, the July and September comparisons and the
                 ' reference gains all read it.
-                Ergebnis_Strahlung = Strahlungsintensitaet(.Neigung, .Himmelsrichtung_Berechnung)
-                .Strahlungsintensitaet = Ergebnis_Strahlung
+                .Strahlungsintensitaet = Strahlungsintensitaet(.Neigung, .Himmelsrichtung_Berechnung)
                 '############################
 
                 '### QS ######################################################

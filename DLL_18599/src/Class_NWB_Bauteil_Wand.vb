@@ -221,8 +221,7 @@ Public Class Class_NWB_Bauteil_Wand
             .FXUA_UWB = .FXUA + (.Flaeche - .Abzugsflaeche) * DLL_UWB
             ' The irradiance lookup uses .Himmelsrichtung plus .Himmelsrichtung_Offset, the same
             ' direction as the labels above.
-            Dim Berechnung1 As VarErgebnisse = Strahlungsintensitaet(.Neigung, .Himmelsrichtung + .Himmelsrichtung_Offset)
-            .Strahlungsintensitaet = Berechnung1
+            .Strahlungsintensitaet = Strahlungsintensitaet(.Neigung, .Himmelsrichtung + .Himmelsrichtung_Offset)
             Dim UWB_Referenz As Single
             ' Reference U-values depend on the building set temperature code: 0 and 2 use per-use
             ' values with a 0.05 surcharge, 1 uses 0.35 throughout with 0.1. Any other code leaves

@@ -96,7 +96,6 @@ Public Class Class_WB_Bauteil_Dachfenster
             ' Only an active component with a non-empty Bezeichnung is calculated; any other keeps
             ' the zeroed values.
             If .Aktiv = True And .Bezeichnung <> "" Then
-                Dim ErgebnisseStrahlungsintensitaet As VarErgebnisse
                 Dim Faktor_f_neig As Single
 
                 ' Only these two types set Zone_Bauteillage. Treppenraum and Innenwand keep their
@@ -305,8 +304,7 @@ Public Class Class_WB_Bauteil_Dachfenster
 
                 ' Uses the final tilt and orientation, after the roof fallback and the horizontal
                 ' override.
-                ErgebnisseStrahlungsintensitaet = Strahlungsintensitaet(.Neigung, .Himmelsrichtung_Berechnung)
-                .Strahlungsintensitaet = ErgebnisseStrahlungsintensitaet
+                .Strahlungsintensitaet = Strahlungsintensitaet(.Neigung, .Himmelsrichtung_Berechnung)
 
                 ' January to March and October to December use the winter g_eff, April to
                 ' September the summer one.

@@ -69,7 +69,6 @@ Public Class Class_WB_Bauteil_Decke
                 If Not .Bezeichnung = "" Then
 
                     Dim Bauteil As Single
-                    Dim Strahlungsintensitaet_Ist As DLL_Structure.Class_Structure.VarErgebnisse
 
                     Dim UWB_Referenz As Single
                     Dim Strahlungsintensitaet_Referenz As DLL_Structure.Class_Structure.VarErgebnisse
@@ -281,8 +280,7 @@ Public Class Class_WB_Bauteil_Decke
                     ' ============================================================================================================
                     ' Strahlungsintensitäten
                     ' ============================================================================================================
-                    Strahlungsintensitaet_Ist = Strahlungsintensitaet(.Neigung, .Himmelsrichtung)
-                    .Strahlungsintensitaet = Strahlungsintensitaet_Ist
+                    .Strahlungsintensitaet = Strahlungsintensitaet(.Neigung, .Himmelsrichtung)
 
                     ' ============================================================================================================
                     ' Referenz UA

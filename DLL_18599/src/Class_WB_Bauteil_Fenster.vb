@@ -400,9 +400,8 @@ Public Class Class_WB_Bauteil_Fenster
 
                 ' This is looked up with the calculation direction and the final tilt. The
                 ' reference gains further down reuse the same result.
-                Dim Intensitaet As DLL_Structure.Class_Structure.VarErgebnisse = Strahlungsintensitaet(.Neigung, .Himmelsrichtung_Berechnung)
 
-                .Strahlungsintensitaet = Intensitaet
+                .Strahlungsintensitaet = Strahlungsintensitaet(.Neigung, .Himmelsrichtung_Berechnung)
 
                 ' The daily gains need both effective g-values and .Faktor_FF, so they must follow
                 ' the shading block.

@@ -53,7 +53,6 @@ Public Class Class_WB_Bauteil_Wand
             End Select
 
             ' Temporäre Variablen!'
-            Dim Strahlungsintensitaet_Aktuell As DLL_Structure.Class_Structure.VarErgebnisse
             ' This call uses the same tilt and direction as the actual value, so the reference
             ' radiation always equals the actual radiation.
             Dim Strahlungsintensitaet_Referenz As DLL_Structure.Class_Structure.VarErgebnisse
@@ -331,9 +330,8 @@ Public Class Class_WB_Bauteil_Wand
                 .FXUA_UWB_EnEV = (.Flaeche - .Abzugsflaeche) * .UWert * .FX + (.Flaeche - .Abzugsflaeche) * DLL_UWB
 
                 ' Strahlungsintensitäten'
-                Strahlungsintensitaet_Aktuell = Strahlungsintensitaet(.Neigung, .Himmelsrichtung + .Himmelsrichtung_Offset)
                 ' Aktuelle'
-                .Strahlungsintensitaet = Strahlungsintensitaet_Aktuell
+                .Strahlungsintensitaet = Strahlungsintensitaet(.Neigung, .Himmelsrichtung + .Himmelsrichtung_Offset)
                 ' Referenz'
                 Select Case .Nutzungsart
                     ' A Nutzungsart outside 0 to 6 leaves UWert_Referenz at 0, so all reference
