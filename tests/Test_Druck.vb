@@ -4,7 +4,7 @@ Imports Start
 Imports Start.Modul_Variablen
 
 ''' <summary>
-''' Issue 15: the print screens hand the project's values to the report engine, whose output file
+''' The print screens hand the project's values to the report engine, whose output file
 ''' is read back; the wiki export writes a case's values to its INI file; the licence screen keeps
 ''' what is typed in Daten.dat. Every test works in its own temporary folder.
 ''' </summary>
