@@ -506,7 +506,7 @@ Public Class Test_Ergebnisse
                 Application.DoEvents()
             End While
             Assert.Empty(Meldungen)
-            Assert.Equal(40.0F, CSng(VB_Allgemein.KfW.Einsparungen_Endenergie))
+            Assert.Equal(40.0F, VB_Allgemein.KfW.Einsparungen_Endenergie)
             Dim Export As New IO.StringWriter()
             Using Xw = Xml.XmlWriter.Create(Export, New Xml.XmlWriterSettings With {.ConformanceLevel = Xml.ConformanceLevel.Fragment})
                 XML_KfW_2020_effizienzhausniveau_Schreiben(Xw, 2)
@@ -526,7 +526,7 @@ Public Class Test_Ergebnisse
         f.Check_EE_ab_2024_Waermepumpe.Checked = True
         f.Button_OK.PerformClick()
         With VB_Allgemein.ErneuerbareEnergien_ab_2024
-            Assert.Equal(CInt(VB6.GetItemData(f.Auswahl_Art_der_Erfuellung, 1)), CInt(.Art_der_Erfuellung))
+            Assert.Equal(CInt(VB6.GetItemData(f.Auswahl_Art_der_Erfuellung, 1)), .Art_der_Erfuellung)
             Assert.True(.fuer_Heizung)
             Assert.True(.Waermepumpe)
             Assert.False(.Solarthermische_Anlage)
