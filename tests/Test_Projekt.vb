@@ -635,8 +635,8 @@ Friend Class Laufendes_Programm
         For Each Fm In Application.OpenForms.Cast(Of Form)().ToList()
             Select Case Fm.GetType().Name
                 Case "MessageBoxForm"
-                    Dim Text = Fm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                    Meldungen.Add(Fm.Text & ": " & If(Text Is Nothing, "", CStr(Text.GetValue(Fm))))
+                    Dim Textfeld = Fm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                    Meldungen.Add(Fm.Text & ": " & If(Textfeld Is Nothing, "", CStr(Textfeld.GetValue(Fm))))
                     Dim Knoepfe = Fm.Controls.OfType(Of Button)().ToList()
                     Dim Wahl As Button = Nothing
                     If Antworten.Count > 0 Then Wahl = Knoepfe.FirstOrDefault(Function(b) b.Text = Antworten.Peek())
