@@ -309,10 +309,10 @@ namespace C1.Win.C1FlexGrid.Classic
             _set = set;
         }
 
-        public T this[int col]
+        public T this[int index]
         {
-            get { return _get(col); }
-            set { _set(col, value); }
+            get { return _get(index); }
+            set { _set(index, value); }
         }
     }
 }
