@@ -28,7 +28,7 @@ Public Class Form_Bauteil_Uebersicht
     ''' This runs on Load, on every Activated and on GotFocus, so the chart is redrawn and the timer
     ''' restarted each time the window comes to the front.
     ''' </summary>
-    Private Sub Form_Allgemeines_Ergebnisse_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus _
+    Private Sub Form_Bauteil_Uebersicht_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus _
     , MyBase.Activated, MyBase.Load
         ' The chart is drawn here from the results as they stand; Timer2 redraws it after the
         ' recalculation.
