@@ -25,11 +25,11 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
             '-------------------------------------------------------------------------------------------------------
             ' Daten per .NET-ADO-Datensatz zu List & Label übertragen
             '-------------------------------------------------------------------------------------------------------
-            Dim tblData1 As List(Of Class_Druck_4108) = GetGeneric_Druck_4108()
+            Dim Liste_Druck As List(Of Class_Druck_4108) = GetGeneric_Druck_4108()
 
             ' The same data binding serves every template printed below, including the table of
             ' contents.
-            ListLabel_SE.SetDataBinding(tblData1, String.Empty)
+            ListLabel_SE.SetDataBinding(Liste_Druck, String.Empty)
             ' The fields of the bound list reach the templates as variables rather than as a
             ' table.
             ListLabel_SE.AutoMasterMode = LlAutoMasterMode.AsVariables

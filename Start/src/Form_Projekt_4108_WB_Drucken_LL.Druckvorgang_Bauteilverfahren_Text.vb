@@ -102,60 +102,60 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
     Private Function Bauteilverfahren_Text(ByVal Nummer As Integer) As String
 
         ' Dimensionierung und Initalisierung
-        Dim S9 As String = ""
+        Dim Verfahren_Text As String = ""
 
         ' Numbers are grouped in tens with gaps, such as 9, 10, 20 and 26 to 30. A gap falls
         ' through to Case Else.
         Select Case Nummer
-            Case 0 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_0)
-            Case 1 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_1)
-            Case 2 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_2)
-            Case 3 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_3)
-            Case 4 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_4)
-            Case 5 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_5)
-            Case 6 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_6)
-            Case 7 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_7)
-            Case 8 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_8)
+            Case 0 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_0)
+            Case 1 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_1)
+            Case 2 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_2)
+            Case 3 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_3)
+            Case 4 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_4)
+            Case 5 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_5)
+            Case 6 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_6)
+            Case 7 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_7)
+            Case 8 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_8)
 
-            Case 11 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_11)
-            Case 12 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_12)
-            Case 13 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_13)
-            Case 14 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_14)
-            Case 15 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_15)
-            Case 16 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_16)
-            Case 17 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_17)
-            Case 18 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_18)
-            Case 19 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_19)
+            Case 11 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_11)
+            Case 12 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_12)
+            Case 13 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_13)
+            Case 14 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_14)
+            Case 15 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_15)
+            Case 16 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_16)
+            Case 17 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_17)
+            Case 18 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_18)
+            Case 19 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_19)
 
-            Case 21 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_21)
-            Case 22 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_22)
-            Case 23 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_23)
-            Case 24 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_24)
-            Case 25 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_25)
+            Case 21 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_21)
+            Case 22 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_22)
+            Case 23 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_23)
+            Case 24 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_24)
+            Case 25 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_25)
 
-            Case 31 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_31)
-            Case 32 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_32)
-            Case 33 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_33)
-            Case 34 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_34)
-            Case 35 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_35)
+            Case 31 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_31)
+            Case 32 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_32)
+            Case 33 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_33)
+            Case 34 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_34)
+            Case 35 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_35)
 
-            Case 41 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_41)
-            Case 42 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_42)
+            Case 41 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_41)
+            Case 42 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_42)
 
-            Case 51 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_51)
-            Case 52 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_52)
-            Case 53 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_53)
-            Case 54 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_54)
-            Case 55 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_55)
-            Case 56 : S9 = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_56)
+            Case 51 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_51)
+            Case 52 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_52)
+            Case 53 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_53)
+            Case 54 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_54)
+            Case 55 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_55)
+            Case 56 : Verfahren_Text = MySprache(My.Settings.Beschriftung_Bauteilnachweis_Auswahl_56)
 
-            Case Else : S9 = ""
+            Case Else : Verfahren_Text = ""
 
         End Select
 
         ' An unknown number yields an empty label rather than an error, so callers get a blank
         ' text.
-        Return S9
+        Return Verfahren_Text
 
     End Function
     '*************************************************************************************************************************************

@@ -20,7 +20,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
         ' This runs outside the Try, so an exception here is not caught by the handler below. The
         ' same value goes to all three project charts, so they are drawn against a common figure.
-        Dim d_Q_p As Single = Berechnung_Hoechstwert_WB_4108()
+        Dim Hoechstwert As Single = Berechnung_Hoechstwert_WB_4108()
 
         Try
 
@@ -171,7 +171,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
                 'Primärenergie
 
-                Chart_Projekt_Primaerenergie_4108_zeichnen(Chart1, VB_Version.Bildnummer, d_Q_p, 900, 350)
+                Chart_Projekt_Primaerenergie_4108_zeichnen(Chart1, VB_Version.Bildnummer, Hoechstwert, 900, 350)
                 ' Image.FromFile keeps the file open until the image is disposed. The three
                 ' project charts share one Bildnummer and can only coexist because their file name
                 ' prefixes differ.
@@ -179,12 +179,12 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
                 'Endenergie
 
-                Chart_Projekt_Endenergie_4108_zeichnen(Chart1, VB_Version.Bildnummer, d_Q_p, 900, 350)
+                Chart_Projekt_Endenergie_4108_zeichnen(Chart1, VB_Version.Bildnummer, Hoechstwert, 900, 350)
                 .Variables.Add("Ergebnisse.Bilder.Endenergie", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Chart_Endenergie_Projekt_" & VB_Version.Bildnummer & ".png"))
 
                 'Energieträger
 
-                Chart_Projekt_Energietraeger_4108_zeichnen(Chart1, VB_Version.Bildnummer, d_Q_p, 900, 350)
+                Chart_Projekt_Energietraeger_4108_zeichnen(Chart1, VB_Version.Bildnummer, Hoechstwert, 900, 350)
                 .Variables.Add("Ergebnisse.Bilder.Energietraeger", Bild_laden(VB_Version.DatenPfadTemp & "\temp\Chart_Energietraeger_Projekt_" & VB_Version.Bildnummer & ".png"))
 
                 'Monatsbilanz

@@ -52,10 +52,10 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                         .Variables.Add("Warmwasser.Verteilung.Berechnungsart", 3)
                 End Select
 
-                ' Person is reused as the text buffer for every description and detail text in
+                ' Beschreibung is reused as the text buffer for every description and detail text in
                 ' this method. It is set back to "" before each new section, so no text carries
                 ' over.
-                Dim Person As String = ""
+                Dim Beschreibung As String = ""
                 'Verteilung
                 Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_d_verfahren
                     ' Only methods 0, 1 and 2 build a distribution description. It is a
@@ -67,41 +67,41 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                     Case 0, 1, 2
                         Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_d_system
                             Case 0
-                                Person = Person & MySprache(My.Settings.Beschriftung_Zentrales_System)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Zentrales_System)
                                 ' In this field 0 means "with circulation" and 1 means "without".
                                 ' Any other value adds no circulation text.
                                 Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_d_Zirkulation
                                     Case 0
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_mit_Zirkulation)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_mit_Zirkulation)
                                     Case 1
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_ohne_Zirkulation)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_ohne_Zirkulation)
                                 End Select
                                 ' In this field 0 means outside and 1 means inside the thermal
                                 ' envelope. The same coding is used for storage at
                                 ' q_tw_s_thermischer_huelle.
                                 Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_d_thermischer_huelle
                                     Case 0
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_ausserhalb_thermische_Huelle)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_ausserhalb_thermische_Huelle)
                                     Case 1
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_innerhalb_thermische_Huelle)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_innerhalb_thermische_Huelle)
                                 End Select
                                 If VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_d_Installationswand Then
-                                    Person = Person & ", " & MySprache(My.Settings.Beschriftung_Installationswand_2)
+                                    Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Installationswand_2)
                                 End If
                             ' A decentral system lists one of four per-strand variants
                             ' (q_tw_d_system_pro_Strang 0–3). It has no circulation, envelope or
                             ' installation wall entries.
                             Case 1
-                                Person = Person & MySprache(My.Settings.Beschriftung_Dezentrales_System)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Dezentrales_System)
                                 Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_d_system_pro_Strang
                                     Case 0
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Verteilung_System_1)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Verteilung_System_1)
                                     Case 1
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Verteilung_System_2)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Verteilung_System_2)
                                     Case 2
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Verteilung_System_3)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Verteilung_System_3)
                                     Case 3
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Verteilung_System_4)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Verteilung_System_4)
                                 End Select
                         End Select
                 End Select
@@ -115,91 +115,91 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                             Case 0
                                 Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_d_Bestand_Verteilsysteme_V   'Bestand Verteilsysteme
                                     Case 0
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_1)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_1)
                                     Case 1
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_2)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_2)
                                     Case 2
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_3)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_3)
                                     Case 3
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_4)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_4)
                                     Case 4
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_5)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_5)
                                     Case 5
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_6)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_6)
                                     Case 6
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_7)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_7)
                                     Case 7
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_8)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_8)
                                     Case 8
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_9)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_9)
                                     Case 9
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_10)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_10)
                                     Case 10
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_11)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_11)
                                     Case 11
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_12)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_12)
                                 End Select
                                 Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_d_Bestand_Verteilsysteme_S
                                     Case 0
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_1)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_1)
                                     Case 1
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_2)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_2)
                                     Case 2
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_3)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_3)
                                     Case 3
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_4)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_4)
                                     Case 4
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_5)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_5)
                                     Case 5
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_6)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_6)
                                     Case 6
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_7)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_7)
                                     Case 7
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_8)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_8)
                                     Case 8
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_9)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_9)
                                     Case 9
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_10)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_10)
                                     Case 10
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_11)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_11)
                                     Case 11
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_12)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_12)
                                 End Select
                                 Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_d_Bestand_Verteilsysteme_SL
                                     Case 0
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_1)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_1)
                                     Case 1
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_2)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_2)
                                     Case 2
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_3)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_3)
                                     Case 3
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_4)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_4)
                                     Case 4
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_5)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_5)
                                     Case 5
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_6)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_6)
                                     Case 6
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_7)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_7)
                                     Case 7
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_8)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_8)
                                     Case 8
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_9)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_9)
                                     Case 9
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_10)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_10)
                                     Case 10
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_11)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_11)
                                     Case 11
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_12)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Bestand_Verteilsysteme_12)
                                 End Select
                         End Select
                 End Select
                 ' Method 3 always publishes an empty distribution description.
                 If VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_d_verfahren = 3 Then
-                    Person = ""
+                    Beschreibung = ""
                 End If
-                .Variables.Add("Warmwasser.Verteilung.Beschreibung", Person)
+                .Variables.Add("Warmwasser.Verteilung.Beschreibung", Beschreibung)
                 'Details Verteilung
-                Person = ""
+                Beschreibung = ""
                 ' Detail values are only shown for method 1. Every other method publishes an empty
                 ' Detailbeschreibung.
                 Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_d_verfahren
@@ -215,23 +215,23 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                             ' <PumpenLeistungsaufnahme> = 25 W".
                             If .q_tw_d_Detailwert_Check_Laufzeit Or .q_tw_d_Detailwert_Check_Leistungsaufnahme Then
                                 If x > 0 Then
-                                    Person = Person & vbCr
+                                    Beschreibung = Beschreibung & vbCr
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Zirkulationspumpe) & ": "
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Zirkulationspumpe) & ": "
                                 x += 1
                             End If
                             If .q_tw_d_Detailwert_Check_Laufzeit Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Pumpenlaufzeit) & " = " & CType(.q_tw_d_Detailwert_Laufzeit, String) & " h"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Pumpenlaufzeit) & " = " & CType(.q_tw_d_Detailwert_Laufzeit, String) & " h"
                                 y += 1
                             End If
                             If .q_tw_d_Detailwert_Check_Leistungsaufnahme Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_PumpenLeistungsaufnahme) & " = " & CType(.q_tw_d_Detailwert_Leistungsaufnahme, String) & " W"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_PumpenLeistungsaufnahme) & " = " & CType(.q_tw_d_Detailwert_Leistungsaufnahme, String) & " W"
                                 y += 1
                             End If
                             ' y is reset so the first value of the horizontal group gets no
@@ -240,41 +240,41 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                             y = 0
                             If .q_tw_d_Detailwert_Check_Horizontal_Laenge Or .q_tw_d_Detailwert_Check_Horizontal_Waermedurchgangskoeffizient Or .q_tw_d_Detailwert_Check_Horizontal_Umgebungstemperatur Or .q_tw_d_Detailwert_Check_Horizontal_Waermeverlustfaktor Then
                                 If x > 0 Then
-                                    Person = Person & vbCr
+                                    Beschreibung = Beschreibung & vbCr
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_horizontale_Verteilung) & ": "
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_horizontale_Verteilung) & ": "
                                 x += 1
                             End If
                             If .q_tw_d_Detailwert_Check_Horizontal_Laenge Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Leitungslaenge) & " = " & CType(.q_tw_d_Detailwert_Horizontal_Laenge, String) & " m"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Leitungslaenge) & " = " & CType(.q_tw_d_Detailwert_Horizontal_Laenge, String) & " m"
                                 y += 1
                             End If
                             If .q_tw_d_Detailwert_Check_Horizontal_Waermedurchgangskoeffizient Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Waermedurchgangskoeffizient) & " = " & CType(.q_tw_d_Detailwert_Horizontal_Waermedurchgangskoeffizient, String) & " W/mK"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Waermedurchgangskoeffizient) & " = " & CType(.q_tw_d_Detailwert_Horizontal_Waermedurchgangskoeffizient, String) & " W/mK"
                                 y += 1
                             End If
                             If .q_tw_d_Detailwert_Check_Horizontal_Umgebungstemperatur Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
                                 ' Chr(176) is the degree sign in the Windows ANSI code page, so
                                 ' the unit prints as "°C".
-                                Person = Person & MySprache(My.Settings.Beschriftung_mittl_Umgebungstemperatur) & " = " & CType(.q_tw_d_Detailwert_Horizontal_Umgebungstemperatur, String) & " " & Chr(176) & "C"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_mittl_Umgebungstemperatur) & " = " & CType(.q_tw_d_Detailwert_Horizontal_Umgebungstemperatur, String) & " " & Chr(176) & "C"
                                 y += 1
                             End If
                             If .q_tw_d_Detailwert_Check_Horizontal_Waermeverlustfaktor Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
                                 ' The heat loss factor is printed without a unit, unlike the other
                                 ' values in the group.
-                                Person = Person & MySprache(My.Settings.Beschriftung_Waermeverlustfaktor) & " = " & CType(.q_tw_d_Detailwert_Horizontal_Waermeverlustfaktor, String)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Waermeverlustfaktor) & " = " & CType(.q_tw_d_Detailwert_Horizontal_Waermeverlustfaktor, String)
                                 y += 1
                             End If
                             ' Reset for the riser line group. Same layout as the horizontal group:
@@ -283,37 +283,37 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                             y = 0
                             If .q_tw_d_Detailwert_Check_Strangleitung_Laenge Or .q_tw_d_Detailwert_Check_Strangleitung_Waermedurchgangskoeffizient Or .q_tw_d_Detailwert_Check_Strangleitung_Umgebungstemperatur Or .q_tw_d_Detailwert_Check_Strangleitung_Waermeverlustfaktor Then
                                 If x > 0 Then
-                                    Person = Person & vbCr
+                                    Beschreibung = Beschreibung & vbCr
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Strangleitung) & ": "
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Strangleitung) & ": "
                                 x += 1
                             End If
                             If .q_tw_d_Detailwert_Check_Strangleitung_Laenge Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Leitungslaenge) & " = " & CType(.q_tw_d_Detailwert_Strangleitung_Laenge, String) & " m"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Leitungslaenge) & " = " & CType(.q_tw_d_Detailwert_Strangleitung_Laenge, String) & " m"
                                 y += 1
                             End If
                             If .q_tw_d_Detailwert_Check_Strangleitung_Waermedurchgangskoeffizient Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Waermedurchgangskoeffizient) & " = " & CType(.q_tw_d_Detailwert_Strangleitung_Waermedurchgangskoeffizient, String) & " W/mK"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Waermedurchgangskoeffizient) & " = " & CType(.q_tw_d_Detailwert_Strangleitung_Waermedurchgangskoeffizient, String) & " W/mK"
                                 y += 1
                             End If
                             If .q_tw_d_Detailwert_Check_Strangleitung_Umgebungstemperatur Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_mittl_Umgebungstemperatur) & " = " & CType(.q_tw_d_Detailwert_Strangleitung_Umgebungstemperatur, String) & " " & Chr(176) & "C"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_mittl_Umgebungstemperatur) & " = " & CType(.q_tw_d_Detailwert_Strangleitung_Umgebungstemperatur, String) & " " & Chr(176) & "C"
                                 y += 1
                             End If
                             If .q_tw_d_Detailwert_Check_Strangleitung_Waermeverlustfaktor Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Waermeverlustfaktor) & " = " & CType(.q_tw_d_Detailwert_Strangleitung_Waermeverlustfaktor, String)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Waermeverlustfaktor) & " = " & CType(.q_tw_d_Detailwert_Strangleitung_Waermeverlustfaktor, String)
                                 y += 1
                             End If
                             ' Reset for the branch line group, with the same four values and units
@@ -321,47 +321,47 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                             y = 0
                             If .q_tw_d_Detailwert_Check_Stichleitung_Laenge Or .q_tw_d_Detailwert_Check_Stichleitung_Waermedurchgangskoeffizient Or .q_tw_d_Detailwert_Check_Stichleitung_Umgebungstemperatur Or .q_tw_d_Detailwert_Check_Stichleitung_Waermeverlustfaktor Then
                                 If x > 0 Then
-                                    Person = Person & vbCr
+                                    Beschreibung = Beschreibung & vbCr
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Stichleitung) & ": "
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Stichleitung) & ": "
                                 x += 1
                             End If
                             If .q_tw_d_Detailwert_Check_Stichleitung_Laenge Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Leitungslaenge) & " = " & CType(.q_tw_d_Detailwert_Stichleitung_Laenge, String) & " m"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Leitungslaenge) & " = " & CType(.q_tw_d_Detailwert_Stichleitung_Laenge, String) & " m"
                                 y += 1
                             End If
                             If .q_tw_d_Detailwert_Check_Stichleitung_Waermedurchgangskoeffizient Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Waermedurchgangskoeffizient) & " = " & CType(.q_tw_d_Detailwert_Stichleitung_Waermedurchgangskoeffizient, String) & " W/mK"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Waermedurchgangskoeffizient) & " = " & CType(.q_tw_d_Detailwert_Stichleitung_Waermedurchgangskoeffizient, String) & " W/mK"
                                 y += 1
                             End If
                             If .q_tw_d_Detailwert_Check_Stichleitung_Umgebungstemperatur Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_mittl_Umgebungstemperatur) & " = " & CType(.q_tw_d_Detailwert_Stichleitung_Umgebungstemperatur, String) & " " & Chr(176) & "C"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_mittl_Umgebungstemperatur) & " = " & CType(.q_tw_d_Detailwert_Stichleitung_Umgebungstemperatur, String) & " " & Chr(176) & "C"
                                 y += 1
                             End If
                             If .q_tw_d_Detailwert_Check_Stichleitung_Waermeverlustfaktor Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Waermeverlustfaktor) & " = " & CType(.q_tw_d_Detailwert_Stichleitung_Waermeverlustfaktor, String)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Waermeverlustfaktor) & " = " & CType(.q_tw_d_Detailwert_Stichleitung_Waermeverlustfaktor, String)
                                 y += 1
                             End If
                         End With
                     Case Else
-                        Person = ""
+                        Beschreibung = ""
                 End Select
-                .Variables.Add("Warmwasser.Verteilung.Detailbeschreibung", Person)
+                .Variables.Add("Warmwasser.Verteilung.Detailbeschreibung", Beschreibung)
                 '------------------------------
                 'Speicherung
-                Person = ""
+                Beschreibung = ""
                 ' Storage follows the same 0–3 method coding and label set as distribution. A
                 ' value outside 0–3 registers neither Berechnungsart variable.
                 Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_s_verfahren
@@ -385,27 +385,27 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                     Case 0, 1
                         Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_s_Speicherart
                             Case 0
-                                Person = Person & MySprache(My.Settings.Beschriftung_Speicherart_1)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Speicherart_1)
                             Case 1
-                                Person = Person & MySprache(My.Settings.Beschriftung_Speicherart_2)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Speicherart_2)
                             Case 2
-                                Person = Person & MySprache(My.Settings.Beschriftung_Speicherart_3)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Speicherart_3)
                             Case 3
-                                Person = Person & MySprache(My.Settings.Beschriftung_Speicherart_4)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Speicherart_4)
                             Case 4
                                 ' Type 4 appends the solar part volume from the calculation
                                 ' results, rounded to one decimal by FormatNumber with the
                                 ' regional number format. For example, 300 prints as "300.0" under
                                 ' en-US and as "300,0" under de-DE.
-                                Person = Person & MySprache(My.Settings.Beschriftung_Speicherart_5) & " (" & MySprache(My.Settings.Beschriftung_Speicherinhalt_Solarteil) & " > " & FormatNumber(VB_Allgemein.Wohnbau.Ergebnisse_Projekt.Q_W(Anlagennummer).q_tw_s_Volumen_Solarspeicher, 1) & " l)"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Speicherart_5) & " (" & MySprache(My.Settings.Beschriftung_Speicherinhalt_Solarteil) & " > " & FormatNumber(VB_Allgemein.Wohnbau.Ergebnisse_Projekt.Q_W(Anlagennummer).q_tw_s_Volumen_Solarspeicher, 1) & " l)"
                             Case 5
-                                Person = Person & MySprache(My.Settings.Beschriftung_Speicherart_6)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Speicherart_6)
                         End Select
                         Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_s_thermischer_huelle
                             Case 0
-                                Person = Person & ", " & MySprache(My.Settings.Beschriftung_ausserhalb_thermische_Huelle)
+                                Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_ausserhalb_thermische_Huelle)
                             Case 1
-                                Person = Person & ", " & MySprache(My.Settings.Beschriftung_innerhalb_thermische_Huelle)
+                                Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_innerhalb_thermische_Huelle)
                         End Select
                         ' Only storage type 5 adds the reheating entry, using q_tw_s_Nachheizung 0
                         ' or 1 after the common "<Nachheizung>" label.
@@ -413,45 +413,45 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                             Case 5
                                 Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_s_Nachheizung
                                     Case 0
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Nachheizung) & " " & MySprache(My.Settings.Beschriftung_Nachheizung_1)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Nachheizung) & " " & MySprache(My.Settings.Beschriftung_Nachheizung_1)
                                     Case 1
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Nachheizung) & " " & MySprache(My.Settings.Beschriftung_Nachheizung_2)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Nachheizung) & " " & MySprache(My.Settings.Beschriftung_Nachheizung_2)
                                 End Select
                         End Select
                     Case 2
                         Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_s_Speicherart
                             Case 6
-                                Person = Person & MySprache(My.Settings.Beschriftung_Speicherart_7)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Speicherart_7)
                             Case 7
-                                Person = Person & MySprache(My.Settings.Beschriftung_Speicherart_8)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Speicherart_8)
                             Case 8
-                                Person = Person & MySprache(My.Settings.Beschriftung_Speicherart_9)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Speicherart_9)
                             Case 9
-                                Person = Person & MySprache(My.Settings.Beschriftung_Speicherart_10)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Speicherart_10)
                             Case 10
-                                Person = Person & MySprache(My.Settings.Beschriftung_Speicherart_11)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Speicherart_11)
                             Case 11
-                                Person = Person & MySprache(My.Settings.Beschriftung_Speicherart_12)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Speicherart_12)
                             Case 12
-                                Person = Person & MySprache(My.Settings.Beschriftung_Speicherart_13)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Speicherart_13)
                         End Select
                         Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_s_thermischer_huelle
                             Case 0
-                                Person = Person & ", " & MySprache(My.Settings.Beschriftung_ausserhalb_thermische_Huelle)
+                                Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_ausserhalb_thermische_Huelle)
                             Case 1
-                                Person = Person & ", " & MySprache(My.Settings.Beschriftung_innerhalb_thermische_Huelle)
+                                Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_innerhalb_thermische_Huelle)
                         End Select
                         Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_s_Speicherart
                             Case 5
                                 Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_s_Nachheizung
                                     Case 0
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Nachheizung) & " " & MySprache(My.Settings.Beschriftung_Nachheizung_1)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Nachheizung) & " " & MySprache(My.Settings.Beschriftung_Nachheizung_1)
                                     Case 1
-                                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Nachheizung) & " " & MySprache(My.Settings.Beschriftung_Nachheizung_2)
+                                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Nachheizung) & " " & MySprache(My.Settings.Beschriftung_Nachheizung_2)
                                 End Select
                         End Select
                     Case 3
-                        Person = ""
+                        Beschreibung = ""
 
 
                 End Select
@@ -463,24 +463,24 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                     ' When q_tw_s_kein_Speicher is not set, the storage description built above is
                     ' emptied before it is published. In that case only the flag variable carries
                     ' information.
-                    Person = ""
+                    Beschreibung = ""
                 End If
-                .Variables.Add("Warmwasser.Speicherung.Beschreibung", Person)
-                Person = ""
+                .Variables.Add("Warmwasser.Speicherung.Beschreibung", Beschreibung)
+                Beschreibung = ""
                 'Details Speicherung
                 Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_s_verfahren
                     ' Storage details are only built for method 1. Unlike the distribution
                     ' details, the storage values are separated by vbCr, one per line, not by ",
                     ' ".
                     Case 1
-                        Person = ""
+                        Beschreibung = ""
                         With VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer)
 
                             x = 0
                             y = 0
                             If .q_tw_s_Detailwert_Check_Bereitschaftswaermeverlust Or .q_tw_s_Detailwert_Check_Speicherinhalt_Hauptteil Or .q_tw_s_Detailwert_Check_Speicherinhalt_Solarteil Or .q_tw_s_Detailwert_Nennleistungsaufnahme_Pumpe = -1 Then
                                 If x > 0 Then
-                                    Person = Person & vbCr
+                                    Beschreibung = Beschreibung & vbCr
                                 End If
                                 ' The heading is the user-entered q_tw_s_Detailwert_Bezeichnung
                                 ' followed by ": ". y is raised together with x, so even the first
@@ -488,45 +488,45 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                                 ' of 1.5 and a main volume of 300 give "<Bezeichnung>: " + vbCr +
                                 ' "<Bereitschaftswaermeverlust> = 1.5 kWh/d" + vbCr +
                                 ' "<Speicherinhalt_Hauptteil> = 300 l".
-                                Person = Person & .q_tw_s_Detailwert_Bezeichnung & ": "
+                                Beschreibung = Beschreibung & .q_tw_s_Detailwert_Bezeichnung & ": "
                                 x += 1
                                 y += 1
                             End If
                             If .q_tw_s_Detailwert_Check_Bereitschaftswaermeverlust Then
                                 If y > 0 Then
-                                    Person = Person & vbCr
+                                    Beschreibung = Beschreibung & vbCr
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Bereitschaftswaermeverlust) & " = " & CType(.q_tw_s_Detailwert_Bereitschaftswaermeverlust, String) & " kWh/d"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Bereitschaftswaermeverlust) & " = " & CType(.q_tw_s_Detailwert_Bereitschaftswaermeverlust, String) & " kWh/d"
                                 y += 1
                             End If
                             If .q_tw_s_Detailwert_Check_Speicherinhalt_Hauptteil Then
                                 If y > 0 Then
-                                    Person = Person & vbCr
+                                    Beschreibung = Beschreibung & vbCr
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Speicherinhalt_Hauptteil) & " = " & CType(.q_tw_s_Detailwert_Speicherinhalt_Hauptteil, String) & " l"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Speicherinhalt_Hauptteil) & " = " & CType(.q_tw_s_Detailwert_Speicherinhalt_Hauptteil, String) & " l"
                                 y += 1
                             End If
                             If .q_tw_s_Detailwert_Check_Speicherinhalt_Solarteil Then
                                 If y > 0 Then
-                                    Person = Person & vbCr
+                                    Beschreibung = Beschreibung & vbCr
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Speicherinhalt_Solarteil) & " = " & CType(.q_tw_s_Detailwert_Speicherinhalt_Solarteil, String) & " l"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Speicherinhalt_Solarteil) & " = " & CType(.q_tw_s_Detailwert_Speicherinhalt_Solarteil, String) & " l"
                                 y += 1
                             End If
                             If .q_tw_s_Detailwert_Nennleistungsaufnahme_Pumpe = -1 Then
                                 If y > 0 Then
-                                    Person = Person & vbCr
+                                    Beschreibung = Beschreibung & vbCr
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Nennleistungsaufnahme_Pumpe) & " = " & CType(.q_tw_s_Detailwert_Nennleistungsaufnahme_Pumpe, String) & " W"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Nennleistungsaufnahme_Pumpe) & " = " & CType(.q_tw_s_Detailwert_Nennleistungsaufnahme_Pumpe, String) & " W"
                                 y += 1
                             End If
                         End With
                     Case Else
-                        Person = ""
+                        Beschreibung = ""
                 End Select
-                .Variables.Add("Warmwasser.Speicherung.Detailbeschreibung", Person)
+                .Variables.Add("Warmwasser.Speicherung.Detailbeschreibung", Beschreibung)
                 'Erzeugung
-                Person = ""
+                Beschreibung = ""
                 ' Generation uses the same 0–3 method coding and label set as distribution and
                 ' storage.
                 Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_g_verfahren
@@ -551,222 +551,222 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                     Case 0, 1
                         Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_g_Erzeuger_1
                             Case 0
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_0)  'Brennwertkessel
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_0)  'Brennwertkessel
                             Case 1
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_1)  'Niedertemperaturkessel
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_1)  'Niedertemperaturkessel
                             Case 2
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_2)  'Standardkessel
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_2)  'Standardkessel
                             Case 18
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_18)  'Standardkessel, Bestand, bis 1994
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_18)  'Standardkessel, Bestand, bis 1994
                             Case 3
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_3)  'Elektrodirektheizung
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_3)  'Elektrodirektheizung
                             Case 25
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_25)  'Elektrospeicher, < 0,5 kW
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_25)  'Elektrospeicher, < 0,5 kW
                             Case 4
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_4)  'Durchlauferhitzer
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_4)  'Durchlauferhitzer
                             Case 26
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_26)  'Durchlauferhitzer < 20 kW
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_26)  'Durchlauferhitzer < 20 kW
                             Case 5
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_5)  'Stückholzkessel
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_5)  'Stückholzkessel
                             Case 6
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_6)  'Pelletkessel
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_6)  'Pelletkessel
                             Case 7
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_7)  'Hackschnitzelkessel
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_7)  'Hackschnitzelkessel
                             Case 8
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_8)  'Fernwärme
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_8)  'Fernwärme
                             Case 9
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_9)  'Wärmepumpe, Wärmequelle Außenluft
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_9)  'Wärmepumpe, Wärmequelle Außenluft
                             Case 10
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_10)  'Wärmepumpe, Wärmequelle Erdreich
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_10)  'Wärmepumpe, Wärmequelle Erdreich
                             Case 11
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_11) 'Wärmepumpe, Wärmequelle  Wasser
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_11) 'Wärmepumpe, Wärmequelle  Wasser
                             Case 12
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_12) 'Wärmepumpe, Wärmequelle  Abwasser
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_12) 'Wärmepumpe, Wärmequelle  Abwasser
                             Case 13
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_13) 'thermische Solaranlage, Flachkollektoren, Schwimmbadabsorber
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_13) 'thermische Solaranlage, Flachkollektoren, Schwimmbadabsorber
                             Case 14
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_14) 'thermische Solaranlage, Flachkollektoren, Betondachstein etc.
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_14) 'thermische Solaranlage, Flachkollektoren, Betondachstein etc.
                             Case 15
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_15) 'thermische Solaranlage, Flachkollektoren, Wärmeverteilleitung Wasser
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_15) 'thermische Solaranlage, Flachkollektoren, Wärmeverteilleitung Wasser
                             Case 16
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_16) 'thermische Solaranlage, Vakuumröhrenkollektoren, Bauweise mit Direktdurchströmung
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_16) 'thermische Solaranlage, Vakuumröhrenkollektoren, Bauweise mit Direktdurchströmung
                             Case 17
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_17) 'thermische Solaranlage, Vakuumröhrenkollektoren, Bauweise mit Wärmerohr, Heatpi
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_17) 'thermische Solaranlage, Vakuumröhrenkollektoren, Bauweise mit Wärmerohr, Heatpi
                             Case 19
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_19)  'elektrische Solarstromanlage
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_19)  'elektrische Solarstromanlage
                             Case 22
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_22)  'Blockheizkraftwerk, Otto, Gas
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_22)  'Blockheizkraftwerk, Otto, Gas
                             Case 23
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_23)  'Blockheizkraftwerk, Diesel
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_23)  'Blockheizkraftwerk, Diesel
                             Case 24
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_24)  'Brennstoffzelle erdgasbetrieben
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_24)  'Brennstoffzelle erdgasbetrieben
                         End Select
                         ' Generator 1's energy carrier name comes from the Primaerenergiefaktor
                         ' entry chosen by q_tw_g_Energietraeger_1. It is appended for every method
                         ' 0–2 system, whatever generator matched.
-                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Energietraeger) & ": " & VB_Konstante.Primaerenergiefaktor(VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_g_Energietraeger_1).Name
+                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Energietraeger) & ": " & VB_Konstante.Primaerenergiefaktor(VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_g_Energietraeger_1).Name
                         ' Generators 2 and 3 each start on a new line through vbCr. Code 0 prints
                         ' the "none" label, and any other unlisted code adds no line at all.
                         Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_g_Erzeuger_2
                             Case 0
-                                Person = Person & vbCr & MySprache(My.Settings.Beschriftung_Erzeuger) & " 2: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_keiner)
+                                Beschreibung = Beschreibung & vbCr & MySprache(My.Settings.Beschriftung_Erzeuger) & " 2: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_keiner)
                             Case 1
                                 ' The solar collector area comes from the calculation results,
                                 ' with two decimals in the regional format. Chr(178) is the
                                 ' superscript two, so the unit prints as "m²". For example, 8.5
                                 ' prints as "8.50 m²" under en-US.
-                                Person = Person & vbCr & MySprache(My.Settings.Beschriftung_Erzeuger) & " 2: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_Solar) & " (Kollektorfläche > " & FormatNumber(VB_Allgemein.Wohnbau.Ergebnisse_Projekt.Q_W(Anlagennummer).q_tw_g_Erz_2_Kollektorflaeche, 2) & " m" & Chr(178) & ")"
+                                Beschreibung = Beschreibung & vbCr & MySprache(My.Settings.Beschriftung_Erzeuger) & " 2: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_Solar) & " (Kollektorfläche > " & FormatNumber(VB_Allgemein.Wohnbau.Ergebnisse_Projekt.Q_W(Anlagennummer).q_tw_g_Erz_2_Kollektorflaeche, 2) & " m" & Chr(178) & ")"
                         End Select
                         Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_g_Erzeuger_3
                             Case 0
-                                Person = Person & vbCr & MySprache(My.Settings.Beschriftung_Erzeuger) & " 3: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_keiner)
+                                Beschreibung = Beschreibung & vbCr & MySprache(My.Settings.Beschriftung_Erzeuger) & " 3: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_keiner)
                             Case 1
                                 ' Only the additional heater (generator 3 = 1) names a second
                                 ' energy carrier, taken from q_tw_g_Energietraeger_3.
-                                Person = Person & vbCr & MySprache(My.Settings.Beschriftung_Erzeuger) & " 3: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_Zusatzheizung)
-                                Person = Person & ", " & MySprache(My.Settings.Beschriftung_Energietraeger) & ": " & VB_Konstante.Primaerenergiefaktor(VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_g_Energietraeger_3).Name
+                                Beschreibung = Beschreibung & vbCr & MySprache(My.Settings.Beschriftung_Erzeuger) & " 3: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_Zusatzheizung)
+                                Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Energietraeger) & ": " & VB_Konstante.Primaerenergiefaktor(VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_g_Energietraeger_3).Name
                         End Select
                     ' Method 2 uses its own generator code range from 30 to 99, with gaps. Codes
                     ' from the method 0/1 range add no label here.
                     Case 2
                         Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_g_Erzeuger_1
                             Case 30
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_30)  'Wärmepumpe, erdreich monovalent
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_30)  'Wärmepumpe, erdreich monovalent
                             Case 31
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_31)  'Wärmepumpe, erdreich bivalent
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_31)  'Wärmepumpe, erdreich bivalent
                             Case 32
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_32)  'Wärmepumpe, Wasser monovalent
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_32)  'Wärmepumpe, Wasser monovalent
                             Case 33
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_33)  'Wärmepumpe, Wasser bivalent
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_33)  'Wärmepumpe, Wasser bivalent
                             Case 34
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_34)  'Wärmepumpe, Außenluft monovalent
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_34)  'Wärmepumpe, Außenluft monovalent
                             Case 35
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_35)  'Wärmepumpe, Außenluft bivalent
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_35)  'Wärmepumpe, Außenluft bivalent
                             Case 36
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_36)  'Schornsteinfeger
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_36)  'Schornsteinfeger
                             Case 37
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_37)  'Solare Warmwasserbereitung
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_37)  'Solare Warmwasserbereitung
                             Case 38
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_38)  'Bestand Verteilsysteme
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_38)  'Bestand Verteilsysteme
                             Case 39
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_39)  'Sanierung Verteilung durch oberste Geschossdecke
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_39)  'Sanierung Verteilung durch oberste Geschossdecke
                             Case 40
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_40)  'Vorbescheid
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_40)  'Vorbescheid
                             Case 41
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_41)  'TWW Beispiel
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_41)  'TWW Beispiel
                             Case 42
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_42)  'Wärme TWW aus RW
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_42)  'Wärme TWW aus RW
                             Case 43
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_43)  'Erzeugung TWW
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_43)  'Erzeugung TWW
                             Case 44
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_44)  'Bedarf Zirkulation
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_44)  'Bedarf Zirkulation
                             Case 45
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_45)  'Bedarf Zirkulation NL
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_45)  'Bedarf Zirkulation NL
                             Case 46
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_46)  'Wärme Zirkulation
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_46)  'Wärme Zirkulation
                             Case 47
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_47)  'Wärme Zirkulation nl
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_47)  'Wärme Zirkulation nl
                             Case 48
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_48)  'Systemnutzungsgrad
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_48)  'Systemnutzungsgrad
                             Case 49
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_49)  'Bedarf Speicher extern
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_49)  'Bedarf Speicher extern
                             Case 50
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_50)  'Speicherung extern
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_50)  'Speicherung extern
                             Case 51
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_51)  'Speicherverluste
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_51)  'Speicherverluste
                             Case 52
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_52)  'Solar-Speicher
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_52)  'Solar-Speicher
                             Case 53
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_53)  'Speicherung TWW Gas
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_53)  'Speicherung TWW Gas
                             Case 54
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_54)  'Speicherung TWW Dampf
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_54)  'Speicherung TWW Dampf
                             Case 55
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_55)  '5.6 gesamter Aufwand
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_55)  '5.6 gesamter Aufwand
                             Case 56
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_56)  'Energievektor
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_56)  'Energievektor
                             Case 57
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_57)  'AwEv
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_57)  'AwEv
                             Case 58
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_58)  'Primärenergiebedarf 5.6 EnEV 2009
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_58)  'Primärenergiebedarf 5.6 EnEV 2009
                             Case 59
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_59)  'Awencga
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_59)  'Awencga
                             Case 60
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_60)  'Mindestbedarf
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_60)  'Mindestbedarf
                             Case 61
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_61)  'Rückdämmung
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_61)  'Rückdämmung
                             Case 62
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_62)  'Verteilverluste außerhalb der thermischen Gebäudehülle
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_62)  'Verteilverluste außerhalb der thermischen Gebäudehülle
                             Case 63
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_63)  'Verteilverluste im unbeheizten Keller
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_63)  'Verteilverluste im unbeheizten Keller
                             Case 64
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_64)  'Beheiztes Gebäude mono-/bivalent
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_64)  'Beheiztes Gebäude mono-/bivalent
                             Case 65
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_65)  'Beheiztes Gebäude mit Zentralheizung und dezentralen Warmwasserbereitern/Durchlauferhitzern
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_65)  'Beheiztes Gebäude mit Zentralheizung und dezentralen Warmwasserbereitern/Durchlauferhitzern
                             Case 66
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_66)  'Anteil Heizkörper Warmwasserbedarf
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_66)  'Anteil Heizkörper Warmwasserbedarf
                             Case 67
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_67)  'Speicherung TWW extern
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_67)  'Speicherung TWW extern
                             Case 68
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_68)  'Speicherung TWW in thermischer Gebäudehülle
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_68)  'Speicherung TWW in thermischer Gebäudehülle
                             Case 69
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_69)  'Speicherung TWW Gas ohne Wirkungsgrad
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_69)  'Speicherung TWW Gas ohne Wirkungsgrad
                             Case 70
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_70)  'Speicherverluste
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_70)  'Speicherverluste
                             Case 71
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_71)  'Verteilung über Stich- und Strangleitung
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_71)  'Verteilung über Stich- und Strangleitung
                             Case 72
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_72)  'TWW Durchlauf durch Heizwasser
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_72)  'TWW Durchlauf durch Heizwasser
                             Case 73
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_73)  'Erzeugung TWW durch Heizwasser
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_73)  'Erzeugung TWW durch Heizwasser
                             Case 78
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_78)  'Solar mit Heizwasser
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_78)  'Solar mit Heizwasser
                             Case 80
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_80)  'neuer Abschnitt 8.2.4
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_80)  'neuer Abschnitt 8.2.4
                             Case 81
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_81)  'Awencga
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_81)  'Awencga
                             Case 82
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_82)  'Mindestbedarf
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_82)  'Mindestbedarf
                             Case 83
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_83)  'Rückdämmung
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_83)  'Rückdämmung
                             Case 84
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_84)  'OG Verteilleitungen
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_84)  'OG Verteilleitungen
                             Case 85
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_85)  'Primärenergiefaktor >nichterneuerbare< erforderlich
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_85)  'Primärenergiefaktor >nichterneuerbare< erforderlich
                             Case 90
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_90)  'nichterneuerbare Biomasse BEG
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_90)  'nichterneuerbare Biomasse BEG
                             Case 98
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_98)  'PVT-Anlage (Photovoltaik-Laminatheizkörper) BEG
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_98)  'PVT-Anlage (Photovoltaik-Laminatheizkörper) BEG
                             Case 99
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_99)  'Holz-Hybridheizung
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_99)  'Holz-Hybridheizung
                         End Select
 
                         ' From here on the energy carrier, generator 2 and generator 3 entries
                         ' repeat the method 0/1 branch line for line. A change to one branch has
                         ' to be made in both to keep the printed text the same.
-                        Person = Person & ", " & MySprache(My.Settings.Beschriftung_Energietraeger) & ": " & VB_Konstante.Primaerenergiefaktor(VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_g_Energietraeger_1).Name
+                        Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Energietraeger) & ": " & VB_Konstante.Primaerenergiefaktor(VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_g_Energietraeger_1).Name
                         Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_g_Erzeuger_2
                             Case 0
-                                Person = Person & vbCr & MySprache(My.Settings.Beschriftung_Erzeuger) & " 2: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_keiner)
+                                Beschreibung = Beschreibung & vbCr & MySprache(My.Settings.Beschriftung_Erzeuger) & " 2: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_keiner)
                             Case 1
-                                Person = Person & vbCr & MySprache(My.Settings.Beschriftung_Erzeuger) & " 2: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_Solar) & " (Kollektorfläche > " & FormatNumber(VB_Allgemein.Wohnbau.Ergebnisse_Projekt.Q_W(Anlagennummer).q_tw_g_Erz_2_Kollektorflaeche, 2) & " m" & Chr(178) & ")"
+                                Beschreibung = Beschreibung & vbCr & MySprache(My.Settings.Beschriftung_Erzeuger) & " 2: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_Solar) & " (Kollektorfläche > " & FormatNumber(VB_Allgemein.Wohnbau.Ergebnisse_Projekt.Q_W(Anlagennummer).q_tw_g_Erz_2_Kollektorflaeche, 2) & " m" & Chr(178) & ")"
                         End Select
                         Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_g_Erzeuger_3
                             Case 0
-                                Person = Person & vbCr & MySprache(My.Settings.Beschriftung_Erzeuger) & " 3: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_keiner)
+                                Beschreibung = Beschreibung & vbCr & MySprache(My.Settings.Beschriftung_Erzeuger) & " 3: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_keiner)
                             Case 1
-                                Person = Person & vbCr & MySprache(My.Settings.Beschriftung_Erzeuger) & " 3: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_Zusatzheizung)
-                                Person = Person & ", " & MySprache(My.Settings.Beschriftung_Energietraeger) & ": " & VB_Konstante.Primaerenergiefaktor(VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_g_Energietraeger_3).Name
+                                Beschreibung = Beschreibung & vbCr & MySprache(My.Settings.Beschriftung_Erzeuger) & " 3: " & MySprache(My.Settings.Beschriftung_Erzeugertyp_4701_Zusatzheizung)
+                                Beschreibung = Beschreibung & ", " & MySprache(My.Settings.Beschriftung_Energietraeger) & ": " & VB_Konstante.Primaerenergiefaktor(VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_g_Energietraeger_3).Name
                         End Select
 
                 End Select
-                .Variables.Add("Warmwasser.Erzeugung.Beschreibung", Person)
+                .Variables.Add("Warmwasser.Erzeugung.Beschreibung", Beschreibung)
                 'Details Erzeugung
-                Person = ""
+                Beschreibung = ""
                 ' Generation details are only built for method 1. Up to three groups are written,
                 ' one per generator, separated by vbCr through x.
                 Select Case VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer).q_tw_g_verfahren
                     Case 1
-                        Person = ""
+                        Beschreibung = ""
                         With VB_Allgemein.Wohnbau.Warmwasser(Anlagennummer)
                             x = 0
                             y = 0
@@ -775,9 +775,9 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                             ' is not raised here, so the first value gets no leading ", ".
                             If .q_tw_g_Erz_1_Detailwert_Check_Bereitschaftswaermeverlust Or .q_tw_g_Erz_1_Detailwert_Check_Bezugswassertemperatur Or .q_tw_g_Erz_1_Detailwert_Check_Erzeugerwirkungsgrad Or .q_tw_g_Erz_1_Detailwert_Check_Jahresarbeitszahl Or .q_tw_g_Erz_1_Detailwert_Check_Kesselleistungsaufnahme Or .q_tw_g_Erz_1_Detailwert_Check_Kesselnennwaermeleistung Or .q_tw_g_Erz_1_Detailwert_Check_Kesselwirkungsgrad Or .q_tw_g_Erz_1_Detailwert_Check_Leistungszahl Then
                                 If x > 0 Then
-                                    Person = Person & vbCr
+                                    Beschreibung = Beschreibung & vbCr
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & .q_tw_g_Erz_1_Detailwert_Bezeichnung & vbCr
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 1: " & .q_tw_g_Erz_1_Detailwert_Bezeichnung & vbCr
                                 x += 1
                             End If
                             ' Generator 1 values follow in this fixed order: rated power, boiler
@@ -787,59 +787,59 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                             ' the heading condition.
                             If .q_tw_g_Erz_1_Detailwert_Check_Kesselnennwaermeleistung Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Kessel_Nennwaermeleistung) & " = " & CType(.q_tw_g_Erz_1_Detailwert_Kesselnennwaermeleistung, String) & " kW"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Kessel_Nennwaermeleistung) & " = " & CType(.q_tw_g_Erz_1_Detailwert_Kesselnennwaermeleistung, String) & " kW"
                                 y += 1
                             End If
                             If .q_tw_g_Erz_1_Detailwert_Check_Kesselwirkungsgrad Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erz_Kesselwirkungsgrad) & " = " & CType(.q_tw_g_Erz_1_Detailwert_Kesselwirkungsgrad, String)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erz_Kesselwirkungsgrad) & " = " & CType(.q_tw_g_Erz_1_Detailwert_Kesselwirkungsgrad, String)
                                 y += 1
                             End If
                             If .q_tw_g_Erz_1_Detailwert_Check_Bereitschaftswaermeverlust Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
                                 ' The standby loss is printed without a unit.
-                                Person = Person & MySprache(My.Settings.Beschriftung_Bereitschaftswaermeverlust_70) & " = " & CType(.q_tw_g_Erz_1_Detailwert_Bereitschaftswaermeverlust, String)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Bereitschaftswaermeverlust_70) & " = " & CType(.q_tw_g_Erz_1_Detailwert_Bereitschaftswaermeverlust, String)
                                 y += 1
                             End If
                             If .q_tw_g_Erz_1_Detailwert_Check_Kesselleistungsaufnahme Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erz_Kesselleistungsaufnahme) & " = " & CType(.q_tw_g_Erz_1_Detailwert_Kesselleistungsaufnahme, String) & " kW"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erz_Kesselleistungsaufnahme) & " = " & CType(.q_tw_g_Erz_1_Detailwert_Kesselleistungsaufnahme, String) & " kW"
                                 y += 1
                             End If
                             If .q_tw_g_Erz_1_Detailwert_Check_Jahresarbeitszahl Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erz_Jahresarbeitszahl) & " = " & CType(.q_tw_g_Erz_1_Detailwert_Jahresarbeitszahl, String)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erz_Jahresarbeitszahl) & " = " & CType(.q_tw_g_Erz_1_Detailwert_Jahresarbeitszahl, String)
                                 y += 1
                             End If
                             If .q_tw_g_Erz_1_Detailwert_Check_Erzeugerwirkungsgrad Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erz_Jahresarbeitszahl) & " = " & CType(.q_tw_g_Erz_1_Detailwert_Erzeugerwirkungsgrad, String) & " %"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erz_Jahresarbeitszahl) & " = " & CType(.q_tw_g_Erz_1_Detailwert_Erzeugerwirkungsgrad, String) & " %"
                                 y += 1
                             End If
                             If .q_tw_g_Erz_1_Detailwert_Check_Leistungszahl Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erz_Leistungszahl) & " = " & CType(.q_tw_g_Erz_1_Detailwert_Leistungszahl, String)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erz_Leistungszahl) & " = " & CType(.q_tw_g_Erz_1_Detailwert_Leistungszahl, String)
                                 y += 1
                             End If
                             If .q_tw_g_Erz_1_Detailwert_Check_Bezugswassertemperatur Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erz_Bezugswassertemperatur) & " = " & CType(.q_tw_g_Erz_1_Detailwert_Bezugswassertemperatur, String) & " " & Chr(176) & "C"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erz_Bezugswassertemperatur) & " = " & CType(.q_tw_g_Erz_1_Detailwert_Bezugswassertemperatur, String) & " " & Chr(176) & "C"
                                 y += 1
                             End If
                             y = 0
@@ -848,9 +848,9 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                             ' ends with vbCr.
                             If .q_tw_g_Erz_2_Detailwert_Check_Einstrahlk_IAM_50 Or .q_tw_g_Erz_2_Detailwert_Check_Koeffizient_k1 Or .q_tw_g_Erz_2_Detailwert_Check_Koeffizient_k2 Or .q_tw_g_Erz_2_Detailwert_Check_Konversionsfaktor Or .q_tw_g_Erz_2_Detailwert_Check_Rohrlaenge Or .q_tw_g_Erz_2_Detailwert_Check_Waermekapazitaet Then
                                 If x > 0 Then
-                                    Person = Person & vbCr
+                                    Beschreibung = Beschreibung & vbCr
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 2: " & .q_tw_g_Erz_2_Detailwert_Bezeichnung & vbCr
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 2: " & .q_tw_g_Erz_2_Detailwert_Bezeichnung & vbCr
                                 x += 1
                             End If
                             If .q_tw_g_Erz_2_Detailwert_Check_Kollektorflaeche Then
@@ -859,46 +859,46 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                             End If
                             If .q_tw_g_Erz_2_Detailwert_Check_Rohrlaenge Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erz_Rohrlaenge) & " = " & CType(.q_tw_g_Erz_2_Detailwert_Rohrlaenge, String) & " m"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erz_Rohrlaenge) & " = " & CType(.q_tw_g_Erz_2_Detailwert_Rohrlaenge, String) & " m"
                                 y += 1
                             End If
                             If .q_tw_g_Erz_2_Detailwert_Check_Konversionsfaktor Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erz_Konversionsfaktor) & " = " & CType(.q_tw_g_Erz_2_Detailwert_Konversionsfaktor, String)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erz_Konversionsfaktor) & " = " & CType(.q_tw_g_Erz_2_Detailwert_Konversionsfaktor, String)
                                 y += 1
                             End If
                             If .q_tw_g_Erz_2_Detailwert_Check_Koeffizient_k1 Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
                                 ' Chr(178) prints "W/m²K" for both collector coefficients and
                                 ' "kJ/m²K" for the heat capacity below.
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erz_Koeffizient_k1) & " = " & CType(.q_tw_g_Erz_2_Detailwert_Koeffizient_k1, String) & " W/m" & Chr(178) & "K"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erz_Koeffizient_k1) & " = " & CType(.q_tw_g_Erz_2_Detailwert_Koeffizient_k1, String) & " W/m" & Chr(178) & "K"
                                 y += 1
                             End If
                             If .q_tw_g_Erz_2_Detailwert_Check_Koeffizient_k2 Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erz_Koeffizient_k2) & " = " & CType(.q_tw_g_Erz_2_Detailwert_Koeffizient_k2, String) & " W/m" & Chr(178) & "K"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erz_Koeffizient_k2) & " = " & CType(.q_tw_g_Erz_2_Detailwert_Koeffizient_k2, String) & " W/m" & Chr(178) & "K"
                                 y += 1
                             End If
                             If .q_tw_g_Erz_2_Detailwert_Check_Waermekapazitaet Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erz_Waermekapazitaet) & " = " & CType(.q_tw_g_Erz_2_Detailwert_Waermekapazitaet, String) & " kJ/m" & Chr(178) & "K"
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erz_Waermekapazitaet) & " = " & CType(.q_tw_g_Erz_2_Detailwert_Waermekapazitaet, String) & " kJ/m" & Chr(178) & "K"
                                 y += 1
                             End If
                             If .q_tw_g_Erz_2_Detailwert_Check_Einstrahlk_IAM_50 Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erz_Einstrahlk_IAM_50) & " = " & CType(.q_tw_g_Erz_2_Detailwert_Einstrahlk_IAM_50, String)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erz_Einstrahlk_IAM_50) & " = " & CType(.q_tw_g_Erz_2_Detailwert_Einstrahlk_IAM_50, String)
                                 y += 1
                             End If
                             y = 0
@@ -906,24 +906,24 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                             ' the coverage share, printed without a unit.
                             If .q_tw_g_Erz_3_Detailwert_Check_Deckungsanteil Then
                                 If x > 0 Then
-                                    Person = Person & vbCr
+                                    Beschreibung = Beschreibung & vbCr
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erzeuger) & " 3:" & vbCr
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erzeuger) & " 3:" & vbCr
                                 x += 1
                             End If
                             If .q_tw_g_Erz_3_Detailwert_Check_Deckungsanteil Then
                                 If y > 0 Then
-                                    Person = Person & ", "
+                                    Beschreibung = Beschreibung & ", "
                                 End If
-                                Person = Person & MySprache(My.Settings.Beschriftung_Erz_Anteil_Zusatzheizung) & " = " & CType(.q_tw_g_Erz_3_Detailwert_Deckungsanteil, String)
+                                Beschreibung = Beschreibung & MySprache(My.Settings.Beschriftung_Erz_Anteil_Zusatzheizung) & " = " & CType(.q_tw_g_Erz_3_Detailwert_Deckungsanteil, String)
                                 y += 1
                             End If
                         End With
 
                     Case Else
-                        Person = ""
+                        Beschreibung = ""
                 End Select
-                .Variables.Add("Warmwasser.Erzeugung.Detailbeschreibung", Person)
+                .Variables.Add("Warmwasser.Erzeugung.Detailbeschreibung", Beschreibung)
 
                 'Referenzanlage 4701
                 If VB_Allgemein.Wohnbau_Allgemein.Energiegesetz = 0 And VB_Allgemein.Wohnbau.Gebaeudetyp = 3 Then

@@ -118,10 +118,10 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
         Try
             Dim Raum_Zaehler As Integer
             Dim Fenster_Zaehler As Single
+            Dim CStringRaum(100) As String
+            Dim CSingleRaum(100) As Single
             Dim CStringFenster(100) As String
             Dim CSingleFenster(100) As Single
-            Dim CStringSSW(100) As String
-            Dim CSingleSSW(100) As Single
             ' Cleared first so that repeated calls do not duplicate rooms.
             Druck_4108(0).BauteilListSommerlicherWaermeschutz.Clear()
             For Raum_Zaehler = 1 To VB_Anzahl_Sommerlicher_Waermeschutz_Raum
@@ -129,116 +129,116 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                     ' A room with an empty Bezeichnung is skipped together with all of its
                     ' windows.
                     If .Bezeichnung <> "" Then
-                        CStringFenster(0) = .Bezeichnung
-                        CStringFenster(1) = .S_Erfuellt
-                        CStringFenster(2) = .Kennwert_Bauart_Text
-                        CStringFenster(3) = .Kennwert_Nachtlueftung_Text
-                        CStringFenster(4) = .Kennwert_Sonnenschutzverglasung_Text
-                        CSingleFenster(0) = .S_vorh
-                        CSingleFenster(1) = .S_zul
-                        CSingleFenster(2) = .Grundflaeche
-                        CSingleFenster(3) = .Aussenwandflaeche
-                        CSingleFenster(4) = .Boden_Deckenflaeche
-                        CSingleFenster(5) = .Kennwert_Bauart_Wert
-                        CSingleFenster(6) = .Kennwert_Nachtlueftung_Wert
-                        CSingleFenster(7) = .Kennwert_Sonnenschutzverglasung_Wert
-                        CSingleFenster(8) = .Kennwert_Neigung_Wert
-                        CSingleFenster(9) = .Kennwert_Orientierung_Wert
-                        CSingleFenster(10) = .Kennwert_Fensterflaechenanteil_Wert
-                        CSingleFenster(11) = .Kennwert_passive_Kuehlung_Wert
-                        CSingleFenster(12) = .Fensterflaeche_Gesamt
-                        CSingleFenster(13) = .Fensterflaeche_Geneigt_Gesamt
-                        CSingleFenster(14) = .Fensterflaeche_Nord_Gesamt
+                        CStringRaum(0) = .Bezeichnung
+                        CStringRaum(1) = .S_Erfuellt
+                        CStringRaum(2) = .Kennwert_Bauart_Text
+                        CStringRaum(3) = .Kennwert_Nachtlueftung_Text
+                        CStringRaum(4) = .Kennwert_Sonnenschutzverglasung_Text
+                        CSingleRaum(0) = .S_vorh
+                        CSingleRaum(1) = .S_zul
+                        CSingleRaum(2) = .Grundflaeche
+                        CSingleRaum(3) = .Aussenwandflaeche
+                        CSingleRaum(4) = .Boden_Deckenflaeche
+                        CSingleRaum(5) = .Kennwert_Bauart_Wert
+                        CSingleRaum(6) = .Kennwert_Nachtlueftung_Wert
+                        CSingleRaum(7) = .Kennwert_Sonnenschutzverglasung_Wert
+                        CSingleRaum(8) = .Kennwert_Neigung_Wert
+                        CSingleRaum(9) = .Kennwert_Orientierung_Wert
+                        CSingleRaum(10) = .Kennwert_Fensterflaechenanteil_Wert
+                        CSingleRaum(11) = .Kennwert_passive_Kuehlung_Wert
+                        CSingleRaum(12) = .Fensterflaeche_Gesamt
+                        CSingleRaum(13) = .Fensterflaeche_Geneigt_Gesamt
+                        CSingleRaum(14) = .Fensterflaeche_Nord_Gesamt
                         ' This value belongs to the whole building, not the room, and is repeated
                         ' in every room entry.
-                        CSingleFenster(15) = VB_Sommerlicher_Waermeschutz.EnEV
-                        Druck_4108(0).BauteilListSommerlicherWaermeschutz.Add(New Class_Druck_Sommerlicher_Waermeschutz(CStringFenster(0), CStringFenster(1), CStringFenster(2), CStringFenster(3), CStringFenster(4), CSingleFenster(0), CSingleFenster(1), CSingleFenster(2), CSingleFenster(3), CSingleFenster(4), CSingleFenster(5), CSingleFenster(6), CSingleFenster(7), CSingleFenster(8), CSingleFenster(9), CSingleFenster(10), CSingleFenster(11), CSingleFenster(12), CSingleFenster(13), CSingleFenster(14), CSingleFenster(15)))
+                        CSingleRaum(15) = VB_Sommerlicher_Waermeschutz.EnEV
+                        Druck_4108(0).BauteilListSommerlicherWaermeschutz.Add(New Class_Druck_Sommerlicher_Waermeschutz(CStringRaum(0), CStringRaum(1), CStringRaum(2), CStringRaum(3), CStringRaum(4), CSingleRaum(0), CSingleRaum(1), CSingleRaum(2), CSingleRaum(3), CSingleRaum(4), CSingleRaum(5), CSingleRaum(6), CSingleRaum(7), CSingleRaum(8), CSingleRaum(9), CSingleRaum(10), CSingleRaum(11), CSingleRaum(12), CSingleRaum(13), CSingleRaum(14), CSingleRaum(15)))
                         For Fenster_Zaehler = 0 To 4
                             With .Fenster(Fenster_Zaehler)
                                 If .Aktiv Then
                                     ' The texts are reset for each window. A direction, shading or
                                     ' glazing code with no matching case then prints blank instead
                                     ' of the text from the previous window.
-                                    CStringSSW(0) = ""
-                                    CStringSSW(1) = ""
-                                    CStringSSW(2) = ""
-                                    CStringSSW(3) = ""
-                                    CStringSSW(0) = .Bezeichnung
+                                    CStringFenster(0) = ""
+                                    CStringFenster(1) = ""
+                                    CStringFenster(2) = ""
+                                    CStringFenster(3) = ""
+                                    CStringFenster(0) = .Bezeichnung
                                     ' Direction codes run from -7 to 0; any other value leaves the
                                     ' direction blank.
                                     Select Case .Himmelsrichtung
                                         Case -7
-                                            CStringSSW(1) = MySprache(My.Settings.HR_Nord)
+                                            CStringFenster(1) = MySprache(My.Settings.HR_Nord)
                                         Case -6
-                                            CStringSSW(1) = MySprache(My.Settings.HR_West)
+                                            CStringFenster(1) = MySprache(My.Settings.HR_West)
                                         Case -5
-                                            CStringSSW(1) = MySprache(My.Settings.HR_Sued)
+                                            CStringFenster(1) = MySprache(My.Settings.HR_Sued)
                                         Case -4
-                                            CStringSSW(1) = MySprache(My.Settings.HR_Ost)
+                                            CStringFenster(1) = MySprache(My.Settings.HR_Ost)
                                         Case -3
-                                            CStringSSW(1) = MySprache(My.Settings.HR_Nord_West)
+                                            CStringFenster(1) = MySprache(My.Settings.HR_Nord_West)
                                         Case -2
-                                            CStringSSW(1) = MySprache(My.Settings.HR_Sued_West)
+                                            CStringFenster(1) = MySprache(My.Settings.HR_Sued_West)
                                         Case -1
-                                            CStringSSW(1) = MySprache(My.Settings.HR_Nord_Ost)
+                                            CStringFenster(1) = MySprache(My.Settings.HR_Nord_Ost)
                                         Case 0
-                                            CStringSSW(1) = MySprache(My.Settings.HR_Sued_Ost)
+                                            CStringFenster(1) = MySprache(My.Settings.HR_Sued_Ost)
                                     End Select
                                     ' Code 11 has no case, so it and any code above 17 print with
                                     ' blank shading text.
                                     Select Case .Sonnenschutz
                                         Case 0
-                                            CStringSSW(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_0)
+                                            CStringFenster(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_0)
                                         Case 1
-                                            CStringSSW(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_1)
+                                            CStringFenster(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_1)
                                         Case 2
-                                            CStringSSW(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_2)
+                                            CStringFenster(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_2)
                                         Case 3
-                                            CStringSSW(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_3)
+                                            CStringFenster(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_3)
                                         Case 4
-                                            CStringSSW(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_4)
+                                            CStringFenster(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_4)
                                         Case 5
-                                            CStringSSW(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_5)
+                                            CStringFenster(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_5)
                                         Case 6
-                                            CStringSSW(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_6)
+                                            CStringFenster(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_6)
                                         Case 7
-                                            CStringSSW(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_7)
+                                            CStringFenster(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_7)
                                         Case 8
-                                            CStringSSW(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_8)
+                                            CStringFenster(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_8)
                                         Case 9
-                                            CStringSSW(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_9)
+                                            CStringFenster(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_9)
                                         Case 10
-                                            CStringSSW(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_10)
+                                            CStringFenster(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_10)
                                         Case 12
-                                            CStringSSW(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_12)
+                                            CStringFenster(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_12)
                                         Case 13
-                                            CStringSSW(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_13)
+                                            CStringFenster(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_13)
                                         Case 14
-                                            CStringSSW(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_14)
+                                            CStringFenster(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_14)
                                         Case 15
-                                            CStringSSW(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_15)
+                                            CStringFenster(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_15)
                                         Case 16
-                                            CStringSSW(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_16)
+                                            CStringFenster(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_16)
                                         Case 17
-                                            CStringSSW(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_17)
+                                            CStringFenster(2) = MySprache(My.Settings.Beschriftung_Fenster_Sonnenschutz_SWS_17)
                                     End Select
                                     ' Glazing codes 0 to 2 map to labels 7 to 9.
                                     Select Case .Verglasung
                                         Case 0
-                                            CStringSSW(3) = MySprache(My.Settings.Beschriftung_Verglasung_7)
+                                            CStringFenster(3) = MySprache(My.Settings.Beschriftung_Verglasung_7)
                                         Case 1
-                                            CStringSSW(3) = MySprache(My.Settings.Beschriftung_Verglasung_8)
+                                            CStringFenster(3) = MySprache(My.Settings.Beschriftung_Verglasung_8)
                                         Case 2
-                                            CStringSSW(3) = MySprache(My.Settings.Beschriftung_Verglasung_9)
+                                            CStringFenster(3) = MySprache(My.Settings.Beschriftung_Verglasung_9)
                                     End Select
-                                    CSingleSSW(0) = .Flaeche
-                                    CSingleSSW(1) = .g_Wert
-                                    CSingleSSW(2) = .Neigung
+                                    CSingleFenster(0) = .Flaeche
+                                    CSingleFenster(1) = .g_Wert
+                                    CSingleFenster(2) = .Neigung
                                     ' The window goes to the last room entry, which is the room
                                     ' added just above. This depends on adding the room before its
                                     ' windows.
                                     Dim Zaehler As Integer = Druck_4108(0).BauteilListSommerlicherWaermeschutz.Count
-                                    Druck_4108(0).BauteilListSommerlicherWaermeschutz(Zaehler - 1).BauteilListSommerlicherWaermeschutz.Add(New Class_Druck_Sommerlicher_Waermeschutz_Fenster(CStringSSW(0), CStringSSW(1), CStringSSW(2), CStringSSW(3), CSingleSSW(0), CSingleSSW(1), CSingleSSW(2)))
+                                    Druck_4108(0).BauteilListSommerlicherWaermeschutz(Zaehler - 1).BauteilListSommerlicherWaermeschutz.Add(New Class_Druck_Sommerlicher_Waermeschutz_Fenster(CStringFenster(0), CStringFenster(1), CStringFenster(2), CStringFenster(3), CSingleFenster(0), CSingleFenster(1), CSingleFenster(2)))
                                 End If
                             End With
                         Next Fenster_Zaehler

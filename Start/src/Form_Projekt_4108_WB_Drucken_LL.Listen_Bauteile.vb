@@ -616,10 +616,10 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
             Dim Scale As Single = 1
             For i = 1 To VB_Anzahl_Bauteilaufbauten
                 ' Reset for every construction, so each row receives its own four images.
-                Dim x_1 As Image = Nothing
-                Dim x_2 As Image = Nothing
-                Dim x_3 As Image = Nothing
-                Dim x_4 As Image = Nothing
+                Dim Grafik1 As Image = Nothing
+                Dim Grafik2 As Image = Nothing
+                Dim Grafik3 As Image = Nothing
+                Dim Grafik4 As Image = Nothing
                 With VB_Bauteilaufbauten(i)
                     If VB_Bauteilaufbauten(i).Bezeichnung <> "" Then
 
@@ -635,40 +635,40 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                         ' placeholder image instead.
                         If VB_Bauteilaufbauten(i).Prozent(1) > 0 Then
                             Using src As Image = Drawing.Bitmap.FromFile(VB_Version.DatenPfadTemp & "\temp\Temperatur_" & VB_Version.Bildnummer & ".jpg")
-                                x_1 = Scale_Bitmap(src, Scale)
+                                Grafik1 = Scale_Bitmap(src, Scale)
                             End Using
                         Else
-                            x_1 = My.Resources.kein_Bild_klein
+                            Grafik1 = My.Resources.kein_Bild_klein
                         End If
 
                         VB_Version.Bildnummer += 1
                         Bauteilaufbauten_Grafik_erzeugen(i, 2, VB_Version.Bildnummer)
                         If VB_Bauteilaufbauten(i).Prozent(2) > 0 Then
                             Using src As Image = Drawing.Bitmap.FromFile(VB_Version.DatenPfadTemp & "\temp\Temperatur_" & VB_Version.Bildnummer & ".jpg")
-                                x_2 = Scale_Bitmap(src, Scale)
+                                Grafik2 = Scale_Bitmap(src, Scale)
                             End Using
                         Else
-                            x_2 = My.Resources.kein_Bild_klein
+                            Grafik2 = My.Resources.kein_Bild_klein
                         End If
 
                         VB_Version.Bildnummer += 1
                         Bauteilaufbauten_Grafik_erzeugen(i, 3, VB_Version.Bildnummer)
                         If VB_Bauteilaufbauten(i).Prozent(3) > 0 Then
                             Using src As Image = Drawing.Bitmap.FromFile(VB_Version.DatenPfadTemp & "\temp\Temperatur_" & VB_Version.Bildnummer & ".jpg")
-                                x_3 = Scale_Bitmap(src, Scale)
+                                Grafik3 = Scale_Bitmap(src, Scale)
                             End Using
                         Else
-                            x_3 = My.Resources.kein_Bild_klein
+                            Grafik3 = My.Resources.kein_Bild_klein
                         End If
 
                         VB_Version.Bildnummer += 1
                         Bauteilaufbauten_Grafik_erzeugen(i, 4, VB_Version.Bildnummer)
                         If VB_Bauteilaufbauten(i).Prozent(4) > 0 Then
                             Using src As Image = Drawing.Bitmap.FromFile(VB_Version.DatenPfadTemp & "\temp\Temperatur_" & VB_Version.Bildnummer & ".jpg")
-                                x_4 = Scale_Bitmap(src, Scale)
+                                Grafik4 = Scale_Bitmap(src, Scale)
                             End Using
                         Else
-                            x_4 = My.Resources.kein_Bild_klein
+                            Grafik4 = My.Resources.kein_Bild_klein
                         End If
 
                         ' The row stores the four images with their Prozent values, and image k
@@ -678,7 +678,7 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                                 i, _
                                 .UWert, _
                                 .Prozent(1), .Prozent(2), .Prozent(3), .Prozent(4), _
-                                .Check_ohne_Glaserdiagram, x_1, x_2, x_3, x_4))
+                                .Check_ohne_Glaserdiagram, Grafik1, Grafik2, Grafik3, Grafik4))
 
                         ' Materials are registered for all four columns after the construction
                         ' row, even for columns whose Prozent is zero.
