@@ -8,10 +8,10 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
             Cursor.Current = Cursors.WaitCursor
             Speicher_zuruecksetzen()
             ListView_Checked_auswerten()
-            Dim Druck_18599_WB As List(Of Class_Druck_18599_WB) = GetGeneric_Druck_18599_WB()
+            Dim Liste_Druck As List(Of Class_Druck_18599_WB) = GetGeneric_Druck_18599_WB()
             ' All templates share this one data source. The empty data member binds the list
             ' itself.
-            ListLabel.SetDataBinding(Druck_18599_WB, String.Empty)
+            ListLabel.SetDataBinding(Liste_Druck, String.Empty)
             ' The top-level records are handed to the templates as variables rather than as a
             ' table.
             ListLabel.AutoMasterMode = LlAutoMasterMode.AsVariables

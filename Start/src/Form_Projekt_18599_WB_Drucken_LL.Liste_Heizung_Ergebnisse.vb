@@ -6,7 +6,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
 #Region "Listen"
     Private Sub Liste_Heizung_Ergebnisse_18599_WB_anmelden(ByVal Zone As Integer, ByVal Nummer As Integer)
         Try
-            Dim Key As Integer = 0
+            Dim Nachkommastellen As Integer = 0
 
             Dim i1 As Integer = Druck_18599_WB(0).HeizungList.Count
 
@@ -41,14 +41,14 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                 Wert = Modul_Variablen.VB_Allgemein.Wohnbau_18599.Q_h_f_HW
                 ' These totals come from Wohnbau_18599 and do not depend on Zone or Nummer. Only
                 ' the block below reads zone results.
-                .HeizungList(i1 - 1).HeizungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Beschriftung, i_Eintrag, Einheit1, FormatNumber(Wert.Jahr, Key), FormatNumber(Wert.Januar, Key), FormatNumber(Wert.Februar, Key), FormatNumber(Wert.Maerz, Key), FormatNumber(Wert.April, Key), FormatNumber(Wert.Mai, Key), FormatNumber(Wert.Juni, Key), FormatNumber(Wert.Juli, Key), FormatNumber(Wert.August, Key), FormatNumber(Wert.September, Key), FormatNumber(Wert.Oktober, Key), FormatNumber(Wert.November, Key), FormatNumber(Wert.Dezember, Key)))
+                .HeizungList(i1 - 1).HeizungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Beschriftung, i_Eintrag, Einheit1, FormatNumber(Wert.Jahr, Nachkommastellen), FormatNumber(Wert.Januar, Nachkommastellen), FormatNumber(Wert.Februar, Nachkommastellen), FormatNumber(Wert.Maerz, Nachkommastellen), FormatNumber(Wert.April, Nachkommastellen), FormatNumber(Wert.Mai, Nachkommastellen), FormatNumber(Wert.Juni, Nachkommastellen), FormatNumber(Wert.Juli, Nachkommastellen), FormatNumber(Wert.August, Nachkommastellen), FormatNumber(Wert.September, Nachkommastellen), FormatNumber(Wert.Oktober, Nachkommastellen), FormatNumber(Wert.November, Nachkommastellen), FormatNumber(Wert.Dezember, Nachkommastellen)))
 
                 '----- Primärenergie -----
                 i_Eintrag = 5
                 Beschriftung = MySprache(My.Settings.Beschriftung_Primaerenergie)
                 Einheit1 = "Q_h_p"
                 Wert = Modul_Variablen.VB_Allgemein.Wohnbau_18599.Q_h_p
-                .HeizungList(i1 - 1).HeizungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Beschriftung, i_Eintrag, Einheit1, FormatNumber(Wert.Jahr, Key), FormatNumber(Wert.Januar, Key), FormatNumber(Wert.Februar, Key), FormatNumber(Wert.Maerz, Key), FormatNumber(Wert.April, Key), FormatNumber(Wert.Mai, Key), FormatNumber(Wert.Juni, Key), FormatNumber(Wert.Juli, Key), FormatNumber(Wert.August, Key), FormatNumber(Wert.September, Key), FormatNumber(Wert.Oktober, Key), FormatNumber(Wert.November, Key), FormatNumber(Wert.Dezember, Key)))
+                .HeizungList(i1 - 1).HeizungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Beschriftung, i_Eintrag, Einheit1, FormatNumber(Wert.Jahr, Nachkommastellen), FormatNumber(Wert.Januar, Nachkommastellen), FormatNumber(Wert.Februar, Nachkommastellen), FormatNumber(Wert.Maerz, Nachkommastellen), FormatNumber(Wert.April, Nachkommastellen), FormatNumber(Wert.Mai, Nachkommastellen), FormatNumber(Wert.Juni, Nachkommastellen), FormatNumber(Wert.Juli, Nachkommastellen), FormatNumber(Wert.August, Nachkommastellen), FormatNumber(Wert.September, Nachkommastellen), FormatNumber(Wert.Oktober, Nachkommastellen), FormatNumber(Wert.November, Nachkommastellen), FormatNumber(Wert.Dezember, Nachkommastellen)))
 
                 ' The zone-specific block (heat, auxiliary energy, pipe lengths) is only printed
                 ' when Heizung_Nr(0) is above zero. Otherwise the section holds just the building
@@ -73,7 +73,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
 
                     ' Same column order as the header rows: year first, then January through
                     ' December.
-                    .HeizungList(i1 - 1).HeizungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Beschriftung, i_Eintrag, Einheit1, FormatNumber(Wert.Jahr, Key), FormatNumber(Wert.Januar, Key), FormatNumber(Wert.Februar, Key), FormatNumber(Wert.Maerz, Key), FormatNumber(Wert.April, Key), FormatNumber(Wert.Mai, Key), FormatNumber(Wert.Juni, Key), FormatNumber(Wert.Juli, Key), FormatNumber(Wert.August, Key), FormatNumber(Wert.September, Key), FormatNumber(Wert.Oktober, Key), FormatNumber(Wert.November, Key), FormatNumber(Wert.Dezember, Key)))
+                    .HeizungList(i1 - 1).HeizungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Beschriftung, i_Eintrag, Einheit1, FormatNumber(Wert.Jahr, Nachkommastellen), FormatNumber(Wert.Januar, Nachkommastellen), FormatNumber(Wert.Februar, Nachkommastellen), FormatNumber(Wert.Maerz, Nachkommastellen), FormatNumber(Wert.April, Nachkommastellen), FormatNumber(Wert.Mai, Nachkommastellen), FormatNumber(Wert.Juni, Nachkommastellen), FormatNumber(Wert.Juli, Nachkommastellen), FormatNumber(Wert.August, Nachkommastellen), FormatNumber(Wert.September, Nachkommastellen), FormatNumber(Wert.Oktober, Nachkommastellen), FormatNumber(Wert.November, Nachkommastellen), FormatNumber(Wert.Dezember, Nachkommastellen)))
 
                     '----- Primärenergie -----
                     i_Eintrag = 5
@@ -81,7 +81,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                     Einheit1 = "Q_h_p"
                     Wert = Heizung.Q_h_p_Normal
 
-                    .HeizungList(i1 - 1).HeizungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Beschriftung, i_Eintrag, Einheit1, FormatNumber(Wert.Jahr, Key), FormatNumber(Wert.Januar, Key), FormatNumber(Wert.Februar, Key), FormatNumber(Wert.Maerz, Key), FormatNumber(Wert.April, Key), FormatNumber(Wert.Mai, Key), FormatNumber(Wert.Juni, Key), FormatNumber(Wert.Juli, Key), FormatNumber(Wert.August, Key), FormatNumber(Wert.September, Key), FormatNumber(Wert.Oktober, Key), FormatNumber(Wert.November, Key), FormatNumber(Wert.Dezember, Key)))
+                    .HeizungList(i1 - 1).HeizungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Beschriftung, i_Eintrag, Einheit1, FormatNumber(Wert.Jahr, Nachkommastellen), FormatNumber(Wert.Januar, Nachkommastellen), FormatNumber(Wert.Februar, Nachkommastellen), FormatNumber(Wert.Maerz, Nachkommastellen), FormatNumber(Wert.April, Nachkommastellen), FormatNumber(Wert.Mai, Nachkommastellen), FormatNumber(Wert.Juni, Nachkommastellen), FormatNumber(Wert.Juli, Nachkommastellen), FormatNumber(Wert.August, Nachkommastellen), FormatNumber(Wert.September, Nachkommastellen), FormatNumber(Wert.Oktober, Nachkommastellen), FormatNumber(Wert.November, Nachkommastellen), FormatNumber(Wert.Dezember, Nachkommastellen)))
 
                     i_Eintrag = 1
                     Beschriftung = MySprache(My.Settings.Beschriftung_Hilfsenergie)
@@ -96,7 +96,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                     Einheit1 = "Q_h_f_aux"
                     Wert = Heizung.Q_h_f_HW_aux_Normal
 
-                    .HeizungList(i1 - 1).HeizungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Beschriftung, i_Eintrag, Einheit1, FormatNumber(Wert.Jahr, Key), FormatNumber(Wert.Januar, Key), FormatNumber(Wert.Februar, Key), FormatNumber(Wert.Maerz, Key), FormatNumber(Wert.April, Key), FormatNumber(Wert.Mai, Key), FormatNumber(Wert.Juni, Key), FormatNumber(Wert.Juli, Key), FormatNumber(Wert.August, Key), FormatNumber(Wert.September, Key), FormatNumber(Wert.Oktober, Key), FormatNumber(Wert.November, Key), FormatNumber(Wert.Dezember, Key)))
+                    .HeizungList(i1 - 1).HeizungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Beschriftung, i_Eintrag, Einheit1, FormatNumber(Wert.Jahr, Nachkommastellen), FormatNumber(Wert.Januar, Nachkommastellen), FormatNumber(Wert.Februar, Nachkommastellen), FormatNumber(Wert.Maerz, Nachkommastellen), FormatNumber(Wert.April, Nachkommastellen), FormatNumber(Wert.Mai, Nachkommastellen), FormatNumber(Wert.Juni, Nachkommastellen), FormatNumber(Wert.Juli, Nachkommastellen), FormatNumber(Wert.August, Nachkommastellen), FormatNumber(Wert.September, Nachkommastellen), FormatNumber(Wert.Oktober, Nachkommastellen), FormatNumber(Wert.November, Nachkommastellen), FormatNumber(Wert.Dezember, Nachkommastellen)))
 
                     '----- Primärenergie -----
                     i_Eintrag = 5
@@ -104,13 +104,13 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                     Einheit1 = "Q_h_p_aux"
                     Wert = Heizung.Q_h_p_aux_Normal
 
-                    .HeizungList(i1 - 1).HeizungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Beschriftung, i_Eintrag, Einheit1, FormatNumber(Wert.Jahr, Key), FormatNumber(Wert.Januar, Key), FormatNumber(Wert.Februar, Key), FormatNumber(Wert.Maerz, Key), FormatNumber(Wert.April, Key), FormatNumber(Wert.Mai, Key), FormatNumber(Wert.Juni, Key), FormatNumber(Wert.Juli, Key), FormatNumber(Wert.August, Key), FormatNumber(Wert.September, Key), FormatNumber(Wert.Oktober, Key), FormatNumber(Wert.November, Key), FormatNumber(Wert.Dezember, Key)))
+                    .HeizungList(i1 - 1).HeizungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Beschriftung, i_Eintrag, Einheit1, FormatNumber(Wert.Jahr, Nachkommastellen), FormatNumber(Wert.Januar, Nachkommastellen), FormatNumber(Wert.Februar, Nachkommastellen), FormatNumber(Wert.Maerz, Nachkommastellen), FormatNumber(Wert.April, Nachkommastellen), FormatNumber(Wert.Mai, Nachkommastellen), FormatNumber(Wert.Juni, Nachkommastellen), FormatNumber(Wert.Juli, Nachkommastellen), FormatNumber(Wert.August, Nachkommastellen), FormatNumber(Wert.September, Nachkommastellen), FormatNumber(Wert.Oktober, Nachkommastellen), FormatNumber(Wert.November, Nachkommastellen), FormatNumber(Wert.Dezember, Nachkommastellen)))
 
-                    ' Key is the digits-after-decimal argument of FormatNumber. Every value row
-                    ' above prints whole numbers (Key = 0). From here on it prints one decimal, so
+                    ' Nachkommastellen is the digits-after-decimal argument of FormatNumber. Every value row
+                    ' above prints whole numbers (Nachkommastellen = 0). From here on it prints one decimal, so
                     ' a pipe length of 12.34 shows as "12.3 m". The switch also carries into the
                     ' two closing rows, but only when this branch ran.
-                    Key = 1
+                    Nachkommastellen = 1
 
                     i_Eintrag = 2
                     Beschriftung = MySprache(My.Settings.Beschriftung_Berechnungsergebnisse)
@@ -129,7 +129,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
 
                     ' The unit is appended to the Jahr text instead of going in the unit column,
                     ' and the twelve month columns stay empty strings.
-                    .HeizungList(i1 - 1).HeizungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Beschriftung, i_Eintrag, "", FormatNumber(Wert.Jahr, Key) & " " & Einheit1, "", "", "", "", "", "", "", "", "", "", "", ""))
+                    .HeizungList(i1 - 1).HeizungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Beschriftung, i_Eintrag, "", FormatNumber(Wert.Jahr, Nachkommastellen) & " " & Einheit1, "", "", "", "", "", "", "", "", "", "", "", ""))
 
                     i_Eintrag = 6
                     Beschriftung = MySprache(My.Settings.Beschriftung_Leitungslaenge) & " " & MySprache(My.Settings.Beschriftung_Strangleitung)
@@ -137,7 +137,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                     Wert = Nullnummer()
                     Wert.Jahr = Heizung.Leitungslaenge_Strangleitung
 
-                    .HeizungList(i1 - 1).HeizungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Beschriftung, i_Eintrag, "", FormatNumber(Wert.Jahr, Key) & " " & Einheit1, "", "", "", "", "", "", "", "", "", "", "", ""))
+                    .HeizungList(i1 - 1).HeizungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Beschriftung, i_Eintrag, "", FormatNumber(Wert.Jahr, Nachkommastellen) & " " & Einheit1, "", "", "", "", "", "", "", "", "", "", "", ""))
 
                     i_Eintrag = 6
                     Beschriftung = MySprache(My.Settings.Beschriftung_Leitungslaenge) & " " & MySprache(My.Settings.Beschriftung_Anbindeleitung)
@@ -145,23 +145,23 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                     Wert = Nullnummer()
                     Wert.Jahr = Heizung.Leitungslaenge_Anbindeleitung
 
-                    .HeizungList(i1 - 1).HeizungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Beschriftung, i_Eintrag, "", FormatNumber(Wert.Jahr, Key) & " " & Einheit1, "", "", "", "", "", "", "", "", "", "", "", ""))
+                    .HeizungList(i1 - 1).HeizungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Beschriftung, i_Eintrag, "", FormatNumber(Wert.Jahr, Nachkommastellen) & " " & Einheit1, "", "", "", "", "", "", "", "", "", "", "", ""))
 
                 End If
 
                 ' The two closing rows are appended on both paths. Their decimal count depends on
-                ' whether the zone block set Key to 1.
+                ' whether the zone block set Nachkommastellen to 1.
                 i_Eintrag = 20
                 Beschriftung = ""
                 Einheit1 = ""
                 Wert = Nullnummer()
-                .HeizungList(i1 - 1).HeizungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Beschriftung, i_Eintrag, Einheit1, FormatNumber(Wert.Jahr, Key), FormatNumber(Wert.Januar, Key), FormatNumber(Wert.Februar, Key), FormatNumber(Wert.Maerz, Key), FormatNumber(Wert.April, Key), FormatNumber(Wert.Mai, Key), FormatNumber(Wert.Juni, Key), FormatNumber(Wert.Juli, Key), FormatNumber(Wert.August, Key), FormatNumber(Wert.September, Key), FormatNumber(Wert.Oktober, Key), FormatNumber(Wert.November, Key), FormatNumber(Wert.Dezember, Key)))
+                .HeizungList(i1 - 1).HeizungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Beschriftung, i_Eintrag, Einheit1, FormatNumber(Wert.Jahr, Nachkommastellen), FormatNumber(Wert.Januar, Nachkommastellen), FormatNumber(Wert.Februar, Nachkommastellen), FormatNumber(Wert.Maerz, Nachkommastellen), FormatNumber(Wert.April, Nachkommastellen), FormatNumber(Wert.Mai, Nachkommastellen), FormatNumber(Wert.Juni, Nachkommastellen), FormatNumber(Wert.Juli, Nachkommastellen), FormatNumber(Wert.August, Nachkommastellen), FormatNumber(Wert.September, Nachkommastellen), FormatNumber(Wert.Oktober, Nachkommastellen), FormatNumber(Wert.November, Nachkommastellen), FormatNumber(Wert.Dezember, Nachkommastellen)))
 
                 i_Eintrag = 21
                 Beschriftung = ""
                 Einheit1 = ""
                 Wert = Nullnummer()
-                .HeizungList(i1 - 1).HeizungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Beschriftung, i_Eintrag, Einheit1, FormatNumber(Wert.Jahr, Key), FormatNumber(Wert.Januar, Key), FormatNumber(Wert.Februar, Key), FormatNumber(Wert.Maerz, Key), FormatNumber(Wert.April, Key), FormatNumber(Wert.Mai, Key), FormatNumber(Wert.Juni, Key), FormatNumber(Wert.Juli, Key), FormatNumber(Wert.August, Key), FormatNumber(Wert.September, Key), FormatNumber(Wert.Oktober, Key), FormatNumber(Wert.November, Key), FormatNumber(Wert.Dezember, Key)))
+                .HeizungList(i1 - 1).HeizungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Beschriftung, i_Eintrag, Einheit1, FormatNumber(Wert.Jahr, Nachkommastellen), FormatNumber(Wert.Januar, Nachkommastellen), FormatNumber(Wert.Februar, Nachkommastellen), FormatNumber(Wert.Maerz, Nachkommastellen), FormatNumber(Wert.April, Nachkommastellen), FormatNumber(Wert.Mai, Nachkommastellen), FormatNumber(Wert.Juni, Nachkommastellen), FormatNumber(Wert.Juli, Nachkommastellen), FormatNumber(Wert.August, Nachkommastellen), FormatNumber(Wert.September, Nachkommastellen), FormatNumber(Wert.Oktober, Nachkommastellen), FormatNumber(Wert.November, Nachkommastellen), FormatNumber(Wert.Dezember, Nachkommastellen)))
 
             End With
         Catch ex As Exception

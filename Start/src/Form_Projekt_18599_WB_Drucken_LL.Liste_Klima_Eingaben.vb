@@ -50,7 +50,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
             ' box.
             Dim Anzahl As Integer = Druck_18599_WB(0).KlimaListWB.Count
             Dim StufeEbene As Integer = 0
-            Dim Zahl As String = ""
+            Dim Beschriftung As String = ""
             Dim Einheit As String = ""
             Dim Bezeichnung As String = ""
             Dim Ergebnis As String = ""
@@ -59,63 +59,63 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
 
 
                 StufeEbene = 0
-                Zahl = ""
+                Beschriftung = ""
                 Einheit = ""
                 Bezeichnung = ""
                 Ergebnis = ""
                 Bemerkung = ""
-                Druck_18599_WB(0).KlimaListWB(Anzahl - 1).KlimaEingaben.Add(New Class_Druck_Eingaben(Zahl, StufeEbene, Einheit, Bezeichnung, Ergebnis, Bemerkung))
+                Druck_18599_WB(0).KlimaListWB(Anzahl - 1).KlimaEingaben.Add(New Class_Druck_Eingaben(Beschriftung, StufeEbene, Einheit, Bezeichnung, Ergebnis, Bemerkung))
 
 
                 StufeEbene = 1
-                Zahl = MySprache(My.Settings.Beschriftung_Anlagenbeschreibung)
+                Beschriftung = MySprache(My.Settings.Beschriftung_Anlagenbeschreibung)
                 Einheit = ""
                 Bezeichnung = ""
                 Ergebnis = ""
                 Bemerkung = ""
-                Druck_18599_WB(0).KlimaListWB(Anzahl - 1).KlimaEingaben.Add(New Class_Druck_Eingaben(Zahl, StufeEbene, Einheit, Bezeichnung, Ergebnis, Bemerkung))
+                Druck_18599_WB(0).KlimaListWB(Anzahl - 1).KlimaEingaben.Add(New Class_Druck_Eingaben(Beschriftung, StufeEbene, Einheit, Bezeichnung, Ergebnis, Bemerkung))
 
 
                 StufeEbene = 3
-                Zahl = MySprache(My.Settings.Beschriftung_Anlagentyp)
+                Beschriftung = MySprache(My.Settings.Beschriftung_Anlagentyp)
                 Einheit = ""
                 Bezeichnung = ""
                 Ergebnis = String_Klima_Anlagentyp(.WB_Kuehlsystem_Art)
                 Bemerkung = ""
-                Druck_18599_WB(0).KlimaListWB(Anzahl - 1).KlimaEingaben.Add(New Class_Druck_Eingaben(Zahl, StufeEbene, Einheit, Bezeichnung, Ergebnis, Bemerkung))
+                Druck_18599_WB(0).KlimaListWB(Anzahl - 1).KlimaEingaben.Add(New Class_Druck_Eingaben(Beschriftung, StufeEbene, Einheit, Bezeichnung, Ergebnis, Bemerkung))
 
 
                 StufeEbene = 3
-                Zahl = MySprache(My.Settings.Beschriftung_Aufstellung)
+                Beschriftung = MySprache(My.Settings.Beschriftung_Aufstellung)
                 Einheit = ""
                 Bezeichnung = ""
                 Ergebnis = String_Klima_Zone(.WB_Erzeuger_Zone)
                 Bemerkung = ""
-                Druck_18599_WB(0).KlimaListWB(Anzahl - 1).KlimaEingaben.Add(New Class_Druck_Eingaben(Zahl, StufeEbene, Einheit, Bezeichnung, Ergebnis, Bemerkung))
+                Druck_18599_WB(0).KlimaListWB(Anzahl - 1).KlimaEingaben.Add(New Class_Druck_Eingaben(Beschriftung, StufeEbene, Einheit, Bezeichnung, Ergebnis, Bemerkung))
 
 
                 StufeEbene = 3
-                Zahl = MySprache(My.Settings.Beschriftung_gekuelte_Flaeche)
+                Beschriftung = MySprache(My.Settings.Beschriftung_gekuelte_Flaeche)
                 Einheit = "m²"
                 Bezeichnung = ""
                 ' CStr formats with the current culture, so the decimal separator follows the
                 ' system settings.
                 Ergebnis = CStr(.WB_Gekuehlte_Flaeche)
                 Bemerkung = ""
-                Druck_18599_WB(0).KlimaListWB(Anzahl - 1).KlimaEingaben.Add(New Class_Druck_Eingaben(Zahl, StufeEbene, Einheit, Bezeichnung, Ergebnis, Bemerkung))
+                Druck_18599_WB(0).KlimaListWB(Anzahl - 1).KlimaEingaben.Add(New Class_Druck_Eingaben(Beschriftung, StufeEbene, Einheit, Bezeichnung, Ergebnis, Bemerkung))
 
 
                 StufeEbene = 3
-                Zahl = MySprache(My.Settings.Beschriftung_Baujahr)
+                Beschriftung = MySprache(My.Settings.Beschriftung_Baujahr)
                 Einheit = ""
                 Bezeichnung = ""
                 Ergebnis = String_Klima_Baujahr(.WB_Baujahr)
                 Bemerkung = ""
-                Druck_18599_WB(0).KlimaListWB(Anzahl - 1).KlimaEingaben.Add(New Class_Druck_Eingaben(Zahl, StufeEbene, Einheit, Bezeichnung, Ergebnis, Bemerkung))
+                Druck_18599_WB(0).KlimaListWB(Anzahl - 1).KlimaEingaben.Add(New Class_Druck_Eingaben(Beschriftung, StufeEbene, Einheit, Bezeichnung, Ergebnis, Bemerkung))
 
 
                 StufeEbene = 3
-                Zahl = MySprache(My.Settings.Beschriftung_Kaeltemaschine_Art)
+                Beschriftung = MySprache(My.Settings.Beschriftung_Kaeltemaschine_Art)
                 Einheit = ""
                 Bezeichnung = ""
                 ' Kind 0 reads the chiller type for active cooling, kind 1 the one for passive
@@ -125,38 +125,38 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                     Case 1 : Ergebnis = String_Klima_Kaeltemaschine_Art(.WB_Kuehlsystem_Art, .WB_Kaeltemaschine_Art_Passive_Kuehlung)
                 End Select
                 Bemerkung = ""
-                Druck_18599_WB(0).KlimaListWB(Anzahl - 1).KlimaEingaben.Add(New Class_Druck_Eingaben(Zahl, StufeEbene, Einheit, Bezeichnung, Ergebnis, Bemerkung))
+                Druck_18599_WB(0).KlimaListWB(Anzahl - 1).KlimaEingaben.Add(New Class_Druck_Eingaben(Beschriftung, StufeEbene, Einheit, Bezeichnung, Ergebnis, Bemerkung))
 
 
                 StufeEbene = 1
-                Zahl = MySprache(My.Settings.Beschriftung_Referenzanlage)
+                Beschriftung = MySprache(My.Settings.Beschriftung_Referenzanlage)
                 Einheit = ""
                 Bezeichnung = ""
                 Ergebnis = ""
                 Bemerkung = ""
-                Druck_18599_WB(0).KlimaListWB(Anzahl - 1).KlimaEingaben.Add(New Class_Druck_Eingaben(Zahl, StufeEbene, Einheit, Bezeichnung, Ergebnis, Bemerkung))
+                Druck_18599_WB(0).KlimaListWB(Anzahl - 1).KlimaEingaben.Add(New Class_Druck_Eingaben(Beschriftung, StufeEbene, Einheit, Bezeichnung, Ergebnis, Bemerkung))
 
 
                 StufeEbene = 5
-                Zahl = ""
+                Beschriftung = ""
                 Einheit = ""
                 Bezeichnung = ""
                 ' Unlike the labels above, this fixed text is not passed through MySprache.
                 Ergebnis = "Das Referenzgebäude hat keine Kühlung."
                 Bemerkung = ""
-                Druck_18599_WB(0).KlimaListWB(Anzahl - 1).KlimaEingaben.Add(New Class_Druck_Eingaben(Zahl, StufeEbene, Einheit, Bezeichnung, Ergebnis, Bemerkung))
+                Druck_18599_WB(0).KlimaListWB(Anzahl - 1).KlimaEingaben.Add(New Class_Druck_Eingaben(Beschriftung, StufeEbene, Einheit, Bezeichnung, Ergebnis, Bemerkung))
             End With
 
 
             ' Added outside the With block, after the reference note, so it is always the last
             ' input row.
             StufeEbene = 10
-            Zahl = ""
+            Beschriftung = ""
             Einheit = ""
             Bezeichnung = ""
             Ergebnis = ""
             Bemerkung = ""
-            Druck_18599_WB(0).KlimaListWB(Anzahl - 1).KlimaEingaben.Add(New Class_Druck_Eingaben(Zahl, StufeEbene, Einheit, Bezeichnung, Ergebnis, Bemerkung))
+            Druck_18599_WB(0).KlimaListWB(Anzahl - 1).KlimaEingaben.Add(New Class_Druck_Eingaben(Beschriftung, StufeEbene, Einheit, Bezeichnung, Ergebnis, Bemerkung))
 
         Catch ex As Exception
             MsgBox(ex.Message & ex.StackTrace)

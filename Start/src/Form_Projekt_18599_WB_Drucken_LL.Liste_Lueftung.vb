@@ -175,7 +175,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
             ' Number of decimals passed to FormatNumber for every results row. For example,
             ' 12345.6 prints as 12,346, with the group and decimal separators of the current
             ' culture.
-            Dim Daten As Integer = 0
+            Dim Nachkommastellen As Integer = 0
             Dim Count As Integer = Druck_18599_WB(0).LueftungList.Count
             Dim enableBedingung As Integer = Nothing
             Dim Name_Bezeichnung_Ergebnis As String = ""
@@ -206,19 +206,19 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
             ' Annual and monthly final energy of the ventilation.
             Ergebnisse_Rechts_Zone = VB_Allgemein.Wohnbau_18599.Q_v_f_HW
             Druck_18599_WB(0).LueftungList(Count - 1).LueftungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Name_Bezeichnung_Ergebnis, enableBedingung, Einheit_Ergebnis,
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Jahr, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Januar, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Februar, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Maerz, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.April, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Mai, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Juni, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Juli, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.August, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.September, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Oktober, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.November, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Dezember, Daten)))
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Jahr, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Januar, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Februar, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Maerz, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.April, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Mai, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Juni, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Juli, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.August, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.September, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Oktober, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.November, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Dezember, Nachkommastellen)))
 
             enableBedingung = 5
             Name_Bezeichnung_Ergebnis = MySprache(My.Settings.Beschriftung_Primaerenergie)
@@ -226,19 +226,19 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
             ' Annual and monthly primary energy of the ventilation.
             Ergebnisse_Rechts_Zone = VB_Allgemein.Wohnbau_18599.Q_v_p
             Druck_18599_WB(0).LueftungList(Count - 1).LueftungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Name_Bezeichnung_Ergebnis, enableBedingung, Einheit_Ergebnis,
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Jahr, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Januar, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Februar, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Maerz, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.April, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Mai, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Juni, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Juli, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.August, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.September, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Oktober, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.November, Daten),
-                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Dezember, Daten)))
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Jahr, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Januar, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Februar, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Maerz, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.April, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Mai, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Juni, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Juli, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.August, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.September, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Oktober, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.November, Nachkommastellen),
+                                                                                           FormatNumber(Ergebnisse_Rechts_Zone.Dezember, Nachkommastellen)))
             ' The auxiliary energy rows are added only when a ventilation system exists. The
             ' results come from index 1 of VB_Zonen_Ergebnisse_Wohnungslueftung. That index is
             ' fixed here and matches the 0 + 1 the caller passes.
@@ -257,65 +257,65 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                     ' The final auxiliary energy is taken from Q_rv_f_HW_aux_Normal.
                     Ergebnisse_Rechts_Zone = .Q_rv_f_HW_aux_Normal
                     Druck_18599_WB(0).LueftungList(Count - 1).LueftungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Name_Bezeichnung_Ergebnis, enableBedingung, Einheit_Ergebnis,
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Jahr, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Januar, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Februar, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Maerz, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.April, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Mai, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Juni, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Juli, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.August, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.September, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Oktober, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.November, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Dezember, Daten)))
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Jahr, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Januar, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Februar, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Maerz, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.April, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Mai, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Juni, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Juli, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.August, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.September, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Oktober, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.November, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Dezember, Nachkommastellen)))
                     enableBedingung = 5
                     Name_Bezeichnung_Ergebnis = MySprache(My.Settings.Beschriftung_Primaerenergie)
                     Einheit_Ergebnis = "Q_rv_p_aux"
                     ' The primary auxiliary energy is taken from Q_rv_p_aux_Normal.
                     Ergebnisse_Rechts_Zone = .Q_rv_p_aux_Normal
                     Druck_18599_WB(0).LueftungList(Count - 1).LueftungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Name_Bezeichnung_Ergebnis, enableBedingung, Einheit_Ergebnis,
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Jahr, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Januar, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Februar, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Maerz, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.April, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Mai, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Juni, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Juli, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.August, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.September, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Oktober, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.November, Daten),
-                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Dezember, Daten)))
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Jahr, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Januar, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Februar, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Maerz, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.April, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Mai, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Juni, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Juli, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.August, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.September, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Oktober, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.November, Nachkommastellen),
+                                                                                               FormatNumber(Ergebnisse_Rechts_Zone.Dezember, Nachkommastellen)))
                 End With
                 ' Raising the decimals to 1 affects only the two closing rows added after this
                 ' point. All energy rows above are formatted with 0 decimals. The closing rows
                 ' therefore show one decimal only when a ventilation system exists.
-                Daten = 1
+                Nachkommastellen = 1
             End If
 
             ' Closing row with code 20. Its values come from Nullnummer(0), formatted with the
-            ' current value of Daten.
+            ' current value of Nachkommastellen.
             enableBedingung = 20
             Name_Bezeichnung_Ergebnis = ""
             Einheit_Ergebnis = ""
             Ergebnisse_Rechts_Zone = Nullnummer(0)
             Druck_18599_WB(0).LueftungList(Count - 1).LueftungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Name_Bezeichnung_Ergebnis, enableBedingung, Einheit_Ergebnis,
-FormatNumber(Ergebnisse_Rechts_Zone.Jahr, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.Januar, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.Februar, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.Maerz, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.April, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.Mai, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.Juni, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.Juli, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.August, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.September, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.Oktober, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.November, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.Dezember, Daten)))
+FormatNumber(Ergebnisse_Rechts_Zone.Jahr, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.Januar, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.Februar, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.Maerz, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.April, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.Mai, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.Juni, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.Juli, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.August, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.September, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.Oktober, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.November, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.Dezember, Nachkommastellen)))
 
             ' Second closing row with code 21, built the same way as the one above.
             enableBedingung = 21
@@ -323,19 +323,19 @@ FormatNumber(Ergebnisse_Rechts_Zone.Dezember, Daten)))
             Einheit_Ergebnis = ""
             Ergebnisse_Rechts_Zone = Nullnummer(0)
             Druck_18599_WB(0).LueftungList(Count - 1).LueftungErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Name_Bezeichnung_Ergebnis, enableBedingung, Einheit_Ergebnis,
-FormatNumber(Ergebnisse_Rechts_Zone.Jahr, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.Januar, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.Februar, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.Maerz, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.April, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.Mai, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.Juni, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.Juli, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.August, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.September, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.Oktober, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.November, Daten),
-FormatNumber(Ergebnisse_Rechts_Zone.Dezember, Daten)))
+FormatNumber(Ergebnisse_Rechts_Zone.Jahr, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.Januar, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.Februar, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.Maerz, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.April, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.Mai, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.Juni, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.Juli, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.August, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.September, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.Oktober, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.November, Nachkommastellen),
+FormatNumber(Ergebnisse_Rechts_Zone.Dezember, Nachkommastellen)))
 
         Catch ex As Exception
             ' Errors are shown to the user and not rethrown. Rows added before the error stay in

@@ -32,73 +32,73 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
         Try
 
             'Für Formatierung
-            Dim Format As Integer = 0
+            Dim Nachkommastellen As Integer = 0
 
-            ' Format is the digit count passed to FormatNumber. With 0, a value of 1234.6 prints
+            ' Nachkommastellen is the digit count passed to FormatNumber. With 0, a value of 1234.6 prints
             ' as "1,235" or "1.235", depending on the current culture.
 
             'Für die Zonenbezeichnung
             Dim Letzte As Integer = Druck_18599_WB(0).WarmwasserList.Count
 
             'Methode 2: Class_Druck_Ergebnisse_Zone 
-            Dim Nummer_Beschriftung As Integer = 0
+            Dim Zeilenart As Integer = 0
             Dim Wert_Beschriftung As String = ""
-            Dim Wert_Beschriftung_Nummer As String = ""
+            Dim Einheit As String = ""
 
             'Nullnummer
-            Dim Nullnummer As VarErgebnisse = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
+            Dim Wert As VarErgebnisse = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
 
 
             'Methode: Class_Druck_Ergebnisse_Zone 
 
 
-            Nummer_Beschriftung = 0
+            Zeilenart = 0
             'als Überschrift verwenden
             Wert_Beschriftung = MySprache(My.Settings.Beschriftung_Warmwasser)
-            Wert_Beschriftung_Nummer = ""
+            Einheit = ""
             'Nullnummer 
-            Nullnummer = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
+            Wert = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
 
             ' Letzte - 1 addresses the last WarmwasserList entry, so the caller must add that
             ' entry first. If the list is empty, the index is -1, and the exception ends up in the
             ' message box.
-            Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Nummer_Beschriftung, Wert_Beschriftung_Nummer, "Jahr", "Jan", "Feb", "Mrz", "Apr", "Mai", "Jun", "Jul", "Aug", "Sep", "Okt", "Nov", "Dez"))
+            Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Zeilenart, Einheit, "Jahr", "Jan", "Feb", "Mrz", "Apr", "Mai", "Jun", "Jul", "Aug", "Sep", "Okt", "Nov", "Dez"))
 
             '--------------------------------------------------------------
-            Nummer_Beschriftung = 1
+            Zeilenart = 1
             'als Überschrift verwenden
             Wert_Beschriftung = "Gesamtergebnisse - [kWh]"
-            Wert_Beschriftung_Nummer = ""
+            Einheit = ""
             'Nullnummer 
-            Nullnummer = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
+            Wert = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
 
             ' Header rows pass the month abbreviations as plain text in the value columns. These
             ' give the column captions for the value rows that follow.
-            Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Nummer_Beschriftung, Wert_Beschriftung_Nummer, "Jahr", "Jan", "Feb", "Mrz", "Apr", "Mai", "Jun", "Jul", "Aug", "Sep", "Okt", "Nov", "Dez"))
+            Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Zeilenart, Einheit, "Jahr", "Jan", "Feb", "Mrz", "Apr", "Mai", "Jun", "Jul", "Aug", "Sep", "Okt", "Nov", "Dez"))
             '--------------------------------------------------------------
 
             '--------------------------------------------------------------
-            Nummer_Beschriftung = 5
+            Zeilenart = 5
             'als Überschrift verwenden
             Wert_Beschriftung = MySprache(My.Settings.Beschriftung_Endenergie)   '"Endenergiebedarf [kWh]"
-            Wert_Beschriftung_Nummer = "Q_w_f"
+            Einheit = "Q_w_f"
             ' Building-wide totals come from Wohnbau_18599. They are printed before the zone
             ' check, so they appear even when the zone block below is skipped.
-            Nullnummer = VB_Allgemein.Wohnbau_18599.Q_w_f_HW
+            Wert = VB_Allgemein.Wohnbau_18599.Q_w_f_HW
 
 
             ' All thirteen columns use the same digit count, so the year total and the monthly
             ' values are rounded alike.
-            Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Nummer_Beschriftung, Wert_Beschriftung_Nummer, FormatNumber(Nullnummer.Jahr, Format), FormatNumber(Nullnummer.Januar, Format), FormatNumber(Nullnummer.Februar, Format), FormatNumber(Nullnummer.Maerz, Format), FormatNumber(Nullnummer.April, Format), FormatNumber(Nullnummer.Mai, Format), FormatNumber(Nullnummer.Juni, Format), FormatNumber(Nullnummer.Juli, Format), FormatNumber(Nullnummer.August, Format), FormatNumber(Nullnummer.September, Format), FormatNumber(Nullnummer.Oktober, Format), FormatNumber(Nullnummer.November, Format), FormatNumber(Nullnummer.Dezember, Format)))
+            Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Zeilenart, Einheit, FormatNumber(Wert.Jahr, Nachkommastellen), FormatNumber(Wert.Januar, Nachkommastellen), FormatNumber(Wert.Februar, Nachkommastellen), FormatNumber(Wert.Maerz, Nachkommastellen), FormatNumber(Wert.April, Nachkommastellen), FormatNumber(Wert.Mai, Nachkommastellen), FormatNumber(Wert.Juni, Nachkommastellen), FormatNumber(Wert.Juli, Nachkommastellen), FormatNumber(Wert.August, Nachkommastellen), FormatNumber(Wert.September, Nachkommastellen), FormatNumber(Wert.Oktober, Nachkommastellen), FormatNumber(Wert.November, Nachkommastellen), FormatNumber(Wert.Dezember, Nachkommastellen)))
             '--------------------------------------------------------------
 
-            Nummer_Beschriftung = 5
+            Zeilenart = 5
             'als Überschrift verwenden
             Wert_Beschriftung = MySprache(My.Settings.Beschriftung_Primaerenergie)   '"Primärenergiebedarf [kWh]"
-            Wert_Beschriftung_Nummer = "Q_w_p"
-            Nullnummer = VB_Allgemein.Wohnbau_18599.Q_w_p
+            Einheit = "Q_w_p"
+            Wert = VB_Allgemein.Wohnbau_18599.Q_w_p
 
-            Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Nummer_Beschriftung, Wert_Beschriftung_Nummer, FormatNumber(Nullnummer.Jahr, Format), FormatNumber(Nullnummer.Januar, Format), FormatNumber(Nullnummer.Februar, Format), FormatNumber(Nullnummer.Maerz, Format), FormatNumber(Nullnummer.April, Format), FormatNumber(Nullnummer.Mai, Format), FormatNumber(Nullnummer.Juni, Format), FormatNumber(Nullnummer.Juli, Format), FormatNumber(Nullnummer.August, Format), FormatNumber(Nullnummer.September, Format), FormatNumber(Nullnummer.Oktober, Format), FormatNumber(Nullnummer.November, Format), FormatNumber(Nullnummer.Dezember, Format)))
+            Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Zeilenart, Einheit, FormatNumber(Wert.Jahr, Nachkommastellen), FormatNumber(Wert.Januar, Nachkommastellen), FormatNumber(Wert.Februar, Nachkommastellen), FormatNumber(Wert.Maerz, Nachkommastellen), FormatNumber(Wert.April, Nachkommastellen), FormatNumber(Wert.Mai, Nachkommastellen), FormatNumber(Wert.Juni, Nachkommastellen), FormatNumber(Wert.Juli, Nachkommastellen), FormatNumber(Wert.August, Nachkommastellen), FormatNumber(Wert.September, Nachkommastellen), FormatNumber(Wert.Oktober, Nachkommastellen), FormatNumber(Wert.November, Nachkommastellen), FormatNumber(Wert.Dezember, Nachkommastellen)))
             '--------------------------------------------------------------
 
             '--------------------------------------------------------------
@@ -108,129 +108,129 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                 ' index out of range is caught like any other error.
                 With VB_Zonen_Ergebnisse_Warmwasser(Zone, Nummer)
 
-                    Nummer_Beschriftung = 1
+                    Zeilenart = 1
                     'als Überschrift verwenden
                     Wert_Beschriftung = MySprache(My.Settings.Beschriftung_Waerme)  'Wärme/HNE-HNS
-                    Wert_Beschriftung_Nummer = ""
+                    Einheit = ""
                     'Nullnummer 
-                    Nullnummer = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
+                    Wert = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
 
-                    Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Nummer_Beschriftung, Wert_Beschriftung_Nummer, "Jahr", "Jan", "Feb", "Mrz", "Apr", "Mai", "Jun", "Jul", "Aug", "Sep", "Okt", "Nov", "Dez"))
+                    Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Zeilenart, Einheit, "Jahr", "Jan", "Feb", "Mrz", "Apr", "Mai", "Jun", "Jul", "Aug", "Sep", "Okt", "Nov", "Dez"))
                     '------------------------------------
 
-                    Nummer_Beschriftung = 5
+                    Zeilenart = 5
                     'als Überschrift verwenden
                     Wert_Beschriftung = MySprache(My.Settings.Beschriftung_Endenergie)   '"Endenergiebedarf [kWh]"
                     ' These rows reuse the same labels as the building totals above. The preceding
                     ' heading row is what shows that they belong to the zone.
-                    Wert_Beschriftung_Nummer = "Q_w_f"
-                    Nullnummer = .Q_w_f_HW_Normal
+                    Einheit = "Q_w_f"
+                    Wert = .Q_w_f_HW_Normal
 
-                    Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Nummer_Beschriftung, Wert_Beschriftung_Nummer, FormatNumber(Nullnummer.Jahr, Format), FormatNumber(Nullnummer.Januar, Format), FormatNumber(Nullnummer.Februar, Format), FormatNumber(Nullnummer.Maerz, Format), FormatNumber(Nullnummer.April, Format), FormatNumber(Nullnummer.Mai, Format), FormatNumber(Nullnummer.Juni, Format), FormatNumber(Nullnummer.Juli, Format), FormatNumber(Nullnummer.August, Format), FormatNumber(Nullnummer.September, Format), FormatNumber(Nullnummer.Oktober, Format), FormatNumber(Nullnummer.November, Format), FormatNumber(Nullnummer.Dezember, Format)))
+                    Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Zeilenart, Einheit, FormatNumber(Wert.Jahr, Nachkommastellen), FormatNumber(Wert.Januar, Nachkommastellen), FormatNumber(Wert.Februar, Nachkommastellen), FormatNumber(Wert.Maerz, Nachkommastellen), FormatNumber(Wert.April, Nachkommastellen), FormatNumber(Wert.Mai, Nachkommastellen), FormatNumber(Wert.Juni, Nachkommastellen), FormatNumber(Wert.Juli, Nachkommastellen), FormatNumber(Wert.August, Nachkommastellen), FormatNumber(Wert.September, Nachkommastellen), FormatNumber(Wert.Oktober, Nachkommastellen), FormatNumber(Wert.November, Nachkommastellen), FormatNumber(Wert.Dezember, Nachkommastellen)))
 
                     '------------------------------------
 
-                    Nummer_Beschriftung = 5
+                    Zeilenart = 5
                     'als Überschrift verwenden
                     Wert_Beschriftung = MySprache(My.Settings.Beschriftung_Primaerenergie)   '"Primärenergiebedarf [kWh]"
-                    Wert_Beschriftung_Nummer = "Q_w_p"
-                    Nullnummer = .Q_w_p_Normal
+                    Einheit = "Q_w_p"
+                    Wert = .Q_w_p_Normal
 
-                    Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Nummer_Beschriftung, Wert_Beschriftung_Nummer, FormatNumber(Nullnummer.Jahr, Format), FormatNumber(Nullnummer.Januar, Format), FormatNumber(Nullnummer.Februar, Format), FormatNumber(Nullnummer.Maerz, Format), FormatNumber(Nullnummer.April, Format), FormatNumber(Nullnummer.Mai, Format), FormatNumber(Nullnummer.Juni, Format), FormatNumber(Nullnummer.Juli, Format), FormatNumber(Nullnummer.August, Format), FormatNumber(Nullnummer.September, Format), FormatNumber(Nullnummer.Oktober, Format), FormatNumber(Nullnummer.November, Format), FormatNumber(Nullnummer.Dezember, Format)))
+                    Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Zeilenart, Einheit, FormatNumber(Wert.Jahr, Nachkommastellen), FormatNumber(Wert.Januar, Nachkommastellen), FormatNumber(Wert.Februar, Nachkommastellen), FormatNumber(Wert.Maerz, Nachkommastellen), FormatNumber(Wert.April, Nachkommastellen), FormatNumber(Wert.Mai, Nachkommastellen), FormatNumber(Wert.Juni, Nachkommastellen), FormatNumber(Wert.Juli, Nachkommastellen), FormatNumber(Wert.August, Nachkommastellen), FormatNumber(Wert.September, Nachkommastellen), FormatNumber(Wert.Oktober, Nachkommastellen), FormatNumber(Wert.November, Nachkommastellen), FormatNumber(Wert.Dezember, Nachkommastellen)))
 
 
                     '--------------------------------------------------------------
 
-                    Nummer_Beschriftung = 1
+                    Zeilenart = 1
                     'als Überschrift verwenden
                     Wert_Beschriftung = MySprache(My.Settings.Beschriftung_Hilfsenergie)  'Hilfsenergiebedarf 
-                    Wert_Beschriftung_Nummer = ""
+                    Einheit = ""
                     'Nullnummer 
-                    Nullnummer = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
+                    Wert = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
 
-                    Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Nummer_Beschriftung, Wert_Beschriftung_Nummer, "Jahr", "Jan", "Feb", "Mrz", "Apr", "Mai", "Jun", "Jul", "Aug", "Sep", "Okt", "Nov", "Dez"))
+                    Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Zeilenart, Einheit, "Jahr", "Jan", "Feb", "Mrz", "Apr", "Mai", "Jun", "Jul", "Aug", "Sep", "Okt", "Nov", "Dez"))
                     '------------------------------------
 
-                    Nummer_Beschriftung = 5
+                    Zeilenart = 5
                     'als Überschrift verwenden
                     Wert_Beschriftung = MySprache(My.Settings.Beschriftung_Endenergie)   '"Endenergiebedarf [kWh]"
                     ' The auxiliary-energy rows also reuse the final- and primary-energy labels.
                     ' Only the symbol column with the _aux suffix and the Hilfsenergie heading set
                     ' them apart from the heat rows.
-                    Wert_Beschriftung_Nummer = "Q_w_f_aux"
-                    Nullnummer = .Q_w_f_HW_aux_Normal
+                    Einheit = "Q_w_f_aux"
+                    Wert = .Q_w_f_HW_aux_Normal
 
-                    Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Nummer_Beschriftung, Wert_Beschriftung_Nummer, FormatNumber(Nullnummer.Jahr, Format), FormatNumber(Nullnummer.Januar, Format), FormatNumber(Nullnummer.Februar, Format), FormatNumber(Nullnummer.Maerz, Format), FormatNumber(Nullnummer.April, Format), FormatNumber(Nullnummer.Mai, Format), FormatNumber(Nullnummer.Juni, Format), FormatNumber(Nullnummer.Juli, Format), FormatNumber(Nullnummer.August, Format), FormatNumber(Nullnummer.September, Format), FormatNumber(Nullnummer.Oktober, Format), FormatNumber(Nullnummer.November, Format), FormatNumber(Nullnummer.Dezember, Format)))
+                    Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Zeilenart, Einheit, FormatNumber(Wert.Jahr, Nachkommastellen), FormatNumber(Wert.Januar, Nachkommastellen), FormatNumber(Wert.Februar, Nachkommastellen), FormatNumber(Wert.Maerz, Nachkommastellen), FormatNumber(Wert.April, Nachkommastellen), FormatNumber(Wert.Mai, Nachkommastellen), FormatNumber(Wert.Juni, Nachkommastellen), FormatNumber(Wert.Juli, Nachkommastellen), FormatNumber(Wert.August, Nachkommastellen), FormatNumber(Wert.September, Nachkommastellen), FormatNumber(Wert.Oktober, Nachkommastellen), FormatNumber(Wert.November, Nachkommastellen), FormatNumber(Wert.Dezember, Nachkommastellen)))
                     '------------------------------------
 
-                    Nummer_Beschriftung = 5
+                    Zeilenart = 5
                     'als Überschrift verwenden
                     Wert_Beschriftung = MySprache(My.Settings.Beschriftung_Primaerenergie)   '"Primärenergiebedarf [kWh]"
-                    Wert_Beschriftung_Nummer = "Q_w_p_aux"
-                    Nullnummer = .Q_w_p_aux_Normal
+                    Einheit = "Q_w_p_aux"
+                    Wert = .Q_w_p_aux_Normal
 
-                    Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Nummer_Beschriftung, Wert_Beschriftung_Nummer, FormatNumber(Nullnummer.Jahr, Format), FormatNumber(Nullnummer.Januar, Format), FormatNumber(Nullnummer.Februar, Format), FormatNumber(Nullnummer.Maerz, Format), FormatNumber(Nullnummer.April, Format), FormatNumber(Nullnummer.Mai, Format), FormatNumber(Nullnummer.Juni, Format), FormatNumber(Nullnummer.Juli, Format), FormatNumber(Nullnummer.August, Format), FormatNumber(Nullnummer.September, Format), FormatNumber(Nullnummer.Oktober, Format), FormatNumber(Nullnummer.November, Format), FormatNumber(Nullnummer.Dezember, Format)))
+                    Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Zeilenart, Einheit, FormatNumber(Wert.Jahr, Nachkommastellen), FormatNumber(Wert.Januar, Nachkommastellen), FormatNumber(Wert.Februar, Nachkommastellen), FormatNumber(Wert.Maerz, Nachkommastellen), FormatNumber(Wert.April, Nachkommastellen), FormatNumber(Wert.Mai, Nachkommastellen), FormatNumber(Wert.Juni, Nachkommastellen), FormatNumber(Wert.Juli, Nachkommastellen), FormatNumber(Wert.August, Nachkommastellen), FormatNumber(Wert.September, Nachkommastellen), FormatNumber(Wert.Oktober, Nachkommastellen), FormatNumber(Wert.November, Nachkommastellen), FormatNumber(Wert.Dezember, Nachkommastellen)))
 
                     ' From here on, values are printed with one decimal place. The switch happens
                     ' only inside this block. Rows 20 and 21 further down therefore get one
                     ' decimal place when a zone block was printed, and none otherwise.
-                    Format = 1
+                    Nachkommastellen = 1
 
-                    Nummer_Beschriftung = 2
+                    Zeilenart = 2
                     'als Überschrift verwenden
                     Wert_Beschriftung = MySprache(My.Settings.Beschriftung_Berechnungsergebnisse)   '"Berechnungsergebnisse"
-                    Wert_Beschriftung_Nummer = ""
+                    Einheit = ""
                     'Nullnummer 
-                    Nullnummer = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
+                    Wert = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
 
-                    Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Nummer_Beschriftung, Wert_Beschriftung_Nummer, "Jahr", "Jan", "Feb", "Mrz", "Apr", "Mai", "Jun", "Jul", "Aug", "Sep", "Okt", "Nov", "Dez"))
+                    Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Zeilenart, Einheit, "Jahr", "Jan", "Feb", "Mrz", "Apr", "Mai", "Jun", "Jul", "Aug", "Sep", "Okt", "Nov", "Dez"))
                     '------------------------------------
 
                     '------------------------------------
 
-                    Nummer_Beschriftung = 6
+                    Zeilenart = 6
                     'als Überschrift verwenden
                     Wert_Beschriftung = MySprache(My.Settings.Beschriftung_Leitungslaenge) & " " & MySprache(My.Settings.Beschriftung_Steigleitung)   '"Leitungslänge Steigleitung"
                     ' The unit is not passed as the symbol column. It is appended to the year
                     ' value in the Add call below.
-                    Wert_Beschriftung_Nummer = "m"
+                    Einheit = "m"
                     'Nullnummer 
-                    Nullnummer = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
+                    Wert = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
                     ' Only the Jahr field is used as a holder for the pipe length. The monthly
                     ' fields are not read for this row.
-                    Nullnummer.Jahr = .Leitungslaenge_Steigleitung
+                    Wert.Jahr = .Leitungslaenge_Steigleitung
 
                     ' The symbol column stays empty and the twelve month columns are blank. The
                     ' length and its unit fill the year column, so 23.46 with one decimal place
                     ' prints as "23.5 m" or "23,5 m".
-                    Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Nummer_Beschriftung, "", FormatNumber(Nullnummer.Jahr, Format) & " " & Wert_Beschriftung_Nummer, "", "", "", "", "", "", "", "", "", "", "", ""))
+                    Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Zeilenart, "", FormatNumber(Wert.Jahr, Nachkommastellen) & " " & Einheit, "", "", "", "", "", "", "", "", "", "", "", ""))
 
                     '----------------------------------------
 
-                    Nummer_Beschriftung = 6
+                    Zeilenart = 6
                     'als Überschrift verwenden
                     Wert_Beschriftung = MySprache(My.Settings.Beschriftung_Leitungslaenge) & " " & MySprache(My.Settings.Beschriftung_Strangleitung)   '"Leitungslänge Strangleitung"
-                    Wert_Beschriftung_Nummer = "m"
+                    Einheit = "m"
                     'Nullnummer 
-                    Nullnummer = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
-                    Nullnummer.Jahr = .Leitungslaenge_Strangleitung
+                    Wert = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
+                    Wert.Jahr = .Leitungslaenge_Strangleitung
 
                     ' Same layout as the riser row: one formatted value plus " m" in the year
                     ' column, and everything else blank.
-                    Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Nummer_Beschriftung, "", FormatNumber(Nullnummer.Jahr, Format) & " " & Wert_Beschriftung_Nummer, "", "", "", "", "", "", "", "", "", "", "", ""))
+                    Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Zeilenart, "", FormatNumber(Wert.Jahr, Nachkommastellen) & " " & Einheit, "", "", "", "", "", "", "", "", "", "", "", ""))
                     '------------------------------------
 
-                    Nummer_Beschriftung = 6
+                    Zeilenart = 6
                     'als Überschrift verwenden
                     Wert_Beschriftung = MySprache(My.Settings.Beschriftung_Leitungslaenge) & " " & MySprache(My.Settings.Beschriftung_Anbindeleitung)   '"Leitungslänge Anbindeleitung"
-                    Wert_Beschriftung_Nummer = "m"
+                    Einheit = "m"
                     'Nullnummer 
-                    Nullnummer = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
-                    Nullnummer.Jahr = .Leitungslaenge_Anbindeleitung
+                    Wert = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
+                    Wert.Jahr = .Leitungslaenge_Anbindeleitung
 
                     ' Same layout as the riser row: one formatted value plus " m" in the year
                     ' column, and everything else blank.
-                    Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Nummer_Beschriftung, "", FormatNumber(Nullnummer.Jahr, Format) & " " & Wert_Beschriftung_Nummer, "", "", "", "", "", "", "", "", "", "", "", ""))
+                    Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Zeilenart, "", FormatNumber(Wert.Jahr, Nachkommastellen) & " " & Einheit, "", "", "", "", "", "", "", "", "", "", "", ""))
                     '------------------------------------
 
 
@@ -241,26 +241,26 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
 
             '--------------------------------------------------------------
 
-            Nummer_Beschriftung = 20
+            Zeilenart = 20
             'als Überschrift verwenden
             Wert_Beschriftung = ""
             ' Rows 20 and 21 have no label and no symbol. Their values are whatever Nullnummer(0)
-            ' holds, formatted with the current value of Format.
-            Wert_Beschriftung_Nummer = ""
-            Nullnummer = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
+            ' holds, formatted with the current value of Nachkommastellen.
+            Einheit = ""
+            Wert = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
 
             ' Row number 20 closes the section and is added whether or not the zone block ran.
-            Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Nummer_Beschriftung, Wert_Beschriftung_Nummer, FormatNumber(Nullnummer.Jahr, Format), FormatNumber(Nullnummer.Januar, Format), FormatNumber(Nullnummer.Februar, Format), FormatNumber(Nullnummer.Maerz, Format), FormatNumber(Nullnummer.April, Format), FormatNumber(Nullnummer.Mai, Format), FormatNumber(Nullnummer.Juni, Format), FormatNumber(Nullnummer.Juli, Format), FormatNumber(Nullnummer.August, Format), FormatNumber(Nullnummer.September, Format), FormatNumber(Nullnummer.Oktober, Format), FormatNumber(Nullnummer.November, Format), FormatNumber(Nullnummer.Dezember, Format)))
+            Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Zeilenart, Einheit, FormatNumber(Wert.Jahr, Nachkommastellen), FormatNumber(Wert.Januar, Nachkommastellen), FormatNumber(Wert.Februar, Nachkommastellen), FormatNumber(Wert.Maerz, Nachkommastellen), FormatNumber(Wert.April, Nachkommastellen), FormatNumber(Wert.Mai, Nachkommastellen), FormatNumber(Wert.Juni, Nachkommastellen), FormatNumber(Wert.Juli, Nachkommastellen), FormatNumber(Wert.August, Nachkommastellen), FormatNumber(Wert.September, Nachkommastellen), FormatNumber(Wert.Oktober, Nachkommastellen), FormatNumber(Wert.November, Nachkommastellen), FormatNumber(Wert.Dezember, Nachkommastellen)))
             '--------------------------------------------------------------
 
-            Nummer_Beschriftung = 21
+            Zeilenart = 21
             'als Überschrift verwenden
             Wert_Beschriftung = ""
             ' Row 21 is built like row 20 and likewise does not depend on the zone block.
-            Wert_Beschriftung_Nummer = ""
-            Nullnummer = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
+            Einheit = ""
+            Wert = Modul_Berechnung_Nichtwohnbau_18599.Nullnummer(0)
 
-            Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Nummer_Beschriftung, Wert_Beschriftung_Nummer, FormatNumber(Nullnummer.Jahr, Format), FormatNumber(Nullnummer.Januar, Format), FormatNumber(Nullnummer.Februar, Format), FormatNumber(Nullnummer.Maerz, Format), FormatNumber(Nullnummer.April, Format), FormatNumber(Nullnummer.Mai, Format), FormatNumber(Nullnummer.Juni, Format), FormatNumber(Nullnummer.Juli, Format), FormatNumber(Nullnummer.August, Format), FormatNumber(Nullnummer.September, Format), FormatNumber(Nullnummer.Oktober, Format), FormatNumber(Nullnummer.November, Format), FormatNumber(Nullnummer.Dezember, Format)))
+            Druck_18599_WB(0).WarmwasserList(Letzte - 1).WarmwasserErgebnisse.Add(New Class_Druck_Ergebnisse_Zone(Wert_Beschriftung, Zeilenart, Einheit, FormatNumber(Wert.Jahr, Nachkommastellen), FormatNumber(Wert.Januar, Nachkommastellen), FormatNumber(Wert.Februar, Nachkommastellen), FormatNumber(Wert.Maerz, Nachkommastellen), FormatNumber(Wert.April, Nachkommastellen), FormatNumber(Wert.Mai, Nachkommastellen), FormatNumber(Wert.Juni, Nachkommastellen), FormatNumber(Wert.Juli, Nachkommastellen), FormatNumber(Wert.August, Nachkommastellen), FormatNumber(Wert.September, Nachkommastellen), FormatNumber(Wert.Oktober, Nachkommastellen), FormatNumber(Wert.November, Nachkommastellen), FormatNumber(Wert.Dezember, Nachkommastellen)))
 
         Catch ex As Exception
 

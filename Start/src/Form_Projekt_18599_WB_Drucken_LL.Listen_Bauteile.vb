@@ -513,7 +513,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
 
             ' This is the scale factor passed to Scale_Bitmap. A value of 1 keeps each chart at
             ' its generated size, e.g. 600 x 400 px stays 600 x 400 px.
-            Dim Transparente As Single = 1
+            Dim Scale As Single = 1
             For k = 1 To VB_Anzahl_Bauteilaufbauten
                 With VB_Bauteilaufbauten(k)
 
@@ -538,7 +538,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                             ' This reads the file the call above wrote under the same Bildnummer.
                             ' If that file cannot be read, Image.FromFile throws, and the catch
                             ' below ends the whole loop.
-                            Grafik1 = Scale_Bitmap(Bild_laden(VB_Version.DatenPfadTemp + "\temp\Temperatur_" + CStr(VB_Version.Bildnummer) + ".jpg"), Transparente)
+                            Grafik1 = Scale_Bitmap(Bild_laden(VB_Version.DatenPfadTemp + "\temp\Temperatur_" + CStr(VB_Version.Bildnummer) + ".jpg"), Scale)
                         Else
                             Grafik1 = My.Resources.kein_Bild_klein
                         End If
@@ -548,7 +548,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                         ' generate, then load only when that section's Prozent is above zero.
                         Bauteilaufbauten_Grafik_erzeugen(k, 2, VB_Version.Bildnummer)
                         If VB_Bauteilaufbauten(k).Prozent(2) > 0 Then
-                            Grafik2 = Scale_Bitmap(Bild_laden(VB_Version.DatenPfadTemp + "\temp\Temperatur_" + CStr(VB_Version.Bildnummer) + ".jpg"), Transparente)
+                            Grafik2 = Scale_Bitmap(Bild_laden(VB_Version.DatenPfadTemp + "\temp\Temperatur_" + CStr(VB_Version.Bildnummer) + ".jpg"), Scale)
                         Else
                             Grafik2 = My.Resources.kein_Bild_klein
                         End If
@@ -556,7 +556,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                         VB_Version.Bildnummer += 1
                         Bauteilaufbauten_Grafik_erzeugen(k, 3, VB_Version.Bildnummer)
                         If VB_Bauteilaufbauten(k).Prozent(3) > 0 Then
-                            Grafik3 = Scale_Bitmap(Bild_laden(VB_Version.DatenPfadTemp + "\temp\Temperatur_" + CStr(VB_Version.Bildnummer) + ".jpg"), Transparente)
+                            Grafik3 = Scale_Bitmap(Bild_laden(VB_Version.DatenPfadTemp + "\temp\Temperatur_" + CStr(VB_Version.Bildnummer) + ".jpg"), Scale)
                         Else
                             Grafik3 = My.Resources.kein_Bild_klein
                         End If
@@ -564,7 +564,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                         VB_Version.Bildnummer += 1
                         Bauteilaufbauten_Grafik_erzeugen(k, 4, VB_Version.Bildnummer)
                         If VB_Bauteilaufbauten(k).Prozent(4) > 0 Then
-                            Grafik4 = Scale_Bitmap(Bild_laden(VB_Version.DatenPfadTemp + "\temp\Temperatur_" + CStr(VB_Version.Bildnummer) + ".jpg"), Transparente)
+                            Grafik4 = Scale_Bitmap(Bild_laden(VB_Version.DatenPfadTemp + "\temp\Temperatur_" + CStr(VB_Version.Bildnummer) + ".jpg"), Scale)
                         Else
                             Grafik4 = My.Resources.kein_Bild_klein
                         End If
