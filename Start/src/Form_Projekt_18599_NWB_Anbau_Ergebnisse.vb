@@ -28,7 +28,7 @@ Public Class Form_Projekt_18599_NWB_Anbau_Ergebnisse
     ''' refresh. The work runs later in Timer1_Tick rather than inside the activation event. The
     ''' designer sets no Interval, so the timer's default of 100 ms applies.
     ''' </summary>
-    Private Sub Form_Allgemeines_Ergebnisse_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.GotFocus, MyBase.Activated
+    Private Sub Form_Projekt_18599_NWB_Anbau_Ergebnisse_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.GotFocus, MyBase.Activated
         Timer1.Start()
     End Sub
 

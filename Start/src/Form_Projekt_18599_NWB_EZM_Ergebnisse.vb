@@ -51,7 +51,7 @@ Partial Public Class Form_Projekt_18599_NWB_EZM_Ergebnisse
     ''' tick rather than inside the activation event. It runs each time the window is returned to,
     ''' so edits made elsewhere show up here.
     ''' </summary>
-    Private Sub Form_Allgemeines_Ergebnisse_GotFocus(sender As Object, e As EventArgs) Handles MyBase.GotFocus, MyBase.Activated
+    Private Sub Form_Projekt_18599_NWB_EZM_Ergebnisse_GotFocus(sender As Object, e As EventArgs) Handles MyBase.GotFocus, MyBase.Activated
         Timer1.Start()
     End Sub
 

@@ -10,9 +10,9 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Ergebnisse
     ''' keeps the value in the same column as the second value of two-value rows.
     ''' </summary>
     Public Function ListViewItem(ByVal Text As String, ByVal Wert As Single, ByVal Einheit As String, ByVal Gruppe As Integer, ByVal Kommastelle As Integer) As ListViewItem
-        Dim i As New ListViewItem
-        i.Text = Text
-        With i.SubItems
+        Dim Item As New ListViewItem
+        Item.Text = Text
+        With Item.SubItems
             .Add("")
             ' FormatNumber uses the current culture. With Kommastelle = 1, 1234.567 shows as
             ' "1,234.6" in en-US and as "1.234,6" in de-DE. A Single keeps only about 7
@@ -21,11 +21,11 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Ergebnisse
             .Add(Einheit)
         End With
         ' Every row carries the form's Tag.
-        i.Tag = Me.Tag
+        Item.Tag = Me.Tag
         ' Groups are picked by index, so Gruppe must be within the group count of
         ' ListView_Ergebnisse; an index outside that range throws.
-        i.Group = ListView_Ergebnisse.Groups(Gruppe)
-        ListViewItem = i
+        Item.Group = ListView_Ergebnisse.Groups(Gruppe)
+        ListViewItem = Item
     End Function
 
 
@@ -34,67 +34,67 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Ergebnisse
     ''' </summary>
     Public Function ListViewItemEINFACH(ByVal Text As String, ByVal Wert As Single, ByVal Einheit As String, ByVal Gruppe As Integer, ByVal Kommastelle As Integer) As ListViewItem
         Dim F_Arial As New System.Drawing.Font("Arial", 11, FontStyle.Regular)
-        Dim i As New ListViewItem
-        i.Text = Text
-        i.Font = F_Arial
-        With i.SubItems
+        Dim Item As New ListViewItem
+        Item.Text = Text
+        Item.Font = F_Arial
+        With Item.SubItems
             .Add("")
             .Add(FormatNumber(Wert, Kommastelle))
             .Add(Einheit)
         End With
-        i.Tag = Me.Tag
-        i.Group = ListView_Ergebnisse.Groups(Gruppe)
-        ListViewItemEINFACH = i
+        Item.Tag = Me.Tag
+        Item.Group = ListView_Ergebnisse.Groups(Gruppe)
+        ListViewItemEINFACH = Item
     End Function
 
     ''' <summary>
     ''' Two-value row, for example two variants side by side, with one shared unit.
     ''' </summary>
     Public Function ListViewItem(ByVal Text As String, ByVal Wert1 As Single, ByVal Wert2 As Single, ByVal Einheit As String, ByVal Gruppe As Integer, ByVal Kommastelle As Integer) As ListViewItem
-        Dim i As New ListViewItem
-        i.Text = Text
-        With i.SubItems
+        Dim Item As New ListViewItem
+        Item.Text = Text
+        With Item.SubItems
             .Add(FormatNumber(Wert1, Kommastelle))
             .Add(FormatNumber(Wert2, Kommastelle))
             .Add(Einheit)
         End With
-        i.Tag = Me.Tag
-        i.Group = ListView_Ergebnisse.Groups(Gruppe)
-        ListViewItem = i
+        Item.Tag = Me.Tag
+        Item.Group = ListView_Ergebnisse.Groups(Gruppe)
+        ListViewItem = Item
     End Function
 
     ''' <summary>
     ''' Two-value row in red.
     ''' </summary>
     Public Function ListViewItemROT(ByVal Text As String, ByVal Wert1 As Single, ByVal Wert2 As Single, ByVal Einheit As String, ByVal Gruppe As Integer, ByVal Kommastelle As Integer) As ListViewItem
-        Dim i As New ListViewItem
-        i.ForeColor = Color.Red
-        i.Text = Text
-        With i.SubItems
+        Dim Item As New ListViewItem
+        Item.ForeColor = Color.Red
+        Item.Text = Text
+        With Item.SubItems
             .Add(FormatNumber(Wert1, Kommastelle))
             .Add(FormatNumber(Wert2, Kommastelle))
             .Add(Einheit)
         End With
-        i.Tag = Me.Tag
-        i.Group = ListView_Ergebnisse.Groups(Gruppe)
-        ListViewItemROT = i
+        Item.Tag = Me.Tag
+        Item.Group = ListView_Ergebnisse.Groups(Gruppe)
+        ListViewItemROT = Item
     End Function
 
     ''' <summary>
     ''' Two-value row in green.
     ''' </summary>
     Public Function ListViewItemGRUEN(ByVal Text As String, ByVal Wert1 As Single, ByVal Wert2 As Single, ByVal Einheit As String, ByVal Gruppe As Integer, ByVal Kommastelle As Integer) As ListViewItem
-        Dim i As New ListViewItem
-        i.ForeColor = Color.Green
-        i.Text = Text
-        With i.SubItems
+        Dim Item As New ListViewItem
+        Item.ForeColor = Color.Green
+        Item.Text = Text
+        With Item.SubItems
             .Add(FormatNumber(Wert1, Kommastelle))
             .Add(FormatNumber(Wert2, Kommastelle))
             .Add(Einheit)
         End With
-        i.Tag = Me.Tag
-        i.Group = ListView_Ergebnisse.Groups(Gruppe)
-        ListViewItemGRUEN = i
+        Item.Tag = Me.Tag
+        Item.Group = ListView_Ergebnisse.Groups(Gruppe)
+        ListViewItemGRUEN = Item
     End Function
 
     ''' <summary>
@@ -102,27 +102,27 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Ergebnisse
     ''' </summary>
     Public Function ListViewItem(ByVal Text As String, ByVal Wert1 As String, ByVal Wert2 As String, ByVal Einheit As String, ByVal Gruppe As Integer, ByVal Kommastelle As Integer) As ListViewItem
 
-        Dim i As New ListViewItem
-        i.Text = Text
-        With i.SubItems
+        Dim Item As New ListViewItem
+        Item.Text = Text
+        With Item.SubItems
             .Add(Wert1)
             .Add(Wert2)
             .Add(Einheit)
         End With
-        i.Tag = Me.Tag
-        i.Group = ListView_Ergebnisse.Groups(Gruppe)
-        ListViewItem = i
+        Item.Tag = Me.Tag
+        Item.Group = ListView_Ergebnisse.Groups(Gruppe)
+        ListViewItem = Item
     End Function
 
     ''' <summary>
     ''' Heading row with text only; the other columns stay empty.
     ''' </summary>
     Public Function ListViewItemUeberschrift(ByVal Text As String, ByVal Gruppe As Integer) As ListViewItem
-        Dim i As New ListViewItem
-        i.Text = Text
-        i.Tag = Me.Tag
-        i.Group = ListView_Ergebnisse.Groups(Gruppe)
-        ListViewItemUeberschrift = i
+        Dim Item As New ListViewItem
+        Item.Text = Text
+        Item.Tag = Me.Tag
+        Item.Group = ListView_Ergebnisse.Groups(Gruppe)
+        ListViewItemUeberschrift = Item
     End Function
 
     ''' <summary>
@@ -130,30 +130,30 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Ergebnisse
     ''' </summary>
     Public Function ListViewItemUeberschrift2(ByVal Text As String, ByVal Gruppe As Integer) As ListViewItem
         Dim F_Arial As New System.Drawing.Font("Arial", 11, FontStyle.Regular)
-        Dim i As New ListViewItem
-        i.Font = F_Arial
-        i.Text = Text
-        i.Tag = Me.Tag
-        i.Group = ListView_Ergebnisse.Groups(Gruppe)
-        ListViewItemUeberschrift2 = i
+        Dim Item As New ListViewItem
+        Item.Font = F_Arial
+        Item.Text = Text
+        Item.Tag = Me.Tag
+        Item.Group = ListView_Ergebnisse.Groups(Gruppe)
+        ListViewItemUeberschrift2 = Item
     End Function
 
     Public Function ListViewItemUeberschriftROT(ByVal Text As String, ByVal Gruppe As Integer) As ListViewItem
-        Dim i As New ListViewItem
-        i.ForeColor = Color.Red
-        i.Text = Text
-        i.Tag = Me.Tag
-        i.Group = ListView_Ergebnisse.Groups(Gruppe)
-        ListViewItemUeberschriftROT = i
+        Dim Item As New ListViewItem
+        Item.ForeColor = Color.Red
+        Item.Text = Text
+        Item.Tag = Me.Tag
+        Item.Group = ListView_Ergebnisse.Groups(Gruppe)
+        ListViewItemUeberschriftROT = Item
     End Function
 
     Public Function ListViewItemUeberschriftGRUEN(ByVal Text As String, ByVal Gruppe As Integer) As ListViewItem
-        Dim i As New ListViewItem
-        i.ForeColor = Color.Green
-        i.Text = Text
-        i.Tag = Me.Tag
-        i.Group = ListView_Ergebnisse.Groups(Gruppe)
-        ListViewItemUeberschriftGRUEN = i
+        Dim Item As New ListViewItem
+        Item.ForeColor = Color.Green
+        Item.Text = Text
+        Item.Tag = Me.Tag
+        Item.Group = ListView_Ergebnisse.Groups(Gruppe)
+        ListViewItemUeberschriftGRUEN = Item
     End Function
 
     ''' <summary>
@@ -162,9 +162,9 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Ergebnisse
     ''' figures are rounded to whole numbers; in an en-US culture, 1234.6 shows as "1,235".
     ''' </summary>
     Public Function ListViewItem_PE(ByVal Text As String, ByVal Formelzeichen As String, ByVal Tag As String, ByVal Werte As VarErgebnisse, ByVal Farbe As Color, ByVal Gruppe As Integer) As ListViewItem
-        Dim i As New ListViewItem
-        i.Text = Text
-        With i.SubItems
+        Dim Item As New ListViewItem
+        Item.Text = Text
+        With Item.SubItems
             .Add(Formelzeichen)
 
             .Add(FormatNumber(Jahressumme(Werte), 0))
@@ -185,23 +185,23 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Ergebnisse
             .Add(FormatNumber(Werte.November, 0))
             .Add(FormatNumber(Werte.Dezember, 0))
         End With
-        i.ForeColor = Farbe
+        Item.ForeColor = Farbe
         ' This Tag is the parameter, not the form's Tag, so these rows carry the caller's key
         ' rather than Me.Tag.
-        i.Tag = Tag
+        Item.Tag = Tag
         ' Rows always go into the group keyed "KeyA", whatever Gruppe says. If the list has no
         ' group with that key, the indexer returns Nothing and the row is shown ungrouped.
-        i.Group = ListView_PE.Groups("KeyA")
-        ListViewItem_PE = i
+        Item.Group = ListView_PE.Groups("KeyA")
+        ListViewItem_PE = Item
     End Function
 
     ''' <summary>
     ''' Same layout as the primary energy row, but for the final energy table.
     ''' </summary>
     Public Function ListViewItem_EE(ByVal Text As String, ByVal Formelzeichen As String, ByVal Tag As String, ByVal Werte As VarErgebnisse, ByVal Farbe As Color, ByVal Gruppe As Integer) As ListViewItem
-        Dim i As New ListViewItem
-        i.Text = Text
-        With i.SubItems
+        Dim Item As New ListViewItem
+        Item.Text = Text
+        With Item.SubItems
             .Add(Formelzeichen)
 
             .Add(FormatNumber(Jahressumme(Werte), 0))
@@ -222,19 +222,19 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Ergebnisse
             .Add(FormatNumber(Werte.November, 0))
             .Add(FormatNumber(Werte.Dezember, 0))
         End With
-        i.ForeColor = Farbe
-        i.Tag = Tag
-        i.Group = ListView_EE.Groups("KeyA")
-        ListViewItem_EE = i
+        Item.ForeColor = Farbe
+        Item.Tag = Tag
+        Item.Group = ListView_EE.Groups("KeyA")
+        ListViewItem_EE = Item
     End Function
 
     ''' <summary>
     ''' Same layout as the primary energy row, but for the energy carrier table.
     ''' </summary>
     Public Function ListViewItem_ET(ByVal Text As String, ByVal Formelzeichen As String, ByVal Tag As String, ByVal Werte As VarErgebnisse, ByVal Farbe As Color, ByVal Gruppe As Integer) As ListViewItem
-        Dim i As New ListViewItem
-        i.Text = Text
-        With i.SubItems
+        Dim Item As New ListViewItem
+        Item.Text = Text
+        With Item.SubItems
             .Add(Formelzeichen)
 
             .Add(FormatNumber(Jahressumme(Werte), 0))
@@ -255,10 +255,10 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Ergebnisse
             .Add(FormatNumber(Werte.November, 0))
             .Add(FormatNumber(Werte.Dezember, 0))
         End With
-        i.ForeColor = Farbe
-        i.Tag = Tag
-        i.Group = ListView_ET.Groups("KeyA")
-        ListViewItem_ET = i
+        Item.ForeColor = Farbe
+        Item.Tag = Tag
+        Item.Group = ListView_ET.Groups("KeyA")
+        ListViewItem_ET = Item
     End Function
 
 #End Region

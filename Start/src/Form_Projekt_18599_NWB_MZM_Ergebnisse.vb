@@ -68,7 +68,7 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Ergebnisse
     ''' Fires on every focus gain and activation, so results are recalculated each time the user
     ''' returns to this form. The timer only defers the work until the activation has finished.
     ''' </summary>
-    Private Sub Form_Allgemeines_Ergebnisse_GotFocus(sender As Object, e As EventArgs) Handles Me.GotFocus, MyBase.Activated
+    Private Sub Form_Projekt_18599_NWB_MZM_Ergebnisse_GotFocus(sender As Object, e As EventArgs) Handles Me.GotFocus, MyBase.Activated
         Timer1.Start()
     End Sub
 

@@ -84,7 +84,7 @@ Partial Public Class Form_Projekt_18599_WB_Ergebnisse
     ''' the form comes back to the front, not only on first display. The work is handed to the timer
     ''' so it runs after the activation event has returned.
     ''' </summary>
-    Private Sub Form_Allgemeines_Ergebnisse_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus, Me.Activated
+    Private Sub Form_Projekt_18599_WB_Ergebnisse_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus, Me.Activated
         Me.Timer1.Start()
     End Sub
 
@@ -106,7 +106,7 @@ Partial Public Class Form_Projekt_18599_WB_Ergebnisse
 
         ' Computed once and passed unchanged to all six charts below, so the planned and reference
         ' charts are all drawn against the same value.
-        Dim Ref_WB_Hoechstwert_Primaerenergie As Single = Berechnung_WB_18599_Hoechstwert()
+        Dim Hoechstwert As Single = Berechnung_WB_18599_Hoechstwert()
 
         ' The shared picture number is advanced once per pass, and all six charts receive that
         ' same number.
@@ -114,22 +114,22 @@ Partial Public Class Form_Projekt_18599_WB_Ergebnisse
 
         ' ******************************************************************************************************************
         ' Projektgebäude--Primärenergie
-        Chart_Projekt_Primaerenergie_zeichnen(Chart_PE, 2, VB_Version.Bildnummer, Ref_WB_Hoechstwert_Primaerenergie)
+        Chart_Projekt_Primaerenergie_zeichnen(Chart_PE, 2, VB_Version.Bildnummer, Hoechstwert)
         ' ******************************************************************************************************************
         ' Referenzgebäude--Primärenergie
-        Chart_Referenzgebaeude_Primaerenergie_zeichnen(Chart_Ref_PE, 2, VB_Version.Bildnummer, Ref_WB_Hoechstwert_Primaerenergie)
+        Chart_Referenzgebaeude_Primaerenergie_zeichnen(Chart_Ref_PE, 2, VB_Version.Bildnummer, Hoechstwert)
         ' ******************************************************************************************************************
         ' Projektgebäude--Endenergie
-        Chart_Projekt_Endenergie_zeichnen(Chart_EE, 2, VB_Version.Bildnummer, Ref_WB_Hoechstwert_Primaerenergie)
+        Chart_Projekt_Endenergie_zeichnen(Chart_EE, 2, VB_Version.Bildnummer, Hoechstwert)
         ' ******************************************************************************************************************
         ' Referenzgebäude--Endenergie
-        Chart_Referenzgebaeude_Endenergie_zeichnen(Chart_Ref_EE, 2, VB_Version.Bildnummer, Ref_WB_Hoechstwert_Primaerenergie)
+        Chart_Referenzgebaeude_Endenergie_zeichnen(Chart_Ref_EE, 2, VB_Version.Bildnummer, Hoechstwert)
         ' ******************************************************************************************************************
         ' Projektgebäude--Energieträger
-        Chart_Projekt_Energietraeger_zeichnen(Chart_ET, 2, VB_Version.Bildnummer, Ref_WB_Hoechstwert_Primaerenergie)
+        Chart_Projekt_Energietraeger_zeichnen(Chart_ET, 2, VB_Version.Bildnummer, Hoechstwert)
         ' ******************************************************************************************************************
         ' Referenzgebäude--Energieträger
-        Chart_Referenzgebaeude_Energietraeger_zeichnen(Chart_Ref_ET, 2, VB_Version.Bildnummer, Ref_WB_Hoechstwert_Primaerenergie)
+        Chart_Referenzgebaeude_Energietraeger_zeichnen(Chart_Ref_ET, 2, VB_Version.Bildnummer, Hoechstwert)
         ' ******************************************************************************************************************
         ' ******************************************************************************************************************
 

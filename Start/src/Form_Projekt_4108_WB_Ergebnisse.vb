@@ -38,8 +38,8 @@ Partial Public Class Form_Projekt_4108_WB_Ergebnisse
 
                 ' Removes the rows of an earlier call first, so that calling this method again
                 ' replaces the list instead of appending a second copy.
-                For Each ListView As ListViewItem In Me.ListView_Ergebnisse.Items.Cast(Of ListViewItem)().ToArray()
-                    ListView.Remove()
+                For Each Eintrag As ListViewItem In Me.ListView_Ergebnisse.Items.Cast(Of ListViewItem)().ToArray()
+                    Eintrag.Remove()
                 Next
 
                 ' Per-area values are derived here from the annual totals. For example, Q_p =
@@ -360,8 +360,8 @@ Partial Public Class Form_Projekt_4108_WB_Ergebnisse
 
                 ' Clears the earlier monthly rows so that a repeated call rebuilds the table
                 ' instead of doubling it.
-                For Each ListView As ListViewItem In Me.ListView_Monatsbilanz_Projekt.Items.Cast(Of ListViewItem)().ToArray()
-                    ListView.Remove()
+                For Each Eintrag As ListViewItem In Me.ListView_Monatsbilanz_Projekt.Items.Cast(Of ListViewItem)().ToArray()
+                    Eintrag.Remove()
                 Next
 
                 ' Rows are added in this order: loss rows, then total losses, then gain rows, then
@@ -448,8 +448,8 @@ Partial Public Class Form_Projekt_4108_WB_Ergebnisse
                 Me.ListView_Monatsbilanz_Referenz.BeginUpdate()
 
                 ' Clears the earlier reference rows for the same reason as in the project table.
-                For Each ListView As ListViewItem In Me.ListView_Monatsbilanz_Referenz.Items.Cast(Of ListViewItem)().ToArray()
-                    ListView.Remove()
+                For Each Eintrag As ListViewItem In Me.ListView_Monatsbilanz_Referenz.Items.Cast(Of ListViewItem)().ToArray()
+                    Eintrag.Remove()
                 Next
 
                 ' This block mirrors the project block row for row, with the same labels, codes

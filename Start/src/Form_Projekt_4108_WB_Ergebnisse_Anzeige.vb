@@ -36,7 +36,7 @@ Partial Public Class Form_Projekt_4108_WB_Ergebnisse
     ''' the tick, after the activation event has returned. Every later activation repeats the full
     ''' refresh.
     ''' </summary>
-    Private Sub Form_Allgemeines_Ergebnisse_GotFocus(sender As System.Object, e As System.EventArgs) Handles Me.Activated, MyBase.GotFocus
+    Private Sub Form_Projekt_4108_WB_Ergebnisse_GotFocus(sender As System.Object, e As System.EventArgs) Handles Me.Activated, MyBase.GotFocus
 
         Timer1.Start()
 
