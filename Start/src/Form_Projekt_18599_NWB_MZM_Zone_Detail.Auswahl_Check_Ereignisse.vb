@@ -139,7 +139,7 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Zone_Detail
     End Sub
 #End Region
 #Region " Richtwerte Warmwasser ändern - Adresse, Reiter, Überschrift "
-    Private Sub Auswahl_Teil8_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Auswahl_Warmwasser_1.SelectedIndexChanged
+    Private Sub Auswahl_Warmwasser_1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Auswahl_Warmwasser_1.SelectedIndexChanged
         ' Item data 0 hides the hot-water tab. The tab is looked up by the key "TWW".
         If CInt(VB6.GetItemData(Auswahl_Warmwasser_1, Auswahl_Warmwasser_1.SelectedIndex)) = 0 Then
             UltraTabControl1.Tabs("TWW").Visible = False
@@ -150,14 +150,14 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Zone_Detail
         Try
             ' The item data of the entry, not its position, indexes the reference tables. It is
             ' held in a Single and converted back when it is used as an index.
-            Dim long_Nutzung_Kennung As Single = CInt(VB6.GetItemData(Auswahl_RichtwerteWW_Nutzung, Auswahl_RichtwerteWW_Nutzung.SelectedIndex))
+            Dim Index_Richtwerte_WW As Single = CInt(VB6.GetItemData(Auswahl_RichtwerteWW_Nutzung, Auswahl_RichtwerteWW_Nutzung.SelectedIndex))
             ' Codes 5, 6, 8, 10 and 12 read the 2018 table and code 14 the 2023 table. Any other
             ' code leaves the labels and values unchanged.
             Select Case VB_Allgemein.Nichtwohnbau_Allgemein.Energiegesetzgebung
                 Case 5, 6, 8, 10, 12
                     ' Unit kinds 0 to 7 exist for 2018. Another kind leaves the previous unit
                     ' labels in place.
-                    Select Case VB_Richtwerte_WW_2018(long_Nutzung_Kennung).Nutzungsbezogen_Art
+                    Select Case VB_Richtwerte_WW_2018(Index_Richtwerte_WW).Nutzungsbezogen_Art
                         Case 0
                             Label_Einheit_Nutzungsbezug.Text = "[" & MySprache(My.Settings.Beschriftung_Nutzung_Art_Einheit_1) & "]"
                             Einheit_Nutzungsbezogen.Text = "[kWh/" & MySprache(My.Settings.Beschriftung_Nutzung_Art_1) & "*d]"
@@ -185,21 +185,21 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Zone_Detail
                     End Select
                     ' The 2018 area-related value is shown in Wh, the 2023 value in kWh.
                     Einheit_Flaechenbezogen.Text = "[Wh/m²*d]"
-                    Wert_Nutzungsbezogen.Text = FormatNumber(VB_Richtwerte_WW_2018(long_Nutzung_Kennung).Nutzungsbezogen_Wert, 3)
+                    Wert_Nutzungsbezogen.Text = FormatNumber(VB_Richtwerte_WW_2018(Index_Richtwerte_WW).Nutzungsbezogen_Wert, 3)
                     ' The colours are first set to black or gray by the Bezug handler, then a zero
                     ' reference value is marked red.
                     If Auswahl_RichtwerteWW_Bezug.SelectedIndex >= 0 Then Auswahl_RichtwerteWW_Bezug_SelectedIndexChanged(Auswahl_RichtwerteWW_Bezug, EventArgs.Empty)
-                    If VB_Richtwerte_WW_2018(long_Nutzung_Kennung).Nutzungsbezogen_Wert = 0 Then
+                    If VB_Richtwerte_WW_2018(Index_Richtwerte_WW).Nutzungsbezogen_Wert = 0 Then
                         Wert_Nutzungsbezogen.ForeColor = Color.Red
                     End If
-                    Wert_Flaechenbezogen.Text = FormatNumber(VB_Richtwerte_WW_2018(long_Nutzung_Kennung).Flaechenbezogen_Wert, 3)
-                    If VB_Richtwerte_WW_2018(long_Nutzung_Kennung).Flaechenbezogen_Wert = 0 Then
+                    Wert_Flaechenbezogen.Text = FormatNumber(VB_Richtwerte_WW_2018(Index_Richtwerte_WW).Flaechenbezogen_Wert, 3)
+                    If VB_Richtwerte_WW_2018(Index_Richtwerte_WW).Flaechenbezogen_Wert = 0 Then
                         Wert_Flaechenbezogen.ForeColor = Color.Red
                     End If
                 Case 14
                     ' For 2023 the quantity label and the unit use the same setting, and kinds run
                     ' from 0 to 8.
-                    Select Case VB_Richtwerte_WW_2023(long_Nutzung_Kennung).Nutzungsbezogen_Art
+                    Select Case VB_Richtwerte_WW_2023(Index_Richtwerte_WW).Nutzungsbezogen_Art
                         Case 0
                             Label_Einheit_Nutzungsbezug.Text = "[" & MySprache(My.Settings.Beschriftung_Nutzung_Art_2023_1) & "]"
                             Einheit_Nutzungsbezogen.Text = "[kWh/" & MySprache(My.Settings.Beschriftung_Nutzung_Art_2023_1) & "*d]"
@@ -230,12 +230,12 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Zone_Detail
                     End Select
                     Einheit_Flaechenbezogen.Text = "[kWh/m²*d]"
                     If Auswahl_RichtwerteWW_Bezug.SelectedIndex >= 0 Then Auswahl_RichtwerteWW_Bezug_SelectedIndexChanged(Auswahl_RichtwerteWW_Bezug, EventArgs.Empty)
-                    Wert_Nutzungsbezogen.Text = FormatNumber(VB_Richtwerte_WW_2023(long_Nutzung_Kennung).Nutzungsbezogen_Wert, 3)
-                    If VB_Richtwerte_WW_2023(long_Nutzung_Kennung).Nutzungsbezogen_Wert = 0 Then
+                    Wert_Nutzungsbezogen.Text = FormatNumber(VB_Richtwerte_WW_2023(Index_Richtwerte_WW).Nutzungsbezogen_Wert, 3)
+                    If VB_Richtwerte_WW_2023(Index_Richtwerte_WW).Nutzungsbezogen_Wert = 0 Then
                         Wert_Nutzungsbezogen.ForeColor = Color.Red
                     End If
-                    Wert_Flaechenbezogen.Text = FormatNumber(VB_Richtwerte_WW_2023(long_Nutzung_Kennung).Flaechenbezogen_Wert, 3)
-                    If VB_Richtwerte_WW_2023(long_Nutzung_Kennung).Flaechenbezogen_Wert = 0 Then
+                    Wert_Flaechenbezogen.Text = FormatNumber(VB_Richtwerte_WW_2023(Index_Richtwerte_WW).Flaechenbezogen_Wert, 3)
+                    If VB_Richtwerte_WW_2023(Index_Richtwerte_WW).Flaechenbezogen_Wert = 0 Then
                         Wert_Flaechenbezogen.ForeColor = Color.Red
                     End If
             End Select
@@ -280,17 +280,17 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Zone_Detail
         Try
             ' The usage profile is read when the occupancy level changes. A later profile change
             ' does not recompute the person count here.
-            Dim long_Nutzung_Kennung As Single = CInt(VB6.GetItemData(Auswahl_Nutzungsprofil_Normal, Auswahl_Nutzungsprofil_Normal.SelectedIndex))
+            Dim Index_Nutzungsprofil As Single = CInt(VB6.GetItemData(Auswahl_Nutzungsprofil_Normal, Auswahl_Nutzungsprofil_Normal.SelectedIndex))
             Select Case CInt(VB6.GetItemData(Auswahl_Personenbelegung, Auswahl_Personenbelegung.SelectedIndex))
                 Case 0
                     ' Persons = gross area / occupancy density of the selected usage profile.
                     ' Example: 200 / 8 = 25. The result can be fractional. The division is
                     ' floating point, so a zero density gives Infinity rather than an exception.
-                    Text_Anzahl_Personen.Text = CSng(Text_Bruttoflaeche.Text) / VB_Zonen_Nutzungsprofil(long_Nutzung_Kennung).Belegungsdichte_gering
+                    Text_Anzahl_Personen.Text = CSng(Text_Bruttoflaeche.Text) / VB_Zonen_Nutzungsprofil(Index_Nutzungsprofil).Belegungsdichte_gering
                 Case 1
-                    Text_Anzahl_Personen.Text = CSng(Text_Bruttoflaeche.Text) / VB_Zonen_Nutzungsprofil(long_Nutzung_Kennung).Belegungsdichte_mittel
+                    Text_Anzahl_Personen.Text = CSng(Text_Bruttoflaeche.Text) / VB_Zonen_Nutzungsprofil(Index_Nutzungsprofil).Belegungsdichte_mittel
                 Case 2
-                    Text_Anzahl_Personen.Text = CSng(Text_Bruttoflaeche.Text) / VB_Zonen_Nutzungsprofil(long_Nutzung_Kennung).Belegungsdichte_hoch
+                    Text_Anzahl_Personen.Text = CSng(Text_Bruttoflaeche.Text) / VB_Zonen_Nutzungsprofil(Index_Nutzungsprofil).Belegungsdichte_hoch
             End Select
         Catch ex As Exception
             MsgBox(ex.Message & "-" & ex.StackTrace)

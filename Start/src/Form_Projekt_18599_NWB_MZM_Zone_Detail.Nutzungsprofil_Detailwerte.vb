@@ -60,22 +60,22 @@ Partial Public Class Form_Projekt_18599_NWB_MZM_Zone_Detail
         End Try
     End Sub
 
-    Private Sub Auswahl_Teil3_Detailwerte_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Auswahl_Luftaufbereitung_Detailwerte.Click
+    Private Sub Auswahl_Luftaufbereitung_Detailwerte_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Auswahl_Luftaufbereitung_Detailwerte.Click
     End Sub
 
-    Private Sub Auswahl_Teil4_Detailwerte_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Auswahl_Beleuchtung_Detailwerte.Click
+    Private Sub Auswahl_Beleuchtung_Detailwerte_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Auswahl_Beleuchtung_Detailwerte.Click
         ' ShowDialog is modal, so this form waits until the dialog closes.
         Dim Form As New Form_Anlage_Beleuchtung_Detailwerte(VB_Nummer_Zonen) : Form.ShowDialog() : Form.Dispose()
     End Sub
 
-    Private Sub Auswahl_Teil5_Detailwerte_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Auswahl_Heizung_Detailwerte.Click
+    Private Sub Auswahl_Heizung_Detailwerte_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Auswahl_Heizung_Detailwerte.Click
         Dim Form As New Form_Anlage_Heizung_Detailwerte(VB_Nummer_Zonen) : Form.ShowDialog() : Form.Dispose()
     End Sub
 
-    Private Sub Auswahl_Teil7_Detailwerte_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Auswahl_Klima_Detailwerte.Click
+    Private Sub Auswahl_Klima_Detailwerte_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Auswahl_Klima_Detailwerte.Click
         Dim Form As New Form_Anlage_Klima_Detailwerte(VB_Nummer_Zonen) : Form.ShowDialog() : Form.Dispose()
     End Sub
 
-    Private Sub Auswahl_Teil8_Detailwerte_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Auswahl_Warmwasser_Detailwerte.Click
+    Private Sub Auswahl_Warmwasser_Detailwerte_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Auswahl_Warmwasser_Detailwerte.Click
     End Sub
 End Class

@@ -179,7 +179,7 @@ Public Class Form_Projekt_18599_NWB_MZM_Zone_Uebersicht
     Private Sub Tabelle_Aktualisieren()
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         ' The selected row is remembered so the selection survives the rewrite of all zone rows.
-        Dim Set_Grid As Single = FlexGrid.Row
+        Dim Ausgewaehlte_Zeile As Single = FlexGrid.Row
 
         For i = 1 To VB_Anzahl_Zonen
 
@@ -197,7 +197,7 @@ Public Class Form_Projekt_18599_NWB_MZM_Zone_Uebersicht
 
         If FlexGrid.Row > 0 Then
             ' The row is restored only when it still exists, for example after a zone was deleted.
-            If Set_Grid < FlexGrid.Rows Then FlexGrid.Row = Set_Grid
+            If Ausgewaehlte_Zeile < FlexGrid.Rows Then FlexGrid.Row = Ausgewaehlte_Zeile
         End If
 
         Cursor = System.Windows.Forms.Cursors.Default
