@@ -119,7 +119,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
 
         Ini = New Modul_INI(VB_Version.Datendatei)
 
-        VB_Version.Style = Ini.ReadSingle("Daten", "Style", CStr(0))
+        VB_Version.Style = Ini.ReadSingle("Daten", "Style", "0")
         For Zeile = 0 To Auswahl_Style.Items.Count - 1
             ' The item is matched by ItemData, so the stored value selects "Style 1" at index 1,
             ' not the item at index 0. If the stored value matches no item, this loop selects

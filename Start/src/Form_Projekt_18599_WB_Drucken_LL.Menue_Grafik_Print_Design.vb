@@ -461,8 +461,8 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
 
             ' The output file is handed to List & Label as an option before Print starts, so it
             ' must be set before the Print call below.
-            Me.ListLabel.Core.LlSetOptionString(CType(46, LlOptionString), Ausgabedatei)
-            Me.ListLabel.Print(LlProject.List, Vorlagedatei, False, CType(513, LlPrintMode), CType(-1, LlBoxType), "", False, "")
+            Me.ListLabel.Core.LlSetOptionString(LlOptionString.ExportJobFilename, Ausgabedatei)
+            Me.ListLabel.Print(LlProject.List, Vorlagedatei, False, LlPrintMode.Direct Or LlPrintMode.ShowFileMenu, CType(-1, LlBoxType), "", False, "")
         Catch ex As Exception
             MessageBox.Show("Information: " & ex.Message, "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
@@ -481,7 +481,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
         Try
             Me.ListLabel.LicensingInfo = List_Label_Lizenz
 
-            Me.ListLabel.Design(CStr(0), LlProject.List, Vorlagedatei, False)
+            Me.ListLabel.Design("0", LlProject.List, Vorlagedatei, False)
         Catch ex As Exception
             MessageBox.Show("Information: " & ex.Message, "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try

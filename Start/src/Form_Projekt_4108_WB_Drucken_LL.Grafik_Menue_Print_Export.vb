@@ -340,11 +340,9 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
             ' ListLabel_SE is shared by every print, design and export routine. Clearing here
             ' keeps options left by an earlier export from applying to this file output.
             ListLabel_SE.ExportOptions.Clear()
-            ' The numeric option and mode values are passed as raw casts. Keep them matched to the
-            ' List & Label enumerations when changing this call.
-            ListLabel_SE.Core.LlSetOptionString(CType(46, combit.Reporting.LlOptionString), Ausgabedatei)
+            ListLabel_SE.Core.LlSetOptionString(combit.Reporting.LlOptionString.ExportJobFilename, Ausgabedatei)
 
-            ListLabel_SE.Print(combit.Reporting.LlProject.List, Vorlagedatei, False, CType(513, combit.Reporting.LlPrintMode), CType(-1, combit.Reporting.LlBoxType), "", False, "")
+            ListLabel_SE.Print(combit.Reporting.LlProject.List, Vorlagedatei, False, combit.Reporting.LlPrintMode.Direct Or combit.Reporting.LlPrintMode.ShowFileMenu, CType(-1, combit.Reporting.LlBoxType), "", False, "")
 
         Catch ex As Exception
             MessageBox.Show("Information: " & ex.Message, "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -357,14 +355,14 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
     ''' </summary>
     Private Sub Design_4108(ByVal Vorlagedatei As String)
 
-        Dim Druck_4108 As List(Of Class_Druck_4108) = GetGeneric_Druck_4108()
+        Dim Liste_Druck As List(Of Class_Druck_4108) = GetGeneric_Druck_4108()
 
-        ListLabel_SE.SetDataBinding(Druck_4108, String.Empty)
-        ListLabel_SE.AutoMasterMode = CType(2, combit.Reporting.LlAutoMasterMode)
+        ListLabel_SE.SetDataBinding(Liste_Druck, String.Empty)
+        ListLabel_SE.AutoMasterMode = combit.Reporting.LlAutoMasterMode.AsVariables
 
         Try
             ListLabel_SE.LicensingInfo = List_Label_Lizenz
-            ListLabel_SE.Design(CStr(0), combit.Reporting.LlProject.List, Vorlagedatei, False)
+            ListLabel_SE.Design("0", combit.Reporting.LlProject.List, Vorlagedatei, False)
 
         Catch ex As Exception
             MessageBox.Show("Information: " & ex.Message, "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -378,18 +376,18 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
     ''' </summary>
     Private Sub Export_4108(ByVal Vorlagedatei As String, ByVal Dateiname As String, ByVal Exports As String)
 
-        Dim Druck_4108 As List(Of Class_Druck_4108) = GetGeneric_Druck_4108()
+        Dim Liste_Druck As List(Of Class_Druck_4108) = GetGeneric_Druck_4108()
 
         ' Data retrieval and binding happen before the Try block, so an exception from
         ' GetGeneric_Druck_4108 or SetDataBinding is not caught here.
-        ListLabel_SE.SetDataBinding(Druck_4108, String.Empty)
-        ListLabel_SE.AutoMasterMode = CType(2, combit.Reporting.LlAutoMasterMode)
+        ListLabel_SE.SetDataBinding(Liste_Druck, String.Empty)
+        ListLabel_SE.AutoMasterMode = combit.Reporting.LlAutoMasterMode.AsVariables
 
         Try
             ' Set again right before each List & Label call, as in every routine of this region.
             ListLabel_SE.LicensingInfo = List_Label_Lizenz
-            ListLabel_SE.Core.LlSetOptionString(CType(18, combit.Reporting.LlOptionString), Exports)
-            ListLabel_SE.Print(CObj(0), combit.Reporting.LlProject.List, Vorlagedatei, False, CType(2048, combit.Reporting.LlPrintMode), CType(6, combit.Reporting.LlBoxType), Me.Handle, "Seitenexport", True, "")
+            ListLabel_SE.Core.LlSetOptionString(combit.Reporting.LlOptionString.ExportsAllowed, Exports)
+            ListLabel_SE.Print(0, combit.Reporting.LlProject.List, Vorlagedatei, False, combit.Reporting.LlPrintMode.Export, combit.Reporting.LlBoxType.StandardWait, Me.Handle, "Seitenexport", True, "")
 
         Catch ex As Exception
             MessageBox.Show("Information: " & ex.Message, "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -400,16 +398,16 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
         ' Binds the table-of-contents list. This replaces any report binding left from an earlier
         ' call on the shared ListLabel_SE.
-        Dim Druck_4108 As List(Of Class_Druck_4108_Inhaltsverzeichnis) = GetGeneric_Druck_4108_Inhaltsverzeichnis()
+        Dim Liste_Inhaltsverzeichnis As List(Of Class_Druck_4108_Inhaltsverzeichnis) = GetGeneric_Druck_4108_Inhaltsverzeichnis()
 
-        ListLabel_SE.SetDataBinding(Druck_4108, String.Empty)
-        ListLabel_SE.AutoMasterMode = CType(2, combit.Reporting.LlAutoMasterMode)
+        ListLabel_SE.SetDataBinding(Liste_Inhaltsverzeichnis, String.Empty)
+        ListLabel_SE.AutoMasterMode = combit.Reporting.LlAutoMasterMode.AsVariables
         Try
             ListLabel_SE.LicensingInfo = List_Label_Lizenz
             ListLabel_SE.ExportOptions.Clear()
-            ListLabel_SE.Core.LlSetOptionString(CType(46, combit.Reporting.LlOptionString), Ausgabedatei)
+            ListLabel_SE.Core.LlSetOptionString(combit.Reporting.LlOptionString.ExportJobFilename, Ausgabedatei)
 
-            ListLabel_SE.Print(combit.Reporting.LlProject.List, Vorlagedatei, False, CType(513, combit.Reporting.LlPrintMode), CType(-1, combit.Reporting.LlBoxType), "", False, "")
+            ListLabel_SE.Print(combit.Reporting.LlProject.List, Vorlagedatei, False, combit.Reporting.LlPrintMode.Direct Or combit.Reporting.LlPrintMode.ShowFileMenu, CType(-1, combit.Reporting.LlBoxType), "", False, "")
 
         Catch ex As Exception
             MessageBox.Show("Information: " & ex.Message, "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -418,13 +416,13 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
 
     Private Sub Design_Inhaltsverzeichnis_4108(ByVal Vorlagedatei As String)
 
-        Dim Druck_4108 As List(Of Class_Druck_4108_Inhaltsverzeichnis) = GetGeneric_Druck_4108_Inhaltsverzeichnis()
+        Dim Liste_Inhaltsverzeichnis As List(Of Class_Druck_4108_Inhaltsverzeichnis) = GetGeneric_Druck_4108_Inhaltsverzeichnis()
 
-        ListLabel_SE.SetDataBinding(Druck_4108, String.Empty)
-        ListLabel_SE.AutoMasterMode = CType(2, combit.Reporting.LlAutoMasterMode)
+        ListLabel_SE.SetDataBinding(Liste_Inhaltsverzeichnis, String.Empty)
+        ListLabel_SE.AutoMasterMode = combit.Reporting.LlAutoMasterMode.AsVariables
         Try
             ListLabel_SE.LicensingInfo = List_Label_Lizenz
-            ListLabel_SE.Design(CStr(0), combit.Reporting.LlProject.List, Vorlagedatei, False)
+            ListLabel_SE.Design("0", combit.Reporting.LlProject.List, Vorlagedatei, False)
 
         Catch ex As Exception
             MessageBox.Show("Information: " & ex.Message, "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
