@@ -146,8 +146,8 @@ Partial Public Class Form_Projekt_18599_NWB_Drucken_EPass_2014
                 If IO.File.Exists(Dateipfad_Daten_NWB_XML_2015) = True Then
                     Antwort = MsgBox("Ein Energieausweis mit der Projektnummer " & VB_Allgemein.Projektadressen.ProjektNr.ToString & " ist bereits vorhanden. Wollen Sie diesen Energieausweis überschreiben.", MsgBoxStyle.YesNo, MySprache(My.Settings.Meldung_Achtung))
                     Select Case Antwort
-                        Case 6 : Kill(Dateipfad_Daten_NWB_XML_2015)
-                        Case 2, 7
+                        Case vbYes : Kill(Dateipfad_Daten_NWB_XML_2015)
+                        Case vbCancel, vbNo
                             ' Returns to the project number, because every output file name is
                             ' built from it. A different number avoids the overwrite.
                             TabControl.Tabs.Item(1).Selected = True

@@ -20,7 +20,7 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
         Speichern = MsgBox(MySprache(My.Settings.Meldung_PDF_erstellen), MsgBoxStyle.YesNo, MySprache(My.Settings.Meldung_Achtung))
         ' MsgBox returns 7 (MsgBoxResult.No) when the user declines. Any other answer, here only
         ' Yes, saves the preview as PDF.
-        If Speichern = 7 Then
+        If Speichern = vbNo Then
         Else
 
             PreviewControl.SaveAs("PDF")
