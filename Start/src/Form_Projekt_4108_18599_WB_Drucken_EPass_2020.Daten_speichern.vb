@@ -331,33 +331,33 @@ Partial Public Class Form_Projekt_4108_18599_WB_Drucken_EPass_2020
         Modul_Variablen.VB_Allgemein.Projektadressen.Objekt_Foto = Text_Hausfoto.Text
         Modul_Variablen.VB_Allgemein.Projektadressen.Bild_Unterschrift = Text_Unterschrift.Text
 
-        Dim oProjektrecht As Modul_INI = New Modul_INI(Modul_Variablen.VB_Version.Datendatei)
-        oProjektrecht.Write("Firmendaten", "Name_1", Modul_Variablen.VB_Konstante.Firmendaten.Name_1)
-        oProjektrecht.Write("Firmendaten", "Name_2", Modul_Variablen.VB_Konstante.Firmendaten.Name_2)
-        oProjektrecht.Write("Firmendaten", "Name_3", Modul_Variablen.VB_Konstante.Firmendaten.Name_3)
-        oProjektrecht.Write("Firmendaten", "Strasse", Modul_Variablen.VB_Konstante.Firmendaten.Strasse)
-        oProjektrecht.Write("Firmendaten", "PLZ", Modul_Variablen.VB_Konstante.Firmendaten.PLZ)
-        oProjektrecht.Write("Firmendaten", "Ort", Modul_Variablen.VB_Konstante.Firmendaten.Ort)
-        oProjektrecht.Write("Firmendaten", "Telefon", Modul_Variablen.VB_Konstante.Firmendaten.Telefon)
-        oProjektrecht.Write("Firmendaten", "Fax", Modul_Variablen.VB_Konstante.Firmendaten.Fax)
-        oProjektrecht.Write("Firmendaten", "Email", Modul_Variablen.VB_Konstante.Firmendaten.Email)
-        oProjektrecht.Write("Firmendaten", "Buerozeile", Modul_Variablen.VB_Konstante.Firmendaten.Buerozeile)
-        oProjektrecht.Write("Firmendaten", "dena", Modul_Variablen.VB_Konstante.Firmendaten.dena)
-        oProjektrecht.Write("Firmendaten", "Bafa", Modul_Variablen.VB_Konstante.Firmendaten.Bafa)
-        oProjektrecht.Write("Firmendaten", "Zugangskennung", Modul_Variablen.VB_Konstante.Firmendaten.Zugangskennung)
-        oProjektrecht.Write("Firmendaten", "Passwort", Modul_Variablen.VB_Konstante.Firmendaten.Passwort)
+        Dim Ini As Modul_INI = New Modul_INI(Modul_Variablen.VB_Version.Datendatei)
+        Ini.Write("Firmendaten", "Name_1", Modul_Variablen.VB_Konstante.Firmendaten.Name_1)
+        Ini.Write("Firmendaten", "Name_2", Modul_Variablen.VB_Konstante.Firmendaten.Name_2)
+        Ini.Write("Firmendaten", "Name_3", Modul_Variablen.VB_Konstante.Firmendaten.Name_3)
+        Ini.Write("Firmendaten", "Strasse", Modul_Variablen.VB_Konstante.Firmendaten.Strasse)
+        Ini.Write("Firmendaten", "PLZ", Modul_Variablen.VB_Konstante.Firmendaten.PLZ)
+        Ini.Write("Firmendaten", "Ort", Modul_Variablen.VB_Konstante.Firmendaten.Ort)
+        Ini.Write("Firmendaten", "Telefon", Modul_Variablen.VB_Konstante.Firmendaten.Telefon)
+        Ini.Write("Firmendaten", "Fax", Modul_Variablen.VB_Konstante.Firmendaten.Fax)
+        Ini.Write("Firmendaten", "Email", Modul_Variablen.VB_Konstante.Firmendaten.Email)
+        Ini.Write("Firmendaten", "Buerozeile", Modul_Variablen.VB_Konstante.Firmendaten.Buerozeile)
+        Ini.Write("Firmendaten", "dena", Modul_Variablen.VB_Konstante.Firmendaten.dena)
+        Ini.Write("Firmendaten", "Bafa", Modul_Variablen.VB_Konstante.Firmendaten.Bafa)
+        Ini.Write("Firmendaten", "Zugangskennung", Modul_Variablen.VB_Konstante.Firmendaten.Zugangskennung)
+        Ini.Write("Firmendaten", "Passwort", Modul_Variablen.VB_Konstante.Firmendaten.Passwort)
 
 
         '************************************************************************
         'Verzeichnisse in die INI-Datei eintragen
         '************************************************************************
 
-        oProjektrecht.Write("Verzeichnisse", "Projekt_Laden", Modul_Variablen.VB_Konstante.Verzeichnisse.Projekt_Laden)
-        oProjektrecht.Write("Verzeichnisse", "Projekt_Speichern", Modul_Variablen.VB_Konstante.Verzeichnisse.Projekt_Speichern)
-        oProjektrecht.Write("Verzeichnisse", "Bauteilaufbau_Laden", Modul_Variablen.VB_Konstante.Verzeichnisse.Bauteilaufbau_Laden)
-        oProjektrecht.Write("Verzeichnisse", "Bauteilaufbau_Speichern", Modul_Variablen.VB_Konstante.Verzeichnisse.Bauteilaufbau_Speichern)
-        oProjektrecht.Write("Verzeichnisse", "Anlagentechnik_Laden", Modul_Variablen.VB_Konstante.Verzeichnisse.Anlagentechnik_Laden)
-        oProjektrecht.Write("Verzeichnisse", "Anlagentechnik_Speichern", Modul_Variablen.VB_Konstante.Verzeichnisse.Anlagentechnik_Speichern)
+        Ini.Write("Verzeichnisse", "Projekt_Laden", Modul_Variablen.VB_Konstante.Verzeichnisse.Projekt_Laden)
+        Ini.Write("Verzeichnisse", "Projekt_Speichern", Modul_Variablen.VB_Konstante.Verzeichnisse.Projekt_Speichern)
+        Ini.Write("Verzeichnisse", "Bauteilaufbau_Laden", Modul_Variablen.VB_Konstante.Verzeichnisse.Bauteilaufbau_Laden)
+        Ini.Write("Verzeichnisse", "Bauteilaufbau_Speichern", Modul_Variablen.VB_Konstante.Verzeichnisse.Bauteilaufbau_Speichern)
+        Ini.Write("Verzeichnisse", "Anlagentechnik_Laden", Modul_Variablen.VB_Konstante.Verzeichnisse.Anlagentechnik_Laden)
+        Ini.Write("Verzeichnisse", "Anlagentechnik_Speichern", Modul_Variablen.VB_Konstante.Verzeichnisse.Anlagentechnik_Speichern)
 
         Speichern_OK = True
 
