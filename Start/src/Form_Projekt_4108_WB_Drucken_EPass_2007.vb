@@ -203,11 +203,11 @@ Public Class Form_Projekt_4108_WB_Drucken_EPass_2007
             INI = New Modul_INI(Datei)
 
             ' These header values are fixed and do not depend on the project.
-            INI.Write("Evaluierung", "Typ_Applikation", "WG-Druck".ToString)
-            INI.Write("Evaluierung", "Version_Druckapplikation", "3.2.7".ToString)
-            INI.Write("Evaluierung", "Version_Interface", "3.2.5".ToString)
+            INI.Write("Evaluierung", "Typ_Applikation", "WG-Druck")
+            INI.Write("Evaluierung", "Version_Druckapplikation", "3.2.7")
+            INI.Write("Evaluierung", "Version_Interface", "3.2.5")
             INI.Write("Evaluierung", "Software", VB_Version.Programmname.ToString)
-            INI.Write("Evaluierung", "EnEV", "1".ToString)
+            INI.Write("Evaluierung", "EnEV", "1")
 
             ' ToShortDateString follows the current culture's date format.
             INI.Write("Allgemeine_Angaben", "Erstellungsdatum", VB_Allgemein.Energieausweis.Ausstellungsdatum.ToShortDateString)
@@ -247,38 +247,38 @@ Public Class Form_Projekt_4108_WB_Drucken_EPass_2007
             INI.Write("Allgemeine_Angaben", "Anzahl_Wohneinheiten", FormatNumber(VB_Allgemein.Energieausweis.Randbedingung_Anzahl_Wohneinheiten, 0).ToString)
 
             ' The certificate is always marked as demand-based, never consumption-based.
-            INI.Write("Allgemeine_Angaben", "Ermittlung_durch_Energiebedarf", "1".ToString)
-            INI.Write("Allgemeine_Angaben", "Ermittlung_durch_Energieverbrauch", "0".ToString)
-            INI.Write("Allgemeine_Angaben", "HinweiseZusatzInfos", "1".ToString)
+            INI.Write("Allgemeine_Angaben", "Ermittlung_durch_Energiebedarf", "1")
+            INI.Write("Allgemeine_Angaben", "Ermittlung_durch_Energieverbrauch", "0")
+            INI.Write("Allgemeine_Angaben", "HinweiseZusatzInfos", "1")
 
             ' The Anlass codes map as 0 Neubau, 1 Modernisierung, 2 Vermietung, 3 Sonstiges. Codes
             ' 1 and 2 are not in the order of the keys. Aushang is always 0. Any other code writes
             ' none of these keys.
             Select Case VB_Allgemein.Energieausweis.Randbedingung_Anlass
                 Case 0
-                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Neubau", "1".ToString)
-                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Vermietung", "0".ToString)
-                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Modernisierung", "0".ToString)
-                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Sonstiges", "0".ToString)
-                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Aushang", "0".ToString)
+                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Neubau", "1")
+                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Vermietung", "0")
+                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Modernisierung", "0")
+                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Sonstiges", "0")
+                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Aushang", "0")
                 Case 1
-                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Neubau", "0".ToString)
-                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Vermietung", "0".ToString)
-                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Modernisierung", "1".ToString)
-                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Sonstiges", "0".ToString)
-                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Aushang", "0".ToString)
+                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Neubau", "0")
+                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Vermietung", "0")
+                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Modernisierung", "1")
+                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Sonstiges", "0")
+                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Aushang", "0")
                 Case 2
-                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Neubau", "0".ToString)
-                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Vermietung", "1".ToString)
-                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Modernisierung", "0".ToString)
-                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Sonstiges", "0".ToString)
-                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Aushang", "0".ToString)
+                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Neubau", "0")
+                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Vermietung", "1")
+                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Modernisierung", "0")
+                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Sonstiges", "0")
+                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Aushang", "0")
                 Case 3
-                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Neubau", "0".ToString)
-                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Vermietung", "0".ToString)
-                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Modernisierung", "0".ToString)
-                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Sonstiges", "1".ToString)
-                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Aushang", "0".ToString)
+                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Neubau", "0")
+                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Vermietung", "0")
+                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Modernisierung", "0")
+                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Sonstiges", "1")
+                    INI.Write("Allgemeine_Angaben", "Ausstellgrund_Aushang", "0")
                 Case Else
 
             End Select
@@ -287,22 +287,22 @@ Public Class Form_Projekt_4108_WB_Drucken_EPass_2007
             ' write neither key.
             Select Case VB_Allgemein.Energieausweis.Randbedingung_Datenerhebung
                 Case 0
-                    INI.Write("Allgemeine_Angaben", "Datenerhebung_Eigentuemer", "1".ToString)
-                    INI.Write("Allgemeine_Angaben", "Datenerhebung_Aussteller", "0".ToString)
+                    INI.Write("Allgemeine_Angaben", "Datenerhebung_Eigentuemer", "1")
+                    INI.Write("Allgemeine_Angaben", "Datenerhebung_Aussteller", "0")
                 Case 1, -1
-                    INI.Write("Allgemeine_Angaben", "Datenerhebung_Eigentuemer", "0".ToString)
-                    INI.Write("Allgemeine_Angaben", "Datenerhebung_Aussteller", "1".ToString)
+                    INI.Write("Allgemeine_Angaben", "Datenerhebung_Eigentuemer", "0")
+                    INI.Write("Allgemeine_Angaben", "Datenerhebung_Aussteller", "1")
             End Select
 
-            INI.Write("Allgemeine_Angaben", "Aussteller_AusgabeArt", "0".ToString)
-            INI.Write("Allgemeine_Angaben", "AusstellerLogo_Pfad", "".ToString)
-            INI.Write("Allgemeine_Angaben", "GebaeudeFoto_Pfad", "".ToString)
-            INI.Write("Allgemeine_Angaben", "AusstellerUnterschrift_Pfad", "".ToString)
-            INI.Write("Allgemeine_Angaben", "Aussteller_AusgabeUnterschrift", "0".ToString)
+            INI.Write("Allgemeine_Angaben", "Aussteller_AusgabeArt", "0")
+            INI.Write("Allgemeine_Angaben", "AusstellerLogo_Pfad", "")
+            INI.Write("Allgemeine_Angaben", "GebaeudeFoto_Pfad", "")
+            INI.Write("Allgemeine_Angaben", "AusstellerUnterschrift_Pfad", "")
+            INI.Write("Allgemeine_Angaben", "Aussteller_AusgabeUnterschrift", "0")
 
             ' These Bewertungsgroessen are fixed constants and are not taken from the project. The
             ' "0,1" uses a comma regardless of culture.
-            INI.Write("Bewertungsgroessen", "AVeVerhaeltnis", "0,1".ToString)
+            INI.Write("Bewertungsgroessen", "AVeVerhaeltnis", "0,1")
             INI.Write("Bewertungsgroessen", "qh", 1.ToString)
             INI.Write("Bewertungsgroessen", "qtw", 1.ToString)
             INI.Write("Bewertungsgroessen", "eP", 1.ToString)

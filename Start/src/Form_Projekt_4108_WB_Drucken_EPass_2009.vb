@@ -189,11 +189,11 @@ Public Class Form_Projekt_4108_WB_Drucken_EPass_2009
             Dim TextINI As New Modul_INI(Datei)
 
             '------------------------------------------------------------------------------------------------------------------
-            TextINI.Write("Evaluierung", "Typ_Applikation", "WG-Druck".ToString)
-            TextINI.Write("Evaluierung", "Version_Druckapplikation", "3.2.7".ToString)
-            TextINI.Write("Evaluierung", "Version_Interface", "3.2.5".ToString)
+            TextINI.Write("Evaluierung", "Typ_Applikation", "WG-Druck")
+            TextINI.Write("Evaluierung", "Version_Druckapplikation", "3.2.7")
+            TextINI.Write("Evaluierung", "Version_Interface", "3.2.5")
             TextINI.Write("Evaluierung", "Software", VB_Version.Programmname.ToString)
-            TextINI.Write("Evaluierung", "EnEV", "2".ToString)
+            TextINI.Write("Evaluierung", "EnEV", "2")
 
             '------------------------------------------------------------------------------------------------------------------
             TextINI.Write("Allgemeine_Angaben", "Erstellungsdatum", VB_Allgemein.Energieausweis.Ausstellungsdatum.ToShortDateString)
@@ -229,60 +229,60 @@ Public Class Form_Projekt_4108_WB_Drucken_EPass_2009
             TextINI.Write("Allgemeine_Angaben", "AN", FormatNumber(VB_Allgemein.Wohnbau.ANutz, 0, , , TriState.False).ToString)
             TextINI.Write("Allgemeine_Angaben", "Wohnflaeche", FormatNumber(VB_Allgemein.Wohnbau.Wohnflaeche, 0, , , TriState.False).ToString)
             TextINI.Write("Allgemeine_Angaben", "Anzahl_Wohneinheiten", FormatNumber(VB_Allgemein.Energieausweis.Randbedingung_Anzahl_Wohneinheiten, 0).ToString)
-            TextINI.Write("Allgemeine_Angaben", "Ermittlung_durch_Energiebedarf", "1".ToString)
-            TextINI.Write("Allgemeine_Angaben", "Ermittlung_durch_Energieverbrauch", "0".ToString)
-            TextINI.Write("Allgemeine_Angaben", "HinweiseZusatzInfos", "1".ToString)
+            TextINI.Write("Allgemeine_Angaben", "Ermittlung_durch_Energiebedarf", "1")
+            TextINI.Write("Allgemeine_Angaben", "Ermittlung_durch_Energieverbrauch", "0")
+            TextINI.Write("Allgemeine_Angaben", "HinweiseZusatzInfos", "1")
 
             ' The codes are the ItemData values set in the constructor. Code 1 sets Modernisierung
             ' and code 2 sets Vermietung, so reordering the combo entries changes which flag is
             ' written. For codes 0 to 3 exactly one flag is 1.
             Select Case VB_Allgemein.Energieausweis.Randbedingung_Anlass
                 Case 0
-                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Neubau", "1".ToString)
-                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Vermietung", "0".ToString)
-                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Modernisierung", "0".ToString)
-                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Sonstiges", "0".ToString)
-                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Aushang", "0".ToString)
+                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Neubau", "1")
+                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Vermietung", "0")
+                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Modernisierung", "0")
+                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Sonstiges", "0")
+                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Aushang", "0")
                 Case 1
-                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Neubau", "0".ToString)
-                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Vermietung", "0".ToString)
-                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Modernisierung", "1".ToString)
-                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Sonstiges", "0".ToString)
-                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Aushang", "0".ToString)
+                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Neubau", "0")
+                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Vermietung", "0")
+                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Modernisierung", "1")
+                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Sonstiges", "0")
+                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Aushang", "0")
                 Case 2
-                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Neubau", "0".ToString)
-                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Vermietung", "1".ToString)
-                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Modernisierung", "0".ToString)
-                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Sonstiges", "0".ToString)
-                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Aushang", "0".ToString)
+                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Neubau", "0")
+                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Vermietung", "1")
+                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Modernisierung", "0")
+                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Sonstiges", "0")
+                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Aushang", "0")
                 Case 3
-                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Neubau", "0".ToString)
-                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Vermietung", "0".ToString)
-                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Modernisierung", "0".ToString)
-                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Sonstiges", "1".ToString)
-                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Aushang", "0".ToString)
+                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Neubau", "0")
+                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Vermietung", "0")
+                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Modernisierung", "0")
+                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Sonstiges", "1")
+                    TextINI.Write("Allgemeine_Angaben", "Ausstellgrund_Aushang", "0")
                 Case Else
             End Select
 
             Select Case VB_Allgemein.Energieausweis.Randbedingung_Datenerhebung
                 Case 0
-                    TextINI.Write("Allgemeine_Angaben", "Datenerhebung_Eigentuemer", "1".ToString)
-                    TextINI.Write("Allgemeine_Angaben", "Datenerhebung_Aussteller", "0".ToString)
+                    TextINI.Write("Allgemeine_Angaben", "Datenerhebung_Eigentuemer", "1")
+                    TextINI.Write("Allgemeine_Angaben", "Datenerhebung_Aussteller", "0")
                 ' -1, the index when nothing is selected, is written the same way as 1: data
                 ' collected by the issuer.
                 Case 1, -1
-                    TextINI.Write("Allgemeine_Angaben", "Datenerhebung_Eigentuemer", "0".ToString)
-                    TextINI.Write("Allgemeine_Angaben", "Datenerhebung_Aussteller", "1".ToString)
+                    TextINI.Write("Allgemeine_Angaben", "Datenerhebung_Eigentuemer", "0")
+                    TextINI.Write("Allgemeine_Angaben", "Datenerhebung_Aussteller", "1")
             End Select
 
-            TextINI.Write("Allgemeine_Angaben", "Aussteller_AusgabeArt", "0".ToString)
-            TextINI.Write("Allgemeine_Angaben", "AusstellerLogo_Pfad", "".ToString)
-            TextINI.Write("Allgemeine_Angaben", "GebaeudeFoto_Pfad", "".ToString)
-            TextINI.Write("Allgemeine_Angaben", "AusstellerUnterschrift_Pfad", "".ToString)
-            TextINI.Write("Allgemeine_Angaben", "Aussteller_AusgabeUnterschrift", "0".ToString)
+            TextINI.Write("Allgemeine_Angaben", "Aussteller_AusgabeArt", "0")
+            TextINI.Write("Allgemeine_Angaben", "AusstellerLogo_Pfad", "")
+            TextINI.Write("Allgemeine_Angaben", "GebaeudeFoto_Pfad", "")
+            TextINI.Write("Allgemeine_Angaben", "AusstellerUnterschrift_Pfad", "")
+            TextINI.Write("Allgemeine_Angaben", "Aussteller_AusgabeUnterschrift", "0")
 
             '------------------------------------------------------------------------------------------------------------------
-            TextINI.Write("Bewertungsgroessen", "AVeVerhaeltnis", "0,1".ToString)
+            TextINI.Write("Bewertungsgroessen", "AVeVerhaeltnis", "0,1")
             TextINI.Write("Bewertungsgroessen", "qh", 1.ToString)
             TextINI.Write("Bewertungsgroessen", "qtw", 1.ToString)
             TextINI.Write("Bewertungsgroessen", "eP", 1.ToString)
@@ -408,7 +408,7 @@ Public Class Form_Projekt_4108_WB_Drucken_EPass_2009
             ' Both EEWaermeG requirements must hold. Otherwise none of the Verschaerft keys are
             ' written.
             If VB_Allgemein.EEWaermeG.Anforderung_6 And VB_Allgemein.EEWaermeG.Anforderung_6_1 Then
-                TextINI.Write("Energiebedarf", "Verschaerft_15ProzentEingehalten", "1".ToString)
+                TextINI.Write("Energiebedarf", "Verschaerft_15ProzentEingehalten", "1")
                 ' This is the percentage by which primary energy demand stays below the limit.
                 ' Example: vorh 60 and zul 80 give 100 - 75 = 25,0. Q_p_zul_Jahr must be non-zero.
                 TextINI.Write("Energiebedarf", "Verschaerft_Anforderungswerte", FormatNumber(100 - VB_Allgemein.Bewertung.Q_p_vorh_Jahr / VB_Allgemein.Bewertung.Q_p_zul_Jahr * 100, 1, , , TriState.False))
