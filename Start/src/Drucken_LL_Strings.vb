@@ -592,17 +592,13 @@ Module Drucken_LL_Strings
         End Select
     End Function
     ''' <summary>
-    ''' Code 0 (the constant below) and code 1 select solar system type labels 1 and 2. The heating
-    ''' version accepts only code 0 and maps it to label 3.
+    ''' Codes 0 and 1 select solar system type labels 1 and 2. The heating version accepts only
+    ''' code 0 and maps it to label 3.
     ''' </summary>
     Public Function String_Warmwasser_Solar_Anlagenart(ByVal Wert As Single) As String
-        ' Declared as Single so the Case compares with Wert without conversion. With the value 0,
-        ' Case Anlagenart_1 is the same as Case 0.
-        Const Anlagenart_1 As Single = 0
-
         String_Warmwasser_Solar_Anlagenart = ""
         Select Case Wert
-            Case Anlagenart_1 : Return MySprache(My.Settings.Beschriftung_Solar_Anlagenart_1)
+            Case 0 : Return MySprache(My.Settings.Beschriftung_Solar_Anlagenart_1)
             Case 1 : Return MySprache(My.Settings.Beschriftung_Solar_Anlagenart_2)
         End Select
     End Function

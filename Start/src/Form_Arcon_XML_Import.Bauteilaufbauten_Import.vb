@@ -611,13 +611,11 @@ Partial Public Class Form_Arcon_XML_Import
     ''' False maps "'" and "´" to "&lt;" and "&gt;". True does the reverse.
     ''' </summary>
     Function ReplaceX(ByVal Wert As String, Richtung As Boolean)
-        Const Norm As Boolean = True
-
         Select Case Richtung
             Case False
                 Wert = Replace(Wert, "'", "<")
                 Wert = Replace(Wert, "´", ">")
-            Case Norm
+            Case True
                 Wert = Replace(Wert, "<", "'")
                 Wert = Replace(Wert, ">", "´")
         End Select

@@ -402,13 +402,12 @@ Public Class Form_EE2024
 	''' the box but leaves its tick in place, and OK still stores it.
 	''' </summary>
 	Private Sub Check_EE_ab_2024_Elektrische_Waermepumpe_CheckedChanged(sender As Object, e As EventArgs) Handles Check_EE_ab_2024_Waermepumpe.CheckedChanged
-		Const Aktiv_Zusatzeingaben As Boolean = True
 
 		Select Case Check_EE_ab_2024_Waermepumpe.Checked
-			Case Is = Not Aktiv_Zusatzeingaben
+			Case False
 				Group_Elektrische_Waermepumpe.Enabled = False
 				Check_Zusatz_Waermepumpe.Enabled = False
-			Case Is = Aktiv_Zusatzeingaben
+			Case True
 				Group_Elektrische_Waermepumpe.Enabled = True
 				Check_Zusatz_Waermepumpe.Enabled = True
 		End Select
@@ -418,13 +417,12 @@ Public Class Form_EE2024
 	End Sub
 
     Private Sub Check_EE_ab_2024_Solarthermische_Anlage_CheckedChanged(sender As Object, e As EventArgs) Handles Check_EE_ab_2024_Solarthermische_Anlage.CheckedChanged
-		Const Aktiv_Zusatzeingaben As Boolean = True
 
         Select Case Check_EE_ab_2024_Solarthermische_Anlage.Checked
-            Case Is = Not Aktiv_Zusatzeingaben
+            Case False
                 Group_Solarthermische_Anlage.Enabled = False
                 Check_Zusatz_Solaranlage.Enabled = False
-            Case Is = Aktiv_Zusatzeingaben
+            Case True
                 Group_Solarthermische_Anlage.Enabled = True
                 Check_Zusatz_Solaranlage.Enabled = True
         End Select
@@ -433,13 +431,12 @@ Public Class Form_EE2024
 		Tabellen_erstellen()
 	End Sub
     Private Sub Check_EE_ab_2024_Stromdirektheizung_CheckedChanged(sender As Object, e As EventArgs) Handles Check_EE_ab_2024_Stromdirektheizung.CheckedChanged
-		Const Aktiv_Zusatzeingaben As Boolean = True
 
         Select Case Check_EE_ab_2024_Stromdirektheizung.Checked
-            Case Is = Not Aktiv_Zusatzeingaben
+            Case False
                 Group_Stromdirektheizung.Enabled = False
                 Check_Zusatz_Stromdirektheizung.Enabled = False
-            Case Is = Aktiv_Zusatzeingaben
+            Case True
                 Group_Stromdirektheizung.Enabled = True
                 Check_Zusatz_Stromdirektheizung.Enabled = True
         End Select
@@ -448,13 +445,12 @@ Public Class Form_EE2024
 		Tabellen_erstellen()
 	End Sub
     Private Sub Check_EE_ab_2024_Solarthermie_Hybrid_CheckedChanged(sender As Object, e As EventArgs) Handles Check_EE_ab_2024_Solarthermie_Hybrid.CheckedChanged
-		Const Aktiv_Zusatzeingaben As Boolean = True
 
         Select Case Check_EE_ab_2024_Solarthermie_Hybrid.Checked
-            Case Is = Not Aktiv_Zusatzeingaben
+            Case False
                 Group_Solarthermie_Hybridheizung.Enabled = False
                 Check_Zusatz_Solarthermie_Hybridheizung.Enabled = False
-            Case Is = Aktiv_Zusatzeingaben
+            Case True
                 Group_Solarthermie_Hybridheizung.Enabled = True
                 Check_Zusatz_Solarthermie_Hybridheizung.Enabled = True
         End Select
@@ -463,13 +459,12 @@ Public Class Form_EE2024
 		Tabellen_erstellen()
 	End Sub
     Private Sub Check_EE_ab_2024_Waermepumpe_Hybrid_CheckedChanged(sender As Object, e As EventArgs) Handles Check_EE_ab_2024_Waermepumpe_Hybrid.CheckedChanged
-		Const Aktiv_Zusatzeingaben As Boolean = True
 
         Select Case Check_EE_ab_2024_Waermepumpe_Hybrid.Checked
-            Case Is = Not Aktiv_Zusatzeingaben
+            Case False
                 Group_Waermepumpen_Hybridheizung.Enabled = False
                 Check_Zusatz_Waermepumpen_Hybridheizung.Enabled = False
-            Case Is = Aktiv_Zusatzeingaben
+            Case True
                 Group_Waermepumpen_Hybridheizung.Enabled = True
                 Check_Zusatz_Waermepumpen_Hybridheizung.Enabled = True
         End Select
