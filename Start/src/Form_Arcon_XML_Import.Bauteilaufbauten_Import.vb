@@ -394,28 +394,28 @@ Partial Public Class Form_Arcon_XML_Import
     End Sub
     Sub BauteilLaden_Import(ByVal Nr As Single)
 
-        Dim iDatei As New OpenFileDialog
+        Dim Dateidialog As New OpenFileDialog
 
-        iDatei.InitialDirectory = VB_Konstante.Verzeichnisse.Bauteilaufbau_Laden
-        iDatei.CheckFileExists = True
+        Dateidialog.InitialDirectory = VB_Konstante.Verzeichnisse.Bauteilaufbau_Laden
+        Dateidialog.CheckFileExists = True
 
-        iDatei.CheckPathExists = True
-        iDatei.DefaultExt = "RBT"
-        iDatei.DereferenceLinks = True
+        Dateidialog.CheckPathExists = True
+        Dateidialog.DefaultExt = "RBT"
+        Dateidialog.DereferenceLinks = True
 
-        iDatei.Multiselect = False
-        iDatei.RestoreDirectory = True
-        iDatei.ShowHelp = False
-        iDatei.ShowReadOnly = False
-        iDatei.ReadOnlyChecked = False
-        iDatei.ValidateNames = True
+        Dateidialog.Multiselect = False
+        Dateidialog.RestoreDirectory = True
+        Dateidialog.ShowHelp = False
+        Dateidialog.ShowReadOnly = False
+        Dateidialog.ReadOnlyChecked = False
+        Dateidialog.ValidateNames = True
 
-        iDatei.Filter = MySprache(My.Settings.Meldung_RBT_Dateibezeichnung) & "|*.RBT"
-        iDatei.FilterIndex = 1
-        iDatei.Title = MySprache(My.Settings.Meldung_Laden_Titel)
+        Dateidialog.Filter = MySprache(My.Settings.Meldung_RBT_Dateibezeichnung) & "|*.RBT"
+        Dateidialog.FilterIndex = 1
+        Dateidialog.Title = MySprache(My.Settings.Meldung_Laden_Titel)
 
-        If iDatei.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Bauteilaufbauten_Import_Laden(iDatei.FileName, Nr)
+        If Dateidialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Bauteilaufbauten_Import_Laden(Dateidialog.FileName, Nr)
         End If
 
     End Sub

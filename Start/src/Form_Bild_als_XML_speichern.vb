@@ -15,13 +15,13 @@ Public Class Form_Bild_als_XML_speichern
     End Sub
 
     Private Sub Button_Laden_Click(sender As System.Object, e As System.EventArgs) Handles Button_Laden.Click
-        Dim neu As New OpenFileDialog()
-        With neu
+        Dim Dateidialog As New OpenFileDialog()
+        With Dateidialog
             .ShowDialog()
             ' A cancelled fresh dialog leaves FileName empty, so the preview and stored text stay
             ' unchanged.
             If .FileName <> "" Then
-                PictureBox1.Image = Bild_laden(neu.FileName)
+                PictureBox1.Image = Bild_laden(Dateidialog.FileName)
                 Dim neue_Klasse As New Class_Lock
                 TextBox1.Text = neue_Klasse.StringFromImage(PictureBox1.Image)
                 ' Load reads this value back to restore the preview.

@@ -418,13 +418,13 @@ Partial Public Class Form_Zentrale_2
 
         ' The dialog is created before the Energiegesetz check. When the check fails, it is never
         ' shown.
-        Dim FileNameComplete As New OpenFileDialog
+        Dim Dateidialog As New OpenFileDialog
 
         Select Case VB_Allgemein.Wohnbau_Allgemein.Energiegesetz
 
             Case Is = 2, 3, 7, 9, 11, 13
 
-                With FileNameComplete    'Parameter MSDN Library "Opening Files with the File System Dialog Boxes"
+                With Dateidialog    'Parameter MSDN Library "Opening Files with the File System Dialog Boxes"
                     .InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Laden
                     ' CheckFileExists and CheckPathExists make the dialog refuse names that do not
                     ' exist, so the load only receives a path that existed when it was chosen.
@@ -449,14 +449,14 @@ Partial Public Class Form_Zentrale_2
                     .Title = MySprache(My.Settings.Meldung_Laden_Titel)
                 End With
                 'open Dialog-Fenster
-                If FileNameComplete.ShowDialog = Windows.Forms.DialogResult.OK Then
+                If Dateidialog.ShowDialog = Windows.Forms.DialogResult.OK Then
 
                     ' Every open child window is closed before the file is read, so none keeps
                     ' showing values from the data about to be replaced. A cancelled dialog never
                     ' gets here and leaves the open windows as they are.
                     Alle_MDI_Formulare_Zentrale_Schliessen()
 
-                    Warmwasser_4108_XML_Laden(FileNameComplete.FileName, 0.0)
+                    Warmwasser_4108_XML_Laden(Dateidialog.FileName, 0.0)
                     ' The recalculation must come after the load and before the results window
                     ' opens, because that window shows computed values, not the raw file contents.
                     Alles_Berechnen()
@@ -469,13 +469,13 @@ Partial Public Class Form_Zentrale_2
 
     Private Sub Aktion_Form_Warmwasser_WB_Speichern()
 
-        Dim FileNameComplete As New SaveFileDialog
+        Dim Dateidialog As New SaveFileDialog
 
         Select Case VB_Allgemein.Wohnbau_Allgemein.Energiegesetz
 
             Case Is = 2, 3, 7, 9, 11, 13
 
-                With FileNameComplete    'Parameter MSDN Library "Opening Files with the Common Dialog Boxes"
+                With Dateidialog    'Parameter MSDN Library "Opening Files with the Common Dialog Boxes"
                     .InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Speichern
                     ' With AddExtension and DefaultExt, a name typed without an extension gets
                     ' ".EnWW" appended. For example, "Anlage" is saved as "Anlage.EnWW".
@@ -498,10 +498,10 @@ Partial Public Class Form_Zentrale_2
                 End With
 
                 'open Dialog-Fenster
-                If FileNameComplete.ShowDialog = Windows.Forms.DialogResult.OK Then
+                If Dateidialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                     ' Saving closes no window. The recalculation afterwards runs on the data as it
                     ' was saved.
-                    Warmwasser_4108_XML_Speichern(FileNameComplete.FileName, 0.0)
+                    Warmwasser_4108_XML_Speichern(Dateidialog.FileName, 0.0)
                     Alles_Berechnen()
                 End If
 
@@ -530,13 +530,13 @@ Partial Public Class Form_Zentrale_2
 
     Private Sub Aktion_Form_Heizung_WB_Laden()
 
-        Dim FileNameComplete As New OpenFileDialog
+        Dim Dateidialog As New OpenFileDialog
 
         Select Case VB_Allgemein.Wohnbau_Allgemein.Energiegesetz
 
             Case Is = 2, 3, 7, 9, 11, 13
 
-                With FileNameComplete    'Parameter MSDN Library "Opening Files with the File System Dialog Boxes"
+                With Dateidialog    'Parameter MSDN Library "Opening Files with the File System Dialog Boxes"
                     .InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Laden
                     .CheckFileExists = True
                     .CheckPathExists = True
@@ -557,13 +557,13 @@ Partial Public Class Form_Zentrale_2
                     .Title = MySprache(My.Settings.Meldung_Laden_Titel)
                 End With
                 'open Dialog-Fenster
-                If FileNameComplete.ShowDialog = Windows.Forms.DialogResult.OK Then
+                If Dateidialog.ShowDialog = Windows.Forms.DialogResult.OK Then
 
                     ' Same order as the hot-water load: close all child windows, read the file,
                     ' recalculate, then open the results.
                     Alle_MDI_Formulare_Zentrale_Schliessen()
 
-                    Heizung_4108_XML_Laden(FileNameComplete.FileName, 0.0)
+                    Heizung_4108_XML_Laden(Dateidialog.FileName, 0.0)
                     Alles_Berechnen()
                     Aktion_Form_Ergebnisse_4108()
                 End If
@@ -574,13 +574,13 @@ Partial Public Class Form_Zentrale_2
 
     Private Sub Aktion_Form_Heizung_WB_Speichern()
 
-        Dim FileNameComplete As New SaveFileDialog
+        Dim Dateidialog As New SaveFileDialog
 
         Select Case VB_Allgemein.Wohnbau_Allgemein.Energiegesetz
 
             Case Is = 2, 3, 7, 9, 11, 13
 
-                With FileNameComplete    'Parameter MSDN Library "Opening Files with the Common Dialog Boxes"
+                With Dateidialog    'Parameter MSDN Library "Opening Files with the Common Dialog Boxes"
                     .InitialDirectory = VB_Konstante.Verzeichnisse.Anlagentechnik_Speichern
                     .AddExtension = True
                     .CheckPathExists = True
@@ -598,10 +598,10 @@ Partial Public Class Form_Zentrale_2
                 End With
 
                 'open Dialog-Fenster
-                If FileNameComplete.ShowDialog = Windows.Forms.DialogResult.OK Then
+                If Dateidialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                     ' As with hot water, saving closes no window and is followed by a
                     ' recalculation.
-                    Heizung_4108_XML_Speichern(FileNameComplete.FileName, 0.0)
+                    Heizung_4108_XML_Speichern(Dateidialog.FileName, 0.0)
                     Alles_Berechnen()
                 End If
 

@@ -603,27 +603,27 @@ Module Modul_Bauteilaktionen
     ''' writes nothing, and OverwritePrompt asks before an existing file is replaced.
     ''' </summary>
     Public Sub BauteilSpeichern_Bauteilaufbauten(ByVal Nr As Single)
-        Dim Bauteilaufbau As SaveFileDialog
+        Dim Dateidialog As SaveFileDialog
         Dim writer As XmlTextWriter
-        Bauteilaufbau = New SaveFileDialog
-        Bauteilaufbau.InitialDirectory = VB_Konstante.Verzeichnisse.Bauteilaufbau_Speichern
-        Bauteilaufbau.AddExtension = True
-        Bauteilaufbau.CheckPathExists = True
-        Bauteilaufbau.CreatePrompt = False
-        Bauteilaufbau.OverwritePrompt = True
-        Bauteilaufbau.ValidateNames = True
-        Bauteilaufbau.ShowHelp = False
-        Bauteilaufbau.DefaultExt = "RBT"
+        Dateidialog = New SaveFileDialog
+        Dateidialog.InitialDirectory = VB_Konstante.Verzeichnisse.Bauteilaufbau_Speichern
+        Dateidialog.AddExtension = True
+        Dateidialog.CheckPathExists = True
+        Dateidialog.CreatePrompt = False
+        Dateidialog.OverwritePrompt = True
+        Dateidialog.ValidateNames = True
+        Dateidialog.ShowHelp = False
+        Dateidialog.DefaultExt = "RBT"
         ' Bezeichnung goes into the suggested name unchanged. ValidateNames lets the dialog check
         ' the name the user finally accepts.
-        Bauteilaufbau.FileName = (VB_Bauteilaufbauten(Nr).Bezeichnung & ".RBT").ToString
-        Bauteilaufbau.Filter = MySprache(My.Settings.Meldung_RBT_Dateibezeichnung) & "|*.RBT"
-        Bauteilaufbau.FilterIndex = 1
-        Bauteilaufbau.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
-        If Bauteilaufbau.ShowDialog() = Windows.Forms.DialogResult.OK Then
+        Dateidialog.FileName = (VB_Bauteilaufbauten(Nr).Bezeichnung & ".RBT").ToString
+        Dateidialog.Filter = MySprache(My.Settings.Meldung_RBT_Dateibezeichnung) & "|*.RBT"
+        Dateidialog.FilterIndex = 1
+        Dateidialog.Title = MySprache(My.Settings.Meldung_Speichern_Titel)
+        If Dateidialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' The writer is created only after OK, so a cancelled dialog leaves no empty file
             ' behind.
-            writer = New XmlTextWriter(Bauteilaufbau.FileName, System.Text.Encoding.Default)
+            writer = New XmlTextWriter(Dateidialog.FileName, System.Text.Encoding.Default)
             writer.WriteStartDocument()
             writer.WriteStartElement("Referenzbauteil")
             Bauteilaufbauten_XML_Speichern(Nr, writer)
@@ -638,26 +638,26 @@ Module Modul_Bauteilaktionen
     ''' directory back after the dialog closes.
     ''' </summary>
     Public Sub BauteilLaden_Bauteilaufbauten(ByVal Nr As Single)
-        Dim Bauteilaufbau As OpenFileDialog
-        Bauteilaufbau = New OpenFileDialog
-        Bauteilaufbau.InitialDirectory = VB_Konstante.Verzeichnisse.Bauteilaufbau_Laden
-        Bauteilaufbau.CheckFileExists = True
-        Bauteilaufbau.CheckPathExists = True
-        Bauteilaufbau.DefaultExt = "RBT"
-        Bauteilaufbau.DereferenceLinks = True
-        Bauteilaufbau.Multiselect = False
-        Bauteilaufbau.RestoreDirectory = True
-        Bauteilaufbau.ShowHelp = False
-        Bauteilaufbau.ShowReadOnly = False
-        Bauteilaufbau.ReadOnlyChecked = False
-        Bauteilaufbau.ValidateNames = True
-        Bauteilaufbau.Filter = MySprache(My.Settings.Meldung_RBT_Dateibezeichnung) & "|*.RBT"
-        Bauteilaufbau.FilterIndex = 1
-        Bauteilaufbau.Title = MySprache(My.Settings.Meldung_Laden_Titel)
-        If Bauteilaufbau.ShowDialog() = Windows.Forms.DialogResult.OK Then
+        Dim Dateidialog As OpenFileDialog
+        Dateidialog = New OpenFileDialog
+        Dateidialog.InitialDirectory = VB_Konstante.Verzeichnisse.Bauteilaufbau_Laden
+        Dateidialog.CheckFileExists = True
+        Dateidialog.CheckPathExists = True
+        Dateidialog.DefaultExt = "RBT"
+        Dateidialog.DereferenceLinks = True
+        Dateidialog.Multiselect = False
+        Dateidialog.RestoreDirectory = True
+        Dateidialog.ShowHelp = False
+        Dateidialog.ShowReadOnly = False
+        Dateidialog.ReadOnlyChecked = False
+        Dateidialog.ValidateNames = True
+        Dateidialog.Filter = MySprache(My.Settings.Meldung_RBT_Dateibezeichnung) & "|*.RBT"
+        Dateidialog.FilterIndex = 1
+        Dateidialog.Title = MySprache(My.Settings.Meldung_Laden_Titel)
+        If Dateidialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' This uses the same loader as the paste action, so files saved here and temp copies
             ' can be read the same way.
-            Bauteilaufbauten_XML_Laden(Bauteilaufbau.FileName, Nr)
+            Bauteilaufbauten_XML_Laden(Dateidialog.FileName, Nr)
         End If
     End Sub
 #End Region
