@@ -129,9 +129,9 @@ Public Class Form_Energieberatung_Investitionskosten_Detail
 
         If Sofortbeenden = 0 Then
             Dim antwort As Single = MsgBox(MySprache(My.Settings.Meldung_Fenster_beenden), MsgBoxStyle.YesNo, MySprache(My.Settings.Meldung_Achtung))
-            ' 7 is the No answer of MsgBox. The close is cancelled and the window, hidden by OK or
-            ' Abbrechen, is shown again.
-            If antwort = 7 Then
+            ' On No, the close is cancelled and the window, hidden by OK or Abbrechen, is shown
+            ' again.
+            If antwort = MsgBoxResult.No Then
                 e.Cancel = True
                 Me.Visible = True
             Else

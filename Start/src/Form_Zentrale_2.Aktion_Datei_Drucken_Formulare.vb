@@ -6,17 +6,17 @@ Partial Public Class Form_Zentrale_2
     ' ----------------------------------------------------------------------------
 
     Private Sub Aktion_Neu()
-        ' Asks before the open project is discarded. MsgBox returns 7 (No) when the user declines,
-        ' and then nothing is closed or reset.
-        Dim Zahl As Single
+        ' Asks before the open project is discarded. When the user declines, nothing is closed or
+        ' reset.
+        Dim Antwort As Single
 
         ' Nachfragen
 
-        Zahl = MsgBox(MySprache(My.Settings.Meldung_Daten_Ueberschreiben), MsgBoxStyle.YesNo, MySprache(My.Settings.Meldung_Achtung))
+        Antwort = MsgBox(MySprache(My.Settings.Meldung_Daten_Ueberschreiben), MsgBoxStyle.YesNo, MySprache(My.Settings.Meldung_Achtung))
 
         ' Nein
 
-        If Zahl = 7 Then
+        If Antwort = MsgBoxResult.No Then
             Exit Sub
         End If
 
@@ -161,15 +161,15 @@ Partial Public Class Form_Zentrale_2
 
         Try
             If System.IO.File.Exists(Eintrag) Then
-                Dim Zahl As Single
+                Dim Antwort As Single
 
                 ' Nachfragen
 
-                Zahl = MsgBox(MySprache(My.Settings.Meldung_Daten_Ueberschreiben), MsgBoxStyle.YesNo, MySprache(My.Settings.Meldung_Achtung))
+                Antwort = MsgBox(MySprache(My.Settings.Meldung_Daten_Ueberschreiben), MsgBoxStyle.YesNo, MySprache(My.Settings.Meldung_Achtung))
 
                 ' Nein
 
-                If Zahl = 7 Then
+                If Antwort = MsgBoxResult.No Then
                     Exit Sub
                 End If
 
