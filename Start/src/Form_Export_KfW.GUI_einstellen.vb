@@ -44,7 +44,7 @@ Partial Public Class Form_Export_KfW
     End Sub
 #End Region
 
-#Region "Wohnungsbestand"
+#Region "Jahressumme"
     ''' <summary>
     ''' Adds the twelve monthly values in Single precision and ignores any other members of the
     ''' structure. For example, 100 in every month gives 1200, and January 50 with all other months

@@ -310,7 +310,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
 
 
 #End Region
-#Region "Ermittlung Änderungen Nutzengrad"
+#Region "Rechenfunktionen"
     ''' <summary>
     ''' Jahr gets the same value as each month, not twelve times it: Nullnummer(5) has Jahr 5 while
     ''' Jahressumme of it returns 60.

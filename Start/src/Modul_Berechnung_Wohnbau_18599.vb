@@ -58,7 +58,7 @@ Partial Module Modul_Berechnung_Wohnbau_18599
 
 #End Region
 
-#Region "#08 Anforderungen an den Jahres-Heizwärmebedarf"
+#Region "#08 Ungeregelte Wärmeeinträge"
 
 
     ''' <summary>
