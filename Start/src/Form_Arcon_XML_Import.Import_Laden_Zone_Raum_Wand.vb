@@ -374,7 +374,7 @@ Partial Public Class Form_Arcon_XML_Import
                     ' Entry 0 is "keine Auswahl" with ItemData 0. Every later entry carries its
                     ' index in VB_Importbauteil_Bauteil, and only entries with a non-zero
                     ' Bauteil_ID are listed.
-                    Auswahl_Wand_Bauteilaufbau.Items.Add(CStr("keine Auswahl"))
+                    Auswahl_Wand_Bauteilaufbau.Items.Add("keine Auswahl")
                     VB6.SetItemData(Auswahl_Wand_Bauteilaufbau, 0, 0)
                     Zaehler = Zaehler + 1
                     For Seite As Integer = 1 To VB_Importbauteil_Anzahl

@@ -57,7 +57,7 @@ Partial Module Modul_Speichern_Laden_Profile
                                     ' with fails or misreads. Unparsable text throws and ends the
                                     ' load partway.
                                     Case "C00" : .Aktiv = CBool(Val)
-                                    Case "C01" : .Bezeichnung = CStr(Val)
+                                    Case "C01" : .Bezeichnung = Val
                                     Case "C02" : .Referenzanlage = CSng(Val)
                                     Case "C03" : .Kuehlsystem_Art = CSng(Val)
                                     Case "C04" : .Kaeltemaschine_Art_Direkt = CSng(Val)

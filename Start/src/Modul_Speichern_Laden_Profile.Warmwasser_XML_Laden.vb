@@ -23,8 +23,7 @@ Partial Module Modul_Speichern_Laden_Profile
 
         Dim myXmlTextReader As System.Xml.XmlTextReader = New System.Xml.XmlTextReader(Datei)
         myXmlTextReader.XmlResolver = Nothing
-        Dim myXmlReader As System.Xml.XmlReader = myXmlTextReader
-        With myXmlReader
+        With myXmlTextReader
             Try
 
             ' Parse the file node by node.
