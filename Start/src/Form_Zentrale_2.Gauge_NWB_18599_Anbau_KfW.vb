@@ -248,10 +248,9 @@ Partial Public Class Form_Zentrale_2
             Case Is <= 100
                 col(Serie).YAxis.Interval = 50
             Case 100 To 200
-                ' Serie is 5 here, so col(5) and col(Serie) are the same series.
-                col(5).YAxis.Interval = 50
+                col(Serie).YAxis.Interval = 50
             Case Is > 200
-                col(5).YAxis.Interval = 100
+                col(Serie).YAxis.Interval = 100
         End Select
         col(Serie).DefaultElement.SmartLabel.Font = New Font("Arial", 8)
         col(Serie).Name = "Raumsolltemperatur >19°C"
