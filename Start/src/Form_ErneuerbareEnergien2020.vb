@@ -191,16 +191,16 @@ Public Class Form_ErneuerbareEnergien2020
             Try
                 ' The PDF path is passed to the shell, which opens it with whatever program is
                 ' associated with .pdf files.
-                Dim Temp As New ProcessStartInfo(VB_Version.DatenPfadVorlagen + "\Dokumente\GEG-2020.pdf")
-                Temp.WindowStyle = ProcessWindowStyle.Normal
-                Diagnostics.Process.Start(Temp)
+                Dim Startinfo As New ProcessStartInfo(VB_Version.DatenPfadVorlagen + "\Dokumente\GEG-2020.pdf")
+                Startinfo.WindowStyle = ProcessWindowStyle.Normal
+                Diagnostics.Process.Start(Startinfo)
             Catch
                 ' Any failure to start the document is reported as a missing reader. Answering No
                 ' ends the click with nothing opened.
                 If MessageBox.Show("Das Dokument konnte nicht geöffnet werden. Der Adobe Reader ist auf ihrem Computer nicht installiert. Wollen Sie den Adobe Reader jetzt downloaden?", My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                     Try
-                        Dim Temp As New ProcessStartInfo("http://www.adobe.de/products/acrobat/readstep2.html?type=distrib")
-                        Diagnostics.Process.Start(Temp)
+                        Dim Startinfo As New ProcessStartInfo("http://www.adobe.de/products/acrobat/readstep2.html?type=distrib")
+                        Diagnostics.Process.Start(Startinfo)
                     Catch ex As Exception
                         MessageBox.Show("Die Adobe Webseite konnte nicht geöffnet werden. (http://www.adobe.de/products/acrobat/readstep2.html)", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try

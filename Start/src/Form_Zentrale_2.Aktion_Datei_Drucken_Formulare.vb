@@ -334,33 +334,33 @@ Partial Public Class Form_Zentrale_2
                 If VB_Allgemein.Wohnbau.Manuell_Heizwaermebedarf_Check = False Then
                     Select Case VB_Allgemein.Wohnbau_Allgemein.Energiegesetz
                         Case 2, 3
-                            Dim Formular_Laden_EPass_NWG_2014 As Form_Projekt_4108_18599_WB_Drucken_EPass_2014
-                            Formular_Laden_EPass_NWG_2014 = New Form_Projekt_4108_18599_WB_Drucken_EPass_2014(4108)
-                            Formular_Laden_EPass_NWG_2014.MdiParent = Me
-                            Formular_Laden_EPass_NWG_2014.Visible = False
-                            Formular_Laden_EPass_NWG_2014.Show()
-                            Formular_Laden_EPass_NWG_2014.Select()
+                            Dim Formular_Laden_EPass_WG_4108_2014 As Form_Projekt_4108_18599_WB_Drucken_EPass_2014
+                            Formular_Laden_EPass_WG_4108_2014 = New Form_Projekt_4108_18599_WB_Drucken_EPass_2014(4108)
+                            Formular_Laden_EPass_WG_4108_2014.MdiParent = Me
+                            Formular_Laden_EPass_WG_4108_2014.Visible = False
+                            Formular_Laden_EPass_WG_4108_2014.Show()
+                            Formular_Laden_EPass_WG_4108_2014.Select()
                         Case 7, 9, 11, 13
-                            Dim Formular_Laden_EPass_NWG_2020 As Form_Projekt_4108_18599_WB_Drucken_EPass_2020
-                            Formular_Laden_EPass_NWG_2020 = New Form_Projekt_4108_18599_WB_Drucken_EPass_2020(4108)
-                            Formular_Laden_EPass_NWG_2020.MdiParent = Me
-                            Formular_Laden_EPass_NWG_2020.Visible = False
-                            Formular_Laden_EPass_NWG_2020.Show()
-                            Formular_Laden_EPass_NWG_2020.Select()
+                            Dim Formular_Laden_EPass_WG_4108_2020 As Form_Projekt_4108_18599_WB_Drucken_EPass_2020
+                            Formular_Laden_EPass_WG_4108_2020 = New Form_Projekt_4108_18599_WB_Drucken_EPass_2020(4108)
+                            Formular_Laden_EPass_WG_4108_2020.MdiParent = Me
+                            Formular_Laden_EPass_WG_4108_2020.Visible = False
+                            Formular_Laden_EPass_WG_4108_2020.Show()
+                            Formular_Laden_EPass_WG_4108_2020.Select()
                         Case 5, 6       ' Anteile Wohngebäude
-                            Dim Formular_Laden_EPass_WG_2014 As Form_Projekt_4108_18599_WB_Drucken_EPass_2014
-                            Formular_Laden_EPass_WG_2014 = New Form_Projekt_4108_18599_WB_Drucken_EPass_2014(18599)
-                            Formular_Laden_EPass_WG_2014.MdiParent = Me
-                            Formular_Laden_EPass_WG_2014.Visible = False
-                            Formular_Laden_EPass_WG_2014.Show()
-                            Formular_Laden_EPass_WG_2014.Select()
+                            Dim Formular_Laden_EPass_WG_18599_2014 As Form_Projekt_4108_18599_WB_Drucken_EPass_2014
+                            Formular_Laden_EPass_WG_18599_2014 = New Form_Projekt_4108_18599_WB_Drucken_EPass_2014(18599)
+                            Formular_Laden_EPass_WG_18599_2014.MdiParent = Me
+                            Formular_Laden_EPass_WG_18599_2014.Visible = False
+                            Formular_Laden_EPass_WG_18599_2014.Show()
+                            Formular_Laden_EPass_WG_18599_2014.Select()
                         Case 8, 10, 12, 14  ' Anteil Wohngebäude
-                            Dim Formular_Laden_EPass_WG_2020 As Form_Projekt_4108_18599_WB_Drucken_EPass_2020
-                            Formular_Laden_EPass_WG_2020 = New Form_Projekt_4108_18599_WB_Drucken_EPass_2020(18599)
-                            Formular_Laden_EPass_WG_2020.MdiParent = Me
-                            Formular_Laden_EPass_WG_2020.Visible = False
-                            Formular_Laden_EPass_WG_2020.Show()
-                            Formular_Laden_EPass_WG_2020.Select()
+                            Dim Formular_Laden_EPass_WG_18599_2020 As Form_Projekt_4108_18599_WB_Drucken_EPass_2020
+                            Formular_Laden_EPass_WG_18599_2020 = New Form_Projekt_4108_18599_WB_Drucken_EPass_2020(18599)
+                            Formular_Laden_EPass_WG_18599_2020.MdiParent = Me
+                            Formular_Laden_EPass_WG_18599_2020.Visible = False
+                            Formular_Laden_EPass_WG_18599_2020.Show()
+                            Formular_Laden_EPass_WG_18599_2020.Select()
                     End Select
                 End If
         End Select

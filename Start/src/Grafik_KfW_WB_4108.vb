@@ -179,10 +179,10 @@ Public Class Grafik_KfW_WB_4108
 
         Try
 
-            Dim Font_32 As New Font("Arial", 15, FontStyle.Regular)
-            Dim Font_34 As New Font("Arial", 25, FontStyle.Regular)
-            Dim Font_45 As New Font("Arial", 12, FontStyle.Regular)
-            Dim Font_35 As New Font("Arial", 10, FontStyle.Regular)
+            Dim Font_Stufe As New Font("Arial", 15, FontStyle.Regular)
+            Dim Font_Titel As New Font("Arial", 25, FontStyle.Regular)
+            Dim Font_Beschriftung As New Font("Arial", 12, FontStyle.Regular)
+            Dim Font_Klein As New Font("Arial", 10, FontStyle.Regular)
 
             Dim S2 As New SolidBrush(Color.WhiteSmoke)
             Dim S3 As New SolidBrush(Color.LightGray)
@@ -223,100 +223,100 @@ Public Class Grafik_KfW_WB_4108
             ' those labels out.
             Select Case Steuerelement.EnEV
                 Case 10, 12, 14
-                    Call DrawRotatedString("Bundesförderung für effiziente Gebäude (BEG)", grfx, Font_34, Brushes.Black, 500, 50, 0, XYPosition.CenterMiddle)
+                    Call DrawRotatedString("Bundesförderung für effiziente Gebäude (BEG)", grfx, Font_Titel, Brushes.Black, 500, 50, 0, XYPosition.CenterMiddle)
                     Select Case Steuerelement.Art
                         Case 0
                             ' Band names sit 15 px below the band's upper line; for example 755 is
                             ' just under the line at 740.
-                            Call DrawRotatedString("EG 40 (KFN)", grfx, Font_32, Brushes.Black, 500, 755, 0, XYPosition.CenterMiddle)
-                            Call DrawRotatedString("EG 55 (KNN)", grfx, Font_32, Brushes.Black, 500, 635, 0, XYPosition.CenterMiddle)
+                            Call DrawRotatedString("EG 40 (KFN)", grfx, Font_Stufe, Brushes.Black, 500, 755, 0, XYPosition.CenterMiddle)
+                            Call DrawRotatedString("EG 55 (KNN)", grfx, Font_Stufe, Brushes.Black, 500, 635, 0, XYPosition.CenterMiddle)
                         Case 1
-                            Call DrawRotatedString("EG 40", grfx, Font_32, Brushes.Black, 500, 755, 0, XYPosition.CenterMiddle)
-                            Call DrawRotatedString("EG 55", grfx, Font_32, Brushes.Black, 500, 635, 0, XYPosition.CenterMiddle)
-                            Call DrawRotatedString("EG 70", grfx, Font_32, Brushes.Black, 500, 515, 0, XYPosition.CenterMiddle)
-                            Call DrawRotatedString("EG 85", grfx, Font_32, Brushes.Black, 500, 395, 0, XYPosition.CenterMiddle)
+                            Call DrawRotatedString("EG 40", grfx, Font_Stufe, Brushes.Black, 500, 755, 0, XYPosition.CenterMiddle)
+                            Call DrawRotatedString("EG 55", grfx, Font_Stufe, Brushes.Black, 500, 635, 0, XYPosition.CenterMiddle)
+                            Call DrawRotatedString("EG 70", grfx, Font_Stufe, Brushes.Black, 500, 515, 0, XYPosition.CenterMiddle)
+                            Call DrawRotatedString("EG 85", grfx, Font_Stufe, Brushes.Black, 500, 395, 0, XYPosition.CenterMiddle)
                     End Select
 
                 Case 8
-                    Call DrawRotatedString("Bundesförderung für effiziente Gebäude (BEG)", grfx, Font_34, Brushes.Black, 500, 50, 0, XYPosition.CenterMiddle)
-                    Call DrawRotatedString("EG 40", grfx, Font_32, Brushes.Black, 500, 755, 0, XYPosition.CenterMiddle)
-                    Call DrawRotatedString("EG 55", grfx, Font_32, Brushes.Black, 500, 635, 0, XYPosition.CenterMiddle)
+                    Call DrawRotatedString("Bundesförderung für effiziente Gebäude (BEG)", grfx, Font_Titel, Brushes.Black, 500, 50, 0, XYPosition.CenterMiddle)
+                    Call DrawRotatedString("EG 40", grfx, Font_Stufe, Brushes.Black, 500, 755, 0, XYPosition.CenterMiddle)
+                    Call DrawRotatedString("EG 55", grfx, Font_Stufe, Brushes.Black, 500, 635, 0, XYPosition.CenterMiddle)
                     Select Case Steuerelement.Art
                         Case 0
                         Case 1
-                            Call DrawRotatedString("EG 70", grfx, Font_32, Brushes.Black, 500, 515, 0, XYPosition.CenterMiddle)
-                            Call DrawRotatedString("EG 85", grfx, Font_32, Brushes.Black, 500, 395, 0, XYPosition.CenterMiddle)
-                            Call DrawRotatedString("EG 100", grfx, Font_32, Brushes.Black, 500, 275, 0, XYPosition.CenterMiddle)
+                            Call DrawRotatedString("EG 70", grfx, Font_Stufe, Brushes.Black, 500, 515, 0, XYPosition.CenterMiddle)
+                            Call DrawRotatedString("EG 85", grfx, Font_Stufe, Brushes.Black, 500, 395, 0, XYPosition.CenterMiddle)
+                            Call DrawRotatedString("EG 100", grfx, Font_Stufe, Brushes.Black, 500, 275, 0, XYPosition.CenterMiddle)
                     End Select
 
                 Case 3, 6, 7
-                    Call DrawRotatedString("Förderprogramm Effizienzhaus", grfx, Font_34, Brushes.Black, 500, 50, 0, XYPosition.CenterMiddle)
-                    Call DrawRotatedString("KfW 55", grfx, Font_32, Brushes.Black, 500, 635, 0, XYPosition.CenterMiddle)
+                    Call DrawRotatedString("Förderprogramm Effizienzhaus", grfx, Font_Titel, Brushes.Black, 500, 50, 0, XYPosition.CenterMiddle)
+                    Call DrawRotatedString("KfW 55", grfx, Font_Stufe, Brushes.Black, 500, 635, 0, XYPosition.CenterMiddle)
                     Select Case Steuerelement.Art
                         Case 0
-                            Call DrawRotatedString("KfW 40", grfx, Font_32, Brushes.Black, 500, 755, 0, XYPosition.CenterMiddle)
+                            Call DrawRotatedString("KfW 40", grfx, Font_Stufe, Brushes.Black, 500, 755, 0, XYPosition.CenterMiddle)
                         Case 1
-                            Call DrawRotatedString("KfW 85", grfx, Font_32, Brushes.Black, 500, 395, 0, XYPosition.CenterMiddle)
-                            Call DrawRotatedString("KfW 100", grfx, Font_32, Brushes.Black, 500, 275, 0, XYPosition.CenterMiddle)
-                            Call DrawRotatedString("KfW 115", grfx, Font_32, Brushes.Black, 500, 155, 0, XYPosition.CenterMiddle)
+                            Call DrawRotatedString("KfW 85", grfx, Font_Stufe, Brushes.Black, 500, 395, 0, XYPosition.CenterMiddle)
+                            Call DrawRotatedString("KfW 100", grfx, Font_Stufe, Brushes.Black, 500, 275, 0, XYPosition.CenterMiddle)
+                            Call DrawRotatedString("KfW 115", grfx, Font_Stufe, Brushes.Black, 500, 155, 0, XYPosition.CenterMiddle)
                     End Select
 
                 Case 0, 2, 4, 5
-                    Call DrawRotatedString("Förderprogramm Effizienzhaus", grfx, Font_34, Brushes.Black, 500, 50, 0, XYPosition.CenterMiddle)
-                    Call DrawRotatedString("KfW 55", grfx, Font_32, Brushes.Black, 500, 635, 0, XYPosition.CenterMiddle)
-                    Call DrawRotatedString("KfW 70", grfx, Font_32, Brushes.Black, 500, 515, 0, XYPosition.CenterMiddle)
+                    Call DrawRotatedString("Förderprogramm Effizienzhaus", grfx, Font_Titel, Brushes.Black, 500, 50, 0, XYPosition.CenterMiddle)
+                    Call DrawRotatedString("KfW 55", grfx, Font_Stufe, Brushes.Black, 500, 635, 0, XYPosition.CenterMiddle)
+                    Call DrawRotatedString("KfW 70", grfx, Font_Stufe, Brushes.Black, 500, 515, 0, XYPosition.CenterMiddle)
                     Select Case Steuerelement.Art
                         Case 0
-                            Call DrawRotatedString("KfW 40", grfx, Font_32, Brushes.Black, 500, 755, 0, XYPosition.CenterMiddle)
+                            Call DrawRotatedString("KfW 40", grfx, Font_Stufe, Brushes.Black, 500, 755, 0, XYPosition.CenterMiddle)
                         Case 1
-                            Call DrawRotatedString("KfW 85", grfx, Font_32, Brushes.Black, 500, 395, 0, XYPosition.CenterMiddle)
-                            Call DrawRotatedString("KfW 100", grfx, Font_32, Brushes.Black, 500, 275, 0, XYPosition.CenterMiddle)
-                            Call DrawRotatedString("KfW 115", grfx, Font_32, Brushes.Black, 500, 155, 0, XYPosition.CenterMiddle)
+                            Call DrawRotatedString("KfW 85", grfx, Font_Stufe, Brushes.Black, 500, 395, 0, XYPosition.CenterMiddle)
+                            Call DrawRotatedString("KfW 100", grfx, Font_Stufe, Brushes.Black, 500, 275, 0, XYPosition.CenterMiddle)
+                            Call DrawRotatedString("KfW 115", grfx, Font_Stufe, Brushes.Black, 500, 155, 0, XYPosition.CenterMiddle)
                     End Select
 
                 Case 1
             End Select
 
-            Call DrawRotatedString("Primärenergiebedarf", grfx, Font_34, Brushes.Black, 25, 500, 270, XYPosition.CenterMiddle)
-            Call DrawRotatedString("Transmissionswärmeverlust", grfx, Font_34, Brushes.Black, 975, 500, 270, XYPosition.CenterMiddle)
+            Call DrawRotatedString("Primärenergiebedarf", grfx, Font_Titel, Brushes.Black, 25, 500, 270, XYPosition.CenterMiddle)
+            Call DrawRotatedString("Transmissionswärmeverlust", grfx, Font_Titel, Brushes.Black, 975, 500, 270, XYPosition.CenterMiddle)
 
-            Call DrawRotatedString("Primärenergiebedarf", grfx, Font_45, Brushes.Black, 300, 925, 0, XYPosition.CenterMiddle)
-            Call DrawRotatedString("Transmissionswärmeverlust", grfx, Font_45, Brushes.Black, 700, 925, 0, XYPosition.CenterMiddle)
+            Call DrawRotatedString("Primärenergiebedarf", grfx, Font_Beschriftung, Brushes.Black, 300, 925, 0, XYPosition.CenterMiddle)
+            Call DrawRotatedString("Transmissionswärmeverlust", grfx, Font_Beschriftung, Brushes.Black, 700, 925, 0, XYPosition.CenterMiddle)
 
             ' The left scale puts 100 % at y 260. The right scale puts 100 % at y 380, one band
             ' lower, so the same line carries different percentages on each side.
-            Call DrawRotatedString("40 %", grfx, Font_45, Brushes.Black, 90, 740, 0, XYPosition.CenterRight)
-            Call DrawRotatedString("55 %", grfx, Font_45, Brushes.Black, 90, 620, 0, XYPosition.CenterRight)
-            Call DrawRotatedString("70 %", grfx, Font_45, Brushes.Black, 90, 500, 0, XYPosition.CenterRight)
-            Call DrawRotatedString("85 %", grfx, Font_45, Brushes.Black, 90, 380, 0, XYPosition.CenterRight)
-            Call DrawRotatedString("100 %", grfx, Font_45, Brushes.Black, 90, 260, 0, XYPosition.CenterRight)
-            Call DrawRotatedString("115 %", grfx, Font_45, Brushes.Black, 90, 140, 0, XYPosition.CenterRight)
+            Call DrawRotatedString("40 %", grfx, Font_Beschriftung, Brushes.Black, 90, 740, 0, XYPosition.CenterRight)
+            Call DrawRotatedString("55 %", grfx, Font_Beschriftung, Brushes.Black, 90, 620, 0, XYPosition.CenterRight)
+            Call DrawRotatedString("70 %", grfx, Font_Beschriftung, Brushes.Black, 90, 500, 0, XYPosition.CenterRight)
+            Call DrawRotatedString("85 %", grfx, Font_Beschriftung, Brushes.Black, 90, 380, 0, XYPosition.CenterRight)
+            Call DrawRotatedString("100 %", grfx, Font_Beschriftung, Brushes.Black, 90, 260, 0, XYPosition.CenterRight)
+            Call DrawRotatedString("115 %", grfx, Font_Beschriftung, Brushes.Black, 90, 140, 0, XYPosition.CenterRight)
 
             If Steuerelement.Wert_PE_zul > 0 Then
                 ' Each multiplier matches the percentage label on the same line, so the band edge
                 ' shows the absolute value. For example, an allowed value of 60 gives 24.00 at the
                 ' 40 % line.
-                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_PE_zul * 0.4, 2), grfx, Font_35, Brushes.Black, 150, 740, 0, XYPosition.LowerRight)
-                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_PE_zul * 0.55, 2), grfx, Font_35, Brushes.Black, 150, 620, 0, XYPosition.LowerRight)
-                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_PE_zul * 0.7, 2), grfx, Font_35, Brushes.Black, 150, 500, 0, XYPosition.LowerRight)
-                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_PE_zul * 0.85, 2), grfx, Font_35, Brushes.Black, 150, 380, 0, XYPosition.LowerRight)
-                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_PE_zul * 1, 2), grfx, Font_35, Brushes.Black, 150, 260, 0, XYPosition.LowerRight)
-                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_PE_zul * 1.15, 2), grfx, Font_35, Brushes.Black, 150, 140, 0, XYPosition.LowerRight)
+                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_PE_zul * 0.4, 2), grfx, Font_Klein, Brushes.Black, 150, 740, 0, XYPosition.LowerRight)
+                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_PE_zul * 0.55, 2), grfx, Font_Klein, Brushes.Black, 150, 620, 0, XYPosition.LowerRight)
+                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_PE_zul * 0.7, 2), grfx, Font_Klein, Brushes.Black, 150, 500, 0, XYPosition.LowerRight)
+                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_PE_zul * 0.85, 2), grfx, Font_Klein, Brushes.Black, 150, 380, 0, XYPosition.LowerRight)
+                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_PE_zul * 1, 2), grfx, Font_Klein, Brushes.Black, 150, 260, 0, XYPosition.LowerRight)
+                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_PE_zul * 1.15, 2), grfx, Font_Klein, Brushes.Black, 150, 140, 0, XYPosition.LowerRight)
             End If
 
-            Call DrawRotatedString("55 %", grfx, Font_45, Brushes.Black, 950, 740, 0, XYPosition.CenterRight)
-            Call DrawRotatedString("70 %", grfx, Font_45, Brushes.Black, 950, 620, 0, XYPosition.CenterRight)
-            Call DrawRotatedString("85 %", grfx, Font_45, Brushes.Black, 950, 500, 0, XYPosition.CenterRight)
-            Call DrawRotatedString("100 %", grfx, Font_45, Brushes.Black, 950, 380, 0, XYPosition.CenterRight)
-            Call DrawRotatedString("115 %", grfx, Font_45, Brushes.Black, 950, 260, 0, XYPosition.CenterRight)
-            Call DrawRotatedString("130 %", grfx, Font_45, Brushes.Black, 950, 140, 0, XYPosition.CenterRight)
+            Call DrawRotatedString("55 %", grfx, Font_Beschriftung, Brushes.Black, 950, 740, 0, XYPosition.CenterRight)
+            Call DrawRotatedString("70 %", grfx, Font_Beschriftung, Brushes.Black, 950, 620, 0, XYPosition.CenterRight)
+            Call DrawRotatedString("85 %", grfx, Font_Beschriftung, Brushes.Black, 950, 500, 0, XYPosition.CenterRight)
+            Call DrawRotatedString("100 %", grfx, Font_Beschriftung, Brushes.Black, 950, 380, 0, XYPosition.CenterRight)
+            Call DrawRotatedString("115 %", grfx, Font_Beschriftung, Brushes.Black, 950, 260, 0, XYPosition.CenterRight)
+            Call DrawRotatedString("130 %", grfx, Font_Beschriftung, Brushes.Black, 950, 140, 0, XYPosition.CenterRight)
             If Steuerelement.Wert_HT_zul > 0 Then
-                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_HT_zul * 0.55, 3), grfx, Font_35, Brushes.Black, 890, 740, 0, XYPosition.LowerRight)
-                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_HT_zul * 0.7, 3), grfx, Font_35, Brushes.Black, 890, 620, 0, XYPosition.LowerRight)
-                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_HT_zul * 0.85, 3), grfx, Font_35, Brushes.Black, 890, 500, 0, XYPosition.LowerRight)
-                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_HT_zul * 1.0, 3), grfx, Font_35, Brushes.Black, 890, 380, 0, XYPosition.LowerRight)
-                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_HT_zul * 1.15, 3), grfx, Font_35, Brushes.Black, 890, 260, 0, XYPosition.LowerRight)
-                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_HT_zul * 1.3, 3), grfx, Font_35, Brushes.Black, 890, 140, 0, XYPosition.LowerRight)
+                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_HT_zul * 0.55, 3), grfx, Font_Klein, Brushes.Black, 890, 740, 0, XYPosition.LowerRight)
+                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_HT_zul * 0.7, 3), grfx, Font_Klein, Brushes.Black, 890, 620, 0, XYPosition.LowerRight)
+                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_HT_zul * 0.85, 3), grfx, Font_Klein, Brushes.Black, 890, 500, 0, XYPosition.LowerRight)
+                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_HT_zul * 1.0, 3), grfx, Font_Klein, Brushes.Black, 890, 380, 0, XYPosition.LowerRight)
+                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_HT_zul * 1.15, 3), grfx, Font_Klein, Brushes.Black, 890, 260, 0, XYPosition.LowerRight)
+                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_HT_zul * 1.3, 3), grfx, Font_Klein, Brushes.Black, 890, 140, 0, XYPosition.LowerRight)
             End If
 
             ' Nothing is drawn without a positive allowed value, which also avoids dividing by
@@ -336,8 +336,8 @@ Public Class Grafik_KfW_WB_4108
 
                 ' The value and its percentage are printed 12 and 30 px below the bar's top edge,
                 ' inside the bar.
-                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_PE_vorh, 2) & " kWh/m²a", grfx, Font_45, Brushes.Black, 300, Pos_Bal + 12, 0, XYPosition.CenterMiddle)
-                Call DrawRotatedString(FormatNumber(P1, 2) & " %", grfx, Font_45, Brushes.Black, 300, Pos_Bal + 30, 0, XYPosition.CenterMiddle)
+                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_PE_vorh, 2) & " kWh/m²a", grfx, Font_Beschriftung, Brushes.Black, 300, Pos_Bal + 12, 0, XYPosition.CenterMiddle)
+                Call DrawRotatedString(FormatNumber(P1, 2) & " %", grfx, Font_Beschriftung, Brushes.Black, 300, Pos_Bal + 30, 0, XYPosition.CenterMiddle)
             End If
 
             If Steuerelement.Wert_HT_zul > 0 Then
@@ -351,8 +351,8 @@ Public Class Grafik_KfW_WB_4108
                 grfx.FillRectangle(S6, 600, Pos_Bal, 200, Lang_Bal)
                 grfx.DrawRectangle(BP3, 600, Pos_Bal, 200, Lang_Bal)
 
-                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_HT_vorh, 3) & " W/(m²K)", grfx, Font_45, Brushes.Black, 700, Pos_Bal + 12, 0, XYPosition.CenterMiddle)
-                Call DrawRotatedString(FormatNumber(P1, 2) & " %", grfx, Font_45, Brushes.Black, 700, Pos_Bal + 30, 0, XYPosition.CenterMiddle)
+                Call DrawRotatedString(FormatNumber(Steuerelement.Wert_HT_vorh, 3) & " W/(m²K)", grfx, Font_Beschriftung, Brushes.Black, 700, Pos_Bal + 12, 0, XYPosition.CenterMiddle)
+                Call DrawRotatedString(FormatNumber(P1, 2) & " %", grfx, Font_Beschriftung, Brushes.Black, 700, Pos_Bal + 30, 0, XYPosition.CenterMiddle)
 
             End If
 
@@ -364,7 +364,7 @@ Public Class Grafik_KfW_WB_4108
             grfx.DrawLine(BP1, 95, 900, 905, 900)
 
             grfx.Dispose()
-            Font_32.Dispose() : Font_34.Dispose() : Font_45.Dispose() : Font_35.Dispose()
+            Font_Stufe.Dispose() : Font_Titel.Dispose() : Font_Beschriftung.Dispose() : Font_Klein.Dispose()
             S2.Dispose() : S3.Dispose() : S5.Dispose() : S6.Dispose()
             BP1.Dispose() : BP2.Dispose() : BP3.Dispose()
 

@@ -1808,25 +1808,25 @@ Module Modul_Chart_Listview
 
         ListViewItem2 = New System.Windows.Forms.ListViewItem
 
-        ' Comma is the number of decimals for every month below.
-        Dim Comma = 2
+        ' The same number of decimals applies to every month below.
+        Dim Nachkommastellen = 2
 
         ListViewItem2.Text = Text
         With ListViewItem2.SubItems
             .Add(Formelzeichen)
             .Add("")
-            .Add(FormatNumber(Werte.Januar, Comma))
-            .Add(FormatNumber(Werte.Februar, Comma))
-            .Add(FormatNumber(Werte.Maerz, Comma))
-            .Add(FormatNumber(Werte.April, Comma))
-            .Add(FormatNumber(Werte.Mai, Comma))
-            .Add(FormatNumber(Werte.Juni, Comma))
-            .Add(FormatNumber(Werte.Juli, Comma))
-            .Add(FormatNumber(Werte.August, Comma))
-            .Add(FormatNumber(Werte.September, Comma))
-            .Add(FormatNumber(Werte.Oktober, Comma))
-            .Add(FormatNumber(Werte.November, Comma))
-            .Add(FormatNumber(Werte.Dezember, Comma))
+            .Add(FormatNumber(Werte.Januar, Nachkommastellen))
+            .Add(FormatNumber(Werte.Februar, Nachkommastellen))
+            .Add(FormatNumber(Werte.Maerz, Nachkommastellen))
+            .Add(FormatNumber(Werte.April, Nachkommastellen))
+            .Add(FormatNumber(Werte.Mai, Nachkommastellen))
+            .Add(FormatNumber(Werte.Juni, Nachkommastellen))
+            .Add(FormatNumber(Werte.Juli, Nachkommastellen))
+            .Add(FormatNumber(Werte.August, Nachkommastellen))
+            .Add(FormatNumber(Werte.September, Nachkommastellen))
+            .Add(FormatNumber(Werte.Oktober, Nachkommastellen))
+            .Add(FormatNumber(Werte.November, Nachkommastellen))
+            .Add(FormatNumber(Werte.Dezember, Nachkommastellen))
         End With
 
         ListViewItem2.ForeColor = Farbe
@@ -2015,24 +2015,24 @@ Module Modul_Chart_Listview
 
         ListViewItem9 = New System.Windows.Forms.ListViewItem
 
-        Dim Comma = 2
+        Dim Nachkommastellen = 2
 
         ListViewItem9.Text = Text
         With ListViewItem9.SubItems
             .Add(Formelzeichen)
-            .Add(FormatNumber(Wert, Comma))
-            .Add(FormatNumber(Werte.Januar, Comma))
-            .Add(FormatNumber(Werte.Februar, Comma))
-            .Add(FormatNumber(Werte.Maerz, Comma))
-            .Add(FormatNumber(Werte.April, Comma))
-            .Add(FormatNumber(Werte.Mai, Comma))
-            .Add(FormatNumber(Werte.Juni, Comma))
-            .Add(FormatNumber(Werte.Juli, Comma))
-            .Add(FormatNumber(Werte.August, Comma))
-            .Add(FormatNumber(Werte.September, Comma))
-            .Add(FormatNumber(Werte.Oktober, Comma))
-            .Add(FormatNumber(Werte.November, Comma))
-            .Add(FormatNumber(Werte.Dezember, Comma))
+            .Add(FormatNumber(Wert, Nachkommastellen))
+            .Add(FormatNumber(Werte.Januar, Nachkommastellen))
+            .Add(FormatNumber(Werte.Februar, Nachkommastellen))
+            .Add(FormatNumber(Werte.Maerz, Nachkommastellen))
+            .Add(FormatNumber(Werte.April, Nachkommastellen))
+            .Add(FormatNumber(Werte.Mai, Nachkommastellen))
+            .Add(FormatNumber(Werte.Juni, Nachkommastellen))
+            .Add(FormatNumber(Werte.Juli, Nachkommastellen))
+            .Add(FormatNumber(Werte.August, Nachkommastellen))
+            .Add(FormatNumber(Werte.September, Nachkommastellen))
+            .Add(FormatNumber(Werte.Oktober, Nachkommastellen))
+            .Add(FormatNumber(Werte.November, Nachkommastellen))
+            .Add(FormatNumber(Werte.Dezember, Nachkommastellen))
         End With
 
         ListViewItem9.ForeColor = Farbe

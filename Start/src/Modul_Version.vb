@@ -518,7 +518,7 @@ Module Modul_Version
         Try
             Dim classAndDescription As String = "GEG-PRO Wohnbau"
             Dim Openwith As String = My.Application.Info.DirectoryPath & "\Start.exe %1"
-            Dim IconPath As String = "GEG-PRO Wohnbau"
+            Dim className As String = "GEG-PRO Wohnbau"
             Dim DefaultIcon As String = My.Application.Info.DirectoryPath & "\Start.exe"
             Dim DefaultIconNr As String = "0"
             Dim Dateiendung As String = "wb1"
@@ -526,7 +526,7 @@ Module Modul_Version
             ' Writing below HKEY_CLASSES_ROOT can require administrator rights. Any exception,
             ' including a refused write, is caught below and the method returns, so start-up
             ' continues without that file association.
-            baseKey = Registry.ClassesRoot.CreateSubKey(IconPath)
+            baseKey = Registry.ClassesRoot.CreateSubKey(className)
             baseKey.SetValue(Nothing, classAndDescription)
 
             ' Both strings are fixed and non-empty here, so the DefaultIcon key is always written.
@@ -547,7 +547,7 @@ Module Modul_Version
             ' unchanged.
             baseKey.Close()
             baseKey = Registry.ClassesRoot.CreateSubKey("." & Dateiendung)
-            baseKey.SetValue(Nothing, IconPath)
+            baseKey.SetValue(Nothing, className)
         Catch ex As Exception
             Exit Sub
         Finally
@@ -567,12 +567,12 @@ Module Modul_Version
         Try
             Dim classAndDescription As String = "GEG-PRO Wohnbau"
             Dim Openwith As String = My.Application.Info.DirectoryPath & "\Start.exe %1"
-            Dim IconPath As String = "GEG-PRO Wohnbau"
+            Dim className As String = "GEG-PRO Wohnbau"
             Dim DefaultIcon As String = My.Application.Info.DirectoryPath & "\Start.exe"
             Dim DefaultIconNr As String = "0"
             Dim Dateiendung As String = "e41"
 
-            baseKey = Registry.ClassesRoot.CreateSubKey(IconPath)
+            baseKey = Registry.ClassesRoot.CreateSubKey(className)
             baseKey.SetValue(Nothing, classAndDescription)
 
             If DefaultIcon <> "" And DefaultIconNr <> "" Then
@@ -586,7 +586,7 @@ Module Modul_Version
 
             baseKey.Close()
             baseKey = Registry.ClassesRoot.CreateSubKey("." & Dateiendung)
-            baseKey.SetValue(Nothing, IconPath)
+            baseKey.SetValue(Nothing, className)
         Catch ex As Exception
             Exit Sub
         Finally
@@ -605,12 +605,12 @@ Module Modul_Version
         Try
             Dim classAndDescription As String = "GEG-PRO Nichtwohnbau"
             Dim Openwith As String = My.Application.Info.DirectoryPath & "\Start.exe %1"
-            Dim IconPath As String = "GEG-PRO Nichtwohnbau"
+            Dim className As String = "GEG-PRO Nichtwohnbau"
             Dim DefaultIcon As String = My.Application.Info.DirectoryPath & "\Start.exe"
             Dim DefaultIconNr As String = "0"
             Dim Dateiendung As String = "NWB"
 
-            baseKey = Registry.ClassesRoot.CreateSubKey(IconPath)
+            baseKey = Registry.ClassesRoot.CreateSubKey(className)
             baseKey.SetValue(Nothing, classAndDescription)
 
             If DefaultIcon <> "" And DefaultIconNr <> "" Then
@@ -624,7 +624,7 @@ Module Modul_Version
 
             baseKey.Close()
             baseKey = Registry.ClassesRoot.CreateSubKey("." & Dateiendung)
-            baseKey.SetValue(Nothing, IconPath)
+            baseKey.SetValue(Nothing, className)
         Catch ex As Exception
             Exit Sub
         Finally
@@ -643,12 +643,12 @@ Module Modul_Version
         Try
             Dim classAndDescription As String = "GEG-PRO Nichtwohnbau"
             Dim Openwith As String = My.Application.Info.DirectoryPath & "\Start.exe %1"
-            Dim IconPath As String = "GEG-PRO Nichtwohnbau"
+            Dim className As String = "GEG-PRO Nichtwohnbau"
             Dim DefaultIcon As String = My.Application.Info.DirectoryPath & "\Start.exe"
             Dim DefaultIconNr As String = "0"
             Dim Dateiendung As String = "e18"
 
-            baseKey = Registry.ClassesRoot.CreateSubKey(IconPath)
+            baseKey = Registry.ClassesRoot.CreateSubKey(className)
             baseKey.SetValue(Nothing, classAndDescription)
 
             If DefaultIcon <> "" And DefaultIconNr <> "" Then
@@ -662,7 +662,7 @@ Module Modul_Version
 
             baseKey.Close()
             baseKey = Registry.ClassesRoot.CreateSubKey("." & Dateiendung)
-            baseKey.SetValue(Nothing, IconPath)
+            baseKey.SetValue(Nothing, className)
         Catch ex As Exception
             Exit Sub
         Finally
