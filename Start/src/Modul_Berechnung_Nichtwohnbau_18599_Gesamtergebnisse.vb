@@ -88,9 +88,9 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
 
             ' The reference building is reduced by the factor of the room temperature class; the
             ' single-zone model uses class 0 as its reference routine does.
-            Dim B As Single = 1
-            If Referenz Then B = Auswahl_Multiplikator(Gesetz, Anlass, Berechnungsart, If(Einzonen, 0, CInt(Zone.Raum_Solltemperatur)))
-            Dim C As Single = Auswahl_Multiplikator_KfW(Gesetz, Anlass, Berechnungsart, If(Einzonen, 0, CInt(Zone.Raum_Solltemperatur)))
+            Dim Multiplikator As Single = 1
+            If Referenz Then Multiplikator = Auswahl_Multiplikator(Gesetz, Anlass, Berechnungsart, If(Einzonen, 0, CInt(Zone.Raum_Solltemperatur)))
+            Dim Multiplikator_KfW As Single = Auswahl_Multiplikator_KfW(Gesetz, Anlass, Berechnungsart, If(Einzonen, 0, CInt(Zone.Raum_Solltemperatur)))
 
             With G
                 .Gesamtbruttoflaeche += Zone.Bruttoflaeche
@@ -102,17 +102,17 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
             End With
 
             If Einzonen Then
-                Beleuchtung_Addieren(VB_Beleuchtung_Einzonengebaeude, G, Erg_Beleuchtung(1), B, C, Referenz)
-                Klima_Addieren(VB_Klima_Einzonengebaeude, G, Erg_Klima(1), B, C, Referenz)
+                Beleuchtung_Addieren(VB_Beleuchtung_Einzonengebaeude, G, Erg_Beleuchtung(1), Multiplikator, Multiplikator_KfW, Referenz)
+                Klima_Addieren(VB_Klima_Einzonengebaeude, G, Erg_Klima(1), Multiplikator, Multiplikator_KfW, Referenz)
             ElseIf Referenz Then
                 Dim Beleuchtung As New VarBeleuchtung, Klima As New VarKlima
-                Beleuchtung_Addieren(Beleuchtung, G, Erg_Beleuchtung(Nr), B, C, Referenz)
-                Klima_Addieren(Klima, G, Erg_Klima(Nr), B, C, Referenz)
+                Beleuchtung_Addieren(Beleuchtung, G, Erg_Beleuchtung(Nr), Multiplikator, Multiplikator_KfW, Referenz)
+                Klima_Addieren(Klima, G, Erg_Klima(Nr), Multiplikator, Multiplikator_KfW, Referenz)
                 Beleuchtung_Referenz(VB_Beleuchtung(CInt(VB_Zonen(Nr).Beleuchtung_Nr)), Beleuchtung, 1)
                 Klima_Referenz(VB_Klima(CInt(VB_Zonen(Nr).Klima_Nr)), Klima, 1)
             Else
-                Beleuchtung_Addieren(VB_Beleuchtung(CInt(Zone.Beleuchtung_Nr)), G, Erg_Beleuchtung(Nr), B, C, Referenz)
-                Klima_Addieren(VB_Klima(CInt(Zone.Klima_Nr)), G, Erg_Klima(Nr), B, C, Referenz)
+                Beleuchtung_Addieren(VB_Beleuchtung(CInt(Zone.Beleuchtung_Nr)), G, Erg_Beleuchtung(Nr), Multiplikator, Multiplikator_KfW, Referenz)
+                Klima_Addieren(VB_Klima(CInt(Zone.Klima_Nr)), G, Erg_Klima(Nr), Multiplikator, Multiplikator_KfW, Referenz)
             End If
 
             For Gruppe As Integer = 0 To If(Einzonen, 0, 4)
@@ -123,17 +123,17 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                     Traeger_Heizung = CInt(VB_Heizung_Referenzgebaeude(CInt(Zone.Heizung(Gruppe).Referenzanlage)).Erzeuger_Energietraeger)
                 End If
                 If Einzonen Then
-                    Warmwasser_Addieren(VB_Warmwasser_Einzonengebaeude, G, Erg_Warmwasser(1, 0), B, C, Traeger_Warmwasser, Referenz)
-                    Heizung_Addieren(VB_Heizung_Einzonengebaeude, G, Erg_Heizung(1, 0), B, C, Traeger_Heizung, Referenz)
+                    Warmwasser_Addieren(VB_Warmwasser_Einzonengebaeude, G, Erg_Warmwasser(1, 0), Multiplikator, Multiplikator_KfW, Traeger_Warmwasser, Referenz)
+                    Heizung_Addieren(VB_Heizung_Einzonengebaeude, G, Erg_Heizung(1, 0), Multiplikator, Multiplikator_KfW, Traeger_Heizung, Referenz)
                 ElseIf Referenz Then
                     Dim Warmwasser As New VarWarmwasser, Heizung As New VarHeizung
-                    Warmwasser_Addieren(Warmwasser, G, Erg_Warmwasser(Nr, Gruppe), B, C, Traeger_Warmwasser, Referenz)
-                    Heizung_Addieren(Heizung, G, Erg_Heizung(Nr, Gruppe), B, C, Traeger_Heizung, Referenz)
+                    Warmwasser_Addieren(Warmwasser, G, Erg_Warmwasser(Nr, Gruppe), Multiplikator, Multiplikator_KfW, Traeger_Warmwasser, Referenz)
+                    Heizung_Addieren(Heizung, G, Erg_Heizung(Nr, Gruppe), Multiplikator, Multiplikator_KfW, Traeger_Heizung, Referenz)
                     Warmwasser_Referenz(VB_Warmwasser(CInt(VB_Zonen(Nr).Warmwasser_Nr(Gruppe))), Warmwasser, 1)
                     Heizung_Referenz(VB_Heizung(CInt(VB_Zonen(Nr).Heizung_Nr(Gruppe))), Heizung, 1)
                 Else
-                    Warmwasser_Addieren(VB_Warmwasser(CInt(Zone.Warmwasser_Nr(Gruppe))), G, Erg_Warmwasser(Nr, Gruppe), B, C, Traeger_Warmwasser, Referenz)
-                    Heizung_Addieren(VB_Heizung(CInt(Zone.Heizung_Nr(Gruppe))), G, Erg_Heizung(Nr, Gruppe), B, C, Traeger_Heizung, Referenz)
+                    Warmwasser_Addieren(VB_Warmwasser(CInt(Zone.Warmwasser_Nr(Gruppe))), G, Erg_Warmwasser(Nr, Gruppe), Multiplikator, Multiplikator_KfW, Traeger_Warmwasser, Referenz)
+                    Heizung_Addieren(VB_Heizung(CInt(Zone.Heizung_Nr(Gruppe))), G, Erg_Heizung(Nr, Gruppe), Multiplikator, Multiplikator_KfW, Traeger_Heizung, Referenz)
                 End If
             Next
         Next
@@ -239,12 +239,12 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
         S.Q_l_f_BW = Nullnummer(0) : S.Q_l_f_HW = Nullnummer(0) : S.Q_l_p = Nullnummer(0) : S.Q_l_p_ohne_Abschlag = Nullnummer(0) : S.Q_l_p_KfW = Nullnummer(0)
     End Sub
 
-    Private Sub Beleuchtung_Addieren(ByRef S As VarBeleuchtung, ByRef G As VarNichtwohnbau_und_Wohnbau, ByVal E As VarBeleuchtungErgebnisse, ByVal B As Single, ByVal C As Single, ByVal Referenz As Boolean)
+    Private Sub Beleuchtung_Addieren(ByRef S As VarBeleuchtung, ByRef G As VarNichtwohnbau_und_Wohnbau, ByVal E As VarBeleuchtungErgebnisse, ByVal Multiplikator As Single, ByVal Multiplikator_KfW As Single, ByVal Referenz As Boolean)
         Dim f_BW As VarErgebnisse = Addition(E.Q_l_f_BW_Normal, E.Q_l_f_BW_WE)
         Dim f_HW As VarErgebnisse = Addition(E.Q_l_f_HW_Normal, E.Q_l_f_HW_WE)
         Dim p_ohne As VarErgebnisse = Addition(E.Q_l_p_Normal, E.Q_l_p_WE)
-        Dim p As VarErgebnisse = Multiplikation(p_ohne, B)
-        Dim p_KfW As VarErgebnisse = Multiplikation(p_ohne, C)
+        Dim p As VarErgebnisse = Multiplikation(p_ohne, Multiplikator)
+        Dim p_KfW As VarErgebnisse = Multiplikation(p_ohne, Multiplikator_KfW)
         S.Q_l_f_BW = Addition(S.Q_l_f_BW, f_BW) : S.Q_l_f_HW = Addition(S.Q_l_f_HW, f_HW)
         S.Q_l_p = Addition(S.Q_l_p, p) : S.Q_l_p_ohne_Abschlag = Addition(S.Q_l_p_ohne_Abschlag, p_ohne) : S.Q_l_p_KfW = Addition(S.Q_l_p_KfW, p_KfW)
         G.Q_f_BW = Addition(G.Q_f_BW, f_BW) : G.Q_l_f_BW = Addition(G.Q_l_f_BW, f_BW)
@@ -267,12 +267,12 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
         S.Q_c_p_ohne_Abschlag = Nullnummer(0) : S.Q_c_p_aux_ohne_Abschlag = Nullnummer(0) : S.Q_c_p_KfW = Nullnummer(0)
     End Sub
 
-    Private Sub Klima_Addieren(ByRef S As VarKlima, ByRef G As VarNichtwohnbau_und_Wohnbau, ByVal E As VarKlimaErgebnisse, ByVal B As Single, ByVal C As Single, ByVal Referenz As Boolean)
+    Private Sub Klima_Addieren(ByRef S As VarKlima, ByRef G As VarNichtwohnbau_und_Wohnbau, ByVal E As VarKlimaErgebnisse, ByVal Multiplikator As Single, ByVal Multiplikator_KfW As Single, ByVal Referenz As Boolean)
         Dim f_BW As VarErgebnisse = Addition(E.Q_c_f_BW_Normal, E.Q_c_f_BW_WE)
         Dim f_HW As VarErgebnisse = Addition(E.Q_c_f_HW_Normal, E.Q_c_f_HW_WE)
         Dim p_ohne As VarErgebnisse = Addition(E.Q_c_p_Normal, E.Q_c_p_WE)
-        Dim p As VarErgebnisse = Multiplikation(p_ohne, B)
-        Dim p_KfW As VarErgebnisse = Multiplikation(p_ohne, C)
+        Dim p As VarErgebnisse = Multiplikation(p_ohne, Multiplikator)
+        Dim p_KfW As VarErgebnisse = Multiplikation(p_ohne, Multiplikator_KfW)
         S.Q_c_f_BW = Addition(S.Q_c_f_BW, f_BW) : S.Q_c_f_HW = Addition(S.Q_c_f_HW, f_HW)
         S.Q_c_p = Addition(S.Q_c_p, p) : S.Q_c_p_ohne_Abschlag = Addition(S.Q_c_p_ohne_Abschlag, p_ohne) : S.Q_c_p_KfW = Addition(S.Q_c_p_KfW, p_KfW)
         G.Q_f_BW = Addition(G.Q_f_BW, f_BW) : G.Q_c_f_BW = Addition(G.Q_c_f_BW, f_BW)
@@ -300,7 +300,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
         S.Q_w_p_KfW = Nullnummer(0) : S.Q_w_p_aux_KfW = Nullnummer(0)
     End Sub
 
-    Private Sub Warmwasser_Addieren(ByRef S As VarWarmwasser, ByRef G As VarNichtwohnbau_und_Wohnbau, ByVal E As VarWarmwasserErgebnisse, ByVal B As Single, ByVal C As Single, ByVal Traeger As Integer, ByVal Referenz As Boolean)
+    Private Sub Warmwasser_Addieren(ByRef S As VarWarmwasser, ByRef G As VarNichtwohnbau_und_Wohnbau, ByVal E As VarWarmwasserErgebnisse, ByVal Multiplikator As Single, ByVal Multiplikator_KfW As Single, ByVal Traeger As Integer, ByVal Referenz As Boolean)
         Dim b_ As VarErgebnisse = Addition(E.Q_w_b_Normal, E.Q_w_b_WE)
         Dim outg As VarErgebnisse = Addition(E.Q_w_outg_mit_Solarabzug_Normal, E.Q_w_outg_mit_Solarabzug_WE)
         Dim sol As VarErgebnisse = Addition(E.Q_w_sol_Normal, E.Q_w_sol_WE)
@@ -310,8 +310,8 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
         Dim f_HW_aux As VarErgebnisse = Addition(E.Q_w_f_HW_aux_Normal, E.Q_w_f_HW_aux_WE)
         Dim p_ohne As VarErgebnisse = Addition(E.Q_w_p_Normal, E.Q_w_p_WE)
         Dim p_aux_ohne As VarErgebnisse = Addition(E.Q_w_p_aux_Normal, E.Q_w_p_aux_WE)
-        Dim p As VarErgebnisse = Multiplikation(p_ohne, B), p_aux As VarErgebnisse = Multiplikation(p_aux_ohne, B)
-        Dim p_KfW As VarErgebnisse = Multiplikation(p_ohne, C), p_aux_KfW As VarErgebnisse = Multiplikation(p_aux_ohne, C)
+        Dim p As VarErgebnisse = Multiplikation(p_ohne, Multiplikator), p_aux As VarErgebnisse = Multiplikation(p_aux_ohne, Multiplikator)
+        Dim p_KfW As VarErgebnisse = Multiplikation(p_ohne, Multiplikator_KfW), p_aux_KfW As VarErgebnisse = Multiplikation(p_aux_ohne, Multiplikator_KfW)
         S.Q_w_b = Addition(S.Q_w_b, b_) : S.Q_w_outg = Addition(S.Q_w_outg, outg) : S.Q_w_solar = Addition(S.Q_w_solar, sol)
         S.Q_w_f_BW = Addition(S.Q_w_f_BW, f_BW) : S.Q_w_f_BW_aux = Addition(S.Q_w_f_BW_aux, f_BW_aux)
         S.Q_w_f_HW = Addition(S.Q_w_f_HW, f_HW) : S.Q_w_f_HW_aux = Addition(S.Q_w_f_HW_aux, f_HW_aux)
@@ -345,7 +345,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
         S.Q_h_p_KfW = Nullnummer(0) : S.Q_h_p_aux_KfW = Nullnummer(0)
     End Sub
 
-    Private Sub Heizung_Addieren(ByRef S As VarHeizung, ByRef G As VarNichtwohnbau_und_Wohnbau, ByVal E As VarHeizungErgebnisse, ByVal B As Single, ByVal C As Single, ByVal Traeger As Integer, ByVal Referenz As Boolean)
+    Private Sub Heizung_Addieren(ByRef S As VarHeizung, ByRef G As VarNichtwohnbau_und_Wohnbau, ByVal E As VarHeizungErgebnisse, ByVal Multiplikator As Single, ByVal Multiplikator_KfW As Single, ByVal Traeger As Integer, ByVal Referenz As Boolean)
         Dim b_ As VarErgebnisse = Addition(E.Q_h_b_Anteil_Normal, E.Q_h_b_Anteil_WE)
         Dim outg As VarErgebnisse = Addition(E.Q_h_outg_mit_Solarabzug_Normal, E.Q_h_outg_mit_Solarabzug_WE)
         Dim sol As VarErgebnisse = Addition(E.Q_h_sol_Normal, E.Q_h_sol_WE)
@@ -355,8 +355,8 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
         Dim f_HW_aux As VarErgebnisse = Addition(E.Q_h_f_HW_aux_Normal, E.Q_h_f_HW_aux_WE)
         Dim p_ohne As VarErgebnisse = Addition(E.Q_h_p_Normal, E.Q_h_p_WE)
         Dim p_aux_ohne As VarErgebnisse = Addition(E.Q_h_p_aux_Normal, E.Q_h_p_aux_WE)
-        Dim p As VarErgebnisse = Multiplikation(p_ohne, B), p_aux As VarErgebnisse = Multiplikation(p_aux_ohne, B)
-        Dim p_KfW As VarErgebnisse = Multiplikation(p_ohne, C), p_aux_KfW As VarErgebnisse = Multiplikation(p_aux_ohne, C)
+        Dim p As VarErgebnisse = Multiplikation(p_ohne, Multiplikator), p_aux As VarErgebnisse = Multiplikation(p_aux_ohne, Multiplikator)
+        Dim p_KfW As VarErgebnisse = Multiplikation(p_ohne, Multiplikator_KfW), p_aux_KfW As VarErgebnisse = Multiplikation(p_aux_ohne, Multiplikator_KfW)
         S.Q_h_b = Addition(S.Q_h_b, b_) : S.Q_h_outg = Addition(S.Q_h_outg, outg) : S.Q_h_Solar = Addition(S.Q_h_Solar, sol)
         S.Q_h_f_BW = Addition(S.Q_h_f_BW, f_BW) : S.Q_h_f_BW_aux = Addition(S.Q_h_f_BW_aux, f_BW_aux)
         S.Q_h_f_HW = Addition(S.Q_h_f_HW, f_HW) : S.Q_h_f_HW_aux = Addition(S.Q_h_f_HW_aux, f_HW_aux)
