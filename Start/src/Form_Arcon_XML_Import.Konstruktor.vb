@@ -92,7 +92,7 @@ Partial Public Class Form_Arcon_XML_Import
     ''' The file is read here rather than in the constructor, so the controls and styling already
     ''' exist when the import fills them.
     ''' </summary>
-    Private Sub Form_Allgemeines_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Arcon_XML_Import_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' The reset runs before the import on every load, so the import is the last writer.
             Variablen_Zuruecksetzen()

@@ -58,7 +58,7 @@ Public Class Form_DIN_EN_15316_4_6
         Button_OK.Text = MySprache(My.Settings.Beschriftung_Speichern)
     End Sub
 
-    Private Sub Form_Allgemeines_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+    Private Sub Form_DIN_EN_15316_4_6_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         Dim i As Single
 
         With VB_Allgemein.Photovoltaikanlage

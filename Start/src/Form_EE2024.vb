@@ -41,7 +41,7 @@ Public Class Form_EE2024
 	''' Copies the stored values into the controls and starts the timer that builds the overview
 	''' list.
 	''' </summary>
-	Private Sub Form_Allgemeines_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+	Private Sub Form_EE2024_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 		Try
 			'Variable vorher einlesen
             With VB_Allgemein.ErneuerbareEnergien_ab_2024

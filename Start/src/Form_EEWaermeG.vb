@@ -34,7 +34,7 @@ Public Class Form_EEWaermeG
         End Try
     End Sub
 
-    Private Sub Form_Allgemeines_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Form_EEWaermeG_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             Dim i As Single
             With VB_Allgemein.EEWaermeG

@@ -64,7 +64,7 @@ Public Class Form_Energieberatung_Investitionskosten_Einfach
 
     End Sub
 
-    Private Sub Form_Allgemeines_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form_Energieberatung_Investitionskosten_Einfach_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Try
 

@@ -56,7 +56,7 @@ Public Class Form_Energieberatung_Optimieren_Drehen
     ''' <summary>
     ''' Fenster wird geladen, der Timer wird in dieser Prozedur gestartet
     ''' </summary>
-    Private Sub Form_Allgemeines_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Energieberatung_Optimieren_Drehen_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         Try
             ' The lists are filled on the first timer tick, after Load, rather than during Load

@@ -44,7 +44,7 @@ Public Class Form_Energieberatung_Optimieren_Spiegeln
             MsgBox(ex.Message & "-" & ex.StackTrace)
         End Try
     End Sub
-    Private Sub Form_Allgemeines_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Form_Energieberatung_Optimieren_Spiegeln_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             Timer1.Start()
         Catch ex As Exception

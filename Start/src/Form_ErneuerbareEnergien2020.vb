@@ -50,7 +50,7 @@ Public Class Form_ErneuerbareEnergien2020
     End Sub
 
 
-    Private Sub Form_Allgemeines_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_ErneuerbareEnergien2020_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Wert As Single
         Try
             With VB_Allgemein.ErneuerbareEnergien

@@ -6,7 +6,7 @@ Partial Class Form_Export_KfW
     ''' data, not by position. A stored code with no matching item leaves that combo's selection as
     ''' it was.
     ''' </summary>
-    Private Sub Form_Allgemeines_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Export_KfW_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Dim i As Single
             Dim KfW_Daten = VB_Allgemein.KfW

@@ -23,7 +23,7 @@ Public Class Form_ISFP_Zentrale
 
     End Sub
 
-    Private Sub Form_Allgemeines_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form_ISFP_Zentrale_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Try
 

@@ -32,7 +32,7 @@ Public Class Form_Zusatzmodul_Sommerlicher_Waermeschutz_Randbedingungen
 
     End Sub
 
-    Private Sub Form_Allgemeines_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Zusatzmodul_Sommerlicher_Waermeschutz_Randbedingungen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim j As Single
 
