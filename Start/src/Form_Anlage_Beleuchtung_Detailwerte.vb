@@ -49,7 +49,7 @@ Public Class Form_Anlage_Beleuchtung_Detailwerte
             MsgBox(ex.Message & "-" & ex.StackTrace)
         End Try
     End Sub
-    Private Sub Form_Allgemeines_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Anlage_Beleuchtung_Detailwerte_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' Setting Checked here raises the CheckedChanged handlers, which enable the matching
             ' fields and keep the groups exclusive. The monthly flag is loaded after the other

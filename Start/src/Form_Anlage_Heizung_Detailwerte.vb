@@ -82,7 +82,7 @@ Public Class Form_Anlage_Heizung_Detailwerte
     ''' Copies the stored values into the controls before the flags. Setting a checkbox then enables
     ''' its input through the matching CheckedChanged handler.
     ''' </summary>
-    Private Sub Form_Allgemeines_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Anlage_Heizung_Detailwerte_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
             ' Both branches fill the same controls from a Heizung_Detailwerte member. Only the

@@ -41,7 +41,7 @@ Public Class Form_Anlage_Klima_Detailwerte
     End Sub
 
     'OK, Form laden
-    Private Sub Form_Allgemeines_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Anlage_Klima_Detailwerte_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
 

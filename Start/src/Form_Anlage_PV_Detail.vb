@@ -53,7 +53,7 @@ Public Class Form_Anlage_PV_Detail
                         Auswahl_PV_Art_Verrechnung.Items.Add(MySprache(My.Settings.Beschriftung_PV_Art_Verrechnung_7))
                         SetItemData(Auswahl_PV_Art_Verrechnung, 0, 0)
                 End Select
-                ' Default for new projects. Form_Allgemeines_Load overrides it only when the
+                ' Default for new projects. Form_Anlage_PV_Detail_Load overrides it only when the
                 ' stored value matches an item's data.
                 Auswahl_PV_Art_Verrechnung.SelectedIndex = 0
 
@@ -210,7 +210,7 @@ Public Class Form_Anlage_PV_Detail
     '===================================================================================
     ' Laden der Daten
     '===================================================================================
-    Private Sub Form_Allgemeines_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Anlage_PV_Detail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Single counter. It is exact for these small counts, and CInt converts it because item
         ' indices are Integer.
         Dim i As Single
