@@ -34,7 +34,7 @@ Public Class Form_Allgemeines_Abstandshalter
     End Sub
 
 
-    Private Sub Form_Allgemeines_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Form_Allgemeines_Abstandshalter_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         Try
 

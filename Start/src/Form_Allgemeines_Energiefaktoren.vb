@@ -48,7 +48,7 @@ Public Class Form_Allgemeines_Energiefaktoren
             MsgBox(ex.Message & "-" & ex.StackTrace)
         End Try
     End Sub
-    Private Sub Form_Allgemeines_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Form_Allgemeines_Energiefaktoren_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         Try
             ' The list is built on the first tick, 200 ms after Load, not here.

@@ -55,7 +55,7 @@ Public Class Form_Allgemeines_Firmendaten
 
 
 
-    Private Sub Form_Allgemeines_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Allgemeines_Firmendaten_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '------------------------------------------------------------
         ' Firmendaten aus den Konstanten in die Formularfelder schreiben

@@ -1,7 +1,7 @@
 Partial Public Class Form_Allgemeines_NWB_18599
     Inherits System.Windows.Forms.Form
 
-    Private Sub Form_Allgemeines_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Allgemeines_NWB_18599_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' The stored calculation type is kept here so that OK can tell whether the user
             ' changed it.

@@ -145,7 +145,7 @@ Partial Public Class Form_Allgemeines_Projektbeschreibung
     ''' Fills the controls from the project data in VB_Allgemein. This runs after the constructor,
     ''' so the combo lists already hold their entries when the selection loops below search them.
     ''' </summary>
-    Private Sub Form_Allgemeines_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Allgemeines_Projektbeschreibung_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Text_Bezeichnung.Text = VB_Allgemein.Projektadressen.Bezeichnung
         Text_Registriernummer.Text = VB_Allgemein.Energieausweis.Registriernummer
         Check_Registriernummer_im_Ausdruck.Checked = VB_Allgemein.Energieausweis.Registriernummer_drucken

@@ -44,7 +44,7 @@ Public Class Form_Allgemeines_Rahmen
         End Try
     End Sub
 
-    Private Sub Form_Allgemeines_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form_Allgemeines_Rahmen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' The list is built on the first tick, after Load has returned.
             Timer1.Start()

@@ -81,7 +81,7 @@ Public Class Form_Allgemeines_Verglasung
 
 	End Sub
 
-	Private Sub Form_Allgemeines_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	Private Sub Form_Allgemeines_Verglasung_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		Try
 			' Filling the list waits for the first timer tick after Load. The tick handler stops
 			' the timer, so this happens once.

@@ -1,7 +1,7 @@
 Imports Infragistics.Win.UltraWinTabControl
 Public Class Form_Allgemeines_Vorbemerkung
 
-    Private Sub Form_Allgemeines_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Allgemeines_Vorbemerkung_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Modul_Version.FormHintergrundFarbe(Modul_Variablen.VB_Version.Optik, Me)
         Modul_Version.TabStyle(Modul_Variablen.VB_Version.Optik, Me.TabControl)
         Modul_Version.ToolTipDisplayStyle(Modul_Variablen.VB_Version.Optik, Me.UltraToolTipManager1)

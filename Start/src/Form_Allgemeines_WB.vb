@@ -24,7 +24,7 @@ Public Class Form_Allgemeines_WB
 
     End Sub
 
-    Private Sub Form_Allgemeines_Load(ByVal sender As System.Object, _
+    Private Sub Form_Allgemeines_WB_Load(ByVal sender As System.Object, _
                                       ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub

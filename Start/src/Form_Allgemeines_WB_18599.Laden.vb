@@ -9,7 +9,7 @@ Partial Public Class Form_Allgemeines_WB_18599
 
 #Region "Form Load und Aktivieren"
 
-    Private Sub Form_Allgemeines_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Allgemeines_WB_18599_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Try
             Dim i As Single
             With VB_Allgemein.Wohnbau_18599

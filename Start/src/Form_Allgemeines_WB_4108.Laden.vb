@@ -4,7 +4,7 @@ Imports Microsoft.VisualBasic.Compatibility.VB6
 Partial Public Class Form_Allgemeines_WB_4108
     Inherits System.Windows.Forms.Form
 
-    Private Sub Form_Allgemeines_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Allgemeines_WB_4108_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
             Dim I As Single

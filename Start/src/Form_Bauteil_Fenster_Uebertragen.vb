@@ -54,7 +54,7 @@ Public Class Form_Bauteil_Fenster_Uebertragen
 
     End Sub
 
-    Private Sub Form_Allgemeines_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form_Bauteil_Fenster_Uebertragen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Timer1.Start()
         Catch ex As Exception

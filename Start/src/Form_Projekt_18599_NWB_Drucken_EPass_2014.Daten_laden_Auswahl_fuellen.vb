@@ -57,7 +57,7 @@ Partial Public Class Form_Projekt_18599_NWB_Drucken_EPass_2014
     ''' matches, or the list is still empty, the selection stays as it was. The lists must therefore
     ''' be filled before this runs.
     ''' </summary>
-    Private Sub Form_Allgemeines_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Projekt_18599_NWB_Drucken_EPass_2014_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Z only takes whole values no larger than an item count, so Single holds them exactly and
         ' they convert to an Integer index without rounding.
         Dim Z As Single

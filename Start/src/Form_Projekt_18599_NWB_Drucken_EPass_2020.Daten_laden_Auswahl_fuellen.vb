@@ -97,7 +97,7 @@ Partial Public Class Form_Projekt_18599_NWB_Drucken_EPass_2020
     ''' Loads the stored certificate into the controls. The lists must already be filled before this
     ''' runs, or every matching loop finds nothing.
     ''' </summary>
-    Private Sub Form_Allgemeines_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form_Projekt_18599_NWB_Drucken_EPass_2020_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim Z As Single
 
         '----Allgemein----'

@@ -8,7 +8,7 @@ Partial Public Class Form_Projekt_4108_18599_WB_Drucken_EPass_2014
     ''' back here. Combo boxes are matched by their VB6-style ItemData, not by position or text, so
     ''' the list order can change without changing which stored value is shown.
     ''' </summary>
-    Private Sub Form_Allgemeines_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Projekt_4108_18599_WB_Drucken_EPass_2014_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The masked box applies its own mask to this text, so what shows can differ from the
         ' stored registration number.

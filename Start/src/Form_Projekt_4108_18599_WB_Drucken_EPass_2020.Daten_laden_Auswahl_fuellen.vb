@@ -100,7 +100,7 @@ Partial Public Class Form_Projekt_4108_18599_WB_Drucken_EPass_2020
 		
 	End Function
 	
-	Private Sub Form_Allgemeines_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	Private Sub Form_Projekt_4108_18599_WB_Drucken_EPass_2020_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		Dim i As Single
 		
 		' Allgemeines

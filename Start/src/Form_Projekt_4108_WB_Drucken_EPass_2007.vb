@@ -72,7 +72,7 @@ Public Class Form_Projekt_4108_WB_Drucken_EPass_2007
     ''' Each combo is selected by matching its stored code against ItemData. If no item matches, the
     ''' combo stays unselected.
     ''' </summary>
-    Private Sub Form_Allgemeines_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form_Projekt_4108_WB_Drucken_EPass_2007_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim i As Single
 
         For i = 0 To Combo_Anlass.Items.Count - 1

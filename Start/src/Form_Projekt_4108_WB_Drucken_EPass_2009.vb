@@ -77,7 +77,7 @@ Public Class Form_Projekt_4108_WB_Drucken_EPass_2009
     End Sub
 
     '----------------------------------------------------------------------------------------------------
-    Private Sub Form_Allgemeines_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+    Private Sub Form_Projekt_4108_WB_Drucken_EPass_2009_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         Dim i As Single
 
         Text_Registriernummer.Text = VB_Allgemein.Energieausweis.Registriernummer
