@@ -167,7 +167,7 @@ Public Class Form_EE2024
 	''' </summary>
 	Private Sub Tabellen_erstellen()
 		Tabellen_Abmessung()
-		ListView_Rahmen_fuellen()
+		ListView_Liste_erneuerbare_Energien_fuellen()
 	End Sub
 
 	''' <summary>
@@ -207,7 +207,7 @@ Public Class Form_EE2024
 	''' Fills the list from the stored calculation results. Which values are shown depends on the
 	''' two boxes for heating and hot water. If neither box is ticked, no row is added at all.
 	''' </summary>
-	Private Sub ListView_Rahmen_fuellen()
+	Private Sub ListView_Liste_erneuerbare_Energien_fuellen()
 		Dim Gruppe As Single
 		Dim Zaehler_Erzeuger As Single
 		Dim Zaehler_EnergieTraeger As Single

@@ -117,9 +117,9 @@ Public Class Form_Energieberatung_Optimieren_Drehen
             End With
 
         End With
-        Call ListView_Rahmen_fuellen()
+        Call ListView_Bauteile_fuellen()
     End Sub
-    Private Sub ListView_Rahmen_fuellen()
+    Private Sub ListView_Bauteile_fuellen()
         Dim Gruppe As Single
         Dim VB_Zaehler As Single
 
@@ -256,7 +256,7 @@ Public Class Form_Energieberatung_Optimieren_Drehen
         Call Modul_Berechnung.Alles_Berechnen()
         ' The list is rebuilt because orientations, net areas and U-values may have changed in the
         ' recalculation.
-        Call ListView_Rahmen_fuellen()
+        Call ListView_Bauteile_fuellen()
     End Sub
     ''' <summary>
     ''' Maps an orientation code from -7 to 0 to the code it has after the given number of 45°

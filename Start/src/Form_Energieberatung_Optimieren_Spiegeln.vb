@@ -104,9 +104,9 @@ Public Class Form_Energieberatung_Optimieren_Spiegeln
             '########## Tabellen Abmessung zuweisen ##########
         End With
 
-        ListView_Rahmen_fuellen()
+        ListView_Bauteile_fuellen()
     End Sub
-    Private Sub ListView_Rahmen_fuellen()
+    Private Sub ListView_Bauteile_fuellen()
         Dim i As Single
         Dim j As Single
 
@@ -205,7 +205,7 @@ Public Class Form_Energieberatung_Optimieren_Spiegeln
 
         ' Recalculation runs before the refill, so the list reads the values it produces.
         Alles_Berechnen()
-        ListView_Rahmen_fuellen()
+        ListView_Bauteile_fuellen()
 
     End Sub
     ''' <summary>

@@ -97,11 +97,11 @@ Public Class Form_ISFP_Zentrale
 
         End With
 
-        ListView_Rahmen_fuellen()
+        ListView_Fahrplan_fuellen()
 
     End Sub
 
-    Private Sub ListView_Rahmen_fuellen()
+    Private Sub ListView_Fahrplan_fuellen()
 
         ListView_Fahrplan.BeginUpdate()
 
