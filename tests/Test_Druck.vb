@@ -124,6 +124,24 @@ Public Class Test_Druck
     End Sub
 
     <Fact>
+    Public Sub EEWaermeG_Ausdruck_meldet_die_15_Prozent_unter_Massnahme_6()
+        Variablen_Alle_Neu()
+        VB_Allgemein.EEWaermeG.Anforderung_6 = True
+        VB_Allgemein.EEWaermeG.Anforderung_6_1 = True
+        ' Both editions' prints register the sub-flag of measure 6 under measure 6.
+        Using WB_18599 As New Form_Projekt_18599_WB_Drucken_LL(), WB_4108 As New Form_Projekt_4108_WB_Drucken_LL()
+            Aufrufen(WB_18599, "ListLabel_EEWarmG_anmelden")
+            Aufrufen(WB_4108, "ListLabel_EEWarmG_anmelden")
+            For Each Bericht In {WB_18599.ListLabel, WB_4108.ListLabel_SE}
+                Dim Werte = Bericht.Variables.ToDictionary(Function(v) v.Key, Function(v) v.Value)
+
+                Assert.True(CBool(Werte("Ergebnisse.EEWarmG.Massnahme6.min15")))
+                Assert.False(Werte.ContainsKey("Ergebnisse.EEWarmG.Massnahme4.min15"))
+            Next
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Wiki_INI_haelt_Gebaeude_und_Ergebnisse_und_nimmt_fuer_Typ9_das_Referenzgebaeude()
         VB_Wohnbau_18599.Bruttoflaeche = 180
         VB_Wohnbau_18599_Referenzgebaeude.Bruttoflaeche = 175

@@ -287,9 +287,9 @@ Partial Public Class Form_Projekt_18599_WB_Drucken_LL
                 End If
 
                 If VB_Allgemein.EEWaermeG.Anforderung_6_1 Then
-                    .Variables.Add("Ergebnisse.EEWarmG.Massnahme4.min15", True)
+                    .Variables.Add("Ergebnisse.EEWarmG.Massnahme6.min15", True)
                 Else
-                    .Variables.Add("Ergebnisse.EEWarmG.Massnahme4.min15", False)
+                    .Variables.Add("Ergebnisse.EEWarmG.Massnahme6.min15", False)
                 End If
 
                 ' Measure 7 is the last key registered. If an exception occurred earlier, it is

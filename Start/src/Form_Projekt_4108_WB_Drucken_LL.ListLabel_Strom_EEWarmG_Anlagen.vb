@@ -303,9 +303,9 @@ Partial Public Class Form_Projekt_4108_WB_Drucken_LL
                 End If
 
                 If VB_Allgemein.EEWaermeG.Anforderung_6_1 = True Then
-                    .Variables.Add("Ergebnisse.EEWarmG.Massnahme4.min15", True)
+                    .Variables.Add("Ergebnisse.EEWarmG.Massnahme6.min15", True)
                 Else
-                    .Variables.Add("Ergebnisse.EEWarmG.Massnahme4.min15", False)
+                    .Variables.Add("Ergebnisse.EEWarmG.Massnahme6.min15", False)
                 End If
 
                 If VB_Allgemein.EEWaermeG.Anforderung_7 = True Then
