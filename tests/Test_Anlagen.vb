@@ -297,4 +297,51 @@ Public Class Test_Anlagen
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Heizung_4701_Detailwerte_des_Erzeugers_1_folgen_dem_Erzeugerwechsel()
+        Dim f As New Form_Anlage_4701_10_Heizung_Detail()
+        f.Show()
+        Dim Erzeuger_1 = Feld(Of ComboBox)(f, "Auswahl_Erzeugung_Erzeuger_1")
+        Dim Nennleistung = Feld(Of CheckBox)(f, "Check_Detailwert_Erzeuger_Nennwaermeleistung_1")
+        Dim JAZ = Feld(Of CheckBox)(f, "Check_Detailwert_Erzeuger_Jahresarbeitszahl_1")
+        Code_waehlen(Feld(Of ComboBox)(f, "Auswahl_Erzeugung_Berechnungsverfahren"), 1)
+        Code_waehlen(Erzeuger_1, 2)
+        Assert.Equal(2, Code(Erzeuger_1))
+
+        ' The boiler's own return temperature is typed into a box that stays in sight.
+        Dim Ruecklauf = Feld(Of Control)(f, "Text_Detailwert_Erzeuger_Ruecklauftemperatur_1")
+        Dim c As Control = Ruecklauf
+        Do While c IsNot Nothing
+            If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = CType(c, TabPage)
+            c = c.Parent
+        Loop
+        Feld(Of CheckBox)(f, "Check_Detailwert_Erzeuger_Ruecklauftemperatur_1").Checked = True
+        Assert.True(Ruecklauf.Enabled And Ruecklauf.Visible)
+
+        ' A value checked for one kind of generator is dropped when the other kind is chosen.
+        Nennleistung.Checked = True
+        Code_waehlen(Erzeuger_1, 6)
+        Assert.False(Nennleistung.Checked)
+        JAZ.Checked = True
+        Code_waehlen(Erzeuger_1, 2)
+        Assert.False(JAZ.Checked)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Heizung_18599_Solaranlage_nach_Fernwaerme_wieder_waehlbar()
+        VB_Allgemein.Wohnbau_Allgemein.Energiegesetz = 14
+        Dim f As New Form_Anlage_Heizung_Detail(1)
+        f.Show()
+        Dim Typ = Feld(Of ComboBox)(f, "Auswahl_Erzeuger_Typ")
+        Dim Solar = Feld(Of CheckBox)(f, "Check_Solaranlage_vorhanden")
+        Assert.True(Solar.Enabled)
+        Code_waehlen(Typ, 100)
+        Assert.False(Solar.Enabled)
+        Code_waehlen(Typ, 1)
+        Assert.Equal(1, Code(Typ))
+        Assert.True(Solar.Enabled)
+        f.Dispose()
+    End Sub
+
 End Class

@@ -54,6 +54,11 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
                             Check_Detailwert_Erzeuger_Nennwaermeleistung_1.Enabled = False
                             Check_Detailwert_Erzeuger_Teillastwirkungsgrad_1.Enabled = False
                             Check_Detailwert_Erzeuger_Bereitschaftswaermeverlust_1.Enabled = False
+                            ' The frame-1_1 checks are cleared as well, so a boiler value checked
+                            ' earlier is not carried over.
+                            Check_Detailwert_Erzeuger_Nennwaermeleistung_1.Checked = False
+                            Check_Detailwert_Erzeuger_Teillastwirkungsgrad_1.Checked = False
+                            Check_Detailwert_Erzeuger_Bereitschaftswaermeverlust_1.Checked = False
                             Check_Detailwert_Erzeuger_Jahresarbeitszahl_1.Enabled = True
                             Check_Detailwert_Erzeuger_WP_Leistungsaufnahme_1.Enabled = True
                             ' The power-input value label is shown only for Kombikessel. The
@@ -69,6 +74,9 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
                             Check_Detailwert_Erzeuger_Nennwaermeleistung_1.Enabled = False
                             Check_Detailwert_Erzeuger_Teillastwirkungsgrad_1.Enabled = False
                             Check_Detailwert_Erzeuger_Bereitschaftswaermeverlust_1.Enabled = False
+                            Check_Detailwert_Erzeuger_Nennwaermeleistung_1.Checked = False
+                            Check_Detailwert_Erzeuger_Teillastwirkungsgrad_1.Checked = False
+                            Check_Detailwert_Erzeuger_Bereitschaftswaermeverlust_1.Checked = False
                             Check_Detailwert_Erzeuger_Jahresarbeitszahl_1.Enabled = True
                             Check_Detailwert_Erzeuger_WP_Leistungsaufnahme_1.Enabled = False
                             ' This is cleared as well as disabled, so a value checked earlier for
