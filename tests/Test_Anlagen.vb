@@ -63,6 +63,32 @@ Public Class Test_Anlagen
     End Sub
 
     <Fact>
+    Public Sub PV_leeres_Feld_wird_gemeldet_und_nichts_gespeichert()
+        ' The photovoltaic dialog of the older and of the 2020 regulations.
+        For Each f In New Form() {New Form_DIN_EN_15316_4_6(), New Form_Anlage_PV_Detail(0, 2020)}
+            VB_Allgemein.Photovoltaikanlage.Bezeichnung = ""
+            f.Show()
+            Feld(Of TextBox)(f, "Text_Bezeichnung").Text = "PV Süd"
+            Dim Flaeche = Feld(Of NumericUpDown)(f, "Text_Flaeche_Modul")
+            Flaeche.Controls.OfType(Of TextBox)().First().Text = ""
+            Dim Uhr = Meldungen_schliessen()
+            Try
+                Klick(f, "Button_OK")
+            Finally
+                Uhr.Stop()
+            End Try
+            Assert.Single(Meldungen)
+            Assert.True(f.Visible)
+            Assert.Equal("", VB_Allgemein.Photovoltaikanlage.Bezeichnung)
+            Meldungen.Clear()
+            Flaeche.Text = "2"
+            Klick(f, "Button_OK")
+            Assert.Equal("PV Süd", VB_Allgemein.Photovoltaikanlage.Bezeichnung)
+            Assert.Equal(2.0F, VB_Allgemein.Photovoltaikanlage.Flaeche_Modul)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub Heizung_4701_Herstellerdaten_uebernehmen_speichern_laden_berechnen()
         Dim f As New Form_Anlage_4701_10_Heizung_Detail()
         f.Show()

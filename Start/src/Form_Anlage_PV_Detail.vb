@@ -325,6 +325,15 @@ Public Class Form_Anlage_PV_Detail
     ' Button OK: Daten speichern
     '===================================================================================
     Private Sub Button_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_OK.Click
+        ' A cleared number box has empty text, which the conversions in Daten_speichern reject.
+        For Each Feld As Control In {Text_Anzahl_Geschosse, Text_Flaeche_Modul, Text_Peakleistung_Modul, Text_Anzahl_Module_1, Text_Neigung_1,
+                                     Text_Anzahl_Module_2, Text_Neigung_2, Text_Anzahl_Module_3, Text_Neigung_3, Text_Speicherleistung}
+            If Not IsNumeric(Feld.Text) Then
+                MsgBox(MySprache(My.Settings.Meldung_Nur_Zahlen))
+                Feld.Select()
+                Exit Sub
+            End If
+        Next
         ' Daten schreiben
         Daten_speichern()
 

@@ -90,6 +90,14 @@ Public Class Form_DIN_EN_15316_4_6
     End Sub
 
     Private Sub Button_OK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button_OK.Click
+        ' A cleared number box has empty text, which the conversions in Daten_speichern reject.
+        For Each Feld As Control In {Text_Anzahl_Module, Text_Flaeche_Modul, Text_Peakleistung_Modul, Text_Neigung}
+            If Not IsNumeric(Feld.Text) Then
+                MsgBox(MySprache(My.Settings.Meldung_Nur_Zahlen))
+                Feld.Select()
+                Exit Sub
+            End If
+        Next
         Daten_speichern()
         Me.Close()
     End Sub
