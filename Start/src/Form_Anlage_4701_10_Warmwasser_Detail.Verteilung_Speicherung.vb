@@ -23,7 +23,7 @@ Partial Public Class Form_Anlage_4701_10_Warmwasser_Detail
                 If InStr(TB.Text, ",") < 1 Then
                     ' Typing "," or "." into empty or fully selected text gives "0,". Example:
                     ' "12" fully selected gives "0,". With "12" and the caret at the end, the key
-                    ' is left to the box, so "," gives "12,".
+                    ' goes in as a comma, so "," or "." gives "12,".
                     If TB.textLength = 0 Or TB.Selectionlength = TB.TextLength Then
                         ' Clearing is needed only when there is a selection. Empty text has
                         ' nothing to replace.
@@ -31,6 +31,8 @@ Partial Public Class Form_Anlage_4701_10_Warmwasser_Detail
                         TB.Appendtext("0,")
                         ' The typed key is swallowed because "0," has already been written.
                         e.Handled = True
+                    Else
+                        e.KeyChar = ","c
                     End If
                 Else
                     e.Handled = True
