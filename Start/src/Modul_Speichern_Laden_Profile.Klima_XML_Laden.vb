@@ -16,7 +16,7 @@ Partial Module Modul_Speichern_Laden_Profile
         Dim Var As String = ""
         Dim Val As String = ""
 
-        Dim xmlR As XmlReader = New XmlTextReader(Datei)
+        Dim xmlR As XmlReader = New XmlTextReader(Datei) With {.XmlResolver = Nothing}
 
         ' Durchlauf des Dokumentes
         Try

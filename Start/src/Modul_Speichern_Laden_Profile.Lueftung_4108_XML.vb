@@ -111,7 +111,7 @@ Partial Module Modul_Speichern_Laden_Profile
 
             ' XmlTextReader decodes entities such as &amp; in text nodes. Names containing such
             ' characters come back exactly as they were written.
-            reader = New XmlTextReader(Datei)
+            reader = New XmlTextReader(Datei) With {.XmlResolver = Nothing}
             With reader
                 ' Parse the file and read each of the nodes.
                 While (.Read())
