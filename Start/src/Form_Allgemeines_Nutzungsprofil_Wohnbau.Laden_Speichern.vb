@@ -230,11 +230,10 @@ Partial Public Class Form_Allgemeines_Nutzungsprofil_Wohnbau
     End Sub
 
     ''' <summary>
-    ''' Covers twelve controls only. Anteil_mitbeheizte_Flaeche, the two Raumweise fields, the
-    ''' Summand fields and the f_adapt fields are not listed, so their text reaches CSng on OK
-    ''' without this check.
+    ''' Covers every numeric field that OK converts with CSng, so none of them reaches it empty or
+    ''' non-numeric.
     ''' </summary>
-    Private Sub Text_Flaeche_LostFocus(sender As Object, e As System.EventArgs) Handles Text_Anlagenluftwechsel_nicht_Bedarfsgefuehrt.LostFocus, Text_Anlagenluftwechsel_Bedarfsgefuehrt.LostFocus, Text_Intern_WB_Waermequelle.LostFocus, Text_Mindestaussenluftwechsel_Bedarfsgefuehrt.LostFocus, Text_Mindestaussenluftwechsel_nicht_Bedarfsgefuehrt.LostFocus, Text_Minimaltemperatur_Auslegung_Heizung.LostFocus, Text_Raum_Solltemperatur_Heizung.LostFocus, Text_Temperaturabsenkung_reduzierter_Betrieb.LostFocus, Text_jaehrliche_Betriebstage_RLT_Kuehlung_Heizung.LostFocus, Text_jaehrliche_Nutzungsstunden_Nacht.LostFocus, Text_jaehrliche_Nutzungsstunden_Tag.LostFocus, Text_jaehrliche_Nutzungstage.LostFocus
+    Private Sub Text_Flaeche_LostFocus(sender As Object, e As System.EventArgs) Handles Text_Anlagenluftwechsel_nicht_Bedarfsgefuehrt.LostFocus, Text_Anlagenluftwechsel_Bedarfsgefuehrt.LostFocus, Text_Intern_WB_Waermequelle.LostFocus, Text_Mindestaussenluftwechsel_Bedarfsgefuehrt.LostFocus, Text_Mindestaussenluftwechsel_nicht_Bedarfsgefuehrt.LostFocus, Text_Minimaltemperatur_Auslegung_Heizung.LostFocus, Text_Raum_Solltemperatur_Heizung.LostFocus, Text_Temperaturabsenkung_reduzierter_Betrieb.LostFocus, Text_jaehrliche_Betriebstage_RLT_Kuehlung_Heizung.LostFocus, Text_jaehrliche_Nutzungsstunden_Nacht.LostFocus, Text_jaehrliche_Nutzungsstunden_Tag.LostFocus, Text_jaehrliche_Nutzungstage.LostFocus, Text_Anteil_mitbeheizte_Flaeche.LostFocus, Text_Mindestaussenluftwechsel_Raumweise_Bedarfsgefuehrt.LostFocus, Text_Anlagenluftwechsel_Raumweise_Bedarfsgefuehrt.LostFocus, Text_Summand_Automationsgrad_D.LostFocus, Text_Summand_Automationsgrad_C.LostFocus, Text_Summand_Automationsgrad_B.LostFocus, Text_Summand_Automationsgrad_A.LostFocus, Text_f_adapt_D.LostFocus, Text_f_adapt_C.LostFocus, Text_f_adapt_B.LostFocus, Text_f_adapt_A.LostFocus
 
         ' IsNumeric follows the current culture. Empty text is not numeric, so it also becomes 0.
         If Not IsNumeric(sender.Text) Then
