@@ -426,6 +426,25 @@ Public Class Test_Ergebnisse
         End Try
     End Sub
 
+    ''' <summary>The category tree of the cost positions lists the first category of the file too.</summary>
+    <Fact>
+    Public Sub Investitionskosten_Bereiche_zeigen_auch_den_ersten()
+        Dim Datei = IO.Path.Combine(VB_Version.DatenPfadVorlagen, "Daten", "LB.xml")
+        Dim Vorher = IO.File.ReadAllBytes(Datei)
+        Dim Uhr = Meldungen_schliessen()
+        Try
+            IO.File.WriteAllText(Datei, "<LB><LBTyp><Bezeichnung>Gerüst</Bezeichnung><Aktiv>1</Aktiv></LBTyp>" &
+                                 "<LBTyp><Bezeichnung>Wärmedämmung</Bezeichnung><Aktiv>1</Aktiv></LBTyp></LB>")
+            Dim f As New Form_Energieberatung_Investitionskosten_Detail(1)
+            f.Show()
+            Assert.Equal({"Gerüst", "Wärmedämmung"}, f.TreeView_Datenbank_Bereich.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+            f.Button_Abbrechen.PerformClick()
+        Finally
+            Uhr.Stop()
+            IO.File.WriteAllBytes(Datei, Vorher)
+        End Try
+    End Sub
+
     ''' <summary>A manual indoor temperature replaces the standard one in the residential calculation.</summary>
     <Fact>
     Public Sub Manuelle_Werte_Innentemperatur()

@@ -326,7 +326,7 @@ Public Class Form_Energieberatung_Investitionskosten_Detail
         TreeView_Datenbank_Bereich.Nodes.Clear()
 
         ' Only entries with Aktiv = 1 and a non-empty name are listed.
-        For Z = 1 To 1000
+        For Z = 0 To 1000
 
             If LB(Z).Aktiv = 1 Then
 
