@@ -356,6 +356,7 @@ Public Class Test_Anlagen
 
     <Fact>
     Public Sub Heizung_18599_Solaranlage_nach_Fernwaerme_wieder_waehlbar()
+        VB_Version.Typ = 7
         VB_Allgemein.Wohnbau_Allgemein.Energiegesetz = 14
         Dim f As New Form_Anlage_Heizung_Detail(1)
         f.Show()
