@@ -54,7 +54,7 @@ Partial Public Class Form_Anlage_4701_10_Heizung_Detail
                             Check_Detailwert_Erzeuger_Nennwaermeleistung_1.Enabled = False
                             Check_Detailwert_Erzeuger_Teillastwirkungsgrad_1.Enabled = False
                             Check_Detailwert_Erzeuger_Bereitschaftswaermeverlust_1.Enabled = False
-                            ' The frame-1_1 checks are cleared as well, so a boiler value checked
+                            ' The checks of Frame_Erzeugung_Detailwerte_1_1 are cleared as well, so a boiler value checked
                             ' earlier is not carried over.
                             Check_Detailwert_Erzeuger_Nennwaermeleistung_1.Checked = False
                             Check_Detailwert_Erzeuger_Teillastwirkungsgrad_1.Checked = False
