@@ -192,6 +192,40 @@ Public Class Test_DLL18599
     End Sub
 
     <Fact>
+    Public Sub Infiltration_2018_Wochenende_Monatswerte_aus_dem_Wochenendwert()
+        ' Outside the design-stage heating period each month takes the stored design-stage value.
+        Dim Teil2 As New Class_18599_2_2018
+        Teil2.Konstante = Konstante()
+        Teil2.Clear()
+        Teil2.DLL_Zone.Vorbemessung_H_V_inf_Normal = 10
+        Teil2.DLL_Zone.Vorbemessung_H_V_inf_WE = 4
+        Teil2.Berechnung()
+        Assert.Equal(10, Teil2.DLL_Zone.H_V_inf_Normal_Monatswerte.Januar)
+        Assert.Equal(4, Teil2.DLL_Zone.H_V_inf_WE_Monatswerte.Januar)
+    End Sub
+
+    <Fact>
+    Public Sub Beleuchtungsquelle_inaktiv_ist_auch_an_Nutzungstagen_null()
+        Dim Teil2_2014 As New Class_18599_2_2014
+        Teil2_2014.Clear()
+        Teil2_2014.DLL_Zone.Q_l_b_Normal = Monate(120)
+        Dim Q_2014 = Teil2_2014.Berechnung_Source_Q_L_source_L(Class_18599_2_2014.VarNutzung.Nutz, 1, False)
+        Dim Teil2_2018 As New Class_18599_2_2018
+        Teil2_2018.Clear()
+        Teil2_2018.DLL_Zone.Q_l_b_Normal = Monate(120)
+        Dim Q_2018 = Teil2_2018.Berechnung_Source_Q_L_L(Class_18599_2_2018.VarNutzung.Nutz, 1, False)
+        Dim Teil2_2025 As New Class_18599_2_2025
+        Teil2_2025.Clear()
+        Teil2_2025.DLL_Zone.Q_l_b_Normal = Monate(120)
+        Dim Q_2025 = Teil2_2025.Berechnung_Source_Q_L_L(Class_18599_2_2025.VarNutzung.Nutz, 1, False)
+
+        For Each Q In {Q_2014, Q_2018, Q_2025}
+            Assert.Equal(0, Q.Januar)
+            Assert.Equal(0, Q.Jahr)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub Fensterluftwechsel_2025_mit_RLT_nimmt_den_hoehenbegrenzten_Grundwert()
         Dim Teil2 As New Class_18599_2_2025
         Teil2.Konstante = Konstante()

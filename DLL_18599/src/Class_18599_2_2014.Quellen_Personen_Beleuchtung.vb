@@ -216,8 +216,8 @@ Partial Public Class Class_18599_2_2014
         End With
     End Function
     ''' <summary>
-    ''' Copies the zone's monthly Q_l_b values for the chosen profile into a fresh result. Aktiv is
-    ''' only checked for WE: the Nutz values are copied whether or not Aktiv is True.
+    ''' Copies the zone's monthly Q_l_b values for the chosen profile into a fresh result. With Aktiv
+    ''' False every month is 0.
     ''' </summary>
     Function Berechnung_Source_Q_L_source_L(ByVal Nutzung As VarNutzung, ByVal Bilanzanteil As Single, ByVal Aktiv As Boolean) As Class_Structure.VarErgebnisse
 
@@ -253,29 +253,29 @@ Partial Public Class Class_18599_2_2014
                     .Oktober = DLL_Zone.Q_l_b_WE.Oktober
                     .November = DLL_Zone.Q_l_b_WE.November
                     .Dezember = DLL_Zone.Q_l_b_WE.Dezember
-                    ' For an inactive weekend profile, every month is forced to 0 after the copy.
-                    ' The copied values therefore never reach the caller in that case.
-                    If Aktiv = False Then
-                        .Januar = 0
-                        .Februar = 0
-                        .Maerz = 0
-                        .April = 0
-                        .Mai = 0
-                        .Juni = 0
-                        .Juli = 0
-                        .August = 0
-                        .September = 0
-                        .Oktober = 0
-                        .November = 0
-                        .Dezember = 0
-                        .Jahr = 0
-                    End If
                 End With
         End Select
-        ' Jahr is summed after the WE zeroing, so an inactive weekend profile also yields Jahr =
-        ' 0. This is the only place where Jahr is set for Nutz. If Nutzung is neither Nutz nor WE,
-        ' it sums whatever Nullnummer(0) gave.
         With Berechnung_Source_Q_L_source_L
+            ' For an inactive profile, every month is forced to 0 after the copy.
+            ' The copied values therefore never reach the caller in that case.
+            If Aktiv = False Then
+                .Januar = 0
+                .Februar = 0
+                .Maerz = 0
+                .April = 0
+                .Mai = 0
+                .Juni = 0
+                .Juli = 0
+                .August = 0
+                .September = 0
+                .Oktober = 0
+                .November = 0
+                .Dezember = 0
+                .Jahr = 0
+            End If
+            ' Jahr is summed after the zeroing, so an inactive profile also yields Jahr = 0. This
+            ' is the only place where Jahr is summed for Nutz. If Nutzung is neither Nutz nor WE, it
+            ' sums whatever Nullnummer(0) gave.
             .Jahr = .Januar + .Februar + .Maerz + .April + .Mai + .Juni + .Juli + .August + .September + .Oktober + .November + .Dezember
         End With
     End Function

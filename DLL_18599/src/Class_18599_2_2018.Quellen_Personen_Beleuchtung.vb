@@ -200,8 +200,8 @@ Partial Public Class Class_18599_2_2018
 
 #Region "Q_L_L"
     ''' <summary>
-    ''' Takes the monthly values the zone already holds in Q_l_b_Normal or Q_l_b_WE. The only change
-    ''' is that Jahr is recomputed as the sum of the twelve months.
+    ''' Takes the monthly values the zone already holds in Q_l_b_Normal or Q_l_b_WE, or zeros when
+    ''' Aktiv is False. Jahr is recomputed as the sum of the twelve months.
     ''' </summary>
     Public Function Berechnung_Source_Q_L_L(ByVal Nutzung As VarNutzung, ByVal Bilanzanteil As Single, ByVal Aktiv As Boolean) As DLL_Structure.Class_Structure.VarErgebnisse
         Dim Ergebnisse As DLL_Structure.Class_Structure.VarErgebnisse = Nullnummer(0)
@@ -235,25 +235,25 @@ Partial Public Class Class_18599_2_2018
                 Ergebnisse.November = DLL_Zone.Q_l_b_WE.November
                 Ergebnisse.Dezember = DLL_Zone.Q_l_b_WE.Dezember
 
-                'Falls Zone aktiv = False dann werden alle Q_l = 0
-                If Aktiv = False Then
-                    Ergebnisse.Januar = 0
-                    Ergebnisse.Februar = 0
-                    Ergebnisse.Maerz = 0
-                    Ergebnisse.April = 0
-                    Ergebnisse.Mai = 0
-                    Ergebnisse.Juni = 0
-                    Ergebnisse.Juli = 0
-                    Ergebnisse.August = 0
-                    Ergebnisse.September = 0
-                    Ergebnisse.Oktober = 0
-                    Ergebnisse.November = 0
-                    Ergebnisse.Dezember = 0
-                    ' This zero is overwritten further down, where Jahr is summed again; with all
-                    ' months at zero, that sum is also zero.
-                    Ergebnisse.Jahr = 0
-                End If
         End Select
+        'Falls Zone aktiv = False dann werden alle Q_l = 0
+        If Aktiv = False Then
+            Ergebnisse.Januar = 0
+            Ergebnisse.Februar = 0
+            Ergebnisse.Maerz = 0
+            Ergebnisse.April = 0
+            Ergebnisse.Mai = 0
+            Ergebnisse.Juni = 0
+            Ergebnisse.Juli = 0
+            Ergebnisse.August = 0
+            Ergebnisse.September = 0
+            Ergebnisse.Oktober = 0
+            Ergebnisse.November = 0
+            Ergebnisse.Dezember = 0
+            ' This zero is overwritten further down, where Jahr is summed again; with all
+            ' months at zero, that sum is also zero.
+            Ergebnisse.Jahr = 0
+        End If
         ' Jahr is always rebuilt from the months after the Select. Whatever Q_l_b holds in its own
         ' Jahr field is therefore not used.
         Ergebnisse.Jahr = Ergebnisse.Januar + Ergebnisse.Februar + Ergebnisse.Maerz + Ergebnisse.April + Ergebnisse.Mai + Ergebnisse.Juni + Ergebnisse.Juli + Ergebnisse.August + Ergebnisse.September + Ergebnisse.Oktober + Ergebnisse.November + Ergebnisse.Dezember

@@ -238,8 +238,6 @@ Partial Public Class Class_18599_2_2025
 
         Select Case Nutzung
             Case VarNutzung.Nutz
-                ' The Nutz months are copied as stored and are not zeroed by Aktiv, so an inactive
-                ' call still returns the full Nutz values.
                 temp.Januar = DLL_Zone.Q_l_b_Normal.Januar
                 temp.Februar = DLL_Zone.Q_l_b_Normal.Februar
                 temp.Maerz = DLL_Zone.Q_l_b_Normal.Maerz
@@ -266,24 +264,24 @@ Partial Public Class Class_18599_2_2025
                 temp.Oktober = DLL_Zone.Q_l_b_WE.Oktober
                 temp.November = DLL_Zone.Q_l_b_WE.November
                 temp.Dezember = DLL_Zone.Q_l_b_WE.Dezember
-                ' Aktiv is only checked in the WE case. Here it replaces every copied month with
-                ' 0, so Jahr at the end also comes out as 0.
-                If Aktiv = False Then
-                    temp.Januar = 0
-                    temp.Februar = 0
-                    temp.Maerz = 0
-                    temp.April = 0
-                    temp.Mai = 0
-                    temp.Juni = 0
-                    temp.Juli = 0
-                    temp.August = 0
-                    temp.September = 0
-                    temp.Oktober = 0
-                    temp.November = 0
-                    temp.Dezember = 0
-                    temp.Jahr = 0
-                End If
         End Select
+        ' Aktiv False replaces every copied month of either case with 0, so Jahr at the end also
+        ' comes out as 0.
+        If Aktiv = False Then
+            temp.Januar = 0
+            temp.Februar = 0
+            temp.Maerz = 0
+            temp.April = 0
+            temp.Mai = 0
+            temp.Juni = 0
+            temp.Juli = 0
+            temp.August = 0
+            temp.September = 0
+            temp.Oktober = 0
+            temp.November = 0
+            temp.Dezember = 0
+            temp.Jahr = 0
+        End If
 
         ' Jahr is always rebuilt from the twelve months, whichever branch ran. Any Jahr value set
         ' earlier in the method is overwritten here.
