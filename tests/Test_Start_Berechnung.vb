@@ -217,6 +217,45 @@ Public Class Test_Start_Berechnung
     End Sub
 
     <Fact>
+    Public Sub U_Durchschnitt_Anteil_der_erfuellten_Zonen()
+        ' Four zones: two meet the opaque limits, all four the others, none the EH 40 transparent one.
+        With VB_Allgemein.Nichtwohnbau_U_Durchschnitt
+            .U_Durchschnitt_Erfuellt = True : .U_Durchschnitt_Zonen_vorh = 4
+            .U_Durchschnitt_Zonen_Opake_erfuellt = 2 : .U_Durchschnitt_Zonen_Transparent_erfuellt = 4 : .U_Durchschnitt_Zonen_Lichtband_erfuellt = 4
+            .U_Durchschnitt_Zonen_BEG_40_Opake_erfuellt = 2 : .U_Durchschnitt_Zonen_BEG_40_Transparent_erfuellt = 0 : .U_Durchschnitt_Zonen_BEG_40_Lichtband_erfuellt = 4
+        End With
+        Berechnen_NWB_18599_Bewertung_Zonen(500)
+        Berechnen_NWB_18599_Bewertung_Durchschnitt_BEG_Zonen(500)
+        With VB_Allgemein.Bewertung
+            Assert.Equal(50.0F, .U_Durchschnitt_Zonen_Opake_Prozent)
+            Assert.Equal(100.0F, .U_Durchschnitt_Zonen_Transparent_Prozent)
+            Assert.False(.U_Durchschnitt_Erfuellt)
+            Assert.Equal(50.0F, .KfW.U_Durchschnitt_Zonen_BEG_40_Opake_Prozent)
+            Assert.Equal(0.0F, .KfW.U_Durchschnitt_Zonen_BEG_40_Transparent_Prozent)
+            Assert.Equal(MySprache(Global.Start.My.MySettingsProperty.Settings.Beschriftung_Bewertung_U_Durchschnitt_Zonen_nicht_erfuellt_EH40), .KfW.U_Durchschnitt_Zonen_BEG_40_Bewertung_Text)
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub U_Durchschnitt_Einzonenmodell_ueber_der_Anforderung()
+        ' The opaque parts exceed the legal mean U-value, so the building fails in every edition.
+        VB_Allgemein.Nichtwohnbau.Randbedingung_Berechnungsart = 1
+        Variablen_Einzonengebaeude_Neu()
+        With VB_Einzonengebaeude
+            .Nettoflaeche = 500
+            .U_Durchschnitt_Opake_vorh = 0.5 : .U_Durchschnitt_Opake_zul = 0.35
+            .U_Durchschnitt_Transparent_vorh = 1.3 : .U_Durchschnitt_Transparent_zul = 1.9
+            .U_Durchschnitt_Lichtband_vorh = 2 : .U_Durchschnitt_Lichtband_zul = 3.1
+        End With
+        Berechnen_NWB_18599_mittlerer_U_Wert_2009_2014()
+        Assert.False(VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Erfuellt)
+        Berechnen_NWB_18599_mittlerer_U_Wert_2018()
+        Assert.False(VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Erfuellt)
+        Berechnen_NWB_18599_mittlerer_U_Wert_2025()
+        Assert.False(VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Erfuellt)
+    End Sub
+
+    <Fact>
     Public Sub BEG_ab_12_2025_Neubau_EH_40_ohne_KFN()
         VB_Allgemein.Nichtwohnbau.U_Durchschnitt_Betrachtung = 2
         VB_Allgemein.Nichtwohnbau.Anlass_der_Berechnung = 0

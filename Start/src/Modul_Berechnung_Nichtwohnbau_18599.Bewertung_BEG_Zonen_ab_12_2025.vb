@@ -108,20 +108,19 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                 'EH100
 
                 .U_Durchschnitt_Zonen_BEG_100_Opake_erfuellt = VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Zonen_BEG_100_Opake_erfuellt
-                ' The existing value is expressed as a percentage of the level's value. Example:
-                ' existing 0.30 and level value 0.30 give 0.30 / 0.30 * 100 = 100. Existing 0.33
-                ' against 0.30 gives 110.
-                .U_Durchschnitt_Zonen_BEG_100_Opake_Prozent = VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh / .U_Durchschnitt_Zonen_BEG_100_Opake_erfuellt * 100
+                ' Percentages are zones that meet the level divided by zones present, times 100.
+                ' For example, 4 zones with 4 met gives 100, and 4 zones with 2 met gives 50.
+                .U_Durchschnitt_Zonen_BEG_100_Opake_Prozent = .U_Durchschnitt_Zonen_BEG_100_Opake_erfuellt / VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh * 100
 
                 .U_Durchschnitt_Zonen_BEG_100_Transparent_erfuellt = VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Zonen_BEG_100_Transparent_erfuellt
-                .U_Durchschnitt_Zonen_BEG_100_Transparent_Prozent = VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh / .U_Durchschnitt_Zonen_BEG_100_Transparent_erfuellt * 100
+                .U_Durchschnitt_Zonen_BEG_100_Transparent_Prozent = .U_Durchschnitt_Zonen_BEG_100_Transparent_erfuellt / VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh * 100
 
                 .U_Durchschnitt_Zonen_BEG_100_Lichtband_erfuellt = VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Zonen_BEG_100_Lichtband_erfuellt
-                .U_Durchschnitt_Zonen_BEG_100_Lichtband_Prozent = VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh / .U_Durchschnitt_Zonen_BEG_100_Lichtband_erfuellt * 100
+                .U_Durchschnitt_Zonen_BEG_100_Lichtband_Prozent = .U_Durchschnitt_Zonen_BEG_100_Lichtband_erfuellt / VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh * 100
 
                 ' The level counts as met only when all three percentages (opaque, transparent,
-                ' ribbon light) are exactly 100. Any other value in any one of them, above or
-                ' below, selects the "not met" text.
+                ' ribbon light) are exactly 100, that is when every zone meets it. A lower value in
+                ' any one of them selects the "not met" text.
                 If .U_Durchschnitt_Zonen_BEG_100_Opake_Prozent = 100 And .U_Durchschnitt_Zonen_BEG_100_Transparent_Prozent = 100 And .U_Durchschnitt_Zonen_BEG_100_Lichtband_Prozent = 100 Then
                     .U_Durchschnitt_Zonen_BEG_100_Bewertung_Text = MySprache(My.Settings.Beschriftung_Bewertung_U_Durchschnitt_Zonen_erfuellt_EH100)
                 Else
@@ -131,13 +130,13 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                 'EH85
 
                 .U_Durchschnitt_Zonen_BEG_85_Opake_erfuellt = VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Zonen_BEG_85_Opake_erfuellt
-                .U_Durchschnitt_Zonen_BEG_85_Opake_Prozent = VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh / .U_Durchschnitt_Zonen_BEG_85_Opake_erfuellt * 100
+                .U_Durchschnitt_Zonen_BEG_85_Opake_Prozent = .U_Durchschnitt_Zonen_BEG_85_Opake_erfuellt / VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh * 100
 
                 .U_Durchschnitt_Zonen_BEG_85_Transparent_erfuellt = VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Zonen_BEG_85_Transparent_erfuellt
-                .U_Durchschnitt_Zonen_BEG_85_Transparent_Prozent = VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh / .U_Durchschnitt_Zonen_BEG_85_Transparent_erfuellt * 100
+                .U_Durchschnitt_Zonen_BEG_85_Transparent_Prozent = .U_Durchschnitt_Zonen_BEG_85_Transparent_erfuellt / VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh * 100
 
                 .U_Durchschnitt_Zonen_BEG_85_Lichtband_erfuellt = VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Zonen_BEG_85_Lichtband_erfuellt
-                .U_Durchschnitt_Zonen_BEG_85_Lichtband_Prozent = VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh / .U_Durchschnitt_Zonen_BEG_85_Lichtband_erfuellt * 100
+                .U_Durchschnitt_Zonen_BEG_85_Lichtband_Prozent = .U_Durchschnitt_Zonen_BEG_85_Lichtband_erfuellt / VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh * 100
 
                 ' Same rule as EH 100, using the EH 85 values.
                 If .U_Durchschnitt_Zonen_BEG_85_Opake_Prozent = 100 And .U_Durchschnitt_Zonen_BEG_85_Transparent_Prozent = 100 And .U_Durchschnitt_Zonen_BEG_85_Lichtband_Prozent = 100 Then
@@ -149,13 +148,13 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                 'EH 70
 
                 .U_Durchschnitt_Zonen_BEG_70_Opake_erfuellt = VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Zonen_BEG_70_Opake_erfuellt
-                .U_Durchschnitt_Zonen_BEG_70_Opake_Prozent = VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh / .U_Durchschnitt_Zonen_BEG_70_Opake_erfuellt * 100
+                .U_Durchschnitt_Zonen_BEG_70_Opake_Prozent = .U_Durchschnitt_Zonen_BEG_70_Opake_erfuellt / VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh * 100
 
                 .U_Durchschnitt_Zonen_BEG_70_Transparent_erfuellt = VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Zonen_BEG_70_Transparent_erfuellt
-                .U_Durchschnitt_Zonen_BEG_70_Transparent_Prozent = VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh / .U_Durchschnitt_Zonen_BEG_70_Transparent_erfuellt * 100
+                .U_Durchschnitt_Zonen_BEG_70_Transparent_Prozent = .U_Durchschnitt_Zonen_BEG_70_Transparent_erfuellt / VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh * 100
 
                 .U_Durchschnitt_Zonen_BEG_70_Lichtband_erfuellt = VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Zonen_BEG_70_Lichtband_erfuellt
-                .U_Durchschnitt_Zonen_BEG_70_Lichtband_Prozent = VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh / .U_Durchschnitt_Zonen_BEG_70_Lichtband_erfuellt * 100
+                .U_Durchschnitt_Zonen_BEG_70_Lichtband_Prozent = .U_Durchschnitt_Zonen_BEG_70_Lichtband_erfuellt / VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh * 100
 
                 ' Same rule as EH 100, using the EH 70 values.
                 If .U_Durchschnitt_Zonen_BEG_70_Opake_Prozent = 100 And .U_Durchschnitt_Zonen_BEG_70_Transparent_Prozent = 100 And .U_Durchschnitt_Zonen_BEG_70_Lichtband_Prozent = 100 Then
@@ -167,13 +166,13 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                 'EH55
 
                 .U_Durchschnitt_Zonen_BEG_55_Opake_erfuellt = VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Zonen_BEG_55_Opake_erfuellt
-                .U_Durchschnitt_Zonen_BEG_55_Opake_Prozent = VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh / .U_Durchschnitt_Zonen_BEG_55_Opake_erfuellt * 100
+                .U_Durchschnitt_Zonen_BEG_55_Opake_Prozent = .U_Durchschnitt_Zonen_BEG_55_Opake_erfuellt / VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh * 100
 
                 .U_Durchschnitt_Zonen_BEG_55_Transparent_erfuellt = VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Zonen_BEG_55_Transparent_erfuellt
-                .U_Durchschnitt_Zonen_BEG_55_Transparent_Prozent = VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh / .U_Durchschnitt_Zonen_BEG_55_Transparent_erfuellt * 100
+                .U_Durchschnitt_Zonen_BEG_55_Transparent_Prozent = .U_Durchschnitt_Zonen_BEG_55_Transparent_erfuellt / VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh * 100
 
                 .U_Durchschnitt_Zonen_BEG_55_Lichtband_erfuellt = VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Zonen_BEG_55_Lichtband_erfuellt
-                .U_Durchschnitt_Zonen_BEG_55_Lichtband_Prozent = VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh / .U_Durchschnitt_Zonen_BEG_55_Lichtband_erfuellt * 100
+                .U_Durchschnitt_Zonen_BEG_55_Lichtband_Prozent = .U_Durchschnitt_Zonen_BEG_55_Lichtband_erfuellt / VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh * 100
 
                 ' Same rule as EH 100, using the EH 55 values.
                 If .U_Durchschnitt_Zonen_BEG_55_Opake_Prozent = 100 And .U_Durchschnitt_Zonen_BEG_55_Transparent_Prozent = 100 And .U_Durchschnitt_Zonen_BEG_55_Lichtband_Prozent = 100 Then
@@ -185,13 +184,13 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
                 'EH40
 
                 .U_Durchschnitt_Zonen_BEG_40_Opake_erfuellt = VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Zonen_BEG_40_Opake_erfuellt
-                .U_Durchschnitt_Zonen_BEG_40_Opake_Prozent = VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh / .U_Durchschnitt_Zonen_BEG_40_Opake_erfuellt * 100
+                .U_Durchschnitt_Zonen_BEG_40_Opake_Prozent = .U_Durchschnitt_Zonen_BEG_40_Opake_erfuellt / VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh * 100
 
                 .U_Durchschnitt_Zonen_BEG_40_Transparent_erfuellt = VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Zonen_BEG_40_Transparent_erfuellt
-                .U_Durchschnitt_Zonen_BEG_40_Transparent_Prozent = VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh / .U_Durchschnitt_Zonen_BEG_40_Transparent_erfuellt * 100
+                .U_Durchschnitt_Zonen_BEG_40_Transparent_Prozent = .U_Durchschnitt_Zonen_BEG_40_Transparent_erfuellt / VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh * 100
 
                 .U_Durchschnitt_Zonen_BEG_40_Lichtband_erfuellt = VB_Allgemein.Nichtwohnbau_U_Durchschnitt.U_Durchschnitt_Zonen_BEG_40_Lichtband_erfuellt
-                .U_Durchschnitt_Zonen_BEG_40_Lichtband_Prozent = VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh / .U_Durchschnitt_Zonen_BEG_40_Lichtband_erfuellt * 100
+                .U_Durchschnitt_Zonen_BEG_40_Lichtband_Prozent = .U_Durchschnitt_Zonen_BEG_40_Lichtband_erfuellt / VB_Allgemein.Bewertung.U_Durchschnitt_Zonen_vorh * 100
 
                 ' Same rule as EH 100, using the EH 40 values.
                 If .U_Durchschnitt_Zonen_BEG_40_Opake_Prozent = 100 And .U_Durchschnitt_Zonen_BEG_40_Transparent_Prozent = 100 And .U_Durchschnitt_Zonen_BEG_40_Lichtband_Prozent = 100 Then

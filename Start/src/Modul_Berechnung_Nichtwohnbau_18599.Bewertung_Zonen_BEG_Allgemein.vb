@@ -180,7 +180,7 @@ Partial Module Modul_Berechnung_Nichtwohnbau_18599
         With VB_Allgemein
 
             ' The exact comparison with 100 works because equal counts divide to exactly 1. Any
-            ' other ratio, above or below, gives the failure text and clears the overall flag.
+            ' lower ratio gives the failure text and clears the overall flag.
             If .Bewertung.U_Durchschnitt_Zonen_Opake_Prozent = 100 And .Bewertung.U_Durchschnitt_Zonen_Transparent_Prozent = 100 And .Bewertung.U_Durchschnitt_Zonen_Lichtband_Prozent = 100 Then
                 .Bewertung.U_Durchschnitt_Zonen_Bewertung_Text = MySprache(My.Settings.Beschriftung_Bewertung_U_Durchschnitt_Zonen_erfuellt)
             Else
