@@ -75,6 +75,30 @@ Public Class Test_Glaserdiagramm
     End Sub
 
     <Fact>
+    Public Sub Wand_mit_acht_Schichten_2010_ergibt_kein_Tauwasser()
+        ' Acht Schichten: 30 cm Ziegel in sechs Lagen (λ 0,6, µ 10), 12 cm Dämmung außen. Das s_d
+        ' bis außen für Schicht 7 und 8 zieht jede Schicht davor ab.
+        Dim Ziegel As Object() = {"Ziegel", 0.05, 0.6, 10, 10}
+        Dim Glaser = Berechnen(1, Ziegel, Ziegel, Ziegel, Ziegel, Ziegel, Ziegel, New Object() {"Dämmung", 0.12, 0.04, 1, 1})
+        Assert.StartsWith("Fall a", Feld(Glaser, "Auswertung_Text"))
+    End Sub
+
+    <Fact>
+    Public Sub Tauwasser_in_zwei_Ebenen_verdunstet_ueber_die_Schichten_dazwischen()
+        ' Dämmung, Beton (µ 50), Dämmung, Sperre (µ 1000): Tauwasser vor dem Beton und vor der Sperre.
+        Dim Glaser = Berechnen(0, New Object() {"Dämmung", 0.1, 0.04, 1, 1}, New Object() {"Beton", 0.1, 2.1, 50, 50}, New Object() {"Dämmung", 0.1, 0.04, 1, 1}, New Object() {"Sperre", 0.01, 0.2, 1000, 1000})
+        Assert.StartsWith("Fall c", Feld(Glaser, "Auswertung_Text"))
+        ' Z_z = 1,5E6 * (s_d Beton + s_d Dämmung). Die innere Ebene trocknet zuerst (t_V,1), danach
+        ' verdunstet die äußere nach außen und über Z_z + Z_i nach innen; 12 °C / 70 % beidseitig.
+        Dim R As Double = 0.13 + 0.01 / 0.7 + 0.1 / 0.04 + 0.1 / 2.1 + 0.1 / 0.04 + 0.01 / 0.2 + 0.04
+        Dim P1 As Double = Ps(20 - 30 * (0.13 + 0.01 / 0.7 + 0.1 / 0.04) / R), P2 As Double = Ps(20 - 30 * (R - 0.05 - 0.04) / R)
+        Dim Zi As Double = 1500000.0 * 0.2, Zz As Double = 1500000.0 * 5.1, Ze As Double = 1500000.0 * 10, Dp As Double = 0.3 * Ps(12)
+        Dim tV1 As Double = 1440 * ((0.5 * Ps(20) - P1) / Zi - (P1 - P2) / Zz) / (Dp / Zi)
+        Dim Hand As Double = tV1 * Dp * (1 / Zi + 1 / Ze) + (2160 - tV1) * Dp * (1 / (Zi + Zz) + 1 / Ze)
+        Assert.InRange(CDbl(Feld(Glaser, "Text_Dunst_m_W_V")), Hand * 0.98, Hand * 1.02)
+    End Sub
+
+    <Fact>
     Public Sub Leeres_Eingabefeld_haelt_die_Aktualisierung_nicht_an()
         ' The user empties the RSI box; the next resize or tab click runs Aktualisieren, which
         ' keeps the value stored before.

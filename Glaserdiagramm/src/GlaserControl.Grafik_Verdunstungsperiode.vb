@@ -767,16 +767,16 @@ Partial Public Class GlaserControl
                 S_Punkte_Dunst(3) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3))
                 S_Punkte_Dunst(4) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3) + Punkte(4))
                 S_Punkte_Dunst(5) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3) + Punkte(4) + Punkte(5))
-                S_Punkte_Dunst(6) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3) + Punkte(4) + Punkte(5))
-                S_Punkte_Dunst(7) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3) + Punkte(4) + Punkte(5) + Punkte(6))
-                S_Punkte_Dunst(8) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3) + Punkte(4) + Punkte(5) + Punkte(6) + Punkte(7))
-                S_Punkte_Dunst(9) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3) + Punkte(4) + Punkte(5) + Punkte(6) + Punkte(7) + Punkte(8))
-                S_Punkte_Dunst(10) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3) + Punkte(4) + Punkte(5) + Punkte(6) + Punkte(7) + Punkte(8) + Punkte(9))
-                S_Punkte_Dunst(11) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3) + Punkte(4) + Punkte(5) + Punkte(6) + Punkte(7) + Punkte(8) + Punkte(9) + Punkte(10))
-                S_Punkte_Dunst(12) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3) + Punkte(4) + Punkte(5) + Punkte(6) + Punkte(7) + Punkte(8) + Punkte(9) + Punkte(10) + Punkte(11))
-                S_Punkte_Dunst(13) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3) + Punkte(4) + Punkte(5) + Punkte(6) + Punkte(7) + Punkte(8) + Punkte(9) + Punkte(10) + Punkte(11) + Punkte(12))
-                S_Punkte_Dunst(14) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3) + Punkte(4) + Punkte(5) + Punkte(6) + Punkte(7) + Punkte(8) + Punkte(9) + Punkte(10) + Punkte(11) + Punkte(12) + Punkte(13))
-                S_Punkte_Dunst(15) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3) + Punkte(4) + Punkte(5) + Punkte(6) + Punkte(7) + Punkte(8) + Punkte(9) + Punkte(10) + Punkte(11) + Punkte(12) + Punkte(13) + Punkte(14))
+                S_Punkte_Dunst(6) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3) + Punkte(4) + Punkte(5) + Punkte(6))
+                S_Punkte_Dunst(7) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3) + Punkte(4) + Punkte(5) + Punkte(6) + Punkte(7))
+                S_Punkte_Dunst(8) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3) + Punkte(4) + Punkte(5) + Punkte(6) + Punkte(7) + Punkte(8))
+                S_Punkte_Dunst(9) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3) + Punkte(4) + Punkte(5) + Punkte(6) + Punkte(7) + Punkte(8) + Punkte(9))
+                S_Punkte_Dunst(10) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3) + Punkte(4) + Punkte(5) + Punkte(6) + Punkte(7) + Punkte(8) + Punkte(9) + Punkte(10))
+                S_Punkte_Dunst(11) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3) + Punkte(4) + Punkte(5) + Punkte(6) + Punkte(7) + Punkte(8) + Punkte(9) + Punkte(10) + Punkte(11))
+                S_Punkte_Dunst(12) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3) + Punkte(4) + Punkte(5) + Punkte(6) + Punkte(7) + Punkte(8) + Punkte(9) + Punkte(10) + Punkte(11) + Punkte(12))
+                S_Punkte_Dunst(13) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3) + Punkte(4) + Punkte(5) + Punkte(6) + Punkte(7) + Punkte(8) + Punkte(9) + Punkte(10) + Punkte(11) + Punkte(12) + Punkte(13))
+                S_Punkte_Dunst(14) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3) + Punkte(4) + Punkte(5) + Punkte(6) + Punkte(7) + Punkte(8) + Punkte(9) + Punkte(10) + Punkte(11) + Punkte(12) + Punkte(13) + Punkte(14))
+                S_Punkte_Dunst(15) = Punkte(0) - (Punkte(1) + Punkte(2) + Punkte(3) + Punkte(4) + Punkte(5) + Punkte(6) + Punkte(7) + Punkte(8) + Punkte(9) + Punkte(10) + Punkte(11) + Punkte(12) + Punkte(13) + Punkte(14) + Punkte(15))
 
                 'Sättigungstemperaturlinie zeichnen
                 gr.DrawLine(Saettigung_TD_Dust_Kritisch, Bauteil_X(1), Y_Seite(2) - Dunst_Uebergangswert_Pi * Bewertungsbereichsanteil, Bauteil_X(16), Y_Seite(2) - Dunst_Uebergangswert_Pe_Nord * Bewertungsbereichsanteil)
@@ -1397,7 +1397,7 @@ Partial Public Class GlaserControl
                                 Dim dsd_Sd_Zu_Tau_Winter_2_ges As Single = 0
                                 Dim Schichtzaehler_2_ges As Single
                                 For Schichtzaehler_2_ges = Dunst_Kondensation_1 + 1 To Dunst_Kondensation_2 Step 1
-                                    dsd_Sd_Zu_Tau_Winter_2_ges = dsd_Schicht_Sd_Hi_2 + Bauteil.Dicke(Schichtzaehler_2_ges) / 10000 * Bauteil.Mue_Max(Schichtzaehler_2_ges)
+                                    dsd_Sd_Zu_Tau_Winter_2_ges += Bauteil.Dicke(Schichtzaehler_2_ges) / 10000 * Bauteil.Mue_Max(Schichtzaehler_2_ges)
                                 Next
 
 
@@ -1443,9 +1443,9 @@ Partial Public Class GlaserControl
                                 ' dried first. Which branch runs depends only on which drying time
                                 ' is shorter.
                                 If Dunst_t_V_1 < Dunst_t_V_2 Then
-                                    Dunst_Menge = Dunst_t_V_1 * (Dunst_gi + Dunst_ge) + (Bauteil.Dunst_Dauer - Dunst_t_V_1) * ((Dampf_Dunst_2 - Dunst_Uebergangswert_Pi) / (dHi_int2 + dZw_int2) + Dunst_ge)
+                                    Dunst_Menge = Dunst_t_V_1 * (Dunst_gi + Dunst_ge) + (Bauteil.Dunst_Dauer - Dunst_t_V_1) * ((Dampf_Dunst_2 - Dunst_Uebergangswert_Pi) / (dHi_int2 + dZw_int2) * 1000 + Dunst_ge)
                                 Else
-                                    Dunst_Menge = Dunst_t_V_2 * (Dunst_gi + Dunst_ge) + (Bauteil.Dunst_Dauer - Dunst_t_V_2) * (Dunst_gi + (Dampf_Dunst_2 - Dunst_Uebergangswert_Pe) / (dHe_int2 + dZw_int2))
+                                    Dunst_Menge = Dunst_t_V_2 * (Dunst_gi + Dunst_ge) + (Bauteil.Dunst_Dauer - Dunst_t_V_2) * (Dunst_gi + (Dampf_Dunst_2 - Dunst_Uebergangswert_Pe) / (dHe_int2 + dZw_int2) * 1000)
                                 End If
                                 Dim Dunst_m_W_V As Single = Dunst_Menge / 1000 'in Monate
 
