@@ -340,6 +340,30 @@ Public Class Test_Ergebnisse
     End Sub
 
     ''' <summary>
+    ''' The 2014 reference building iterates until its own totals settle: its third pass still moves
+    ''' them by several percent, so with the usual pass limit it ends elsewhere than after three.
+    ''' </summary>
+    <Fact>
+    Public Sub WB_18599_2014_Referenzgebaeude_iteriert_bis_zur_eigenen_Konvergenz()
+        Wohnbau(5)
+        With VB_Wohnbau_18599
+            .Bezeichnung = "EFH" : .Aktiv = True
+            .Bruttoflaeche = 192 : .Nettoflaeche = 150 : .Nutzflaeche = 192 : .Bruttovolumen = 600 : .Lueftungsvolumen = 456
+            .Heizung_Nr(0) = 1 : .Heizung_Anteil(0) = 100 : .Warmwasser_Nr(0) = 1 : .Warmwasser_Anteil(0) = 100
+        End With
+        Try
+            VB_Anzahl_Iteration = 2
+            Alles_Berechnen()
+            Dim Drei_Durchlaeufe = VB_Allgemein.Wohnbau_18599_Referenzgebaeude.Q_p.Jahr
+            VB_Anzahl_Iteration = 10
+            Alles_Berechnen()
+            Assert.True(Math.Abs(VB_Allgemein.Wohnbau_18599_Referenzgebaeude.Q_p.Jahr / Drei_Durchlaeufe - 1) > 0.01)
+        Finally
+            VB_Anzahl_Iteration = 10
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The summer heat protection screens: the conditions switch the check on, and a room with a
     ''' south window entered in the room form gets its solar input value and verdict.
     ''' </summary>

@@ -454,7 +454,7 @@ Partial Module Modul_Berechnung_Wohnbau_18599
                 '####################################################
 
                 If Durchlauf > 5 Then
-                    Q_tot_h_g_8(Durchlauf) = VB_Warmwasser_Wohnbau_18599.Q_w_p.Jahr + VB_Warmwasser_Wohnbau_18599.Q_w_p_aux.Jahr + VB_Heizung_Wohnbau_18599.Q_h_p.Jahr + VB_Heizung_Wohnbau_18599.Q_h_p_aux.Jahr + VB_Wohnungslueftung_Wohnbau_18599.Q_v_p.Jahr + VB_Wohnungslueftung_Wohnbau_18599.Q_v_p_aux.Jahr
+                    Q_tot_h_g_8(Durchlauf) = VB_Warmwasser_Wohnbau_18599_Referenzgebaeude.Q_w_p.Jahr + VB_Warmwasser_Wohnbau_18599_Referenzgebaeude.Q_w_p_aux.Jahr + VB_Heizung_Wohnbau_18599_Referenzgebaeude.Q_h_p.Jahr + VB_Heizung_Wohnbau_18599_Referenzgebaeude.Q_h_p_aux.Jahr + VB_Wohnungslueftung_Wohnbau_18599_Referenzgebaeude.Q_v_p.Jahr + VB_Wohnungslueftung_Wohnbau_18599_Referenzgebaeude.Q_v_p_aux.Jahr
 
                     Dim Abweichung As Single
                     Abweichung = (Q_tot_h_g_8(Durchlauf) / Q_tot_h_g_8(Durchlauf - 1)) - 1

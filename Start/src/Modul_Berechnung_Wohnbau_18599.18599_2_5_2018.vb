@@ -363,7 +363,7 @@ Ende_Iterieren:
                 ' Same 1 % criterion as for the actual building, but the pass number and deviation
                 ' are not written to VB_Allgemein here.
                 If Anz_Iter > 5 Then
-                    Vari_Jahresenergiebedarf(Anz_Iter) = VB_Warmwasser_Wohnbau_18599.Q_w_p.Jahr + VB_Warmwasser_Wohnbau_18599.Q_w_p_aux.Jahr + VB_Heizung_Wohnbau_18599.Q_h_p.Jahr + VB_Heizung_Wohnbau_18599.Q_h_p_aux.Jahr + VB_Wohnungslueftung_Wohnbau_18599.Q_v_p.Jahr + VB_Wohnungslueftung_Wohnbau_18599.Q_v_p_aux.Jahr
+                    Vari_Jahresenergiebedarf(Anz_Iter) = VB_Warmwasser_Wohnbau_18599_Referenzgebaeude.Q_w_p.Jahr + VB_Warmwasser_Wohnbau_18599_Referenzgebaeude.Q_w_p_aux.Jahr + VB_Heizung_Wohnbau_18599_Referenzgebaeude.Q_h_p.Jahr + VB_Heizung_Wohnbau_18599_Referenzgebaeude.Q_h_p_aux.Jahr + VB_Wohnungslueftung_Wohnbau_18599_Referenzgebaeude.Q_v_p.Jahr + VB_Wohnungslueftung_Wohnbau_18599_Referenzgebaeude.Q_v_p_aux.Jahr
                     Vari_Abweichung = (Vari_Jahresenergiebedarf(Anz_Iter) / Vari_Jahresenergiebedarf(Anz_Iter - 1)) - 1
                     If Vari_Abweichung > 0.01 Or Vari_Abweichung < -0.01 Then
                         GoTo Weiter_Iterieren

@@ -95,6 +95,7 @@ Partial Module Modul_Berechnung_Wohnbau_18599
         With DLL_v_18599
             .Clear()
             .DLL_Referenzgebaeude = True
+            .DLL_Wohnbau = True
             .DLL_Zone = VB_Wohnbau_18599_Referenzgebaeude
             ' Usage profiles come from the planned building, as in the other reference steps.
             .DLL_Nutzungsrandbedingung_Normal = VB_Wohnbau_18599.Nutzungsprofil_Normal_Nr

@@ -171,6 +171,7 @@ Partial Module Modul_Berechnung_Wohnbau_18599
 
       ' Übergabe der Eingabewerte
       .DLL_Referenzgebaeude = True
+      .DLL_Wohnbau = True
       .DLL_Zone = VB_Wohnbau_18599_Referenzgebaeude
       .DLL_Nutzungsrandbedingung_Normal = VB_Wohnbau_18599.Nutzungsprofil_Normal_Nr
       .DLL_Nutzungsrandbedingung_WE = VB_Wohnbau_18599.Nutzungsprofil_WE_Nr

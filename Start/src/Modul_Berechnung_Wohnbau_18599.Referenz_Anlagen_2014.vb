@@ -184,7 +184,7 @@ Partial Module Modul_Berechnung_Wohnbau_18599
                 If Durchlauf > 1 Then
                     ' Annual primary energy of hot water, heating and ventilation, each with its
                     ' auxiliary energy. Cooling is not part of the convergence test.
-                    Ergebnis(Durchlauf) = VB_Warmwasser_Wohnbau_18599.Q_w_p.Jahr + VB_Warmwasser_Wohnbau_18599.Q_w_p_aux.Jahr + VB_Heizung_Wohnbau_18599.Q_h_p.Jahr + VB_Heizung_Wohnbau_18599.Q_h_p_aux.Jahr + VB_Wohnungslueftung_Wohnbau_18599.Q_v_p.Jahr + VB_Wohnungslueftung_Wohnbau_18599.Q_v_p_aux.Jahr
+                    Ergebnis(Durchlauf) = VB_Warmwasser_Wohnbau_18599_Referenzgebaeude.Q_w_p.Jahr + VB_Warmwasser_Wohnbau_18599_Referenzgebaeude.Q_w_p_aux.Jahr + VB_Heizung_Wohnbau_18599_Referenzgebaeude.Q_h_p.Jahr + VB_Heizung_Wohnbau_18599_Referenzgebaeude.Q_h_p_aux.Jahr + VB_Wohnungslueftung_Wohnbau_18599_Referenzgebaeude.Q_v_p.Jahr + VB_Wohnungslueftung_Wohnbau_18599_Referenzgebaeude.Q_v_p_aux.Jahr
                     ' Relative change against the previous run. For example, 105 after 100 gives
                     ' 0.05 and another run, while 100.5 after 100 gives 0.005 and stops.
                     Abweichung = Ergebnis(Durchlauf) / Ergebnis(Durchlauf - 1) - 1
