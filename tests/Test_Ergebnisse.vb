@@ -325,6 +325,11 @@ Public Class Test_Ergebnisse
         Assert.True(VB_Wohnbau_18599.Q_h_b.Jahr > 0)
         Assert.True(VB_Allgemein.Bewertung.Q_p_vorh_Jahr > 0)
         Assert.True(VB_Allgemein.Bewertung.Q_p_zul_Jahr > 0)
+        ' A recalculation replaces the building's demand totals of the first run.
+        Dim Warmwasser = VB_Allgemein.Wohnbau_18599.Q_w_b.Januar, Heizung = VB_Allgemein.Wohnbau_18599.Q_h_b.Januar
+        Alles_Berechnen()
+        Assert.Equal(Warmwasser, VB_Allgemein.Wohnbau_18599.Q_w_b.Januar)
+        Assert.Equal(Heizung, VB_Allgemein.Wohnbau_18599.Q_h_b.Januar)
 
         Dim Fenster As New Form_Projekt_18599_WB_Ergebnisse()
         Dim Liste = Zeilen(Fenster, Fenster.ListView_Ergebnisse)

@@ -16,9 +16,11 @@ Partial Module Modul_Berechnung_Wohnbau_18599
             .Q_f_BW = Nullnummer(0)
             .Q_f_HW = Nullnummer(0)
             .Q_p = Nullnummer(0)
+            .Q_w_b = Nullnummer(0)
             .Q_w_outg = Nullnummer(0)
             .Q_w_Solar = Nullnummer(0)
 
+            .Q_h_b = Nullnummer(0)
             .Q_h_outg = Nullnummer(0)
             .Q_h_Solar = Nullnummer(0)
 
