@@ -86,6 +86,26 @@ Public Class Test_Projekt
                     Threading.Thread.CurrentThread.CurrentCulture = Kultur
                 End Try
                 Assert.Equal(1.5F, VB_BT_Fenster(1).Fensterbreite)
+
+                ' Shares saved where German settings write a decimal point read the same where they write a comma.
+                With VB_Heizung(1) : .Bezeichnung = "Kessel" : .EE2024_Energietraeger_Anteil_Waermeerzeuger = 0.5F : End With
+                With VB_Warmwasser(1) : .Bezeichnung = "Speicher" : .EE2024_Energietraeger_Anteil_Waermeerzeuger = 0.5F : End With
+                With VB_Zonen(1) : .Bezeichnung = "Wohnen" : .Heizung_Anteil(0) = 62.5F : End With
+                VB_Einzonengebaeude.Heizung_Anteil(0) = 62.5F
+                VB_Wohnbau_18599.Heizung_Anteil(0) = 62.5F
+                VB_Allgemein.Wohnbau.Be_Entlueftung_Anteil = 0.5F
+                Dim Punkt = CType(New Globalization.CultureInfo("de-DE").Clone(), Globalization.CultureInfo)
+                Punkt.NumberFormat.NumberDecimalSeparator = "." : Punkt.NumberFormat.NumberGroupSeparator = ","
+                Try
+                    Threading.Thread.CurrentThread.CurrentCulture = Punkt
+                    Daten_Speichern_Neu(Path.Combine(Ordner, "Punkt_de.WB1"))
+                    Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+                    Daten_Laden_Neu(Path.Combine(Ordner, "Punkt_de.WB1"))
+                Finally
+                    Threading.Thread.CurrentThread.CurrentCulture = Kultur
+                End Try
+                Assert.Equal({0.5F, 0.5F, 0.5F}, {VB_Heizung(1).EE2024_Energietraeger_Anteil_Waermeerzeuger, VB_Warmwasser(1).EE2024_Energietraeger_Anteil_Waermeerzeuger, VB_Allgemein.Wohnbau.Be_Entlueftung_Anteil})
+                Assert.Equal({62.5F, 62.5F, 62.5F}, {VB_Zonen(1).Heizung_Anteil(0), VB_Einzonengebaeude.Heizung_Anteil(0), VB_Wohnbau_18599.Heizung_Anteil(0)})
             End Using
 
             ' A fresh program lists the file first among the recent files and opens it from there.

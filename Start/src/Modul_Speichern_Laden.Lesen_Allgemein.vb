@@ -327,19 +327,19 @@ Partial Module Modul_Speichern_Laden
                         Case 2
                             .Wohnbau.Waermebrueckenfaktor = Wert
                         Case 3
-                            .Wohnbau.Waermebrueckenfaktor_Wert = Wert
+                            .Wohnbau.Waermebrueckenfaktor_Wert = XML_Laden_Single(Wert)
                         Case 4
-                            .Wohnbau.Bruttovolumen = Wert
+                            .Wohnbau.Bruttovolumen = XML_Laden_Single(Wert)
                         Case 5
-                            .Wohnbau.ANutz = Wert
+                            .Wohnbau.ANutz = XML_Laden_Single(Wert)
                         Case 6
                             .Wohnbau.GEOLage = Wert
                         Case 7
-                            .Wohnbau.Sohlenumfang = Wert
+                            .Wohnbau.Sohlenumfang = XML_Laden_Single(Wert)
                         Case 8
                             .Wohnbau.Bauart = Wert
                         Case 9
-                            .Wohnbau.Geschosshoehe = Wert
+                            .Wohnbau.Geschosshoehe = XML_Laden_Single(Wert)
                         Case 10
                             .Wohnbau.Dichtheitspruefung = Wert
                         Case 11
@@ -349,27 +349,27 @@ Partial Module Modul_Speichern_Laden
                         Case 13
                             .Wohnbau.Nachtabschaltung = Wert
                         Case 14
-                            .Wohnbau.Nachtabschaltung_Stunden = Wert
+                            .Wohnbau.Nachtabschaltung_Stunden = XML_Laden_Single(Wert)
                         Case 15
                             .Wohnbau.CWirk = Wert
                         Case 16
-                            .Wohnbau.CWirk_Wert = Wert
+                            .Wohnbau.CWirk_Wert = XML_Laden_Single(Wert)
                         Case 17
                             .Wohnbau.Be_Entlueftung = Wert
                         Case 18
-                            .Wohnbau.Be_Entlueftung_Anteil = Wert
+                            .Wohnbau.Be_Entlueftung_Anteil = XML_Laden_Single(Wert)
                         Case 19
                             .Wohnbau.Gebaeude_Vollgeschosse = Wert
                         Case 20
                             .Wohnbau.Gebaeudetyp = Wert
                         Case 21
-                            .Wohnbau.Nettovolumen = Wert
+                            .Wohnbau.Nettovolumen = XML_Laden_Single(Wert)
                         Case 22
-                            .Wohnbau.Wohnflaeche = Wert
+                            .Wohnbau.Wohnflaeche = XML_Laden_Single(Wert)
                         Case 23
                             .Wohnbau.CWirk_NA = Wert
                         Case 24
-                            .Wohnbau.CWirk_NA_Wert = Wert
+                            .Wohnbau.CWirk_NA_Wert = XML_Laden_Single(Wert)
                         Case 25
                             ' This writes Wohnbau_Allgemein, a member separate from Wohnbau,
                             ' although the number lies inside the Wohnbau range.
@@ -682,19 +682,19 @@ Partial Module Modul_Speichern_Laden
                         Case 23
                             .EEWaermeG.Energieausweis_Art_3 = Wert
                         Case 24
-                            .EEWaermeG.Energieausweis_Anteil_1 = Wert
+                            .EEWaermeG.Energieausweis_Anteil_1 = XML_Laden_Single(Wert)
                         Case 25
-                            .EEWaermeG.Energieausweis_Anteil_2 = Wert
+                            .EEWaermeG.Energieausweis_Anteil_2 = XML_Laden_Single(Wert)
                         Case 26
-                            .EEWaermeG.Energieausweis_Anteil_3 = Wert
+                            .EEWaermeG.Energieausweis_Anteil_3 = XML_Laden_Single(Wert)
                         Case 27
                             .EEWaermeG.Energieausweis_verschaerft_nach_7_1_2 = Wert
                         Case 28
-                            .EEWaermeG.Energieausweis_verschaerft_nach_8 = Wert
+                            .EEWaermeG.Energieausweis_verschaerft_nach_8 = XML_Laden_Single(Wert)
                         Case 29
-                            .EEWaermeG.Energieausweis_PE_verschaerft = Wert
+                            .EEWaermeG.Energieausweis_PE_verschaerft = XML_Laden_Single(Wert)
                         Case 30
-                            .EEWaermeG.Energieausweis_HT_verschaerft = Wert
+                            .EEWaermeG.Energieausweis_HT_verschaerft = XML_Laden_Single(Wert)
 
                         Case 31
                             ' Recommendations use seven blocks of ten numbers, each block starting

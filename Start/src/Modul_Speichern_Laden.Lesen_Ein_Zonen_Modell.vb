@@ -77,13 +77,13 @@ Partial Module Modul_Speichern_Laden
                         Case 44 : .Klima_WE_eingeschaltet = CBool(Wert)
                         Case 45 : .Berechnung_Aktiv_Personen_Normal = CBool(Wert)
                         Case 46 : .Berechnung_Aktiv_Personen_WE = CBool(Wert)
-                        Case 47 : .Berechnung_Aktiv_Personen_WE_Wert = CSng(Wert)
+                        Case 47 : .Berechnung_Aktiv_Personen_WE_Wert = XML_Laden_Single(Wert)
                         Case 48 : .Berechnung_Aktiv_Geraete_Normal = CBool(Wert)
                         Case 49 : .Berechnung_Aktiv_Geraete_WE = CBool(Wert)
-                        Case 50 : .Berechnung_Aktiv_Geraete_WE_Wert = CSng(Wert)
+                        Case 50 : .Berechnung_Aktiv_Geraete_WE_Wert = XML_Laden_Single(Wert)
                         Case 51 : .Berechnung_Aktiv_Stofftransport_Normal = CBool(Wert)
                         Case 52 : .Berechnung_Aktiv_Stofftransport_WE = CBool(Wert)
-                        Case 53 : .Berechnung_Aktiv_Stofftransport_WE_Wert = CSng(Wert)
+                        Case 53 : .Berechnung_Aktiv_Stofftransport_WE_Wert = XML_Laden_Single(Wert)
                         Case 54 : .Nutzungsprofil_WE_Nr = CSng(Wert)
                         Case 55 : .Nettoflaeche = XML_Laden_Single(Wert)
                         Case 56 : .Berechnung_Aktiv_Mindestaussenluftvolumenstrom_WE = CBool(Wert)
@@ -130,30 +130,30 @@ Partial Module Modul_Speichern_Laden
                         Case 101 : .Geschosse_San = XML_Laden_Single(Wert)
                         Case 102 : .Gebaeudeautomation = CInt(Wert)                                                         ' Nummer der Gebäudeautomation
 
-                        Case 110 : .Klima_Detailwerte.Laenge_Kaltwasserverteilkreis = CSng(Wert)
+                        Case 110 : .Klima_Detailwerte.Laenge_Kaltwasserverteilkreis = XML_Laden_Single(Wert)
                         Case 111 : .Klima_Detailwerte.Laenge_Kaltwasserverteilkreis_Aktiv = CBool(Wert)
 
                         Case 127 : .Beleuchtung_Detailwerte.Tageslichtbereich_Aktiv = CBool(Wert)
-                        Case 128 : .Beleuchtung_Detailwerte.Tageslichtbereich_ATL = CSng(Wert)
-                        Case 129 : .Beleuchtung_Detailwerte.Tageslichtbereich_AKTL = CSng(Wert)
+                        Case 128 : .Beleuchtung_Detailwerte.Tageslichtbereich_ATL = XML_Laden_Single(Wert)
+                        Case 129 : .Beleuchtung_Detailwerte.Tageslichtbereich_AKTL = XML_Laden_Single(Wert)
                         Case 130 : .Beleuchtung_Detailwerte.Nutzenergiebedarf_Aktiv = CBool(Wert)
                         ' Records 131 to 142 hold the twelve monthly values in calendar order:
                         ' month number = LaufendeNr - 130, e.g. record 136 is June.
-                        Case 131 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.Januar = CSng(Wert)
-                        Case 132 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.Februar = CSng(Wert)
-                        Case 133 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.Maerz = CSng(Wert)
-                        Case 134 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.April = CSng(Wert)
-                        Case 135 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.Mai = CSng(Wert)
-                        Case 136 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.Juni = CSng(Wert)
-                        Case 137 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.Juli = CSng(Wert)
-                        Case 138 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.August = CSng(Wert)
-                        Case 139 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.September = CSng(Wert)
-                        Case 140 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.Oktober = CSng(Wert)
-                        Case 141 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.November = CSng(Wert)
-                        Case 142 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.Dezember = CSng(Wert)
+                        Case 131 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.Januar = XML_Laden_Single(Wert)
+                        Case 132 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.Februar = XML_Laden_Single(Wert)
+                        Case 133 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.Maerz = XML_Laden_Single(Wert)
+                        Case 134 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.April = XML_Laden_Single(Wert)
+                        Case 135 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.Mai = XML_Laden_Single(Wert)
+                        Case 136 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.Juni = XML_Laden_Single(Wert)
+                        Case 137 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.Juli = XML_Laden_Single(Wert)
+                        Case 138 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.August = XML_Laden_Single(Wert)
+                        Case 139 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.September = XML_Laden_Single(Wert)
+                        Case 140 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.Oktober = XML_Laden_Single(Wert)
+                        Case 141 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.November = XML_Laden_Single(Wert)
+                        Case 142 : .Beleuchtung_Detailwerte.Nutzenergiebedarf.Dezember = XML_Laden_Single(Wert)
                         Case 145 : .Beleuchtung_Detailwerte.Tageslichtversorgungsfaktor_Aktiv = CBool(Wert)
-                        Case 146 : .Beleuchtung_Detailwerte.Tageslichtversorgungsfaktor = CSng(Wert)
-                        Case 147 : .Beleuchtung_Detailwerte.Beleuchtungskontrollsystemfaktor = CSng(Wert)
+                        Case 146 : .Beleuchtung_Detailwerte.Tageslichtversorgungsfaktor = XML_Laden_Single(Wert)
+                        Case 147 : .Beleuchtung_Detailwerte.Beleuchtungskontrollsystemfaktor = XML_Laden_Single(Wert)
                         ' Index = LaufendeNr - 149, e.g. record 152 fills Warmwasser_Nr(3).
                         Case 150 : .Warmwasser_Nr(1) = CSng(Wert)
                         Case 151 : .Warmwasser_Nr(2) = CSng(Wert)
@@ -161,11 +161,11 @@ Partial Module Modul_Speichern_Laden
                         Case 153 : .Warmwasser_Nr(4) = CSng(Wert)
                         ' Shares cover all five slots including slot 0: index = LaufendeNr - 154,
                         ' so record 154 pairs with the hot-water number from record 16.
-                        Case 154 : .Warmwasser_Anteil(0) = CSng(Wert)
-                        Case 155 : .Warmwasser_Anteil(1) = CSng(Wert)
-                        Case 156 : .Warmwasser_Anteil(2) = CSng(Wert)
-                        Case 157 : .Warmwasser_Anteil(3) = CSng(Wert)
-                        Case 158 : .Warmwasser_Anteil(4) = CSng(Wert)
+                        Case 154 : .Warmwasser_Anteil(0) = XML_Laden_Single(Wert)
+                        Case 155 : .Warmwasser_Anteil(1) = XML_Laden_Single(Wert)
+                        Case 156 : .Warmwasser_Anteil(2) = XML_Laden_Single(Wert)
+                        Case 157 : .Warmwasser_Anteil(3) = XML_Laden_Single(Wert)
+                        Case 158 : .Warmwasser_Anteil(4) = XML_Laden_Single(Wert)
                         ' Index = LaufendeNr - 159, e.g. record 160 fills Heizung_Nr(1).
                         Case 160 : .Heizung_Nr(1) = CSng(Wert)
                         Case 161 : .Heizung_Nr(2) = CSng(Wert)
@@ -173,16 +173,16 @@ Partial Module Modul_Speichern_Laden
                         Case 163 : .Heizung_Nr(4) = CSng(Wert)
                         ' Index = LaufendeNr - 164, so record 164 pairs with the heating number
                         ' from record 17 and record 168 fills Heizung_Anteil(4).
-                        Case 164 : .Heizung_Anteil(0) = CSng(Wert)
-                        Case 165 : .Heizung_Anteil(1) = CSng(Wert)
-                        Case 166 : .Heizung_Anteil(2) = CSng(Wert)
-                        Case 167 : .Heizung_Anteil(3) = CSng(Wert)
-                        Case 168 : .Heizung_Anteil(4) = CSng(Wert)
+                        Case 164 : .Heizung_Anteil(0) = XML_Laden_Single(Wert)
+                        Case 165 : .Heizung_Anteil(1) = XML_Laden_Single(Wert)
+                        Case 166 : .Heizung_Anteil(2) = XML_Laden_Single(Wert)
+                        Case 167 : .Heizung_Anteil(3) = XML_Laden_Single(Wert)
+                        Case 168 : .Heizung_Anteil(4) = XML_Laden_Single(Wert)
                         Case 170
                         Case 171
                         Case 172
                         Case 173
-                        Case 174 : .Beleuchtung_Anteil = CSng(Wert)
+                        Case 174 : .Beleuchtung_Anteil = XML_Laden_Single(Wert)
                         Case 175
                         Case 176
                         Case 177
@@ -191,7 +191,7 @@ Partial Module Modul_Speichern_Laden
                         Case 181
                         Case 182
                         Case 183
-                        Case 184 : .Luftaufbereitung_Anteil = CSng(Wert)
+                        Case 184 : .Luftaufbereitung_Anteil = XML_Laden_Single(Wert)
                         Case 185
                         Case 186
                         Case 187
@@ -200,7 +200,7 @@ Partial Module Modul_Speichern_Laden
                         Case 191
                         Case 192
                         Case 193
-                        Case 194 : .Klima_Anteil = CSng(Wert)
+                        Case 194 : .Klima_Anteil = XML_Laden_Single(Wert)
                         Case 195
                         Case 196
                         Case 197

@@ -259,7 +259,7 @@ Partial Module Modul_Speichern_Laden
                         Case 63
                             .EE2024_Energietraeger_Waermeerzeuger = Wert
                         Case 64
-                            .EE2024_Energietraeger_Anteil_Waermeerzeuger = Wert
+                            .EE2024_Energietraeger_Anteil_Waermeerzeuger = XML_Laden_Single(Wert)
                         Case 65
                             .EE2024_Zuordnung_Waermeerzeuger = Wert
 

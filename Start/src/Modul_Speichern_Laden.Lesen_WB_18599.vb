@@ -82,7 +82,7 @@ Partial Module Modul_Speichern_Laden
                         Case 24
                             .Mindestaussenluftvolumenstrom = XML_Laden_Single(Wert)
                         Case 25
-                            .Personenbelegung = Wert
+                            .Personenbelegung = XML_Laden_Single(Wert)
                         Case 26
                             .Fensterlueftung_Art = Wert
                         Case 27
@@ -104,15 +104,15 @@ Partial Module Modul_Speichern_Laden
                         Case 35
                             .Luftaustausch_Abluftvolumen_Wert = XML_Laden_Single(Wert)
                         Case 36
-                            .Sohlenumfang = Wert
+                            .Sohlenumfang = XML_Laden_Single(Wert)
                         Case 37
-                            .RichtwerteWW_Nutzung = Wert
+                            .RichtwerteWW_Nutzung = XML_Laden_Single(Wert)
                         Case 38
-                            .RichtwerteWW_Bezug = Wert
+                            .RichtwerteWW_Bezug = XML_Laden_Single(Wert)
                         Case 39
-                            .Waermezufuhr = Wert
+                            .Waermezufuhr = XML_Laden_Single(Wert)
                         Case 40
-                            .Anzahl_Personen = Wert
+                            .Anzahl_Personen = XML_Laden_Single(Wert)
                         Case 41
                             .Konditonierung = Wert
                         Case 42
@@ -126,19 +126,19 @@ Partial Module Modul_Speichern_Laden
                         Case 46
                             .Berechnung_Aktiv_Personen_WE = Wert
                         Case 47
-                            .Berechnung_Aktiv_Personen_WE_Wert = Wert
+                            .Berechnung_Aktiv_Personen_WE_Wert = XML_Laden_Single(Wert)
                         Case 48
                             .Berechnung_Aktiv_Geraete_Normal = Wert
                         Case 49
                             .Berechnung_Aktiv_Geraete_WE = Wert
                         Case 50
-                            .Berechnung_Aktiv_Geraete_WE_Wert = Wert
+                            .Berechnung_Aktiv_Geraete_WE_Wert = XML_Laden_Single(Wert)
                         Case 51
                             .Berechnung_Aktiv_Stofftransport_Normal = Wert
                         Case 52
                             .Berechnung_Aktiv_Stofftransport_WE = Wert
                         Case 53
-                            .Berechnung_Aktiv_Stofftransport_WE_Wert = Wert
+                            .Berechnung_Aktiv_Stofftransport_WE_Wert = XML_Laden_Single(Wert)
                         Case 54
                             .Nutzungsprofil_WE_Nr = Wert
                         Case 55
@@ -241,15 +241,15 @@ Partial Module Modul_Speichern_Laden
                         Case 153
                             .Warmwasser_Nr(4) = Wert
                         Case 154
-                            .Warmwasser_Anteil(0) = Wert
+                            .Warmwasser_Anteil(0) = XML_Laden_Single(Wert)
                         Case 155
-                            .Warmwasser_Anteil(1) = Wert
+                            .Warmwasser_Anteil(1) = XML_Laden_Single(Wert)
                         Case 156
-                            .Warmwasser_Anteil(2) = Wert
+                            .Warmwasser_Anteil(2) = XML_Laden_Single(Wert)
                         Case 157
-                            .Warmwasser_Anteil(3) = Wert
+                            .Warmwasser_Anteil(3) = XML_Laden_Single(Wert)
                         Case 158
-                            .Warmwasser_Anteil(4) = Wert
+                            .Warmwasser_Anteil(4) = XML_Laden_Single(Wert)
                         Case 160
                             .Heizung_Nr(1) = Wert
                         Case 161
@@ -259,15 +259,15 @@ Partial Module Modul_Speichern_Laden
                         Case 163
                             .Heizung_Nr(4) = Wert
                         Case 164
-                            .Heizung_Anteil(0) = Wert
+                            .Heizung_Anteil(0) = XML_Laden_Single(Wert)
                         Case 165
-                            .Heizung_Anteil(1) = Wert
+                            .Heizung_Anteil(1) = XML_Laden_Single(Wert)
                         Case 166
-                            .Heizung_Anteil(2) = Wert
+                            .Heizung_Anteil(2) = XML_Laden_Single(Wert)
                         Case 167
-                            .Heizung_Anteil(3) = Wert
+                            .Heizung_Anteil(3) = XML_Laden_Single(Wert)
                         Case 168
-                            .Heizung_Anteil(4) = Wert
+                            .Heizung_Anteil(4) = XML_Laden_Single(Wert)
                         ' A Visual Basic Case does not fall through to the next one. Fields
                         ' 170–173 match and do nothing, so only 174 sets Beleuchtung_Anteil, and
                         ' 175–178 are read and discarded.
@@ -276,7 +276,7 @@ Partial Module Modul_Speichern_Laden
                         Case 172
                         Case 173
                         Case 174
-                            .Beleuchtung_Anteil = Wert
+                            .Beleuchtung_Anteil = XML_Laden_Single(Wert)
                         Case 175
                         Case 176
                         Case 177
@@ -288,7 +288,7 @@ Partial Module Modul_Speichern_Laden
                         Case 182
                         Case 183
                         Case 184
-                            .Luftaufbereitung_Anteil = Wert
+                            .Luftaufbereitung_Anteil = XML_Laden_Single(Wert)
                         Case 185
                         Case 186
                         Case 187
@@ -300,7 +300,7 @@ Partial Module Modul_Speichern_Laden
                         Case 192
                         Case 193
                         Case 194
-                            .Klima_Anteil = Wert
+                            .Klima_Anteil = XML_Laden_Single(Wert)
                         Case 195
                         Case 196
                         Case 197

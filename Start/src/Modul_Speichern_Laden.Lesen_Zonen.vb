@@ -53,14 +53,14 @@ Partial Module Modul_Speichern_Laden
                             .Flaeche_Volumen_durch_Raum = CBool(Wert)
                         ' CSng parses with the current culture's decimal separator. A value
                         ' written as "1.5" can therefore read differently or fail on a system that
-                        ' uses a comma. Areas, volumes and lengths go through XML_Laden_Single
-                        ' instead.
+                        ' uses a comma, so it reads only whole-number selectors here. Fractional
+                        ' values go through XML_Laden_Single instead.
                         Case 7
                             .Nutzungsprofil_Normal_Nr = CSng(Wert)
                         Case 8
                             .Bauart = CSng(Wert)
                         Case 9
-                            .Bauart_Wert = CSng(Wert)
+                            .Bauart_Wert = XML_Laden_Single(Wert)
                         Case 10
                             .Laenge = XML_Laden_Single(Wert)
                         Case 11
@@ -95,9 +95,9 @@ Partial Module Modul_Speichern_Laden
                         Case 23
                             .Bemerkung = Wert
                         Case 24
-                            .Mindestaussenluftvolumenstrom = CSng(Wert)
+                            .Mindestaussenluftvolumenstrom = XML_Laden_Single(Wert)
                         Case 25
-                            .Personenbelegung = CSng(Wert)
+                            .Personenbelegung = XML_Laden_Single(Wert)
                         Case 26
                             .Fensterlueftung_Art = CSng(Wert)
                         Case 27
@@ -109,15 +109,15 @@ Partial Module Modul_Speichern_Laden
                         Case 30
                             .Einstufung_der_Dichtheit = CSng(Wert)
                         Case 31
-                            .Einstufung_der_Dichtheit_Wert = CSng(Wert)
+                            .Einstufung_der_Dichtheit_Wert = XML_Laden_Single(Wert)
                         Case 32
                             .Luftaustausch_vorhanden = CBool(Wert)
                         Case 33
                             .Luftaustausch_Zone = CSng(Wert)
                         Case 34
-                            .Luftaustausch_Zuluftvolumen_Wert = CSng(Wert)
+                            .Luftaustausch_Zuluftvolumen_Wert = XML_Laden_Single(Wert)
                         Case 35
-                            .Luftaustausch_Abluftvolumen_Wert = CSng(Wert)
+                            .Luftaustausch_Abluftvolumen_Wert = XML_Laden_Single(Wert)
                         Case 36
                             .Sohlenumfang = XML_Laden_Single(Wert)
                         Case 37
@@ -141,19 +141,19 @@ Partial Module Modul_Speichern_Laden
                         Case 46
                             .Berechnung_Aktiv_Personen_WE = CBool(Wert)
                         Case 47
-                            .Berechnung_Aktiv_Personen_WE_Wert = CSng(Wert)
+                            .Berechnung_Aktiv_Personen_WE_Wert = XML_Laden_Single(Wert)
                         Case 48
                             .Berechnung_Aktiv_Geraete_Normal = CBool(Wert)
                         Case 49
                             .Berechnung_Aktiv_Geraete_WE = CBool(Wert)
                         Case 50
-                            .Berechnung_Aktiv_Geraete_WE_Wert = CSng(Wert)
+                            .Berechnung_Aktiv_Geraete_WE_Wert = XML_Laden_Single(Wert)
                         Case 51
                             .Berechnung_Aktiv_Stofftransport_Normal = CBool(Wert)
                         Case 52
                             .Berechnung_Aktiv_Stofftransport_WE = CBool(Wert)
                         Case 53
-                            .Berechnung_Aktiv_Stofftransport_WE_Wert = CSng(Wert)
+                            .Berechnung_Aktiv_Stofftransport_WE_Wert = XML_Laden_Single(Wert)
                         Case 54
                             .Nutzungsprofil_WE_Nr = CSng(Wert)
                         Case 55
@@ -290,15 +290,15 @@ Partial Module Modul_Speichern_Laden
                         Case 153
                             .Warmwasser_Nr(4) = CSng(Wert)
                         Case 154
-                            .Warmwasser_Anteil(0) = CSng(Wert)
+                            .Warmwasser_Anteil(0) = XML_Laden_Single(Wert)
                         Case 155
-                            .Warmwasser_Anteil(1) = CSng(Wert)
+                            .Warmwasser_Anteil(1) = XML_Laden_Single(Wert)
                         Case 156
-                            .Warmwasser_Anteil(2) = CSng(Wert)
+                            .Warmwasser_Anteil(2) = XML_Laden_Single(Wert)
                         Case 157
-                            .Warmwasser_Anteil(3) = CSng(Wert)
+                            .Warmwasser_Anteil(3) = XML_Laden_Single(Wert)
                         Case 158
-                            .Warmwasser_Anteil(4) = CSng(Wert)
+                            .Warmwasser_Anteil(4) = XML_Laden_Single(Wert)
                         Case 160
                             .Heizung_Nr(1) = CSng(Wert)
                         Case 161
@@ -308,15 +308,15 @@ Partial Module Modul_Speichern_Laden
                         Case 163
                             .Heizung_Nr(4) = CSng(Wert)
                         Case 164
-                            .Heizung_Anteil(0) = CSng(Wert)
+                            .Heizung_Anteil(0) = XML_Laden_Single(Wert)
                         Case 165
-                            .Heizung_Anteil(1) = CSng(Wert)
+                            .Heizung_Anteil(1) = XML_Laden_Single(Wert)
                         Case 166
-                            .Heizung_Anteil(2) = CSng(Wert)
+                            .Heizung_Anteil(2) = XML_Laden_Single(Wert)
                         Case 167
-                            .Heizung_Anteil(3) = CSng(Wert)
+                            .Heizung_Anteil(3) = XML_Laden_Single(Wert)
                         Case 168
-                            .Heizung_Anteil(4) = CSng(Wert)
+                            .Heizung_Anteil(4) = XML_Laden_Single(Wert)
                         ' Select Case in Visual Basic never falls through. Numbers 170 to 173 are
                         ' therefore matched and then dropped without touching the zone. Only 174
                         ' sets Beleuchtung_Anteil, so a file that carries a value under 170 loses
@@ -326,7 +326,7 @@ Partial Module Modul_Speichern_Laden
                         Case 172
                         Case 173
                         Case 174
-                            .Beleuchtung_Anteil = CSng(Wert)
+                            .Beleuchtung_Anteil = XML_Laden_Single(Wert)
                         ' Numbers 175 to 178 are matched and dropped the same way, so only the
                         ' value under 174 survives as the lighting share.
                         Case 175
@@ -340,7 +340,7 @@ Partial Module Modul_Speichern_Laden
                         Case 182
                         Case 183
                         Case 184
-                            .Luftaufbereitung_Anteil = CSng(Wert)
+                            .Luftaufbereitung_Anteil = XML_Laden_Single(Wert)
                         Case 185
                         Case 186
                         Case 187
@@ -352,7 +352,7 @@ Partial Module Modul_Speichern_Laden
                         Case 192
                         Case 193
                         Case 194
-                            .Klima_Anteil = CSng(Wert)
+                            .Klima_Anteil = XML_Laden_Single(Wert)
                         Case 195
                         Case 196
                         Case 197
