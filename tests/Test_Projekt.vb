@@ -117,6 +117,13 @@ Public Class Test_Projekt
                 Assert.Equal("Außenwand Süd", VB_BT_Wand(1).Bezeichnung)
                 Assert.Equal("Fenster Süd", VB_BT_Fenster(1).Bezeichnung)
                 Assert.Equal(Ergebnis, VB_Allgemein.Wohnbau_18599.HT_vorh)
+
+                ' A recent file of another edition is not loaded, and Save has no file to write the reset project over.
+                File.WriteAllText(Datei, "<Projekt><Version><VS-00-00-00-01-x>Andere</VS-00-00-00-01-x></Version></Projekt>")
+                P.Antworten.Enqueue("Yes")
+                P.Werkzeug("Eintrag_Geladene_Dateien_1")
+                Assert.Equal("", VB_Allgemein.Dateiname)
+                Assert.False(P.Werkzeug_aktiv("Menue_Daten_Speichern"))
             End Using
         Finally
             Directory.Delete(Ordner, True)

@@ -106,7 +106,7 @@ Partial Public Class Form_Zentrale_2
     ''' <summary>
     ''' Closes all child windows and resets the variables before reading, so the load starts from an
     ''' empty state rather than the previous project. Dateiname and the Save menu are set only after
-    ''' Daten_Laden_Neu returns.
+    ''' Daten_Laden_Neu has read the whole file, so a file that fails to load is not saved over.
     ''' </summary>
     Private Sub Aktion_Laden_Jetzt(ByVal Dateiname As String)
 
@@ -116,7 +116,7 @@ Partial Public Class Form_Zentrale_2
         VB_Allgemein.Dateiname = ""
         Me.Text = VB_Version.Programmname
 
-        Daten_Laden_Neu(Dateiname)
+        If Not Daten_Laden_Neu(Dateiname) Then Exit Sub
         VB_Allgemein.Dateiname = Dateiname
         UltraToolbarsManager1.Tools("Menue_Daten_Speichern").SharedProps.Enabled = True
 

@@ -4,8 +4,9 @@ Imports System.Xml
 
 Partial Module Modul_Speichern_Laden
 
-    Public Sub Daten_Laden_Neu(ByVal Datei As String)
+    Public Function Daten_Laden_Neu(ByVal Datei As String) As Boolean
         'Diese Prozedur lädt die komplette xml-datei in das intern für das programm verwendete Arrays
+        ' It returns True only when the file was read to its end.
 
         Dim XML_Bezeichnung As String = ""
         Dim XML_Wert As String = ""
@@ -45,7 +46,7 @@ Partial Module Modul_Speichern_Laden
                                             .Close()
                                             ' Leaving here also skips the remark display further
                                             ' down.
-                                            Exit Sub
+                                            Exit Function
                                         End If
                                     Else
                                         Datensatz_Lesen_Neu(XML_Bezeichnung, XML_Wert)
@@ -56,6 +57,7 @@ Partial Module Modul_Speichern_Laden
                     Loop
                     .Close()
                 End With
+                Daten_Laden_Neu = True
             Else
                 MessageBox.Show("Die Datei konnte nicht gefunden werden.", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
@@ -74,7 +76,7 @@ Partial Module Modul_Speichern_Laden
             MsgBox(ex.Message + "-" + ex.StackTrace)
         End Try
 
-    End Sub
+    End Function
 
 
     ''' <summary>
