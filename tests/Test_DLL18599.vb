@@ -243,6 +243,19 @@ Public Class Test_DLL18599
     End Sub
 
     <Fact>
+    Public Sub Infiltration_2025_Wochenende_Monatswerte_aus_dem_Wochenendwert()
+        ' As in 2018: outside the design-stage heating period each month takes its use's stored value.
+        Dim Teil2 As New Class_18599_2_2025
+        Teil2.Konstante = Konstante()
+        Teil2.Clear()
+        Teil2.DLL_Zone.Vorbemessung_H_V_inf_Normal = 10
+        Teil2.DLL_Zone.Vorbemessung_H_V_inf_WE = 4
+        Teil2.Berechnung()
+        Assert.Equal(10, Teil2.DLL_Zone.H_V_inf_Normal_Monatswerte.Januar)
+        Assert.Equal(4, Teil2.DLL_Zone.H_V_inf_WE_Monatswerte.Januar)
+    End Sub
+
+    <Fact>
     Public Sub Warmwasser_2014_Elektrospeicher_hat_Speicherverluste()
         Dim Teil8 As New Class_18599_8_2014
         Teil8.Konstante = Konstante()
@@ -408,6 +421,28 @@ Public Class Test_DLL18599
         Dim Q_aux As Double = 45 * 20 ^ 0.48 / 1000 * t * 31 * 0.5 + 0.015 * (24 - t) * 31
         Assert.Equal(Q_aux, Teil8_2025.DLL_Zone_Ergebnisse.Q_w_g_aux_Normal.Januar, 2)
         Assert.Equal(Q_aux, Teil8_2018.DLL_Zone_Ergebnisse.Q_w_g_aux_Normal.Januar, 2)
+    End Sub
+
+    <Fact>
+    Public Sub Warmwasser_2014_Elektrospeicher_Typ_2_hat_Speicherverluste()
+        Dim Teil8 As New Class_18599_8_2014
+        Teil8.Konstante = Konstante()
+        ReDim Teil8.DLL_Zone.Warmwasser(0)
+        Teil8.DLL_Wohnbau = True
+        Teil8.DLL_Zone.Nettoflaeche = 80
+        Teil8.DLL_Zone.Bilanzanteil_Normal = 1
+        Teil8.DLL_v_i_Speicher_Normal = Monate(20)
+        With Teil8.DLL_Zone.Warmwasser(0)
+            .Speicher_vorhanden = True
+            .Speicher_Typ = 2
+            .Speicher_Baujahr_2 = 2
+            .Speicher_Zone = 1
+        End With
+
+        Teil8.Berechnung_Speicher(Class_18599_8_2014.VarNutzung.Nutz)
+
+        ' No demand, so the tank volume is 0 and q_B_S = 0.29: (50 - 20) / 45 * 31 days * 0.29.
+        Assert.Equal(30 / 45 * 31 * 0.29, Teil8.DLL_Zone_Ergebnisse.Q_w_s_Normal.Januar, 2)
     End Sub
 
     <Fact>
