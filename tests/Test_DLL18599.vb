@@ -369,6 +369,25 @@ Public Class Test_DLL18599
     End Sub
 
     <Fact>
+    Public Sub Min_Wert_Jahr_ist_Summe_der_Monatsminima_in_allen_Ausgaben()
+        ' January 5 against 2 and February 1 against 4 give minima 2 and 1.
+        Dim Wert1 As VarErgebnisse = Monate(5)
+        Wert1.Februar = 1
+        Dim Wert2 As VarErgebnisse = Monate(2)
+        Wert2.Februar = 4
+        Assert.Equal(3, New Class_18599_5_2014().Min_Wert(Wert1, Wert2).Jahr, 3)
+        Assert.Equal(3, New Class_18599_5_2018().Min_Wert(Wert1, Wert2).Jahr, 3)
+        Assert.Equal(3, New Class_18599_5_2025().Min_Wert(Wert1, Wert2).Jahr, 3)
+    End Sub
+
+    <Fact>
+    Public Sub Waermepumpe_2018_Stunden_zwischen_zwei_Grenzen_enden_an_der_oberen_Grenze()
+        Dim Teil5 As New Class_18599_5_2018
+        ' A heating limit of 10 above the upper limit 0 adds no rows: -15 to 0 holds all hours up to 0.
+        Assert.Equal(Teil5.Function_WP_Anzahl_Stunden_bis_Grenzwert(1, 0, False), Teil5.Function_WP_Anzahl_Stunden_von_Grenzwert1_bis_Grenzwert2(1, -15, 0, 10, False), 1)
+    End Sub
+
+    <Fact>
     Public Sub Warmwasserspeicher_2018_Elektro_und_Durchlauferhitzer_haben_Verluste()
         For Typ = 2 To 3
             Dim Teil8 As New Class_18599_8_2018

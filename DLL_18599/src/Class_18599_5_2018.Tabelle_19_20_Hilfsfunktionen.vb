@@ -600,8 +600,7 @@ Partial Public Class Class_18599_5_2018
 #End Region
 #Region "Min Wert einer Variable"
     ''' <summary>
-    ''' Takes the smaller value month by month. Jahr is not assigned and keeps its default, so call
-    ''' Jahressumme on the result when an annual total is needed.
+    ''' Takes the smaller value month by month. Jahr is the sum of the monthly minima.
     ''' </summary>
     Public Function Min_Wert(ByVal Wert1 As VarErgebnisse, ByVal Wert2 As VarErgebnisse) As VarErgebnisse
         Min_Wert.Januar = Math.Min(Wert1.Januar, Wert2.Januar)
@@ -616,6 +615,7 @@ Partial Public Class Class_18599_5_2018
         Min_Wert.Oktober = Math.Min(Wert1.Oktober, Wert2.Oktober)
         Min_Wert.November = Math.Min(Wert1.November, Wert2.November)
         Min_Wert.Dezember = Math.Min(Wert1.Dezember, Wert2.Dezember)
+        Min_Wert.Jahr = Jahressumme(Min_Wert)
     End Function
 #End Region
 #Region "Math Min Max"

@@ -192,7 +192,7 @@ Partial Public Class Class_18599_5_2018
             Anzahl_Stunden = theta_Anzahl_WP(x, Wert_Monat)
             Anzahl_Grad_Stunden = (Wert_theta_i_soll - theta_Anzahl_WP(x, 0)) * Anzahl_Stunden
 
-            ' Unlike the hours version, every test is joined by Or, so only rows from theta_1 to
+            ' As in the hours version, every test is joined by Or, so only rows from theta_1 to
             ' the lower of theta_2 and theta_HG count.
             If theta_Anzahl_WP(x, 0) < Wert_theta_1 Or theta_Anzahl_WP(x, 0) > Wert_theta_2 Or theta_Anzahl_WP(x, 0) > Wert_theta_HG Then
 

@@ -254,9 +254,8 @@ Partial Public Class Class_18599_5_2025
     End Function
 
     ''' <summary>
-    ''' Takes the smaller value month by month. Jahr is not assigned, since the sum of monthly
-    ''' minima differs from the minimum of the yearly sums. Math.Min returns NaN when either value
-    ''' is NaN.
+    ''' Takes the smaller value month by month. Jahr is the sum of the monthly minima. Math.Min
+    ''' returns NaN when either value is NaN.
     ''' </summary>
     Public Function Min_Wert(Wert1 As DLL_Structure.Class_Structure.VarErgebnisse, Wert2 As DLL_Structure.Class_Structure.VarErgebnisse) As DLL_Structure.Class_Structure.VarErgebnisse
         Min_Wert = New DLL_Structure.Class_Structure.VarErgebnisse
@@ -272,6 +271,7 @@ Partial Public Class Class_18599_5_2025
         Min_Wert.Oktober = Math.Min(Wert1.Oktober, Wert2.Oktober)
         Min_Wert.November = Math.Min(Wert1.November, Wert2.November)
         Min_Wert.Dezember = Math.Min(Wert1.Dezember, Wert2.Dezember)
+        Min_Wert.Jahr = Jahressumme(Min_Wert)
     End Function
 
     ''' <summary>
