@@ -140,6 +140,30 @@ Public Class Test_DLL18599
     End Sub
 
     <Fact>
+    Public Sub EE2024_Anteil_des_Waermeerzeugers_bleibt_ein_Bruchteil()
+        Dim Zone As VarZonen
+        ReDim Zone.Warmwasser(4)
+        ReDim Zone.Heizung(4)
+        Zone.Warmwasser(0).EE2024_Energietraeger_Anteil_Waermeerzeuger = 0.25
+        Zone.Heizung(0).EE2024_Energietraeger_Anteil_Waermeerzeuger = 0.25
+        Dim Teil8_2018 As New Class_18599_8_2018 With {.Konstante = Konstante(), .DLL_Zone = Zone}
+        Teil8_2018.Berechnung_EE_Klassen(Class_18599_8_2018.VarNutzung.Nutz)
+        Dim Teil8_2025 As New Class_18599_8_2025 With {.Konstante = Konstante(), .DLL_Zone = Zone}
+        Teil8_2025.Berechnung_EE_Klassen(Class_18599_8_2025.VarNutzung.Nutz)
+        Dim Teil5_2018 As New Class_18599_5_2018 With {.Konstante = Konstante(), .DLL_Zone = Zone}
+        Teil5_2018.Berechnung_EE_Klassen(Class_18599_5_2018.VarNutzung.Nutz)
+        Dim Teil5_2025 As New Class_18599_5_2025 With {.Konstante = Konstante(), .DLL_Zone = Zone}
+        Teil5_2025.Berechnung_EE_Klassen(Class_18599_5_2025.VarNutzung.Nutz)
+
+        ' The 25 % share of the hot-water and the heating generator reaches the results as 0.25,
+        ' not rounded to 0.
+        Assert.Equal(0.25F, Teil8_2018.DLL_Zone_Ergebnisse.EE2024_Q_w_Waermeerzeuger_Anteil)
+        Assert.Equal(0.25F, Teil8_2025.DLL_Zone_Ergebnisse.EE2024_Q_w_Waermeerzeuger_Anteil)
+        Assert.Equal(0.25F, Teil5_2018.DLL_Zone_Ergebnisse.EE2024_Q_h_Waermeerzeuger_Anteil)
+        Assert.Equal(0.25F, Teil5_2025.DLL_Zone_Ergebnisse.EE2024_Q_h_Waermeerzeuger_Anteil)
+    End Sub
+
+    <Fact>
     Public Sub Transmissionssenke_2014_Fenster_bei_waermerer_Aussenluft_ohne_Beitrag()
         Dim Teil2 As New Class_18599_2_2014
         Dim K As VarKonstante = Konstante()

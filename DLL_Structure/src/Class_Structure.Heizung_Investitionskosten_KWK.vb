@@ -621,7 +621,7 @@ Partial Public Class Class_Structure
         Dim EE2024_Q_h_Waermeerzeuger_Erzeuger As Integer
         Dim EE2024_Q_h_Waermeerzeuger_Energietraeger As Integer
         Dim EE2024_Q_h_Waermeerzeuger_Zuordnung As Integer
-        Dim EE2024_Q_h_Waermeerzeuger_Anteil As Integer
+        Dim EE2024_Q_h_Waermeerzeuger_Anteil As Single
 
         Dim EE2024_Zuordnung_Q_h_Sol_Normal As VarErgebnisse
         Dim EE2024_Zuordnung_Q_h_Sol_WE As VarErgebnisse
