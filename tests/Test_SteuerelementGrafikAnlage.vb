@@ -85,4 +85,18 @@ Public Class Test_SteuerelementGrafikAnlage
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Neuzeichnen_gibt_das_ersetzte_Bild_frei()
+        ' Each control of this part draws a new bitmap on every resize; the one it replaces has
+        ' to be released, or GDI memory grows with each resize. A released bitmap has no Width.
+        For Each Typ In GetType(Steuerelement_Warmwasser_4701_Hilfsenergie).Assembly.GetTypes().Where(Function(t) GetType(UserControl).IsAssignableFrom(t))
+            Dim Steuerelement = CType(Activator.CreateInstance(Typ), Control)
+            Steuerelement.Size = New Size(300, 200)
+            Dim Alt = Bild(Steuerelement)
+            Steuerelement.Size = New Size(400, 300)
+            Assert.NotSame(Alt, Bild(Steuerelement))
+            Assert.Throws(Of ArgumentException)(Function() Alt.Width)
+        Next
+    End Sub
+
 End Class

@@ -101,4 +101,21 @@ Public Class Test_SteuerelementGrafikEPass
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Neuzeichnen_gibt_das_ersetzte_Bild_frei()
+        ' Each control of this part draws a new bitmap on every resize; the one it replaces has
+        ' to be released, or GDI memory grows with each resize. A released bitmap has no Width.
+        ' Page 2 (2020) reads its label back from the temp folder below DatenPfad, by default the
+        ' folder of the library.
+        Directory.CreateDirectory(Path.Combine(Path.GetDirectoryName(GetType(Steuerelement_NWB_Label).Assembly.Location), "temp"))
+        For Each Typ In GetType(Steuerelement_NWB_Label).Assembly.GetTypes().Where(Function(t) GetType(UserControl).IsAssignableFrom(t))
+            Dim Steuerelement = CType(Activator.CreateInstance(Typ), Control)
+            Steuerelement.Size = New Size(300, 200)
+            Dim Alt = Bild(Steuerelement)
+            Steuerelement.Size = New Size(400, 300)
+            Assert.NotSame(Alt, Bild(Steuerelement))
+            Assert.Throws(Of ArgumentException)(Function() Alt.Width)
+        Next
+    End Sub
+
 End Class
