@@ -279,8 +279,10 @@ Public Class Test_DLL18599
         Assert.Equal(4, Teil2.DLL_Zone.H_V_inf_WE_Monatswerte.Januar)
     End Sub
 
-    <Fact>
-    Public Sub Warmwasser_2014_Elektrospeicher_hat_Speicherverluste()
+    <Theory>
+    <InlineData(2, 0.29)>
+    <InlineData(3, 2)>
+    Public Sub Warmwasser_2014_Elektrospeicher_hat_Speicherverluste(Typ As Integer, q_B_S As Double)
         Dim Teil8 As New Class_18599_8_2014
         Teil8.Konstante = Konstante()
         ReDim Teil8.DLL_Zone.Warmwasser(0)
@@ -290,15 +292,16 @@ Public Class Test_DLL18599
         Teil8.DLL_v_i_Speicher_Normal = Monate(20)
         With Teil8.DLL_Zone.Warmwasser(0)
             .Speicher_vorhanden = True
-            .Speicher_Typ = 3
+            .Speicher_Typ = Typ
+            .Speicher_Baujahr_2 = 2
             .Speicher_Baujahr_3 = 1
             .Speicher_Zone = 1
         End With
 
         Teil8.Berechnung_Speicher(Class_18599_8_2014.VarNutzung.Nutz)
 
-        ' No demand, so the tank volume is 0 and q_B_S = 2: (50 - 20) / 45 * 31 days * 2.
-        Assert.Equal(30 / 45 * 31 * 2, Teil8.DLL_Zone_Ergebnisse.Q_w_s_Normal.Januar, 2)
+        ' No demand, so the tank volume is 0 and q_B_S is the type's table value: (50 - 20) / 45 * 31 days * q_B_S.
+        Assert.Equal(30 / 45 * 31 * q_B_S, Teil8.DLL_Zone_Ergebnisse.Q_w_s_Normal.Januar, 2)
     End Sub
 
     <Fact>
@@ -464,28 +467,6 @@ Public Class Test_DLL18599
         Dim Q_aux As Double = 45 * 20 ^ 0.48 / 1000 * t * 31 * 0.5 + 0.015 * (24 - t) * 31
         Assert.Equal(Q_aux, Teil8_2025.DLL_Zone_Ergebnisse.Q_w_g_aux_Normal.Januar, 2)
         Assert.Equal(Q_aux, Teil8_2018.DLL_Zone_Ergebnisse.Q_w_g_aux_Normal.Januar, 2)
-    End Sub
-
-    <Fact>
-    Public Sub Warmwasser_2014_Elektrospeicher_Typ_2_hat_Speicherverluste()
-        Dim Teil8 As New Class_18599_8_2014
-        Teil8.Konstante = Konstante()
-        ReDim Teil8.DLL_Zone.Warmwasser(0)
-        Teil8.DLL_Wohnbau = True
-        Teil8.DLL_Zone.Nettoflaeche = 80
-        Teil8.DLL_Zone.Bilanzanteil_Normal = 1
-        Teil8.DLL_v_i_Speicher_Normal = Monate(20)
-        With Teil8.DLL_Zone.Warmwasser(0)
-            .Speicher_vorhanden = True
-            .Speicher_Typ = 2
-            .Speicher_Baujahr_2 = 2
-            .Speicher_Zone = 1
-        End With
-
-        Teil8.Berechnung_Speicher(Class_18599_8_2014.VarNutzung.Nutz)
-
-        ' No demand, so the tank volume is 0 and q_B_S = 0.29: (50 - 20) / 45 * 31 days * 0.29.
-        Assert.Equal(30 / 45 * 31 * 0.29, Teil8.DLL_Zone_Ergebnisse.Q_w_s_Normal.Januar, 2)
     End Sub
 
     <Fact>
