@@ -216,7 +216,7 @@ Public Class Test_DLL18599
     End Sub
 
     <Fact>
-    Public Sub Infiltration_2018_Wochenende_Monatswerte_aus_dem_Wochenendwert()
+    Public Sub Infiltration_2018_und_2025_Wochenende_Monatswerte_aus_dem_Wochenendwert()
         ' Outside the design-stage heating period each month takes the stored design-stage value.
         Dim Teil2 As New Class_18599_2_2018
         Teil2.Konstante = Konstante()
@@ -226,6 +226,14 @@ Public Class Test_DLL18599
         Teil2.Berechnung()
         Assert.Equal(10, Teil2.DLL_Zone.H_V_inf_Normal_Monatswerte.Januar)
         Assert.Equal(4, Teil2.DLL_Zone.H_V_inf_WE_Monatswerte.Januar)
+        Dim Teil2_2025 As New Class_18599_2_2025
+        Teil2_2025.Konstante = Konstante()
+        Teil2_2025.Clear()
+        Teil2_2025.DLL_Zone.Vorbemessung_H_V_inf_Normal = 10
+        Teil2_2025.DLL_Zone.Vorbemessung_H_V_inf_WE = 4
+        Teil2_2025.Berechnung()
+        Assert.Equal(10, Teil2_2025.DLL_Zone.H_V_inf_Normal_Monatswerte.Januar)
+        Assert.Equal(4, Teil2_2025.DLL_Zone.H_V_inf_WE_Monatswerte.Januar)
     End Sub
 
     <Fact>
@@ -264,19 +272,6 @@ Public Class Test_DLL18599
 
         ' No minimum outdoor air and no RLT hours: only the base rate 1.5 * 0.2 / 6 = 0.05 is left.
         Assert.Equal(0.05, Teil2.Berechnung_n_win_NWB(Class_18599_2_2025.VarNutzung.Nutz), 4)
-    End Sub
-
-    <Fact>
-    Public Sub Infiltration_2025_Wochenende_Monatswerte_aus_dem_Wochenendwert()
-        ' As in 2018: outside the design-stage heating period each month takes its use's stored value.
-        Dim Teil2 As New Class_18599_2_2025
-        Teil2.Konstante = Konstante()
-        Teil2.Clear()
-        Teil2.DLL_Zone.Vorbemessung_H_V_inf_Normal = 10
-        Teil2.DLL_Zone.Vorbemessung_H_V_inf_WE = 4
-        Teil2.Berechnung()
-        Assert.Equal(10, Teil2.DLL_Zone.H_V_inf_Normal_Monatswerte.Januar)
-        Assert.Equal(4, Teil2.DLL_Zone.H_V_inf_WE_Monatswerte.Januar)
     End Sub
 
     <Theory>
