@@ -303,7 +303,16 @@ Public Class Test_Projekt
             P.Werkzeug("Menue_Randbedingungen_4108")
             Dim Fm = P.Fenster(Of Form_Allgemeines_WB_18599)()
             Laufendes_Programm.Feld(Fm, "Text_Waermebrueckenfaktor").Text = "0,05"
+            ' An own heat capacity that is no number is shown, and the dialog stays open for the correction.
+            CType(Laufendes_Programm.Feld(Fm, "Auswahl_Bauart"), ComboBox).SelectedIndex = 3
+            Laufendes_Programm.Feld(Fm, "Text_Bauart_Wert").Text = "x"
             P.Klick(Fm, "Button_OK")
+            Assert.Single(P.Meldungen.Where(Function(m) m.Contains("Button_OK_Click")))
+            Assert.False(Fm.IsDisposed)
+            Laufendes_Programm.Feld(Fm, "Text_Bauart_Wert").Text = "70"
+            P.Klick(Fm, "Button_OK")
+            Assert.True(Fm.IsDisposed)
+            Assert.Equal(70.0F, VB_Wohnbau_18599.Bauart_Wert)
             Assert.Equal(0.05F, VB_Allgemein.Wohnbau_18599.Waermebrueckenfaktor_Wert)
         End Using
     End Sub
